@@ -1,0 +1,431 @@
+using System;
+using System.Collections;
+using ObtaNex.Barcodes.Reader.Obfuscated.m;
+
+namespace ObtaNex.Barcodes.Reader.Obfuscated {
+    /// <summary>
+    /// One found barcode. Repeated readings of the same code are tallied in messageCounts until
+    /// ResolveMessage settles on a single message and drops the tally.
+    /// </summary>
+    internal class BarcodeCandidate {
+        internal const int Code0 = 0;
+
+        internal const int Code1 = 1;
+
+        internal const int Code2 = 2;
+
+        internal const int Code3 = 3;
+
+        internal const int Code4 = 4;
+
+        internal const int Code5 = 5;
+
+        internal const int Code6 = 6;
+
+        internal const int Code7 = 7;
+
+        internal const int Code8 = 8;
+
+        internal const int Code9 = 9;
+
+        internal const int Code10 = 10;
+
+        internal const int Code11 = 11;
+
+        internal const int Code12 = 12;
+
+        internal const int Code13 = 13;
+
+        internal const int Code14 = 14;
+
+        internal const int Code15 = 15;
+
+        internal const int Code16 = 16;
+
+        internal const int Code17 = 17;
+
+        internal const int Code18 = 18;
+
+        internal const int Code19 = 19;
+
+        internal const int Code20 = 20;
+
+        internal const int Code21 = 21;
+
+        internal const int Code22 = 22;
+
+        internal const int Code23 = 23;
+
+        internal const int Code24 = 24;
+
+        internal const int Code25 = 25;
+
+        internal const int Code26 = 26;
+
+        private int checkCharPosition;
+
+        private int errorCorrectionLevel;
+
+        private MyImageObject image;
+
+        private string message;
+
+        private int typeId;
+
+        private IPatternTemplate startBar;
+
+        private IPatternTemplate endBar;
+
+        private int scanCount;
+
+        private int scanDirection;
+
+        private BoundingBox boundingBox;
+
+        private Boundary boundary;
+
+        private BarcodeCandidate parent;
+
+        private Hashtable messageCounts;
+
+        private int messageLength;
+
+        private Pdf417Layout layout;
+
+        /// <summary>
+        /// Constructor for a scan-line find: the message is not set yet, only tallied once, and its
+        /// length fixes the length every later reading must match.
+        /// </summary>
+        public BarcodeCandidate(string barcodeMsg, int checkCharPos, int errCorrectionLvl, IPatternTemplate startBar, IPatternTemplate endBar, int typeID, MyImageObject g) {
+            checkCharPosition = checkCharPos;
+            errorCorrectionLevel = errCorrectionLvl;
+            this.startBar = startBar;
+            this.endBar = endBar;
+            typeId = typeID;
+            scanCount = 1;
+            parent = null;
+            // Scan direction comes from the start bar, so startBar must not be null here.
+            scanDirection = startBar.jh();
+            image = g;
+            messageCounts = new Hashtable();
+            messageCounts.Add(barcodeMsg, 1);
+            messageLength = barcodeMsg.Length;
+        }
+
+        /// <summary>
+        /// Constructor for an area find: the message is known, there is no tally and no check
+        /// character, and scanDirection is -1.
+        /// </summary>
+        public BarcodeCandidate(string barcodeMsg, int errCorrectionLvl, Boundary barcodeBoundary, int startPt, int typeID, int colorVal, int[] paras, MyImageObject inputImage) {
+            message = barcodeMsg;
+            errorCorrectionLevel = errCorrectionLvl;
+            boundingBox = ((BoundsCalculator) barcodeBoundary).Macrobject();
+            typeId = typeID;
+            image = inputImage;
+            boundary = barcodeBoundary;
+            checkCharPosition = -1;
+            scanDirection = -1;
+            // Corners are taken cyclically from startPt, so startPt must be 0 to 3. For startPt 3
+            // the start bar runs from corner 3 to corner 0 and the end bar from corner 1 to corner
+            // 2.
+            startBar = new IPatternTemplate(new az(barcodeBoundary.abv[startPt], barcodeBoundary.abw[startPt], barcodeBoundary.abv[(startPt + 1) % 4], barcodeBoundary.abw[(startPt + 1) % 4]), colorVal);
+            endBar = new IPatternTemplate(new az(barcodeBoundary.abv[(startPt + 2) % 4], barcodeBoundary.abw[(startPt + 2) % 4], barcodeBoundary.abv[(startPt + 3) % 4], barcodeBoundary.abw[(startPt + 3) % 4]), colorVal);
+            // paras, when given, must hold at least three values: rows, columns, then error
+            // correction.
+            if (paras != null) {
+                layout = new Pdf417Layout(paras[0], paras[1], paras[2]);
+            }
+        }
+
+        internal IntPoint[] GetEndPoints() {
+            IntPoint[] array = new IntPoint[2];
+            az line = endBar.anz();
+            Point point = line.Macrobject();
+            array[0] = new IntPoint((int) point.aby, (int) point.abz);
+            point = line.aeg();
+            array[1] = new IntPoint((int) point.aby, (int) point.abz);
+            return array;
+        }
+
+        internal IntPoint[] GetStartPoints() {
+            IntPoint[] array = new IntPoint[2];
+            az line = startBar.anz();
+            Point point = line.Macrobject();
+            array[0] = new IntPoint((int) point.aby, (int) point.abz);
+            point = line.aeg();
+            array[1] = new IntPoint((int) point.aby, (int) point.abz);
+            return array;
+        }
+
+        internal BoundingBox GetBoundingBox() {
+            return boundingBox;
+        }
+
+        internal Boundary GetBoundary() {
+            return boundary;
+        }
+
+        internal int GetCheckCharPosition() {
+            return checkCharPosition;
+        }
+
+        internal int GetErrorCorrectionLevel() {
+            return errorCorrectionLevel;
+        }
+
+        internal int GetScanDirection() {
+            return scanDirection;
+        }
+
+        internal string GetMessage() {
+            return message;
+        }
+
+        internal Pdf417Layout GetLayout() {
+            return layout;
+        }
+
+        internal BarcodeCandidate GetParent() {
+            return parent;
+        }
+
+        internal int GetTypeId() {
+            return typeId;
+        }
+
+        internal bool HasParent() {
+            return parent != null;
+        }
+
+        /// <summary>
+        /// Builds note text for the check character and scan direction, but always returns an empty
+        /// string.
+        /// </summary>
+        internal string BuildDescription() {
+            int num = GetCheckCharPosition();
+            string text;
+            // A position of -1 means there is no check character.
+            if (num == -1) {
+                text = "";
+            } else if (num == GetMessage().Length - 1) {
+                text = "  (last char is";
+            } else if (num == GetMessage().Length - 2) {
+                text = "  (last two chars are";
+            } else {
+                text = "  (char MyHashMapTool index " + num + " is";
+            }
+            if (text.Length > 0) {
+                text += " checksum)";
+            }
+            string text2 = null;
+            if (GetTypeId() == 5) {
+                text2 = "";
+            } else {
+                text2 = "  scanned: ";
+                if (GetScanDirection() == 90) {
+                    text2 += "right";
+                } else if (GetScanDirection() == 180) {
+                    text2 += "down";
+                } else if (GetScanDirection() == 270) {
+                    text2 += "left";
+                } else if (GetScanDirection() == 360) {
+                    text2 += "up";
+                }
+            }
+            GetLayout();
+            return "";
+        }
+
+        internal IPatternTemplate GetStartEdge() {
+            return startBar;
+        }
+
+        internal IPatternTemplate GetEndEdge() {
+            return endBar;
+        }
+
+        internal int GetScanCount() {
+            return scanCount;
+        }
+
+        internal void SetScanCount(int count) {
+            scanCount = count;
+        }
+
+        internal void SetParent(BarcodeCandidate candidate) {
+            parent = candidate;
+        }
+
+        internal void SetMessage(string text) {
+            message = text;
+        }
+
+        /// <summary>
+        /// Every reading raises scanCount, including repeats of a message already tallied.
+        /// </summary>
+        internal void AddMessage(string text) {
+            scanCount += 1;
+            // Hashtable indexer returns object, hence the cast before incrementing.
+            if (!messageCounts.Contains(text)) {
+                messageCounts.Add(text, 1);
+            } else {
+                messageCounts[text] = (int) messageCounts[text] + 1;
+            }
+        }
+
+        internal bool MatchesMessage(string text) {
+            if (text.Length != messageLength) {
+                return false;
+            }
+            int num = 0;
+            foreach (object obj in messageCounts.Keys) {
+                string known = (string) obj;
+                if (known.Equals(text)) {
+                    return true;
+                }
+                for (int i = 0; i < messageLength; i++) {
+                    if (text[i] != '\uffff' && known[i] != '\uffff' && (int) text[i] == (int) known[i]) {
+                        num++;
+                    }
+                }
+            }
+            return num >= messageLength / 2;
+        }
+
+        /// <summary>
+        /// Majority vote per position, weighted by how often each reading was seen. After this call
+        /// the tally is gone, so AddMessage and MatchesMessage must not be used again.
+        /// </summary>
+        internal bool ResolveMessage(IDecoder decoder) {
+            ObtaNex.Barcodes.Reader.Obfuscated.n.CharAccumulator[] array = new ObtaNex.Barcodes.Reader.Obfuscated.n.CharAccumulator[messageLength];
+            for (int i = 0; i < messageLength; i++) {
+                array[i] = new ObtaNex.Barcodes.Reader.Obfuscated.n.CharAccumulator();
+            }
+            foreach (object obj in messageCounts.Keys) {
+                string text = (string) obj;
+                int num = (int) messageCounts[text];
+                for (int j = 0; j < messageLength; j++) {
+                    char c = text[j];
+                    if (c != '\uffff') {
+                        // Each reading is fed to the accumulator once per time it was seen.
+                        for (int k = 0; k < num; k++) {
+                            array[j].Macrobject(Convert.ToInt32(c));
+                        }
+                    }
+                }
+            }
+            bool flag = false;
+            bool flag2 = true;
+            string str = "";
+            for (int l = 0; l < messageLength; l++) {
+                // If any position yields no usable character, the combined string is discarded and
+                // only the fallback below can set the message.
+                try {
+                    str += Convert.ToChar(array[l].Macrobject());
+                } catch (Exception) {
+                    flag2 = false;
+                }
+            }
+            if (flag2) {
+                message = decoder.Macrobject(str);
+                if (message != null) {
+                    flag = true;
+                }
+            }
+            // Fallback: drop readings that hold unread characters or fail to decode, then take the
+            // most frequent survivor seen more than 10 times. If none is seen that often, the
+            // result stays false.
+            if (!flag && decoder.Macrobject()) {
+                ArrayList arrayList = new ArrayList();
+                foreach (object obj3 in messageCounts.Keys) {
+                    string text2 = (string) obj3;
+                    if (text2.IndexOf('\uffff') != -1 || decoder.Macrobject(text2) == null) {
+                        arrayList.Add(text2);
+                    }
+                }
+                foreach (object obj4 in arrayList) {
+                    messageCounts.Remove(obj4);
+                }
+                if (messageCounts.Count > 0) {
+                    int num2 = 0;
+                    foreach (object obj5 in messageCounts.Keys) {
+                        string text3 = (string) obj5;
+                        int num3 = (int) messageCounts[text3];
+                        if (num3 > 10 && num3 > num2) {
+                            num2 = num3;
+                            message = decoder.Macrobject(text3);
+                            flag = true;
+                        }
+                    }
+                }
+            }
+            // The tally is dropped whether or not a message was found.
+            messageCounts.Clear();
+            messageCounts = null;
+            // The type is replaced by the decoder's own type id.
+            typeId = decoder.Macrobject();
+            return flag;
+        }
+
+        /// <summary>
+        /// Corner order is start-first, end-first, end-second, start-second, which gives a closed
+        /// quadrilateral rather than a crossed one.
+        /// </summary>
+        internal void ComputeBoundary() {
+            boundingBox = startBar.aoh().Macrobject(endBar.aoh());
+            int[] xpoints = new int[4];
+            int[] ypoints = new int[4];
+            xpoints[0] = (int) startBar.aoa().Macrobject();
+            ypoints[0] = (int) startBar.aoa().aca();
+            xpoints[1] = (int) endBar.aoa().Macrobject();
+            ypoints[1] = (int) endBar.aoa().aca();
+            xpoints[2] = (int) endBar.aog().Macrobject();
+            ypoints[2] = (int) endBar.aog().aca();
+            xpoints[3] = (int) startBar.aog().Macrobject();
+            ypoints[3] = (int) startBar.aog().aca();
+            boundary = new Boundary(xpoints, ypoints, 4);
+        }
+
+        /// <summary>
+        /// Finds that share a bar object (checked by reference) always overlap.
+        /// </summary>
+        internal bool OverlapsWith(BarcodeCandidate other) {
+            if (startBar == other.startBar || endBar == other.endBar) {
+                return true;
+            }
+            // For type 9 it is also enough for the centre of this box to lie inside the other box.
+            // This test is one-way, so a.OverlapsWith(b) can differ from b.OverlapsWith(a).
+            if (GetTypeId() == 9) {
+                BoundingBox box = GetBoundingBox();
+                BoundingBox box2 = other.GetBoundingBox();
+                IntPoint center = new IntPoint(box.jk + box.jm / 2, box.jl + box.jn / 2);
+                BoundingBox box3 = box2;
+                IntPoint center2 = center;
+                if (box3.Macrobject(center2)) {
+                    return true;
+                }
+            }
+            // Bars are compared both straight and swapped, so the same code read in the opposite
+            // direction still counts as an overlap.
+            return (startBar.aol(other.startBar) && endBar.aol(other.endBar)) || (startBar.aol(other.endBar) && endBar.aol(other.startBar));
+        }
+
+        internal class Pdf417Layout {
+            public int ErrorCorrection;
+
+            public int RowCount;
+
+            public int ColumnCount;
+
+            /// <summary>
+            /// Arguments are taken in the order rows, columns, error correction, which differs from
+            /// the field order.
+            /// </summary>
+            public Pdf417Layout(int i, int j, int k) {
+                ErrorCorrection = k;
+                RowCount = i;
+                ColumnCount = j;
+            }
+        }
+    }
+}

@@ -1,0 +1,71 @@
+Imports CrystalDecisions.CrystalReports.Engine
+Imports CrystalDecisions
+Imports CrystalDecisions.ReportSource
+Imports CrystalDecisions.Shared
+Imports System.ComponentModel
+
+
+<ToolboxBitmap(GetType(CrystalDecisions.Shared.ExportOptions), "report.bmp")> _
+Public Class Cachedreport8bwithspace8MRPBatch
+    Inherits System.ComponentModel.Component
+    Implements ICachedReport
+    Public Sub New()
+        MyBase.New()
+    End Sub
+
+
+    ''' <summary>
+    ''' Builds a fresh report on each call and hands it this component's Site.
+    ''' </summary>
+    Public Overridable Function CreateReport() As CrystalDecisions.CrystalReports.Engine.ReportDocument Implements CrystalDecisions.ReportSource.ICachedReport.CreateReport
+        Dim report As report8bwithspace8MRPBatch = New report8bwithspace8MRPBatch
+        report.Site = Me.Site
+        Return report
+    End Function
+
+    ''' <summary>
+    ''' Always True; assigned values are ignored.
+    ''' </summary>
+    Public Overridable Property IsCacheable() As Boolean Implements CrystalDecisions.ReportSource.ICachedReport.IsCacheable
+        Get
+            Return True
+        End Get
+        Set(ByVal Value As Boolean)
+
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Always False with the setter ignored, so database logon details are not shared.
+    ''' </summary>
+    Public Overridable Property ShareDBLogonInfo() As Boolean Implements CrystalDecisions.ReportSource.ICachedReport.ShareDBLogonInfo
+        Get
+            Return False
+        End Get
+        Set(ByVal Value As Boolean)
+
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Fixed at the library default timeout; the setter discards its value.
+    ''' </summary>
+    Public Overridable Property CacheTimeOut() As System.TimeSpan Implements CrystalDecisions.ReportSource.ICachedReport.CacheTimeOut
+        Get
+            Return Global.CrystalDecisions.ReportSource.CachedReportConstants.DEFAULT_TIMEOUT
+        End Get
+        Set(ByVal Value As System.TimeSpan)
+
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Nothing means no custom cache key is given for any request.
+    ''' </summary>
+    Public Overridable Function GetCustomizedCacheKey(ByVal request As RequestContext) As String Implements CrystalDecisions.ReportSource.ICachedReport.GetCustomizedCacheKey
+        Dim key As String = Nothing
+        Return key
+    End Function
+
+
+End Class

@@ -1,0 +1,57 @@
+Partial Class Form8SalesEntry
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btndPrint As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnThEstPrint As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ComboBoxEx1 As System.Windows.Forms.ComboBox
+    Public WithEvents txtInvoiceNo As System.Windows.Forms.TextBox
+    Friend WithEvents txtphone As System.Windows.Forms.TextBox
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents txtManOrdNo As System.Windows.Forms.TextBox
+    Friend WithEvents lblManOrdNo As System.Windows.Forms.Label
+    Friend WithEvents cmbordno As System.Windows.Forms.ComboBox
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents txtrf As System.Windows.Forms.TextBox
+    Friend WithEvents txtqty1 As System.Windows.Forms.TextBox
+    Friend WithEvents btneprint As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnEstdupPrint As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents txtcgst As System.Windows.Forms.TextBox
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents txtitemcode As System.Windows.Forms.TextBox
+    Friend WithEvents txtsgst As System.Windows.Forms.TextBox
+    Friend WithEvents DataGridViewTextBoxColumn25 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn26 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn27 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn28 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents txtcgstt As System.Windows.Forms.TextBox
+    Friend WithEvents txtsgstt As System.Windows.Forms.TextBox
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents txtgst As System.Windows.Forms.TextBox
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents txtst_code As System.Windows.Forms.TextBox
+    Friend WithEvents cmbstate As System.Windows.Forms.ComboBox
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents BtnPrint As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnwholepri As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btesttotal As System.Windows.Forms.Button
+    Friend WithEvents txttds As System.Windows.Forms.TextBox
+    Friend WithEvents cmbadv As System.Windows.Forms.ComboBox
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents txtgtotw As System.Windows.Forms.TextBox
+    Friend WithEvents btnservice As System.Windows.Forms.Button
+    Friend WithEvents cbxestmate As System.Windows.Forms.CheckBox
+    Friend WithEvents btnFBill As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents chkdis As System.Windows.Forms.CheckBox
+    Friend WithEvents DataGridViewTextBoxColumn29 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ButtonItem3 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents txtprint_round As System.Windows.Forms.TextBox
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents txtmodify As System.Windows.Forms.TextBox
+    Friend WithEvents ButtonItem4 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnTPrintSuper As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents DataGridViewTextBoxColumn30 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents chkuom As System.Windows.Forms.CheckBox
+    Friend WithEvents txtbox As System.Windows.Forms.TextBox
+End Class

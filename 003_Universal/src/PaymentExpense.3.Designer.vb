@@ -1,0 +1,4 @@
+Partial Class PaymentExpense
+    Inherits System.Windows.Forms.Form
+
+End Class

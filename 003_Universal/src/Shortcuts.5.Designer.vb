@@ -1,0 +1,49 @@
+Partial Class Shortcuts
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents LabelX1 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents LabelX2 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents PanelEx1 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents NavigationPane1 As DevComponents.DotNetBar.NavigationPane
+    Friend WithEvents NavigationPanePanel1 As DevComponents.DotNetBar.NavigationPanePanel
+    Friend WithEvents ButtonItem1 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnSundryCreditor As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnSalesCancel As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnPurchaseEntry As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnItemMaster As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnSalesModification As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnOpenstok As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnStockReport As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnSalesEntry As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnDebitnote As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnStockTransfer As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnCreditNote As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents NavigationPanePanel2 As DevComponents.DotNetBar.NavigationPanePanel
+    Friend WithEvents ButtonItem2 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnPurchaseAc As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnPayment As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnReceipt As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnFinished As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnPurchaseCheque As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnQuotation As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnDeposit As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnSalesCheque As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents NavigationPanePanel3 As DevComponents.DotNetBar.NavigationPanePanel
+    Friend WithEvents ButtonItem3 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnManufact As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnOrder As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnProduct As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnDebtor As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnSalesAcc As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnStockReturn As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnPaymentcheque As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnReceiptCheque As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnSalesOrder As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnPurchseOrder As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnPurchaseSearch As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnPurchaseTax As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnPriceList As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnDebitSearch As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnStkTrans As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnStockreturnsearch As DevComponents.DotNetBar.ButtonX
+End Class

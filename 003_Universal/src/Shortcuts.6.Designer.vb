@@ -1,0 +1,49 @@
+Partial Class Shortcuts
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnProductLst As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnFinishedPro As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnRawMaterial As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnCreditnotesearch As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnSalesSearch As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnSalesTax As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnTax As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnPhoneBook As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnManufacturingorder As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnMonthly As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnFast As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents NavigationPanePanel4 As DevComponents.DotNetBar.NavigationPanePanel
+    Friend WithEvents btnDebitCredit As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonItem4 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnTrialBal As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnpl As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnBal As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnIncome As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnRp As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnBank As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnCash As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents NavigationPanePanel5 As DevComponents.DotNetBar.NavigationPanePanel
+    Friend WithEvents ButtonItem5 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnfPayment As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnfDrawIn As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnfCap As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnfExp As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnfDraw As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnfCapIn As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnfDpn As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnfInc As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnfBad As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnfPurch As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnfspl As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnfop As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnfStk As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnfSale As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnfBPayment As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnfReceipt As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnfVoucher As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents NavigationPanePanel6 As DevComponents.DotNetBar.NavigationPanePanel
+    Friend WithEvents ButtonItem6 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnfsaleRepo As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnfPurchrepo As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnfDaybook As DevComponents.DotNetBar.ButtonX
+End Class

@@ -1,0 +1,2 @@
+Partial Class TermsDataSet
+End Class

@@ -1,0 +1,2 @@
+Partial Class form8ddataset
+End Class

@@ -1,0 +1,6 @@
+''' <summary>
+''' Merges with the designer partial class, which declares every control.
+''' </summary>
+Class openingStock_computer
+
+End Class

@@ -1,0 +1,116 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class report8bprinting
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.Bt_Exit = New System.Windows.Forms.Button()
+        Me.Bt_Print = New System.Windows.Forms.Button()
+        Me.btPrint = New System.Windows.Forms.Button()
+        Me.CrystalReportViewer1 = New CrystalDecisions.Windows.Forms.CrystalReportViewer()
+        Me.SuspendLayout()
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Font = New System.Drawing.Font("Palatino Linotype", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.Location = New System.Drawing.Point(724, 6)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(55, 18)
+        Me.Label1.TabIndex = 45
+        Me.Label1.Text = "Bill No:"
+        Me.Label1.Visible = False
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Font = New System.Drawing.Font("Palatino Linotype", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label2.Location = New System.Drawing.Point(778, 6)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(55, 18)
+        Me.Label2.TabIndex = 44
+        Me.Label2.Text = "Bill No:"
+        Me.Label2.Visible = False
+        '
+        'Bt_Exit
+        '
+        Me.Bt_Exit.Location = New System.Drawing.Point(637, 4)
+        Me.Bt_Exit.Name = "Bt_Exit"
+        Me.Bt_Exit.Size = New System.Drawing.Size(75, 23)
+        Me.Bt_Exit.TabIndex = 43
+        Me.Bt_Exit.Text = "E&xit"
+        Me.Bt_Exit.UseVisualStyleBackColor = True
+        '
+        'Bt_Print
+        '
+        Me.Bt_Print.Location = New System.Drawing.Point(547, 4)
+        Me.Bt_Print.Name = "Bt_Print"
+        Me.Bt_Print.Size = New System.Drawing.Size(75, 23)
+        Me.Bt_Print.TabIndex = 42
+        Me.Bt_Print.Text = "&Print"
+        Me.Bt_Print.UseVisualStyleBackColor = True
+        '
+        'btPrint
+        '
+        Me.btPrint.Location = New System.Drawing.Point(455, 4)
+        Me.btPrint.Name = "btPrint"
+        Me.btPrint.Size = New System.Drawing.Size(75, 23)
+        Me.btPrint.TabIndex = 41
+        Me.btPrint.Text = "Pre&view"
+        Me.btPrint.UseVisualStyleBackColor = True
+        '
+        'CrystalReportViewer1
+        '
+        Me.CrystalReportViewer1.ActiveViewIndex = -1
+        Me.CrystalReportViewer1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.CrystalReportViewer1.DisplayGroupTree = False
+        Me.CrystalReportViewer1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.CrystalReportViewer1.Location = New System.Drawing.Point(0, 0)
+        Me.CrystalReportViewer1.Name = "CrystalReportViewer1"
+        Me.CrystalReportViewer1.SelectionFormula = ""
+        Me.CrystalReportViewer1.ShowGroupTreeButton = False
+        Me.CrystalReportViewer1.Size = New System.Drawing.Size(943, 421)
+        Me.CrystalReportViewer1.TabIndex = 40
+        Me.CrystalReportViewer1.ViewTimeSelectionFormula = ""
+        '
+        'report8bprinting
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(943, 421)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.Bt_Exit)
+        Me.Controls.Add(Me.Bt_Print)
+        Me.Controls.Add(Me.btPrint)
+        Me.Controls.Add(Me.CrystalReportViewer1)
+        Me.Name = "report8bprinting"
+        Me.Text = "report8bprinting"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Bt_Exit As System.Windows.Forms.Button
+    Friend WithEvents Bt_Print As System.Windows.Forms.Button
+    Friend WithEvents btPrint As System.Windows.Forms.Button
+    Friend WithEvents CrystalReportViewer1 As CrystalDecisions.Windows.Forms.CrystalReportViewer
+End Class

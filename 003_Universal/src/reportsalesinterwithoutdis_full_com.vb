@@ -1,0 +1,146 @@
+Imports System.ComponentModel
+Imports CrystalDecisions.ReportSource
+
+''' <summary>
+''' Wrapper for the layout embedded as reportsalesinterwithoutdis_full_com.rpt.
+''' </summary>
+Public Class reportsalesinterwithoutdis_full_com
+    Inherits CrystalDecisions.CrystalReports.Engine.ReportClass
+
+    ''' <summary>
+    ''' Assignment is ignored; the name is fixed.
+    ''' </summary>
+    Public Overrides Property ResourceName() As String
+        Get
+            Return "reportsalesinterwithoutdis_full_com.rpt"
+        End Get
+        Set(ByVal value As String)
+            ' Do nothing
+        End Set
+    End Property
+
+    Public Overrides Property NewGenerator() As Boolean
+        Get
+            Return True
+        End Get
+        Set(ByVal value As Boolean)
+            ' Do nothing
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Has to equal the embedded resource's full name, namespace then file name. A renamed .rpt
+    ''' file or namespace stops the layout from loading.
+    ''' </summary>
+    Public Overrides Property FullResourceName() As String
+        Get
+            Return "Universal.reportsalesinterwithoutdis_full_com.rpt"
+        End Get
+        Set(ByVal value As String)
+            ' Do nothing
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Indexing starts at zero, so Section1 is the layout's first section and Section5 its fifth.
+    ''' </summary>
+    <Browsable(False)> _
+    <DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)> _
+    Public ReadOnly Property Section1() As CrystalDecisions.CrystalReports.Engine.Section
+        Get
+            Return Me.ReportDefinition.Sections(0)
+        End Get
+    End Property
+
+    <Browsable(False)> _
+    <DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)> _
+    Public ReadOnly Property Section2() As CrystalDecisions.CrystalReports.Engine.Section
+        Get
+            Return Me.ReportDefinition.Sections(1)
+        End Get
+    End Property
+
+    <Browsable(False)> _
+    <DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)> _
+    Public ReadOnly Property Section3() As CrystalDecisions.CrystalReports.Engine.Section
+        Get
+            Return Me.ReportDefinition.Sections(2)
+        End Get
+    End Property
+
+    <Browsable(False)> _
+    <DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)> _
+    Public ReadOnly Property Section4() As CrystalDecisions.CrystalReports.Engine.Section
+        Get
+            Return Me.ReportDefinition.Sections(3)
+        End Get
+    End Property
+
+    <Browsable(False)> _
+    <DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)> _
+    Public ReadOnly Property Section5() As CrystalDecisions.CrystalReports.Engine.Section
+        Get
+            Return Me.ReportDefinition.Sections(4)
+        End Get
+    End Property
+
+End Class
+
+''' <summary>
+''' Component that supplies this report through the engine's report cache.
+''' </summary>
+<Global.System.Drawing.ToolboxBitmapAttribute(GetType(Global.CrystalDecisions.Shared.ExportOptions), "report.bmp")> _
+Public Class Cachedreportsalesinterwithoutdis_full_com
+    Inherits System.ComponentModel.Component
+    Implements Global.CrystalDecisions.ReportSource.ICachedReport
+    Public Overridable Property IsCacheable() As Boolean Implements Global.CrystalDecisions.ReportSource.ICachedReport.IsCacheable
+        Get
+            Return True
+        End Get
+        Set(ByVal value As Boolean)
+            ' do nothing
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Cached instances do not share database logon info.
+    ''' </summary>
+    Public Overridable Property ShareDBLogonInfo() As Boolean Implements Global.CrystalDecisions.ReportSource.ICachedReport.ShareDBLogonInfo
+        Get
+            Return False
+        End Get
+        Set(ByVal value As Boolean)
+            ' do nothing
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' The library's default timeout is used; assignment is ignored.
+    ''' </summary>
+    Public Overridable Property CacheTimeOut() As TimeSpan Implements Global.CrystalDecisions.ReportSource.ICachedReport.CacheTimeOut
+        Get
+            Return CachedReportConstants.DEFAULT_TIMEOUT
+        End Get
+        Set(ByVal value As TimeSpan)
+            ' do nothing
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' A fresh instance is built on every call and sited on this component's site.
+    ''' </summary>
+    Public Overridable Function CreateReport() As Global.CrystalDecisions.CrystalReports.Engine.ReportDocument Implements Global.CrystalDecisions.ReportSource.ICachedReport.CreateReport
+        Dim rptDoc As New reportsalesinterwithoutdis_full_com
+        rptDoc.Site = Me.Site
+        Return rptDoc
+    End Function
+
+    ''' <summary>
+    ''' Nothing means no custom key, so the engine chooses the cache key.
+    ''' </summary>
+    Public Overridable Function GetCustomizedCacheKey(ByVal request As Global.CrystalDecisions.Shared.RequestContext) As String Implements Global.CrystalDecisions.ReportSource.ICachedReport.GetCustomizedCacheKey
+        Dim key As String = Nothing
+        Return key
+    End Function
+
+End Class
