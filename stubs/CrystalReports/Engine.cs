@@ -31,7 +31,7 @@ namespace CrystalDecisions.CrystalReports.Engine
 
         /// <summary>Takes the layout file's name as the report's name. The .rpt format can't be
         /// read here, so a missing or unreadable file is no failure.</summary>
-        public virtual void Load(string filename)
+        public void Load(string filename)
         {
             FileName = filename;
         }
@@ -52,6 +52,7 @@ namespace CrystalDecisions.CrystalReports.Engine
         {
         }
 
+        /// <summary>The tables hold the data handed over; there is no database to check.</summary>
         public void VerifyDatabase()
         {
         }
@@ -84,7 +85,8 @@ namespace CrystalDecisions.CrystalReports.Engine
             string.IsNullOrEmpty(FileName) ? GetType().Name : Path.GetFileNameWithoutExtension(FileName.Replace('\\', '/'));
     }
 
-    /// <summary>Base of the typed report classes, each named after its embedded layout.</summary>
+    /// <summary>Base of the typed report classes, each named after its embedded layout. The
+    /// layout (FullResourceName) is not read, so a missing one is no failure.</summary>
     public class ReportClass : ReportDocument
     {
         public virtual string ResourceName { get; set; }
