@@ -214,6 +214,8 @@ namespace SqlServerStandIn
             { "SUBSTRING", "LEFT", "RIGHT", "UPPER", "LOWER", "LTRIM", "RTRIM", "REPLACE", "CHAR", "NCHAR", "SPACE", "REPLICATE", "STR", "CONCAT", "REVERSE" };
 
         static Node W(string text, bool space = true) => new Node { Kind = Kind.Word, Text = text, Space = space };
+        /// <summary>A MariaDB keyword put in by a rule; written as it stands, never quoted.</summary>
+        static Node Keyword(string text) => new Node { Kind = Kind.Op, Text = text, Space = true };
 
         public string Translate(List<Node> stmt)
         {
@@ -222,7 +224,7 @@ namespace SqlServerStandIn
             if (first.IsWord("ALTER") && stmt.Count > 2 && stmt[1].IsWord("TABLE")) return AlterTable(stmt);
             if (first.IsWord("UPDATE")) stmt = UpdateFrom(Top(stmt, 1));
             else if (first.IsWord("DELETE")) stmt = Top(stmt, 1);
-            else if (first.IsWord("SELECT")) stmt = Top(stmt, 1);
+            else if (first.IsWord("SELECT")) return FullJoin(Top(stmt, 1));
             return Emit(stmt).Trim();
         }
 
@@ -236,10 +238,31 @@ namespace SqlServerStandIn
             if (at + 2 < items.Count && items[at + 2].IsWord("PERCENT")) return items;
             var list = new List<Node>(items);
             list.RemoveRange(at, skip);
-            list.Add(W("LIMIT"));
+            list.Add(Keyword("LIMIT"));
             var limit = count.Kind == Kind.Group ? count.Items : new List<Node> { count };
             list.AddRange(limit.Select(x => { var c = Clone(x); c.Space = true; return c; }));
             return list;
+        }
+
+        /// <summary>
+        /// MariaDB has no FULL OUTER JOIN: the query is run as a LEFT JOIN and as a RIGHT JOIN and the
+        /// two are joined with UNION (an ORDER BY then sorts the whole).
+        /// </summary>
+        string FullJoin(List<Node> s)
+        {
+            int full = s.FindIndex(x => x.IsWord("FULL"));
+            if (full < 0 || full + 1 >= s.Count || !(s[full + 1].IsWord("OUTER") || s[full + 1].IsWord("JOIN"))) return Emit(s).Trim();
+            int order = s.FindIndex(x => x.IsWord("ORDER"));
+            var body = order < 0 ? s : s.GetRange(0, order);
+            string Side(string side)
+            {
+                var copy = new List<Node>(body);
+                copy[full] = new Node { Kind = Kind.Word, Text = side, Space = body[full].Space };
+                if (!copy[full + 1].IsWord("OUTER")) copy.Insert(full + 1, W("OUTER"));
+                return "(" + Emit(copy).Trim() + ")";
+            }
+            string text = Side("LEFT") + " UNION " + Side("RIGHT");
+            return order < 0 ? text : text + " " + Emit(s.GetRange(order, s.Count - order)).Trim();
         }
 
         static Node Clone(Node n) => new Node { Kind = n.Kind, Text = n.Text, Space = n.Space, Items = n.Items };
@@ -257,17 +280,19 @@ namespace SqlServerStandIn
             var list = new List<Node> { s[0] };
             list.AddRange(s.GetRange(from + 1, where - from - 1));
             list.Add(W("SET"));
-            bool startOfItem = true;
-            foreach (var n in s.GetRange(set + 1, from - set - 1))
+            var assignments = s.GetRange(set + 1, from - set - 1);
+            for (int i = 0; i < assignments.Count; i++)
             {
-                if (startOfItem && n.IsName && target.Count == 1)
+                var n = assignments[i];
+                bool startOfItem = i == 0 || assignments[i - 1].IsOp(",");
+                bool qualified = i + 1 < assignments.Count && assignments[i + 1].IsOp(".");
+                if (startOfItem && n.IsName && !qualified && target.Count == 1)
                 {
                     list.Add(new Node { Kind = target[0].Kind, Text = target[0].Text, Space = true });
                     list.Add(new Node { Kind = Kind.Op, Text = "." });
                     list.Add(new Node { Kind = n.Kind, Text = n.Text });
                 }
                 else list.Add(n);
-                startOfItem = n.IsOp(",");
             }
             list.AddRange(s.GetRange(where, s.Count - where));
             return list;
