@@ -5,6 +5,7 @@ using System.Collections.Generic;
 using System.Data;
 using System.Globalization;
 using System.Text;
+using System.Text.RegularExpressions;
 using MySql.Data.MySqlClient;
 
 namespace SqlServerStandIn
@@ -108,7 +109,8 @@ namespace SqlServerStandIn
                 else if (type == typeof(DateTime)) c = new TdsColumn { Type = new TdsType { Type = Tds.DateTimN, MaxLength = 8 } };
                 else if (type == typeof(byte[])) c = TdsColumn.VarBinary(name, size <= 0 ? int.MaxValue : size);
                 else c = TdsColumn.NVarChar(name, size <= 0 ? int.MaxValue : size);
-                c.Name = name;
+                // SQL Server gives an expression without an alias no name (max(slno), qty+qty).
+                c.Name = (r["BaseColumnName"] as string ?? "") == "" && !Regex.IsMatch(name, @"^[\p{L}_#@$][\p{L}\d_#@$]*$") ? "" : name;
                 c.Identity = r["IsAutoIncrement"] is bool auto && auto;
                 cols.Add(c);
             }

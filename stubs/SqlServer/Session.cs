@@ -23,6 +23,7 @@ namespace SqlServerStandIn
         static long lastTransaction;
         bool fmtOnly;
         string bulkTable;        // table of the INSERT BULK whose rows come next
+        readonly List<string> createdTables = new List<string>();   // by CREATE TABLE in the open transaction
 
         public Session(TcpClient client)
         {
@@ -67,7 +68,13 @@ namespace SqlServerStandIn
         /// <summary>A pooled connection handed to a new user: an open transaction is rolled back.</summary>
         void Reset()
         {
-            if (transaction != 0) { db.Execute("ROLLBACK"); transaction = 0; }
+            if (transaction != 0)
+            {
+                db.Execute("ROLLBACK");
+                foreach (var table in createdTables) db.Execute("DROP TABLE IF EXISTS " + table);
+                createdTables.Clear();
+                transaction = 0;
+            }
             fmtOnly = false;
             bulkTable = null;
             if (db.Catalog != loginCatalog) db.Use(loginCatalog);
@@ -331,7 +338,15 @@ namespace SqlServerStandIn
             string sql = Translator(parameters).Translate(s);
             bool schemaOnly = fmtOnly && first.IsWord("SELECT");
             if (schemaOnly) sql += " LIMIT 0";
-            return db.Run(sql, schemaOnly);
+            var result = db.Run(sql, schemaOnly);
+            if (transaction != 0 && (first.IsWord("CREATE") || first.IsWord("ALTER") || first.IsWord("DROP")))
+            {
+                // MariaDB commits before DDL; SQL Server keeps it in the transaction. The transaction
+                // goes on, and a rollback drops the tables it created.
+                db.Execute("START TRANSACTION");
+                if (first.IsWord("CREATE") && second.IsWord("TABLE")) createdTables.Add(Regex.Match(sql, @"^CREATE TABLE (.*?) \(").Groups[1].Value);
+            }
+            return result;
         }
 
         Translator Translator(Dictionary<string, string> parameters) =>
@@ -367,6 +382,8 @@ namespace SqlServerStandIn
         {
             if (transaction == 0) throw new SqlError(3902, "The " + (commit ? "COMMIT" : "ROLLBACK") + " TRANSACTION request has no corresponding BEGIN TRANSACTION.");
             db.Execute(commit ? "COMMIT" : "ROLLBACK");
+            if (!commit) foreach (var table in createdTables) db.Execute("DROP TABLE IF EXISTS " + table);
+            createdTables.Clear();
             w.EnvChange((byte)(commit ? 9 : 10), new byte[0], BitConverter.GetBytes(transaction));
             transaction = 0;
         }
