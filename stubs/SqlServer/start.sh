@@ -53,6 +53,9 @@ else
     || mariadb -uroot -e "$login" 2>/dev/null || true
 fi
 
+lctn="$(mariadb -h127.0.0.1 -P3306 -uuniversal -puniversal -N -e 'SELECT @@lower_case_table_names' 2>/dev/null || true)"
+[ "$lctn" = "1" ] || echo "start.sh: warning: the MariaDB on 127.0.0.1:3306 has lower_case_table_names=${lctn:-?}, not 1: table names are case-sensitive there" >&2
+
 port="$(sed -n 's/.*key="Port" value="\([0-9]*\)".*/\1/p' "$exe.config" 2>/dev/null)"
 port="${port:-1433}"
 if listening "$port"; then
