@@ -190,12 +190,16 @@ namespace SqlServerStandIn
             string proc = nameLen == 0xFFFF ? (r.UShort() == 10 ? "sp_executesql" : "?") : r.Unicode(nameLen);
             r.UShort();
             var values = new List<Tuple<string, object>>();
+            var missing = new List<string>();
             while (!r.End && r.Data[r.Pos] != 0x80 && r.Data[r.Pos] != 0xFF)
             {
                 string name = r.BVarChar();
-                r.Byte();
+                byte status = r.Byte();
                 var type = TdsType.Read(r, false);
-                values.Add(Tuple.Create(name, type.ReadValue(r, false)));
+                var value = type.ReadValue(r, false);
+                // A parameter whose Value is Nothing comes marked "default": it was not supplied.
+                if ((status & 0x02) != 0 && values.Count >= 2) missing.Add(name);
+                else values.Add(Tuple.Create(name, value));
             }
             if (!proc.EndsWith("sp_executesql", StringComparison.OrdinalIgnoreCase) || values.Count == 0)
             {
@@ -210,6 +214,7 @@ namespace SqlServerStandIn
                     string name = v.Item1.StartsWith("@") ? v.Item1 : "@" + v.Item1;
                     parameters[name.ToLowerInvariant()] = ParameterLiteral(v.Item2);
                 }
+                foreach (var name in missing) parameters[(name.StartsWith("@") ? name : "@" + name).ToLowerInvariant()] = null;
                 bool ok = Execute(Convert.ToString(values[0].Item2), parameters, w, true);
                 w.Byte(Tds.TokReturnStatus); w.Int(ok ? 0 : -6);
                 w.Done(Tds.TokDoneProc, ok ? (ushort)0 : Tds.DoneError, 0);
@@ -349,8 +354,15 @@ namespace SqlServerStandIn
             return result;
         }
 
-        Translator Translator(Dictionary<string, string> parameters) =>
-            new Translator { Parameter = p => parameters.TryGetValue(p, out var v) ? v : null, TranCount = transaction != 0 ? 1 : 0 };
+        Translator Translator(Dictionary<string, string> parameters) => new Translator
+        {
+            Parameter = p =>
+            {
+                if (!parameters.TryGetValue(p, out var v)) return null;
+                return v ?? throw new SqlError(8178, "The parameterized query expects the parameter '" + p + "', which was not supplied.");
+            },
+            TranCount = transaction != 0 ? 1 : 0
+        };
 
         /// <summary>sp_tablecollations_100 'table': one row per column, the collation of text columns.</summary>
         StatementResult TableCollations(string table)
