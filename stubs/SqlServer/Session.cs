@@ -60,12 +60,15 @@ namespace SqlServerStandIn
             catch (Exception e) { Console.Error.WriteLine(DateTime.Now + " session ended: " + e); }
             finally
             {
+                try { if (db != null) Reset(); } catch (Exception) { }
                 db?.Dispose();
                 client.Close();
             }
         }
 
-        /// <summary>A pooled connection handed to a new user: an open transaction is rolled back.</summary>
+        /// <summary>
+        /// A pooled connection handed to a new user, or a closed one: an open transaction is rolled back.
+        /// </summary>
         void Reset()
         {
             if (transaction != 0)
