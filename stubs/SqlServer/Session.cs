@@ -194,19 +194,24 @@ namespace SqlServerStandIn
             r.UShort();
             var values = new List<Tuple<string, object>>();
             var missing = new List<string>();
-            while (!r.End && r.Data[r.Pos] != 0x80 && r.Data[r.Pos] != 0xFF)
+            string refused = null;
+            try
             {
-                string name = r.BVarChar();
-                byte status = r.Byte();
-                var type = TdsType.Read(r, false);
-                var value = type.ReadValue(r, false);
-                // A parameter whose Value is Nothing comes marked "default": it was not supplied.
-                if ((status & 0x02) != 0 && values.Count >= 2) missing.Add(name);
-                else values.Add(Tuple.Create(name, value));
+                while (!r.End && r.Data[r.Pos] != 0x80 && r.Data[r.Pos] != 0xFF)
+                {
+                    string name = r.BVarChar();
+                    byte status = r.Byte();
+                    var type = TdsType.Read(r, false);
+                    var value = type.ReadValue(r, false);
+                    // A parameter whose Value is Nothing comes marked "default": it was not supplied.
+                    if ((status & 0x02) != 0 && values.Count >= 2) missing.Add(name);
+                    else values.Add(Tuple.Create(name, value));
+                }
             }
-            if (!proc.EndsWith("sp_executesql", StringComparison.OrdinalIgnoreCase) || values.Count == 0)
+            catch (NotSupportedException e) { refused = e.Message + " is not supported as a parameter."; }
+            if (!proc.EndsWith("sp_executesql", StringComparison.OrdinalIgnoreCase) || values.Count == 0 || refused != null)
             {
-                w.Message(Tds.TokError, 2812, 62, 16, "Could not find stored procedure '" + proc + "'.", ServerName);
+                w.Message(Tds.TokError, refused != null ? 50000 : 2812, 62, 16, refused ?? "Could not find stored procedure '" + proc + "'.", ServerName);
                 w.Done(Tds.TokDoneProc, Tds.DoneError, 0);
             }
             else
@@ -258,25 +263,29 @@ namespace SqlServerStandIn
                 try
                 {
                     var result = Statement(s, parameters, w);
-                    if (result == null) w.Done(doneToken, more, 0);
+                    // The rows go into the reply only whole, so that a value that can't be written
+                    // gives an error rather than a broken reply.
+                    var rows = new TdsWriter();
+                    if (result == null) rows.Done(doneToken, more, 0);
                     else if (result.Columns != null)
                     {
-                        TdsColumn.WriteMetadata(w, result.Columns);
+                        TdsColumn.WriteMetadata(rows, result.Columns);
                         foreach (var row in result.Rows)
                         {
-                            w.Byte(Tds.TokRow);
-                            for (int i = 0; i < row.Length; i++) result.Columns[i].Type.WriteValue(w, row[i]);
+                            rows.Byte(Tds.TokRow);
+                            for (int i = 0; i < row.Length; i++) result.Columns[i].Type.WriteValue(rows, row[i]);
                         }
-                        w.Done(doneToken, (ushort)(more | Tds.DoneCount), result.Rows.Count, 0xC1);
+                        rows.Done(doneToken, (ushort)(more | Tds.DoneCount), result.Rows.Count, 0xC1);
                     }
-                    else if (result.Affected >= 0 && Command(s) != 0) w.Done(doneToken, (ushort)(more | Tds.DoneCount), result.Affected, Command(s));
-                    else w.Done(doneToken, more, 0);
+                    else if (result.Affected >= 0 && Command(s) != 0) rows.Done(doneToken, (ushort)(more | Tds.DoneCount), result.Affected, Command(s));
+                    else rows.Done(doneToken, more, 0);
+                    w.Bytes(rows.ToArray());
                 }
                 catch (SqlError e) { Error(w, e.Number, e.Message, doneToken); return false; }
-                catch (MySqlException e)
+                catch (Exception e) when (!(e is IOException))
                 {
                     Console.Error.WriteLine(DateTime.Now + " " + e.Message + "\n  T-SQL: " + string.Join(" ", s.Select(x => x.Text)));
-                    Error(w, SqlServerNumber(e), e.Message, doneToken);
+                    Error(w, e is MySqlException m ? SqlServerNumber(m) : 50000, e.Message, doneToken);
                     return false;
                 }
             }
