@@ -205,7 +205,7 @@ Partial Public Class Form8SalesEntry
             ElseIf billingmode = "COMPOUND SHARP" Then
                 ' This mode builds its own PDF and ends the method at Exit Sub, so none of the
                 ' Crystal paper sizing or printing below runs for it.
-                Dim pdfdoc As New Document(PageSize.ARCH_E) ' Choose your page size
+                Dim pdfdoc As New Document(New Rectangle(2592, 3456)) ' Choose your page size
                 Dim billno As Font = FontFactory.GetFont("Arial Narrow", 12, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
                 Dim font8 As Font = FontFactory.GetFont("Calibri", 8.0F, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)
                 Dim font9Bold As Font = FontFactory.GetFont("Arial", 9, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
