@@ -79,7 +79,7 @@ namespace ObtaNex.Barcodes.Reader
             switch (type)
             {
                 case 1:
-                    pdfObject.Macrobject = true;
+                    pdfObject.OptionFlag = true;
                     break;
                 case 2:
                     pdfObject.AllowMultiple = true;

@@ -141,9 +141,9 @@ namespace ObtaNex.Barcodes.Reader.Obfuscated {
             IntPoint[] array = new IntPoint[2];
             az line = endBar.anz();
             Point point = line.Macrobject();
-            array[0] = new IntPoint((int) point.aby, (int) point.abz);
+            array[0] = new IntPoint((int) point.X, (int) point.Y);
             point = line.aeg();
-            array[1] = new IntPoint((int) point.aby, (int) point.abz);
+            array[1] = new IntPoint((int) point.X, (int) point.Y);
             return array;
         }
 
@@ -151,9 +151,9 @@ namespace ObtaNex.Barcodes.Reader.Obfuscated {
             IntPoint[] array = new IntPoint[2];
             az line = startBar.anz();
             Point point = line.Macrobject();
-            array[0] = new IntPoint((int) point.aby, (int) point.abz);
+            array[0] = new IntPoint((int) point.X, (int) point.Y);
             point = line.aeg();
-            array[1] = new IntPoint((int) point.aby, (int) point.abz);
+            array[1] = new IntPoint((int) point.X, (int) point.Y);
             return array;
         }
 
@@ -363,7 +363,7 @@ namespace ObtaNex.Barcodes.Reader.Obfuscated {
             messageCounts.Clear();
             messageCounts = null;
             // The type is replaced by the decoder's own type id.
-            typeId = decoder.Macrobject();
+            typeId = decoder.GetTypeId();
             return flag;
         }
 
@@ -372,17 +372,17 @@ namespace ObtaNex.Barcodes.Reader.Obfuscated {
         /// quadrilateral rather than a crossed one.
         /// </summary>
         internal void ComputeBoundary() {
-            boundingBox = startBar.aoh().Macrobject(endBar.aoh());
+            boundingBox = startBar.any().jo(endBar.any());
             int[] xpoints = new int[4];
             int[] ypoints = new int[4];
-            xpoints[0] = (int) startBar.aoa().Macrobject();
-            ypoints[0] = (int) startBar.aoa().aca();
-            xpoints[1] = (int) endBar.aoa().Macrobject();
-            ypoints[1] = (int) endBar.aoa().aca();
-            xpoints[2] = (int) endBar.aog().Macrobject();
-            ypoints[2] = (int) endBar.aog().aca();
-            xpoints[3] = (int) startBar.aog().Macrobject();
-            ypoints[3] = (int) startBar.aog().aca();
+            xpoints[0] = (int) startBar.aoa().X;
+            ypoints[0] = (int) startBar.aoa().Y;
+            xpoints[1] = (int) endBar.aoa().X;
+            ypoints[1] = (int) endBar.aoa().Y;
+            xpoints[2] = (int) endBar.aog().X;
+            ypoints[2] = (int) endBar.aog().Y;
+            xpoints[3] = (int) startBar.aog().X;
+            ypoints[3] = (int) startBar.aog().Y;
             boundary = new Boundary(xpoints, ypoints, 4);
         }
 
@@ -398,7 +398,7 @@ namespace ObtaNex.Barcodes.Reader.Obfuscated {
             if (GetTypeId() == 9) {
                 BoundingBox box = GetBoundingBox();
                 BoundingBox box2 = other.GetBoundingBox();
-                IntPoint center = new IntPoint(box.jk + box.jm / 2, box.jl + box.jn / 2);
+                IntPoint center = new IntPoint(box.X + box.Width / 2, box.Y + box.Height / 2);
                 BoundingBox box3 = box2;
                 IntPoint center2 = center;
                 if (box3.Macrobject(center2)) {

@@ -20,7 +20,7 @@ namespace ObtaNex.Barcodes.Reader.Obfuscated
 			BoundingBox endBounds = endBarObj.any();
 			BoundingBox bounds = startBounds.jo(endBounds);
 			
-			center = new Point(bounds.jk + bounds.jm / 2.0, bounds.jl + bounds.jn / 2.0);
+			center = new Point(bounds.X + bounds.Width / 2.0, bounds.Y + bounds.Height / 2.0);
 			marked = false;
 			
 			startBar = startBarObj;
@@ -81,20 +81,20 @@ namespace ObtaNex.Barcodes.Reader.Obfuscated
 			// distances may differ by up to 12 pixels, with integer division dropping any
 			// remainder.
 			int tolerance = (startBar.jj() + endBar.jj()) / 4;
-			double firstDistance = center.aca(first.center);
-			double secondDistance = center.aca(second.center);
+			double firstDistance = center.DistanceTo(first.center);
+			double secondDistance = center.DistanceTo(second.center);
 			if (System.Math.Abs(firstDistance - secondDistance) < 2.0 * tolerance)
 			{
-				double diagonal = second.center.aca(first.center);
+				double diagonal = second.center.DistanceTo(first.center);
 				// Equal legs plus a diagonal about 1.4 times a leg (roughly the square root of
 				// two) means the three centres form a right angle at this pattern. Example: legs
 				// of 100 give a diagonal near 140.
 				if (System.Math.Abs(diagonal - 1.4 * firstDistance) < 2.0 * tolerance)
 				{
-					double firstDx = first.center.aby - center.aby;
-					double firstDy = first.center.abz - center.abz;
-					double secondDx = second.center.aby - center.aby;
-					double secondDy = second.center.abz - center.abz;
+					double firstDx = first.center.X - center.X;
+					double firstDy = first.center.Y - center.Y;
+					double secondDx = second.center.X - center.X;
+					double secondDy = second.center.Y - center.Y;
 					// Whichever offset is larger decides the axis. The sign of the cross product
 					// of the two offsets then gives the turning direction, +1 or -1, and 0 means
 					// the three centres are not a right-angled corner.
@@ -124,17 +124,17 @@ namespace ObtaNex.Barcodes.Reader.Obfuscated
 			// Same test as CompareBarOrientation, but sized from the candidate. Call this only on
 			// patterns built from a candidate; the other form keeps candidate null.
 			int tolerance = (candidate.ama() + candidate.amb()) / 4;
-			double firstDistance = center.aca(first.center);
-			double secondDistance = center.aca(second.center);
+			double firstDistance = center.DistanceTo(first.center);
+			double secondDistance = center.DistanceTo(second.center);
 			if (System.Math.Abs(firstDistance - secondDistance) < 2.0 * tolerance)
 			{
-				double diagonal = second.center.aca(first.center);
+				double diagonal = second.center.DistanceTo(first.center);
 				if (System.Math.Abs(diagonal - 1.4 * firstDistance) < 2.0 * tolerance)
 				{
-					double firstDx = first.center.aby - center.aby;
-					double firstDy = first.center.abz - center.abz;
-					double secondDx = second.center.aby - center.aby;
-					double secondDy = second.center.abz - center.abz;
+					double firstDx = first.center.X - center.X;
+					double firstDy = first.center.Y - center.Y;
+					double secondDx = second.center.X - center.X;
+					double secondDy = second.center.Y - center.Y;
 					bool horizontal = System.Math.Abs(firstDx) > System.Math.Abs(firstDy);
 					
 					if (horizontal == true)
@@ -165,10 +165,10 @@ namespace ObtaNex.Barcodes.Reader.Obfuscated
 				return true;
 			}
 			
-			double x1 = center.aby;
-			double y1 = center.abz;
-			double x2 = other.center.aby;
-			double y2 = other.center.abz;
+			double x1 = center.X;
+			double y1 = center.Y;
+			double x2 = other.center.X;
+			double y2 = other.center.Y;
 			// Each side region is a quadrilateral swept from the segment along its perpendicular,
 			// reaching two thirds of the pair's distance.
 			double dx = (x1 - x2) * 2.0 / 3.0;
@@ -236,9 +236,9 @@ namespace ObtaNex.Barcodes.Reader.Obfuscated
 			// Only bar-built patterns have bars, so the longer form is used for them alone.
 			if (startBar != null)
 			{
-				return "QrFinderPattern (" + center.aby + "," + center.abz + ")   bwBound = " + startBar.aof() + " width = " + startBar.jj() + " height = " + endBar.jj();
+				return "QrFinderPattern (" + center.X + "," + center.Y + ")   bwBound = " + startBar.aof() + " width = " + startBar.jj() + " height = " + endBar.jj();
 			}
-			return "QrFinderPattern (" + center.aby + "," + center.abz + ")";
+			return "QrFinderPattern (" + center.X + "," + center.Y + ")";
 		}
     }
 }

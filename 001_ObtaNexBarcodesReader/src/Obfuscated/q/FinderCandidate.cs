@@ -1,0 +1,29 @@
+namespace ObtaNex.Barcodes.Reader.Obfuscated.q {
+    /// <summary>
+    /// A finder pattern found as a whole rather than from its bars: its centre (aqj) and the width
+    /// (ama) and height (amb) in pixels of the upright box around it.
+    /// </summary>
+    internal class FinderCandidate {
+        private readonly Point center;
+        private readonly int width;
+        private readonly int height;
+
+        public FinderCandidate(Point center, int width, int height) {
+            this.center = center;
+            this.width = width;
+            this.height = height;
+        }
+
+        internal Point aqj() {
+            return center;
+        }
+
+        internal int ama() {
+            return width;
+        }
+
+        internal int amb() {
+            return height;
+        }
+    }
+}
