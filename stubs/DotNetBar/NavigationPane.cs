@@ -21,7 +21,7 @@ namespace DevComponents.DotNetBar
             Controls.Add(TitlePanel);
             Controls.Add(bar);
             Items = new SubItemsCollection();
-            Items.Changed += (s, e) => RebuildBar();
+            Items.Changed += (s, e) => { if (Created) RebuildBar(); };
         }
 
         public PanelEx TitlePanel { get; }
@@ -53,7 +53,7 @@ namespace DevComponents.DotNetBar
                     b.Image = Painter.Scaled(item.Image, ImageSizeSummaryLine);
                     b.Size = new Size(b.Image.Width + 6, b.Image.Height + 6);
                 }
-                else { b.Text = item.Text; b.AutoSize = true; }
+                else { b.Text = item.Text; b.AutoSize = true; b.ForeColor = ColorScheme.Get(eColorSchemePart.ItemText); }
                 tips.SetToolTip(b, string.IsNullOrEmpty(item.Tooltip) ? item.Text : item.Tooltip);
                 b.Click += (s, e) => Select((ButtonItem)((Control)s).Tag);
                 bar.Controls.Add(b);
@@ -88,10 +88,12 @@ namespace DevComponents.DotNetBar
             if (e.Control is NavigationPanePanel) { e.Control.BringToFront(); ShowSelected(); }
         }
 
+        // The Designer code sets the items' images after adding them, so the bar is built once the
+        // pane is created.
         protected override void OnCreateControl()
         {
             base.OnCreateControl();
-            ShowSelected();
+            RebuildBar();
         }
     }
 
