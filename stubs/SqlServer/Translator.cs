@@ -165,8 +165,11 @@ namespace SqlServerStandIn
         static bool StartsNew(List<Node> cur, Node t, int sets)
         {
             string first = cur[0].Text.ToUpperInvariant();
+            // CREATE/ALTER VIEW, PROCEDURE and the like hold whole statements; CREATE/ALTER TABLE do not.
+            if ((first == "CREATE" || first == "ALTER") && cur.Count > 1 && cur[1].IsWord("TABLE")) first += " TABLE";
             Node prev = cur[cur.Count - 1];
             string word = t.Text.ToUpperInvariant();
+            if (first == "ALTER TABLE" && (word == "ALTER" || word == "DROP")) return false;   // ALTER COLUMN, DROP COLUMN
             if (prev.IsWord("UNION") || prev.IsWord("ALL") || prev.IsWord("EXCEPT") || prev.IsWord("INTERSECT")) return false;
             switch (word)
             {
