@@ -26,6 +26,16 @@ Public Class connection
     End Function
 
     ''' <summary>
+    ''' Writes a settings file next to the exe; the company picked at the start writes
+    ''' connectionduplicate.txt so.
+    ''' </summary>
+    Public Shared Sub writesetting(ByVal file As String, ByVal text As String)
+        Dim sw As New StreamWriter(Application.StartupPath & "\" & file, False)
+        sw.Write(text)
+        sw.Close()
+    End Sub
+
+    ''' <summary>
     ''' Connection string of a database on the server that ConnectionIdentifier.txt names.
     ''' </summary>
     Public Shared Function serverstr(ByVal database As String) As String
