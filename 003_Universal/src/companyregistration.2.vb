@@ -204,6 +204,21 @@ Partial Public Class companyregistration
     End Function
     Public Function CreateSERVICE_ENGINEER_DETAILS() As Integer
         Dim iResult As Integer = 0
+        Dim cmd As SqlCommand
+        ' The columns demooperation reads and writes; its parameters are Char, so are the columns.
+        cmd = New SqlCommand("CREATE TABLE [dbo].[SERVICE_ENGINEER_DETAILS]( " & _
+                          "[empcode] [char](100) NULL, " & _
+                          "[dateofjoining] [datetime] NULL, " & _
+                          "[empname] [char](400) NULL, " & _
+                          "[address] [char](400) NULL, " & _
+                          "[phone] [char](400) NULL, " & _
+                          "[mob] [char](150) NULL, " & _
+                          "[designation] [char](200) NULL, " & _
+                          "[salary] [money] NULL CONSTRAINT [DF_SERVICE_ENGINEER_DETAILS_salary]  DEFAULT (0), " & _
+                          "[status] [bit] NULL CONSTRAINT [DF_SERVICE_ENGINEER_DETAILS_status]  DEFAULT (0), " & _
+                          "[slno] [bigint] IDENTITY(1,1) NOT FOR REPLICATION NOT NULL " & _
+                          ") ON [PRIMARY]", con1, tabletrans)
+        iResult = cmd.ExecuteNonQuery()
         Return iResult
     End Function
 End Class

@@ -1,5 +1,21 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class companyregistration
     Inherits DevComponents.DotNetBar.Office2007Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
@@ -747,4 +763,73 @@ Partial Class companyregistration
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents lblStatus As System.Windows.Forms.Label
+    Friend WithEvents pb As System.Windows.Forms.ProgressBar
+    Friend WithEvents lblSaleExicutive As System.Windows.Forms.Label
+    Friend WithEvents cboExicutive As System.Windows.Forms.ComboBox
+    Friend WithEvents lblType As System.Windows.Forms.Label
+    Friend WithEvents BackgroundWorker1 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents cboDistributer As System.Windows.Forms.ComboBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents txtaddress As System.Windows.Forms.RichTextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents txtphone As System.Windows.Forms.TextBox
+    Friend WithEvents txtmobile As System.Windows.Forms.TextBox
+    Friend WithEvents txttin As System.Windows.Forms.TextBox
+    Friend WithEvents txtemail As System.Windows.Forms.TextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents txtcompany As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents txtdbpath As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents btndetails As System.Windows.Forms.Button
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtpath As System.Windows.Forms.TextBox
+    Friend WithEvents txtscode As System.Windows.Forms.TextBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents txtState As System.Windows.Forms.TextBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents txtGsd_no As System.Windows.Forms.TextBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents btnModify As System.Windows.Forms.Button
+    Friend WithEvents btnAdd As System.Windows.Forms.Button
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents txtMob As System.Windows.Forms.TextBox
+    Friend WithEvents btnbrows As System.Windows.Forms.Button
+    Friend WithEvents txtcst As System.Windows.Forms.TextBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents bntclear As System.Windows.Forms.Button
+    Friend WithEvents bntsubmit As System.Windows.Forms.Button
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents lblversion As System.Windows.Forms.Label
+    Friend WithEvents rbPackage4 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbPackage3 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbPackage2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbPackage1 As System.Windows.Forms.RadioButton
+    Friend WithEvents Gboxpackage As DevComponents.DotNetBar.Controls.GroupPanel
+    Friend WithEvents rbPackage5 As System.Windows.Forms.RadioButton
+    Friend WithEvents SuperTooltip1 As DevComponents.DotNetBar.SuperTooltip
+    Friend WithEvents btnnext As System.Windows.Forms.Button
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents gbInform As System.Windows.Forms.GroupBox
+    Friend WithEvents rbOther As System.Windows.Forms.RadioButton
+    Friend WithEvents rbSales As System.Windows.Forms.RadioButton
+    Friend WithEvents rdAdvt As System.Windows.Forms.RadioButton
+    Friend WithEvents rbInternet As System.Windows.Forms.RadioButton
+    Friend WithEvents lblUid As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents txtCaption As System.Windows.Forms.TextBox
+    Friend WithEvents bntmodify As System.Windows.Forms.Button
+    Friend WithEvents bntsearch As System.Windows.Forms.Button
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
 End Class
