@@ -31,14 +31,21 @@ Public Class SelectCompany
             cmbcompany.Focus()
             Exit Sub
         End If
-        ' Each catalog on the server is one company's database, named as the company.
-        connection.writesetting("connectionduplicate.txt", connection.serverstr(cmbcompany.Text.Trim))
+        setcompany(cmbcompany.Text.Trim)
         Me.Hide()
         login.lblcompany.Text = cmbcompany.Text.Trim
         login.Show()
         login.Txt_user.Text = ""
         login.Txt_pwd.Text = ""
         login.Txt_user.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' Points every connection of the program at the company's database: each catalog on the
+    ''' server is one company's database, named as the company.
+    ''' </summary>
+    Public Sub setcompany(ByVal company As String)
+        connection.writesetting("connectionduplicate.txt", connection.serverstr(company))
     End Sub
 
     Private Sub btnclose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnclose.Click
