@@ -1626,17 +1626,17 @@ Partial Public Class companyregistration
         Dim Com As SqlCommand
         Dim icount As Integer = 0
         Com = New SqlCommand("CREATE TABLE [dbo].[USER_MENUS]( " & _
-                          "[master_form] [varchar](500) NULL, " & _
-                          "[menu_id] [int] NULL, " & _
-                          "[manufacturing] [int] NULL, " & _
-                          "[service] [int] NULL, " & _
-                          "[description] [varchar](500) NULL, " & _
-                          "[bronze] [int] NULL, " & _
-                          "[silver] [int] NULL, " & _
-                          "[gold] [int] NULL, " & _
-                          "[diamond] [int] NULL, " & _
+                          "[menu_id] [int] IDENTITY(1,1) NOT FOR REPLICATION NOT NULL, " & _
                           "[menu_name] [varchar](500) NULL, " & _
-                          "[package] [varchar](500) NULL " & _
+                          "[description] [varchar](500) NULL, " & _
+                          "[master_form] [int] NULL, " & _
+                          "[package] [varchar](500) NULL, " & _
+                          "[bronze] [int] NULL CONSTRAINT [DF_USER_MENUS_bronze]  DEFAULT (0), " & _
+                          "[silver] [int] NULL CONSTRAINT [DF_USER_MENUS_silver]  DEFAULT (0), " & _
+                          "[gold] [int] NULL CONSTRAINT [DF_USER_MENUS_gold]  DEFAULT (0), " & _
+                          "[diamond] [int] NULL CONSTRAINT [DF_USER_MENUS_diamond]  DEFAULT (0), " & _
+                          "[service] [int] NULL CONSTRAINT [DF_USER_MENUS_service]  DEFAULT (0), " & _
+                          "[manufacturing] [int] NULL CONSTRAINT [DF_USER_MENUS_manufacturing]  DEFAULT (0) " & _
                           ") ON [PRIMARY]", con1, tabletrans)
         icount = Com.ExecuteNonQuery
         Return icount
