@@ -182,8 +182,7 @@ Partial Public Class companyregistration
             Exit Sub
         End If
         Dim sc As New selectcom_name
-        Dim cn As New SqlConnection(sc.cnstr)
-        cn.Open()
+        Dim cn As SqlConnection = sc.opensdb()
         Dim i As Integer = insertdbpath(txtpath.Text.Trim, TextBox2.Text.Trim.ToUpper, cn, Nothing)
         cn.Close()
         If i > 0 Then
@@ -272,8 +271,7 @@ Partial Public Class companyregistration
         End Try
         con1.Close()
         Dim sc As New selectcom_name
-        Dim cn As New SqlConnection(sc.cnstr)
-        cn.Open()
+        Dim cn As SqlConnection = sc.opensdb()
         insertdbpath(dbpath, company, cn, Nothing)
         cn.Close()
         Return tables.Length

@@ -126,30 +126,30 @@ Partial Public Class companyregistration
                           "[estimate_mode] [varchar](200) NULL CONSTRAINT [DF_COMPANYMASTER_estimate_mode]  DEFAULT ('NO'), " & _
                           "[tax_blw_print] [varchar](250) NULL CONSTRAINT [DF_COMPANYMASTER_tax_blw_print]  DEFAULT ('NO'), " & _
                           "[group_by_print] [varchar](500) NULL CONSTRAINT [DF_COMPANYMASTER_group_by_print]  DEFAULT ('NO'), " & _
-                          "[SERV_DISC_TYPE] [money] NULL CONSTRAINT [DF_COMPANYMASTER_SERV_DISC_TYPE]  DEFAULT ('Percent'), " & _
+                          "[SERV_DISC_TYPE] [varchar](500) NULL CONSTRAINT [DF_COMPANYMASTER_SERV_DISC_TYPE]  DEFAULT ('Percent'), " & _
                           "[ISFORPARLOUR] [bit] NULL CONSTRAINT [DF_COMPANYMASTER_ISFORPARLOUR]  DEFAULT (0), " & _
                           "[delsalwthstk] [varchar](500) NULL CONSTRAINT [DF_COMPANYMASTER_delsalwthstk]  DEFAULT ('NO'), " & _
-                          "[adv_print] [varchar](50) NULL CONSTRAINT [DF_COMPANYMASTER_adv_print]  DEFAULT ('NO'), " & _
-                          "[SIMPLE_QTN] [varchar](50) NULL CONSTRAINT [DF_COMPANYMASTER_SIMPLE_QTN]  DEFAULT ('NO'), " & _
+                          "[adv_print] [varchar](500) NULL CONSTRAINT [DF_COMPANYMASTER_adv_print]  DEFAULT ('NO'), " & _
+                          "[SIMPLE_QTN] [varchar](500) NULL CONSTRAINT [DF_COMPANYMASTER_SIMPLE_QTN]  DEFAULT ('NO'), " & _
                           "[NO_OF_COPIES] [int] NULL CONSTRAINT [DF_COMPANYMASTER_NO_OF_COPIES]  DEFAULT (1), " & _
-                          "[TAXINVOICETYPE] [varchar](250) NULL CONSTRAINT [DF_COMPANYMASTER_TAXINVOICETYPE]  DEFAULT ('NO'), " & _
-                          "[ONLINEORDER] [varchar](250) NULL CONSTRAINT [DF_COMPANYMASTER_ONLINEORDER]  DEFAULT ('NO'), " & _
-                          "[INC_TAX_SERVICE] [varchar](250) NULL CONSTRAINT [DF_COMPANYMASTER_INC_TAX_SERVICE]  DEFAULT ('NO'), " & _
+                          "[TAXINVOICETYPE] [varchar](500) NULL CONSTRAINT [DF_COMPANYMASTER_TAXINVOICETYPE]  DEFAULT ('NO'), " & _
+                          "[ONLINEORDER] [varchar](500) NULL CONSTRAINT [DF_COMPANYMASTER_ONLINEORDER]  DEFAULT ('NO'), " & _
+                          "[INC_TAX_SERVICE] [varchar](500) NULL CONSTRAINT [DF_COMPANYMASTER_INC_TAX_SERVICE]  DEFAULT ('NO'), " & _
                           "[CESS0] [float] NULL CONSTRAINT [DF_COMPANYMASTER_CESS0]  DEFAULT (0), " & _
                           "[CESS5] [float] NULL CONSTRAINT [DF_COMPANYMASTER_CESS5]  DEFAULT (0), " & _
                           "[CESS12] [float] NULL CONSTRAINT [DF_COMPANYMASTER_CESS12]  DEFAULT (0), " & _
                           "[CESS18] [float] NULL CONSTRAINT [DF_COMPANYMASTER_CESS18]  DEFAULT (0), " & _
                           "[CESS28] [float] NULL CONSTRAINT [DF_COMPANYMASTER_CESS28]  DEFAULT (0), " & _
-                          "[PDFPRINT] [varchar](250) NULL CONSTRAINT [DF_COMPANYMASTER_PDFPRINT]  DEFAULT ('NO'), " & _
+                          "[PDFPRINT] [varchar](500) NULL CONSTRAINT [DF_COMPANYMASTER_PDFPRINT]  DEFAULT ('NO'), " & _
                           "[bonusper] [float] NULL CONSTRAINT [DF_COMPANYMASTER_bonusper]  DEFAULT (0), " & _
-                          "[bonuslimit] [money] NULL CONSTRAINT [DF_COMPANYMASTER_bonuslimit]  DEFAULT (0), " & _
+                          "[bonuslimit] [float] NULL CONSTRAINT [DF_COMPANYMASTER_bonuslimit]  DEFAULT (0), " & _
                           "[needbatch] [varchar](500) NULL CONSTRAINT [DF_COMPANYMASTER_needbatch]  DEFAULT ('NO'), " & _
                           "[upchange] [varchar](500) NULL CONSTRAINT [DF_COMPANYMASTER_upchange]  DEFAULT ('NO'), " & _
                           "[termal_In_estimate] [varchar](500) NULL CONSTRAINT [DF_COMPANYMASTER_termal_In_estimate]  DEFAULT ('NO'), " & _
-                          "[purseal] [varchar](500) NULL CONSTRAINT [DF_COMPANYMASTER_purseal]  DEFAULT ('NO'), " & _
-                          "[upicode] [varchar](500) NULL, " & _
+                          "[purseal] [image] NULL CONSTRAINT [DF_COMPANYMASTER_purseal]  DEFAULT ('NO'), " & _
+                          "[upicode] [image] NULL, " & _
                           "[logo] [image] NULL, " & _
-                          "[includetax] [money] NULL CONSTRAINT [DF_COMPANYMASTER_includetax]  DEFAULT (0), " & _
+                          "[includetax] [varchar](500) NULL CONSTRAINT [DF_COMPANYMASTER_includetax]  DEFAULT ('NO'), " & _
                           "[minimize_roundoff] [varchar](100) NULL CONSTRAINT [DF_COMPANYMASTER_minimize_roundoff]  DEFAULT ('NO'), " & _
                           "[gsd_no] [varchar](500) NULL " & _
                           ") ON [PRIMARY] TEXTIMAGE_ON [PRIMARY]", con1, tabletrans)

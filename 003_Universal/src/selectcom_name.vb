@@ -36,16 +36,24 @@ Public Class selectcom_name
     End Function
 
     ''' <summary>
-    ''' The companies in use, in the order they were added. sdb gets its DBPATH table on the first
-    ''' run, when the server has none yet.
+    ''' Opens sdb; on the first run, when the server has no company list yet, it gets its DBPATH
+    ''' table.
     ''' </summary>
-    Public Function fetch_company() As DataTable
+    Public Function opensdb() As SqlConnection
         Dim cn As New SqlConnection(cnstr)
-        If cn.State = ConnectionState.Closed Then cn.Open()
+        cn.Open()
         Dim chk As New SqlCommand("select count(*) from INFORMATION_SCHEMA.tables where TABLE_NAME='dbpath'", cn)
         If chk.ExecuteScalar = 0 Then
             Createdbpath(cn)
         End If
+        Return cn
+    End Function
+
+    ''' <summary>
+    ''' The companies in use, in the order they were added.
+    ''' </summary>
+    Public Function fetch_company() As DataTable
+        Dim cn As SqlConnection = opensdb()
         Dim dt As New DataTable
         Dim da As New SqlDataAdapter("select company from dbpath where status=0 order by slno", cn)
         da.Fill(dt)
