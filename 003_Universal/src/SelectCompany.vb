@@ -12,7 +12,8 @@ Public Class SelectCompany
 
     ''' <summary>
     ''' Fills the list from dbpath. With no company yet, only a new one can be made, so the link
-    ''' to company registration shows; the main window shows it for its own Select Company item.
+    ''' to company registration shows; once there is one, a further company comes through the
+    ''' main window (Company Master, or its Select Company item, which shows the link itself).
     ''' </summary>
     Public Sub loadcompany()
         Dim dt As DataTable = fetch_company()
@@ -22,6 +23,8 @@ Public Class SelectCompany
         Next
         If cmbcompany.Items.Count = 0 Then
             linkCreateNew.Visible = True
+        ElseIf Me.MdiParent Is Nothing Then
+            linkCreateNew.Visible = False
         End If
     End Sub
 
