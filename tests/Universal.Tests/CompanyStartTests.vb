@@ -6,6 +6,11 @@ Imports Universal
 ''' logged in to as its first user.
 ''' </summary>
 Public Class CompanyStartTests
+    ' The program reads its settings next to the exe, here the test host's folder.
+    Shared Sub New()
+        connection.writesetting("ConnectionIdentifier.txt", "127.0.0.1")
+    End Sub
+
     Private Shared Function newcompany(ByVal password As String) As String
         Dim name As String = "T" & Guid.NewGuid.ToString("N").Substring(0, 10).ToUpper
         Dim reg As New companyregistration
