@@ -219,7 +219,7 @@ Partial Public Class companyregistration
                           "[mrp] [money] NULL CONSTRAINT [DF_ALL_BILL_MASTER_mrp]  DEFAULT (0), " & _
                           "[nos] [float] NULL CONSTRAINT [DF_ALL_BILL_MASTER_nos]  DEFAULT (0), " & _
                           "[pcs] [float] NULL CONSTRAINT [DF_ALL_BILL_MASTER_pcs]  DEFAULT (0), " & _
-                          "[batchcode] [varchar](100) NULL, " & _
+                          "[batchcode] [varchar](500) NULL, " & _
                           "[subcategory] [varchar](500) NULL, " & _
                           "[roundoff] [money] NULL CONSTRAINT [DF_ALL_BILL_MASTER_roundoff]  DEFAULT (0), " & _
                           "[decno] [int] NULL, " & _
@@ -228,7 +228,7 @@ Partial Public Class companyregistration
                           "[cashcredit] [varchar](500) NULL, " & _
                           "[forcom] [varchar](500) NULL, " & _
                           "[roundto_one] [varchar](500) NULL, " & _
-                          "[remarks] [varchar](1000) NULL, " & _
+                          "[remarks] [varchar](5000) NULL, " & _
                           "[rate] [money] NULL CONSTRAINT [DF_ALL_BILL_MASTER_rate]  DEFAULT (0), " & _
                           "[gsd_no] [varchar](250) NULL, " & _
                           "[cgstper] [float] NULL CONSTRAINT [DF_ALL_BILL_MASTER_cgstper]  DEFAULT (0), " & _
@@ -240,8 +240,8 @@ Partial Public Class companyregistration
                           "[formtype] [varchar](500) NULL, " & _
                           "[cgstprint] [varchar](500) NULL, " & _
                           "[sgstprint] [varchar](500) NULL, " & _
-                          "[cgsttot] [varchar](500) NULL, " & _
-                          "[sgsttot] [varchar](500) NULL, " & _
+                          "[cgsttot] [money] NULL CONSTRAINT [DF_ALL_BILL_MASTER_cgsttot]  DEFAULT (0), " & _
+                          "[sgsttot] [money] NULL CONSTRAINT [DF_ALL_BILL_MASTER_sgsttot]  DEFAULT (0), " & _
                           "[granttotal1] [money] NULL CONSTRAINT [DF_ALL_BILL_MASTER_granttotal1]  DEFAULT (0), " & _
                           "[cess_new] [float] NULL CONSTRAINT [DF_ALL_BILL_MASTER_cess_new]  DEFAULT (0), " & _
                           "[box_pcs] [float] NULL CONSTRAINT [DF_ALL_BILL_MASTER_box_pcs]  DEFAULT (0), " & _
@@ -1087,7 +1087,7 @@ Partial Public Class companyregistration
                           "[itm_rate] [float] NULL CONSTRAINT [DF_PDF_BILLMASTER_itm_rate]  DEFAULT (0), " & _
                           "[itm_pcs] [float] NULL CONSTRAINT [DF_PDF_BILLMASTER_itm_pcs]  DEFAULT (0), " & _
                           "[itm_unit] [varchar](550) NULL, " & _
-                          "[itm_mrp] [money] NULL CONSTRAINT [DF_PDF_BILLMASTER_itm_mrp]  DEFAULT (0), " & _
+                          "[itm_mrp] [float] NULL CONSTRAINT [DF_PDF_BILLMASTER_itm_mrp]  DEFAULT (0), " & _
                           "[itm_free] [float] NULL CONSTRAINT [DF_PDF_BILLMASTER_itm_free]  DEFAULT (0), " & _
                           "[itm_tax] [float] NULL CONSTRAINT [DF_PDF_BILLMASTER_itm_tax]  DEFAULT (0), " & _
                           "[itm_cgstper] [float] NULL CONSTRAINT [DF_PDF_BILLMASTER_itm_cgstper]  DEFAULT (0), " & _
@@ -1099,13 +1099,13 @@ Partial Public Class companyregistration
                           "[itm_amount] [float] NULL CONSTRAINT [DF_PDF_BILLMASTER_itm_amount]  DEFAULT (0), " & _
                           "[itm_discount] [float] NULL CONSTRAINT [DF_PDF_BILLMASTER_itm_discount]  DEFAULT (0), " & _
                           "[itm_discper] [float] NULL CONSTRAINT [DF_PDF_BILLMASTER_itm_discper]  DEFAULT (0), " & _
-                          "[itm_gross] [varchar](500) NULL, " & _
-                          "[itm_netamt] [money] NULL CONSTRAINT [DF_PDF_BILLMASTER_itm_netamt]  DEFAULT (0), " & _
+                          "[itm_gross] [float] NULL CONSTRAINT [DF_PDF_BILLMASTER_itm_gross]  DEFAULT (0), " & _
+                          "[itm_netamt] [float] NULL CONSTRAINT [DF_PDF_BILLMASTER_itm_netamt]  DEFAULT (0), " & _
                           "[itm_itemcode] [varchar](500) NULL, " & _
                           "[itm_batchcode] [varchar](500) NULL, " & _
                           "[itm_serialno] [varchar](500) NULL, " & _
-                          "[itm_expiry] [money] NULL CONSTRAINT [DF_PDF_BILLMASTER_itm_expiry]  DEFAULT (0), " & _
-                          "[itm_hsn] [varchar](500) NULL " & _
+                          "[itm_expiry] [varchar](500) NULL, " & _
+                          "[itm_hsn] [varchar](100) NULL " & _
                           ") ON [PRIMARY]", con1, tabletrans)
         icount = Com.ExecuteNonQuery
         Return icount
