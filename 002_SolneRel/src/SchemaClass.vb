@@ -3,8 +3,8 @@ Imports System.Data.SqlClient
 ''' <summary>
 ''' SolneRel's own tables in the database that Connection.txt names (catalog SolneRel). They hold
 ''' other columns than the program's tables of the same names, so they live in a catalog of their
-''' own. Connectionclass.SQLCON makes them on first use: the catalog when the server lacks it, then
-''' each table that the catalog lacks.
+''' own. Connectionclass.SQLCON makes them on first use: each table that the catalog lacks (the
+''' database server makes the catalog itself on the first login to it).
 ''' </summary>
 Public Class SchemaClass
     Shared made As Boolean
@@ -60,25 +60,12 @@ Public Class SchemaClass
             ") ON [PRIMARY]"}}
 
     ''' <summary>
-    ''' Makes the catalog and the tables that the server lacks, once per run.
+    ''' Makes the tables that the catalog lacks, once per run.
     ''' </summary>
     Public Shared Sub Create(ByVal constr As String)
         If made Then Return
         Dim cn As New SqlConnection(constr)
-        Try
-            cn.Open()
-        Catch ex As SqlException
-            ' The server has no such catalog yet: make it from master.
-            Dim b As New SqlConnectionStringBuilder(constr)
-            Dim db As String = b.InitialCatalog
-            b.InitialCatalog = "master"
-            Dim master As New SqlConnection(b.ConnectionString)
-            master.Open()
-            Dim create As New SqlCommand("CREATE DATABASE [" & db & "]", master)
-            create.ExecuteNonQuery()
-            master.Close()
-            cn.Open()
-        End Try
+        cn.Open()
         For i As Integer = 0 To tables.GetUpperBound(0)
             Try
                 Dim probe As New SqlCommand("SELECT COUNT(*) FROM " & tables(i, 0), cn)
