@@ -2,7 +2,7 @@ Imports System.Data.SqlClient
 Partial Public Class PurchaseEntry
     Inherits System.Windows.Forms.Form
 
-    Private Sub btnPurchase_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub btnPurchase_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles btnPurchase.KeyDown
         If e.KeyCode = Keys.Escape Then
             txtPAmt.Focus()
         End If
@@ -75,7 +75,7 @@ Partial Public Class PurchaseEntry
         End If
     End Sub
 
-    Private Sub dtppDate_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub dtppDate_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dtppDate.KeyDown
         If e.KeyCode = Keys.Enter Then
             txttin.Focus()
         End If

@@ -254,7 +254,7 @@ Partial Public Class PurchaseEntry
         Return a
     End Function
 
-    Private Sub cboitem_Leave(sender As Object, e As EventArgs)
+    Private Sub cboitem_Leave(sender As Object, e As EventArgs) Handles cboitem.Leave
 
     End Sub
     Public Function fetch_barcode(ByVal company As String, ByVal item As String, ByVal subcategory As String, ByVal itemcode As String) As String
@@ -400,7 +400,7 @@ Partial Public Class PurchaseEntry
         reader.Close()
         con.dupcon.Close()
     End Function
-    Private Sub cbosubcat_Leave(sender As Object, e As EventArgs)
+    Private Sub cbosubcat_Leave(sender As Object, e As EventArgs) Handles cbosubcat.Leave
         ' The item code must be filled first, because every lookup below is keyed only on
         ' txtitemcode.
         txtitemcode.Text = fetchitemcode(cbocompany.Text.Trim.ToUpper, cboitem.Text.Trim.ToUpper, cbosubcat.Text.Trim.ToUpper)
@@ -442,7 +442,7 @@ Partial Public Class PurchaseEntry
     ''' This refreshes the item code and unit labels on selection. The barcode and batch code are
     ''' left to the Leave handler.
     ''' </summary>
-    Private Sub cbosubcat_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cbosubcat_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbosubcat.SelectedIndexChanged
         txtitemcode.Text = fetchitemcode(cbocompany.Text.Trim.ToUpper, cboitem.Text.Trim.ToUpper, cbosubcat.Text.Trim.ToUpper)
         If chkuom.Checked = False Then
             lblQty.Text = "(" + getpurchaesUnit(cboitem.Text.Trim.ToUpper, cbocompany.Text.Trim.ToUpper, cbosubcat.Text.Trim, txtitemcode.Text.Trim) + ")"
@@ -456,7 +456,7 @@ Partial Public Class PurchaseEntry
 
     End Sub
 
-    Private Sub cbosubcat_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub cbosubcat_KeyDown(sender As Object, e As KeyEventArgs) Handles cbosubcat.KeyDown
         If e.KeyCode = Keys.Enter Then
 
             ' Enter skips the batch code box when it is locked by automatic batch codes.

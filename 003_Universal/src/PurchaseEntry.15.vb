@@ -8,7 +8,7 @@ Partial Public Class PurchaseEntry
     ''' <summary>
     ''' Enter moves on to the place box, and Escape goes back to the distributer box.
     ''' </summary>
-    Private Sub txtcust_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtcust_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtcust.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtPlace.Focus()
         End If
@@ -20,7 +20,7 @@ Partial Public Class PurchaseEntry
     ''' Index 0 hides the wholesale and retail percentage fields. Both percentages are reset to 0 on
     ''' every change, so an old value never carries over to the new type.
     ''' </summary>
-    Private Sub cboType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboType.SelectedIndexChanged
         If cboType.SelectedIndex = 0 Then
             lblWsper.Visible = False
             lblRsper.Visible = False
@@ -37,7 +37,7 @@ Partial Public Class PurchaseEntry
             txtRsper.Text = 0
         End If
     End Sub
-    Private Sub txtwsper_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtwsper_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtwsper.TextChanged
 
     End Sub
     ''' <summary>
@@ -45,7 +45,7 @@ Partial Public Class PurchaseEntry
     ''' percentage, so a rate of 120, an equating unit of 12 and 20% give 12.00. The unit price is
     ''' used when the rate is zero or blank. Errors are not caught in this handler.
     ''' </summary>
-    Private Sub txtRsper_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtRsper_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtRsper.Leave
         If chkmargin.Checked = False Then
             If Val(txtRate.Text) = 0 Then
                 Dim u As Double
@@ -74,7 +74,7 @@ Partial Public Class PurchaseEntry
             txtsp.Text = Format(Val(txtlanding.Text) + ((margin * Val(txtRsper.Text)) / 100), "0.00")
         End If
     End Sub
-    Private Sub cboType_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub cboType_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cboType.KeyDown
 
         ' Enter goes to the wholesale percentage only when it is both enabled and visible, so it
         ' is skipped for type 0. Otherwise focus goes to the retail price box when the wholesale
@@ -98,7 +98,7 @@ Partial Public Class PurchaseEntry
     ''' Enter and Escape walk the pricing fields in order: MRP, wholesale percentage, retail
     ''' percentage, then txtcprice.
     ''' </summary>
-    Private Sub txtwsper_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtwsper_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtwsper.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtRsper.Focus()
         End If
@@ -106,7 +106,7 @@ Partial Public Class PurchaseEntry
             txtmrp.Focus()
         End If
     End Sub
-    Private Sub txtRsper_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtRsper_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtRsper.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtcprice.Focus()
         End If
@@ -118,7 +118,7 @@ Partial Public Class PurchaseEntry
     ''' Same calculation as the retail price, written to txtwsp. Errors are swallowed and leave the
     ''' price as it was.
     ''' </summary>
-    Private Sub txtwsper_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtwsper_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtwsper.Leave
         Try
             If chkmargin.Checked = False Then
                 If Val(txtRate.Text) = 0 Then
@@ -235,7 +235,7 @@ Partial Public Class PurchaseEntry
         Catch ex As Exception
         End Try
     End Function
-    Private Sub btn8ePrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn8ePrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn8ePrint.Click
         Dim dtcomp As New DataTable
         Dim dttype As New DataTable
         dtcomp = com.fetchcompanydetails

@@ -209,7 +209,7 @@ Partial Public Class PurchaseEntry
     End Function
 
 
-    Private Sub dtexpiry_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub dtexpiry_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dtexpiry.KeyDown
         If e.KeyCode = Keys.Enter Then
             Me.btnAdd.Focus()
         End If
@@ -218,7 +218,7 @@ Partial Public Class PurchaseEntry
     ''' Fills the supplier details from the dealer record, or blanks them when no record matches.
     ''' The purchase order is checked only after the supplier is filled in.
     ''' </summary>
-    Private Sub txtDistributer_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtDistributer_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDistributer.Leave
         Dim dt As New DataTable
         dt = LoadPlace()
         If dt.Rows.Count = 0 Then
@@ -279,7 +279,7 @@ Partial Public Class PurchaseEntry
 
     End Function
 
-    Private Sub txtdutytax_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtdutytax_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtdutytax.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtwsper.Focus()
         End If
@@ -287,7 +287,7 @@ Partial Public Class PurchaseEntry
 
         End If
     End Sub
-    Private Sub txtroundoff_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtroundoff_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtroundoff.KeyDown
         If e.KeyCode = Keys.Enter Then
             If btnmodify.Enabled = True Then
                 btnmodify.Focus()
@@ -300,7 +300,7 @@ Partial Public Class PurchaseEntry
 
     End Sub
 
-    Private Sub txtroundoff_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtroundoff_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtroundoff.TextChanged
         changesforRounding()
     End Sub
     Sub changesforRounding()
@@ -322,7 +322,7 @@ Partial Public Class PurchaseEntry
     End Sub
 
 
-    Private Sub txtdutytaxper_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtdutytaxper_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtdutytaxper.KeyDown
         If e.KeyCode = Keys.Enter Then
             If txtwsper.Visible = True Then
                 txtwsper.Focus()
@@ -334,7 +334,7 @@ Partial Public Class PurchaseEntry
             txttaxvalue.Focus()
         End If
     End Sub
-    Private Sub txtQty_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtQty_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtQty.Leave
         ' When the duty fields are hidden, unit price, tax and MRP come from earlier purchase
         ' details. Price and tax are scaled by the item's equating unit.
         If txtDutyTaxPer.Visible = False Then
@@ -370,15 +370,15 @@ Partial Public Class PurchaseEntry
         fetchlandingcost()
     End Sub
 
-    Private Sub txtQty_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtQty_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtQty.TextChanged
         If txtDutyTaxPer.Visible = True Then
             txtdutytax_TextChanged(sender, e)
         End If
     End Sub
-    Private Sub txtdutytax_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub txtdutytax_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtdutytax.MouseClick
 
     End Sub
-    Private Sub txtdutytax_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtdutytax_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtdutytax.TextChanged
         If txtDutyTaxPer.Visible = True Then
             ' For example, a unit price of 200 and duty of 12.5% give duty 25.00 and rate 225.00.
             ' Tax value 5 then gives NetVal 11.25.
@@ -396,19 +396,19 @@ Partial Public Class PurchaseEntry
 
     End Sub
 
-    Private Sub txtDutyTaxPer_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub txtDutyTaxPer_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtDutyTaxPer.MouseClick
         ' A click replaces any typed duty percentage with 12.5, and the text change then
         ' recalculates the duty.
         txtDutyTaxPer.Text = "12.5"
     End Sub
 
-    Private Sub txtDutyTaxPer_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtDutyTaxPer_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDutyTaxPer.TextChanged
         If txtDutyTaxPer.Visible = True Then
             txtdutytax_TextChanged(sender, e)
         End If
     End Sub
 
-    Private Sub cmbDecimals_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbDecimals_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbDecimals.Leave
 
         Dim dtcompany As New DataTable
         dtcompany = op.selecttype(com.fetch_company)
@@ -446,7 +446,7 @@ Partial Public Class PurchaseEntry
 
     End Sub
 
-    Private Sub txtOrderNo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtOrderNo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtOrderNo.KeyDown
         If e.KeyCode = Keys.Enter Then
             If txtOrderNo.Text.Trim <> "" Then
                 If IsPorderExist() = False Then
@@ -463,12 +463,12 @@ Partial Public Class PurchaseEntry
         End If
     End Sub
 
-    Private Sub txtOrderNo_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtOrderNo_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtOrderNo.Leave
 
         txtInvoiceNo.Focus()
     End Sub
 
-    Private Sub txtDistributer_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtDistributer_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDistributer.TextChanged
         ' The old balance is fetched again on every keystroke, using the upper-cased name.
         txtoldbalance.Text = op.fetcholdbalanceduplicate(txtDistributer.Text.Trim.ToUpper)
     End Sub
@@ -508,14 +508,14 @@ Partial Public Class PurchaseEntry
 
     End Sub
 
-    Private Sub txtup_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtup_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtup.LostFocus
         If Val(txtup.Text.Trim) = 0 Or txtup.Text.Trim = "" Then
             Exit Sub
         End If
 
     End Sub
 
-    Private Sub txtHcessPer_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtHcessPer_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtHcessPer.KeyDown
         If e.KeyCode = Keys.Escape Then
             txtECessPer.Focus()
         ElseIf e.KeyCode = Keys.Enter Then
@@ -524,21 +524,21 @@ Partial Public Class PurchaseEntry
 
     End Sub
 
-    Private Sub txtHcessPer_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtHcessPer_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtHcessPer.TextChanged
         ' HCess is worked out from the ECess amount, not from the total. For example, ECess 20.00
         ' at 1% gives 0.20. It is worked out again only when this percentage changes.
         txtHcess.Text = Format(Val(txtEcess.Text) * Val(txtHcessPer.Text) / 100, FormatStr)
         changes()
     End Sub
 
-    Private Sub txtECessPer_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtECessPer_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtECessPer.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtHcessPer.Focus()
         End If
 
     End Sub
 
-    Private Sub txtECessPer_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtECessPer_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtECessPer.TextChanged
         ' For example, a total of 1000 at an ECess of 2% gives 20.00.
         txtEcess.Text = Format(Val(txtTAmt.Text) * Val(txtECessPer.Text) / 100, FormatStr)
         changes()
@@ -590,11 +590,11 @@ Partial Public Class PurchaseEntry
 
 
 
-    Private Sub txtcust_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtcust_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtcust.Leave
         txtInvoiceNo.Focus()
     End Sub
 
-    Private Sub txtInvoiceNo_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtInvoiceNo_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtInvoiceNo.TextChanged
 
     End Sub
 
@@ -612,11 +612,11 @@ Partial Public Class PurchaseEntry
         Return autono
     End Function
 
-    Private Sub Label10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label10.Click
 
     End Sub
 
-    Private Sub txtPlace_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtPlace_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPlace.Leave
 
     End Sub
 End Class

@@ -259,7 +259,7 @@ Partial Public Class PurchaseEntry
             End If
         End If
     End Function
-    Private Sub Label44_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label44_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label44.Click
         If txtwsp.Enabled = False And txtsp.Enabled = False And txtmrp.Enabled = False And txttaxvalue.Enabled = False Then
             txttaxvalue.Enabled = True
             txtwsp.Enabled = True
@@ -341,7 +341,7 @@ Partial Public Class PurchaseEntry
 
     End Sub
 
-    Private Sub lblexp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lblexp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblexp.Click
 
     End Sub
     ''' <summary>
@@ -463,7 +463,7 @@ Partial Public Class PurchaseEntry
             txttin.Focus()
         End If
     End Sub
-    Private Sub txtRemarks_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtRemarks_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtRemarks.TextChanged
 
     End Sub
 

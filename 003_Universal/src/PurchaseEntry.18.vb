@@ -28,7 +28,7 @@ Partial Public Class PurchaseEntry
     End Function
    
 
-    Private Sub btnLease_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnLease_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLease.Click
         ' Modal, so this handler waits until the supplier picker closes.
         SelectAupplier.ShowDialog()
     End Sub

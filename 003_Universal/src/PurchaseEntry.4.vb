@@ -7,7 +7,7 @@ Partial Public Class PurchaseEntry
     ''' through one chain of writes on con1 inside trans. Each step runs only when the one before it
     ''' reports success.
     ''' </summary>
-    Private Sub btnPurchase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnPurchase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPurchase.Click
         ' The rights check comes before any validation or database access.
         If Usr.Right_To_Add_Trn = False Then
             MsgBox("You Have No Rights To Add Transactions", MsgBoxStyle.Information)

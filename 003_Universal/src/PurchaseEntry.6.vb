@@ -9,7 +9,7 @@ Partial Public Class PurchaseEntry
     ''' Checks run in this order, and the first failure shows a message, focuses the field and adds
     ''' nothing. txtBAmt and txtPAmt stay empty after a failure.
     ''' </summary>
-    Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
         flag = 0
         ' Freight is zeroed before the balance is computed, so it adds nothing to the balance
         ' here.

@@ -46,14 +46,14 @@ Partial Public Class PurchaseEntry
         Return str
     End Function
 
-    Private Sub txtPAmt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtPAmt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPAmt.TextChanged
 
         ' Val turns non-numeric text into 0. For example, a total of 500 and a payment of 200
         ' gives 300.
         txtBAmt.Text = Val(txtTAmt.Text) - Val(txtPAmt.Text)
     End Sub
 
-    Private Sub dgv_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgv_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv.CellContentClick
         txtfright.Text = 0
         ' Clicks on a row whose third cell is empty do nothing.
         If dgv.CurrentRow.Cells(2).Value = vbNullString Then
@@ -163,7 +163,7 @@ Partial Public Class PurchaseEntry
 
     End Sub
 
-    Private Sub txtTAmt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtTAmt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTAmt.TextChanged
         ' Unlike the paid-amount handler, this balance includes the old balance and both cash and
         ' cheque payments.
         txtBAmt.Text = Format(Val(txtTAmt.Text) + Val(txtoldbalance.Text) - ((Val(txtPAmt.Text)) + (Val(txtcamt.Text))), FormatStr)
@@ -305,11 +305,11 @@ Partial Public Class PurchaseEntry
         End Try
         Return returnstring
     End Function
-    Private Sub Label9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label9.Click
         End
     End Sub
 
-    Private Sub rb1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rb1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rb1.CheckedChanged
         ' This handler also fires when the option is unchecked. Only the round-off reset after
         ' this block runs in that case.
         If rb1.Checked = True Then
@@ -368,7 +368,7 @@ Partial Public Class PurchaseEntry
         changesforRounding()
     End Sub
 
-    Private Sub rb2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rb2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rb2.CheckedChanged
         If rb2.Checked = True Then
             cbobank.Enabled = True
             If flag = 0 Then
@@ -401,7 +401,7 @@ Partial Public Class PurchaseEntry
         changesforRounding()
     End Sub
 
-    Private Sub rb3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rb3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rb3.CheckedChanged
         If rb3.Checked = True Then
             txtcno.Clear()
             cbobank.Text = ""

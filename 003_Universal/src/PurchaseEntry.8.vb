@@ -67,7 +67,7 @@ Partial Public Class PurchaseEntry
         End If
     End Sub
 
-    Private Sub txtcno_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtcno_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtcno.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtcamt.Focus()
         End If
@@ -76,7 +76,7 @@ Partial Public Class PurchaseEntry
         End If
     End Sub
 
-    Private Sub txtcamt_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtcamt_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtcamt.KeyDown
         If e.KeyCode = Keys.Enter Then
             ' A disabled cheque number means cash mode, so Enter skips the cheque date.
             If txtcno.Enabled = False Then
@@ -174,11 +174,11 @@ Partial Public Class PurchaseEntry
 
     End Sub
 
-    Private Sub txtcamt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtcamt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtcamt.TextChanged
         changes()
     End Sub
 
-    Private Sub txttaxvalue_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txttaxvalue_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txttaxvalue.Leave
         If tax_sta = "GST" Then
             Dim half As Double
             half = Val(txttaxvalue.Text.Trim)
@@ -199,7 +199,7 @@ Partial Public Class PurchaseEntry
     ''' <summary>
     ''' Clicking clears the tax value so it can be retyped.
     ''' </summary>
-    Private Sub txttaxvalue_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub txttaxvalue_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txttaxvalue.MouseClick
         txttaxvalue.Clear()
     End Sub
 
@@ -237,7 +237,7 @@ Partial Public Class PurchaseEntry
         txtPlace.AutoCompleteMode = AutoCompleteMode.Suggest
         txtPlace.AutoCompleteSource = AutoCompleteSource.CustomSource
     End Sub
-    Private Sub cboitem_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboitem_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboitem.SelectedIndexChanged
         Dim combolist1 As New ArrayList
         Dim autocomp As New AutoCompleteStringCollection
         If cb1.Checked = True Then
@@ -435,7 +435,7 @@ Partial Public Class PurchaseEntry
         End Try
 
     End Sub
-    Private Sub cboitem_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub cboitem_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cboitem.KeyDown
         If e.KeyCode = Keys.Enter Then
             cbosubcat.Focus()
         End If
@@ -444,7 +444,7 @@ Partial Public Class PurchaseEntry
         End If
     End Sub
 
-    Private Sub txtup_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtup_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtup.Leave
         ' A blank or non-numeric price becomes 0 before any margin uses it.
         If txtup.Text = "" Or Not IsNumeric(txtup.Text) Then
             txtup.Text = 0
@@ -479,7 +479,7 @@ Partial Public Class PurchaseEntry
 
     End Sub
 
-    Private Sub txtup_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtup_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtup.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtdisper.Focus()
         End If
@@ -489,7 +489,7 @@ Partial Public Class PurchaseEntry
 
     End Sub
 
-    Private Sub txttaxvalue_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txttaxvalue_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txttaxvalue.KeyDown
         If e.KeyCode = Keys.Enter Then
             If chkautosell.Checked Then
                 If (Val(txtwsper.Text) = 0 And Val(txtRsper.Text.Trim) = 0) Then

@@ -14,7 +14,7 @@ Partial Public Class PurchaseEntryMango
     ''' Saves a purchase. It checks rights and the entry fields, then writes every record in one
     ''' transaction on con1 and commits only when the whole chain succeeds.
     ''' </summary>
-    Private Sub btnPurchase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnPurchase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPurchase.Click
 
         If Usr.Right_To_Add_Trn = False Then
             MsgBox("You Have No Rights To Add Transactions", MsgBoxStyle.Information)

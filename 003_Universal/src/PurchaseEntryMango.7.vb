@@ -2,12 +2,12 @@ Imports System.Data.SqlClient
 Partial Public Class PurchaseEntryMango
     Inherits System.Windows.Forms.Form
 
-    Private Sub btnPurchase_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub btnPurchase_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles btnPurchase.KeyDown
         If e.KeyCode = Keys.Escape Then
             txtPAmt.Focus()
         End If
     End Sub
-    Private Sub btnrefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnrefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnrefresh.Click
         clear()
         txtDistributer.Enabled = True
         PurchaseEntry_Load(sender, e)
@@ -73,7 +73,7 @@ Partial Public Class PurchaseEntryMango
             End If
         End If
     End Sub
-    Private Sub dtppDate_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub dtppDate_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dtppDate.KeyDown
         If e.KeyCode = Keys.Enter Then
             txttin.Focus()
         End If
@@ -85,7 +85,7 @@ Partial Public Class PurchaseEntryMango
     ''' CheckedChanged fires on both check and uncheck, and this handler does not test rb4.Checked.
     ''' The bank fields are cleared and the panel is enabled in both directions.
     ''' </summary>
-    Private Sub rb4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rb4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rb4.CheckedChanged
 
         cbobank.Text = ""
         txtcno.Clear()
@@ -108,7 +108,7 @@ Partial Public Class PurchaseEntryMango
         txtfright.Clear()
         changesforRounding()
     End Sub
-    Private Sub rb5_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub rb5_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rb5.CheckedChanged
         If rb4.Checked = True Then
             If rb5.Checked = True Then
 
@@ -146,7 +146,7 @@ Partial Public Class PurchaseEntryMango
         txtfright.Clear()
         changesforRounding()
     End Sub
-    Private Sub rb6_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub rb6_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rb6.CheckedChanged
         If rb4.Checked = True Then
             If rb6.Checked = True Then
 
@@ -188,13 +188,13 @@ Partial Public Class PurchaseEntryMango
         txtfright.Clear()
         changesforRounding()
     End Sub
-    Private Sub rb5_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub rb5_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles rb5.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtPAmt.ReadOnly = False
             cbobank.Focus()
         End If
     End Sub
-    Private Sub rb6_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub rb6_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles rb6.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtPAmt.ReadOnly = False
             txtcno.Enabled = False
@@ -318,7 +318,7 @@ Partial Public Class PurchaseEntryMango
     ''' Branch, account and balance are cleared before reloading, so values from the previously
     ''' chosen bank never stay next to the new one. cb1 decides which loader runs.
     ''' </summary>
-    Private Sub cbobank_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cbobank_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbobank.Leave
         If cb1.Checked = False Then
             txtcbal.Text = ""
             cbobranch.Text = ""
@@ -336,7 +336,7 @@ Partial Public Class PurchaseEntryMango
     ''' Branches are always loaded through loadbranch_dupe here, whatever cb1 is. Leaving the box
     ''' decides by cb1.
     ''' </summary>
-    Private Sub cbobank_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cbobank_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbobank.SelectedIndexChanged
         txtcbal.Text = ""
         ' An empty bank name disables the branch list, so no branch can be chosen without a bank.
         If cbobank.Text = "" Then
@@ -348,7 +348,7 @@ Partial Public Class PurchaseEntryMango
         End If
 
     End Sub
-    Private Sub cbobranch_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cbobranch_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbobranch.Leave
         If cb1.Checked = False Then
             txtcbal.Text = ""
             cboaccno.Text = ""
@@ -365,7 +365,7 @@ Partial Public Class PurchaseEntryMango
     ''' <summary>
     ''' Account numbers are always loaded through loadaccno here, whatever cb1 is.
     ''' </summary>
-    Private Sub cbobranch_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cbobranch_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbobranch.SelectedIndexChanged
         cboaccno.Enabled = True
         txtcbal.Text = ""
 
@@ -399,7 +399,7 @@ Partial Public Class PurchaseEntryMango
         con.dupcon.Close()
         Return tbl
     End Function
-    Private Sub cboaccno_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboaccno_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboaccno.Leave
         txtcbal.Text = ""
         txtcbal.Text = ""
         Dim tbl As New DataTable
@@ -414,13 +414,13 @@ Partial Public Class PurchaseEntryMango
             txtcbal.Text = 0
         End Try
     End Sub
-    Private Sub cboaccno_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboaccno_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboaccno.SelectedIndexChanged
         txtcbal.Text = ""
         txtcbal.Text = ""
         getbal_dupe(cbobank.Text, cbobranch.Text, cboaccno.Text)
     End Sub
 
-    Private Sub txtdis_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtdis_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtdis.TextChanged
         Dim fnvalue As Double
         Dim fncvalue As Double
         fnvalue = 0.0
@@ -443,10 +443,10 @@ Partial Public Class PurchaseEntryMango
         txtTAmt.Text = Math.Round(Val(txtoldbalance.Text.Trim) + Val(txtnetvalue.Text.Trim) + Val(txttax.Text.Trim) + Val(txtfright.Text.Trim), 2) - Math.Round(Val(txtdis.Text.Trim), 2)
         changes()
     End Sub
-    Private Sub txtfright_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtfright_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtfright.TextChanged
         changes()
     End Sub
-    Private Sub txtdis_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtdis_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtdis.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtfright.Focus()
         End If
@@ -454,7 +454,7 @@ Partial Public Class PurchaseEntryMango
             dtpcdate.Focus()
         End If
     End Sub
-    Private Sub txtfright_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtfright_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtfright.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtPAmt.Focus()
         End If
@@ -462,7 +462,7 @@ Partial Public Class PurchaseEntryMango
             txtHcessPer.Focus()
         End If
     End Sub
-    Private Sub txtfree_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtfree_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtfree.KeyDown
         If e.KeyCode = Keys.Enter Then
             btnAdd.Focus()
         End If
@@ -471,7 +471,7 @@ Partial Public Class PurchaseEntryMango
         End If
 
     End Sub
-    Private Sub txtsp_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtsp_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtsp.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtcprice.Focus()
         End If
@@ -496,7 +496,7 @@ Partial Public Class PurchaseEntryMango
         read.Close()
         con.dupcon.Close()
     End Function
-    Private Sub txtup_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtup_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtup.TextChanged
         ' Assigning "0" raises TextChanged again if this handler is attached. The second pass sees
         ' a number and does not reset, so it does not loop.
         If txtup.Text = "" Or Not IsNumeric(txtup.Text) Then
@@ -519,7 +519,7 @@ Partial Public Class PurchaseEntryMango
         End If
         fetchlandingcost()
     End Sub
-    Private Sub txttaxvalue_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txttaxvalue_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txttaxvalue.TextChanged
         If txtDutyTaxPer.Visible = True Then
             txtdutytax_TextChanged(sender, e)
         End If

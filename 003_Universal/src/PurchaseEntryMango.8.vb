@@ -242,7 +242,7 @@ Partial Public Class PurchaseEntryMango
         Return rows
     End Function
 
-    Private Sub cboitem_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboitem_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboitem.Leave
     End Sub
     Public Function fetch_barcode(ByVal company As String, ByVal item As String, ByVal subcategory As String, ByVal itemcode As String) As String
         ' "nil" is returned when no open item row has this item code. When several rows match, the
@@ -381,7 +381,7 @@ Partial Public Class PurchaseEntryMango
         Return v
     End Function
 
-    Private Sub cbosubcat_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cbosubcat_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbosubcat.Leave
         ' The item code must be filled first, because every lookup below is keyed on txtitemcode.
         txtitemcode.Text = fetchitemcode(cbocompany.Text.Trim.ToUpper, cboitem.Text.Trim.ToUpper, cbosubcat.Text.Trim.ToUpper)
         ' Cleared first so that, if the barcode lookup throws, the previous item's barcode is not
@@ -418,7 +418,7 @@ Partial Public Class PurchaseEntryMango
             txtQty.Focus()
         End If
     End Sub
-    Private Sub cbosubcat_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cbosubcat_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbosubcat.SelectedIndexChanged
         ' Same unit and equation refresh as on Leave. The barcode and batch code are refreshed
         ' only on Leave.
         txtitemcode.Text = fetchitemcode(cbocompany.Text.Trim.ToUpper, cboitem.Text.Trim.ToUpper, cbosubcat.Text.Trim.ToUpper)
@@ -433,7 +433,7 @@ Partial Public Class PurchaseEntryMango
         lblEquation.Text = "1" + lblQty.Text + "=" + CStr(getequatingunit(cboitem.Text.Trim.ToUpper, cbocompany.Text.Trim.ToUpper, cbosubcat.Text.Trim.ToUpper, txtitemcode.Text.Trim)) + lblsqty.Text
     End Sub
 
-    Private Sub cbosubcat_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub cbosubcat_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cbosubcat.KeyDown
         If e.KeyCode = Keys.Enter Then
             ' Enter skips the batch code box when it is locked for a reused batch.
             If txtbcode.Enabled = True Then

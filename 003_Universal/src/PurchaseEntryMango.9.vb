@@ -1,7 +1,7 @@
 Partial Public Class PurchaseEntryMango
     Inherits System.Windows.Forms.Form
 
-    Private Sub ComboBoxEx1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub ComboBoxEx1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ComboBoxEx1.KeyDown
         ' With batch entry by hand, focus goes to the batch code. Otherwise the batch is automatic
         ' and input skips to quantity.
         If e.KeyCode = Keys.Enter Then
@@ -42,10 +42,10 @@ Partial Public Class PurchaseEntryMango
         If (e.Control = True And e.KeyCode = Keys.N) Then
         End If
     End Sub
-    Private Sub ComboBoxEx1_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ComboBoxEx1_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBoxEx1.Leave
         ComboBoxEx1_SelectedIndexChanged(sender, e)
     End Sub
-    Public Sub ComboBoxEx1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub ComboBoxEx1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxEx1.SelectedIndexChanged
         Try
 
             ' The item text is split as item, subcategory, company (indexes 0, 1, 2). With fewer
@@ -208,7 +208,7 @@ Partial Public Class PurchaseEntryMango
             End If
         End If
     End Function
-    Private Sub Label44_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Label44_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label44.Click
         ' Unlocking happens only when all four fields are disabled, so the suffix is appended once
         ' per unlock. For example, "B12" becomes "B12-7".
         If txtwsp.Enabled = False And txtsp.Enabled = False And txtmrp.Enabled = False And txttaxvalue.Enabled = False Then
@@ -219,7 +219,7 @@ Partial Public Class PurchaseEntryMango
             txtbcode.Text = txtbcode.Text + "-" + lblPNo.Text
         End If
     End Sub
-    Private Sub txtsgst_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtsgst_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtsgst.KeyDown
         If e.KeyCode = Keys.Enter Then
             If chkautosell.Checked Then
                 ' With auto-sell on and both margins 0, the wholesale price is typed by hand, so
@@ -247,17 +247,17 @@ Partial Public Class PurchaseEntryMango
             txtcgst.Focus()
         End If
     End Sub
-    Private Sub txtsgst_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtsgst_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtsgst.Leave
 
         ' Total tax is the sum of both parts. For example, 9 plus 9 gives 18. The TextChanged
         ' handlers keep this live, and Leave also refreshes the landing cost.
         txttaxvalue.Text = Val(txtcgst.Text) + Val(txtsgst.Text)
         fetchlandingcost()
     End Sub
-    Private Sub txtsgst_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtsgst_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtsgst.TextChanged
         txttaxvalue.Text = Val(txtcgst.Text) + Val(txtsgst.Text)
     End Sub
-    Private Sub txtcgst_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtcgst_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtcgst.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtsgst.Focus()
         End If
@@ -265,15 +265,15 @@ Partial Public Class PurchaseEntryMango
             txtdisper.Focus()
         End If
     End Sub
-    Private Sub txtcgst_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtcgst_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtcgst.Leave
 
         txttaxvalue.Text = Val(txtcgst.Text) + Val(txtsgst.Text)
         fetchlandingcost()
     End Sub
-    Private Sub txtcgst_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtcgst_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtcgst.TextChanged
         txttaxvalue.Text = Val(txtcgst.Text) + Val(txtsgst.Text)
     End Sub
-    Private Sub lblexp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lblexp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblexp.Click
     End Sub
     ''' <summary>
     ''' Reads every active company row and keeps the last non-null state. A null state shows the
@@ -298,7 +298,7 @@ Partial Public Class PurchaseEntryMango
         con.dupcon.Close()
         fetchcompanystate = state
     End Function
-    Private Sub cmbstate_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbstate_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbstate.SelectedIndexChanged
         Try
             ' If no state comes back, the ToUpper calls below throw and the Catch clears the state
             ' code.
@@ -373,7 +373,7 @@ Partial Public Class PurchaseEntryMango
         dataadapter.Fill(datatable)
         Return datatable
     End Function
-    Private Sub txtgst_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtgst_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtgst.KeyDown
         If e.KeyCode = Keys.Enter Then
             If ComboBoxEx1.Visible = True Then
                 ComboBoxEx1.Focus()
@@ -385,9 +385,9 @@ Partial Public Class PurchaseEntryMango
             txttin.Focus()
         End If
     End Sub
-    Private Sub txtRemarks_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtRemarks_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtRemarks.TextChanged
     End Sub
-    Private Sub chkgross_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkgross_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkgross.CheckedChanged
         If chkgross.Checked Then
             Label18.Text = "GV"
             If chkuom.Checked = False Then
@@ -415,7 +415,7 @@ Partial Public Class PurchaseEntryMango
             txtgross.Text = Val(txtQty.Text) * Val(txtup.Text)
         End If
     End Sub
-    Private Sub txtgross_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtgross_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtgross.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtdisper.Focus()
         End If
@@ -425,7 +425,7 @@ Partial Public Class PurchaseEntryMango
 
         End If
     End Sub
-    Private Sub txtgross_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtgross_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtgross.Leave
         If txtgross.Visible = True Then
             If Val(txtgross.Text.Trim) = 0 Or Not IsNumeric(txtgross.Text.Trim) Then
                 MsgBox("Please enter Gross Value", MsgBoxStyle.Information)
@@ -437,7 +437,7 @@ Partial Public Class PurchaseEntryMango
         txtup.Text = Val(txtgross.Text) / Val(txtQty.Text)
         txtup_Leave(sender, e)
     End Sub
-    Private Sub chkdis_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkdis_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkdis.CheckedChanged
         If chkdis.Checked Then
             lbldiscount.Text = "Dis Amt"
         Else
@@ -445,7 +445,7 @@ Partial Public Class PurchaseEntryMango
         End If
         fetchlandingcost()
     End Sub
-    Private Sub chkautosell_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkautosell_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkautosell.CheckedChanged
         If chkautosell.Checked Then
             cboType.Enabled = False
             txtwsper.Enabled = False
@@ -461,12 +461,12 @@ Partial Public Class PurchaseEntryMango
             txtRsper.Enabled = True
         End If
     End Sub
-    Private Sub btnNew_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub btnNew_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles btnNew.KeyDown
         If e.KeyCode = Keys.Escape Then
             txtbcode.Focus()
         End If
     End Sub
-    Private Sub chkneedbatch_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkneedbatch_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkneedbatch.CheckedChanged
         If chkneedbatch.Checked = False Then
             txtbcode.Focus()
             txtbcode.Text = ""
@@ -485,14 +485,14 @@ Partial Public Class PurchaseEntryMango
             txtgross.Text = Val(txtQty.Text) * Val(txtup.Text)
         End If
     End Sub
-    Private Sub txtcprice_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtcprice_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtcprice.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtfree.Focus()
         ElseIf e.KeyCode = Keys.Escape Then
             txtmrp.Focus()
         End If
     End Sub
-    Private Sub chkmargin_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkmargin_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkmargin.CheckedChanged
         If chkmargin.Checked Then
             cboType.SelectedIndex = 1
             cboType.Enabled = True
@@ -500,7 +500,7 @@ Partial Public Class PurchaseEntryMango
             txtRsper.Enabled = True
         End If
     End Sub
-    Private Sub chkuom_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkuom_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkuom.CheckedChanged
 
         If chkuom.Checked Then
             chkuom.Text = "UOS"
@@ -518,10 +518,10 @@ Partial Public Class PurchaseEntryMango
         txtgross.Text = "0"
         txtup.Text = "0"
     End Sub
-    Private Sub txtcessnew_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtcessnew_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtcessnew.Leave
         fetchlandingcost()
     End Sub
-    Private Sub chkFastBarcode_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub chkFastBarcode_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkFastBarcode.CheckedChanged
         If chkFastBarcode.Checked = False Then
             ' An empty filter reloads the full item list when fast barcode entry is turned off.
             ComboBoxEx1.DataSource = op.loadCompanyItemSubCat("")

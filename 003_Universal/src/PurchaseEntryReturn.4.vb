@@ -14,7 +14,7 @@ Partial Public Class PurchaseEntryReturn
     ''' line with its discount, tax, cess and duty, then rebuilds the bill totals from every grid
     ''' row.
     ''' </summary>
-    Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
 
         Dim state As String = ""
         state = fetchcompanystate()

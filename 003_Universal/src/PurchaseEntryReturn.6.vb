@@ -12,7 +12,7 @@ Partial Public Class PurchaseEntryReturn
     ''' GST slab text. It then prints the debit note directly or through the print form, depending
     ''' on the company's print mode.
     ''' </summary>
-    Private Sub btn8ePrint_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btn8ePrint_Click(sender As System.Object, e As System.EventArgs) Handles btn8ePrint.Click
         Dim cmdlist As SqlCommand
         Dim j As Integer
         Dim dtname As New DataTable

@@ -3,7 +3,7 @@ Imports System.Data.SqlClient
 Partial Public Class PurchaseEntryReturn
     Inherits System.Windows.Forms.Form
 
-    Private Sub cmbDecimals_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbDecimals_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbDecimals.Leave
         Dim dt As New DataTable
         dt = op.selecttype(com.fetch_company())
         ' Column 22 of the company row picks two places for "NO" and four otherwise, but every
@@ -38,19 +38,19 @@ Partial Public Class PurchaseEntryReturn
         cmbDecimals.Enabled = False
     End Sub
 
-    Private Sub cmbDecimals_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbDecimals_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbDecimals.SelectedIndexChanged
 
     End Sub
 
-    Private Sub txtbcode_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtbcode_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtbcode.TextChanged
 
     End Sub
 
-    Private Sub txttin_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txttin_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txttin.TextChanged
 
     End Sub
 
-    Private Sub txtOrderNo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtOrderNo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtOrderNo.KeyDown
         ' Only Enter triggers the lookup. Leaving the box just moves focus without checking the
         ' order.
         If e.KeyCode = Keys.Enter Then
@@ -70,20 +70,20 @@ Partial Public Class PurchaseEntryReturn
         End If
     End Sub
 
-    Private Sub txtOrderNo_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtOrderNo_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtOrderNo.Leave
         txtInvoiceNo.Focus()
     End Sub
 
 
-    Private Sub txtOrderNo_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtOrderNo_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtOrderNo.TextChanged
 
     End Sub
 
-    Private Sub txtfyear_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtfyear_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtfyear.TextChanged
 
     End Sub
 
-    Private Sub txtDistributer_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtDistributer_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDistributer.TextChanged
 
     End Sub
 
@@ -119,12 +119,12 @@ Partial Public Class PurchaseEntryReturn
 
 
 
-    Private Sub txtrack_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtrack_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtrack.TextChanged
 
     End Sub
 
 
-    Private Sub txtup_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtup_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtup.LostFocus
         If Val(txtup.Text.Trim) = 0 Or txtup.Text.Trim = "" Then
 
         Else
@@ -137,39 +137,39 @@ Partial Public Class PurchaseEntryReturn
     ''' <summary>
     ''' Escape steps back to the ECess percent and Enter moves on to freight.
     ''' </summary>
-    Private Sub txtHcessPer_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtHcessPer_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtHcessPer.KeyDown
         If e.KeyCode = Keys.Escape Then
             Me.txtECessPer.Focus()
         ElseIf e.KeyCode = Keys.Enter Then
             txtfright.Focus()
         End If
     End Sub
-    Private Sub txtHcessPer_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtHcessPer_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtHcessPer.TextChanged
         ' HCess is a percentage of the ECess amount, not of the tax. For example, tax 1000 at
         ' ECess 2% gives 20.00, and HCess 1% of that gives 0.20. Val turns blank or non-numeric
         ' text into 0.
         txtHcess.Text = Format(Val(txtEcess.Text) * Val(txtHcessPer.Text) / 100, FormatStr)
         Call changes()
     End Sub
-    Private Sub txtECessPer_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtECessPer_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtECessPer.KeyDown
         If e.KeyCode = Keys.Enter Then
             Me.txtHcessPer.Focus()
         End If
     End Sub
 
-    Private Sub txtECessPer_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtECessPer_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtECessPer.TextChanged
         ' ECess is a percentage of the tax box. For example, tax 500 at 2% gives 10.00 with
         ' "0.00".
         txtEcess.Text = Format(Val(txttax.Text) * Val(txtECessPer.Text) / 100, FormatStr)
         Call changes()
     End Sub
 
-    Private Sub txtdisper_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtdisper_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtdisper.TextChanged
         ' A discount change reruns the unit-price handler so dependent totals are recalculated.
         txtup_TextChanged(sender, e)
     End Sub
 
-    Private Sub txtEcess_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtEcess_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtEcess.TextChanged
 
     End Sub
 
@@ -201,7 +201,7 @@ Partial Public Class PurchaseEntryReturn
         ModifyItemsFromSalesDetails = dtab
     End Function
 
-    Private Sub txtcust_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtcust_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtcust.Leave
         txtInvoiceNo.Focus()
     End Sub
     Function AutoGenerateBcode(ByVal No As Integer) As String
@@ -301,11 +301,11 @@ Partial Public Class PurchaseEntryReturn
 
     End Function
 
-    Private Sub cmbSearch_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbSearch_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbSearch.LostFocus
         cmbSearch.Visible = False
     End Sub
 
-    Private Sub cmbSearch_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbSearch_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbSearch.SelectedIndexChanged
         ' Picking a search result loads that entry and hides the search list.
         Call ShowEntry(cmbSearch.Text.Trim)
         cmbSearch.Visible = False

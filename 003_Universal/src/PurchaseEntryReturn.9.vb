@@ -74,18 +74,18 @@ Partial Public Class PurchaseEntryReturn
         Return resi
     End Function
 
-    Private Sub txtDupBal_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txtDupBal_TextChanged(sender As Object, e As EventArgs) Handles txtDupBal.TextChanged
         ' Balance is old balance minus paid, e.g. 1000 - 250 = 750. Val reads non-numeric text as
         ' 0.
         txtDupBal.Text = Format(Val(txtoldbalance.Text) - Val(txtPAmt.Text), FormatStr)
     End Sub
 
-    Private Sub txtBAmt_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txtBAmt_TextChanged(sender As Object, e As EventArgs) Handles txtBAmt.TextChanged
         txtDupBal_TextChanged(sender, e)
     End Sub
 
 
-    Private Sub txtcgst_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtcgst_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles txtcgst.KeyDown
         ' Enter moves forward and Escape moves back through the entry fields. The other KeyDown
         ' handlers follow the same pattern.
         If e.KeyCode = Keys.Enter Then
@@ -96,11 +96,11 @@ Partial Public Class PurchaseEntryReturn
         End If
     End Sub
 
-    Private Sub txtcgst_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txtcgst_TextChanged(sender As Object, e As EventArgs) Handles txtcgst.TextChanged
 
     End Sub
 
-    Private Sub txtsgst_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub txtsgst_KeyDown(sender As Object, e As KeyEventArgs) Handles txtsgst.KeyDown
         If e.KeyCode = Keys.Enter Then
             ' The next field after the tax rate depends on cboType: index 0 goes to txtsp, any
             ' other goes to txtwsper.
@@ -115,15 +115,15 @@ Partial Public Class PurchaseEntryReturn
         End If
     End Sub
 
-    Private Sub txtsgst_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txtsgst_TextChanged(sender As Object, e As EventArgs) Handles txtsgst.TextChanged
 
     End Sub
 
-    Private Sub txtRemarks_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txtRemarks_TextChanged(sender As Object, e As EventArgs) Handles txtRemarks.TextChanged
 
     End Sub
 
-    Private Sub txtgst_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub txtgst_KeyDown(sender As Object, e As KeyEventArgs) Handles txtgst.KeyDown
         If e.KeyCode = Keys.Enter Then
             cmbstate.Focus()
 
@@ -134,10 +134,10 @@ Partial Public Class PurchaseEntryReturn
 
     End Sub
 
-    Private Sub txtgst_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txtgst_TextChanged(sender As Object, e As EventArgs) Handles txtgst.TextChanged
 
     End Sub
-    Private Sub cmbstate_Leave(sender As Object, e As EventArgs)
+    Private Sub cmbstate_Leave(sender As Object, e As EventArgs) Handles cmbstate.Leave
         ' Focus returns to the item picker when it is shown, otherwise to the company box.
         If ComboBoxEx1.Visible Then
             ComboBoxEx1.Focus()
@@ -146,7 +146,7 @@ Partial Public Class PurchaseEntryReturn
         End If
     End Sub
 
-    Private Sub cmbstate_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cmbstate_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbstate.SelectedIndexChanged
         Try
             Dim s As String
             s = ""
@@ -197,7 +197,7 @@ Partial Public Class PurchaseEntryReturn
 
         Return dt
     End Function
-    Private Sub ComboBoxEx1_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub ComboBoxEx1_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles ComboBoxEx1.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtbcode.Focus()
         End If
@@ -235,12 +235,12 @@ Partial Public Class PurchaseEntryReturn
         End If
     End Sub
 
-    Private Sub ComboBoxEx1_Leave(sender As Object, e As EventArgs)
+    Private Sub ComboBoxEx1_Leave(sender As Object, e As EventArgs) Handles ComboBoxEx1.Leave
         ' Leaving the box re-parses the text, so a typed entry is handled the same as a picked
         ' one.
         ComboBoxEx1_SelectedIndexChanged(sender, e)
     End Sub
-    Private Sub ComboBoxEx1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ComboBoxEx1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxEx1.SelectedIndexChanged
         Try
 
             Dim str1, str2, str3 As String
@@ -282,7 +282,7 @@ Partial Public Class PurchaseEntryReturn
     End Function
 
 
-    Private Sub txtcust_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txtcust_TextChanged(sender As Object, e As EventArgs) Handles txtcust.TextChanged
 
     End Sub
 

@@ -8,7 +8,7 @@ Partial Public Class PurchaseEntry_computer
     ''' stock, header, bank and cash postings, creditor balance, customer record and order
     ''' quantities, in that order. Each step runs only when the previous one reported success.
     ''' </summary>
-    Private Sub btnPurchase_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnPurchase_Click(sender As System.Object, e As System.EventArgs) Handles btnPurchase.Click
         ' The rights check runs before any validation, so users without add rights see no field
         ' messages.
         If Not Usr.Right_To_Add_Trn Then

@@ -2,13 +2,13 @@ Imports System.Data.SqlClient
 Partial Public Class PurchaseEntry_computer
     Inherits System.Windows.Forms.Form
 
-    Private Sub btnPurchase_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub btnPurchase_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles btnPurchase.KeyDown
         If e.KeyCode = Keys.Escape Then
             txtPAmt.Focus()
         End If
     End Sub
 
-    Private Sub btnrefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnrefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnrefresh.Click
         ' The form is cleared and then reloaded through its Load handler. The distributor box is
         ' re-enabled in between.
         clear()
@@ -81,7 +81,7 @@ Partial Public Class PurchaseEntry_computer
         End If
 
     End Sub
-    Private Sub dtppDate_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub dtppDate_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dtppDate.KeyDown
         If e.KeyCode = Keys.Enter Then
             txttin.Focus()
         End If
@@ -90,7 +90,7 @@ Partial Public Class PurchaseEntry_computer
         End If
     End Sub
 
-    Private Sub rb4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rb4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rb4.CheckedChanged
         cbobank.Text = ""
         txtcno.Clear()
         txtcamt.Clear()
@@ -110,7 +110,7 @@ Partial Public Class PurchaseEntry_computer
         txtfright.Clear()
         changesforRounding()
     End Sub
-    Private Sub rb5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rb5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rb5.CheckedChanged
         If rb4.Checked Then
             If rb5.Checked Then
                 ' The bank, cheque, paid and freight fields are reset only while flag is 0.
@@ -152,7 +152,7 @@ Partial Public Class PurchaseEntry_computer
         changesforRounding()
 
     End Sub
-    Private Sub rb6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rb6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rb6.CheckedChanged
         If rb4.Checked Then
             If rb6.Checked Then
                 cbobank.Text = ""
@@ -193,14 +193,14 @@ Partial Public Class PurchaseEntry_computer
         txtfright.Clear()
         changesforRounding()
     End Sub
-    Private Sub rb5_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub rb5_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles rb5.KeyDown
 
         If e.KeyCode = Keys.Enter Then
             txtPAmt.ReadOnly = False
             cbobank.Focus()
         End If
     End Sub
-    Private Sub rb6_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub rb6_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles rb6.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtPAmt.ReadOnly = False
             txtcno.Enabled = False
@@ -326,7 +326,7 @@ Partial Public Class PurchaseEntry_computer
     ''' Branch, account and balance depend on the bank, so they are cleared before the branch list
     ''' is reloaded.
     ''' </summary>
-    Private Sub cbobank_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cbobank_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbobank.Leave
         If cb1.Checked = False Then
             txtcbal.Text = ""
             cbobranch.Text = ""
@@ -341,7 +341,7 @@ Partial Public Class PurchaseEntry_computer
         End If
     End Sub
 
-    Private Sub cbobank_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cbobank_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbobank.SelectedIndexChanged
         txtcbal.Text = ""
         ' An empty bank selection disables the branch box, so no branch or account can be picked
         ' until a bank exists.
@@ -356,7 +356,7 @@ Partial Public Class PurchaseEntry_computer
     ''' <summary>
     ''' Account number and balance are cleared because they belong to the branch just left.
     ''' </summary>
-    Private Sub cbobranch_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cbobranch_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbobranch.Leave
         If cb1.Checked = False Then
             txtcbal.Text = ""
 
@@ -370,7 +370,7 @@ Partial Public Class PurchaseEntry_computer
         End If
     End Sub
 
-    Private Sub cbobranch_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cbobranch_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbobranch.SelectedIndexChanged
         cboaccno.Enabled = True
         txtcbal.Text = ""
         loadaccno()
@@ -401,7 +401,7 @@ Partial Public Class PurchaseEntry_computer
         con.dupcon.Close()
         Return dt
     End Function
-    Private Sub cboaccno_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboaccno_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboaccno.Leave
         txtcbal.Text = ""
         txtcbal.Text = ""
         Dim dt As New DataTable
@@ -416,13 +416,13 @@ Partial Public Class PurchaseEntry_computer
 
     End Sub
 
-    Private Sub cboaccno_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboaccno_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboaccno.SelectedIndexChanged
         txtcbal.Text = ""
         txtcbal.Text = ""
         getbal_dupe(cbobank.Text, cbobranch.Text, cboaccno.Text)
 
     End Sub
-    Private Sub txtdis_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtdis_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtdis.TextChanged
 
         Dim v As Double = 0
         ' Balance = round(old balance + net value + tax + freight, 2) minus (discount + paid +
@@ -447,11 +447,11 @@ Partial Public Class PurchaseEntry_computer
         changes()
     End Sub
 
-    Private Sub txtfright_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtfright_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtfright.TextChanged
         changes()
     End Sub
 
-    Private Sub txtdis_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtdis_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtdis.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtfright.Focus()
         End If
@@ -460,7 +460,7 @@ Partial Public Class PurchaseEntry_computer
         End If
     End Sub
 
-    Private Sub txtfright_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtfright_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtfright.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtPAmt.Focus()
         End If
@@ -469,7 +469,7 @@ Partial Public Class PurchaseEntry_computer
         End If
     End Sub
 
-    Private Sub txtfree_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtfree_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtfree.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtSlNo.Focus()
         End If
@@ -478,7 +478,7 @@ Partial Public Class PurchaseEntry_computer
         End If
     End Sub
 
-    Private Sub txtsp_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtsp_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtsp.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtmrp.Focus()
         End If
@@ -487,7 +487,7 @@ Partial Public Class PurchaseEntry_computer
         End If
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         MsgBox(dgv.Rows.Count - 2)
     End Sub
     Function getItemCode(ByVal company As String, ByVal item As String) As String
@@ -507,7 +507,7 @@ Partial Public Class PurchaseEntry_computer
         con.dupcon.Close()
         Return itemcode
     End Function
-    Private Sub txtup_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtup_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtup.TextChanged
         ' Commission, wholesale commission, discount labels and NetVal are zeroed first, so the
         ' landing cost is computed from these reset values.
         lblcomm.Text = 0
@@ -527,7 +527,7 @@ Partial Public Class PurchaseEntry_computer
         fetchlandingcost()
     End Sub
 
-    Private Sub txttaxvalue_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txttaxvalue_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txttaxvalue.TextChanged
 
         ' When the duty box is visible, duty tax runs here and again inside txtup_TextChanged.
         If txtDutyTaxPer.Visible = True Then

@@ -26,7 +26,7 @@ Partial Public Class PurchaseEntry_computer
         End Try
     End Sub
 
-    Private Sub ComboBoxEx1_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub ComboBoxEx1_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles ComboBoxEx1.KeyDown
         If e.KeyCode = Keys.Enter Then
             If chkneedbatch.Checked = False Then
                 txtbcode.Focus()
@@ -62,12 +62,12 @@ Partial Public Class PurchaseEntry_computer
             QuickAddItem.txtcompany.Focus()
         End If
     End Sub
-    Private Sub ComboBoxEx1_Leave(sender As System.Object, e As System.EventArgs)
+    Private Sub ComboBoxEx1_Leave(sender As System.Object, e As System.EventArgs) Handles ComboBoxEx1.Leave
         ' Leaving the combo reruns the lookup, so typed text that was not picked from the list is
         ' resolved as well.
         ComboBoxEx1_SelectedIndexChanged(sender, e)
     End Sub
-    Sub ComboBoxEx1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Sub ComboBoxEx1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ComboBoxEx1.SelectedIndexChanged
         Try
             ' The combo text is "item,subcategory,brand". Fewer than three parts throws here, and
             ' the catch leaves every field unchanged.
@@ -212,7 +212,7 @@ Partial Public Class PurchaseEntry_computer
         End If
     End Function
 
-    Private Sub Label44_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Label44_Click(sender As System.Object, e As System.EventArgs) Handles Label44.Click
         ' This works only while all four price fields are locked. After it, they stay enabled, so
         ' the batch suffix is added once. For example, "B12" with "7" gives "B12-7".
         If txtwsp.Enabled = False And txtsp.Enabled = False And txtmrp.Enabled = False And txttaxvalue.Enabled = False Then
@@ -224,7 +224,7 @@ Partial Public Class PurchaseEntry_computer
         End If
     End Sub
 
-    Private Sub txtsgst_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtsgst_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles txtsgst.KeyDown
         If e.KeyCode = Keys.Enter Then
             If chkautosell.Checked = True Then
                 ' With auto-sell on and both percentages 0, there is nothing to derive prices
@@ -247,11 +247,11 @@ Partial Public Class PurchaseEntry_computer
         End If
     End Sub
 
-    Private Sub txtsgst_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub txtsgst_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtsgst.TextChanged
         ' Val reads non-numeric text as 0, so 9 and 9 give 18, and 9 and "x" give 9.
         txttaxvalue.Text = Val(txtcgst.Text) + Val(txtsgst.Text)
     End Sub
-    Private Sub txtcgst_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtcgst_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles txtcgst.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtsgst.Focus()
         ElseIf e.KeyCode = Keys.Escape Then
@@ -259,11 +259,11 @@ Partial Public Class PurchaseEntry_computer
         End If
     End Sub
 
-    Private Sub txtcgst_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub txtcgst_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtcgst.TextChanged
         txttaxvalue.Text = Val(txtcgst.Text) + Val(txtsgst.Text)
     End Sub
 
-    Private Sub lblexp_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub lblexp_Click(sender As System.Object, e As System.EventArgs) Handles lblexp.Click
 
     End Sub
     ''' <summary>
@@ -352,7 +352,7 @@ Partial Public Class PurchaseEntry_computer
         Return dt
     End Function
 
-    Private Sub txttin_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub txttin_TextChanged(sender As System.Object, e As System.EventArgs) Handles txttin.TextChanged
 
     End Sub
 
@@ -367,7 +367,7 @@ Partial Public Class PurchaseEntry_computer
             txttin.Focus()
         End If
     End Sub
-    Private Sub txtSlNo_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtSlNo_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles txtSlNo.KeyDown
         If e.KeyCode = Keys.Enter Then
             btnAdd.Focus()
         ElseIf e.KeyCode = Keys.Escape Then
@@ -378,7 +378,7 @@ Partial Public Class PurchaseEntry_computer
     ''' Serials are comma-separated and compared exactly, untrimmed and case-sensitive, so "A1, A1"
     ''' passes but "A1,," fails on the two empty entries.
     ''' </summary>
-    Private Sub txtSlNo_Leave(sender As System.Object, e As System.EventArgs)
+    Private Sub txtSlNo_Leave(sender As System.Object, e As System.EventArgs) Handles txtSlNo.Leave
         Dim slnos As String = CType(txtSlNo, TextBox).Text.Trim()
         Dim splitSlNo() As String = slnos.Split(",")
         Dim slnolen As Integer
@@ -409,7 +409,7 @@ Partial Public Class PurchaseEntry_computer
         Next
 
     End Sub
-    Private Sub chkgross_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub chkgross_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles chkgross.CheckedChanged
         If chkgross.Checked = True Then
             Label18.Text = "Gross Value" : lblQty1.Text = ""
             txtgross.Visible = True : txtup.Visible = False
@@ -423,7 +423,7 @@ Partial Public Class PurchaseEntry_computer
         End If
     End Sub
 
-    Private Sub chkdis_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub chkdis_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles chkdis.CheckedChanged
         If chkdis.Checked = True Then
             lbldiscount.Text = "Dis Amt"
         Else
@@ -431,7 +431,7 @@ Partial Public Class PurchaseEntry_computer
         End If
     End Sub
 
-    Private Sub txtgross_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtgross_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles txtgross.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtdisper.Focus()
         ElseIf e.KeyCode = Keys.Escape Then
@@ -439,7 +439,7 @@ Partial Public Class PurchaseEntry_computer
         End If
     End Sub
 
-    Private Sub txtgross_Leave(sender As System.Object, e As System.EventArgs)
+    Private Sub txtgross_Leave(sender As System.Object, e As System.EventArgs) Handles txtgross.Leave
         If IsNumeric(txtgross.Text.Trim) = False OrElse Val(txtgross.Text.Trim) = 0 Then
             MsgBox("Please Enter Gross Value", MsgBoxStyle.Information)
 
@@ -452,13 +452,13 @@ Partial Public Class PurchaseEntry_computer
 
     End Sub
 
-    Private Sub txtgross_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub txtgross_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtgross.TextChanged
     End Sub
 
     Private Sub cmbadv_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cmbadv.SelectedIndexChanged
     End Sub
 
-    Private Sub chkautosell_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub chkautosell_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles chkautosell.CheckedChanged
         If chkautosell.Checked = True Then
             ' Auto-sell forces type 1 and locks the percentages, so they come only from the item
             ' master.
@@ -475,13 +475,13 @@ Partial Public Class PurchaseEntry_computer
         End If
     End Sub
 
-    Private Sub btnNew_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub btnNew_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles btnNew.KeyDown
         If e.KeyCode = Keys.Escape Then
             txtbcode.Focus()
         End If
     End Sub
 
-    Private Sub chkneedbatch_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub chkneedbatch_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles chkneedbatch.CheckedChanged
         If chkneedbatch.Checked = False Then
             txtbcode.Text = ""
             txtbcode.Enabled = True
@@ -493,7 +493,7 @@ Partial Public Class PurchaseEntry_computer
         End If
     End Sub
 
-    Private Sub CheckBox1_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub CheckBox1_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox1.CheckedChanged
         If CheckBox1.Checked = True Then
             txtdis.ReadOnly = False
             txtdis.Enabled = True

@@ -113,16 +113,16 @@ Partial Public Class StockOnDate
     ''' <summary>
     ''' Calls ButtonX1_Click on every text change, which means once per keystroke.
     ''' </summary>
-    Private Sub txtCompany_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtCompany_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCompany.TextChanged
         ButtonX1_Click(sender, e)
     End Sub
-    Private Sub txtSubcat_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtSubcat_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSubcat.TextChanged
         ButtonX1_Click(sender, e)
     End Sub
-    Private Sub txtItem_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtItem_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtItem.TextChanged
         ButtonX1_Click(sender, e)
     End Sub
-    Private Sub txtBatch_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtBatch_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtBatch.TextChanged
         ButtonX1_Click(sender, e)
     End Sub
     Private Sub ButtonX2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX2.Click

@@ -381,7 +381,7 @@ Partial Public Class StockTransfer
 
     End Sub
 
-    Private Sub btnAdd_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub btnAdd_KeyDown(sender As Object, e As KeyEventArgs) Handles btnAdd.KeyDown
         If e.KeyCode = Keys.Enter Then
             ComboBoxEx1.Focus()
 
@@ -405,7 +405,7 @@ Partial Public Class StockTransfer
         End If
     End Sub
 
-    Private Sub ComboBoxEx1_Leave(sender As Object, e As EventArgs)
+    Private Sub ComboBoxEx1_Leave(sender As Object, e As EventArgs) Handles ComboBoxEx1.Leave
         cbobcode.Focus()
     End Sub
     Public Function fetchitemcode(ByVal company As String, ByVal item As String, ByVal subcat As String) As String

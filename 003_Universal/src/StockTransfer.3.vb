@@ -3,7 +3,7 @@ Imports System.Data.SqlClient
 Partial Public Class StockTransfer
     Inherits System.Windows.Forms.Form
 
-    Private Sub cbobcode_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub cbobcode_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cbobcode.SelectedIndexChanged
         Dim bb As String
         bb = ComboBoxEx1.Text
         Dim yy() As String
@@ -29,7 +29,7 @@ Partial Public Class StockTransfer
 
     End Sub
 
-    Private Sub btnPrint_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnPrint_Click(sender As System.Object, e As System.EventArgs) Handles btnPrint.Click
         DeliveryPrintForm.ShowDialog()
     End Sub
     Public Function GetDeliveryChalan(ByVal id As String) As DataTable

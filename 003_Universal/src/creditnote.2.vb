@@ -34,7 +34,7 @@ Partial Public Class creditnote
     End Function
 
 
-    Private Sub btnonline_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnonline_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnonline.Click
 
         Dim fillcmd As SqlClient.SqlDataAdapter
         Dim dt As New DataTable
@@ -50,7 +50,7 @@ Partial Public Class creditnote
         Next
     End Sub
 
-    Private Sub Cboonline_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Cboonline_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cboonline.SelectedIndexChanged
         ' Set before any line is loaded, so the add routine can tell these lines came from an
         ' online transfer.
         onlineflag = 1

@@ -39,7 +39,7 @@ Partial Public Class creditnote
         Catch ex As NullReferenceException
         End Try
     End Sub
-    Private Sub txtsearchcategory_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txtsearchcategory_TextChanged(sender As Object, e As EventArgs) Handles txtsearchcategory.TextChanged
         ' When cb1 is ticked, the duplicate query is used. It also fills the subcategory column.
         If cb1.Checked = False Then
             LoadGridbycategory()
@@ -103,7 +103,7 @@ Partial Public Class creditnote
     ''' subcategory, item, batch, quantity, unit price, tax, wholesale price, retail price, rack,
     ''' and finally MRP to the Add button.
     ''' </summary>
-    Private Sub txtbcode_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtbcode_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtbcode.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtup.Focus()
         End If
@@ -111,7 +111,7 @@ Partial Public Class creditnote
             txtitem1.Focus()
         End If
     End Sub
-    Private Sub txtpprice_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtpprice_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtpprice.KeyDown
         If e.KeyCode = Keys.Enter Then
             txttax.Focus()
 
@@ -121,7 +121,7 @@ Partial Public Class creditnote
         End If
     End Sub
 
-    Private Sub txtsprice_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtsprice_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtsprice.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtrack.Focus()
         End If
@@ -129,7 +129,7 @@ Partial Public Class creditnote
             txtwsp.Focus()
         End If
     End Sub
-    Private Sub txttax_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txttax_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txttax.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtwsp.Focus()
 
@@ -142,7 +142,7 @@ Partial Public Class creditnote
     ''' A new unit price makes both selling prices and their margins stale, so they are cleared and
     ''' must be re-entered.
     ''' </summary>
-    Private Sub txtpprice_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txtpprice_TextChanged(sender As Object, e As EventArgs) Handles txtpprice.TextChanged
         txtwsp.Text = ""
         txtsprice.Text = ""
         lblcomm.Text = 0
@@ -181,12 +181,12 @@ Partial Public Class creditnote
         con.dupcon.Close()
         Return rval
     End Function
-    Private Sub txttax_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txttax_TextChanged(sender As Object, e As EventArgs) Handles txttax.TextChanged
 
     End Sub
-    Private Sub txtbcode_Leave(sender As Object, e As EventArgs)
+    Private Sub txtbcode_Leave(sender As Object, e As EventArgs) Handles txtbcode.Leave
     End Sub
-    Private Sub txtwsp_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtwsp_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtwsp.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtsprice.Focus()
 
@@ -199,7 +199,7 @@ Partial Public Class creditnote
     ''' Wholesale margin as a percent of cost plus tax. With unit price 100, tax 5 and wholesale
     ''' price 120, tax is 5, the excess is 120 - 105 = 15, and the margin is 15 / 100 * 100 = 15.
     ''' </summary>
-    Private Sub txtwsp_Leave(sender As Object, e As EventArgs)
+    Private Sub txtwsp_Leave(sender As Object, e As EventArgs) Handles txtwsp.Leave
 
         Dim unitcost As Double = 0.0
         Dim comm As Double = 0.0
@@ -222,7 +222,7 @@ Partial Public Class creditnote
             End If
         End If
     End Sub
-    Private Sub txtmrp_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtmrp_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtmrp.KeyDown
         If e.KeyCode = Keys.Enter Then
             btnadd.Focus()
         End If
@@ -236,7 +236,7 @@ Partial Public Class creditnote
     ''' Same formula as the wholesale margin, using the retail price. With unit price 200, tax 10
     ''' and retail price 242, the excess is 242 - 220 = 22, giving a margin of 11.
     ''' </summary>
-    Private Sub txtsprice_Leave(sender As Object, e As EventArgs)
+    Private Sub txtsprice_Leave(sender As Object, e As EventArgs) Handles txtsprice.Leave
         Dim unitcost As Double = 0.0
         Dim comm As Double = 0.0
         Dim taxamount As Double = 0.0
@@ -311,18 +311,18 @@ Partial Public Class creditnote
         sqlcom.Fill(dt)
         Return dt
     End Function
-    Private Sub txtcategory1_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub txtcategory1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles txtcategory1.SelectedIndexChanged
         loadcompanyduplicate()
 
     End Sub
-    Private Sub txtcompany1_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub txtcompany1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles txtcompany1.SelectedIndexChanged
         loadsubcat()
 
     End Sub
-    Private Sub cbosubcat1_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cbosubcat1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbosubcat1.SelectedIndexChanged
         loaditem()
     End Sub
-    Private Sub btnadd_Click(sender As Object, e As EventArgs)
+    Private Sub btnadd_Click(sender As Object, e As EventArgs) Handles btnadd.Click
         Dim row As Integer
         Dim rowlimit As Integer = dgv.Rows.Count
         If txtItemCode.Text.Trim = "" Then
@@ -414,7 +414,7 @@ Partial Public Class creditnote
     ''' <summary>
     ''' After the item is chosen, batch-code suggestions are limited to that item's code.
     ''' </summary>
-    Private Sub txtitem1_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub txtitem1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles txtitem1.SelectedIndexChanged
         loaditemid()
         Dim autobatch As New AutoCompleteStringCollection()
         autobatch = st.autocompletebcode(txtItemCode.Text.Trim)
@@ -425,7 +425,7 @@ Partial Public Class creditnote
     ''' Reloads a saved return by its number, compared in upper case. The header comes from
     ''' fetch_detals_master with "S", the lines from fetch_detals_return.
     ''' </summary>
-    Private Sub btnsearch_Click(sender As Object, e As EventArgs)
+    Private Sub btnsearch_Click(sender As Object, e As EventArgs) Handles btnsearch.Click
         Dim row As Integer
         If txtsearchpno.Text.Trim = "" Then
             MsgBox("Please enter the searching id", MsgBoxStyle.Information, "Information")
@@ -474,7 +474,7 @@ Partial Public Class creditnote
 
 
     End Sub
-    Private Sub txtpurpose_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtpurpose_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtpurpose.KeyDown
 
         If e.KeyCode = Keys.Enter Then
             txtcategory1.Focus()
@@ -482,7 +482,7 @@ Partial Public Class creditnote
     End Sub
 
 
-    Private Sub txtcategory1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtcategory1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtcategory1.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtcompany1.Focus()
 
@@ -492,7 +492,7 @@ Partial Public Class creditnote
         End If
     End Sub
 
-    Private Sub cbosubcat1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub cbosubcat1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cbosubcat1.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtitem1.Focus()
         End If
@@ -500,7 +500,7 @@ Partial Public Class creditnote
             txtcompany1.Focus()
         End If
     End Sub
-    Private Sub txtcompany1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtcompany1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtcompany1.KeyDown
         If e.KeyCode = Keys.Enter Then
 
             cbosubcat1.Focus()
@@ -510,7 +510,7 @@ Partial Public Class creditnote
         End If
     End Sub
 
-    Private Sub txtitem1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtitem1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtitem1.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtbcode.Focus()
         End If
