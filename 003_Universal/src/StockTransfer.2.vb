@@ -4,7 +4,7 @@ Partial Public Class StockTransfer
     Inherits System.Windows.Forms.Form
 
     Private Sub btnmodify_Click(sender As Object, e As EventArgs) Handles btnmodify.Click
-        Dim con1 As New SqlConnection(dupconstr())
+        Dim con1 As New SqlConnection(con.dupconstr())
         Dim i, ro, k, result, result1, id As Integer
         Dim trans As SqlTransaction
 

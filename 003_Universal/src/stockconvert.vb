@@ -15,25 +15,6 @@ Public Class stockconvert
         ComboBoxEx1.DisplayMember = "Item"
     End Sub
 
-    ''' <summary>
-    ''' Each fetch opens the shared dupcon only when it is closed, and closes it after reading.
-    ''' </summary>
-    Function fetchTotItem() As ArrayList
-        Dim arritem As New ArrayList
-        ' The comma join here must keep the order that ComboBoxEx1_SelectedIndexChanged splits on.
-        Dim sqlcmd As New SqlCommand("select distinct item+','+subcategory+','+company as item from stockreport where  status=0 ORDER BY Item", con.dupcon)
-        If (con.dupcon.State = ConnectionState.Closed) Then
-            con.dupcon.Open()
-        End If
-        Dim reader As SqlDataReader = sqlcmd.ExecuteReader
-        While reader.Read
-            arritem.Add(reader(0))
-        End While
-        reader.Close()
-        con.dupcon.Close()
-        Return arritem
-    End Function
-
     Function autocompletebatch() As AutoCompleteStringCollection
         Dim arr As New AutoCompleteStringCollection
         arr.Clear()
@@ -101,24 +82,6 @@ Public Class stockconvert
         ' ArgumentOutOfRangeException.
         lblnos.Text = "Qty(" & arruom(0) & ")"
     End Sub
-
-    Function fetch_Bcode_dup(ByVal company As String, ByVal item As String, ByVal subcategory As String, ByVal itemcode As String) As ArrayList
-        Dim AR As New ArrayList
-        Dim sqlcommand As New SqlCommand("select batchcode from StockReport where  status=0 and itemcode=@itemcode ", con.dupcon)
-        sqlcommand.Parameters.Add("@itemcode", SqlDbType.VarChar, 100).Value = itemcode
-
-        If (con.dupcon.State = ConnectionState.Closed) Then
-            con.dupcon.Open()
-        End If
-
-        Dim reader As SqlDataReader = sqlcommand.ExecuteReader()
-        While reader.Read
-            AR.Add(reader(0))
-        End While
-        reader.Close()
-        con.dupcon.Close()
-        Return AR
-    End Function
 
     Function fetch_uom(ByVal company As String, ByVal item As String, ByVal subcategory As String, ByVal itemcode As String) As ArrayList
         Dim arr As New ArrayList

@@ -1,0 +1,44 @@
+Imports System.Data.SqlClient
+
+''' <summary>
+''' Stock lookups that the stock conversion and the stock transfer forms both call: the stock's
+''' items as "item,subcategory,company" and an item's batch codes. Moved here from stockconvert so
+''' that one definition serves both forms; they read the chosen company's database (dupcon).
+''' </summary>
+Public Module StockFunctions
+    ''' <summary>
+    ''' Each fetch opens the shared dupcon only when it is closed, and closes it after reading.
+    ''' </summary>
+    Function fetchTotItem() As ArrayList
+        Dim arritem As New ArrayList
+        ' The comma join here must keep the order that ComboBoxEx1_SelectedIndexChanged splits on.
+        Dim sqlcmd As New SqlCommand("select distinct item+','+subcategory+','+company as item from stockreport where  status=0 ORDER BY Item", dupcon)
+        If (dupcon.State = ConnectionState.Closed) Then
+            dupcon.Open()
+        End If
+        Dim reader As SqlDataReader = sqlcmd.ExecuteReader
+        While reader.Read
+            arritem.Add(reader(0))
+        End While
+        reader.Close()
+        dupcon.Close()
+        Return arritem
+    End Function
+    Function fetch_Bcode_dup(ByVal company As String, ByVal item As String, ByVal subcategory As String, ByVal itemcode As String) As ArrayList
+        Dim AR As New ArrayList
+        Dim sqlcommand As New SqlCommand("select batchcode from StockReport where  status=0 and itemcode=@itemcode ", dupcon)
+        sqlcommand.Parameters.Add("@itemcode", SqlDbType.VarChar, 100).Value = itemcode
+
+        If (dupcon.State = ConnectionState.Closed) Then
+            dupcon.Open()
+        End If
+
+        Dim reader As SqlDataReader = sqlcommand.ExecuteReader()
+        While reader.Read
+            AR.Add(reader(0))
+        End While
+        reader.Close()
+        dupcon.Close()
+        Return AR
+    End Function
+End Module
