@@ -55,7 +55,7 @@ Partial Public Class StockTransfer
                 ' Columns 0 to 6 are passed by position, so the column order from fetchtranfer
                 ' must match the parameter order of stockupdate2DUPLICATE. Only the last row's
                 ' count stays in result.
-                result = stockupdate2DUPLICATE(dt.Rows(r).Item(0), dt.Rows(r).Item(1), dt.Rows(r).Item(2), dt.Rows(r).Item(3), dt.Rows(r).Item(4), dt.Rows(r).Item(5), dt.Rows(r).Item(6), con1, trans)
+                result = op.stockupdate2DUPLICATE(dt.Rows(r).Item(0), dt.Rows(r).Item(1), dt.Rows(r).Item(2), dt.Rows(r).Item(3), dt.Rows(r).Item(4), dt.Rows(r).Item(5), dt.Rows(r).Item(6), con1, trans)
             Next
 
             '--------------- delete all  data from transfer  details and insert updated data same id--------------------
