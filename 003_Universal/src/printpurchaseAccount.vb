@@ -9,8 +9,8 @@ Public Class printpurchaseAccount
     Dim op As New operations
     Private Sub Bt_Print_Click(sender As Object, e As EventArgs) Handles Bt_Print.Click
 
-        ' Print uses a fresh PurchaseAccountNew instance, so nothing from this preview reaches it.
-        Dim print As New PurchaseAccountNew
+        ' Print uses a fresh VoucherPayment instance, so nothing from this preview reaches it.
+        Dim print As New VoucherPayment
         print.Crediters_print_dup()
     End Sub
 
