@@ -147,13 +147,13 @@ Partial Public Class MangoPurchase
                 If PartyAccAlready = "The name is already entered !,Please enter another one" Then
                     ' An existing creditor's stored balance is recomputed as balance minus extra
                     ' paid, for example 5000 - 1200 = 3800.
-                    partybalance = getbalancepurchaseaccountsduplicate(Party.Text.Trim.ToUpper, "Creditor")
-                    partyExtrapaidBalance = getextrapaypurchaseaccountsduplicate(Party.Text.Trim.ToUpper, "Creditor")
+                    partybalance = pur.getbalancepurchaseaccountsduplicate(Party.Text.Trim.ToUpper, "Creditor", con1, trans)
+                    partyExtrapaidBalance = pur.getextrapaypurchaseaccountsduplicate(Party.Text.Trim.ToUpper, "Creditor", con1, trans)
                     Dim newpartybalanc1 As Double = partybalance - partyExtrapaidBalance
-                    sundrydetailsresult = modifysundrydetailsduplicate(Party.Text.Trim.ToUpper, newpartybalanc1, "Creditor")
+                    sundrydetailsresult = pur.modifysundrydetailsduplicate(Party.Text.Trim.ToUpper, newpartybalanc1, "Creditor", con1, trans)
                 Else
                     'Insert Into Sundry Details'Duplicate
-                    nidm = generete_id_dup_creditor()
+                    nidm = pur.generete_id_dup_creditor(con1, trans)
                     ' A new creditor opens with the form's total balance.
                     sundrydetailsresult = pur.insertsundrydetailsduplicate(nidm, Party.Text.Trim.ToUpper, Val(txtTotalBal.Text.Trim), "Creditor", con1, trans)
 

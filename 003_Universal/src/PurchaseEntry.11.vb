@@ -414,7 +414,7 @@ l1:
                     For i = 0 To dgv.Rows.Count - 2
                         ' Cells(1), Cells(2) and Cells(3) are read by position, not by name.
                         ' Reordering the grid columns changes what gets stored for each line.
-                        purino = insertpurchasedetailsduplicate(txtsearchpno.Text, dgv.Rows(i).Cells(1).Value, dgv.Rows(i).Cells(2).Value, dgv.Rows(i).Cells(3).Value, dgv.Rows(i).Cells("colup").Value, dgv.Rows(i).Cells("colQuantity").Value, dgv.Rows(i).Cells("coltax").Value, dgv.Rows(i).Cells("coltaxamt").Value, dgv.Rows(i).Cells("colcess").Value, dgv.Rows(i).Cells("coltotal").Value, dgv.Rows(i).Cells("colrack").Value, dgv.Rows(i).Cells("colcategory").Value, dtppDate.Value.ToShortDateString, dgv.Rows(i).Cells("colfree").Value, dgv.Rows(i).Cells("colbcode").Value, dgv.Rows(i).Cells("colsp").Value, txtDistributer.Text.Trim.ToUpper, txtfyear.Text.Trim, dgv.Rows(i).Cells("colwsp").Value, dgv.Rows(i).Cells("coldisper").Value, dgv.Rows(i).Cells("coldisamt").Value, dgv.Rows(i).Cells("colcomm").Value, dgv.Rows(i).Cells("colwcomm").Value, dgv.Rows(i).Cells("colmrp").Value, dgv.Rows(i).Cells("colSubcategory").Value, txtcust.Text.Trim.ToUpper, dgv.Rows(i).Cells("colexpdate").Value, dgv.Rows(i).Cells("coldutytax").Value, dgv.Rows(i).Cells("coldutyper").Value, dgv.Rows(i).Cells("colnetdutytax").Value, Val(dgv.Rows(i).Cells("colrate").Value), dgv.Rows(i).Cells("colCGST").Value, dgv.Rows(i).Cells("CGSTamt").Value, dgv.Rows(i).Cells("colSGST").Value, dgv.Rows(i).Cells("SGSTamt").Value, dgv.Rows(i).Cells("colitemcode").Value, dgv.Rows(i).Cells("collanding").Value, co_or_tr, dgv.Rows(i).Cells("colcprice").Value, dgv.Rows(i).Cells("colbcess").Value)
+                        purino = pur.insertpurchasedetailsduplicate(txtsearchpno.Text, dgv.Rows(i).Cells(1).Value, dgv.Rows(i).Cells(2).Value, dgv.Rows(i).Cells(3).Value, dgv.Rows(i).Cells("colup").Value, dgv.Rows(i).Cells("colQuantity").Value, dgv.Rows(i).Cells("coltax").Value, dgv.Rows(i).Cells("coltaxamt").Value, dgv.Rows(i).Cells("colcess").Value, dgv.Rows(i).Cells("coltotal").Value, dgv.Rows(i).Cells("colrack").Value, dgv.Rows(i).Cells("colcategory").Value, dtppDate.Value.ToShortDateString, dgv.Rows(i).Cells("colfree").Value, dgv.Rows(i).Cells("colbcode").Value, dgv.Rows(i).Cells("colsp").Value, txtDistributer.Text.Trim.ToUpper, txtfyear.Text.Trim, dgv.Rows(i).Cells("colwsp").Value, dgv.Rows(i).Cells("coldisper").Value, dgv.Rows(i).Cells("coldisamt").Value, dgv.Rows(i).Cells("colcomm").Value, dgv.Rows(i).Cells("colwcomm").Value, dgv.Rows(i).Cells("colmrp").Value, dgv.Rows(i).Cells("colSubcategory").Value, txtcust.Text.Trim.ToUpper, dgv.Rows(i).Cells("colexpdate").Value, dgv.Rows(i).Cells("coldutytax").Value, dgv.Rows(i).Cells("coldutyper").Value, dgv.Rows(i).Cells("colnetdutytax").Value, Val(dgv.Rows(i).Cells("colrate").Value), dgv.Rows(i).Cells("colCGST").Value, dgv.Rows(i).Cells("CGSTamt").Value, dgv.Rows(i).Cells("colSGST").Value, dgv.Rows(i).Cells("SGSTamt").Value, dgv.Rows(i).Cells("colitemcode").Value, dgv.Rows(i).Cells("collanding").Value, co_or_tr, dgv.Rows(i).Cells("colcprice").Value, dgv.Rows(i).Cells("colbcess").Value, con1, trans)
                         insertactivitydetailsWithTrans(Now.Date, Now.TimeOfDay.ToString, username, dgv.Rows(i).Cells("colitem").Value & " " & dgv.Rows(i).Cells("colSubcategory").Value, "Purchase Update :: Unit Price " & dgv.Rows(i).Cells("colup").Value & " in " & dgv.Rows(i).Cells("colQuantity").Value, Me.lblPNo.Text.Trim, txtTAmt.Text, txtDistributer.Text)
                     Next
 
@@ -424,13 +424,13 @@ l1:
                     For i = 0 To dgv.Rows.Count - 2
                         ' If no stock row matches this rack, item and barcode, a new one is
                         ' inserted. Otherwise the existing row is updated.
-                        rackexistscheck = rackexistsduplicate(dgv.Rows(i).Cells("colrack").Value, dgv.Rows(i).Cells(2).Value, dgv.Rows(i).Cells(3).Value, dgv.Rows(i).Cells("colbcode").Value, dgv.Rows(i).Cells("colSubcategory").Value, dgv.Rows(i).Cells("colitemcode").Value)
+                        rackexistscheck = pur.rackexistsduplicate(dgv.Rows(i).Cells("colrack").Value, dgv.Rows(i).Cells(2).Value, dgv.Rows(i).Cells(3).Value, dgv.Rows(i).Cells("colbcode").Value, dgv.Rows(i).Cells("colSubcategory").Value, dgv.Rows(i).Cells("colitemcode").Value)
                         If rackexistscheck = 0 Then
                             ' Cells(4) is taken as the bought quantity. New stock is that plus the
                             ' free quantity. For example, 10 bought and 2 free gives 12.
                             prid = insertstockduplicate(dgv.Rows(i).Cells(2).Value.ToString, dgv.Rows(i).Cells(3).Value.ToString, Val((dgv.Rows(i).Cells(4).Value)) + Val((dgv.Rows(i).Cells("colfree").Value)), "0", dgv.Rows(i).Cells("colitemcode").Value, dgv.Rows(i).Cells("coltax").Value.ToString, dgv.Rows(i).Cells("colsp").Value, Val(dgv.Rows(i).Cells("colup").Value), dgv.Rows(i).Cells("colventor").Value, dgv.Rows(i).Cells("colbcode").Value, dgv.Rows(i).Cells("colcategory").Value, txtfyear.Text.Trim, dgv.Rows(i).Cells("colwsp").Value, dgv.Rows(i).Cells("colbarcode").Value, dgv.Rows(i).Cells("coldisper").Value, dgv.Rows(i).Cells("colmrp").Value, dgv.Rows(i).Cells("colcomm").Value, dgv.Rows(i).Cells("colwcomm").Value, dgv.Rows(i).Cells("colSubcategory").Value, dgv.Rows(i).Cells("colexpdate").Value, Val(dgv.Rows(i).Cells("colRate").Value), dgv.Rows(i).Cells("colCGST").Value, dgv.Rows(i).Cells("colSGST").Value, cmbstate.Text.ToUpper.Trim, dgv.Rows(i).Cells("collanding").Value, dgv.Rows(i).Cells("colcprice").Value, dgv.Rows(i).Cells("colbcess").Value)
                         Else
-                            prid = updatestockduplicate(dgv.Rows(i).Cells(2).Value.ToString, dgv.Rows(i).Cells(3).Value.ToString, Val(dgv.Rows(i).Cells("colQuantity").Value) + Val(dgv.Rows(i).Cells("colfree").Value), dgv.Rows(i).Cells(11).Value.ToString, Val(dgv.Rows(i).Cells("colsp").Value), Val(dgv.Rows(i).Cells("colup").Value), dgv.Rows(i).Cells("colventor").Value.ToString, dgv.Rows(i).Cells("colbcode").Value.ToString, txtfyear.Text.Trim, Val(dgv.Rows(i).Cells("colwsp").Value), dgv.Rows(i).Cells("colSubcategory").Value, dgv.Rows(i).Cells("colexpdate").Value, Val(dgv.Rows(i).Cells("colRate").Value), dgv.Rows(i).Cells("colitemcode").Value, dgv.Rows(i).Cells("collanding").Value, dgv.Rows(i).Cells("colmrp").Value, dgv.Rows(i).Cells("colcprice").Value, dgv.Rows(i).Cells("colbcess").Value)
+                            prid = pur.updatestockduplicate(dgv.Rows(i).Cells(2).Value.ToString, dgv.Rows(i).Cells(3).Value.ToString, Val(dgv.Rows(i).Cells("colQuantity").Value) + Val(dgv.Rows(i).Cells("colfree").Value), dgv.Rows(i).Cells(11).Value.ToString, Val(dgv.Rows(i).Cells("colsp").Value), Val(dgv.Rows(i).Cells("colup").Value), dgv.Rows(i).Cells("colventor").Value.ToString, dgv.Rows(i).Cells("colbcode").Value.ToString, txtfyear.Text.Trim, Val(dgv.Rows(i).Cells("colwsp").Value), dgv.Rows(i).Cells("colSubcategory").Value, dgv.Rows(i).Cells("colexpdate").Value, Val(dgv.Rows(i).Cells("colRate").Value), dgv.Rows(i).Cells("colitemcode").Value, dgv.Rows(i).Cells("collanding").Value, dgv.Rows(i).Cells("colmrp").Value, dgv.Rows(i).Cells("colbcess").Value, con1, trans)
 
                         End If
 
@@ -500,20 +500,20 @@ l1:
                     ' wording changes, an existing creditor falls into the insert branch.
                     If dupcheck = "The name is already entered !,Please enter another one" Then
                         Dim balancePAMT, EXTRPAYAMT, purchange As Double
-                        balancePAMT = getbalancepurchaseaccountsduplicate(txtDistributer.Text.Trim.ToUpper, "Creditor")
+                        balancePAMT = pur.getbalancepurchaseaccountsduplicate(txtDistributer.Text.Trim.ToUpper, "Creditor", con1, trans)
 
-                        EXTRPAYAMT = getextrapaypurchaseaccountsduplicate(txtDistributer.Text.Trim.ToUpper, "Creditor")
+                        EXTRPAYAMT = pur.getextrapaypurchaseaccountsduplicate(txtDistributer.Text.Trim.ToUpper, "Creditor", con1, trans)
                         ' The creditor balance is the outstanding amount minus the extra payments.
                         ' For example, 5000 - 1200 gives 3800.
                         purchange = balancePAMT - EXTRPAYAMT
 
-                        sup = modifysundrydetailsduplicate(txtDistributer.Text.Trim.ToUpper, purchange, "Creditor")
+                        sup = pur.modifysundrydetailsduplicate(txtDistributer.Text.Trim.ToUpper, purchange, "Creditor", con1, trans)
 
                     Else
 
                         ' A creditor that has no record yet starts with this bill's balance
                         ' amount.
-                        sup = pur.insertsundrydetailsduplicate(generete_id_dup_creditor(), txtDistributer.Text.Trim.ToUpper, Val(txtBAmt.Text.Trim), "Creditor", con1, trans)
+                        sup = pur.insertsundrydetailsduplicate(pur.generete_id_dup_creditor(con1, trans), txtDistributer.Text.Trim.ToUpper, Val(txtBAmt.Text.Trim), "Creditor", con1, trans)
 
                     End If
 

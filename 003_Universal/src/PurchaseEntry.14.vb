@@ -5,65 +5,6 @@ Imports CrystalDecisions.CrystalReports.Engine
 Partial Public Class PurchaseEntry
     Inherits System.Windows.Forms.Form
 
-    Public Function getbalancepurchaseaccountsduplicate(ByVal dealer As String, ByVal type As String) As Double
-        ' Runs on con1 inside trans, so the caller must already have opened con1 and begun trans.
-        ' For one dealer with actual 1000, paid 600 and camt 100 the result is 300. The aggregate
-        ' always returns one row, and with no matching rows the sum is NULL, which gives 0.
-        Dim cmd As New SqlCommand("select sum(actualamt)-(sum(paidamt)+sum(camt)) as bal from purchaseaccounts where status=0 and dealer=@dealer", con1, trans)
-        cmd.Parameters.Add("@dealer", SqlDbType.VarChar, 100).Value = dealer
-        Dim reader As SqlDataReader = cmd.ExecuteReader
-        While reader.Read
-            If reader(0) Is DBNull.Value Then
-                getbalancepurchaseaccountsduplicate = 0.0
-            Else
-                getbalancepurchaseaccountsduplicate = reader(0)
-            End If
-        End While
-        reader.Close()
-    End Function
-    Public Function getextrapaypurchaseaccountsduplicate(ByVal dealer As String, ByVal type As String) As Double
-        ' This has no status filter, unlike the balance query, so it sums extra payments across
-        ' every row for the dealer. With no rows the result is NULL and it returns 0.
-        Dim cmd As New SqlCommand("select sum(extrapayamt)  from purchaseaccounts where  dealer=@dealer", con1, trans)
-        cmd.Parameters.Add("@dealer", SqlDbType.VarChar, 100).Value = dealer
-        Dim reader As SqlDataReader = cmd.ExecuteReader
-        While reader.Read
-            If reader(0) Is DBNull.Value Then
-                getextrapaypurchaseaccountsduplicate = 0.0
-            Else
-                getextrapaypurchaseaccountsduplicate = reader(0)
-            End If
-        End While
-        reader.Close()
-    End Function
-    Public Function modifysundrydetailsduplicate(ByVal name As String, ByVal bal As Double, ByVal type As String) As Integer
-        ' This overwrites the balance with the given value instead of adding to it, so the caller
-        ' must pass the new total. It returns the number of rows changed, which is 0 when no
-        ' active row matches both name and type.
-        Dim cmd As New SqlCommand("update sundry_details set bal=@bal  where name=@name and type=@type and status=0", con1, trans)
-        cmd.Parameters.Add("@name", SqlDbType.VarChar, 100).Value = name
-        cmd.Parameters.Add("@bal", SqlDbType.Money, 100).Value = bal
-        cmd.Parameters.Add("@type", SqlDbType.VarChar, 100).Value = type
-        Dim a As Integer = cmd.ExecuteNonQuery()
-        Return a
-    End Function
-    Public Function generete_id_dup_creditor() As String
-        Dim id As String = ""
-        Dim cmd As New SqlCommand("Select max(slno) from sundry_details", con1, trans)
-        Dim reader As SqlDataReader = cmd.ExecuteReader
-        While reader.Read
-            If reader(0) Is DBNull.Value Then
-                id = "Su" & 1
-            Else
-                ' + binds tighter than &, so reader(0) + 1 is added as a number before the prefix
-                ' is joined. If max(slno) is 41 the result is "Su42". An empty table gives "Su1".
-                ' The ID follows the numeric slno column and ignores any existing ID text.
-                id = "Su" & reader(0) + 1
-            End If
-        End While
-        reader.Close()
-        Return id
-    End Function
     ''' <summary>
     ''' Inserts one stock row without barcode, subcategory or the tax split. It returns the number
     ''' of rows inserted.

@@ -303,7 +303,7 @@ Partial Public Class PurchaseEntryMango
             ' Only the cheque modes, rb2 or rb5, take this branch. rb1, rb3, rb6 and no mode at
             ' all take the Else branch.
             If rb2.Checked = True Or rb5.Checked = True Then 'checking that entered cheque no is duplicated or not
-                j = duplication_check_dup_sales(txtcno.Text.Trim, cbobank.Text.Trim.ToUpper)
+                j = bank.duplication_check_dup_sales(txtcno.Text.Trim, cbobank.Text.Trim.ToUpper, con1, trans)
                 ' A result of 1 rejects the cheque. The transaction is rolled back and the
                 ' connection closed before any purchase row is written.
                 If j = 1 Then
@@ -315,7 +315,7 @@ Partial Public Class PurchaseEntryMango
                 ' The account, bank, expense and bank transaction rows use "Pu" plus the purchase
                 ' number as their reference, so purchase 125 becomes "Pu125". The detail, master
                 ' and cash transaction rows use the bare number.
-                n = insertpurchaseaccount1duplicate("Pu" + lblPNo.Text, dtppDate.Value.ToShortDateString, txtDistributer.Text.Trim.ToString.ToUpper, op.getdealercode(txtDistributer.Text.Trim.ToString), Val(txtTAmt.Text), Val(txtPAmt.Text), Val(txtBAmt.Text), txtPlace.Text.ToString(), Val(txtcamt.Text.Trim), txtInvoiceNo.Text.Trim, Val(txtTAmt.Text.Trim), txtcno.Text.Trim, cbobank.Text.Trim.ToUpper, h1, cbobranch.Text.Trim.ToUpper, cboaccno.Text, Val(txtfright.Text.Trim), Val(txtdis.Text.Trim), txtfyear.Text.Trim)
+                n = op.insertpurchaseaccount1duplicate("Pu" + lblPNo.Text, dtppDate.Value.ToShortDateString, txtDistributer.Text.Trim.ToString.ToUpper, op.getdealercode(txtDistributer.Text.Trim.ToString), Val(txtTAmt.Text), Val(txtPAmt.Text), Val(txtBAmt.Text), txtPlace.Text.ToString(), Val(txtcamt.Text.Trim), txtInvoiceNo.Text.Trim, Val(txtTAmt.Text.Trim), txtcno.Text.Trim, cbobank.Text.Trim.ToUpper, h1, cbobranch.Text.Trim.ToUpper, cboaccno.Text, Val(txtfright.Text.Trim), Val(txtdis.Text.Trim), txtfyear.Text.Trim)
 
                 If n = 1 Then
                     ' Every loop over dgv here stops at Rows.Count - 2, so the last grid row is
@@ -323,7 +323,7 @@ Partial Public Class PurchaseEntryMango
                     ' loop does not run, o stays 0, and nothing after the purchase account row is
                     ' written.
                     For f = 0 To dgv.Rows.Count - 2 'inserting records into the purchasedetails dup table
-                        o = insertpurchasedetailsduplicate(lblPNo.Text, dgv.Rows(f).Cells("colslno").Value, dgv.Rows(f).Cells("colcompany").Value, dgv.Rows(f).Cells("colitem").Value, dgv.Rows(f).Cells("colup").Value, dgv.Rows(f).Cells("colQuantity").Value, dgv.Rows(f).Cells("coltax").Value, dgv.Rows(f).Cells("coltaxamt").Value, dgv.Rows(f).Cells("colcess").Value, dgv.Rows(f).Cells("coltotal").Value, dgv.Rows(f).Cells("colrack").Value, dgv.Rows(f).Cells("colcategory").Value, dtppDate.Value.ToShortDateString, dgv.Rows(f).Cells("colfree").Value, dgv.Rows(f).Cells("colbcode").Value, dgv.Rows(f).Cells("colsp").Value, txtDistributer.Text.Trim.ToUpper, txtfyear.Text.Trim, dgv.Rows(f).Cells("colwsp").Value, dgv.Rows(f).Cells("coldisper").Value, dgv.Rows(f).Cells("coldisamt").Value, dgv.Rows(f).Cells("colcomm").Value, dgv.Rows(f).Cells("colwcomm").Value, dgv.Rows(f).Cells("colmrp").Value, dgv.Rows(f).Cells("colSubcategory").Value, txtcust.Text.Trim.ToUpper, dgv.Rows(f).Cells("colexpdate").Value, dgv.Rows(f).Cells("coldutytax").Value, dgv.Rows(f).Cells("coldutyper").Value, dgv.Rows(f).Cells("colnetdutytax").Value, dgv.Rows(f).Cells("colRate").Value, dgv.Rows(f).Cells("colCGST").Value, dgv.Rows(f).Cells("CGSTamt").Value, dgv.Rows(f).Cells("colSGST").Value, dgv.Rows(f).Cells("SGSTamt").Value, dgv.Rows(f).Cells("colitemcode").Value, dgv.Rows(f).Cells("collanding").Value, state_code, dgv.Rows(f).Cells("colcprice").Value)
+                        o = pur.insertpurchasedetailsduplicate(lblPNo.Text, dgv.Rows(f).Cells("colslno").Value, dgv.Rows(f).Cells("colcompany").Value, dgv.Rows(f).Cells("colitem").Value, dgv.Rows(f).Cells("colup").Value, dgv.Rows(f).Cells("colQuantity").Value, dgv.Rows(f).Cells("coltax").Value, dgv.Rows(f).Cells("coltaxamt").Value, dgv.Rows(f).Cells("colcess").Value, dgv.Rows(f).Cells("coltotal").Value, dgv.Rows(f).Cells("colrack").Value, dgv.Rows(f).Cells("colcategory").Value, dtppDate.Value.ToShortDateString, dgv.Rows(f).Cells("colfree").Value, dgv.Rows(f).Cells("colbcode").Value, dgv.Rows(f).Cells("colsp").Value, txtDistributer.Text.Trim.ToUpper, txtfyear.Text.Trim, dgv.Rows(f).Cells("colwsp").Value, dgv.Rows(f).Cells("coldisper").Value, dgv.Rows(f).Cells("coldisamt").Value, dgv.Rows(f).Cells("colcomm").Value, dgv.Rows(f).Cells("colwcomm").Value, dgv.Rows(f).Cells("colmrp").Value, dgv.Rows(f).Cells("colSubcategory").Value, txtcust.Text.Trim.ToUpper, dgv.Rows(f).Cells("colexpdate").Value, dgv.Rows(f).Cells("coldutytax").Value, dgv.Rows(f).Cells("coldutyper").Value, dgv.Rows(f).Cells("colnetdutytax").Value, dgv.Rows(f).Cells("colRate").Value, dgv.Rows(f).Cells("colCGST").Value, dgv.Rows(f).Cells("CGSTamt").Value, dgv.Rows(f).Cells("colSGST").Value, dgv.Rows(f).Cells("SGSTamt").Value, dgv.Rows(f).Cells("colitemcode").Value, dgv.Rows(f).Cells("collanding").Value, state_code, dgv.Rows(f).Cells("colcprice").Value, 0, con1, trans)
                     Next
                 End If
                 ' Each step below runs only if the one before it reported success (n, o, p, q, r,
@@ -337,17 +337,17 @@ Partial Public Class PurchaseEntryMango
                         ' the grid columns changes what reaches the stock functions. The quantity
                         ' passed is Cells(4) plus colfree: 10 in Cells(4) with 2 in colfree passes
                         ' 12.
-                        Dim rackexists As Integer = rackexistsduplicate(dgv.Rows(f).Cells(11).Value, dgv.Rows(f).Cells(2).Value, dgv.Rows(f).Cells(3).Value, dgv.Rows(f).Cells("colbcode").Value, dgv.Rows(f).Cells("colSubcategory").Value, dgv.Rows(f).Cells("colitemcode").Value)
+                        Dim rackexists As Integer = pur.rackexistsduplicate(dgv.Rows(f).Cells(11).Value, dgv.Rows(f).Cells(2).Value, dgv.Rows(f).Cells(3).Value, dgv.Rows(f).Cells("colbcode").Value, dgv.Rows(f).Cells("colSubcategory").Value, dgv.Rows(f).Cells("colitemcode").Value)
                         If rackexists = 0 Then
                             p = insertstockduplicate(dgv.Rows(f).Cells(2).Value.ToString(), dgv.Rows(f).Cells(3).Value.ToString, Val(dgv.Rows(f).Cells(4).Value) + Val(dgv.Rows(f).Cells("colfree").Value), "0", dgv.Rows(f).Cells("colitemcode").Value, dgv.Rows(f).Cells("coltax").Value.ToString(), dgv.Rows(f).Cells("colsp").Value, Val(dgv.Rows(f).Cells("colup").Value), dgv.Rows(f).Cells("colventor").Value, dgv.Rows(f).Cells("colbcode").Value, dgv.Rows(f).Cells("colcategory").Value, txtfyear.Text.Trim, dgv.Rows(f).Cells("colwsp").Value, dgv.Rows(f).Cells("colbarcode").Value, dgv.Rows(f).Cells("coldisper").Value, dgv.Rows(f).Cells("colmrp").Value, dgv.Rows(f).Cells("colcomm").Value, dgv.Rows(f).Cells("colwcomm").Value, dgv.Rows(f).Cells("colSubcategory").Value, dgv.Rows(f).Cells("colexpdate").Value, Val(dgv.Rows(f).Cells("colRate").Value), dgv.Rows(f).Cells("colCGST").Value, dgv.Rows(f).Cells("colSGST").Value, cmbstate.Text.Trim.ToUpper, dgv.Rows(f).Cells("collanding").Value, dgv.Rows(f).Cells("colcprice").Value)
 
                         Else
-                            p = updatestockduplicate(dgv.Rows(f).Cells(2).Value.ToString(), dgv.Rows(f).Cells(3).Value.ToString, Val(dgv.Rows(f).Cells(4).Value) + Val(dgv.Rows(f).Cells("colfree").Value), "0", dgv.Rows(f).Cells("colsp").Value, Val(dgv.Rows(f).Cells("colup").Value), txtDistributer.Text.Trim.ToUpper, dgv.Rows(f).Cells("colbcode").Value, txtfyear.Text.Trim, dgv.Rows(f).Cells("colwsp").Value, dgv.Rows(f).Cells("colSubcategory").Value, dgv.Rows(f).Cells("colexpdate").Value, Val(dgv.Rows(f).Cells("colRate").Value), dgv.Rows(f).Cells("colitemcode").Value, dgv.Rows(f).Cells("collanding").Value, dgv.Rows(f).Cells("colmrp").Value, dgv.Rows(f).Cells("colcprice").Value)
+                            p = pur.updatestockduplicate(dgv.Rows(f).Cells(2).Value.ToString(), dgv.Rows(f).Cells(3).Value.ToString, Val(dgv.Rows(f).Cells(4).Value) + Val(dgv.Rows(f).Cells("colfree").Value), "0", dgv.Rows(f).Cells("colsp").Value, Val(dgv.Rows(f).Cells("colup").Value), txtDistributer.Text.Trim.ToUpper, dgv.Rows(f).Cells("colbcode").Value, txtfyear.Text.Trim, dgv.Rows(f).Cells("colwsp").Value, dgv.Rows(f).Cells("colSubcategory").Value, dgv.Rows(f).Cells("colexpdate").Value, Val(dgv.Rows(f).Cells("colRate").Value), dgv.Rows(f).Cells("colitemcode").Value, dgv.Rows(f).Cells("collanding").Value, dgv.Rows(f).Cells("colmrp").Value, 0, con1, trans)
                         End If
                     Next
                 End If
                 If p > 0 Then
-                    q = insertpurchasemaster_dup(lblPNo.Text.Trim.ToUpper, txtInvoiceNo.Text.Trim, dtppDate.Value.ToShortDateString, txtDistributer.Text.Trim, txtPlace.Text.Trim, h1, txtcno.Text.Trim, Val(txtcamt.Text.Trim), Val(txtnetvalue.Text.Trim), Val(txttax.Text.Trim), Val(txtcess.Text.Trim), Val(txtTAmt.Text.Trim), Val(txtPAmt.Text.Trim), Val(txtBAmt.Text.Trim), Val(txtoldbalance.Text.Trim), dtpcdate.Value.ToShortDateString, r1, cbobank.Text.Trim.ToUpper, c, cbobranch.Text, cboaccno.Text, Val(txtfright.Text.Trim), Val(txtdis.Text.Trim), b, txttin.Text.Trim, txtfyear.Text.Trim, txtcust.Text.Trim.ToUpper, Val(txtroundoff.Text.Trim), decNo, txtOrderNo.Text.Trim, Val(txtHcess.Text), Val(txtEcess.Text), Val(txtHcessPer.Text), Val(txtECessPer.Text), Val(txtcgstt.Text), Val(txtsgstt.Text), txtgst.Text.Trim.ToUpper, cmbstate.Text.Trim.ToUpper, txtst_code.Text.Trim.ToUpper, pno, cmbadv.Text)
+                    q = pur.insertpurchasemaster_dup(lblPNo.Text.Trim.ToUpper, txtInvoiceNo.Text.Trim, dtppDate.Value.ToShortDateString, txtDistributer.Text.Trim, txtPlace.Text.Trim, h1, txtcno.Text.Trim, Val(txtcamt.Text.Trim), Val(txtnetvalue.Text.Trim), Val(txttax.Text.Trim), Val(txtcess.Text.Trim), Val(txtTAmt.Text.Trim), Val(txtPAmt.Text.Trim), Val(txtBAmt.Text.Trim), Val(txtoldbalance.Text.Trim), dtpcdate.Value.ToShortDateString, r1, cbobank.Text.Trim.ToUpper, c, cbobranch.Text, cboaccno.Text, Val(txtfright.Text.Trim), Val(txtdis.Text.Trim), b, txttin.Text.Trim, txtfyear.Text.Trim, txtcust.Text.Trim.ToUpper, Val(txtroundoff.Text.Trim), decNo, txtOrderNo.Text.Trim, Val(txtHcess.Text), Val(txtEcess.Text), Val(txtHcessPer.Text), Val(txtECessPer.Text), Val(txtcgstt.Text), Val(txtsgstt.Text), txtgst.Text.Trim.ToUpper, cmbstate.Text.Trim.ToUpper, txtst_code.Text.Trim.ToUpper, pno, cmbadv.Text, con1, trans)
                 End If
                 ' mode is 1 for cash through a bank (rb3, rb6) and 0 otherwise. It goes with c
                 ' into the bank row.
@@ -381,17 +381,17 @@ Partial Public Class PurchaseEntryMango
                         Dim vat As Double
                         Dim tax As Double
                         Dim sundrybal As Double
-                        vat = getbalancepurchaseaccountsduplicate(txtDistributer.Text.Trim.ToUpper, "Creditor")
-                        tax = getextrapaypurchaseaccountsduplicate(txtDistributer.Text.Trim.ToUpper, "Creditor")
+                        vat = pur.getbalancepurchaseaccountsduplicate(txtDistributer.Text.Trim.ToUpper, "Creditor", con1, trans)
+                        tax = pur.getextrapaypurchaseaccountsduplicate(txtDistributer.Text.Trim.ToUpper, "Creditor", con1, trans)
                         sundrybal = vat - tax
 
                         ' An existing creditor's balance is recomputed from the purchase accounts
                         ' instead of adding this bill: a balance of 5000 less an extra pay of 1200
                         ' gives 3800. A new creditor starts at this purchase's balance amount.
-                        t = modifysundrydetailsduplicate(txtDistributer.Text.Trim.ToUpper, sundrybal, "Creditor") 'updating into the sundry table with already existing name
+                        t = pur.modifysundrydetailsduplicate(txtDistributer.Text.Trim.ToUpper, sundrybal, "Creditor", con1, trans) 'updating into the sundry table with already existing name
                     Else 'if dealer name not added then
                         Dim sundryid As String
-                        sundryid = generete_id_dup_creditor() 'generating id for insert into the sundry table
+                        sundryid = pur.generete_id_dup_creditor(con1, trans) 'generating id for insert into the sundry table
                         t = pur.insertsundrydetailsduplicate(sundryid, txtDistributer.Text.Trim.ToUpper, Val(txtBAmt.Text.Trim), "Creditor", con1, trans)
                     End If
                 End If
@@ -442,18 +442,18 @@ Partial Public Class PurchaseEntryMango
                     PurchaseEntry_Load(sender, e)
                 End If
             Else '-----------------------from here rb4 cash bank check------------------------------->
-                n = insertpurchaseaccount1duplicate("Pu" + lblPNo.Text, dtppDate.Value.ToShortDateString, txtDistributer.Text.Trim.ToString.ToUpper, op.getdealercode(txtDistributer.Text.Trim.ToString), Val(txtTAmt.Text), Val(txtPAmt.Text), Val(txtBAmt.Text), txtPlace.Text.ToString(), Val(txtcamt.Text.Trim), txtInvoiceNo.Text.Trim, Val(txtTAmt.Text.Trim), txtcno.Text.Trim, cbobank.Text.Trim.ToUpper, h1, cbobranch.Text, cboaccno.Text, Val(txtfright.Text.Trim), Val(txtdis.Text.Trim), txtfyear.Text.Trim)
+                n = op.insertpurchaseaccount1duplicate("Pu" + lblPNo.Text, dtppDate.Value.ToShortDateString, txtDistributer.Text.Trim.ToString.ToUpper, op.getdealercode(txtDistributer.Text.Trim.ToString), Val(txtTAmt.Text), Val(txtPAmt.Text), Val(txtBAmt.Text), txtPlace.Text.ToString(), Val(txtcamt.Text.Trim), txtInvoiceNo.Text.Trim, Val(txtTAmt.Text.Trim), txtcno.Text.Trim, cbobank.Text.Trim.ToUpper, h1, cbobranch.Text, cboaccno.Text, Val(txtfright.Text.Trim), Val(txtdis.Text.Trim), txtfyear.Text.Trim)
 
                 If n = 1 Then 'inserting into the purchase details dup table
                     For f = 0 To dgv.Rows.Count - 2
-                        o = insertpurchasedetailsduplicate(lblPNo.Text, dgv.Rows(f).Cells("colslno").Value, dgv.Rows(f).Cells("colcompany").Value, dgv.Rows(f).Cells("colitem").Value, dgv.Rows(f).Cells("colup").Value, dgv.Rows(f).Cells("colQuantity").Value, dgv.Rows(f).Cells("coltax").Value, dgv.Rows(f).Cells("coltaxamt").Value, dgv.Rows(f).Cells("colcess").Value, dgv.Rows(f).Cells("coltotal").Value, dgv.Rows(f).Cells("colrack").Value, dgv.Rows(f).Cells("colcategory").Value, dtppDate.Value.ToShortDateString, dgv.Rows(f).Cells("colfree").Value, dgv.Rows(f).Cells("colbcode").Value, dgv.Rows(f).Cells("colsp").Value, dgv.Rows(f).Cells("colventor").Value, txtfyear.Text.Trim, dgv.Rows(f).Cells("colwsp").Value, dgv.Rows(f).Cells("coldisper").Value, dgv.Rows(f).Cells("coldisamt").Value, dgv.Rows(f).Cells("colcomm").Value, dgv.Rows(f).Cells("colwcomm").Value, Val(dgv.Rows(f).Cells("colmrp").Value), dgv.Rows(f).Cells("colSubcategory").Value, txtcust.Text.Trim.ToUpper, dgv.Rows(f).Cells("colexpdate").Value, dgv.Rows(f).Cells("coldutytax").Value, dgv.Rows(f).Cells("coldutyper").Value, dgv.Rows(f).Cells("colnetdutytax").Value, Val(dgv.Rows(f).Cells("colrate").Value), dgv.Rows(f).Cells("colCGST").Value, dgv.Rows(f).Cells("CGSTamt").Value, dgv.Rows(f).Cells("colSGST").Value, dgv.Rows(f).Cells("SGSTamt").Value, dgv.Rows(f).Cells("colitemcode").Value, dgv.Rows(f).Cells("collanding").Value, state_code, dgv.Rows(f).Cells("colcprice").Value)
+                        o = pur.insertpurchasedetailsduplicate(lblPNo.Text, dgv.Rows(f).Cells("colslno").Value, dgv.Rows(f).Cells("colcompany").Value, dgv.Rows(f).Cells("colitem").Value, dgv.Rows(f).Cells("colup").Value, dgv.Rows(f).Cells("colQuantity").Value, dgv.Rows(f).Cells("coltax").Value, dgv.Rows(f).Cells("coltaxamt").Value, dgv.Rows(f).Cells("colcess").Value, dgv.Rows(f).Cells("coltotal").Value, dgv.Rows(f).Cells("colrack").Value, dgv.Rows(f).Cells("colcategory").Value, dtppDate.Value.ToShortDateString, dgv.Rows(f).Cells("colfree").Value, dgv.Rows(f).Cells("colbcode").Value, dgv.Rows(f).Cells("colsp").Value, dgv.Rows(f).Cells("colventor").Value, txtfyear.Text.Trim, dgv.Rows(f).Cells("colwsp").Value, dgv.Rows(f).Cells("coldisper").Value, dgv.Rows(f).Cells("coldisamt").Value, dgv.Rows(f).Cells("colcomm").Value, dgv.Rows(f).Cells("colwcomm").Value, Val(dgv.Rows(f).Cells("colmrp").Value), dgv.Rows(f).Cells("colSubcategory").Value, txtcust.Text.Trim.ToUpper, dgv.Rows(f).Cells("colexpdate").Value, dgv.Rows(f).Cells("coldutytax").Value, dgv.Rows(f).Cells("coldutyper").Value, dgv.Rows(f).Cells("colnetdutytax").Value, Val(dgv.Rows(f).Cells("colrate").Value), dgv.Rows(f).Cells("colCGST").Value, dgv.Rows(f).Cells("CGSTamt").Value, dgv.Rows(f).Cells("colSGST").Value, dgv.Rows(f).Cells("SGSTamt").Value, dgv.Rows(f).Cells("colitemcode").Value, dgv.Rows(f).Cells("collanding").Value, state_code, dgv.Rows(f).Cells("colcprice").Value, 0, con1, trans)
                         insertactivitydetailsWithTrans(Now.Date, Now.TimeOfDay.ToString(), username, dgv.Rows(f).Cells("colitem").Value & " " & dgv.Rows(f).Cells("colSubcategory").Value, "Purchase Entry :: Unit Price " & dgv.Rows(f).Cells("colup").Value & " in " & dgv.Rows(f).Cells("colQuantity").Value, lblPNo.Text.Trim, txtTAmt.Text, txtDistributer.Text)
                     Next
                 End If
 
                 If o > 0 Then 'updating stocks
                     For f = 0 To dgv.Rows.Count - 2
-                        Dim rackexists As Integer = rackexistsduplicate(dgv.Rows(f).Cells("colrack").Value, dgv.Rows(f).Cells(2).Value, dgv.Rows(f).Cells(3).Value, dgv.Rows(f).Cells("colbcode").Value, dgv.Rows(f).Cells("colSubcategory").Value, dgv.Rows(f).Cells("colitemcode").Value)
+                        Dim rackexists As Integer = pur.rackexistsduplicate(dgv.Rows(f).Cells("colrack").Value, dgv.Rows(f).Cells(2).Value, dgv.Rows(f).Cells(3).Value, dgv.Rows(f).Cells("colbcode").Value, dgv.Rows(f).Cells("colSubcategory").Value, dgv.Rows(f).Cells("colitemcode").Value)
                         If rackexists = 0 Then
                             ' New stock rows take their item code from Fetch_ItemCode_dupe, using
                             ' cells 2 and 3 and the subcategory. The existence check above uses
@@ -466,7 +466,7 @@ Partial Public Class PurchaseEntryMango
                     Next
                 End If
                 If p > 0 Then
-                    q = insertpurchasemaster_dup(lblPNo.Text, txtInvoiceNo.Text.Trim, dtppDate.Value.ToShortDateString, txtDistributer.Text.Trim, txtPlace.Text.Trim, h1, txtcno.Text.Trim, Val(txtcamt.Text.Trim), Val(txtnetvalue.Text.Trim), Val(txttax.Text.Trim), Val(txtcess.Text.Trim), Val(txtTAmt.Text.Trim), Val(txtPAmt.Text.Trim), Val(txtBAmt.Text.Trim), Val(txtoldbalance.Text.Trim), dtpcdate.Value.ToShortDateString, r1, cbobank.Text.Trim.ToUpper, c, cbobranch.Text, cboaccno.Text, Val(txtfright.Text.Trim), Val(txtdis.Text.Trim), 1, txttin.Text.Trim, txtfyear.Text.Trim, txtcust.Text.Trim.ToUpper, Val(txtroundoff.Text.Trim), decNo, txtOrderNo.Text.Trim, Val(txtHcess.Text), Val(txtEcess.Text), Val(txtHcessPer.Text), Val(txtECessPer.Text), Val(txtcgstt.Text), Val(txtsgstt.Text), txtgst.Text.Trim.ToUpper, cmbstate.Text.Trim.ToUpper, txtst_code.Text.Trim.ToUpper, pno, cmbadv.Text)
+                    q = pur.insertpurchasemaster_dup(lblPNo.Text, txtInvoiceNo.Text.Trim, dtppDate.Value.ToShortDateString, txtDistributer.Text.Trim, txtPlace.Text.Trim, h1, txtcno.Text.Trim, Val(txtcamt.Text.Trim), Val(txtnetvalue.Text.Trim), Val(txttax.Text.Trim), Val(txtcess.Text.Trim), Val(txtTAmt.Text.Trim), Val(txtPAmt.Text.Trim), Val(txtBAmt.Text.Trim), Val(txtoldbalance.Text.Trim), dtpcdate.Value.ToShortDateString, r1, cbobank.Text.Trim.ToUpper, c, cbobranch.Text, cboaccno.Text, Val(txtfright.Text.Trim), Val(txtdis.Text.Trim), 1, txttin.Text.Trim, txtfyear.Text.Trim, txtcust.Text.Trim.ToUpper, Val(txtroundoff.Text.Trim), decNo, txtOrderNo.Text.Trim, Val(txtHcess.Text), Val(txtEcess.Text), Val(txtHcessPer.Text), Val(txtECessPer.Text), Val(txtcgstt.Text), Val(txtsgstt.Text), txtgst.Text.Trim.ToUpper, cmbstate.Text.Trim.ToUpper, txtst_code.Text.Trim.ToUpper, pno, cmbadv.Text, con1, trans)
                 End If
                 If q = 1 Then 'inserting into the bank details table 
                     Dim mode As Integer
@@ -505,15 +505,15 @@ Partial Public Class PurchaseEntryMango
                         Dim vat As Double
                         Dim tax As Double
                         Dim sundrybal As Double
-                        vat = getbalancepurchaseaccountsduplicate(txtDistributer.Text.Trim.ToUpper, "Creditor")
-                        tax = getextrapaypurchaseaccountsduplicate(txtDistributer.Text.Trim.ToUpper, "Creditor")
+                        vat = pur.getbalancepurchaseaccountsduplicate(txtDistributer.Text.Trim.ToUpper, "Creditor", con1, trans)
+                        tax = pur.getextrapaypurchaseaccountsduplicate(txtDistributer.Text.Trim.ToUpper, "Creditor", con1, trans)
 
                         sundrybal = vat - tax
 
-                        t = modifysundrydetailsduplicate(txtDistributer.Text.Trim.ToUpper, sundrybal, "Creditor")
+                        t = pur.modifysundrydetailsduplicate(txtDistributer.Text.Trim.ToUpper, sundrybal, "Creditor", con1, trans)
                     Else
                         Dim sundryid As String
-                        sundryid = generete_id_dup_creditor()
+                        sundryid = pur.generete_id_dup_creditor(con1, trans)
                         t = pur.insertsundrydetailsduplicate(sundryid, txtDistributer.Text.Trim.ToUpper, Val(txtBAmt.Text.Trim), "Creditor", con1, trans)
                     End If
                 End If

@@ -285,7 +285,7 @@ Partial Public Class PurchaseEntry_computer
             If rb2.Checked = True Or rb5.Checked Then
                 ' A result of 1 marks the cheque number as already used for this bank. The
                 ' transaction is then rolled back before any purchase row is written.
-                chequeno = duplication_check_dup_sales(Trim(txtcno.Text.Trim), Trim(cbobank.Text.Trim.ToUpper))
+                chequeno = bank.duplication_check_dup_sales(Trim(txtcno.Text.Trim), Trim(cbobank.Text.Trim.ToUpper), con1, trans)
                 If chequeno = 1 Then
                     MsgBox("Invalid cheque", MsgBoxStyle.Information, "PurchaseEntry")
                     trans.Rollback()
@@ -294,7 +294,7 @@ Partial Public Class PurchaseEntry_computer
                 End If
                 ' "Pu" plus the purchase number is the reference shared by the account, bank and
                 ' expense rows of this purchase.
-                p = insertpurchaseaccount1duplicate("Pu" + lblPNo.Text, dtppDate.Value.ToShortDateString, Trim(txtDistributer.Text.Trim.ToString.ToUpper), op.getdealercode(txtDistributer.Text.Trim.ToString), Val(txtTAmt.Text), Val(txtPAmt.Text), Val(txtBAmt.Text), txtPlace.Text.ToString, Val(txtcamt.Text.Trim), Trim(txtInvoiceNo.Text.Trim), Val(txtTAmt.Text.Trim), Trim(txtcno.Text.Trim), Trim(cbobank.Text.Trim.ToUpper), mtype, Trim(cbobranch.Text.Trim.ToUpper), cboaccno.Text, Val(txtfright.Text.Trim), Val(txtdis.Text.Trim), txtfyear.Text.Trim)
+                p = op.insertpurchaseaccount1duplicate("Pu" + lblPNo.Text, dtppDate.Value.ToShortDateString, Trim(txtDistributer.Text.Trim.ToString.ToUpper), op.getdealercode(txtDistributer.Text.Trim.ToString), Val(txtTAmt.Text), Val(txtPAmt.Text), Val(txtBAmt.Text), txtPlace.Text.ToString, Val(txtcamt.Text.Trim), Trim(txtInvoiceNo.Text.Trim), Val(txtTAmt.Text.Trim), Trim(txtcno.Text.Trim), Trim(cbobank.Text.Trim.ToUpper), mtype, Trim(cbobranch.Text.Trim.ToUpper), cboaccno.Text, Val(txtfright.Text.Trim), Val(txtdis.Text.Trim), txtfyear.Text.Trim)
                 If p = 1 Then
                     ' The loop stops at Rows.Count - 2, which skips the last grid row as the empty
                     ' new-row line. A grid holding only that row inserts nothing, so mt stays 0
@@ -312,20 +312,20 @@ Partial Public Class PurchaseEntry_computer
                     For g = 0 To dgv.Rows.Count - 2
                         ' Columns 2, 3, 4 and 11 are read by position, so reordering the grid
                         ' columns changes what is passed here.
-                        rack = rackexistsduplicate(CStr(dgv.Rows(g).Cells(11).Value), CStr(dgv.Rows(g).Cells(2).Value), CStr(dgv.Rows(g).Cells(3).Value), CStr(dgv.Rows(g).Cells("colbcode").Value), CStr(dgv.Rows(g).Cells("colSubcategory").Value), CStr(dgv.Rows(g).Cells("colitemcode").Value))
+                        rack = pur.rackexistsduplicate(CStr(dgv.Rows(g).Cells(11).Value), CStr(dgv.Rows(g).Cells(2).Value), CStr(dgv.Rows(g).Cells(3).Value), CStr(dgv.Rows(g).Cells("colbcode").Value), CStr(dgv.Rows(g).Cells("colSubcategory").Value), CStr(dgv.Rows(g).Cells("colitemcode").Value))
                         If rack = 0 Then
                             ' The stock quantity includes free items, so 10 bought and 2 free adds
                             ' 12.
                             ct = insertstockduplicate_computer(CStr(dgv.Rows(g).Cells(2).Value.ToString), CStr(dgv.Rows(g).Cells(3).Value.ToString), Val(dgv.Rows(g).Cells(4).Value) + Val(dgv.Rows(g).Cells("colfree").Value), CStr(dgv.Rows(g).Cells(11).Value), Fetch_ItemCode_dupe(dgv.Rows(g).Cells(2).Value.ToString, dgv.Rows(g).Cells(3).Value.ToString, CStr(dgv.Rows(g).Cells("colSubcategory").Value)), dgv.Rows(g).Cells("coltax").Value.ToString, CDbl(dgv.Rows(g).Cells("colsp").Value), Val(dgv.Rows(g).Cells("colup").Value), CStr(dgv.Rows(g).Cells("colventor").Value), CStr(dgv.Rows(g).Cells("colbcode").Value), CStr(dgv.Rows(g).Cells("colcategory").Value), txtfyear.Text.Trim, CDbl(dgv.Rows(g).Cells("colwsp").Value), dgv.Rows(g).Cells("colbarcode").Value, CDbl(dgv.Rows(g).Cells("coldisper").Value), CDbl(dgv.Rows(g).Cells("colmrp").Value), CDbl(dgv.Rows(g).Cells("colcomm").Value), CDbl(dgv.Rows(g).Cells("colwcomm").Value), CStr(dgv.Rows(g).Cells("colSubcategory").Value), CDate(dgv.Rows(g).Cells("colexpdate").Value), Val(dgv.Rows(g).Cells("colRate").Value), CDbl(dgv.Rows(g).Cells("colCGST").Value), CDbl(dgv.Rows(g).Cells("colSGST").Value), cmbstate.Text.Trim.ToUpper, CStr(dgv.Rows(g).Cells("colcomputer_slno").Value), CDbl(dgv.Rows(g).Cells("collanding").Value))
                         Else
-                            ct = updatestockduplicate(CStr(dgv.Rows(g).Cells(2).Value.ToString), CStr(dgv.Rows(g).Cells(3).Value.ToString), Val(dgv.Rows(g).Cells(4).Value) + Val(dgv.Rows(g).Cells("colfree").Value), CStr(dgv.Rows(g).Cells(11).Value), CDbl(dgv.Rows(g).Cells("colsp").Value), Val(dgv.Rows(g).Cells("colup").Value), txtDistributer.Text.Trim.ToUpper, CStr(dgv.Rows(g).Cells("colbcode").Value), txtfyear.Text.Trim, CDbl(dgv.Rows(g).Cells("colwsp").Value), CStr(dgv.Rows(g).Cells("colSubcategory").Value), CDate(dgv.Rows(g).Cells("colexpdate").Value), Val(dgv.Rows(g).Cells("colRate").Value), CStr(dgv.Rows(g).Cells("colitemcode").Value), CDbl(dgv.Rows(g).Cells("collanding").Value))
+                            ct = pur.updatestockduplicate(CStr(dgv.Rows(g).Cells(2).Value.ToString), CStr(dgv.Rows(g).Cells(3).Value.ToString), Val(dgv.Rows(g).Cells(4).Value) + Val(dgv.Rows(g).Cells("colfree").Value), CStr(dgv.Rows(g).Cells(11).Value), CDbl(dgv.Rows(g).Cells("colsp").Value), Val(dgv.Rows(g).Cells("colup").Value), txtDistributer.Text.Trim.ToUpper, CStr(dgv.Rows(g).Cells("colbcode").Value), txtfyear.Text.Trim, CDbl(dgv.Rows(g).Cells("colwsp").Value), CStr(dgv.Rows(g).Cells("colSubcategory").Value), CDate(dgv.Rows(g).Cells("colexpdate").Value), Val(dgv.Rows(g).Cells("colRate").Value), CStr(dgv.Rows(g).Cells("colitemcode").Value), CDbl(dgv.Rows(g).Cells("collanding").Value), CDbl(dgv.Rows(g).Cells("colmrp").Value), 0, con1, trans)
                         End If
                     Next
                 End If
                 If ct > 0 Then
                     ' The header is written only after stock, and only when the last stock call
                     ' returned a positive count.
-                    pp = insertpurchasemaster_dup(Trim(lblPNo.Text.Trim.ToUpper), Trim(txtInvoiceNo.Text.Trim), dtppDate.Value.ToShortDateString, Trim(txtDistributer.Text.Trim), Trim(txtPlace.Text.Trim), mtype, Trim(txtcno.Text.Trim), Val(txtcamt.Text.Trim), Val(txtnetvalue.Text.Trim), Val(txttax.Text.Trim), Val(txtcess.Text.Trim), Val(txtTAmt.Text.Trim), Val(txtPAmt.Text.Trim), Val(txtBAmt.Text.Trim), Val(txtoldbalance.Text.Trim), dtpcdate.Value.ToShortDateString, strRemarks, Trim(cbobank.Text.Trim.ToUpper), cashstatus, cbobranch.Text, cboaccno.Text, Val(txtfright.Text.Trim), Val(txtdis.Text.Trim), bankstatus, Trim(txttin.Text.Trim), Trim(txtfyear.Text.Trim), Trim(txtcust.Text.Trim.ToUpper), Val(txtroundoff.Text.Trim), decNo, Trim(txtOrderNo.Text.Trim), Val(txtHcess.Text), Val(txtEcess.Text), Val(txtHcessPer.Text), Val(txtECessPer.Text), Val(txtcgstt.Text), Val(txtsgstt.Text), Trim(txtgst.Text.Trim.ToUpper), cmbstate.Text.Trim.ToUpper, txtst_code.Text.Trim.ToUpper, accode, cmbadv.Text)
+                    pp = pur.insertpurchasemaster_dup(Trim(lblPNo.Text.Trim.ToUpper), Trim(txtInvoiceNo.Text.Trim), dtppDate.Value.ToShortDateString, Trim(txtDistributer.Text.Trim), Trim(txtPlace.Text.Trim), mtype, Trim(txtcno.Text.Trim), Val(txtcamt.Text.Trim), Val(txtnetvalue.Text.Trim), Val(txttax.Text.Trim), Val(txtcess.Text.Trim), Val(txtTAmt.Text.Trim), Val(txtPAmt.Text.Trim), Val(txtBAmt.Text.Trim), Val(txtoldbalance.Text.Trim), dtpcdate.Value.ToShortDateString, strRemarks, Trim(cbobank.Text.Trim.ToUpper), cashstatus, cbobranch.Text, cboaccno.Text, Val(txtfright.Text.Trim), Val(txtdis.Text.Trim), bankstatus, Trim(txttin.Text.Trim), Trim(txtfyear.Text.Trim), Trim(txtcust.Text.Trim.ToUpper), Val(txtroundoff.Text.Trim), decNo, Trim(txtOrderNo.Text.Trim), Val(txtHcess.Text), Val(txtEcess.Text), Val(txtHcessPer.Text), Val(txtECessPer.Text), Val(txtcgstt.Text), Val(txtsgstt.Text), Trim(txtgst.Text.Trim.ToUpper), cmbstate.Text.Trim.ToUpper, txtst_code.Text.Trim.ToUpper, accode, cmbadv.Text, con1, trans)
                 End If
                 ' others1 is 1 only for the bank-cash modes rb3 and rb6.
                 If pp = 1 Then
@@ -354,14 +354,14 @@ Partial Public Class PurchaseEntry_computer
                     ' checkduplicationsundrydetailsduplicate. If that message changes, existing
                     ' creditors go to the insert path instead.
                     If x1 = "The name is already entered !,Please enter another one" Then
-                        res = getbalancepurchaseaccountsduplicate(Trim(txtDistributer.Text.Trim.ToUpper), "Creditor")
-                        aaa = getextrapaypurchaseaccountsduplicate(Trim(txtDistributer.Text.Trim.ToUpper), "Creditor")
+                        res = pur.getbalancepurchaseaccountsduplicate(Trim(txtDistributer.Text.Trim.ToUpper), "Creditor", con1, trans)
+                        aaa = pur.getextrapaypurchaseaccountsduplicate(Trim(txtDistributer.Text.Trim.ToUpper), "Creditor", con1, trans)
                         ' The creditor balance is recomputed from stored totals, not from this
                         ' invoice alone. With res 5000 and aaa 1200, the creditor is set to 3800.
                         aa = res - aaa
-                        modify = modifysundrydetailsduplicate(Trim(txtDistributer.Text.Trim.ToUpper), aa, "Creditor")
+                        modify = pur.modifysundrydetailsduplicate(Trim(txtDistributer.Text.Trim.ToUpper), aa, "Creditor", con1, trans)
                     Else
-                        Dim h As String = generete_id_dup_creditor()
+                        Dim h As String = pur.generete_id_dup_creditor(con1, trans)
                         ' A new creditor starts with this invoice's balance amount only.
                         modify = pur.insertsundrydetailsduplicate(h, Trim(txtDistributer.Text.Trim.ToUpper), CDbl(Val(txtBAmt.Text.Trim)), "Creditor", con1, trans)
                     End If
@@ -419,7 +419,7 @@ Partial Public Class PurchaseEntry_computer
                 End If
 
             Else
-                p = insertpurchaseaccount1duplicate("Pu" + lblPNo.Text, dtppDate.Value.ToShortDateString, Trim(txtDistributer.Text.Trim.ToString.ToUpper), op.getdealercode(txtDistributer.Text.Trim.ToString), Val(txtTAmt.Text), Val(txtPAmt.Text), Val(txtBAmt.Text), txtPlace.Text.ToString, Val(txtcamt.Text.Trim), Trim(txtInvoiceNo.Text.Trim), Val(txtTAmt.Text.Trim), Trim(txtcno.Text.Trim), Trim(cbobank.Text.Trim.ToUpper), mtype, cbobranch.Text, cboaccno.Text, Val(txtfright.Text.Trim), Val(txtdis.Text.Trim), txtfyear.Text.Trim)
+                p = op.insertpurchaseaccount1duplicate("Pu" + lblPNo.Text, dtppDate.Value.ToShortDateString, Trim(txtDistributer.Text.Trim.ToString.ToUpper), op.getdealercode(txtDistributer.Text.Trim.ToString), Val(txtTAmt.Text), Val(txtPAmt.Text), Val(txtBAmt.Text), txtPlace.Text.ToString, Val(txtcamt.Text.Trim), Trim(txtInvoiceNo.Text.Trim), Val(txtTAmt.Text.Trim), Trim(txtcno.Text.Trim), Trim(cbobank.Text.Trim.ToUpper), mtype, cbobranch.Text, cboaccno.Text, Val(txtfright.Text.Trim), Val(txtdis.Text.Trim), txtfyear.Text.Trim)
                 If p = 1 Then
                     For g = 0 To dgv.Rows.Count - 2
                         mt = insertpurchasedetailsduplicate_computer(lblPNo.Text, CType(dgv.Rows(g).Cells("colslno").Value, Integer), CStr(dgv.Rows(g).Cells("colcompany").Value), CType(dgv.Rows(g).Cells("colitem").Value, String), CStr(dgv.Rows(g).Cells("colup").Value), CDbl(dgv.Rows(g).Cells("colQuantity").Value), CDbl(dgv.Rows(g).Cells("coltax").Value), CDbl(dgv.Rows(g).Cells("coltaxamt").Value), CDbl(dgv.Rows(g).Cells("colcess").Value), CDbl(dgv.Rows(g).Cells("coltotal").Value), CStr(dgv.Rows(g).Cells("colrack").Value), CStr(dgv.Rows(g).Cells("colcategory").Value), (dtppDate.Value.ToShortDateString), CType(dgv.Rows(g).Cells("colfree").Value, Integer), CStr(dgv.Rows(g).Cells("colbcode").Value), CDbl(dgv.Rows(g).Cells("colsp").Value), CStr(dgv.Rows(g).Cells("colventor").Value), txtfyear.Text.Trim,
@@ -433,7 +433,7 @@ Partial Public Class PurchaseEntry_computer
                 ' is written.
                 If mt > 0 Then
                     For g = 0 To dgv.Rows.Count - 2
-                        rack = rackexistsduplicate(CStr(dgv.Rows(g).Cells("colrack").Value), CStr(dgv.Rows(g).Cells(2).Value), CStr(dgv.Rows(g).Cells(3).Value), CStr(dgv.Rows(g).Cells("colbcode").Value), CStr(dgv.Rows(g).Cells("colSubcategory").Value), CStr(dgv.Rows(g).Cells("colitemcode").Value))
+                        rack = pur.rackexistsduplicate(CStr(dgv.Rows(g).Cells("colrack").Value), CStr(dgv.Rows(g).Cells(2).Value), CStr(dgv.Rows(g).Cells(3).Value), CStr(dgv.Rows(g).Cells("colbcode").Value), CStr(dgv.Rows(g).Cells("colSubcategory").Value), CStr(dgv.Rows(g).Cells("colitemcode").Value))
                         If rack = 0 Then
                             ct = insertstockduplicate_computer(Trim(dgv.Rows(g).Cells(2).Value.ToString), Trim(dgv.Rows(g).Cells(3).Value.ToString), Val(dgv.Rows(g).Cells(4).Value) + Val(dgv.Rows(g).Cells("colfree").Value), Trim(dgv.Rows(g).Cells("colrack").Value), Trim(Fetch_ItemCode_dupe(dgv.Rows(g).Cells(2).Value.ToString, dgv.Rows(g).Cells(3).Value.ToString, CStr(dgv.Rows(g).Cells("colSubcategory").Value))), Val(dgv.Rows(g).Cells("coltax").Value.ToString), Val(dgv.Rows(g).Cells("colsp").Value), Val(dgv.Rows(g).Cells("colup").Value), Trim(dgv.Rows(g).Cells("colventor").Value), Trim(dgv.Rows(g).Cells("colbcode").Value), Trim(dgv.Rows(g).Cells("colcategory").Value), Trim(txtfyear.Text.Trim), Val(dgv.Rows(g).Cells("colwsp").Value), Trim(dgv.Rows(g).Cells("colbarcode").Value), Val(dgv.Rows(g).Cells("coldisper").Value), Val(dgv.Rows(g).Cells("colmrp").Value), Val(dgv.Rows(g).Cells("colcomm").Value), Val(dgv.Rows(g).Cells("colwcomm").Value), Trim(dgv.Rows(g).Cells("colSubcategory").Value), Trim(dgv.Rows(g).Cells("colexpdate").Value), Val(dgv.Rows(g).Cells("colRate").Value), CDbl(dgv.Rows(g).Cells("colCGST").Value), CDbl(dgv.Rows(g).Cells("colSGST").Value), cmbstate.Text.Trim.ToUpper, CStr(dgv.Rows(g).Cells("colcomputer_slno").Value), CDbl(dgv.Rows(g).Cells("collanding").Value))
                         Else
@@ -445,7 +445,7 @@ Partial Public Class PurchaseEntry_computer
                 If ct > 0 Then
                     ' Bank status is passed here as a fixed 1, not as the bankstatus value set
                     ' above.
-                    pp = insertpurchasemaster_dup(lblPNo.Text, Trim(txtInvoiceNo.Text.Trim), dtppDate.Value.ToShortDateString, Trim(txtDistributer.Text.Trim), Trim(txtPlace.Text.Trim), mtype, Trim(txtcno.Text.Trim), Val(txtcamt.Text.Trim), Val(txtnetvalue.Text.Trim), Val(txttax.Text.Trim), Val(txtcess.Text.Trim), Val(txtTAmt.Text.Trim), Val(txtPAmt.Text.Trim), Val(txtBAmt.Text.Trim), Val(txtoldbalance.Text.Trim), dtpcdate.Value.ToShortDateString, strRemarks, Trim(cbobank.Text.Trim.ToUpper), cashstatus, cbobranch.Text, cboaccno.Text, Val(txtfright.Text.Trim), Val(txtdis.Text.Trim), 1, Trim(txttin.Text.Trim), Trim(txtfyear.Text.Trim), Trim(txtcust.Text.Trim.ToUpper), Val(txtroundoff.Text.Trim), decNo, Trim(txtOrderNo.Text.Trim), Val(txtHcess.Text), Val(txtEcess.Text), Val(txtHcessPer.Text), Val(txtECessPer.Text), Val(txtcgstt.Text), Val(txtsgstt.Text), Trim(txtgst.Text.Trim.ToUpper), cmbstate.Text.Trim.ToUpper, txtst_code.Text.Trim.ToUpper, accode, cmbadv.Text)
+                    pp = pur.insertpurchasemaster_dup(lblPNo.Text, Trim(txtInvoiceNo.Text.Trim), dtppDate.Value.ToShortDateString, Trim(txtDistributer.Text.Trim), Trim(txtPlace.Text.Trim), mtype, Trim(txtcno.Text.Trim), Val(txtcamt.Text.Trim), Val(txtnetvalue.Text.Trim), Val(txttax.Text.Trim), Val(txtcess.Text.Trim), Val(txtTAmt.Text.Trim), Val(txtPAmt.Text.Trim), Val(txtBAmt.Text.Trim), Val(txtoldbalance.Text.Trim), dtpcdate.Value.ToShortDateString, strRemarks, Trim(cbobank.Text.Trim.ToUpper), cashstatus, cbobranch.Text, cboaccno.Text, Val(txtfright.Text.Trim), Val(txtdis.Text.Trim), 1, Trim(txttin.Text.Trim), Trim(txtfyear.Text.Trim), Trim(txtcust.Text.Trim.ToUpper), Val(txtroundoff.Text.Trim), decNo, Trim(txtOrderNo.Text.Trim), Val(txtHcess.Text), Val(txtEcess.Text), Val(txtHcessPer.Text), Val(txtECessPer.Text), Val(txtcgstt.Text), Val(txtsgstt.Text), Trim(txtgst.Text.Trim.ToUpper), cmbstate.Text.Trim.ToUpper, txtst_code.Text.Trim.ToUpper, accode, cmbadv.Text, con1, trans)
                 End If
 
                 If pp = 1 Then
@@ -478,12 +478,12 @@ Partial Public Class PurchaseEntry_computer
 
                     x1 = pur.checkduplicationsundrydetailsduplicate(txtDistributer.Text.Trim.ToUpper, "Creditor", con1, trans)
                     If x1 = "The name is already entered !,Please enter another one" Then
-                        res = getbalancepurchaseaccountsduplicate(Trim(txtDistributer.Text.Trim.ToUpper), "Creditor")
-                        aaa = getextrapaypurchaseaccountsduplicate(Trim(txtDistributer.Text.Trim.ToUpper), "Creditor")
+                        res = pur.getbalancepurchaseaccountsduplicate(Trim(txtDistributer.Text.Trim.ToUpper), "Creditor", con1, trans)
+                        aaa = pur.getextrapaypurchaseaccountsduplicate(Trim(txtDistributer.Text.Trim.ToUpper), "Creditor", con1, trans)
                         aa = res - aaa
-                        modify = modifysundrydetailsduplicate(Trim(txtDistributer.Text.Trim.ToUpper), aa, "Creditor")
+                        modify = pur.modifysundrydetailsduplicate(Trim(txtDistributer.Text.Trim.ToUpper), aa, "Creditor", con1, trans)
                     Else
-                        Dim h As String = generete_id_dup_creditor()
+                        Dim h As String = pur.generete_id_dup_creditor(con1, trans)
                         modify = pur.insertsundrydetailsduplicate(h, Trim(txtDistributer.Text.Trim.ToUpper), CDbl(Val(txtBAmt.Text.Trim)), "Creditor", con1, trans)
                     End If
                 End If
