@@ -8,7 +8,8 @@ Public Class Serv_cheque
     Dim con As New connection
 
     Private Sub Serv_cheque_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        LoadCheques()
+        ' Ticking Pending lists the pending cheques.
+        rbPending.Checked = True
     End Sub
 
     Private Sub Serv_cheque_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown

@@ -45,7 +45,6 @@ Partial Class Staff_cheque
         '
         Me.rbPending.AutoSize = True
         Me.rbPending.ForeColor = System.Drawing.Color.White
-        Me.rbPending.Checked = True
         Me.rbPending.TabStop = True
         Me.rbPending.Location = New System.Drawing.Point(16, 14)
         Me.rbPending.Name = "rbPending"
