@@ -45,7 +45,7 @@ Public Class gridprintclass
         Dim x As Single = left
         For Each c As DataGridViewColumn In cols
             Dim w As Single = e.MarginBounds.Width * c.Width / total
-            e.Graphics.DrawString(c.HeaderText, fb, Brushes.Black, New RectangleF(x, y, w, lh))
+            e.Graphics.DrawString(fit(c.HeaderText, fb, w, e.Graphics), fb, Brushes.Black, x, y)
             x += w
         Next
         y += lh
@@ -55,7 +55,7 @@ Public Class gridprintclass
             x = left
             For Each c As DataGridViewColumn In cols
                 Dim w As Single = e.MarginBounds.Width * c.Width / total
-                e.Graphics.DrawString("" & grid.Rows(rowno).Cells(c.Index).FormattedValue, f, Brushes.Black, New RectangleF(x, y, w, lh))
+                e.Graphics.DrawString(fit("" & grid.Rows(rowno).Cells(c.Index).FormattedValue, f, w, e.Graphics), f, Brushes.Black, x, y)
                 x += w
             Next
             y += lh
@@ -63,6 +63,16 @@ Public Class gridprintclass
         End While
         e.HasMorePages = rowno < grid.Rows.Count
     End Sub
+
+    ''' <summary>
+    ''' The text cut to the width of its column, so that it does not run into the next one.
+    ''' </summary>
+    Private Function fit(ByVal text As String, ByVal f As Font, ByVal w As Single, ByVal g As Graphics) As String
+        While text.Length > 0 And g.MeasureString(text, f).Width > w
+            text = text.Substring(0, text.Length - 1)
+        End While
+        Return text
+    End Function
 
     Public Sub exportxls(ByVal dgv As DataGridView, ByVal path As String)
         Dim misValue As Object = System.Reflection.Missing.Value
