@@ -12,6 +12,21 @@ Public Class Staff_cheque
         rbPending.Checked = True
     End Sub
 
+    ''' <summary>
+    ''' The cheques of the table, the table aliased s: number, date, name, bank details and amount.
+    ''' </summary>
+    Protected Overridable ReadOnly Property chequequery() As String
+        Get
+            Return "select s.id, s.entry_no, s.entry_date, m.name, s.bank, s.branch, s.acc, s.cheque, s.ch_date, s.bank_amt from STAFF_SALARY s inner join STAFF_MASTER m on s.emp_id=m.emp_id where s.bank_amt>0"
+        End Get
+    End Property
+
+    Protected Overridable ReadOnly Property chequetable() As String
+        Get
+            Return "STAFF_SALARY"
+        End Get
+    End Property
+
     Private Sub Staff_cheque_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.Escape Then
             Me.Close()
@@ -30,7 +45,7 @@ Public Class Staff_cheque
         Else
             whr = "s.pass_cheque=0 and s.cancel_cheque=0"
         End If
-        Dim da As New SqlDataAdapter("select s.id, s.entry_no, s.entry_date, m.name, s.bank, s.branch, s.acc, s.cheque, s.ch_date, s.bank_amt from STAFF_SALARY s inner join STAFF_MASTER m on s.emp_id=m.emp_id where s.bank_amt>0 and " & whr & " order by s.ch_date", con.dupcon)
+        Dim da As New SqlDataAdapter(chequequery & " and " & whr & " order by s.ch_date", con.dupcon)
         Dim dt As New DataTable
         da.Fill(dt)
         Return dt
@@ -50,9 +65,9 @@ Public Class Staff_cheque
     ''' Marks a pending cheque passed (pass True) or cancelled; a cheque already passed or
     ''' cancelled is left as it is and 0 comes back.
     ''' </summary>
-    Public Function SetChequeState(ByVal id As Integer, ByVal pass As Boolean) As Integer
-        Dim cmd As New SqlCommand("update STAFF_SALARY set " & IIf(pass, "pass_cheque", "cancel_cheque") & "=1 where id=@id and pass_cheque=0 and cancel_cheque=0", con.dupcon)
-        cmd.Parameters.Add("@id", SqlDbType.Int).Value = id
+    Public Function SetChequeState(ByVal id As Long, ByVal pass As Boolean) As Integer
+        Dim cmd As New SqlCommand("update " & chequetable & " set " & IIf(pass, "pass_cheque", "cancel_cheque") & "=1 where id=@id and pass_cheque=0 and cancel_cheque=0", con.dupcon)
+        cmd.Parameters.Add("@id", SqlDbType.BigInt).Value = id
         If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
         Dim i As Integer = cmd.ExecuteNonQuery
         con.dupcon.Close()
