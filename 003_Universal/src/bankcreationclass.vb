@@ -5,7 +5,7 @@ Imports System.Data.SqlClient
 ''' the connection and transaction held by con instead.
 ''' </summary>
 Public Class bankcreationclass
-    Dim con As connection
+    Dim con As New connection
     Public con1 As SqlConnection
     Public trans As SqlTransaction
     Sub New()

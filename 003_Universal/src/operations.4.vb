@@ -1,6 +1,6 @@
 Imports System.Data.SqlClient
 Partial Public Class operations
-    Dim com As companyregisteration
+    Dim com As New companyregisteration
     Public Function osstockreduction(ByVal company As String, ByVal item As String, ByVal qty As Double) As Integer
         Dim cmd As New SqlCommand("update stockreport set qty=(qty+@qty) where item=@item and company=@company  and status=0", con.sqlcon)
         Dim p1 As SqlParameter

@@ -10,7 +10,7 @@ Partial Public Class operations
     ''' Each method opens con.sqlcon or con.dupcon only when it is closed and closes it before
     ''' returning, so no connection stays open between calls.
     ''' </summary>
-    Dim con As connection
+    Dim con As New connection
     ''' <summary>
     ''' This field is shared by every method that assigns it, so its value does not survive from one
     ''' call to the next.
