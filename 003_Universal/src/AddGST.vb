@@ -113,7 +113,7 @@ Public Class AddGST
         Dim roword As Integer
         Dim str As String = ""
         Dim stateentrycomapny As String = ""
-        stateentrycomapny = Form8SalesEntry.fetchcompanystate
+        stateentrycomapny = fetchcompanystate
         Dim commstr As String = ""
         Dim coml As String = ""
 
@@ -192,7 +192,7 @@ Public Class AddGST
             Exit Sub
         End If
         Dim stateentrycomapny As String = ""
-        stateentrycomapny = Form8SalesEntry.fetchcompanystate
+        stateentrycomapny = fetchcompanystate
 
         ' Counting to Rows.Count - 2 skips the grid's blank new-row placeholder.
         For col As Integer = 0 To dgv.Rows.Count - 2
@@ -271,7 +271,7 @@ Public Class AddGST
         Dim str As String = ""
         Dim commstr As String = ""
         Dim stateentrycomapny As String = ""
-        stateentrycomapny = Form8SalesEntry.fetchcompanystate
+        stateentrycomapny = fetchcompanystate
         Dim coml As String = ""
         If chkpur.Checked Then
             coml = " AND RIGHT(batchcode,2)<> 'OP'"
@@ -343,7 +343,7 @@ Public Class AddGST
             If dgv.CurrentRow.Cells(0).Value = Nothing Then Exit Sub
             Dim roword As Integer
             Dim state As String = ""
-            state = Form8SalesEntry.fetchcompanystate
+            state = fetchcompanystate
             roword = dgv1.NewRowIndex
             dgv1.Rows.Add()
             Dim currow As Integer = dgv.CurrentRow.Index
@@ -492,7 +492,7 @@ Public Class AddGST
     ''' </summary>
     Private Sub cmbstate_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbstate.SelectedIndexChanged
         Dim stateentrycomapny As String = ""
-        stateentrycomapny = Form8SalesEntry.fetchcompanystate
+        stateentrycomapny = fetchcompanystate
         If stateentrycomapny.Trim().ToUpper() = cmbstate.Text.Trim().ToUpper() Then
             txtCST.Enabled = True
             Label2.Text = "Enter SGST"

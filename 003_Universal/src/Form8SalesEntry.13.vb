@@ -8,27 +8,6 @@ Partial Public Class Form8SalesEntry
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Only status-0 items with a matching itemcode are searched. If several rows match, the last
-    ''' one read wins. If none match, an empty string is returned.
-    ''' </summary>
-    Public Function fetchhsn(ByVal company As String, ByVal item As String, ByVal subcategory As String, ByVal bcode As String, ByVal itemcode As String) As String
-        Dim hsn As String = ""
-        Dim cmd = New SqlCommand("select isnull(hsncode,'') from ITEMMASTER where status=0 and itemcode=@itemcode", con.dupcon)
-        cmd.Parameters.Add("@company", SqlDbType.VarChar, 100).Value = company
-        cmd.Parameters.Add("@item", SqlDbType.VarChar, 100).Value = item
-        cmd.Parameters.Add("@subcategory", SqlDbType.VarChar, 100).Value = subcategory
-        cmd.Parameters.Add("@bcode", SqlDbType.VarChar, 100).Value = bcode
-        cmd.Parameters.Add("@itemcode", SqlDbType.VarChar, 100).Value = itemcode
-        Dim dr As SqlDataReader = cmd.ExecuteReader
-        If dr.HasRows Then
-            While dr.Read
-                hsn = dr(0)
-            End While
-        End If
-        dr.Close()
-        Return hsn
-    End Function
-    ''' <summary>
     ''' Returns -1 when the grid has no rows. The print routines then fall back to the report's row
     ''' count.
     ''' </summary>

@@ -543,22 +543,6 @@ Partial Public Class Form8SalesEntry
         Return dt
 
     End Function
-    Public Function getbal_dupe(ByVal bname As String, ByVal place As String, ByVal accno As String) As DataTable
-        Dim dt As New DataTable
-        Dim da As New SqlDataAdapter("select camt from balance  where bname=@bname and place=@place and accno=@accno  ", con.dupcon)
-        da.SelectCommand.Parameters.Add("@bname", SqlDbType.VarChar, 500).Value = bname
-        da.SelectCommand.Parameters.Add("@place", SqlDbType.VarChar, 500).Value = place
-        da.SelectCommand.Parameters.Add("@accno", SqlDbType.VarChar, 500).Value = accno
-
-        If con.dupcon.State = ConnectionState.Closed Then
-            con.dupcon.Open()
-        End If
-        da.Fill(dt)
-        ' This never touches txtcbal and returns an empty table when there is no balance row, so
-        ' callers must check Rows.Count.
-        con.dupcon.Close()
-        Return dt
-    End Function
 
     Private Sub txtfright_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtfright.KeyDown
         If e.KeyCode = Keys.Enter Then

@@ -238,22 +238,6 @@ Partial Public Class Form8SalesEntry
         dgviewitem.AllowUserToAddRows = False
 
     End Sub
-    Function fetchunit(ByVal company As String, ByVal item As String, ByVal subcat As String, ByVal itemcode As String) As String
-        Dim dt As New DataTable
-        Dim da As New SqlClient.SqlDataAdapter("select sunit from ITEMMASTER where itemcode=@itemcode", con.dupcon)
-        da.SelectCommand.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = company
-        da.SelectCommand.Parameters.Add("@item", SqlDbType.VarChar, 500).Value = item
-        da.SelectCommand.Parameters.Add("@subcategory", SqlDbType.VarChar, 500).Value = subcat
-        da.SelectCommand.Parameters.Add("@itemcode", SqlDbType.VarChar, 100).Value = itemcode
-        da.Fill(dt)
-        If dt.Rows.Count > 0 Then
-            If Not IsDBNull(dt.Rows(0)(0)) Then
-                fetchunit = dt.Rows(0)(0)
-            End If
-        Else
-            fetchunit = "Nos"
-        End If
-    End Function
     ''' <summary>
     ''' Enter moves forward to ComboBoxEx1 when it is visible, else to cbocompany. Escape moves back
     ''' to txtcode when it is visible, else to txtphone.

@@ -416,20 +416,6 @@ Partial Public Class Form8SalesEntry
     End Sub
 
     ''' <summary>
-    ''' Returns the company from the first row with status 0, or an empty string when no row
-    ''' matches.
-    ''' </summary>
-    Function fetch_company() As String
-        Dim companygc As String = ""
-        Dim dtgc As New DataTable
-        Dim dagc As New SqlDataAdapter("select company from companymaster where status=0", con.dupcon)
-        dagc.Fill(dtgc)
-        If dtgc.Rows.Count > 0 Then
-            companygc = dtgc.Rows(0).Item(0)
-        End If
-        Return companygc
-    End Function
-    ''' <summary>
     ''' Runs on con1 inside trans, so the caller must have that transaction open. Balance is actual
     ''' minus paid minus camt: 1000 - 600 - 100 = 300. A NULL result, such as no matching rows,
     ''' gives 0.

@@ -74,25 +74,6 @@ Partial Public Class Form8SalesEntry
         Print("DUPLICATE")
     End Sub
 
-    ''' <summary>
-    ''' Next slno is MAX + 1, or 1 when the table is empty and MAX returns NULL. The connection is
-    ''' closed afterwards even if it was open before.
-    ''' </summary>
-    Public Function AutoGenerate() As Integer
-        Dim cno As Integer = 0
-        Dim slcmd As New SqlCommand("select max (slno) from CUSTOMERRECORDS", con.dupcon)
-        If con.dupcon.State = ConnectionState.Closed Then
-            con.dupcon.Open()
-        End If
-        Dim cno1 As Object = slcmd.ExecuteScalar()
-        If cno1 Is DBNull.Value Then
-            cno = 1
-        Else
-            cno = cno1 + 1
-        End If
-        con.dupcon.Close()
-        Return cno
-    End Function
 
     Private Sub txtOrderNo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtOrderNo.KeyDown
         If e.KeyCode = Keys.Enter Then

@@ -73,7 +73,7 @@ Partial Public Class Form8SalesReturnEntry
                         cancelstatus = getcancelstate(dt.Rows(0).Item(0), dt.Rows(0).Item(1), dt.Rows(0).Item(2), dt.Rows(0).Item(3))
 
                         Dim chequestatus As String
-                        chequestatus = getchequestatussearch(dt.Rows(0).Item(0), dt.Rows(0).Item(1), dt.Rows(0).Item(2), dt.Rows(0).Item(3))
+                        chequestatus = getchequestatus(dt.Rows(0).Item(0), dt.Rows(0).Item(1), dt.Rows(0).Item(2), dt.Rows(0).Item(3))
 
 
                         ' Saving is blocked only when both lookups return the text "False".

@@ -100,7 +100,7 @@ Partial Public Class MangoPurchase
         If result_cashtrans = 1 Then
             ' CDbl throws on a blank or non-numeric cash field, whereas Val elsewhere reads it as
             ' 0.
-            updatecashstatus(fetch_company(), CDbl(txtCashpaid.Text))
+            updatecashstatus(fetch_company(), -CDbl(txtCashpaid.Text))
 
             'InsertTransaction This is Last Updated For Previous Amt And Updated Amt
             addcashtransaction(generate_cashTrasaction_Id(), dtp.Value.ToShortDateString, 0, CDbl(txtCashpaid.Text.Trim), lblPurchaseno.Text.Trim, Party.Text.Trim.ToUpper & "-Purchase", FINA)

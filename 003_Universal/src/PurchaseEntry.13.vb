@@ -53,7 +53,7 @@ Partial Public Class PurchaseEntry
                 Dim cmpystate As String = ""
                 ' The found-row path takes the company state from the sales entry form, while the
                 ' no-row path compares against state1.
-                cmpystate = Form8SalesEntry.fetchcompanystate()
+                cmpystate = fetchcompanystate()
                 ' Needs at least one row in dtDec. The gst_as value must match this text exactly,
                 ' or the combined-tax layout is used.
                 If dtDec.Rows(0).Item("gst_as") = "CGST AND SGST" Then

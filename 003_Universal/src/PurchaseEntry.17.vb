@@ -227,7 +227,7 @@ Partial Public Class PurchaseEntry
 
 
                 Dim state = ""
-                state = Form8SalesEntry.fetchcompanystate
+                state = fetchcompanystate
                 ' Discount was just set to 0, so this equals the unit price. At 10% it would be
                 ' 150 - 15 = 135.
                 lbldis.Text = Val(txtup.Text.Trim) - Val(txtup.Text.Trim) * Val(txtdisper.Text.Trim) / 100
@@ -344,31 +344,6 @@ Partial Public Class PurchaseEntry
     Private Sub lblexp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
     End Sub
-    ''' <summary>
-    ''' If there is no active company row, the result is Nothing. If there are several, the last row
-    ''' read wins. A null state shows the message and returns Nothing at once.
-    ''' </summary>
-    Public Function fetchcompanystate() As String
-        Dim cmd1 As New SqlCommand("select state from companymaster where status=0", dupcon)
-        If dupcon.State = ConnectionState.Closed Then
-
-            dupcon.Open()
-        End If
-        Dim RDR1 As SqlDataReader = cmd1.ExecuteReader
-        Dim returnstring As String
-        While (RDR1.Read())
-            If RDR1.Item(0) Is DBNull.Value Then
-                MsgBox("Company GST No is not inserted", MsgBoxStyle.Information)
-                Return Nothing
-            End If
-            returnstring = RDR1.Item(0)
-        End While
-        RDR1.Close()
-        dupcon.Close()
-
-        Return returnstring
-
-    End Function
     Private Sub cmbstate_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbstate.SelectedIndexChanged
         Try
 

@@ -18,7 +18,7 @@ Partial Public Class PurchaseEntry
 
     Public Sub PurchaseEntry_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         username = UniversalMaster.UserName
-        state = modification.fetchcompanystate()
+        state = fetchcompanystate()
         stcode = Form8SalesEntry.fetchcompanystatecode()
         ' Setting False then True makes CheckedChanged fire even when the designer left the box
         ' checked, because the event is raised only on an actual change.
@@ -33,7 +33,7 @@ Partial Public Class PurchaseEntry
         Dim au4 As AutoCompleteStringCollection
         Dim au5 As AutoCompleteStringCollection
         Dim lk As String = ""
-        lk = Form8SalesEntry.fetchcompanystate()
+        lk = fetchcompanystate()
 
 
         Dim dt As New DataTable
@@ -395,7 +395,7 @@ Partial Public Class PurchaseEntry
     ''' otherwise the first row. An empty list only shows a message and leaves cmbstate empty.
     ''' </summary>
     Public Function fetchstate()
-        state1 = Form8SalesEntry.fetchcompanystate()
+        state1 = fetchcompanystate()
         Dim result As New DataTable
         Dim s As String = ""
         result = fetch_stateall()

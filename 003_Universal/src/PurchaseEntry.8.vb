@@ -555,7 +555,7 @@ Partial Public Class PurchaseEntry
             txtoeid.Text = oid
             Dim status As String
             ' A passed cheque locks the cheque fields, the payment group and Modify.
-            status = getchequestatussearch(cbobank.Text.Trim, cbobranch.Text.Trim, cboaccno.Text.Trim, txtcno.Text.Trim)
+            status = getchequestatus(cbobank.Text.Trim, cbobranch.Text.Trim, cboaccno.Text.Trim, txtcno.Text.Trim)
             If status = "True" Then
                 MsgBox("Passed cheque amount can't be modified!")
                 txtcamt.Enabled = False

@@ -180,7 +180,7 @@ Partial Public Class PurchaseEntryMango
                 txtcprice.Text = Math.Round(rd1.Item("cprice"), 2)
 
                 item = ""
-                item = Form8SalesEntry.fetchcompanystate()
+                item = fetchcompanystate()
                 ' Net unit price after the discount percent. For example, 125 less 10% gives
                 ' 112.5. Because the discount was just set to 0, this equals the unit price here.
                 lbldis.Text = (Val(txtup.Text.Trim) - (Val(txtup.Text.Trim) * Val(txtdisper.Text.Trim) / 100))

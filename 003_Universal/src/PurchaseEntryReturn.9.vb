@@ -150,7 +150,7 @@ Partial Public Class PurchaseEntryReturn
         Try
             Dim s As String
             s = ""
-            s = Form8SalesEntry.fetchcompanystate()
+            s = fetchcompanystate()
             ' Cleared before the lookup so an unknown state, a null code or a failed query leaves
             ' the code empty rather than the previous state's code.
             Me.txtst_code.Text = ""

@@ -182,7 +182,7 @@ Partial Public Class PurchaseEntry_computer
                 txtdisper.Text = 0
                 txtmrp.Text = Math.Round(drp(5), 2)
                 Dim cmpstate As String = ""
-                cmpstate = Form8SalesEntry.fetchcompanystate()
+                cmpstate = fetchcompanystate()
                 ' The discount % was just set to 0, so this equals the unit price here. At 250 and
                 ' 10% it would be 250 - 25 = 225.
                 lbldis.Text = Val(txtup.Text.Trim) - (Val(txtup.Text.Trim) * Val(txtdisper.Text.Trim) / 100)

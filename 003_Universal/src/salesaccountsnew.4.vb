@@ -5,148 +5,6 @@ Partial Public Class salesaccountsnew
 
 
     'Trans
-    Public Function addTransation(ByVal transid As String, ByVal Bid As String, ByVal Bank As String, ByVal Branch As String, ByVal TransDate As Date, ByVal acNo As String, ByVal WithDrawamt As Double, ByVal PayAmt As Double, ByVal TotBal As Double, ByVal payid As String, ByVal particular As String, ByVal fyear As String) As Integer
-        Dim isSuccess As Integer = 0
-        ' Balance is stored exactly as passed; this method does not compute it from the withdrawal
-        ' and investment amounts.
-        Dim command As New SqlCommand("INSERT INTO TranscationHistory (transId, Bid, Bank, Branch, transDate, AcNo,  withDraw, Invest, Balance,payid,particular,fina_year)VALUES(@transId, @Bid, @Bank, @Branch, @transDate, @AcNo,  @withDraw, @Invest, @Balance,@payid,@particular,@fina_year)", con.dupcon)
-        command.Parameters.Add("@transId", SqlDbType.VarChar, 50).Value = transid
-        command.Parameters.Add("@Bid", SqlDbType.VarChar, 50).Value = Bid
-        command.Parameters.Add("@Bank", SqlDbType.VarChar, 200).Value = Bank
-        command.Parameters.Add("@branch", SqlDbType.VarChar, 250).Value = Branch
-        command.Parameters.Add("@transDate", SqlDbType.DateTime, 50).Value = TransDate
-        command.Parameters.Add("@acNo", SqlDbType.VarChar, 250).Value = acNo
-        command.Parameters.Add("@payid", SqlDbType.VarChar, 250).Value = payid
-        command.Parameters.Add("@withdraw", SqlDbType.Money, 250).Value = WithDrawamt
-        command.Parameters.Add("@Invest", SqlDbType.Money, 250).Value = PayAmt
-        command.Parameters.Add("@Balance", SqlDbType.Money, 250).Value = TotBal
-        command.Parameters.Add("@particular", SqlDbType.VarChar, 250).Value = particular
-        command.Parameters.Add("@fina_year", SqlDbType.VarChar, 250).Value = fyear
-        ' Opens the shared connection only when closed; every method here closes it again after
-        ' its command runs, so it is left closed after each call.
-        If con.dupcon.State = ConnectionState.Closed Then
-            con.dupcon.Open()
-        End If
-        isSuccess = command.ExecuteNonQuery()
-        con.dupcon.Close()
-        Return isSuccess
-    End Function
-    Public Function getBankId(ByVal bank As String, ByVal branch As String) As String
-        Dim Bid As String = ""
-        Dim command As New SqlCommand("Select Bid from BankCreation where Bname=@bname and place=@place and status=0", con.dupcon)
-        command.Parameters.Add("@bname", SqlDbType.VarChar, 200).Value = bank
-        command.Parameters.Add("@place", SqlDbType.VarChar, 200).Value = branch
-        If con.dupcon.State = ConnectionState.Closed Then
-            con.dupcon.Open()
-        End If
-        Dim reader As SqlDataReader
-        reader = command.ExecuteReader
-        ' Only active banks (status=0) match; when several rows match, the last one read wins, and
-        ' no match returns "".
-        While reader.Read
-            Bid = reader(0)
-        End While
-        ' The reader must be closed before the connection is closed or reused for another command.
-        reader.Close()
-        con.dupcon.Close()
-        Return Bid
-    End Function
-    Public Function generate_otherexp_Id() As String
-        Dim command As New SqlCommand("select max(slno) from other_expenses where type='Purchase Account'", con.dupcon)
-        Dim ID As String
-        Dim count As Object
-        If con.dupcon.State = ConnectionState.Closed Then
-            con.dupcon.Open()
-        End If
-        count = command.ExecuteScalar()
-        ' MAX over no matching rows returns DBNull rather than Nothing, so an empty set starts
-        ' numbering at 1.
-        If count Is DBNull.Value Then
-            ID = CStr(1)
-        Else
-            Dim max As String = count
-            ' max is a String, so + 1 converts it to a number and adds; the highest slno 41 gives
-            ' "42". Only rows of type 'Purchase Account' are counted.
-            ID = CStr(max + 1)
-        End If
-        Dim id1 As String = ID.ToString
-        con.dupcon.Close()
-        Return id1
-    End Function
-    Public Function generate_cashTrasaction_Id() As String
-        Dim command As New SqlCommand("select max(slno) from cashtransactionhistory", con.dupcon)
-        Dim ID As String
-        Dim count As Object
-        If con.dupcon.State = ConnectionState.Closed Then
-            con.dupcon.Open()
-        End If
-        count = command.ExecuteScalar()
-        If count Is DBNull.Value Then
-            ID = "cash" + CStr(1)
-        Else
-            Dim max As String = count
-            ' The suffix comes from the highest slno, not from existing cashid values; a highest
-            ' slno of 41 gives "cash42".
-            ID = "cash" + CStr(max + 1)
-        End If
-        Dim id1 As String = ID.ToString
-        con.dupcon.Close()
-        Return id1
-    End Function
-    Public Function updatecashstatus(ByVal company As String, ByVal cashinhand As Double) As Integer
-        ' Adds a signed delta to the running cash balance instead of setting it; a negative amount
-        ' lowers it. Returns the number of rows changed, so 0 means the company has no active
-        ' cashstatus row.
-        Dim command As New SqlCommand("update cashstatus set cashinhand=cashinhand+@cashinhand where company=@company and status=0", con.dupcon)
-        command.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = company
-        command.Parameters.Add("@cashinhand", SqlDbType.Money, 500).Value = cashinhand
-
-        If con.dupcon.State = ConnectionState.Closed Then
-            con.dupcon.Open()
-        End If
-        Dim a As Integer = command.ExecuteNonQuery()
-        con.dupcon.Close()
-        Return a
-    End Function
-    Public Function addcashtransaction(ByVal cashid As String, ByVal cashdate As Date, ByVal cashinc As Double, ByVal cashexp As Double, ByVal payid As String, ByVal particular As String, ByVal fyear As String) As Integer
-        Dim isSuccess As Integer = 0
-        Dim command As New SqlCommand("INSERT INTO cashtransactionhistory (cashid, cashdate, cashinc, cashexp,payid,particular,fina_year)VALUES(@cashid, @cashdate, @cashinc, @cashexp,@payid,@particular,@fina_year)", con.dupcon)
-        command.Parameters.Add("@cashid", SqlDbType.VarChar, 50).Value = cashid
-        command.Parameters.Add("@cashdate", SqlDbType.DateTime, 50).Value = cashdate
-        command.Parameters.Add("@payid", SqlDbType.VarChar, 250).Value = payid
-        command.Parameters.Add("@cashinc", SqlDbType.Money, 250).Value = cashinc
-        command.Parameters.Add("@cashexp", SqlDbType.Money, 250).Value = cashexp
-        command.Parameters.Add("@fina_year", SqlDbType.VarChar, 250).Value = fyear
-        command.Parameters.Add("@particular", SqlDbType.VarChar, 250).Value = particular
-
-        If con.dupcon.State = ConnectionState.Closed Then
-            con.dupcon.Open()
-        End If
-
-        isSuccess = command.ExecuteNonQuery()
-        con.dupcon.Close()
-        Return isSuccess
-    End Function
-    Public Function generate_Trasaction_Id() As String
-        Dim command As New SqlCommand("select max(slno) from TranscationHistory", con.dupcon)
-        Dim ID As String
-        Dim count As Object
-        If con.dupcon.State = ConnectionState.Closed Then
-            con.dupcon.Open()
-        End If
-        count = command.ExecuteScalar()
-        If count Is DBNull.Value Then
-            ID = "Trans" + CStr(1)
-        Else
-            Dim max As String = count
-            ' Built the same way with the "Trans" prefix; a highest slno of 9 gives "Trans10", and
-            ' an empty table gives "Trans1".
-            ID = "Trans" + CStr(max + 1)
-        End If
-        Dim id1 As String = ID.ToString
-        con.dupcon.Close()
-        Return id1
-    End Function
     Public Function updatecashstatusfordelete_formodify(ByVal company As String, ByVal cashinhand As Double) As Integer
         ' Subtracts the amount that updatecashstatus added, so passing the same company and amount
         ' reverses an earlier entry.
@@ -205,22 +63,6 @@ Partial Public Class salesaccountsnew
         con.dupcon.Close()
         Return a
     End Function
-    Public Function updatebalance(ByVal bname As String, ByVal place As String, ByVal accno As String, ByVal camt As Double) As Integer
-        ' Subtracts camt from the active balance row for this bank, place and account; a return of
-        ' 0 means no row matched.
-        Dim command As New SqlCommand("update balance set camt=camt-@camt where bname=@bname and place=@place and accno=@accno and status=0", con.dupcon)
-        command.Parameters.Add("@bname", SqlDbType.VarChar, 500).Value = bname
-        command.Parameters.Add("@place", SqlDbType.VarChar, 500).Value = place
-        command.Parameters.Add("@accno", SqlDbType.VarChar, 500).Value = accno
-        command.Parameters.Add("@camt", SqlDbType.Money, 500).Value = camt
-
-        If con.dupcon.State = ConnectionState.Closed Then
-            con.dupcon.Open()
-        End If
-        Dim a As Integer = command.ExecuteNonQuery()
-        con.dupcon.Close()
-        Return a
-    End Function
     Public Function updatecashstatus_formodify(ByVal company As String, ByVal cashinhand As Double) As Integer
         ' Same delta as updatecashstatus, but it also sets the cashstatus flag to 1 on the row.
         Dim command As New SqlCommand("update cashstatus set cashinhand=cashinhand+@cashinhand,cashstatus=1 where company=@company and status=0", con.dupcon)
@@ -263,29 +105,6 @@ Partial Public Class salesaccountsnew
         Dim a As Integer = command.ExecuteNonQuery()
         con.dupcon.Close()
         Return a
-    End Function
-    Public Function getchequestatus(ByVal bankname As String, ByVal branch As String, ByVal accno As String, ByVal chno As String) As String
-        Dim Bid As String = ""
-        Dim command As New SqlCommand("select chequestatus from bank_details where status=0 and bankname=@bankname and branch=@branch and accno=@accno and chno=@chno", con.dupcon)
-        command.Parameters.Add("@bankname", SqlDbType.VarChar, 500).Value = bankname
-        command.Parameters.Add("@branch", SqlDbType.VarChar, 500).Value = branch
-        command.Parameters.Add("@accno", SqlDbType.VarChar, 500).Value = accno
-        command.Parameters.Add("@chno", SqlDbType.VarChar, 500).Value = chno
-        If con.dupcon.State = ConnectionState.Closed Then
-            con.dupcon.Open()
-        End If
-        Dim reader As SqlDataReader
-        reader = command.ExecuteReader
-        While reader.Read
-            ' A NULL chequestatus leaves the result at "", the same as when no cheque matches.
-            If reader(0) Is DBNull.Value Then
-            Else
-                Bid = reader(0)
-            End If
-        End While
-        reader.Close()
-        con.dupcon.Close()
-        Return Bid
     End Function
     Public Function deleteotherexpreport(ByVal sid As Integer) As Integer
         ' Deletes every row with this sid, active or not; the Integer is widened to BigInt.
