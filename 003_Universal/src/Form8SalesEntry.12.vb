@@ -42,7 +42,7 @@ Partial Public Class Form8SalesEntry
         Dim dt As New DataTable
         Dim dt1 As New DataTable
         dt = fetchcompanydetails()
-        dt1 = selecttype(fetch_company)
+        dt1 = op.selecttype(fetch_company)
         minimize_round = dt1.Rows(0)("minimize_roundoff")
 
         BillType = dt1.Rows(0)("billing_mode")
@@ -67,7 +67,7 @@ Partial Public Class Form8SalesEntry
             dt5 = load_set_retail()
             bill_notype = dt5.Rows(0)(0)
             Dim dt4 As New DataTable
-            dt4 = selecttype(fetch_company)
+            dt4 = op.selecttype(fetch_company)
 
             BillType = dt4.Rows(0)("billing_mode")
 
