@@ -1671,6 +1671,7 @@ Partial Public Class companyregistration
                           "[partyname] [varchar](500) NULL, " & _
                           "[partyaddress] [varchar](2350) NULL, " & _
                           "[phone] [varchar](500) NULL, " & _
+                          "[PID] [varchar](50) NULL, [MOBILE] [varchar](50) NULL, [REMARKS] [varchar](3450) NULL, [LEASEAMT] [money] NULL, [EXPDATE] [datetime] NULL, [NoOfYears] [int] NULL, [LEASE] [bit] NULL, " & _
                           "[status] [bit] NULL CONSTRAINT [DF_PARTYMASTER_status]  DEFAULT (0) " & _
                           ") ON [PRIMARY]", con1, tabletrans)
         icount = Com.ExecuteNonQuery
@@ -1717,6 +1718,20 @@ Partial Public Class companyregistration
         Com = New SqlCommand("alter  table [PURCHASEDETAILS] add [uom] [varchar](100) NULL", con1, tabletrans)
         icount = Com.ExecuteNonQuery
         Com = New SqlCommand("alter  table [PURCHASEMASTER] add [acno] [varchar](500) NULL", con1, tabletrans)
+        icount = Com.ExecuteNonQuery
+        Com = New SqlCommand("alter  table [WITHDRAW] add [taxper] [float] NULL", con1, tabletrans)
+        icount = Com.ExecuteNonQuery
+        Com = New SqlCommand("alter  table [WITHDRAW] add [taxable] [money] NULL", con1, tabletrans)
+        icount = Com.ExecuteNonQuery
+        Com = New SqlCommand("alter  table [WITHDRAW] add [cgst] [money] NULL", con1, tabletrans)
+        icount = Com.ExecuteNonQuery
+        Com = New SqlCommand("alter  table [WITHDRAW] add [sgst] [money] NULL", con1, tabletrans)
+        icount = Com.ExecuteNonQuery
+        Com = New SqlCommand("alter  table [WITHDRAW] add [emp] [varchar](500) NULL", con1, tabletrans)
+        icount = Com.ExecuteNonQuery
+        Com = New SqlCommand("alter  table [CUSTOMERRECORDS] add [mode] [int] NULL", con1, tabletrans)
+        icount = Com.ExecuteNonQuery
+        Com = New SqlCommand("alter  table [CUSTOMERRECORDS] add [route] [varchar](500) NULL", con1, tabletrans)
         icount = Com.ExecuteNonQuery
         Com = New SqlCommand("alter  table [SALESDETAILS] add [bonus] [float] NULL", con1, tabletrans)
         icount = Com.ExecuteNonQuery
