@@ -1,10 +1,6 @@
 Imports System.Data.SqlClient
 Imports Universal
 
-' The tests share the settings files next to the test host (the chosen company), so they run one
-' at a time.
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 ''' <summary>
 ''' The data rules that sales, purchases and receipts rest on, through the program's data classes
 ''' (operations, itemmasterclass, CommonFunctions), in a company made and picked by the program's
