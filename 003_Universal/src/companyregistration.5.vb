@@ -1470,7 +1470,9 @@ Partial Public Class companyregistration
                           "[sgstamt] [money] NULL CONSTRAINT [DF_SERVICE_HEADER_sgstamt]  DEFAULT (0), " & _
                           "[taxable] [money] NULL CONSTRAINT [DF_SERVICE_HEADER_taxable]  DEFAULT (0), " & _
                           "[state] [bit] NULL CONSTRAINT [DF_SERVICE_HEADER_state]  DEFAULT (0), " & _
-                          "[phone] [varchar](500) NULL " & _
+                          "[phone] [varchar](500) NULL, " & _
+                          "[pass_cheque] [bit] NULL CONSTRAINT [DF_SERVICE_HEADER_pass_cheque]  DEFAULT (0), " & _
+                          "[cancel_cheque] [bit] NULL CONSTRAINT [DF_SERVICE_HEADER_cancel_cheque]  DEFAULT (0) " & _
                           ") ON [PRIMARY]", con1, tabletrans)
         icount = Com.ExecuteNonQuery
         Return icount
@@ -1732,6 +1734,8 @@ Partial Public Class companyregistration
         Com = New SqlCommand("alter  table [CUSTOMERRECORDS] add [mode] [int] NULL", con1, tabletrans)
         icount = Com.ExecuteNonQuery
         Com = New SqlCommand("alter  table [CUSTOMERRECORDS] add [route] [varchar](500) NULL", con1, tabletrans)
+        icount = Com.ExecuteNonQuery
+        Com = New SqlCommand("alter  table [CUSTOMERRECORDS] add [oldbal] [money] NULL", con1, tabletrans)
         icount = Com.ExecuteNonQuery
         Com = New SqlCommand("alter  table [SALESDETAILS] add [bonus] [float] NULL", con1, tabletrans)
         icount = Com.ExecuteNonQuery

@@ -117,7 +117,7 @@ Public Class StaffServiceSettingsTests
         Assert.Equal("HARI", row("name"))
     End Sub
 
-    <Fact(Skip:="SERVICE_HEADER has no PASS_CHEQUE/CANCEL_CHEQUE columns in the company's DDL yet (companyregistration.5.vb); AlterTable's copy of SERVICE_HEADER reads them")>
+    <Fact>
     Public Sub ServiceChequeIsCancelled()
         pick(company)
         scalar("insert into SERVICE_HEADER(cmp_no,entry_date,name,bank,cheque,bank_amt,ch_date) values('C900','2024-09-02','KIRAN','SBI','777',590,'2024-09-09')")
@@ -155,7 +155,7 @@ Public Class StaffServiceSettingsTests
         Assert.Equal(0, card.DeleteCard("CARD77"))
     End Sub
 
-    <Fact(Skip:="CUSTOMERRECORDS has no OLDBAL/MODE columns in the company's DDL yet (companyregistration.vb); the sales entry's bonus points (Form8SalesEntry.getbonuspoint) read them")>
+    <Fact>
     Public Sub BonusBalanceCountsEarnedRedeemedAndPaid()
         pick(company)
         scalar("insert into CUSTOMERRECORDS(custname,status,mode,oldbal) values('NAVAS',0,0,50)")
