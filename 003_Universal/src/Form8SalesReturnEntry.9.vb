@@ -220,7 +220,7 @@ Partial Public Class Form8SalesReturnEntry
         End If
     End Sub
 
-    Private Sub BtnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonItem3.Click
+    Private Sub BtnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrint.Click
         Print("")
 
     End Sub
