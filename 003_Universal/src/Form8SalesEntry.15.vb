@@ -131,7 +131,7 @@ Partial Public Class Form8SalesEntry
                 ' Bands: up to 5 items use 8x6.5in, 6-10 use 8x7.5in, 11-15 use 8x8.5in, 16-20 use
                 ' 8x9.5in, and 21 or more use 8x11.1in.
                 If j <= 5 Then
-                    Dim oDefaultPrinter As New Printing.PrintDocument
+                    Dim oDefaultPrinter As New Drawing.Printing.PrintDocument
                     For k = 0 To oDefaultPrinter.PrinterSettings.PaperSizes.Count - 1
                         If oDefaultPrinter.PrinterSettings.PaperSizes(k).PaperName = "8x6.5in" Then
                             ' The private "kind" field holds the raw paper number of the default
@@ -155,7 +155,7 @@ Partial Public Class Form8SalesEntry
                     cr.Refresh()
                 ElseIf j > 5 And j <= 10 Then
 
-                    Dim oDefaultPrinter As New Printing.PrintDocument
+                    Dim oDefaultPrinter As New Drawing.Printing.PrintDocument
                     For k = 0 To oDefaultPrinter.PrinterSettings.PaperSizes.Count - 1
                         If oDefaultPrinter.PrinterSettings.PaperSizes(k).PaperName = "8x7.5in" Then
                             v = oDefaultPrinter.PrinterSettings.PaperSizes.Item(k).GetType().GetField("kind", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(oDefaultPrinter.PrinterSettings.PaperSizes(k))
@@ -173,7 +173,7 @@ Partial Public Class Form8SalesEntry
                     cr.PrintToPrinter(1, False, 1, 1)
                     cr.Refresh()
                 ElseIf j > 10 And j <= 15 Then
-                    Dim oDefaultPrinter As New Printing.PrintDocument
+                    Dim oDefaultPrinter As New Drawing.Printing.PrintDocument
                     For k = 0 To oDefaultPrinter.PrinterSettings.PaperSizes.Count - 1
                         If oDefaultPrinter.PrinterSettings.PaperSizes(k).PaperName = "8x8.5in" Then
                             y = oDefaultPrinter.PrinterSettings.PaperSizes.Item(k).GetType().GetField("kind", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(oDefaultPrinter.PrinterSettings.PaperSizes(k))
@@ -191,7 +191,7 @@ Partial Public Class Form8SalesEntry
                     cr.PrintToPrinter(1, False, 1, 1)
                     cr.Refresh()
                 ElseIf j > 15 And j <= 20 Then
-                    Dim oDefaultPrinter As New Printing.PrintDocument
+                    Dim oDefaultPrinter As New Drawing.Printing.PrintDocument
                     For k = 0 To oDefaultPrinter.PrinterSettings.PaperSizes.Count - 1
                         If oDefaultPrinter.PrinterSettings.PaperSizes(k).PaperName = "8x9.5in" Then
                             ab = oDefaultPrinter.PrinterSettings.PaperSizes.Item(k).GetType().GetField("kind", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(oDefaultPrinter.PrinterSettings.PaperSizes(k))
@@ -209,7 +209,7 @@ Partial Public Class Form8SalesEntry
                     cr.PrintToPrinter(1, False, 1, 1)
                     cr.Refresh()
                 ElseIf j > 20 And j <= 25 Then
-                    Dim oDefaultPrinter As New Printing.PrintDocument
+                    Dim oDefaultPrinter As New Drawing.Printing.PrintDocument
                     For k = 0 To oDefaultPrinter.PrinterSettings.PaperSizes.Count - 1
                         If oDefaultPrinter.PrinterSettings.PaperSizes(k).PaperName = "8x11.1in" Then
                             ae = oDefaultPrinter.PrinterSettings.PaperSizes.Item(k).GetType().GetField("kind", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(oDefaultPrinter.PrinterSettings.PaperSizes(k))
@@ -227,7 +227,7 @@ Partial Public Class Form8SalesEntry
                     cr.PrintToPrinter(1, False, 1, 1)
                     cr.Refresh()
                 ElseIf j > 25 Then
-                    Dim oDefaultPrinter As New Printing.PrintDocument
+                    Dim oDefaultPrinter As New Drawing.Printing.PrintDocument
                     For k = 0 To oDefaultPrinter.PrinterSettings.PaperSizes.Count - 1
                         If oDefaultPrinter.PrinterSettings.PaperSizes(k).PaperName = "8x11.1in" Then
                             ak = oDefaultPrinter.PrinterSettings.PaperSizes.Item(k).GetType().GetField("kind", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(oDefaultPrinter.PrinterSettings.PaperSizes(k))
@@ -274,7 +274,7 @@ Partial Public Class Form8SalesEntry
                 ' Formats other than "NO" and "COMHALF" always print on 8x11.1in paper. Only bills
                 ' over 25 items print more than one page.
                 If j <= 25 Then
-                    Dim oDefaultPrinter As New Printing.PrintDocument
+                    Dim oDefaultPrinter As New Drawing.Printing.PrintDocument
                     For k = 0 To oDefaultPrinter.PrinterSettings.PaperSizes.Count - 1
                         If oDefaultPrinter.PrinterSettings.PaperSizes(k).PaperName = "8x11.1in" Then
                             aq = oDefaultPrinter.PrinterSettings.PaperSizes.Item(k).GetType().GetField("kind", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(oDefaultPrinter.PrinterSettings.PaperSizes(k))
@@ -292,7 +292,7 @@ Partial Public Class Form8SalesEntry
                     cr.PrintToPrinter(1, False, 1, 1)
                     cr.Refresh()
                 ElseIf j > 25 Then
-                    Dim oDefaultPrinter As New Printing.PrintDocument
+                    Dim oDefaultPrinter As New Drawing.Printing.PrintDocument
                     For k = 0 To oDefaultPrinter.PrinterSettings.PaperSizes.Count - 1
                         If oDefaultPrinter.PrinterSettings.PaperSizes(k).PaperName = "8x11.1in" Then
                             aw = oDefaultPrinter.PrinterSettings.PaperSizes.Item(k).GetType().GetField("kind", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(oDefaultPrinter.PrinterSettings.PaperSizes(k))

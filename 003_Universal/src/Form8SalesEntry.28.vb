@@ -163,7 +163,7 @@ Partial Public Class Form8SalesEntry
             ZENROTORCustomPrintForm.ZENROTORCustomPrintForm.AddCustomPaperSizeToDefaultPrinter(prtpgsize, 85, CSng(totalheight * 2))
         Catch ex As Exception
         End Try
-        Dim pd As New Printing.PrintDocument
+        Dim pd As New Drawing.Printing.PrintDocument
         For i = 0 To pd.PrinterSettings.PaperSizes.Count - 1
             If pd.PrinterSettings.PaperSizes(i).PaperName = prtpgsize Then
 

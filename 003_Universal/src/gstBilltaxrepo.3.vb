@@ -140,7 +140,7 @@ Partial Public Class gstBilltaxrepo
         MsgBox(dgv.RowCount - 2)
         ' The loop stops one short of the last grid row, so the final row of dgv is never written
         ' to the sheet.
-        For r = 0 To dgv.RowCount - 2
+        For r As Integer = 0 To dgv.RowCount - 2
             For ctr = 0 To dgv.ColumnCount - 1
                 ' Row 1 holds the headers and data starts at row 2. Excel cells are 1-based and
                 ' the grid is 0-based, so grid cell (column 0, row 0) lands in Excel A2 and header
@@ -189,7 +189,7 @@ Partial Public Class gstBilltaxrepo
         xls = xlw.Sheets("sheet1")
         style = xls.Application.ActiveWorkbook.Styles.Add("NewStyle")
         lblStatus.Text = "Initializing Excel..."
-        For r = 0 To dgv.RowCount - 2
+        For r As Integer = 0 To dgv.RowCount - 2
             For ctr = 0 To dgv.ColumnCount - 1
                 For p = 1 To dgv.Columns.Count
                     xls.Cells(1, p) = dgv.Columns(p - 1).HeaderText

@@ -262,7 +262,7 @@ Partial Public Class salesaccounts1
                         Catch ex As Exception
 
                         End Try
-                        Dim pd As New Printing.PrintDocument()
+                        Dim pd As New Drawing.Printing.PrintDocument()
                         Dim a4S = 0
 
                         For a4S = 0 To pd.PrinterSettings.PaperSizes.Count - 1
