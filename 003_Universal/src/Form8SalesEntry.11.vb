@@ -77,7 +77,7 @@ Partial Public Class Form8SalesEntry
                     ' A duplicate copy is view-only.
                     dgviewitem.ReadOnly = True
                     ' Totals are recomputed after the grid is filled.
-                    total_change()
+                    total_changeRoundoff()
                 End If
             End If
         End If
@@ -106,7 +106,7 @@ Partial Public Class Form8SalesEntry
                     reloadduplicate()
                     txtoldbalance.Text = Format(fetcholdbalancesalesaccounts(txtTo.Text.Trim), "0.00")
                     dgviewitem.ReadOnly = True
-                    total_change()
+                    total_changeRoundoff()
                 End If
             End If
 

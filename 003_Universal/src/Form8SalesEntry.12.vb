@@ -41,7 +41,7 @@ Partial Public Class Form8SalesEntry
         Dim Num2Words As String
         Dim dt As New DataTable
         Dim dt1 As New DataTable
-        dt = fetchcompanydetails()
+        dt = com.fetchcompanydetails()
         dt1 = op.selecttype(fetch_company)
         minimize_round = dt1.Rows(0)("minimize_roundoff")
 
@@ -64,7 +64,7 @@ Partial Public Class Form8SalesEntry
 
             Dim bill_notype As String
             Dim dt5 As New DataTable
-            dt5 = load_set_retail()
+            dt5 = fc.load_set_retail()
             bill_notype = dt5.Rows(0)(0)
             Dim dt4 As New DataTable
             dt4 = op.selecttype(fetch_company)
@@ -72,7 +72,7 @@ Partial Public Class Form8SalesEntry
             BillType = dt4.Rows(0)("billing_mode")
 
             If cb1.Checked = True Then
-                Dim GST_Status As String = load_GST_Status()
+                Dim GST_Status As String = fc.load_GST_Status()
 
                 ' Both staging tables are emptied whole, not by bill number, so they hold one bill
                 ' at a time and any rows left by another print are lost. This command runs on
@@ -1331,7 +1331,7 @@ zz1:
                 Dim totdis As Double = 0
 
 
-                Dim oldbalance As Double = fetcholdbalance(txtTo.Text.Trim)
+                Dim oldbalance As Double = op.fetcholdbalance(txtTo.Text.Trim)
                 For i = 0 To dgviewitem.Rows.Count - 2
                     totdis = totdis + dgviewitem.Rows(i).Cells(7).Value
                 Next

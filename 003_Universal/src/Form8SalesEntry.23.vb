@@ -247,7 +247,7 @@ Partial Public Class Form8SalesEntry
             ' four. If all four fields sum to zero, the Double division does not throw; it yields
             ' a non-finite value.
             txtDisPer.Text = Format(Val(txtdis.Text) / (Val(txtSubTotal.Text) + Val(txtTotaltax.Text) + Val(txtfright.Text) + Val(txtTotExDuty.Text)) * 100, IIf(DecNo = 2, "0.00", "0.0000"))
-            total_change()
+            total_changeRoundoff()
         End If
     End Sub
 
@@ -280,7 +280,7 @@ Partial Public Class Form8SalesEntry
     Private Sub txtPAmt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPAmt.TextChanged
         'change amount
 
-        total_change()
+        total_changeRoundoff()
         calculatechange()
 
     End Sub
@@ -561,7 +561,7 @@ Partial Public Class Form8SalesEntry
 
     End Sub
 
-    Private Sub txtcno_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtcno_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtcno.KeyDown
 
         If e.KeyCode = Keys.Enter Then
             txtcamt.Focus()

@@ -363,7 +363,7 @@ Partial Public Class Form8SalesEntry
                 txtcno.Enabled = True
                 cbobank.Enabled = True
                 txtcamt.Enabled = True
-                loadbankname_dupe()
+                loadbankname()
                 cbobank.Focus()
                 dtpcdate.Enabled = True
                 txtfright.Text = 0
@@ -407,7 +407,7 @@ Partial Public Class Form8SalesEntry
                 dtpcdate.Enabled = False
                 txtfright.Text = 0
                 txtcamt.Enabled = True
-                loadbankname_dupe()
+                loadbankname()
                 cbobank.Focus()
                 txtCashreceived.Text = 0
                 txtChange.Text = 0

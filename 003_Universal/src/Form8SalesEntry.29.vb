@@ -385,13 +385,13 @@ Partial Public Class Form8SalesEntry
                     ' duty. Example: 1000 + 50 + 0 + 0 at 10% gives 105.00 with two decimals, or
                     ' 105.0000 otherwise.
                     txtdis.Text = Format(((Val(txtSubTotal.Text) + Val(txtTotaltax.Text) + Val(txtfright.Text) + Val(txtTotExDuty.Text)) * Val(txtDisPer.Text)) / 100, IIf(DecNo = 2, "0.00", "0.0000"))
-                    total_change()
+                    total_changeRoundoff()
                 End If
 
             Else
                 If txtdis.ReadOnly = True And btnSave.Enabled = True Then
                     txtdis.Text = Format(((Val(txtSubTotal.Text) + Val(txtTotaltax.Text) + Val(txtfright.Text) + Val(txtTotExDuty.Text)) * Val(txtDisPer.Text)) / 100, IIf(DecNo = 2, "0.00", "0.0000"))
-                    total_change()
+                    total_changeRoundoff()
                 End If
 
             End If

@@ -214,7 +214,7 @@ Partial Public Class Form8SalesEntry
 
 
             ' This runs only after the tax, subtotal and discount boxes hold their new sums.
-            total_change()
+            total_changeRoundoff()
 
         End If
 
@@ -285,7 +285,7 @@ Partial Public Class Form8SalesEntry
 
     Private Sub txtroundoff_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtroundoff.TextChanged
         ' Any change to the round-off recomputes the grand total.
-        total_change()
+        total_changeRoundoff()
     End Sub
 
 

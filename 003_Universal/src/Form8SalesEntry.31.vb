@@ -323,14 +323,6 @@ Partial Public Class Form8SalesEntry
         PriceDetails.WindowState = FormWindowState.Normal
     End Sub
 
-    Private Function IsAllowTaxOnFree() As Boolean
-        ' ExecuteScalar gives the first column of the first status-0 company row.
-        Dim cmd As New SqlCommand("select tax_on_free from companymaster where status=0", con.dupcon)
-        Dim val As Boolean = cmd.ExecuteScalar
-
-        Return val
-    End Function
-
     Private Sub LoadStaffs()
         Dim da As New SqlClient.SqlDataAdapter("SELECT name,emp_id FROM Staff_master", con.dupcon)
         Dim dt As New DataTable

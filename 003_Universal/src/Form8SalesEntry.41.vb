@@ -739,7 +739,7 @@ calcTax:
             ' Print8Form.
             If cpnew.Rows(0).Item(0) = "Direct" Then
 
-                report8print_withsize8GSTrf()
+                report8print_withsize8GST("sale", "", Today)
 
             Else
 

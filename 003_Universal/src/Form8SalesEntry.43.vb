@@ -7,24 +7,6 @@ Imports System.Drawing.Printing
 Partial Public Class Form8SalesEntry
     Inherits System.Windows.Forms.Form
 
-    'Function To Fetch Unit
-    Function fetch_uom(ByVal itemcode As String, ByVal fname As String) As String
-        Dim dt As New DataTable
-        ' fname names the column to read; callers pass punit, sunit or equatingunit. Only items
-        ' with status 0 are found.
-        Dim da As New SqlDataAdapter("select " & fname & " from itemmaster where itemcode=@itemcode and status=0 ", con.dupcon)
-        da.SelectCommand.Parameters.Add("@itemcode", SqlDbType.VarChar, 500).Value = itemcode
-        da.Fill(dt)
-        Dim uom As String
-        ' With no active item row or a null column, Nothing is returned.
-        If dt.Rows.Count > 0 Then
-            If IsDBNull(dt.Rows(0).Item(0)) = False Then
-                uom = dt.Rows(0).Item(0)
-            End If
-        End If
-        Return uom
-    End Function
-
     Private Sub chkuom_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkuom.CheckedChanged
         ' Checked means entry in purchase units through txtbox. txtQty is hidden but still
         ' receives the computed quantity.

@@ -935,7 +935,7 @@ rackcheck:
 
                     End If
                     txtPAmt.Text = 0
-                    total_change()
+                    total_changeRoundoff()
                     ' For petty sales with rb1 checked, the amount paid is set to the grand total.
                     If txtTo.Text = "Petty Sales" And rb1.Checked = True Then
                         txtPAmt.Text = Val(txtGrandTotal.Text.Trim)
@@ -958,7 +958,7 @@ rackcheck:
                         txtdis.Text = Val(txtdis.Text) + Val(dgviewitem.Rows(i).Cells("coldis").Value)
                         dgviewitem.Rows(i).Cells(1).Value = i + 1
                     Next
-                    total_change()
+                    total_changeRoundoff()
 
                     'Discount Percent text will get zero
                     txtItemdis.Text = 0
@@ -1424,7 +1424,7 @@ tt:
                         End If
                     End If
                     txtPAmt.Text = 0
-                    total_change()
+                    total_changeRoundoff()
                     If txtTo.Text = "Petty Sales" And rb1.Checked = True Then
                         txtPAmt.Text = Val(txtGrandTotal.Text.Trim)
                     Else
@@ -1491,7 +1491,7 @@ tt:
             txtdis.Text = Format(Math.Round(Val(txtdis.Text) + Val(dgviewitem.Rows(ij).Cells("coldis").Value), decno), IIf(decno = 2, "0.00", "0.0000"))
         Next
 
-        total_change()
+        total_changeRoundoff()
         If txtcode.Visible = False Then
             If ComboBoxEx1.Visible = False Then
                 cbocompany.Focus()

@@ -278,7 +278,7 @@ Partial Public Class Form8SalesEntry
 
                     Next
                     ' Runs only after all boxes are rebuilt, so it works from the final sums.
-                    total_change()
+                    total_changeRoundoff()
                 End If
             End If
         Catch ex As Exception

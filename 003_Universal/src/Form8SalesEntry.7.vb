@@ -256,7 +256,7 @@ Partial Public Class Form8SalesEntry
             rb2.Enabled = True
             rb3.Enabled = True
             rb4.Enabled = True
-            total_change()
+            total_changeRoundoff()
         End If
         Try
             ' All calls given con1 and trans take part in this transaction. The exception handler
@@ -266,17 +266,17 @@ Partial Public Class Form8SalesEntry
             ' rb3 and rb6 check the bank account state first, and change it when checkbankstate
             ' returns 0.
             If rb3.Checked = True Or rb6.Checked = True Then
-                Dim status As Integer = checkbankstate(cbobank.Text.Trim().ToUpper(), cbobranch.Text.Trim().ToUpper(), cboaccno.Text.Trim().ToUpper())
+                Dim status As Integer = pe.checkbankstate(cbobank.Text.Trim().ToUpper(), cbobranch.Text.Trim().ToUpper(), cboaccno.Text.Trim().ToUpper(), con1, trans)
                 If status = 0 Then
-                    changebankstate(cbobank.Text.Trim().ToUpper(), cbobranch.Text.Trim().ToUpper(), cboaccno.Text.Trim().ToUpper())
+                    pe.changebankstate(cbobank.Text.Trim().ToUpper(), cbobranch.Text.Trim().ToUpper(), cboaccno.Text.Trim().ToUpper())
                 End If
             End If
             ' rb1 and rb4 check the company cash state first, and change it when checkcashstate
             ' returns 0.
             If rb1.Checked = True Or rb4.Checked = True Then
-                Dim status As Integer = checkcashstate(fetch_company)
+                Dim status As Integer = pe.checkcashstate(fetch_company)
                 If status = 0 Then
-                    changecashstate(fetch_company)
+                    pe.changecashstate(fetch_company)
                 End If
             End If
 

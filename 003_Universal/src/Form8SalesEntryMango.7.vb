@@ -423,18 +423,18 @@ Partial Public Class Form8SalesEntryMango
                 trans = con1.BeginTransaction
                 If rb3.Checked = True Or rb6.Checked = True Then
                     Dim chk As Integer
-                    chk = checkbankstate(cbobank.Text.Trim.ToUpper, cbobranch.Text.Trim.ToUpper, cboaccno.Text.Trim.ToUpper)
+                    chk = pe.checkbankstate(cbobank.Text.Trim.ToUpper, cbobranch.Text.Trim.ToUpper, cboaccno.Text.Trim.ToUpper, con1, trans)
                     If chk = 0 Then
-                        changebankstate(cbobank.Text.Trim.ToUpper, cbobranch.Text.Trim.ToUpper, cboaccno.Text.Trim.ToUpper)
+                        pe.changebankstate(cbobank.Text.Trim.ToUpper, cbobranch.Text.Trim.ToUpper, cboaccno.Text.Trim.ToUpper)
                     End If
                 End If
 
 
                 If rb1.Checked = True Or rb4.Checked = True Then
                     Dim chk As Integer
-                    chk = checkcashstate(fetch_company)
+                    chk = pe.checkcashstate(fetch_company)
                     If chk = 0 Then
-                        changecashstate(fetch_company)
+                        pe.changecashstate(fetch_company)
                     End If
                 End If
 

@@ -17,7 +17,7 @@ Partial Public Class Form8SalesEntryMango
         Dim TotalCessAmt As Double = 0
         Dim dt As New DataTable
         Dim dt1 As New DataTable
-        dt = fetchcompanydetails()
+        dt = com.fetchcompanydetails()
         dt1 = op.selecttype(fetch_company)
 
         Dim roundoff As String = dt1.Rows(0).Item("minimize_roundoff")

@@ -150,7 +150,7 @@ Partial Public Class Form8SalesReturnEntry
                     Next
                     ' This runs only after all four sums are final, and only when a row was
                     ' actually removed.
-                    total_change()
+                    total_changeRoundoff()
                 End If
             End If
         Catch ex As Exception

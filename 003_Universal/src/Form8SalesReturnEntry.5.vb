@@ -274,7 +274,7 @@ SaveEntry:
                         rb2.Enabled = True
                         rb3.Enabled = True
                         rb4.Enabled = True
-                        total_change()
+                        total_changeRoundoff()
                     End If
 
                     Try
@@ -289,9 +289,9 @@ SaveEntry:
                         ' For bank-cash modes the bank account's state is checked and changed
                         ' before any write.
                         If rb3.Checked = True Or rb6.Checked = True Then
-                            Dim bankstate As Integer = checkbankstate(cbobank.Text.Trim.ToUpper(), cbobranch.Text.Trim.ToUpper(), cboaccno.Text.Trim.ToUpper)
+                            Dim bankstate As Integer = pe.checkbankstate(cbobank.Text.Trim.ToUpper(), cbobranch.Text.Trim.ToUpper(), cboaccno.Text.Trim.ToUpper, con1, trans)
                             If (bankstate = 0) Then
-                                changebankstate(cbobank.Text.Trim.ToUpper(), cbobranch.Text.Trim.ToUpper(), cboaccno.Text.Trim.ToUpper)
+                                pe.changebankstate(cbobank.Text.Trim.ToUpper(), cbobranch.Text.Trim.ToUpper(), cboaccno.Text.Trim.ToUpper)
 
                             End If
 
@@ -301,9 +301,9 @@ SaveEntry:
                         ' Likewise, for cash modes the company's cash state is checked and changed
                         ' before any write.
                         If rb1.Checked = True Or rb4.Checked = True Then
-                            Dim cashstate As Integer = checkcashstate(fetch_company())
+                            Dim cashstate As Integer = pe.checkcashstate(fetch_company())
                             If (cashstate = 0) Then
-                                changecashstate(fetch_company())
+                                pe.changecashstate(fetch_company())
 
                             End If
                         End If

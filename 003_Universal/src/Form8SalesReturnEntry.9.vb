@@ -104,7 +104,7 @@ Partial Public Class Form8SalesReturnEntry
                 txtSubTotal.Text = Format(Math.Round(Val(txtSubTotal.Text) + Val(dgviewitem.Rows(it).Cells("colTaxable").Value), DecNo), IIf(DecNo = 2, "0.00", "0.0000"))
                 txtdis.Text = Format(Math.Round(Val(txtdis.Text) + Val(dgviewitem.Rows(it).Cells("coldis").Value), DecNo), IIf(DecNo = 2, "0.00", "0.0000"))
             Next
-            total_change()
+            total_changeRoundoff()
         End If
 
         ' New rows cannot be added through the grid after an edit.
@@ -169,7 +169,7 @@ Partial Public Class Form8SalesReturnEntry
     ''' Round-off edits call total_change, not total_changeRoundoff.
     ''' </summary>
     Private Sub txtroundoff_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtroundoff.TextChanged
-        total_change()
+        total_changeRoundoff()
     End Sub
 
     ''' <summary>

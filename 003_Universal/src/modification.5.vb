@@ -230,16 +230,16 @@ Partial Public Class modification
                 Dim a As Integer = op.update_otherexp("S" & txtInvoiceNo.Text.Trim.ToUpper, con1, trans)
                 Dim b As Integer = op.update_otherexp("K" & txtInvoiceNo.Text.Trim.ToUpper, con1, trans)
                 If rb3.Checked = True Or rb6.Checked = True Then
-                    Dim v2 As Integer = checkbankstate(cbobank.Text.Trim.ToUpper, cbobranch.Text.Trim.ToUpper, cboaccno.Text.Trim.ToUpper)
+                    Dim v2 As Integer = pe.checkbankstate(cbobank.Text.Trim.ToUpper, cbobranch.Text.Trim.ToUpper, cboaccno.Text.Trim.ToUpper, con1, trans)
                     If v2 = 0 Then
-                        changebankstate(cbobank.Text.Trim.ToUpper, cbobranch.Text.Trim.ToUpper, cboaccno.Text.Trim.ToUpper)
+                        pe.changebankstate(cbobank.Text.Trim.ToUpper, cbobranch.Text.Trim.ToUpper, cboaccno.Text.Trim.ToUpper)
                     End If
                 End If
 
                 If rb1.Checked = True Or rb4.Checked = True Then
-                    Dim v As Integer = checkcashstate(fetch_company)
+                    Dim v As Integer = pe.checkcashstate(fetch_company)
                     If v = 0 Then
-                        changecashstate(fetch_company)
+                        pe.changecashstate(fetch_company)
                     End If
                 End If
                 ' Cheque modes (rb2, rb5) take this branch, which checks the cheque and has no
