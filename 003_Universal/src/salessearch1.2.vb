@@ -60,12 +60,12 @@ Partial Public Class salessearch1
         Dim qry As String = "SELECT m.invoiceNo, m.custname, s.name, m.address, m.oldbalance, m.GrantTotal, m.discount, m.paidamt, m.balamt, m.camt, m.fright, c.phone, m.BillDate " & _
             "FROM SALESMASTER m LEFT JOIN Staff_master s ON s.emp_id=m.emp_id LEFT JOIN CUSTOMERRECORDS c ON c.slno=(SELECT MAX(slno) FROM CUSTOMERRECORDS WHERE custname=m.custname) " & _
             "WHERE m.status=0 AND m.BillDate>=@from AND m.BillDate<@to"
-        If cboDistributer.SelectedIndex > 0 Then qry &= " AND m.custname=@cust"
-        If cmbEngg.SelectedIndex > 0 Then qry &= " AND s.name=@staff"
+        If cboDistributer.Text.Trim <> "" And cboDistributer.Text.Trim <> "All" Then qry &= " AND m.custname=@cust"
+        If cmbEngg.Text.Trim <> "" And cmbEngg.Text.Trim <> "All" Then qry &= " AND s.name=@staff"
         Dim da As New SqlDataAdapter(qry & " ORDER BY m.BillDate, m.Slno", con.dupcon)
         da.SelectCommand.Parameters.Add("@from", SqlDbType.DateTime).Value = dtpFrom.Value.Date
         da.SelectCommand.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTo.Value.Date.AddDays(1)
-        da.SelectCommand.Parameters.Add("@cust", SqlDbType.VarChar, 500).Value = cboDistributer.Text.Trim
+        da.SelectCommand.Parameters.Add("@cust", SqlDbType.VarChar, 500).Value = cboDistributer.Text.Trim.ToUpper
         da.SelectCommand.Parameters.Add("@staff", SqlDbType.VarChar, 500).Value = cmbEngg.Text.Trim
         Dim dt As New DataTable
         da.Fill(dt)
