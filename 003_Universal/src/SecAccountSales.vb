@@ -24,15 +24,6 @@ Public Class SecAccountSales
     ''' the file is missing.
     ''' </summary>
     Public servername As String = getSErvername()
-    ''' <summary>
-    ''' Used when a server name is set: each company name is a catalog on that server.
-    ''' </summary>
-    Dim serverpart As String = "Data Source='" & servername & "';" & "User ID=sa;" & "Connect Timeout=30;Network Library=dbnmpntw;" & "Max Pool Size=9999"
-    ''' <summary>
-    ''' Used when the server name is empty: each company's .mdf file is attached to a local SQL
-    ''' Express user instance.
-    ''' </summary>
-    Dim cpart As String = "Data Source=.\SQLEXPRESS;Integrated Security=True;Connect Timeout=30;Max Pool Size=9999;User Instance=True"
 
     ''' <summary>
     ''' Deletes the file named in txtDuplicate when the form is disposed. That box is hidden and
@@ -181,15 +172,15 @@ Public Class SecAccountSales
                 ' Only con2 carries the transfer transaction. con2Dup runs fetchinno, SalesExist
                 ' and SalesExistBillWise outside it, and con1Dup reads source rows while the
                 ' transaction is open.
-                con1 = New SqlConnection(cpart & ";AttachDbFilename= " & dbnamedest & ".mdf")
-                con1Dup = New SqlConnection(cpart & ";AttachDbFilename= " & dbnamedest & ".mdf")
-                con2 = New SqlConnection(cpart & ";AttachDbFilename= " & dbnamesource & ".mdf")
-                con2Dup = New SqlConnection(cpart & ";AttachDbFilename= " & dbnamesource & ".mdf")
+                con1 = New SqlConnection(connection.serverstr(cboFromdb.Text))
+                con1Dup = New SqlConnection(connection.serverstr(cboFromdb.Text))
+                con2 = New SqlConnection(connection.serverstr(cboTodb.Text))
+                con2Dup = New SqlConnection(connection.serverstr(cboTodb.Text))
             Else
-                con1 = New SqlConnection(serverpart & ";Initial Catalog=" & cboFromdb.Text & " ")
-                con1Dup = New SqlConnection(serverpart & ";Initial Catalog=" & cboFromdb.Text & " ")
-                con2 = New SqlConnection(serverpart & ";Initial Catalog=" & cboTodb.Text & " ")
-                con2Dup = New SqlConnection(serverpart & ";Initial Catalog=" & cboTodb.Text & " ")
+                con1 = New SqlConnection(connection.serverstr(cboFromdb.Text))
+                con1Dup = New SqlConnection(connection.serverstr(cboFromdb.Text))
+                con2 = New SqlConnection(connection.serverstr(cboTodb.Text))
+                con2Dup = New SqlConnection(connection.serverstr(cboTodb.Text))
             End If
 
             ' Both grids are emptied before reloading, so items from an earlier bill cannot be

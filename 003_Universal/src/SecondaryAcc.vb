@@ -12,8 +12,8 @@ Public Class SecondaryAcc
         If dt.Rows.Count = 2 Then
             ' The file path is dbpath, a backslash, then company plus ".mdf"; for example
             ' "D:\Books" and "Shop" give "D:\Books\Shop.mdf".
-            con1 = New SqlConnection("Data Source=.\SQLEXPRESS;Integrated Security=True;Connect Timeout=30;Max Pool Size=9999;User Instance=True;AttachDbFilename=" & dt.Rows(0)(0) & "\" & dt.Rows(0)(1) & ".mdf")
-            con2 = New SqlConnection("Data Source=.\SQLEXPRESS;Integrated Security=True;Connect Timeout=30;Max Pool Size=9999;User Instance=True;AttachDbFilename=" & dt.Rows(1)(0) & "\" & dt.Rows(1)(1) & ".mdf")
+            con1 = New SqlConnection(connection.serverstr(dt.Rows(0)(1)))
+            con2 = New SqlConnection(connection.serverstr(dt.Rows(1)(1)))
         Else
             MsgBox("Sorry, Secondary Account does not exist", MsgBoxStyle.Information)
             Me.Close()

@@ -176,7 +176,7 @@ Partial Public Class salessearch1
     Private Sub PrintList(ByVal sender As Object, ByVal e As PrintPageEventArgs)
         Dim f As New Font("Arial", 9)
         Dim y As Single = e.MarginBounds.Top
-        Dim x() As Single = {0, 90, 260, 340, 420, 500, 580}
+        Dim x() As Single = {0, 70, 200, 280, 360, 440, 520}
         Dim cols() As String = {"colPurchaseNo", "colcustomer", "colPdate", "colPrice", "colPaidAmt", "colBalAmt", "Column1"}
         If printrow = 0 Then
             e.Graphics.DrawString("SALES SEARCH  " & dtpFrom.Value.ToShortDateString & " - " & dtpTo.Value.ToShortDateString, New Font("Arial", 11, FontStyle.Bold), Brushes.Black, e.MarginBounds.Left, y)
@@ -192,7 +192,8 @@ Partial Public Class salessearch1
                 Return
             End If
             For c As Integer = 0 To cols.Length - 1
-                e.Graphics.DrawString(dgv.Rows(printrow).Cells(cols(c)).Value & "", f, Brushes.Black, e.MarginBounds.Left + x(c), y)
+                Dim v As Object = dgv.Rows(printrow).Cells(cols(c)).Value
+                e.Graphics.DrawString(IIf(c > 2, Format(Val(v & ""), "0.00"), v & ""), f, Brushes.Black, e.MarginBounds.Left + x(c), y)
             Next
             y += 18
             printrow += 1
