@@ -33,7 +33,7 @@ Public Class PrintPriview
 
         ElseIf lblprint.Text = "2" Then
             Dim dt As New DataTable
-            dt = TrialBalance.trialBalanceprint
+            dt = Fx_TrialBalance.trialBalanceprint
             Dim rpt As New CrystalDecisions.CrystalReports.Engine.ReportDocument
             rpt = New trialbalanceprint
             rpt.Database.Tables(0).SetDataSource(dt)
