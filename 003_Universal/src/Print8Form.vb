@@ -64,7 +64,7 @@ Public Class Print8Form
         dt1 = New DataTable
         da.Fill(dt1)
 
-        Dim width As Integer = fetchwidth8()
+        Dim width As Integer = fetchprintwidth("Print_size8")
         Dim textile As Boolean = dts.Rows(0)(9) = "TEXTILE" Or dts.Rows(0)(9) = "TEXTILE_BARCODE"
         If width = 3 Then
             rptdoc = New Tprint8
@@ -246,13 +246,13 @@ Public Class Print8Form
     End Function
 
     ''' <summary>
-    ''' The Form 8 paper width of the company (Print_size8); 0 when it is not set.
+    ''' A paper width setting of the company: Print_size8, Print_size8b or Print_size8d for the
+    ''' Form 8, 8B and 8D prints; 0 when it is not set.
     ''' </summary>
-    Public Function fetchwidth8() As Double
-        Dim cmd As New SqlCommand("select Print_size8 from companymaster where status=0", con.dupcon)
-        If con.dupcon.State = ConnectionState.Closed Then
-            con.dupcon.Open()
-        End If
+    Public Shared Function fetchprintwidth(ByVal sizecolumn As String) As Double
+        Dim con As New connection
+        Dim cmd As New SqlCommand("select " & sizecolumn & " from companymaster where status=0", con.dupcon)
+        con.dupcon.Open()
         Dim size As Object = cmd.ExecuteScalar
         con.dupcon.Close()
         If size Is Nothing OrElse IsDBNull(size) Then

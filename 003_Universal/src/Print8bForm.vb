@@ -34,7 +34,7 @@ Public Class Print8bForm
         da = New SqlDataAdapter("select * from terms", con.dupcon)
         dt1 = New DataTable
         da.Fill(dt1)
-        Dim a As Integer = fetchwidth8b()
+        Dim a As Integer = Print8Form.fetchprintwidth("Print_size8b")
         Dim textile As Integer
         ' Column 9 holds the business type, 11 the Form 8B spacing option and 38 the tax-inclusive
         ' option, as the direct prints read them.
@@ -93,20 +93,4 @@ Public Class Print8bForm
         Me.CrystalReportViewer1.RefreshReport()
 
     End Sub
-    ''' <summary>
-    ''' The Form 8B paper width of the company (Print_size8b); 0 when it is not set.
-    ''' </summary>
-    Public Function fetchwidth8b() As Double
-        Dim cmd As New SqlCommand("select Print_size8b from companymaster where status=0", con.dupcon)
-        If con.dupcon.State = ConnectionState.Closed Then
-            con.dupcon.Open()
-        End If
-        Dim size As Object = cmd.ExecuteScalar
-        con.dupcon.Close()
-        If size Is Nothing OrElse IsDBNull(size) Then
-            MsgBox("Please set the paper width to print", MsgBoxStyle.Information)
-            Return 0
-        End If
-        Return size
-    End Function
 End Class

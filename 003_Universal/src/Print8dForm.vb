@@ -29,7 +29,7 @@ Public Class Print8dForm
         da = New SqlDataAdapter("select * from All_Bill_Master where Bill_No in (select max(Bill_No) from All_Bill_Master)", con.dupcon)
         dt = New DataTable
         da.Fill(dt)
-        Dim a As Integer = fetchwidth8d()
+        Dim a As Integer = Print8Form.fetchprintwidth("Print_size8d")
         Dim textile As Integer
         ' Column 9 holds the business type and 12 the Form 8D spacing option.
         If dts.Rows(0)(9) = "TEXTILE" Or dts.Rows(0)(9) = "TEXTILE_BARCODE" Then
@@ -70,20 +70,4 @@ Public Class Print8dForm
         Me.CrystalReportViewer1.RefreshReport()
 
     End Sub
-    ''' <summary>
-    ''' The Form 8D paper width of the company (Print_size8d); 0 when it is not set.
-    ''' </summary>
-    Public Function fetchwidth8d() As Double
-        Dim cmd As New SqlCommand("select Print_size8d from companymaster where status=0", con.dupcon)
-        If con.dupcon.State = ConnectionState.Closed Then
-            con.dupcon.Open()
-        End If
-        Dim size As Object = cmd.ExecuteScalar
-        con.dupcon.Close()
-        If size Is Nothing OrElse IsDBNull(size) Then
-            MsgBox("Please set the paper width to print", MsgBoxStyle.Information)
-            Return 0
-        End If
-        Return size
-    End Function
 End Class
