@@ -47,51 +47,59 @@ Public Class dprint
         ' A receipt roll 2.5 inches wide: 240 hundredths of an inch for heading and total, 15 for
         ' each line.
         PrintDocument1.DefaultPageSettings.PaperSize = New PaperSize("Receipt", 250, 240 + dt.Rows.Count * 15)
-        PrintDocument1.DefaultPageSettings.Margins = New Margins(5, 5, 5, 5)
+        PrintDocument1.DefaultPageSettings.Margins = New Margins(8, 8, 5, 5)
     End Sub
 
     Private Sub PrintDocument1_PrintPage(sender As Object, e As PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        Dim g As Graphics = e.Graphics
         Dim font8 As New Font("Calibri", 8, FontStyle.Regular)
         Dim font10B As New Font("Calibri", 10, FontStyle.Bold)
-        Dim right As Integer = e.PageBounds.Width - 5
-        Dim middle As Integer = e.PageBounds.Width / 2
-        Dim far As New StringFormat With {.Alignment = StringAlignment.Far}
-        Dim centre As New StringFormat With {.Alignment = StringAlignment.Center}
-        Dim y As Integer = 10
+        Dim left As Integer = e.MarginBounds.Left
+        Dim right As Integer = e.MarginBounds.Right
+        Dim middle As Integer = (left + right) / 2
+        Dim y As Integer = e.MarginBounds.Top + 5
         If dtcom.Rows.Count > 0 Then
-            e.Graphics.DrawString(dtcom.Rows(0)(0).ToString, font10B, Brushes.Black, middle, y, centre)
+            drawat(g, dtcom.Rows(0)(0).ToString, font10B, middle, y, 0.5)
             y += 18
-            e.Graphics.DrawString(dtcom.Rows(0)(1).ToString.Replace(vbCrLf, ", "), font8, Brushes.Black, middle, y, centre)
+            drawat(g, dtcom.Rows(0)(1).ToString.Replace(vbCrLf, ", "), font8, middle, y, 0.5)
             y += 14
-            e.Graphics.DrawString("Ph: " & dtcom.Rows(0)(2).ToString, font8, Brushes.Black, middle, y, centre)
+            drawat(g, "Ph: " & dtcom.Rows(0)(2).ToString, font8, middle, y, 0.5)
             y += 18
         End If
         If dt.Rows.Count > 0 Then
-            e.Graphics.DrawString("Bill No: " & dt.Rows(0)("billno").ToString, font8, Brushes.Black, 5, y)
+            g.DrawString("Bill No: " & dt.Rows(0)("billno").ToString, font8, Brushes.Black, left, y)
             If Not IsDBNull(dt.Rows(0)("billdate")) Then
-                e.Graphics.DrawString(CDate(dt.Rows(0)("billdate")).ToShortDateString, font8, Brushes.Black, right, y, far)
+                drawat(g, CDate(dt.Rows(0)("billdate")).ToShortDateString, font8, right, y, 1)
             End If
             y += 14
         End If
-        e.Graphics.DrawString("Qty  Item", font8, Brushes.Black, 5, y)
-        e.Graphics.DrawString("Rate", font8, Brushes.Black, right - 60, y, far)
-        e.Graphics.DrawString("Total", font8, Brushes.Black, right, y, far)
+        g.DrawString("Qty  Item", font8, Brushes.Black, left, y)
+        drawat(g, "Rate", font8, right - 60, y, 1)
+        drawat(g, "Total", font8, right, y, 1)
         y += 12
-        e.Graphics.DrawLine(Pens.Black, 5, y, right, y)
+        g.DrawLine(Pens.Black, left, y, right, y)
         y += 3
         Dim total As Double = 0
         For Each r As DataRow In dt.Rows
-            e.Graphics.DrawString(r("qty").ToString & "  " & r("item").ToString, font8, Brushes.Black, 5, y)
-            e.Graphics.DrawString(Format(Val(r("rate").ToString), "0.00"), font8, Brushes.Black, right - 60, y, far)
-            e.Graphics.DrawString(Format(Val(r("total").ToString), "0.00"), font8, Brushes.Black, right, y, far)
+            g.DrawString(r("qty").ToString & "  " & r("item").ToString, font8, Brushes.Black, left, y)
+            drawat(g, Format(Val(r("rate").ToString), "0.00"), font8, right - 60, y, 1)
+            drawat(g, Format(Val(r("total").ToString), "0.00"), font8, right, y, 1)
             total = total + Val(r("total").ToString)
             y += 15
         Next
-        e.Graphics.DrawLine(Pens.Black, 5, y, right, y)
+        g.DrawLine(Pens.Black, left, y, right, y)
         y += 5
-        e.Graphics.DrawString("Total: " & Format(total, "0.00"), font10B, Brushes.Black, right, y, far)
+        drawat(g, "Total: " & Format(total, "0.00"), font10B, right, y, 1)
         y += 30
-        e.Graphics.DrawString("~ Thank you ~", font8, Brushes.Black, middle, y, centre)
+        drawat(g, "~ Thank you ~", font8, middle, y, 0.5)
         e.HasMorePages = False
+    End Sub
+
+    ''' <summary>
+    ''' Draws the text with the given share of its width (0.5 centred, 1 right-aligned) before x,
+    ''' measured here, as not every printer lays out aligned text itself.
+    ''' </summary>
+    Private Sub drawat(ByVal g As Graphics, ByVal text As String, ByVal font As Font, ByVal x As Single, ByVal y As Single, ByVal share As Single)
+        g.DrawString(text, font, Brushes.Black, x - g.MeasureString(text, font).Width * share, y)
     End Sub
 End Class
