@@ -235,7 +235,7 @@ Partial Public Class PurchaseEntry
         Catch ex As Exception
         End Try
     End Function
-    Private Sub btn8ePrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn8ePrint.Click
+    Private Sub btn8ePrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn8ePrint.Click, btn8EPrint1.Click
         Dim dtcomp As New DataTable
         Dim dttype As New DataTable
         dtcomp = com.fetchcompanydetails
@@ -246,74 +246,7 @@ Partial Public Class PurchaseEntry
             txtInvoiceNo.Focus()
             Exit Sub
         Else
-            Dim strquery As String
-            ' All_Bill_Master holds only the bill being printed. Emptying it first keeps rows of
-            ' an earlier bill out of the report query.
-            strquery = "truncate table All_Bill_Master"
-            Dim cmda As New SqlCommand(strquery, con.dupcon)
-            cmda.ExecuteNonQuery()
-            ' Stops at Count - 2 so the blank entry row is not inserted.
-            For i As Integer = 0 To dgv.Rows.Count - 2
-                Dim cmd As New SqlCommand("INSERT INTO All_Bill_Master(company1,address1,phone1,mobile,email,tin,cst,Bill_No, Sl_No, " + _
-                "Cus_name, Cus_Tin, Cus_Cst, Bill_Date,company, Item_Name, Tax, Qty, Unit_Price," + _
-                "total, Vat_Amount, Cess_Amount,SubTotal, Grant_Total,Discount,taxable,tax_amt,total1,address,dis,caption,subcategory) VALUES " + _
-                "(@company1,@address1,@phone1,@mobile,@email,@tin,@cst,@Bill_No, @Sl_No, @Cus_name, @Cus_Tin, @Cus_Cst, @Bill_Date,@company, @Item_Name, @Tax, @Qty, @Unit_Price," + _
-                "@total, @Vat_Amount, @Cess_Amount,@SubTotal, @Grant_Total,@Discount,@taxable,@tax_amt,@total1,@address,@dis,@caption,@subcategory)", con.dupcon)
-                ' Every "P" is stripped from the purchase number, so "P125" is stored as "125".
-                cmd.Parameters.Add("@bill_no", SqlDbType.VarChar, 100).Value = lblPNo.Text.Trim.Replace("P", "")
-                ' Columns 0 to 7 of the company details feed company1, address1, phone1, mobile,
-                ' email, tin, cst and caption, in that order. Changing that column order shifts
-                ' every one of these values.
-                cmd.Parameters.Add("@company1", SqlDbType.VarChar, 500).Value = dtcomp.Rows(0)(0)
-                cmd.Parameters.Add("@caption", SqlDbType.VarChar, 500).Value = dtcomp.Rows(0)(7)
-
-                cmd.Parameters.Add("@address1", SqlDbType.VarChar, 2000).Value = dtcomp.Rows(0)(1)
-                cmd.Parameters.Add("@phone1", SqlDbType.VarChar, 100).Value = dtcomp.Rows(0)(2)
-                cmd.Parameters.Add("@mobile", SqlDbType.VarChar, 100).Value = dtcomp.Rows(0)(3)
-                cmd.Parameters.Add("@email", SqlDbType.VarChar, 500).Value = dtcomp.Rows(0)(4)
-                cmd.Parameters.Add("@tin", SqlDbType.VarChar, 100).Value = dtcomp.Rows(0)(5)
-                cmd.Parameters.Add("@cst", SqlDbType.VarChar, 100).Value = dtcomp.Rows(0)(6)
-
-                cmd.Parameters.Add("@sl_no", SqlDbType.BigInt, 100).Value = dgv.Rows(i).Cells(1).Value
-                cmd.Parameters.Add("@cus_name", SqlDbType.VarChar, 500).Value = txtDistributer.Text.Trim
-                cmd.Parameters.Add("@cus_tin", SqlDbType.VarChar, 100).Value = txttin.Text.Trim
-                cmd.Parameters.Add("@cus_cst", SqlDbType.VarChar, 100).Value = 0
-                ' Only the date part is sent, so the time of day is dropped.
-                cmd.Parameters.Add("@bill_date", SqlDbType.DateTime, 100).Value = dtppDate.Value.ToShortDateString
-                cmd.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = dgv.Rows(i).Cells("colcompany").Value
-
-                cmd.Parameters.Add("@item_name", SqlDbType.VarChar, 1300).Value = dgv.Rows(i).Cells("colitem").Value
-
-
-                ' Item name with the subcategory in brackets: "Rice" and "Basmati" give
-                ' "Rice(Basmati)".
-                cmd.Parameters.Add("@subcategory", SqlDbType.VarChar, 100).Value = dgv.Rows(i).Cells("colitem").Value & "(" & dgv.Rows(i).Cells("colSubcategory").Value & ")"
-
-                cmd.Parameters.Add("@tax", SqlDbType.Float, 100).Value = dgv.Rows(i).Cells("coltax").Value
-                cmd.Parameters.Add("@qty", SqlDbType.Float, 100).Value = dgv.Rows(i).Cells("colQuantity").Value
-                cmd.Parameters.Add("@total", SqlDbType.Money, 100).Value = dgv.Rows(i).Cells("coltotal").Value
-
-                cmd.Parameters.Add("@total1", SqlDbType.Money, 100).Value = dgv.Rows(i).Cells("coltotal").Value
-
-
-                ' The bill-level totals are repeated on every item row.
-                cmd.Parameters.Add("@vat_amount", SqlDbType.Money, 100).Value = txttax.Text.Trim
-                cmd.Parameters.Add("@cess_amount", SqlDbType.Money, 100).Value = txtcess.Text.Trim
-                cmd.Parameters.Add("@subtotal", SqlDbType.Money, 100).Value = txtnetvalue.Text.Trim
-                cmd.Parameters.Add("@granttotal", SqlDbType.Money, 100).Value = txtTAmt.Text.Trim
-                cmd.Parameters.Add("@discount", SqlDbType.Money, 100).Value = txtdis.Text.Trim
-                cmd.Parameters.Add("@unit_price", SqlDbType.Money, 100).Value = dgv.Rows(i).Cells("colup").Value
-                cmd.Parameters.Add("@grant_total", SqlDbType.Money, 100).Value = Val(txtTAmt.Text.Trim)
-                cmd.Parameters.Add("@tax_amt", SqlDbType.Money, 100).Value = dgv.Rows(i).Cells("coltaxamt").Value
-                ' Net value less tax: a net value of 1050 and tax of 50 give 1000 taxable.
-                cmd.Parameters.Add("@taxable", SqlDbType.Money, 100).Value = Val(txtnetvalue.Text.Trim) - Val(txttax.Text.Trim)
-                cmd.Parameters.Add("@address", SqlDbType.VarChar, 2000).Value = txtPlace.Text.Trim
-                cmd.Parameters.Add("@dis", SqlDbType.Money, 8).Value = 0
-                If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
-                cmd.ExecuteNonQuery()
-                ' The connection is closed after each insert and reopened on the next pass.
-                con.dupcon.Close()
-            Next
+            fillallbillmaster()
             dtcomp = com.fetchcompanydetails
             dttype = op.selecttype(com.fetch_company)
             Dim papwid As Double
@@ -337,6 +270,81 @@ Partial Public Class PurchaseEntry
                 End If
             End If
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Puts the bill on the screen into All_Bill_Master, the table the bill layouts print from.
+    ''' </summary>
+    Sub fillallbillmaster()
+        Dim dtcomp As DataTable = com.fetchcompanydetails
+        Dim strquery As String
+        ' All_Bill_Master holds only the bill being printed. Emptying it first keeps rows of
+        ' an earlier bill out of the report query.
+        strquery = "truncate table All_Bill_Master"
+        Dim cmda As New SqlCommand(strquery, con.dupcon)
+        cmda.ExecuteNonQuery()
+        ' Stops at Count - 2 so the blank entry row is not inserted.
+        For i As Integer = 0 To dgv.Rows.Count - 2
+            Dim cmd As New SqlCommand("INSERT INTO All_Bill_Master(company1,address1,phone1,mobile,email,tin,cst,Bill_No, Sl_No, " + _
+            "Cus_name, Cus_Tin, Cus_Cst, Bill_Date,company, Item_Name, Tax, Qty, Unit_Price," + _
+            "total, Vat_Amount, Cess_Amount,SubTotal, Grant_Total,Discount,taxable,tax_amt,total1,address,dis,caption,subcategory) VALUES " + _
+            "(@company1,@address1,@phone1,@mobile,@email,@tin,@cst,@Bill_No, @Sl_No, @Cus_name, @Cus_Tin, @Cus_Cst, @Bill_Date,@company, @Item_Name, @Tax, @Qty, @Unit_Price," + _
+            "@total, @Vat_Amount, @Cess_Amount,@SubTotal, @Grant_Total,@Discount,@taxable,@tax_amt,@total1,@address,@dis,@caption,@subcategory)", con.dupcon)
+            ' Every "P" is stripped from the purchase number, so "P125" is stored as "125".
+            cmd.Parameters.Add("@bill_no", SqlDbType.VarChar, 100).Value = lblPNo.Text.Trim.Replace("P", "")
+            ' Columns 0 to 7 of the company details feed company1, address1, phone1, mobile,
+            ' email, tin, cst and caption, in that order. Changing that column order shifts
+            ' every one of these values.
+            cmd.Parameters.Add("@company1", SqlDbType.VarChar, 500).Value = dtcomp.Rows(0)(0)
+            cmd.Parameters.Add("@caption", SqlDbType.VarChar, 500).Value = dtcomp.Rows(0)(7)
+
+            cmd.Parameters.Add("@address1", SqlDbType.VarChar, 2000).Value = dtcomp.Rows(0)(1)
+            cmd.Parameters.Add("@phone1", SqlDbType.VarChar, 100).Value = dtcomp.Rows(0)(2)
+            cmd.Parameters.Add("@mobile", SqlDbType.VarChar, 100).Value = dtcomp.Rows(0)(3)
+            cmd.Parameters.Add("@email", SqlDbType.VarChar, 500).Value = dtcomp.Rows(0)(4)
+            cmd.Parameters.Add("@tin", SqlDbType.VarChar, 100).Value = dtcomp.Rows(0)(5)
+            cmd.Parameters.Add("@cst", SqlDbType.VarChar, 100).Value = dtcomp.Rows(0)(6)
+
+            cmd.Parameters.Add("@sl_no", SqlDbType.BigInt, 100).Value = dgv.Rows(i).Cells(1).Value
+            cmd.Parameters.Add("@cus_name", SqlDbType.VarChar, 500).Value = txtDistributer.Text.Trim
+            cmd.Parameters.Add("@cus_tin", SqlDbType.VarChar, 100).Value = txttin.Text.Trim
+            cmd.Parameters.Add("@cus_cst", SqlDbType.VarChar, 100).Value = 0
+            ' Only the date part is sent, so the time of day is dropped.
+            cmd.Parameters.Add("@bill_date", SqlDbType.DateTime, 100).Value = dtppDate.Value.ToShortDateString
+            cmd.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = dgv.Rows(i).Cells("colcompany").Value
+
+            cmd.Parameters.Add("@item_name", SqlDbType.VarChar, 1300).Value = dgv.Rows(i).Cells("colitem").Value
+
+
+            ' Item name with the subcategory in brackets: "Rice" and "Basmati" give
+            ' "Rice(Basmati)".
+            cmd.Parameters.Add("@subcategory", SqlDbType.VarChar, 100).Value = dgv.Rows(i).Cells("colitem").Value & "(" & dgv.Rows(i).Cells("colSubcategory").Value & ")"
+
+            cmd.Parameters.Add("@tax", SqlDbType.Float, 100).Value = dgv.Rows(i).Cells("coltax").Value
+            cmd.Parameters.Add("@qty", SqlDbType.Float, 100).Value = dgv.Rows(i).Cells("colQuantity").Value
+            cmd.Parameters.Add("@total", SqlDbType.Money, 100).Value = dgv.Rows(i).Cells("coltotal").Value
+
+            cmd.Parameters.Add("@total1", SqlDbType.Money, 100).Value = dgv.Rows(i).Cells("coltotal").Value
+
+
+            ' The bill-level totals are repeated on every item row.
+            cmd.Parameters.Add("@vat_amount", SqlDbType.Money, 100).Value = txttax.Text.Trim
+            cmd.Parameters.Add("@cess_amount", SqlDbType.Money, 100).Value = txtcess.Text.Trim
+            cmd.Parameters.Add("@subtotal", SqlDbType.Money, 100).Value = txtnetvalue.Text.Trim
+            cmd.Parameters.Add("@granttotal", SqlDbType.Money, 100).Value = txtTAmt.Text.Trim
+            cmd.Parameters.Add("@discount", SqlDbType.Money, 100).Value = txtdis.Text.Trim
+            cmd.Parameters.Add("@unit_price", SqlDbType.Money, 100).Value = dgv.Rows(i).Cells("colup").Value
+            cmd.Parameters.Add("@grant_total", SqlDbType.Money, 100).Value = Val(txtTAmt.Text.Trim)
+            cmd.Parameters.Add("@tax_amt", SqlDbType.Money, 100).Value = dgv.Rows(i).Cells("coltaxamt").Value
+            ' Net value less tax: a net value of 1050 and tax of 50 give 1000 taxable.
+            cmd.Parameters.Add("@taxable", SqlDbType.Money, 100).Value = Val(txtnetvalue.Text.Trim) - Val(txttax.Text.Trim)
+            cmd.Parameters.Add("@address", SqlDbType.VarChar, 2000).Value = txtPlace.Text.Trim
+            cmd.Parameters.Add("@dis", SqlDbType.Money, 8).Value = 0
+            If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
+            cmd.ExecuteNonQuery()
+            ' The connection is closed after each insert and reopened on the next pass.
+            con.dupcon.Close()
+        Next
     End Sub
     Public Sub report8eprint()
         Dim con As New connection

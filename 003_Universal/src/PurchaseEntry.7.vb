@@ -345,7 +345,7 @@ Partial Public Class PurchaseEntry
             cboaccno.Enabled = False
             dtpcdate.Enabled = False
             txtPAmt.Text = ""
-            Dim cashstatusadheck As Integer = cashstatuscheckload(com.fetch_company())
+            Dim cashstatusadheck As Integer = cashstatuscheck(com.fetch_company())
             ' A status of 0 means no cash in hand is recorded. Cash payment is disabled, and Exit
             ' Sub skips the round-off reset below.
             If cashstatusadheck = 0 Then
