@@ -19,7 +19,7 @@ Partial Public Class PurchaseEntry
     Public Sub PurchaseEntry_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         username = UniversalMaster.UserName
         state = fetchcompanystate()
-        stcode = Form8SalesEntry.fetchcompanystatecode()
+        stcode = fetchcompanystatecode()
         ' Setting False then True makes CheckedChanged fire even when the designer left the box
         ' checked, because the event is raised only on an actual change.
         cb1.Checked = False

@@ -567,7 +567,7 @@ Partial Public Class PurchaseEntry
                 btnmodify.Enabled = False
             End If
             Dim cancel As String
-            cancel = getcancelstate(cbobank.Text.Trim, cbobranch.Text.Trim, cboaccno.Text.Trim, txtcno.Text.Trim)
+            cancel = pur.getcancelstate(cbobank.Text.Trim, txtcno.Text.Trim)
             ' The cancel flag can come back as "True" or "1". Both checks run, so a cheque can
             ' raise both messages.
             If cancel = "True" Or cancel = "1" Then
