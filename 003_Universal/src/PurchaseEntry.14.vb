@@ -322,25 +322,6 @@ Partial Public Class PurchaseEntry
         con.dupcon.Close()
         Return flg
     End Function
-    Public Function getequatingunit(ByVal item As String, ByVal company As String, ByVal subcategory As String, ByVal itemcode As String) As Double
-        ' With no matching row the function returns the Double default of 0, so the equation label
-        ' shows "=0".
-        Dim cmd As New SqlCommand("select equatingunit from itemmaster where  status=0 and itemcode=@itemcode", con.dupcon)
-        cmd.Parameters.Add("@company", SqlDbType.VarChar, 200).Value = company
-        cmd.Parameters.Add("@item", SqlDbType.VarChar, 200).Value = item
-        cmd.Parameters.Add("@subcategory", SqlDbType.VarChar, 200).Value = subcategory
-        cmd.Parameters.Add("@itemcode", SqlDbType.VarChar, 100).Value = itemcode
-        Dim reader As SqlDataReader
-        If con.dupcon.State = ConnectionState.Closed Then
-            con.dupcon.Open()
-        End If
-        reader = cmd.ExecuteReader
-        While reader.Read
-            getequatingunit = reader(0)
-        End While
-        reader.Close()
-        con.dupcon.Close()
-    End Function
     Private Sub cbosubcat_Leave(sender As Object, e As EventArgs) Handles cbosubcat.Leave
         ' The item code must be filled first, because every lookup below is keyed only on
         ' txtitemcode.

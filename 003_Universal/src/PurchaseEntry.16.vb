@@ -598,20 +598,6 @@ Partial Public Class PurchaseEntry
 
     End Sub
 
-    Public Function AutoGenerateBcode(ByVal No As Integer) As String
-        Dim autono As String = ""
-        ' con.dupcon must already be open, because this function does not open it.
-        Dim cmd As New SqlCommand("select max(slno) from stockreport ", con.dupcon)
-        Dim b As Integer = IIf(IsDBNull(cmd.ExecuteScalar), 0, cmd.ExecuteScalar)
-        b = b + 1
-
-        ' The + is applied before &, so the code is "B" followed by max(slno) + 1 + No. For
-        ' example, a max of 120 and No = 3 give "B124". An empty stockreport gives "B" followed by
-        ' 1 + No.
-        autono = "B" & b + No
-        Return autono
-    End Function
-
     Private Sub Label10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label10.Click
 
     End Sub

@@ -8,44 +8,6 @@ Imports iTextSharp.text.html
 Partial Public Class PurchaseEntry
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' Returns the price, tax and commission columns of purchasedetails rows that match the item
-    ''' code and batch code.
-    ''' </summary>
-    Public Function FetchPriceValues(ByVal finyear As String, ByVal company As String, ByVal item As String, ByVal subcat As String, ByVal batch As String, ByVal itedmcode As String) As DataTable
-        Dim da2 As SqlDataAdapter
-        Dim dt2 As New DataTable
-        da2 = New SqlDataAdapter("select Prate,tax,sp,wsp,mrp1,comm,wcomm from purchasedetails where clientid=@itemcode and bcode=@bcode", dupcon)
-        da2.SelectCommand.Parameters.Add("@company", SqlDbType.VarChar, 900).Value = company
-        da2.SelectCommand.Parameters.Add("@item", SqlDbType.VarChar, 900).Value = item
-        da2.SelectCommand.Parameters.Add("@subcat", SqlDbType.VarChar, 900).Value = subcat
-        da2.SelectCommand.Parameters.Add("@bcode", SqlDbType.VarChar, 900).Value = batch
-        da2.SelectCommand.Parameters.Add("@finyear", SqlDbType.VarChar, 900).Value = finyear
-        da2.SelectCommand.Parameters.Add("@itemcode", SqlDbType.VarChar, 100).Value = itedmcode
-        If dupcon.State = ConnectionState.Closed Then dupcon.Close()
-        da2.Fill(dt2)
-        dupcon.Close()
-        Return dt2
-    End Function
-    Public Function fetch_category(ByVal item As String, ByVal company As String, ByVal itemcode As String) As String
-        Dim str As String = ""
-        Dim cmd As SqlCommand
-        cmd = New SqlCommand("Select category from itemmaster where itemcode=@itemcode and status=0 ", dupcon)
-        cmd.Parameters.Add("@item", SqlDbType.VarChar, 500).Value = item
-        cmd.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = company
-        cmd.Parameters.Add("@itemcode", SqlDbType.VarChar, 500).Value = itemcode
-        Dim rdr As SqlDataReader
-        If dupcon.State = ConnectionState.Closed Then dupcon.Open()
-        rdr = cmd.ExecuteReader
-        ' If several rows match, the last category wins. If none match, "" is returned.
-        While rdr.Read
-            str = rdr.Item(0)
-        End While
-        rdr.Close()
-        dupcon.Close()
-        Return str
-    End Function
-
     Private Sub txtPAmt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPAmt.TextChanged
 
         ' Val turns non-numeric text into 0. For example, a total of 500 and a payment of 200

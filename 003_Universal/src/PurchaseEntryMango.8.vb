@@ -291,26 +291,6 @@ Partial Public Class PurchaseEntryMango
 
         Return v
     End Function
-    Public Function getequatingunit(ByVal item As String, ByVal company As String, ByVal subcategory As String, ByVal itemcode As String) As Double
-        ' Stays 0 when no open item row exists, so the equation label then shows 0.
-        Dim v As Double
-        Dim cmd As New SqlClient.SqlCommand("select equatingunit from itemmaster where  status=0 and itemcode=@itemcode", con.dupcon)
-        cmd.Parameters.Add("@company", SqlDbType.VarChar, 200).Value = company
-        cmd.Parameters.Add("@item", SqlDbType.VarChar, 200).Value = item
-        cmd.Parameters.Add("@subcategory", SqlDbType.VarChar, 200).Value = subcategory
-        cmd.Parameters.Add("@itemcode", SqlDbType.VarChar, 100).Value = itemcode
-        Dim dr As SqlDataReader
-        If con.dupcon.State = ConnectionState.Closed Then
-            con.dupcon.Open()
-        End If
-        dr = cmd.ExecuteReader
-        While dr.Read()
-            v = dr(0)
-        End While
-        dr.Close()
-        con.dupcon.Close()
-        Return v
-    End Function
 
     Private Sub cbosubcat_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbosubcat.Leave
         ' The item code must be filled first, because every lookup below is keyed on txtitemcode.

@@ -274,7 +274,7 @@ Partial Public Class PurchaseEntryReturn
             dgv.Rows(gcurrentrow).Cells(9).Value = (dgv.Rows(gcurrentrow).Cells(9).Value * 0) / 100
             dgv.Rows(gcurrentrow).Cells(11).Value = txtrack.Text.Trim.ToUpper
             dgv.Rows(gcurrentrow).Cells(10).Value = Format(Val(dgv.Rows(gcurrentrow).Cells("colup").Value) * Val(dgv.Rows(gcurrentrow).Cells("colQuantity").Value), FormatStr)
-            dgv.Rows(gcurrentrow).Cells("colcategory").Value = fetch_category(cboitem.Text.Trim.ToUpper, cbocompany.Text.Trim.ToUpper)
+            dgv.Rows(gcurrentrow).Cells("colcategory").Value = fetch_category(cboitem.Text.Trim.ToUpper, cbocompany.Text.Trim.ToUpper, txtitemcode.Text.Trim)
             dgv.Rows(gcurrentrow).Cells("colSubcategory").Value = cbosubcat.Text.Trim.ToUpper
             dgv.Rows(gcurrentrow).Cells(14).Value = dgv.Rows(gcurrentrow).Cells(8).Value
             dgv.Rows(gcurrentrow).Cells("colfree").Value = 0

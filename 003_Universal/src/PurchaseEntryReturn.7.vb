@@ -204,18 +204,6 @@ Partial Public Class PurchaseEntryReturn
     Private Sub txtcust_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtcust.Leave
         txtInvoiceNo.Focus()
     End Sub
-    Function AutoGenerateBcode(ByVal No As Integer) As String
-        AutoGenerateBcode = ""
-        Dim dcmd As New Data.SqlClient.SqlCommand("select max(slno) from stockreport ", con.dupcon)
-        ' An empty stockreport gives a null max, so numbering starts from 0. con.dupcon must
-        ' already be open.
-        Dim Code As Integer = IIf(IsDBNull(dcmd.ExecuteScalar), 0, dcmd.ExecuteScalar)
-        Code += 1
-        ' + binds tighter than &, so the numbers are added first. For example, max slno 41 and No
-        ' 3 give "B45".
-        AutoGenerateBcode = "B" & Code + No
-        AutoGenerateBcode = AutoGenerateBcode
-    End Function
     Private Function ItemExistInPurchase(ByVal Category As String, ByVal Company As String, ByVal Item As String, ByVal SubCat As String, ByVal Bcode As String, ByVal itemcode As String) As Boolean
         ItemExistInPurchase = False
         ' Rows match on the purchase number in lblPNo, the batch code and clientid, among status 0

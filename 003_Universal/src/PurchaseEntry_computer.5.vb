@@ -270,14 +270,14 @@ Partial Public Class PurchaseEntry_computer
                 Me.dgv.Rows(lastrow).Cells("colitem").Value = cboitem.Text.Trim.ToUpper
                 Me.dgv.Rows(lastrow).Cells("colRate").Value = Math.Round(Val(txtup.Text), decNo)
                 ' Stored quantity is entered units times the equating unit, e.g. 2 × 10 = 20.00.
-                Me.dgv.Rows(lastrow).Cells("colQuantity").Value = Format((Val(txtQty.Text) * getequatingunit(cboitem.Text.Trim.ToUpper, cbocompany.Text.Trim.ToUpper, cbosubcat.Text.Trim.ToUpper)), "0.00")
+                Me.dgv.Rows(lastrow).Cells("colQuantity").Value = Format((Val(txtQty.Text) * getequatingunit(cboitem.Text.Trim.ToUpper, cbocompany.Text.Trim.ToUpper, cbosubcat.Text.Trim.ToUpper, txtitemcode.Text.Trim)), "0.00")
                 ' When no rate is entered, the per-unit price is the unit price divided by the
                 ' equating unit, e.g. 500 / 10 = 50.
-                Me.dgv.Rows(lastrow).Cells("colup").Value = Format(IIf(Val(txtRate.Text) = 0, (txtup.Text.Trim) / getequatingunit(cboitem.Text.Trim.ToUpper, cbocompany.Text.Trim.ToUpper, cbosubcat.Text.Trim.ToUpper), Val(txtRate.Text)), FormatStr)
+                Me.dgv.Rows(lastrow).Cells("colup").Value = Format(IIf(Val(txtRate.Text) = 0, (txtup.Text.Trim) / getequatingunit(cboitem.Text.Trim.ToUpper, cbocompany.Text.Trim.ToUpper, cbosubcat.Text.Trim.ToUpper, txtitemcode.Text.Trim), Val(txtRate.Text)), FormatStr)
                 Me.dgv.Rows(lastrow).Cells(7).Value = txttaxvalue.Text.Trim
                 Me.dgv.Rows(lastrow).Cells(9).Value = (Me.dgv.Rows(lastrow).Cells(9).Value * 0) / 100
                 Me.dgv.Rows(lastrow).Cells(11).Value = txtrack.Text.Trim.ToUpper
-                Me.dgv.Rows(lastrow).Cells("colcategory").Value = fetch_category(cboitem.Text.Trim.ToUpper, cbocompany.Text.Trim.ToUpper)
+                Me.dgv.Rows(lastrow).Cells("colcategory").Value = fetch_category(cboitem.Text.Trim.ToUpper, cbocompany.Text.Trim.ToUpper, txtitemcode.Text.Trim)
                 Me.dgv.Rows(lastrow).Cells("colSubcategory").Value = cbosubcat.Text.Trim.ToUpper
                 Me.dgv.Rows(lastrow).Cells("colfree").Value = txtfree.Text.Trim
                 txtnetvalue.Text = Math.Round(Val(txtnetvalue.Text.Trim) + Me.dgv.Rows(lastrow).Cells(14).Value, 2)

@@ -168,7 +168,7 @@ Partial Public Class PurchaseEntry_computer
                 ' The unit price is the last purchase price rounded to 2 places, times the
                 ' equating unit. For example, 120.456 with a unit of 10 gives 120.46 × 10 =
                 ' 1204.6.
-                txtup.Text = Math.Round(drp(0), 2) * PurchaseEntry.getequatingunit(cboitem.Text.Trim.ToUpper, cbocompany.Text.Trim.ToUpper, cbosubcat.Text.Trim.ToUpper, txtitemcode.Text.Trim)
+                txtup.Text = Math.Round(drp(0), 2) * getequatingunit(cboitem.Text.Trim.ToUpper, cbocompany.Text.Trim.ToUpper, cbosubcat.Text.Trim.ToUpper, txtitemcode.Text.Trim)
                 txtsp.Text = Math.Round(drp(1), 2)
                 txttaxvalue.Text = Math.Round(drp(2), 2)
                 txtwsp.Text = Math.Round(drp(3), 2)

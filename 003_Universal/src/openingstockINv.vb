@@ -138,7 +138,7 @@ Public Class openingstockINv
         chkautosell.Checked = True
         Usr.SetUserRights(UniversalMaster.lblUser.Text.Trim)
         If dts.Rows(0).Item(28) = True Then
-            txtbcode.Text = PurchaseEntry.AutoGenerateBcode(1)
+            txtbcode.Text = AutoGenerateBcode(1)
         End If
 
     End Sub
@@ -431,7 +431,7 @@ Public Class openingstockINv
         txtsgst.Enabled = False
         txtcgst.Enabled = False
         If dts.Rows(0).Item(28) = True Then
-            txtbcode.Text = PurchaseEntry.AutoGenerateBcode(1)
+            txtbcode.Text = AutoGenerateBcode(1)
         End If
     End Sub
 
