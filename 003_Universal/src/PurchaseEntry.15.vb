@@ -154,84 +154,7 @@ Partial Public Class PurchaseEntry
     ''' </summary>
     Public Function fetchlandingcost()
         Try
-            Dim dva As Double
-            Dim dv As Double
-            Dim lcost As Double
-            Dim taxablecost As Double
-            Dim ctax As Double
-            Dim stax As Double
-            Dim cess As Double
-            Dim taxablecost1 As Double
-            Dim ctax1 As Double
-            Dim stax1 As Double
-            Dim cess1 As Double
-            If Val(txtRate.Text) = 0 Then
-                ' With "Dis%" the discount box is a percentage of the line value. Otherwise it is
-                ' a flat amount for the whole line. Either way dv is the discount per unit: a
-                ' price of 100, quantity 4 and 10% give 40 for the line and 10 per unit.
-                If lbldiscount.Text = "Dis%" Then
-                    dva = (Val(txtup.Text.Trim) * Val(txtQty.Text.Trim) * Val(txtdisper.Text)) / 100
-                Else
-                    dva = Val(txtdisper.Text)
-                End If
-                ' A zero or blank quantity does not throw here. Double division yields NaN or
-                ' Infinity, which carries into the landing cost.
-                dv = (Val(dva)) / Val(txtQty.Text.Trim)
-                ' With AfterTax, tax and cess are charged on the discounted price. A price of 100,
-                ' discount of 10 and tax of 5% give 4.50, against 5.00 on the full price
-                ' otherwise.
-                If AfterTax = True Then
-                    ctax1 = ((Val(txtup.Text.Trim) - Val(dv)) * Val(txttaxvalue.Text.Trim)) / 100
-                    stax1 = ((Val(txtup.Text.Trim) - Val(dv)) * Val(txtcessnew.Text.Trim)) / 100
-                Else
-                    ctax1 = (Val(txtup.Text.Trim) * Val(txttaxvalue.Text.Trim)) / 100
-                    stax1 = (Val(txtup.Text.Trim) * Val(txtcessnew.Text.Trim)) / 100
-                End If
-
-                ' Without chkuom the whole cost is brought down to one equating unit. A price of
-                ' 100, no discount, 5% tax and an equating unit of 10 give 10.50.
-                If chkuom.Checked = False Then
-                    lcost = Val(txtup.Text) - Val(dv) + ctax1 + stax1
-                    lcost = lcost / Val(getequatingunit(cboitem.Text.Trim.ToUpper, cbocompany.Text.Trim.ToUpper, cbosubcat.Text.Trim.ToUpper, txtitemcode.Text.Trim))
-                    Dim cost As Double
-                    cost = lcost
-                Else
-                    lcost = Val(txtup.Text) + ctax1 + stax1
-                    lcost = lcost
-                    lcost = lcost - dv
-                End If
-
-                Dim frcost As Double
-                frcost = lcost
-                txtlanding.Text = Format(frcost, "0.00")
-            Else
-                If lbldiscount.Text = "Dis%" Then
-                    dva = (Val(txtRate.Text.Trim) * Val(txtdisper.Text) * Val(txtQty.Text.Trim)) / 100
-                Else
-                    dva = Val(txtdisper.Text)
-                End If
-                dv = (Val(dva)) / Val(txtQty.Text.Trim)
-                If AfterTax = True Then
-                    ctax = ((Val(txtRate.Text.Trim) - Val(dv)) * Val(txttaxvalue.Text.Trim)) / 100
-                    stax = ((Val(txtRate.Text.Trim) - Val(dv)) * Val(txtcessnew.Text.Trim)) / 100
-                Else
-                    ctax = (Val(txtRate.Text.Trim) * Val(txttaxvalue.Text.Trim)) / 100
-                    stax = (Val(txtRate.Text.Trim) * Val(txtcessnew.Text.Trim)) / 100
-                End If
-
-                ' Only the rate is divided by the equating unit here. The per-unit discount, tax
-                ' and cess from above are then applied unchanged.
-                If chkuom.Checked = False Then
-                    taxablecost = Val(txtRate.Text) / Val(getequatingunit(cboitem.Text.Trim.ToUpper, cbocompany.Text.Trim.ToUpper, cbosubcat.Text.Trim.ToUpper, txtitemcode.Text.Trim))
-                Else
-                    taxablecost = Val(txtRate.Text)
-                End If
-
-                taxablecost = taxablecost - dv
-                Dim cost As Double
-                cost = taxablecost + ctax + stax
-                txtlanding.Text = Format(cost, "0.00")
-            End If
+            txtlanding.Text = Format(landingcost(Val(txtup.Text.Trim), Val(txtRate.Text.Trim), Val(txtQty.Text.Trim), Val(txtdisper.Text), lbldiscount.Text = "Dis%", Val(txttaxvalue.Text.Trim), Val(txtcessnew.Text.Trim), AfterTax, chkuom.Checked = False, If(chkuom.Checked, 1, getequatingunit(cboitem.Text.Trim.ToUpper, cbocompany.Text.Trim.ToUpper, cbosubcat.Text.Trim.ToUpper, txtitemcode.Text.Trim))), "0.00")
         Catch ex As Exception
         End Try
     End Function
@@ -246,7 +169,7 @@ Partial Public Class PurchaseEntry
             txtInvoiceNo.Focus()
             Exit Sub
         Else
-            fillallbillmaster()
+            fillallbillmaster(dgv, lblPNo.Text, txtDistributer.Text, txttin.Text, dtppDate.Value, txttax.Text, txtcess.Text, txtnetvalue.Text, txtTAmt.Text, txtdis.Text, txtPlace.Text)
             dtcomp = com.fetchcompanydetails
             dttype = op.selecttype(com.fetch_company)
             Dim papwid As Double
@@ -272,80 +195,6 @@ Partial Public Class PurchaseEntry
         End If
     End Sub
 
-    ''' <summary>
-    ''' Puts the bill on the screen into All_Bill_Master, the table the bill layouts print from.
-    ''' </summary>
-    Sub fillallbillmaster()
-        Dim dtcomp As DataTable = com.fetchcompanydetails
-        Dim strquery As String
-        ' All_Bill_Master holds only the bill being printed. Emptying it first keeps rows of
-        ' an earlier bill out of the report query.
-        strquery = "truncate table All_Bill_Master"
-        Dim cmda As New SqlCommand(strquery, con.dupcon)
-        cmda.ExecuteNonQuery()
-        ' Stops at Count - 2 so the blank entry row is not inserted.
-        For i As Integer = 0 To dgv.Rows.Count - 2
-            Dim cmd As New SqlCommand("INSERT INTO All_Bill_Master(company1,address1,phone1,mobile,email,tin,cst,Bill_No, Sl_No, " + _
-            "Cus_name, Cus_Tin, Cus_Cst, Bill_Date,company, Item_Name, Tax, Qty, Unit_Price," + _
-            "total, Vat_Amount, Cess_Amount,SubTotal, Grant_Total,Discount,taxable,tax_amt,total1,address,dis,caption,subcategory) VALUES " + _
-            "(@company1,@address1,@phone1,@mobile,@email,@tin,@cst,@Bill_No, @Sl_No, @Cus_name, @Cus_Tin, @Cus_Cst, @Bill_Date,@company, @Item_Name, @Tax, @Qty, @Unit_Price," + _
-            "@total, @Vat_Amount, @Cess_Amount,@SubTotal, @Grant_Total,@Discount,@taxable,@tax_amt,@total1,@address,@dis,@caption,@subcategory)", con.dupcon)
-            ' Every "P" is stripped from the purchase number, so "P125" is stored as "125".
-            cmd.Parameters.Add("@bill_no", SqlDbType.VarChar, 100).Value = lblPNo.Text.Trim.Replace("P", "")
-            ' Columns 0 to 7 of the company details feed company1, address1, phone1, mobile,
-            ' email, tin, cst and caption, in that order. Changing that column order shifts
-            ' every one of these values.
-            cmd.Parameters.Add("@company1", SqlDbType.VarChar, 500).Value = dtcomp.Rows(0)(0)
-            cmd.Parameters.Add("@caption", SqlDbType.VarChar, 500).Value = dtcomp.Rows(0)(7)
-
-            cmd.Parameters.Add("@address1", SqlDbType.VarChar, 2000).Value = dtcomp.Rows(0)(1)
-            cmd.Parameters.Add("@phone1", SqlDbType.VarChar, 100).Value = dtcomp.Rows(0)(2)
-            cmd.Parameters.Add("@mobile", SqlDbType.VarChar, 100).Value = dtcomp.Rows(0)(3)
-            cmd.Parameters.Add("@email", SqlDbType.VarChar, 500).Value = dtcomp.Rows(0)(4)
-            cmd.Parameters.Add("@tin", SqlDbType.VarChar, 100).Value = dtcomp.Rows(0)(5)
-            cmd.Parameters.Add("@cst", SqlDbType.VarChar, 100).Value = dtcomp.Rows(0)(6)
-
-            cmd.Parameters.Add("@sl_no", SqlDbType.BigInt, 100).Value = dgv.Rows(i).Cells(1).Value
-            cmd.Parameters.Add("@cus_name", SqlDbType.VarChar, 500).Value = txtDistributer.Text.Trim
-            cmd.Parameters.Add("@cus_tin", SqlDbType.VarChar, 100).Value = txttin.Text.Trim
-            cmd.Parameters.Add("@cus_cst", SqlDbType.VarChar, 100).Value = 0
-            ' Only the date part is sent, so the time of day is dropped.
-            cmd.Parameters.Add("@bill_date", SqlDbType.DateTime, 100).Value = dtppDate.Value.ToShortDateString
-            cmd.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = dgv.Rows(i).Cells("colcompany").Value
-
-            cmd.Parameters.Add("@item_name", SqlDbType.VarChar, 1300).Value = dgv.Rows(i).Cells("colitem").Value
-
-
-            ' Item name with the subcategory in brackets: "Rice" and "Basmati" give
-            ' "Rice(Basmati)".
-            cmd.Parameters.Add("@subcategory", SqlDbType.VarChar, 100).Value = dgv.Rows(i).Cells("colitem").Value & "(" & dgv.Rows(i).Cells("colSubcategory").Value & ")"
-
-            cmd.Parameters.Add("@tax", SqlDbType.Float, 100).Value = dgv.Rows(i).Cells("coltax").Value
-            cmd.Parameters.Add("@qty", SqlDbType.Float, 100).Value = dgv.Rows(i).Cells("colQuantity").Value
-            cmd.Parameters.Add("@total", SqlDbType.Money, 100).Value = dgv.Rows(i).Cells("coltotal").Value
-
-            cmd.Parameters.Add("@total1", SqlDbType.Money, 100).Value = dgv.Rows(i).Cells("coltotal").Value
-
-
-            ' The bill-level totals are repeated on every item row.
-            cmd.Parameters.Add("@vat_amount", SqlDbType.Money, 100).Value = txttax.Text.Trim
-            cmd.Parameters.Add("@cess_amount", SqlDbType.Money, 100).Value = txtcess.Text.Trim
-            cmd.Parameters.Add("@subtotal", SqlDbType.Money, 100).Value = txtnetvalue.Text.Trim
-            cmd.Parameters.Add("@granttotal", SqlDbType.Money, 100).Value = txtTAmt.Text.Trim
-            cmd.Parameters.Add("@discount", SqlDbType.Money, 100).Value = txtdis.Text.Trim
-            cmd.Parameters.Add("@unit_price", SqlDbType.Money, 100).Value = dgv.Rows(i).Cells("colup").Value
-            cmd.Parameters.Add("@grant_total", SqlDbType.Money, 100).Value = Val(txtTAmt.Text.Trim)
-            cmd.Parameters.Add("@tax_amt", SqlDbType.Money, 100).Value = dgv.Rows(i).Cells("coltaxamt").Value
-            ' Net value less tax: a net value of 1050 and tax of 50 give 1000 taxable.
-            cmd.Parameters.Add("@taxable", SqlDbType.Money, 100).Value = Val(txtnetvalue.Text.Trim) - Val(txttax.Text.Trim)
-            cmd.Parameters.Add("@address", SqlDbType.VarChar, 2000).Value = txtPlace.Text.Trim
-            cmd.Parameters.Add("@dis", SqlDbType.Money, 8).Value = 0
-            If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
-            cmd.ExecuteNonQuery()
-            ' The connection is closed after each insert and reopened on the next pass.
-            con.dupcon.Close()
-        Next
-    End Sub
     Public Sub report8eprint()
         Dim con As New connection
         Dim da As New SqlDataAdapter

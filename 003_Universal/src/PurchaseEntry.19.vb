@@ -141,7 +141,7 @@ Partial Public Class PurchaseEntry
             txtInvoiceNo.Focus()
             Exit Sub
         End If
-        fillallbillmaster()
+        fillallbillmaster(dgv, lblPNo.Text, txtDistributer.Text, txttin.Text, dtppDate.Value, txttax.Text, txtcess.Text, txtnetvalue.Text, txtTAmt.Text, txtdis.Text, txtPlace.Text)
         report8eprint_withsize8()
     End Sub
 

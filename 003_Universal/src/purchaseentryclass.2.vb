@@ -154,4 +154,51 @@ Partial Public Class purchaseentryclass
         cmd.Parameters.Add("@bcess", SqlDbType.Float).Value = bcess
         Return cmd.ExecuteNonQuery
     End Function
+    ''' <summary>
+    ''' A new batch row in stock for a purchase line, on con1 inside trans.
+    ''' </summary>
+    ''' <summary>
+    ''' Inserts one stock row with barcode, subcategory and the tax split. It returns the number of
+    ''' rows inserted.
+    ''' </summary>
+    Public Function insertstockduplicate(ByVal company As String, ByVal item As String, ByVal qty As Double, ByVal rack As String, ByVal itemcode As String, ByVal tax As Double, ByVal sp As Double, ByVal pamt As Double, ByVal ventor As String, ByVal bcode As String, ByVal category As String, ByVal fyear As String, ByVal wsp As Double, ByVal barcode As String, ByVal disper As Double, ByVal mrp As Double, ByVal comm As Double, ByVal wcomm As Double, ByVal subcategory As String, ByVal expdate As Date, ByVal PRate As Double, ByVal CGST As Double, ByVal SGST As Double, ByVal state As String, ByVal landing_cost As Double, ByVal cprice As Double, ByVal cess As Double, ByVal con1 As SqlConnection, ByVal trans As SqlTransaction) As Integer
+        Dim a As Integer
+        Dim str As String
+        str = "insert into stockreport(company,item,qty,rack,ItemCode,tax,s_price,p_price,batchcode,ventor,category,fina_year,w_s_price,barcode,discountper,mrp,comm,wcomm,subcategory,ExpiryDate,PRate,CGST,SGST,state,landing_cost,cprice,cess)values(@company,@item,@qty,@rack,@ItemCode,@tax,@s_price,@p_price,@batchcode,@ventor,@category,@fina_year,@w_s_price,@barcode,@discountper,@mrp,@comm,@wcomm,@subcategory,@ExpiryDate,@PRate,@CGST,@SGST,@state,@landing_cost,@cprice,@cess)"
+        Dim cmd As New SqlCommand(str, con1, trans)
+
+        cmd.Parameters.Add("@cess", SqlDbType.Money, 100).Value = cess
+        cmd.Parameters.Add("@rack", SqlDbType.VarChar, 100).Value = rack
+        cmd.Parameters.Add("@company", SqlDbType.VarChar, 100).Value = company
+        cmd.Parameters.Add("@ItemCode", SqlDbType.VarChar, 100).Value = itemcode
+        cmd.Parameters.Add("@item", SqlDbType.VarChar, 100).Value = item
+        cmd.Parameters.Add("@qty", SqlDbType.Float, 100).Value = qty
+        cmd.Parameters.Add("@tax", SqlDbType.Float, 100).Value = tax
+        cmd.Parameters.Add("@s_price", SqlDbType.Money, 100).Value = sp
+        cmd.Parameters.Add("@p_price", SqlDbType.Money, 100).Value = pamt
+        cmd.Parameters.Add("@batchcode", SqlDbType.VarChar, 300).Value = bcode
+        cmd.Parameters.Add("@ventor", SqlDbType.VarChar, 300).Value = ventor
+        cmd.Parameters.Add("@category", SqlDbType.VarChar, 300).Value = category
+        cmd.Parameters.Add("@subcategory", SqlDbType.VarChar, 300).Value = subcategory
+        cmd.Parameters.Add("@fina_year", SqlDbType.VarChar, 500).Value = fyear
+        cmd.Parameters.Add("@w_s_price", SqlDbType.Money, 300).Value = wsp
+        ' Only the barcode is trimmed here. Every other string is stored exactly as passed.
+        cmd.Parameters.Add("@barcode", SqlDbType.VarChar, 500).Value = Trim(barcode)
+        cmd.Parameters.Add("@discountper", SqlDbType.Float, 500).Value = disper
+        cmd.Parameters.Add("@mrp", SqlDbType.Money, 500).Value = mrp
+        cmd.Parameters.Add("@comm", SqlDbType.Float, 500).Value = comm
+
+        cmd.Parameters.Add("@wcomm", SqlDbType.Float, 500).Value = wcomm
+
+        cmd.Parameters.Add("@ExpiryDate", SqlDbType.DateTime).Value = expdate
+        cmd.Parameters.Add("@PRate", SqlDbType.Money, 500).Value = PRate
+        cmd.Parameters.Add("@CGST", SqlDbType.Float, 100).Value = CGST
+        cmd.Parameters.Add("@SGST", SqlDbType.Float, 100).Value = SGST
+        cmd.Parameters.Add("@state", SqlDbType.VarChar, 150).Value = state
+        cmd.Parameters.Add("@landing_cost", SqlDbType.Money).Value = landing_cost
+        cmd.Parameters.Add("@cprice", SqlDbType.Money).Value = cprice
+
+        a = cmd.ExecuteNonQuery()
+        Return a
+    End Function
 End Class
