@@ -152,15 +152,11 @@ Partial Public Class PurchaseEntry
     Sub openBarcodeEntry()
         Dim code As String = InputBox("Scan the barcode of the next item", "Fast Barcode").Trim
         If code = "" Then Exit Sub
-        Dim cmd As New SqlCommand("select item+','+subcategory+','+company from itemmaster where status=0 and barcode=@barcode", con.dupcon)
-        cmd.Parameters.Add("@barcode", SqlDbType.VarChar, 500).Value = code
-        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
-        Dim o As Object = cmd.ExecuteScalar
-        con.dupcon.Close()
-        If o Is Nothing OrElse IsDBNull(o) OrElse ComboBoxEx1.FindStringExact(o) < 0 Then
+        Dim i As Integer = ComboBoxEx1.FindStringExact(itembybarcode(code))
+        If i < 0 Then
             MsgBox("Item does not exist for this barcode", MsgBoxStyle.Exclamation, "Barcode Mismatch")
         Else
-            ComboBoxEx1.SelectedIndex = ComboBoxEx1.FindStringExact(o)
+            ComboBoxEx1.SelectedIndex = i
         End If
     End Sub
 

@@ -242,4 +242,16 @@ Public Module PurchaseFunctions
         Catch ex As Exception
         End Try
     End Function
+    ''' <summary>
+    ''' The item a barcode belongs to, as "item,subcategory,company" the way the purchase forms'
+    ''' item lists show it, or "" when no item carries the barcode.
+    ''' </summary>
+    Public Function itembybarcode(ByVal barcode As String) As String
+        Dim cmd As New SqlCommand("select item+','+subcategory+','+company from itemmaster where status=0 and barcode=@barcode", dupcon)
+        cmd.Parameters.Add("@barcode", SqlDbType.VarChar, 500).Value = barcode
+        If dupcon.State = ConnectionState.Closed Then dupcon.Open()
+        Dim o As Object = cmd.ExecuteScalar
+        dupcon.Close()
+        Return IIf(o Is Nothing OrElse IsDBNull(o), "", o & "")
+    End Function
 End Module
