@@ -123,7 +123,7 @@ Partial Public Class PurchaseEntryReturn
 
             'stock checking through qty
 
-            Dim maxqty = op.getmaximumqty(cbocompany.Text.Trim.ToUpper, cboitem.Text.Trim.ToUpper, txtrack.Text.Trim, txtbcode.Text.Trim, cbosubcat.Text.Trim.ToUpper, Me.txtitemcode.Text.Trim)
+            Dim maxqty As Object = op.getmaximumqty(cbocompany.Text.Trim.ToUpper, cboitem.Text.Trim.ToUpper, txtrack.Text.Trim, txtbcode.Text.Trim, cbosubcat.Text.Trim.ToUpper, Me.txtitemcode.Text.Trim)
             ' The return may take current stock plus the quantity recorded for this bill in
             ' purchase modify, e.g. stock 8 + 2 allows up to 10.
             Dim maxqtyfrompurchasemodify = op.getmaximumqtyFromPurchaseModify(cbocompany.Text.Trim.ToUpper, cboitem.Text.Trim.ToUpper, txtrack.Text.Trim, txtbcode.Text.Trim, cbosubcat.Text.Trim.ToUpper, lblPNo.Text.Trim, txtitemcode.Text.Trim)
@@ -141,7 +141,7 @@ Partial Public Class PurchaseEntryReturn
             End If
 
             'stock checking through qty
-            Dim maxqtyPurchase = getmaximumqtyFromPurchase(cbocompany.Text.Trim.ToUpper, cboitem.Text.Trim.ToUpper, txtrack.Text.Trim, txtbcode.Text.Trim, cbosubcat.Text.Trim.ToUpper, Me.txtitemcode.Text.Trim)
+            Dim maxqtyPurchase As Object = getmaximumqtyFromPurchase(cbocompany.Text.Trim.ToUpper, cboitem.Text.Trim.ToUpper, txtrack.Text.Trim, txtbcode.Text.Trim, cbosubcat.Text.Trim.ToUpper, Me.txtitemcode.Text.Trim)
             ' The same limit applies against the purchased quantity, plus the same purchase-modify
             ' amount.
             If Not maxqtyPurchase Is DBNull.Value Then
