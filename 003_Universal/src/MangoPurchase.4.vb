@@ -69,10 +69,10 @@ Partial Public Class MangoPurchase
         'insertpurchaseaccount method is the combined one for Y and N condition
         If chkExpChecker.Checked = True Then
             'Insert into account masters(purchases a/c- Yes condn)
-            chkExpresult = insertpurchaseaccount1duplicate("Pu" & lblPurchaseno.Text, dtp.Value.ToShortDateString, Party.Text.Trim.ToString.ToUpper, op.getdealercode(Party.Text.Trim.ToString), Val(txtNetamt.Text) + Val(txtExpense.Text) + Val(previousbalance) - Val(txtDis.Text), Val(txtCashpaid.Text), Val(txtTotalBal.Text), PartyAddress.Text.ToString, 0, lblPurchaseno.Text.Trim, Val(txtNetamt.Text.Trim), 0, 0, "", 0, 0, Val(txtExpense.Text.Trim), Val(txtDis.Text.Trim), FINA, lblVendorType.Text, txtremarks.Text.ToUpper, "Bill")
+            chkExpresult = pur.insertpurchaseaccount1duplicate("Pu" & lblPurchaseno.Text, dtp.Value.ToShortDateString, Party.Text.Trim.ToString.ToUpper, op.getdealercode(Party.Text.Trim.ToString), Val(txtNetamt.Text) + Val(txtExpense.Text) + Val(previousbalance) - Val(txtDis.Text), Val(txtCashpaid.Text), Val(txtTotalBal.Text), PartyAddress.Text.ToString, 0, lblPurchaseno.Text.Trim, Val(txtNetamt.Text.Trim), 0, 0, "", 0, 0, Val(txtExpense.Text.Trim), Val(txtDis.Text.Trim), FINA, lblVendorType.Text, txtremarks.Text.ToUpper, "Bill", con1, trans)
         Else
             'Insert into account masters(purchases a/c- No condn)
-            chkExpresult = insertpurchaseaccount1duplicate("Pu" & lblPurchaseno.Text, dtp.Value.ToShortDateString, Party.Text.Trim.ToString.ToUpper, op.getdealercode(Party.Text.Trim.ToString), Val(txtNetamt.Text) + Val(previousbalance) - Val(txtExpense.Text) - Val(txtDis.Text), Val(txtCashpaid.Text), Val(txtTotalBal.Text), PartyAddress.Text.ToString, 0, lblPurchaseno.Text.Trim, Val(txtNetamt.Text.Trim), 0, 0, "", 0, 0, Val(txtExpense.Text.Trim), Val(txtDis.Text.Trim), FINA, lblVendorType.Text, txtremarks.Text.ToUpper, "Bill")
+            chkExpresult = pur.insertpurchaseaccount1duplicate("Pu" & lblPurchaseno.Text, dtp.Value.ToShortDateString, Party.Text.Trim.ToString.ToUpper, op.getdealercode(Party.Text.Trim.ToString), Val(txtNetamt.Text) + Val(previousbalance) - Val(txtExpense.Text) - Val(txtDis.Text), Val(txtCashpaid.Text), Val(txtTotalBal.Text), PartyAddress.Text.ToString, 0, lblPurchaseno.Text.Trim, Val(txtNetamt.Text.Trim), 0, 0, "", 0, 0, Val(txtExpense.Text.Trim), Val(txtDis.Text.Trim), FINA, lblVendorType.Text, txtremarks.Text.ToUpper, "Bill", con1, trans)
         End If
         'Insert into itempurchasedetails
         If chkExpresult = 1 Then
@@ -182,13 +182,13 @@ Partial Public Class MangoPurchase
                 ' An advance entry is made only for positive cash paid, tagged "Lease" here and
                 ' "Party Advance" below.
                 If Val(txtCashpaid.Text) > 0 Then
-                    makePartyAdvance(lblPurchaseno.Text, Party.Text.ToUpper.Trim, PartyAddress.Text.Trim.ToUpper, txtremarks.Text.ToUpper.Trim, Phone.Text.Trim, txtCashpaid.Text, dtp.Value.ToShortDateString, "Lease", lblPartyId.Text)
+                    pur.makePartyAdvance(lblPurchaseno.Text, Party.Text.ToUpper.Trim, PartyAddress.Text.Trim.ToUpper, txtremarks.Text.ToUpper.Trim, Phone.Text.Trim, txtCashpaid.Text, dtp.Value.ToShortDateString, "Lease", con1, trans)
                 End If
 
             Else
                 pap.LeaseOrNot = False
                 If Val(txtCashpaid.Text) > 0 Then
-                    makePartyAdvance(lblPurchaseno.Text, Party.Text.ToUpper.Trim, PartyAddress.Text.Trim.ToUpper, txtremarks.Text.ToUpper.Trim, Phone.Text.Trim, txtCashpaid.Text, dtp.Value.ToShortDateString, "Party Advance", lblPartyId.Text)
+                    pur.makePartyAdvance(lblPurchaseno.Text, Party.Text.ToUpper.Trim, PartyAddress.Text.Trim.ToUpper, txtremarks.Text.ToUpper.Trim, Phone.Text.Trim, txtCashpaid.Text, dtp.Value.ToShortDateString, "Party Advance", con1, trans)
                 End If
             End If
 

@@ -35,38 +35,6 @@ Partial Public Class PurchaseAccountNew
         Return i
 
     End Function
-    ''' <summary>
-    ''' Adds one advance row inside the caller's transaction. It is undone if the caller rolls back.
-    ''' Returns 1 when the insert succeeds.
-    ''' </summary>
-    Function makePartyAdvance(ByVal PID As String,
-                      ByVal PARTYNAME As String,
-                      ByVal PARTYADDRESS As String,
-                      ByVal REMARKS As String,
-                      ByVal MOBILE As String,
-                      ByVal ADVANCEAMT As Double, ByVal expDate As Date, ByVal type As String) As Integer
-
-        Dim i As Integer = 0
-
-        Dim q As String = "INSERT INTO PARTYADVANCE   (PID, PARTYNAME, PARTYADDRESS, REMARKS, " & _
-                          "MOBILE, ADVANCEAMT,expDate,Type)" & _
-                          "VALUES        (@PID, @PARTYNAME, @PARTYADDRESS, @REMARKS, @MOBILE, @ADVANCEAMT,@expDate,@Type)"
-
-        Dim icmd As New SqlCommand(q, con1, trans)
-
-        icmd.Parameters.Add("@PID", SqlDbType.VarChar, 50).Value = PID
-        icmd.Parameters.Add("@PARTYNAME", SqlDbType.VarChar, 50).Value = PARTYNAME
-        icmd.Parameters.Add("@PARTYADDRESS", SqlDbType.VarChar, 2350).Value = PARTYADDRESS
-        icmd.Parameters.Add("@REMARKS", SqlDbType.VarChar, 3450).Value = REMARKS
-        icmd.Parameters.Add("@MOBILE", SqlDbType.VarChar, 50).Value = MOBILE
-        icmd.Parameters.Add("@ADVANCEAMT", SqlDbType.Money, 50).Value = ADVANCEAMT
-        icmd.Parameters.Add("@expDate", SqlDbType.DateTime).Value = expDate
-        icmd.Parameters.Add("@Type", SqlDbType.VarChar, 50).Value = type
-        i = icmd.ExecuteNonQuery()
-
-        Return i
-
-    End Function
 
     ''' <summary>
     ''' Looks up the row by PID, which itself is never changed.

@@ -201,4 +201,69 @@ Partial Public Class purchaseentryclass
         a = cmd.ExecuteNonQuery()
         Return a
     End Function
+
+    ''' <summary>
+    ''' The supplier account row of a purchase that also names its lease type, reference and
+    ''' particulars (the mango purchase), on con1 inside trans.
+    ''' </summary>
+    Function insertpurchaseaccount1duplicate(ByVal PNO As String, ByVal dop As Date, ByVal DEALER As String, ByVal DEALERCODE As String, ByVal actualamt As Double, ByVal paidamt As Double, ByVal balamt As Double, ByVal place As String, ByVal camt As Double, ByVal billno As String, ByVal billamt As Double, ByVal cno As String, ByVal bank As String, ByVal mode As String, ByVal branch As String, ByVal accno As String, ByVal fright As Double, ByVal discount As Double, ByVal fyear As String, ByVal mangolease As String, ByVal refno As String, ByVal particulers As String, ByVal con1 As SqlConnection, ByVal trans As SqlTransaction) As Integer
+        Dim cmd As New SqlCommand("insert into PURCHASEACCOUNTS(PNO,dop,DEALER,DEALERCODE,actualamt,paidamt,balamt,place,camt,billno,billamt,cno,bankname,mode,pid,fright,discount,branch,accno,fina_year,mangolease,refno,particulers)values(@PNO,@dop,@DEALER,@DEALERCODE,@actualamt,@paidamt,@balamt,@place,@camt,@billno,@billamt,@cno,@bankname,@mode,0,@fright,@discount,@branch,@accno,@fina_year,@mangolease,@refno,@particulers)", con1, trans)
+        cmd.Parameters.Add("@PNO", SqlDbType.VarChar, 300).Value = PNO
+        cmd.Parameters.Add("@dop", SqlDbType.DateTime).Value = dop
+        cmd.Parameters.Add("@DEALER", SqlDbType.VarChar, 300).Value = DEALER
+        cmd.Parameters.Add("@DEALERCODE", SqlDbType.VarChar, 300).Value = DEALERCODE
+        cmd.Parameters.Add("@actualamt", SqlDbType.Money).Value = actualamt
+        cmd.Parameters.Add("@paidamt", SqlDbType.Money).Value = paidamt
+        cmd.Parameters.Add("@balamt", SqlDbType.Money).Value = balamt
+        cmd.Parameters.Add("@place", SqlDbType.VarChar, 300).Value = place
+        cmd.Parameters.Add("@camt", SqlDbType.Money).Value = camt
+        cmd.Parameters.Add("@billno", SqlDbType.VarChar, 300).Value = billno
+        cmd.Parameters.Add("@billamt", SqlDbType.Money).Value = billamt
+        cmd.Parameters.Add("@cno", SqlDbType.VarChar, 500).Value = cno
+        cmd.Parameters.Add("@bankname", SqlDbType.VarChar, 500).Value = bank
+        cmd.Parameters.Add("@mode", SqlDbType.VarChar, 300).Value = mode
+        cmd.Parameters.Add("@fright", SqlDbType.Money).Value = fright
+        cmd.Parameters.Add("@discount", SqlDbType.Money).Value = discount
+        cmd.Parameters.Add("@branch", SqlDbType.VarChar, 500).Value = branch
+        cmd.Parameters.Add("@accno", SqlDbType.VarChar, 500).Value = accno
+        cmd.Parameters.Add("@fina_year", SqlDbType.VarChar, 500).Value = fyear
+        cmd.Parameters.Add("@mangolease", SqlDbType.VarChar, 50).Value = mangolease
+        cmd.Parameters.Add("@refno", SqlDbType.VarChar, 500).Value = refno
+        cmd.Parameters.Add("@particulers", SqlDbType.VarChar, 500).Value = particulers
+        Return cmd.ExecuteNonQuery
+    End Function
+
+    ''' <summary>
+    ''' Adds one advance row inside the caller's transaction. It is undone if the caller rolls back.
+    ''' Returns 1 when the insert succeeds.
+    ''' </summary>
+    Function makePartyAdvance(ByVal PID As String,
+                      ByVal PARTYNAME As String,
+                      ByVal PARTYADDRESS As String,
+                      ByVal REMARKS As String,
+                      ByVal MOBILE As String,
+                      ByVal ADVANCEAMT As Double, ByVal expDate As Date, ByVal type As String, ByVal con1 As SqlConnection, ByVal trans As SqlTransaction) As Integer
+
+        Dim i As Integer = 0
+
+        Dim q As String = "INSERT INTO PARTYADVANCE   (PID, PARTYNAME, PARTYADDRESS, REMARKS, " & _
+                          "MOBILE, ADVANCEAMT,expDate,Type)" & _
+                          "VALUES        (@PID, @PARTYNAME, @PARTYADDRESS, @REMARKS, @MOBILE, @ADVANCEAMT,@expDate,@Type)"
+
+        Dim icmd As New SqlCommand(q, con1, trans)
+
+        icmd.Parameters.Add("@PID", SqlDbType.VarChar, 50).Value = PID
+        icmd.Parameters.Add("@PARTYNAME", SqlDbType.VarChar, 50).Value = PARTYNAME
+        icmd.Parameters.Add("@PARTYADDRESS", SqlDbType.VarChar, 2350).Value = PARTYADDRESS
+        icmd.Parameters.Add("@REMARKS", SqlDbType.VarChar, 3450).Value = REMARKS
+        icmd.Parameters.Add("@MOBILE", SqlDbType.VarChar, 50).Value = MOBILE
+        icmd.Parameters.Add("@ADVANCEAMT", SqlDbType.Money, 50).Value = ADVANCEAMT
+        icmd.Parameters.Add("@expDate", SqlDbType.DateTime).Value = expDate
+        icmd.Parameters.Add("@Type", SqlDbType.VarChar, 50).Value = type
+        i = icmd.ExecuteNonQuery()
+
+        Return i
+
+    End Function
+
 End Class
