@@ -89,7 +89,7 @@ Partial Public Class PurchaseEntry
                     txtDistributer.Text = da(2)
                     txtDistributer.Enabled = False
                     txtInvoiceNo.Text = da(1)
-                    dtppDate.Text = da(0)
+                    dtppDate.Value = da(0)
                     txtPlace.Text = da(3)
                     txtnetvalue.Text = Math.Round(da(18), decNo)
                     txtcess.Text = Math.Round(da(5), decNo)

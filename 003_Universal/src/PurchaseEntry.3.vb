@@ -189,7 +189,7 @@ Partial Public Class PurchaseEntry
 
         End If
 
-        dtpcdate.Text = Date.Today
+        dtpcdate.Value = Date.Today
         loadbankname()
         txtcamt.Text = 0
         Dim dt1 As New DataTable

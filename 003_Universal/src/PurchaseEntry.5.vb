@@ -359,8 +359,8 @@ Partial Public Class PurchaseEntry
         Me.txtbcode.Text = ""
         Me.txtdisper.Text = ""
         Me.txtcust.Clear()
-        Me.dtpcdate.Text = Date.Today
-        Me.dtppDate.Text = Date.Today
+        Me.dtpcdate.Value = Date.Today
+        Me.dtppDate.Value = Date.Today
         Me.txtNetDutyTax.Text = 0
         ' Default duty tax percentage for a new bill.
         Me.txtDutyTaxPer.Text = "12.5"

@@ -190,7 +190,7 @@ Partial Public Class PurchaseEntry
                         ' The supplier and the order number below stay read-only after a load.
                         txtDistributer.Enabled = False
                         txtInvoiceNo.Text = masr(1)
-                        dtppDate.Text = masr(0)
+                        dtppDate.Value = masr(0)
                         txtPlace.Text = masr(3)
                         txtnetvalue.Text = Math.Round(masr(4), 2)
 

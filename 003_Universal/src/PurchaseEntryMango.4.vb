@@ -275,8 +275,8 @@ Partial Public Class PurchaseEntryMango
         txtbcode.Text = ""
         txtdisper.Text = ""
         txtcust.Clear()
-        dtpcdate.Text = DateTime.Today
-        dtppDate.Text = DateTime.Today
+        dtpcdate.Value = DateTime.Today
+        dtppDate.Value = DateTime.Today
         txtNetDutyTax.Text = 0
         ' Default duty tax rate for a new entry.
         txtDutyTaxPer.Text = "12.5"

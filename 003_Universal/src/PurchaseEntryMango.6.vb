@@ -113,7 +113,7 @@ Partial Public Class PurchaseEntryMango
                     txtDistributer.Text = dupinvrd(2)
                     txtDistributer.Enabled = False
                     txtInvoiceNo.Text = dupinvrd(1)
-                    dtppDate.Text = dupinvrd(0)
+                    dtppDate.Value = dupinvrd(0)
                     txtPlace.Text = dupinvrd(3)
 
 

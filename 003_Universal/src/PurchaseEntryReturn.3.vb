@@ -327,8 +327,8 @@ Partial Public Class PurchaseEntryReturn
 
         txtcust.Clear()
 
-        dtpcdate.Text = Date.Today
-        dtppDate.Text = Date.Today
+        dtpcdate.Value = Date.Today
+        dtppDate.Value = Date.Today
 
 
         txtNetDutyTax.Text = 0

@@ -75,7 +75,7 @@ Partial Public Class PurchaseEntryReturn
                     txtDistributer.Text = rea.Item(2)
                     txtDistributer.Enabled = False
                     txtInvoiceNo.Text = rea.Item(1)
-                    dtppDate.Text = rea.Item(0)
+                    dtppDate.Value = rea.Item(0)
                     txtPlace.Text = rea.Item(3)
                     ' Math.Round rounds halves to even, so 10.125 with 2 places becomes 10.12.
                     txtnetvalue.Text = Math.Round(rea.Item(18), decNo)

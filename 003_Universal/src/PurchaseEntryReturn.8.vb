@@ -69,7 +69,7 @@ Partial Public Class PurchaseEntryReturn
                     txtDistributer.Text = bal_read(2)
                     txtDistributer.Enabled = False
                     txtInvoiceNo.Text = bal_read(1)
-                    dtppDate.Text = bal_read(0)
+                    dtppDate.Value = bal_read(0)
                     txtPlace.Text = bal_read(3)
                     txtnetvalue.Text = Math.Round(bal_read(18), decNo)
                     txtcess.Text = Math.Round(bal_read(5), decNo)

@@ -257,8 +257,8 @@ Partial Public Class PurchaseEntry_computer
         txtdisper.Text = ""
         txtcust.Clear()
         ' Both dates are set to today through the Text property, converting the date to text.
-        dtpcdate.Text = DateTime.Today
-        dtppDate.Text = DateTime.Today
+        dtpcdate.Value = DateTime.Today
+        dtppDate.Value = DateTime.Today
 
 
         txtNetDutyTax.Text = 0

@@ -101,7 +101,7 @@ Partial Public Class PurchaseEntry_computer
                     txtDistributer.Text = r(2)
                     txtDistributer.Enabled = False
                     txtInvoiceNo.Text = r(1)
-                    dtppDate.Text = r(0)
+                    dtppDate.Value = r(0)
                     txtPlace.Text = r(3)
 
                     txtnetvalue.Text = Math.Round(r(18), decNo)

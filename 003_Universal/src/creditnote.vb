@@ -446,7 +446,7 @@ Partial Public Class creditnote
         btnEnter.Enabled = False
         btnmodify.Enabled = True
         txtpurpose.Text = dt.Rows(0).Item(0)
-        dtppDate.Text = dt.Rows(0).Item(1)
+        dtppDate.Value = dt.Rows(0).Item(1)
 
         dt1 = st.fetch_detals_return(txtsearchpno.Text.Trim.ToUpper)
         dgv.Rows.Clear()

@@ -424,7 +424,7 @@ Public Class openingstockINv
         txtwsper.Text = 0
         txtRsper.Text = 0
 
-        dtexpiry.Text = Date.Today
+        dtexpiry.Value = Date.Today
         txtExDuty.Text = 0
         txtcgst.Text = 0
         txtsgst.Text = 0
@@ -912,7 +912,7 @@ Public Class openingstockINv
             txtmrp.Text = dt.Rows(i).Item(3)
             txtwsp.Text = dt.Rows(i).Item(4)
             ' A NULL expiry falls back to today, and a NULL duty to "0".
-            dtexpiry.Text = IIf(IsDBNull(dt.Rows(i).Item(5)) = False, dt.Rows(i).Item(5).ToString, Date.Today.ToString)
+            dtexpiry.Value = IIf(IsDBNull(dt.Rows(i).Item(5)) = False, dt.Rows(i).Item(5).ToString, Date.Today.ToString)
             txtExDuty.Text = IIf(IsDBNull(dt.Rows(i).Item(6)) = False, dt.Rows(i).Item(6), "0")
         Next
         If txtpprice.Text.Trim = 0 Or txtpprice.Text.Trim = "" Then
