@@ -360,6 +360,7 @@ Partial Public Class operations
         Dim ar As New ArrayList
         cmd = New SqlCommand("select distinct(item) from itemmaster where company=@company and status=0 and  category<>'FIXED ASSET'", con.sqlcon)
         cmd.Parameters.Add("@company", SqlDbType.VarChar, 100).Value = company
+        If con.sqlcon.State = ConnectionState.Closed Then con.sqlcon.Open()
         dr = cmd.ExecuteReader
         While dr.Read
             ar.Add(dr(0))
@@ -415,6 +416,7 @@ Partial Public Class operations
         Dim dr As SqlDataReader
         Dim ar As New ArrayList
         cmd = New SqlCommand("select distinct(company) from itemmaster where status=0", con.dupcon)
+        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
         dr = cmd.ExecuteReader
         While dr.Read
             ar.Add(dr(0))

@@ -382,6 +382,7 @@ Partial Public Class operations
         Try
 
             Dim cmd As New SqlCommand("select distinct(custname) from  customerrecords where status=0 and mode=1", con.dupcon)
+            If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
             Dim r As SqlDataReader = cmd.ExecuteReader
             While (r.Read())
 

@@ -29,11 +29,12 @@ Partial Public Class operations
         Dim col As New AutoCompleteStringCollection
         col.Clear()
         Try
-            ' dupcon must already be open and is left open. Only SqlException is swallowed, and
+            ' dupcon is opened when closed and left open. Only SqlException is swallowed, and
             ' the list gathered so far is returned.
             Dim cmd As New SqlCommand("select distinct(custname) from  customerrecords where status=0 and mode=1", con.dupcon)
 
             Dim rd As SqlDataReader
+            If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
             rd = cmd.ExecuteReader
             While rd.Read
                 col.Add(rd.Item(0))
@@ -61,6 +62,7 @@ Partial Public Class operations
             Try
                 Dim cmd As New SqlCommand("select distinct(remarks) from  purchasemaster", con.dupcon)
                 Dim rd As SqlDataReader
+                If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
                 rd = cmd.ExecuteReader
                 While rd.Read
                     col.Add(rd.Item(0))
@@ -97,11 +99,12 @@ Partial Public Class operations
     Public Function autocompleteplace() As AutoCompleteStringCollection
         Dim col As New AutoCompleteStringCollection
         col.Clear()
-        ' There is no handler here, so a query error reaches the caller. dupcon must already be
-        ' open and stays open.
+        ' There is no handler here, so a query error reaches the caller. dupcon is opened when
+        ' closed and stays open.
         Dim cmd As New SqlCommand("select distinct(place) from  purchasemaster", con.dupcon)
 
         Dim rd As SqlDataReader
+        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
         rd = cmd.ExecuteReader
         While rd.Read
             col.Add(rd.Item(0))
@@ -115,6 +118,7 @@ Partial Public Class operations
         Dim cmd As New SqlCommand("select distinct(place) from  purchasemaster", con.dupcon)
 
         Dim rd As SqlDataReader
+        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
         rd = cmd.ExecuteReader
         While rd.Read
             col.Add(rd.Item(0))

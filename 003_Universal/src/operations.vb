@@ -601,6 +601,7 @@ Partial Public Class operations
             cmd.Parameters.Add("@itemcode", SqlDbType.VarChar, 100).Value = itemcode
             Try
                 Dim dr As SqlDataReader
+                If con.sqlcon.State = ConnectionState.Closed Then con.sqlcon.Open()
                 dr = cmd.ExecuteReader
                 While dr.Read
                     qty = dr(0)
@@ -635,6 +636,7 @@ Partial Public Class operations
 
             Try
                 Dim dr As SqlDataReader
+                If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
                 dr = cmd.ExecuteReader
                 While dr.Read
                     qty = dr(0)
