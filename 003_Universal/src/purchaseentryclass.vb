@@ -1713,6 +1713,7 @@ Public Class purchaseentryclass
             ' The test uses the VB = operator, so its case rule comes from Option Compare, not
             ' from the database collation.
             If itemcode = r(0) Then
+                r.Close()
                 Exit Function
             Else
                 s = "The item does not exist!,Please try another one"
@@ -1736,6 +1737,7 @@ Public Class purchaseentryclass
         Dim r As SqlDataReader = cmnds.ExecuteReader
         While r.Read
             If itemcode = r(0) Then
+                r.Close()
                 Exit Function
             Else
                 s = "The item does not exist!,Please try another one"
