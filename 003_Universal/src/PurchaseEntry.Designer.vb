@@ -1084,6 +1084,10 @@ Partial Class PurchaseEntry
         Me.dgv.BackgroundColor = System.Drawing.Color.White
         Me.dgv.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgv.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colbtnRemove, Me.colslno, Me.colcompany, Me.colitem, Me.colQuantity, Me.colRate, Me.colup, Me.coltax, Me.coltaxamt, Me.colcess, Me.coltotal, Me.colrack, Me.coltype, Me.colcategory, Me.colnv, Me.colfree, Me.colsp, Me.colbcode, Me.colventor, Me.colwsp, Me.coldisper, Me.coldisamt, Me.colmrp, Me.colcomm, Me.colwcomm, Me.colbarcode, Me.colSubcategory, Me.colexpdate, Me.coldutyper, Me.coldutytax, Me.colnetdutytax, Me.colCGST, Me.CGSTamt, Me.colSGST, Me.SGSTamt, Me.colitemcode, Me.collanding, Me.coltotal1, Me.colcprice, Me.colBcess})
+        Me.dgv.Columns.Add("colrsper", "RS%")
+        Me.dgv.Columns.Add("colwsper", "WS%")
+        Me.dgv.Columns("colrsper").Visible = False
+        Me.dgv.Columns("colwsper").Visible = False
         Me.dgv.Location = New System.Drawing.Point(1, 197)
         Me.dgv.Name = "dgv"
         Me.dgv.ReadOnly = True
