@@ -131,7 +131,7 @@ Partial Public Class PurchaseEntry
         txtBAmt.Text = Format(Val(txtTAmt.Text) + Val(txtoldbalance.Text) - ((Val(txtPAmt.Text)) + (Val(txtcamt.Text))), FormatStr)
     End Sub
 
-    Private Sub txtItem_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtItem_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbocompany.SelectedIndexChanged
         Dim Items As New ArrayList
         ' cb1 selects which item list loads into the item box.
         If cb1.Checked = False Then
