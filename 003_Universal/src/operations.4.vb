@@ -430,6 +430,7 @@ Partial Public Class operations
         Dim ar As New ArrayList
         Dim dt As New DataTable
         cmd = New SqlCommand("select item+','+subcategory+','+company as item from itemmaster where status=0  and category<>'FIXED ASSET' " & barcode, con.dupcon)
+        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
         dr = cmd.ExecuteReader
         If dr.HasRows Then
             While dr.Read
@@ -452,6 +453,7 @@ Partial Public Class operations
         Dim dr As SqlDataReader
         Dim ar As New ArrayList
         cmd = New SqlCommand("select distinct(company) from itemmaster where status=0  and category<>'FIXED ASSET'", con.dupcon)
+        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
         dr = cmd.ExecuteReader
         While dr.Read
             ar.Add(dr(0))
