@@ -1403,8 +1403,9 @@ Public Class purchaseentryclass
             con.dupcon.Open()
         End If
         Dim rd As SqlDataReader = cmd.ExecuteReader
-
-        If rd.HasRows Then
+        Dim found As Boolean = rd.HasRows
+        rd.Close()
+        If found Then
             Return 1
         Else
             Return 0
