@@ -283,10 +283,11 @@ Public Module CommonFunctions
     ''' read wins. A null state shows the message and returns Nothing at once.
     ''' </summary>
     Public Function fetchcompanystate() As String
-        Dim cmd1 As New SqlCommand("select state from companymaster where status=0", dupcon)
-        If dupcon.State = ConnectionState.Closed Then
+        Dim con As New connection
+        Dim cmd1 As New SqlCommand("select state from companymaster where status=0", con.dupcon)
+        If con.dupcon.State = ConnectionState.Closed Then
 
-            dupcon.Open()
+            con.dupcon.Open()
         End If
         Dim RDR1 As SqlDataReader = cmd1.ExecuteReader
         Dim returnstring As String
@@ -298,7 +299,7 @@ Public Module CommonFunctions
             returnstring = RDR1.Item(0)
         End While
         RDR1.Close()
-        dupcon.Close()
+        con.dupcon.Close()
 
         Return returnstring
 

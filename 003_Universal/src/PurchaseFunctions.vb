@@ -45,9 +45,10 @@ Public Module PurchaseFunctions
         Return str
     End Function
     Public Function AutoGenerateBcode(ByVal No As Integer) As String
+        Dim con As New connection
         Dim autono As String = ""
-        Dim cmd As New SqlCommand("select max(slno) from stockreport ", dupcon)
-        If dupcon.State = ConnectionState.Closed Then dupcon.Open()
+        Dim cmd As New SqlCommand("select max(slno) from stockreport ", con.dupcon)
+        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
         Dim b As Integer = IIf(IsDBNull(cmd.ExecuteScalar), 0, cmd.ExecuteScalar)
         b = b + 1
 
@@ -55,40 +56,42 @@ Public Module PurchaseFunctions
         ' example, a max of 120 and No = 3 give "B124". An empty stockreport gives "B" followed by
         ' 1 + No.
         autono = "B" & b + No
-        dupcon.Close()
+        con.dupcon.Close()
         Return autono
     End Function
     Public Function getequatingunit(ByVal item As String, ByVal company As String, ByVal subcategory As String, ByVal itemcode As String) As Double
+        Dim con As New connection
         ' With no matching row the function returns the Double default of 0, so the equation label
         ' shows "=0".
-        Dim cmd As New SqlCommand("select equatingunit from itemmaster where  status=0 and itemcode=@itemcode", dupcon)
+        Dim cmd As New SqlCommand("select equatingunit from itemmaster where  status=0 and itemcode=@itemcode", con.dupcon)
         cmd.Parameters.Add("@company", SqlDbType.VarChar, 200).Value = company
         cmd.Parameters.Add("@item", SqlDbType.VarChar, 200).Value = item
         cmd.Parameters.Add("@subcategory", SqlDbType.VarChar, 200).Value = subcategory
         cmd.Parameters.Add("@itemcode", SqlDbType.VarChar, 100).Value = itemcode
         Dim reader As SqlDataReader
-        If dupcon.State = ConnectionState.Closed Then
-            dupcon.Open()
+        If con.dupcon.State = ConnectionState.Closed Then
+            con.dupcon.Open()
         End If
         reader = cmd.ExecuteReader
         While reader.Read
             getequatingunit = reader(0)
         End While
         reader.Close()
-        dupcon.Close()
+        con.dupcon.Close()
     End Function
     ''' <summary>
     ''' Puts a purchase bill on a form's grid into All_Bill_Master, the table the bill layouts
     ''' print from; the purchase forms pass the grid and the bill's header values.
     ''' </summary>
     Sub fillallbillmaster(ByVal dgv As DataGridView, ByVal billno As String, ByVal party As String, ByVal tin As String, ByVal billdate As Date, ByVal tax As String, ByVal cess As String, ByVal netvalue As String, ByVal total As String, ByVal discount As String, ByVal place As String)
+        Dim con As New connection
         Dim dtcomp As DataTable = New companyregisteration().fetchcompanydetails
         Dim strquery As String
         ' All_Bill_Master holds only the bill being printed. Emptying it first keeps rows of
         ' an earlier bill out of the report query.
         strquery = "truncate table All_Bill_Master"
-        Dim cmda As New SqlCommand(strquery, dupcon)
-        If dupcon.State = ConnectionState.Closed Then dupcon.Open()
+        Dim cmda As New SqlCommand(strquery, con.dupcon)
+        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
         cmda.ExecuteNonQuery()
         ' Stops at Count - 2 so the blank entry row is not inserted.
         For i As Integer = 0 To dgv.Rows.Count - 2
@@ -96,7 +99,7 @@ Public Module PurchaseFunctions
             "Cus_name, Cus_Tin, Cus_Cst, Bill_Date,company, Item_Name, Tax, Qty, Unit_Price," + _
             "total, Vat_Amount, Cess_Amount,SubTotal, Grant_Total,Discount,taxable,tax_amt,total1,address,dis,caption,subcategory) VALUES " + _
             "(@company1,@address1,@phone1,@mobile,@email,@tin,@cst,@Bill_No, @Sl_No, @Cus_name, @Cus_Tin, @Cus_Cst, @Bill_Date,@company, @Item_Name, @Tax, @Qty, @Unit_Price," + _
-            "@total, @Vat_Amount, @Cess_Amount,@SubTotal, @Grant_Total,@Discount,@taxable,@tax_amt,@total1,@address,@dis,@caption,@subcategory)", dupcon)
+            "@total, @Vat_Amount, @Cess_Amount,@SubTotal, @Grant_Total,@Discount,@taxable,@tax_amt,@total1,@address,@dis,@caption,@subcategory)", con.dupcon)
             ' Every "P" is stripped from the purchase number, so "P125" is stored as "125".
             cmd.Parameters.Add("@bill_no", SqlDbType.VarChar, 100).Value = billno.Trim.Replace("P", "")
             ' Columns 0 to 7 of the company details feed company1, address1, phone1, mobile,
@@ -147,10 +150,10 @@ Public Module PurchaseFunctions
             cmd.Parameters.Add("@taxable", SqlDbType.Money, 100).Value = Val(netvalue.Trim) - Val(tax.Trim)
             cmd.Parameters.Add("@address", SqlDbType.VarChar, 2000).Value = place.Trim
             cmd.Parameters.Add("@dis", SqlDbType.Money, 8).Value = 0
-            If dupcon.State = ConnectionState.Closed Then dupcon.Open()
+            If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
             cmd.ExecuteNonQuery()
             ' The connection is closed after each insert and reopened on the next pass.
-            dupcon.Close()
+            con.dupcon.Close()
         Next
     End Sub
 
@@ -247,11 +250,12 @@ Public Module PurchaseFunctions
     ''' item lists show it, or "" when no item carries the barcode.
     ''' </summary>
     Public Function itembybarcode(ByVal barcode As String) As String
-        Dim cmd As New SqlCommand("select item+','+subcategory+','+company from itemmaster where status=0 and barcode=@barcode", dupcon)
+        Dim con As New connection
+        Dim cmd As New SqlCommand("select item+','+subcategory+','+company from itemmaster where status=0 and barcode=@barcode", con.dupcon)
         cmd.Parameters.Add("@barcode", SqlDbType.VarChar, 500).Value = barcode
-        If dupcon.State = ConnectionState.Closed Then dupcon.Open()
+        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
         Dim o As Object = cmd.ExecuteScalar
-        dupcon.Close()
+        con.dupcon.Close()
         Return IIf(o Is Nothing OrElse IsDBNull(o), "", o & "")
     End Function
 End Module
