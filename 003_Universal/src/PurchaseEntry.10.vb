@@ -22,6 +22,7 @@ Partial Public Class PurchaseEntry
         c = New SqlCommand("select dop,invoiceno,dealer,place, actualamt, Cess, taxamt,actualamt,status,paidamt,balamt,oldbalance,mode,cno,camt,chdate,actualamt,remarks,netvalue,bankname,checkstate,branch,accno,fright,discount,tin,clientname,purchaseno,RoundOff,decno,orderno,ed_cess,hed_cess,ed_cessper,hed_cessper,return_status,extra,refno,cgst,sgst,cu_gst, cu_state, cu_st_code,adv from purchasemaster where purchaseno=@purchaseno and fina_year=@fina_year", con.dupcon)
         c.Parameters.Add("@purchaseno", SqlDbType.VarChar, 500).Value = txtsearchpno.Text.Trim.ToUpper
         c.Parameters.Add("@fina_year", SqlDbType.VarChar, 500).Value = txtfyear.Text.Trim
+        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
         da = c.ExecuteReader
         If da.HasRows = True Then
             While da.Read
