@@ -1,0 +1,89 @@
+Imports Excel = Microsoft.Office.Interop.Excel
+
+''' <summary>
+''' What the search and report forms share: the rows of their result grid as a table for the print
+''' preview, and the grid written to an Excel workbook, the way gstUtemwiseRep exports its grid.
+''' </summary>
+Public Module ReportGrid
+    ''' <summary>
+    ''' One row for each grid row, one column for each visible text column of the grid. A column is
+    ''' named after the grid column without its leading "col" (colqty gives "qty"). The company's
+    ''' name, address and phone are added on every row as ccompany, caddress and cphone, as the
+    ''' print tables of SearchByQty carry them.
+    ''' </summary>
+    Public Function GridTable(ByVal grid As DataGridView) As DataTable
+        Dim dt As New DataTable
+        Dim cols As New List(Of DataGridViewColumn)
+        For Each c As DataGridViewColumn In grid.Columns
+            If c.Visible AndAlso TypeOf c Is DataGridViewTextBoxColumn Then
+                cols.Add(c)
+                dt.Columns.Add(IIf(c.Name.ToLower.StartsWith("col"), c.Name.Substring(3), c.Name))
+            End If
+        Next
+        dt.Columns.Add("ccompany")
+        dt.Columns.Add("caddress")
+        dt.Columns.Add("cphone")
+        Dim com As New companyregisteration
+        Dim company As String = com.fetch_company
+        Dim address As String = com.fetch_address
+        Dim phone As String = com.fetch_phone(company)
+        For Each r As DataGridViewRow In grid.Rows
+            Dim row As DataRow = dt.NewRow
+            For j As Integer = 0 To cols.Count - 1
+                row(j) = IIf(r.Cells(cols(j).Index).Value Is Nothing, DBNull.Value, r.Cells(cols(j).Index).Value)
+            Next
+            row("ccompany") = company
+            row("caddress") = address
+            row("cphone") = phone
+            dt.Rows.Add(row)
+        Next
+        Return dt
+    End Function
+
+    ''' <summary>
+    ''' Writes the grid to a workbook at path: the column headers in row 1, then one sheet row for
+    ''' each grid row. Hidden and button columns are left out.
+    ''' </summary>
+    Public Sub ExportToExcel(ByVal grid As DataGridView, ByVal path As String)
+        Dim misValue As Object = System.Reflection.Missing.Value
+        Dim xlApp As New Excel.Application
+        Dim xlWorkBook As Excel.Workbook = xlApp.Workbooks.Add(misValue)
+        Dim xlWorkSheet As Excel.Worksheet = xlWorkBook.Sheets("sheet1")
+        Dim k As Integer = 0
+        For Each c As DataGridViewColumn In grid.Columns
+            If c.Visible AndAlso Not TypeOf c Is DataGridViewButtonColumn Then
+                k = k + 1
+                xlWorkSheet.Cells(1, k) = c.HeaderText
+                For i As Integer = 0 To grid.Rows.Count - 1
+                    ' Empty cells are written as a single space, as in the other exports.
+                    If grid.Rows(i).Cells(c.Index).Value Is Nothing Then
+                        xlWorkSheet.Cells(i + 2, k) = " "
+                    Else
+                        xlWorkSheet.Cells(i + 2, k) = grid.Rows(i).Cells(c.Index).Value
+                    End If
+                Next
+            End If
+        Next
+        xlWorkSheet.Columns.AutoFit()
+        xlWorkSheet.SaveAs(path)
+        xlWorkBook.Close()
+        xlApp.Quit()
+    End Sub
+
+    ''' <summary>
+    ''' Asks where to save and exports the grid there; nothing happens when the dialog is cancelled
+    ''' or the grid is empty.
+    ''' </summary>
+    Public Sub ExportToExcel(ByVal grid As DataGridView)
+        If grid.Rows.Count = 0 Then
+            MsgBox("Nothing to export", MsgBoxStyle.Information)
+            Exit Sub
+        End If
+        Dim sfd As New SaveFileDialog
+        sfd.Filter = "Excel Files (*.xls)|*.xls"
+        If sfd.ShowDialog() = DialogResult.OK Then
+            ExportToExcel(grid, sfd.FileName)
+            MsgBox("You can find the file " & sfd.FileName, MsgBoxStyle.Information)
+        End If
+    End Sub
+End Module
