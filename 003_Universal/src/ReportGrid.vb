@@ -6,6 +6,25 @@ Imports Excel = Microsoft.Office.Interop.Excel
 ''' </summary>
 Public Module ReportGrid
     ''' <summary>
+    ''' Fills a list with the first column of a query on the company's database. With withAll,
+    ''' index 0 is "< ALL>" and stands for every value, as in SearchByQty's customer list.
+    ''' </summary>
+    Public Sub FillList(ByVal cbo As ComboBox, ByVal qry As String, ByVal withAll As Boolean)
+        Dim con As New connection
+        Dim da As New System.Data.SqlClient.SqlDataAdapter(qry, con.dupcon)
+        Dim dt As New DataTable
+        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
+        da.Fill(dt)
+        con.dupcon.Close()
+        cbo.Items.Clear()
+        If withAll Then cbo.Items.Add("< ALL>")
+        For i As Integer = 0 To dt.Rows.Count - 1
+            cbo.Items.Add(dt.Rows(i).Item(0).ToString)
+        Next
+        If withAll Then cbo.SelectedIndex = 0
+    End Sub
+
+    ''' <summary>
     ''' One row for each grid row, one column for each visible text column of the grid. A column is
     ''' named after the grid column without its leading "col" (colqty gives "qty"). The company's
     ''' name, address and phone are added on every row as ccompany, caddress and cphone, as the
@@ -38,6 +57,62 @@ Public Module ReportGrid
             dt.Rows.Add(row)
         Next
         Return dt
+    End Function
+
+    ''' <summary>
+    ''' Runs the adapter's query and returns its rows; the connection is opened when closed and
+    ''' closed again.
+    ''' </summary>
+    Public Function FillTable(ByVal da As System.Data.SqlClient.SqlDataAdapter) As DataTable
+        Dim dt As New DataTable
+        Dim cn As System.Data.SqlClient.SqlConnection = da.SelectCommand.Connection
+        If cn.State = ConnectionState.Closed Then cn.Open()
+        da.Fill(dt)
+        cn.Close()
+        Return dt
+    End Function
+
+    ''' <summary>
+    ''' The grid's table with the searched range on every row as fromdate and todate.
+    ''' </summary>
+    Public Function GridTable(ByVal grid As DataGridView, ByVal fromdate As String, ByVal todate As String) As DataTable
+        Dim dt As DataTable = GridTable(grid)
+        dt.Columns.Add("fromdate")
+        dt.Columns.Add("todate")
+        For Each r As DataRow In dt.Rows
+            r("fromdate") = fromdate
+            r("todate") = todate
+        Next
+        Return dt
+    End Function
+
+    ''' <summary>
+    ''' Shows the rows of a query in the grid: column j of the query goes to the grid's j-th text
+    ''' column, so the query lists its columns in the grid's order.
+    ''' </summary>
+    Public Sub ShowRows(ByVal grid As DataGridView, ByVal dt As DataTable)
+        grid.Rows.Clear()
+        Dim cols As New List(Of Integer)
+        For Each c As DataGridViewColumn In grid.Columns
+            If TypeOf c Is DataGridViewTextBoxColumn Then cols.Add(c.Index)
+        Next
+        For Each r As DataRow In dt.Rows
+            Dim i As Integer = grid.Rows.Add()
+            For j As Integer = 0 To Math.Min(cols.Count, dt.Columns.Count) - 1
+                grid.Rows(i).Cells(cols(j)).Value = r(j)
+            Next
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The sum of a grid column; empty and non-numeric cells count as 0.
+    ''' </summary>
+    Public Function SumColumn(ByVal grid As DataGridView, ByVal column As String) As Double
+        Dim total As Double = 0
+        For Each r As DataGridViewRow In grid.Rows
+            total = total + Val(Convert.ToString(r.Cells(column).Value))
+        Next
+        Return total
     End Function
 
     ''' <summary>

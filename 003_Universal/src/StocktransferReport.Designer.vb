@@ -172,6 +172,7 @@ Partial Class StocktransferReport
         '
         Me.coldate.HeaderText = "Date"
         Me.coldate.Name = "coldate"
+        Me.coldate.DefaultCellStyle.Format = "dd/MM/yyyy"
         Me.coldate.Width = 80
         '
         'colcompany

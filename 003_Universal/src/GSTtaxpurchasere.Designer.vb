@@ -1,0 +1,314 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class GSTtaxpurchasere
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.dtpFrom = New System.Windows.Forms.DateTimePicker()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.dtpTo = New System.Windows.Forms.DateTimePicker()
+        Me.lblParty = New System.Windows.Forms.Label()
+        Me.cmbDist = New System.Windows.Forms.ComboBox()
+        Me.btnSearch = New System.Windows.Forms.Button()
+        Me.btnPrint = New System.Windows.Forms.Button()
+        Me.btnExport = New System.Windows.Forms.Button()
+        Me.dgv = New System.Windows.Forms.DataGridView()
+        Me.coldate = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colbillno = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colinvoiceno = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colparty = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colgstin = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.coltaxable = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colcgst = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colsgst = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.coltaxamt = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.coltotal = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.txttaxable = New System.Windows.Forms.TextBox()
+        Me.Label5 = New System.Windows.Forms.Label()
+        Me.txttax = New System.Windows.Forms.TextBox()
+        Me.Label6 = New System.Windows.Forms.Label()
+        Me.txttotal = New System.Windows.Forms.TextBox()
+        CType(Me.dgv, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.BackColor = System.Drawing.Color.Transparent
+        Me.Label1.Location = New System.Drawing.Point(12, 15)
+        Me.Label1.Name = "Label1"
+        Me.Label1.TabIndex = 0
+        Me.Label1.Text = "From :"
+        '
+        'dtpFrom
+        '
+        Me.dtpFrom.CustomFormat = "dd/MM/yyyy"
+        Me.dtpFrom.Format = System.Windows.Forms.DateTimePickerFormat.Custom
+        Me.dtpFrom.Location = New System.Drawing.Point(55, 12)
+        Me.dtpFrom.Name = "dtpFrom"
+        Me.dtpFrom.Size = New System.Drawing.Size(110, 20)
+        Me.dtpFrom.TabIndex = 1
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.BackColor = System.Drawing.Color.Transparent
+        Me.Label2.Location = New System.Drawing.Point(175, 15)
+        Me.Label2.Name = "Label2"
+        Me.Label2.TabIndex = 2
+        Me.Label2.Text = "To :"
+        '
+        'dtpTo
+        '
+        Me.dtpTo.CustomFormat = "dd/MM/yyyy"
+        Me.dtpTo.Format = System.Windows.Forms.DateTimePickerFormat.Custom
+        Me.dtpTo.Location = New System.Drawing.Point(205, 12)
+        Me.dtpTo.Name = "dtpTo"
+        Me.dtpTo.Size = New System.Drawing.Size(110, 20)
+        Me.dtpTo.TabIndex = 3
+        '
+        'lblParty
+        '
+        Me.lblParty.AutoSize = True
+        Me.lblParty.BackColor = System.Drawing.Color.Transparent
+        Me.lblParty.Location = New System.Drawing.Point(325, 15)
+        Me.lblParty.Name = "lblParty"
+        Me.lblParty.TabIndex = 4
+        Me.lblParty.Text = "Party :"
+        '
+        'cmbDist
+        '
+        Me.cmbDist.FormattingEnabled = True
+        Me.cmbDist.Location = New System.Drawing.Point(375, 12)
+        Me.cmbDist.Name = "cmbDist"
+        Me.cmbDist.Size = New System.Drawing.Size(170, 21)
+        Me.cmbDist.TabIndex = 5
+        '
+        'btnSearch
+        '
+        Me.btnSearch.Location = New System.Drawing.Point(560, 8)
+        Me.btnSearch.Name = "btnSearch"
+        Me.btnSearch.Size = New System.Drawing.Size(90, 28)
+        Me.btnSearch.TabIndex = 6
+        Me.btnSearch.Text = "Search"
+        Me.btnSearch.UseVisualStyleBackColor = True
+        '
+        'btnPrint
+        '
+        Me.btnPrint.Location = New System.Drawing.Point(655, 8)
+        Me.btnPrint.Name = "btnPrint"
+        Me.btnPrint.Size = New System.Drawing.Size(90, 28)
+        Me.btnPrint.TabIndex = 7
+        Me.btnPrint.Text = "Print"
+        Me.btnPrint.UseVisualStyleBackColor = True
+        '
+        'btnExport
+        '
+        Me.btnExport.Location = New System.Drawing.Point(750, 8)
+        Me.btnExport.Name = "btnExport"
+        Me.btnExport.Size = New System.Drawing.Size(90, 28)
+        Me.btnExport.TabIndex = 8
+        Me.btnExport.Text = "Export"
+        Me.btnExport.UseVisualStyleBackColor = True
+        '
+        'dgv
+        '
+        Me.dgv.AllowUserToAddRows = False
+        Me.dgv.AllowUserToDeleteRows = False
+        Me.dgv.BackgroundColor = System.Drawing.Color.White
+        Me.dgv.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.dgv.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.coldate, Me.colbillno, Me.colinvoiceno, Me.colparty, Me.colgstin, Me.coltaxable, Me.colcgst, Me.colsgst, Me.coltaxamt, Me.coltotal})
+        Me.dgv.ReadOnly = True
+        Me.dgv.RowHeadersVisible = False
+        Me.dgv.Location = New System.Drawing.Point(12, 45)
+        Me.dgv.Name = "dgv"
+        Me.dgv.Size = New System.Drawing.Size(985, 430)
+        Me.dgv.TabIndex = 9
+        '
+        'coldate
+        '
+        Me.coldate.HeaderText = "Date"
+        Me.coldate.Name = "coldate"
+        Me.coldate.DefaultCellStyle.Format = "dd/MM/yyyy"
+        Me.coldate.Width = 80
+        '
+        'colbillno
+        '
+        Me.colbillno.HeaderText = "Purchase No"
+        Me.colbillno.Name = "colbillno"
+        Me.colbillno.Width = 80
+        '
+        'colinvoiceno
+        '
+        Me.colinvoiceno.HeaderText = "Invoice No"
+        Me.colinvoiceno.Name = "colinvoiceno"
+        Me.colinvoiceno.Width = 90
+        '
+        'colparty
+        '
+        Me.colparty.HeaderText = "Distributor"
+        Me.colparty.Name = "colparty"
+        Me.colparty.Width = 170
+        '
+        'colgstin
+        '
+        Me.colgstin.HeaderText = "GSTIN"
+        Me.colgstin.Name = "colgstin"
+        Me.colgstin.Width = 110
+        '
+        'coltaxable
+        '
+        Me.coltaxable.HeaderText = "Taxable"
+        Me.coltaxable.Name = "coltaxable"
+        Me.coltaxable.Width = 90
+        '
+        'colcgst
+        '
+        Me.colcgst.HeaderText = "CGST"
+        Me.colcgst.Name = "colcgst"
+        Me.colcgst.Width = 75
+        '
+        'colsgst
+        '
+        Me.colsgst.HeaderText = "SGST"
+        Me.colsgst.Name = "colsgst"
+        Me.colsgst.Width = 75
+        '
+        'coltaxamt
+        '
+        Me.coltaxamt.HeaderText = "Tax Amt"
+        Me.coltaxamt.Name = "coltaxamt"
+        Me.coltaxamt.Width = 80
+        '
+        'coltotal
+        '
+        Me.coltotal.HeaderText = "Net Amount"
+        Me.coltotal.Name = "coltotal"
+        Me.coltotal.Width = 100
+        '
+        'Label4
+        '
+        Me.Label4.AutoSize = True
+        Me.Label4.BackColor = System.Drawing.Color.Transparent
+        Me.Label4.Location = New System.Drawing.Point(500, 493)
+        Me.Label4.Name = "Label4"
+        Me.Label4.TabIndex = 10
+        Me.Label4.Text = "Taxable :"
+        '
+        'txttaxable
+        '
+        Me.txttaxable.Location = New System.Drawing.Point(560, 490)
+        Me.txttaxable.Name = "txttaxable"
+        Me.txttaxable.ReadOnly = True
+        Me.txttaxable.Size = New System.Drawing.Size(100, 20)
+        Me.txttaxable.TabIndex = 11
+        '
+        'Label5
+        '
+        Me.Label5.AutoSize = True
+        Me.Label5.BackColor = System.Drawing.Color.Transparent
+        Me.Label5.Location = New System.Drawing.Point(675, 493)
+        Me.Label5.Name = "Label5"
+        Me.Label5.TabIndex = 12
+        Me.Label5.Text = "Tax :"
+        '
+        'txttax
+        '
+        Me.txttax.Location = New System.Drawing.Point(710, 490)
+        Me.txttax.Name = "txttax"
+        Me.txttax.ReadOnly = True
+        Me.txttax.Size = New System.Drawing.Size(100, 20)
+        Me.txttax.TabIndex = 13
+        '
+        'Label6
+        '
+        Me.Label6.AutoSize = True
+        Me.Label6.BackColor = System.Drawing.Color.Transparent
+        Me.Label6.Location = New System.Drawing.Point(825, 493)
+        Me.Label6.Name = "Label6"
+        Me.Label6.TabIndex = 14
+        Me.Label6.Text = "Total :"
+        '
+        'txttotal
+        '
+        Me.txttotal.Location = New System.Drawing.Point(870, 490)
+        Me.txttotal.Name = "txttotal"
+        Me.txttotal.ReadOnly = True
+        Me.txttotal.Size = New System.Drawing.Size(110, 20)
+        Me.txttotal.TabIndex = 15
+        '
+        'GSTtaxpurchasere
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(1010, 560)
+        Me.Controls.Add(Me.txttotal)
+        Me.Controls.Add(Me.Label6)
+        Me.Controls.Add(Me.txttax)
+        Me.Controls.Add(Me.Label5)
+        Me.Controls.Add(Me.txttaxable)
+        Me.Controls.Add(Me.Label4)
+        Me.Controls.Add(Me.dgv)
+        Me.Controls.Add(Me.btnExport)
+        Me.Controls.Add(Me.btnPrint)
+        Me.Controls.Add(Me.btnSearch)
+        Me.Controls.Add(Me.cmbDist)
+        Me.Controls.Add(Me.lblParty)
+        Me.Controls.Add(Me.dtpTo)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.dtpFrom)
+        Me.Controls.Add(Me.Label1)
+        Me.Name = "GSTtaxpurchasere"
+        Me.Text = "GST Purchase Tax Report"
+        CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents dtpFrom As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents dtpTo As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblParty As System.Windows.Forms.Label
+    Friend WithEvents cmbDist As System.Windows.Forms.ComboBox
+    Friend WithEvents btnSearch As System.Windows.Forms.Button
+    Friend WithEvents btnPrint As System.Windows.Forms.Button
+    Friend WithEvents btnExport As System.Windows.Forms.Button
+    Friend WithEvents dgv As System.Windows.Forms.DataGridView
+    Friend WithEvents coldate As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colbillno As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colinvoiceno As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colparty As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colgstin As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents coltaxable As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colcgst As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colsgst As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents coltaxamt As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents coltotal As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents txttaxable As System.Windows.Forms.TextBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents txttax As System.Windows.Forms.TextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents txttotal As System.Windows.Forms.TextBox
+End Class
