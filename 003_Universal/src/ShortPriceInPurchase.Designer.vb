@@ -1,0 +1,231 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class ShortPriceInPurchase
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.dtpFrom = New System.Windows.Forms.DateTimePicker()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.dtpTo = New System.Windows.Forms.DateTimePicker()
+        Me.chkshort = New System.Windows.Forms.CheckBox()
+        Me.btnSearch = New System.Windows.Forms.Button()
+        Me.btnExport = New System.Windows.Forms.Button()
+        Me.dgv = New System.Windows.Forms.DataGridView()
+        Me.colPdate = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colpno = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.coldealer = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colcompany = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colitem = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colsubcat = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colbcode = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colqty = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colcost = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colsp = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colshort = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        CType(Me.dgv, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.BackColor = System.Drawing.Color.Transparent
+        Me.Label2.Location = New System.Drawing.Point(12, 15)
+        Me.Label2.Name = "Label2"
+        Me.Label2.TabIndex = 0
+        Me.Label2.Text = "From :"
+        '
+        'dtpFrom
+        '
+        Me.dtpFrom.CustomFormat = "dd/MM/yyyy"
+        Me.dtpFrom.Format = System.Windows.Forms.DateTimePickerFormat.Custom
+        Me.dtpFrom.Location = New System.Drawing.Point(55, 12)
+        Me.dtpFrom.Name = "dtpFrom"
+        Me.dtpFrom.Size = New System.Drawing.Size(110, 20)
+        Me.dtpFrom.TabIndex = 1
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.BackColor = System.Drawing.Color.Transparent
+        Me.Label1.Location = New System.Drawing.Point(175, 15)
+        Me.Label1.Name = "Label1"
+        Me.Label1.TabIndex = 2
+        Me.Label1.Text = "To :"
+        '
+        'dtpTo
+        '
+        Me.dtpTo.CustomFormat = "dd/MM/yyyy"
+        Me.dtpTo.Format = System.Windows.Forms.DateTimePickerFormat.Custom
+        Me.dtpTo.Location = New System.Drawing.Point(205, 12)
+        Me.dtpTo.Name = "dtpTo"
+        Me.dtpTo.Size = New System.Drawing.Size(110, 20)
+        Me.dtpTo.TabIndex = 3
+        '
+        'chkshort
+        '
+        Me.chkshort.AutoSize = True
+        Me.chkshort.Location = New System.Drawing.Point(325, 14)
+        Me.chkshort.Name = "chkshort"
+        Me.chkshort.TabIndex = 4
+        Me.chkshort.Text = "Only items sold below cost"
+        Me.chkshort.Checked = True
+        Me.chkshort.UseVisualStyleBackColor = True
+        '
+        'btnSearch
+        '
+        Me.btnSearch.Location = New System.Drawing.Point(520, 8)
+        Me.btnSearch.Name = "btnSearch"
+        Me.btnSearch.Size = New System.Drawing.Size(90, 28)
+        Me.btnSearch.TabIndex = 5
+        Me.btnSearch.Text = "Search"
+        Me.btnSearch.UseVisualStyleBackColor = True
+        '
+        'btnExport
+        '
+        Me.btnExport.Location = New System.Drawing.Point(615, 8)
+        Me.btnExport.Name = "btnExport"
+        Me.btnExport.Size = New System.Drawing.Size(90, 28)
+        Me.btnExport.TabIndex = 6
+        Me.btnExport.Text = "Export"
+        Me.btnExport.UseVisualStyleBackColor = True
+        '
+        'dgv
+        '
+        Me.dgv.AllowUserToAddRows = False
+        Me.dgv.AllowUserToDeleteRows = False
+        Me.dgv.BackgroundColor = System.Drawing.Color.White
+        Me.dgv.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.dgv.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colPdate, Me.colpno, Me.coldealer, Me.colcompany, Me.colitem, Me.colsubcat, Me.colbcode, Me.colqty, Me.colcost, Me.colsp, Me.colshort})
+        Me.dgv.ReadOnly = True
+        Me.dgv.RowHeadersVisible = False
+        Me.dgv.Location = New System.Drawing.Point(12, 45)
+        Me.dgv.Name = "dgv"
+        Me.dgv.Size = New System.Drawing.Size(985, 490)
+        Me.dgv.TabIndex = 7
+        '
+        'colPdate
+        '
+        Me.colPdate.HeaderText = "Date"
+        Me.colPdate.Name = "colPdate"
+        Me.colPdate.DefaultCellStyle.Format = "dd/MM/yyyy"
+        Me.colPdate.Width = 80
+        '
+        'colpno
+        '
+        Me.colpno.HeaderText = "Purchase No"
+        Me.colpno.Name = "colpno"
+        Me.colpno.Width = 85
+        '
+        'coldealer
+        '
+        Me.coldealer.HeaderText = "Distributor"
+        Me.coldealer.Name = "coldealer"
+        Me.coldealer.Width = 160
+        '
+        'colcompany
+        '
+        Me.colcompany.HeaderText = "Company"
+        Me.colcompany.Name = "colcompany"
+        Me.colcompany.Width = 110
+        '
+        'colitem
+        '
+        Me.colitem.HeaderText = "Item"
+        Me.colitem.Name = "colitem"
+        Me.colitem.Width = 160
+        '
+        'colsubcat
+        '
+        Me.colsubcat.HeaderText = "Sub Category"
+        Me.colsubcat.Name = "colsubcat"
+        Me.colsubcat.Width = 95
+        '
+        'colbcode
+        '
+        Me.colbcode.HeaderText = "Batch Code"
+        Me.colbcode.Name = "colbcode"
+        Me.colbcode.Width = 85
+        '
+        'colqty
+        '
+        Me.colqty.HeaderText = "Qty"
+        Me.colqty.Name = "colqty"
+        Me.colqty.Width = 55
+        '
+        'colcost
+        '
+        Me.colcost.HeaderText = "Cost"
+        Me.colcost.Name = "colcost"
+        Me.colcost.Width = 70
+        '
+        'colsp
+        '
+        Me.colsp.HeaderText = "S.Price"
+        Me.colsp.Name = "colsp"
+        Me.colsp.Width = 70
+        '
+        'colshort
+        '
+        Me.colshort.HeaderText = "Short By"
+        Me.colshort.Name = "colshort"
+        Me.colshort.Width = 70
+        '
+        'ShortPriceInPurchase
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(1010, 560)
+        Me.Controls.Add(Me.dgv)
+        Me.Controls.Add(Me.btnExport)
+        Me.Controls.Add(Me.btnSearch)
+        Me.Controls.Add(Me.chkshort)
+        Me.Controls.Add(Me.dtpTo)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.dtpFrom)
+        Me.Controls.Add(Me.Label2)
+        Me.Name = "ShortPriceInPurchase"
+        Me.Text = "Purchase Price Report"
+        CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents dtpFrom As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents dtpTo As System.Windows.Forms.DateTimePicker
+    Friend WithEvents chkshort As System.Windows.Forms.CheckBox
+    Friend WithEvents btnSearch As System.Windows.Forms.Button
+    Friend WithEvents btnExport As System.Windows.Forms.Button
+    Friend WithEvents dgv As System.Windows.Forms.DataGridView
+    Friend WithEvents colPdate As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colpno As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents coldealer As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colcompany As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colitem As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colsubcat As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colbcode As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colqty As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colcost As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colsp As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colshort As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class
