@@ -116,49 +116,13 @@ Public Class SecAccountPurchase
                 cmd.Parameters.Add("@mrp", SqlDbType.Money).Value = Val(Convert.ToString(r.Cells("colmrp").Value))
                 cmd.Parameters.Add("@dop", SqlDbType.DateTime).Value = h("DOP")
                 cmd.ExecuteNonQuery()
-                AddStock(con2, trans, Convert.ToString(r.Cells("colcompany").Value), Convert.ToString(r.Cells("colitem").Value), Convert.ToString(r.Cells("colsubcat").Value), _
+                stockclass.addstock(con2, trans, Convert.ToString(r.Cells("colcompany").Value), Convert.ToString(r.Cells("colitem").Value), Convert.ToString(r.Cells("colsubcat").Value), _
                          Convert.ToString(r.Cells("colbcode").Value), Convert.ToString(r.Cells("colrack").Value), Val(Convert.ToString(r.Cells("colqty").Value)), _
                          Val(Convert.ToString(r.Cells("colup").Value)), Val(Convert.ToString(r.Cells("colsp").Value)), Val(Convert.ToString(r.Cells("coltax").Value)), Val(Convert.ToString(r.Cells("colmrp").Value)))
             End If
         Next
         Return newno
     End Function
-
-    ''' <summary>
-    ''' Adds qty to the company's stock row of this item, batch and rack; where it has none, a
-    ''' stock row is made with the item code and category of its item master.
-    ''' </summary>
-    Friend Shared Sub AddStock(ByVal cn As SqlConnection, ByVal trans As SqlTransaction, ByVal company As String, ByVal item As String, ByVal subcat As String, ByVal bcode As String, ByVal rack As String, ByVal qty As Double, ByVal pprice As Double, ByVal sprice As Double, ByVal tax As Double, ByVal mrp As Double)
-        Dim cmd As New SqlCommand("UPDATE STOCKREPORT SET qty = qty + @qty WHERE status = 0 AND company = @company AND Item = @item AND subcategory = @subcat AND batchcode = @bcode AND rack = @rack", cn, trans)
-        cmd.Parameters.Add("@qty", SqlDbType.Float).Value = qty
-        cmd.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = company
-        cmd.Parameters.Add("@item", SqlDbType.VarChar, 500).Value = item
-        cmd.Parameters.Add("@subcat", SqlDbType.VarChar, 500).Value = subcat
-        cmd.Parameters.Add("@bcode", SqlDbType.VarChar, 500).Value = bcode
-        cmd.Parameters.Add("@rack", SqlDbType.VarChar, 500).Value = rack
-        If cmd.ExecuteNonQuery > 0 Then Exit Sub
-        Dim da As New SqlDataAdapter("SELECT ItemCode, category FROM ITEMMASTER WHERE status = 0 AND company = @company AND item = @item AND subcategory = @subcat", cn)
-        da.SelectCommand.Transaction = trans
-        da.SelectCommand.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = company
-        da.SelectCommand.Parameters.Add("@item", SqlDbType.VarChar, 500).Value = item
-        da.SelectCommand.Parameters.Add("@subcat", SqlDbType.VarChar, 500).Value = subcat
-        Dim dt As New DataTable
-        da.Fill(dt)
-        cmd = New SqlCommand("INSERT INTO STOCKREPORT (ItemCode, company, Item, subcategory, qty, rack, tax, s_price, p_price, batchcode, category, mrp, status) VALUES (@itemcode, @company, @item, @subcat, @qty, @rack, @tax, @sprice, @pprice, @bcode, @category, @mrp, 0)", cn, trans)
-        cmd.Parameters.Add("@itemcode", SqlDbType.VarChar, 500).Value = IIf(dt.Rows.Count > 0, dt.Rows(0)(0).ToString, "")
-        cmd.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = company
-        cmd.Parameters.Add("@item", SqlDbType.VarChar, 200).Value = item
-        cmd.Parameters.Add("@subcat", SqlDbType.VarChar, 500).Value = subcat
-        cmd.Parameters.Add("@qty", SqlDbType.Float).Value = qty
-        cmd.Parameters.Add("@rack", SqlDbType.VarChar, 500).Value = rack
-        cmd.Parameters.Add("@tax", SqlDbType.Float).Value = tax
-        cmd.Parameters.Add("@sprice", SqlDbType.Money).Value = sprice
-        cmd.Parameters.Add("@pprice", SqlDbType.Money).Value = pprice
-        cmd.Parameters.Add("@bcode", SqlDbType.VarChar, 500).Value = bcode
-        cmd.Parameters.Add("@category", SqlDbType.VarChar, 500).Value = IIf(dt.Rows.Count > 0, dt.Rows(0)(1).ToString, "")
-        cmd.Parameters.Add("@mrp", SqlDbType.Money).Value = mrp
-        cmd.ExecuteNonQuery()
-    End Sub
 
     Private Sub btnTransfer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTransfer.Click
         If dgv.CurrentRow Is Nothing Or dgviewitem.Rows.Count = 0 Then

@@ -39,7 +39,7 @@ Public Class SecAccountStock
         Try
             For Each r As DataGridViewRow In dgv.Rows
                 If r.Cells("colcheck").Value = True AndAlso Val(Convert.ToString(r.Cells("colqty").Value)) > 0 Then
-                    SecAccountPurchase.AddStock(con2, trans, Convert.ToString(r.Cells("colcompany").Value), Convert.ToString(r.Cells("colitem").Value), Convert.ToString(r.Cells("colsubcat").Value), _
+                    stockclass.addstock(con2, trans, Convert.ToString(r.Cells("colcompany").Value), Convert.ToString(r.Cells("colitem").Value), Convert.ToString(r.Cells("colsubcat").Value), _
                         Convert.ToString(r.Cells("colbcode").Value), Convert.ToString(r.Cells("colrack").Value), Val(Convert.ToString(r.Cells("colqty").Value)), _
                         Val(Convert.ToString(r.Cells("colpprice").Value)), Val(Convert.ToString(r.Cells("colsprice").Value)), Val(Convert.ToString(r.Cells("coltax").Value)), Val(Convert.ToString(r.Cells("colmrp").Value)))
                     n = n + 1
