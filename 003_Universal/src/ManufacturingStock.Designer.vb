@@ -44,8 +44,6 @@ Partial Class ManufacturingStock
         Me.txtqty = New System.Windows.Forms.TextBox()
         Me.Label5 = New System.Windows.Forms.Label()
         Me.txtmfqty = New System.Windows.Forms.TextBox()
-        Me.Label6 = New System.Windows.Forms.Label()
-        Me.dtpdate = New System.Windows.Forms.DateTimePicker()
         Me.Label7 = New System.Windows.Forms.Label()
         Me.txtbcode = New System.Windows.Forms.TextBox()
         Me.Label8 = New System.Windows.Forms.Label()
@@ -164,8 +162,6 @@ Partial Class ManufacturingStock
         Me.GroupBox1.Controls.Add(Me.txtqty)
         Me.GroupBox1.Controls.Add(Me.Label5)
         Me.GroupBox1.Controls.Add(Me.txtmfqty)
-        Me.GroupBox1.Controls.Add(Me.Label6)
-        Me.GroupBox1.Controls.Add(Me.dtpdate)
         Me.GroupBox1.Controls.Add(Me.Label7)
         Me.GroupBox1.Controls.Add(Me.txtbcode)
         Me.GroupBox1.Controls.Add(Me.Label8)
@@ -252,31 +248,13 @@ Partial Class ManufacturingStock
         Me.txtmfqty.Size = New System.Drawing.Size(80, 20)
         Me.txtmfqty.TabIndex = 10
         '
-        'Label6
-        '
-        Me.Label6.AutoSize = True
-        Me.Label6.BackColor = System.Drawing.Color.Transparent
-        Me.Label6.Location = New System.Drawing.Point(365, 63)
-        Me.Label6.Name = "Label6"
-        Me.Label6.TabIndex = 11
-        Me.Label6.Text = "Date :"
-        '
-        'dtpdate
-        '
-        Me.dtpdate.CustomFormat = "dd/MM/yyyy"
-        Me.dtpdate.Format = System.Windows.Forms.DateTimePickerFormat.Custom
-        Me.dtpdate.Location = New System.Drawing.Point(410, 60)
-        Me.dtpdate.Name = "dtpdate"
-        Me.dtpdate.Size = New System.Drawing.Size(110, 20)
-        Me.dtpdate.TabIndex = 12
-        '
         'Label7
         '
         Me.Label7.AutoSize = True
         Me.Label7.BackColor = System.Drawing.Color.Transparent
         Me.Label7.Location = New System.Drawing.Point(15, 98)
         Me.Label7.Name = "Label7"
-        Me.Label7.TabIndex = 13
+        Me.Label7.TabIndex = 11
         Me.Label7.Text = "Batch Code :"
         '
         'txtbcode
@@ -284,7 +262,7 @@ Partial Class ManufacturingStock
         Me.txtbcode.Location = New System.Drawing.Point(100, 95)
         Me.txtbcode.Name = "txtbcode"
         Me.txtbcode.Size = New System.Drawing.Size(110, 20)
-        Me.txtbcode.TabIndex = 14
+        Me.txtbcode.TabIndex = 12
         '
         'Label8
         '
@@ -292,7 +270,7 @@ Partial Class ManufacturingStock
         Me.Label8.BackColor = System.Drawing.Color.Transparent
         Me.Label8.Location = New System.Drawing.Point(220, 98)
         Me.Label8.Name = "Label8"
-        Me.Label8.TabIndex = 15
+        Me.Label8.TabIndex = 13
         Me.Label8.Text = "Rack :"
         '
         'txtrack
@@ -300,7 +278,7 @@ Partial Class ManufacturingStock
         Me.txtrack.Location = New System.Drawing.Point(265, 95)
         Me.txtrack.Name = "txtrack"
         Me.txtrack.Size = New System.Drawing.Size(80, 20)
-        Me.txtrack.TabIndex = 16
+        Me.txtrack.TabIndex = 14
         '
         'Label9
         '
@@ -308,7 +286,7 @@ Partial Class ManufacturingStock
         Me.Label9.BackColor = System.Drawing.Color.Transparent
         Me.Label9.Location = New System.Drawing.Point(365, 98)
         Me.Label9.Name = "Label9"
-        Me.Label9.TabIndex = 17
+        Me.Label9.TabIndex = 15
         Me.Label9.Text = "S.Price :"
         '
         'txtsprice
@@ -316,7 +294,7 @@ Partial Class ManufacturingStock
         Me.txtsprice.Location = New System.Drawing.Point(420, 95)
         Me.txtsprice.Name = "txtsprice"
         Me.txtsprice.Size = New System.Drawing.Size(80, 20)
-        Me.txtsprice.TabIndex = 18
+        Me.txtsprice.TabIndex = 16
         '
         'Label10
         '
@@ -324,7 +302,7 @@ Partial Class ManufacturingStock
         Me.Label10.BackColor = System.Drawing.Color.Transparent
         Me.Label10.Location = New System.Drawing.Point(515, 98)
         Me.Label10.Name = "Label10"
-        Me.Label10.TabIndex = 19
+        Me.Label10.TabIndex = 17
         Me.Label10.Text = "MRP :"
         '
         'txtmrp
@@ -332,7 +310,7 @@ Partial Class ManufacturingStock
         Me.txtmrp.Location = New System.Drawing.Point(555, 95)
         Me.txtmrp.Name = "txtmrp"
         Me.txtmrp.Size = New System.Drawing.Size(80, 20)
-        Me.txtmrp.TabIndex = 20
+        Me.txtmrp.TabIndex = 18
         '
         'Label11
         '
@@ -340,7 +318,7 @@ Partial Class ManufacturingStock
         Me.Label11.BackColor = System.Drawing.Color.Transparent
         Me.Label11.Location = New System.Drawing.Point(650, 98)
         Me.Label11.Name = "Label11"
-        Me.Label11.TabIndex = 21
+        Me.Label11.TabIndex = 19
         Me.Label11.Text = "Tax % :"
         '
         'txttax
@@ -348,14 +326,14 @@ Partial Class ManufacturingStock
         Me.txttax.Location = New System.Drawing.Point(700, 95)
         Me.txttax.Name = "txttax"
         Me.txttax.Size = New System.Drawing.Size(60, 20)
-        Me.txttax.TabIndex = 22
+        Me.txttax.TabIndex = 20
         '
         'btnSave
         '
         Me.btnSave.Location = New System.Drawing.Point(15, 125)
         Me.btnSave.Name = "btnSave"
         Me.btnSave.Size = New System.Drawing.Size(90, 28)
-        Me.btnSave.TabIndex = 23
+        Me.btnSave.TabIndex = 21
         Me.btnSave.Text = "Save"
         Me.btnSave.UseVisualStyleBackColor = True
         '
@@ -364,7 +342,7 @@ Partial Class ManufacturingStock
         Me.btnClear.Location = New System.Drawing.Point(115, 125)
         Me.btnClear.Name = "btnClear"
         Me.btnClear.Size = New System.Drawing.Size(90, 28)
-        Me.btnClear.TabIndex = 24
+        Me.btnClear.TabIndex = 22
         Me.btnClear.Text = "Clear"
         Me.btnClear.UseVisualStyleBackColor = True
         '
@@ -407,8 +385,6 @@ Partial Class ManufacturingStock
     Friend WithEvents txtqty As System.Windows.Forms.TextBox
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents txtmfqty As System.Windows.Forms.TextBox
-    Friend WithEvents Label6 As System.Windows.Forms.Label
-    Friend WithEvents dtpdate As System.Windows.Forms.DateTimePicker
     Friend WithEvents Label7 As System.Windows.Forms.Label
     Friend WithEvents txtbcode As System.Windows.Forms.TextBox
     Friend WithEvents Label8 As System.Windows.Forms.Label

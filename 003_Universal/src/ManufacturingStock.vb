@@ -27,7 +27,6 @@ Public Class ManufacturingStock
             t.Clear()
         Next
         lblid.Text = ""
-        dtpdate.Value = Now
         btnSave.Enabled = False
         LoadRuns()
     End Sub
