@@ -14,13 +14,18 @@ Public Class OrderReport
         dtpFrom.Value = Now
         dtpTo.Value = Now
         cbostatus.SelectedIndex = 0
+        ShowType()
+    End Sub
+
+    Private Sub OrderReport_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Activated
+        ShowType()
     End Sub
 
     ''' <summary>
     ''' The menus set TrnType on the shared instance, so the title and parties follow it each time
     ''' the report comes to the front.
     ''' </summary>
-    Private Sub OrderReport_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub ShowType()
         Dim title As String = IIf(TrnType = "PUR", "Purchase", IIf(TrnType = "MAN", "Manufacturing", "Sales"))
         If Me.Text <> title & " Order Report" Then
             Me.Text = title & " Order Report"

@@ -197,10 +197,17 @@ Public Class PreMangoSales
         Return True
     End Function
 
+    ''' <summary>
+    ''' Saves the bill on screen as a new bill under the next number.
+    ''' </summary>
+    Public Function SaveBill() As Boolean
+        lblPurchaseno.Text = fetchpno()
+        Return Store(False, True)
+    End Function
+
     Private Sub btnSubmit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSubmit.Click
         If Not Valid() Then Exit Sub
-        lblPurchaseno.Text = fetchpno()
-        If Store(False, True) Then
+        If SaveBill() Then
             MsgBox("Saved bill " & lblPurchaseno.Text, MsgBoxStyle.Information)
             btnSubmit.Enabled = False
             btnModify.Enabled = True

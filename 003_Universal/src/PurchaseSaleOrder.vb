@@ -21,9 +21,17 @@ Public Class PurchaseSaleOrder
 
     Private Sub PurchaseSaleOrder_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         dtp.Value = Now
+        ShowType()
     End Sub
 
     Private Sub PurchaseSaleOrder_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Activated
+        ShowType()
+    End Sub
+
+    ''' <summary>
+    ''' Titles the form and fills its lists for TrnType, when that differs from what is shown.
+    ''' </summary>
+    Private Sub ShowType()
         If shownType = TrnType Then Exit Sub
         shownType = TrnType
         If TrnType = "PUR" Then
@@ -146,10 +154,6 @@ Public Class PurchaseSaleOrder
     Protected Overridable Sub ShowAdvance(ByVal value As Double)
     End Sub
 
-    ''' <summary>
-    ''' Saves the order on screen in one transaction. An order opened from the list is replaced
-    ''' under its own number.
-    ''' </summary>
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         If cmbDist.Text.Trim = "" Then
             MsgBox("Please enter the " & lblParty.Text.Replace(":", "").Trim.ToLower, MsgBoxStyle.Information)
@@ -160,6 +164,23 @@ Public Class PurchaseSaleOrder
             MsgBox("Please add the items", MsgBoxStyle.Information)
             Exit Sub
         End If
+        Dim pno As String
+        Try
+            pno = SaveOrder()
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+            Exit Sub
+        End Try
+        MsgBox("Order " & pno & " saved", MsgBoxStyle.Information)
+        ClearOrder()
+        lblpno.Text = pno
+    End Sub
+
+    ''' <summary>
+    ''' Saves the order on screen in one transaction and returns its number. An order opened from
+    ''' the list is replaced under its own number.
+    ''' </summary>
+    Public Function SaveOrder() As String
         Dim pno As String = IIf(loaded = "", NextOrderNo(), loaded)
         Dim con1 As New SqlConnection(con.dupconstr)
         con1.Open()
@@ -189,14 +210,11 @@ Public Class PurchaseSaleOrder
         Catch ex As Exception
             trans.Rollback()
             con1.Close()
-            MsgBox(ex.Message, MsgBoxStyle.Critical)
-            Exit Sub
+            Throw
         End Try
         con1.Close()
-        MsgBox("Order " & pno & " saved", MsgBoxStyle.Information)
-        ClearOrder()
-        lblpno.Text = pno
-    End Sub
+        Return pno
+    End Function
 
     Private Sub DeleteOrder(ByVal pno As String, ByVal con1 As SqlConnection, ByVal trans As SqlTransaction)
         Dim cmd As New SqlCommand("DELETE FROM PURCH_ORDER_DETAILS WHERE pno = @pno", con1, trans)

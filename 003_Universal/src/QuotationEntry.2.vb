@@ -12,7 +12,7 @@ Partial Public Class QuotationEntry
         End If
         Dim dt As DataTable = FillTable(New SqlDataAdapter("SELECT simple_qtn FROM COMPANYMASTER WHERE status = 0", con.dupcon))
         PrintPriview.EntryNo = loaded
-        PrintPriview.SimpleQtn = IIf(dt.Rows.Count = 0, "", dt.Rows(0)(0).ToString)
+        PrintPriview.SimpleQtn = If(dt.Rows.Count = 0, "", dt.Rows(0)(0).ToString)
         PrintPriview.lblprint.Text = "9"
         PrintPriview.Show()
     End Sub

@@ -197,11 +197,19 @@ Public Class QuotationEntry
         Return True
     End Function
 
+    ''' <summary>
+    ''' Saves the quotation on screen as a new one under the next entry number.
+    ''' </summary>
+    Public Function SaveQuotation() As Boolean
+        lblentryno.Text = NextEntryNo()
+        If Not Store(True) Then Return False
+        loaded = lblentryno.Text
+        Return True
+    End Function
+
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         If Not Valid() Then Exit Sub
-        lblentryno.Text = NextEntryNo()
-        If Store(True) Then
-            loaded = lblentryno.Text
+        If SaveQuotation() Then
             MsgBox("Saved quotation " & loaded, MsgBoxStyle.Information)
             btnSave.Enabled = False
             btnModify.Enabled = True

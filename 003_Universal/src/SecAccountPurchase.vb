@@ -143,18 +143,30 @@ Public Class SecAccountPurchase
             Exit Sub
         End If
         If MsgBox("Do you want to transfer?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
+        Try
+            MsgBox("Moved as " & TransferBill(pno), MsgBoxStyle.Information)
+            btnSearch_Click(sender, e)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Moves the bill with the ticked lines in one transaction in the other company and returns
+    ''' its number there.
+    ''' </summary>
+    Public Function TransferBill(ByVal pno As String) As String
         If con2.State = ConnectionState.Closed Then con2.Open()
         Dim trans As SqlTransaction = con2.BeginTransaction
         Try
             Dim newno As String = CopyBill(pno, trans)
             trans.Commit()
             con2.Close()
-            MsgBox("Moved as " & newno, MsgBoxStyle.Information)
-            btnSearch_Click(sender, e)
+            Return newno
         Catch ex As Exception
             trans.Rollback()
             con2.Close()
-            MsgBox(ex.Message)
+            Throw
         End Try
-    End Sub
+    End Function
 End Class

@@ -13,6 +13,7 @@ Public Class chequedetailsNew
     Private Sub chequedetailsNew_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         dtpFrom.Value = Now
         dtpTo.Value = Now
+        ShowSide()
     End Sub
 
     ''' <summary>

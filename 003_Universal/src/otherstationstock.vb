@@ -48,7 +48,7 @@ Public Class otherstationstock
 
     Private Sub cbobatch_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbobatch.SelectedIndexChanged
         Dim row As DataRow = StockRow()
-        lblstock.Text = IIf(row Is Nothing, "", "In stock : " & Val(row("qty").ToString))
+        lblstock.Text = If(row Is Nothing, "", "In stock : " & Val(row("qty").ToString))
     End Sub
 
     ''' <summary>

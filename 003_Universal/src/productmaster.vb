@@ -39,7 +39,7 @@ Public Class productmaster
         da.SelectCommand.Parameters.Add("@item", SqlDbType.VarChar, 500).Value = item
         da.SelectCommand.Parameters.Add("@subcat", SqlDbType.VarChar, 500).Value = subcat
         Dim dt As DataTable = FillTable(da)
-        Return IIf(dt.Rows.Count = 0, "", dt.Rows(0)(0).ToString)
+        Return If(dt.Rows.Count = 0, "", dt.Rows(0)(0).ToString)
     End Function
 
     Private Sub cbocompany_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbocompany.SelectedIndexChanged
@@ -192,10 +192,17 @@ Public Class productmaster
         Return True
     End Function
 
+    ''' <summary>
+    ''' Saves the product on screen as a new one under the next product id.
+    ''' </summary>
+    Public Function SaveProduct() As Boolean
+        lblmfid.Text = NextMfid()
+        Return Store(False)
+    End Function
+
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         If Not Valid(False) Then Exit Sub
-        lblmfid.Text = NextMfid()
-        If Store(False) Then
+        If SaveProduct() Then
             MsgBox("Saved product " & lblmfid.Text, MsgBoxStyle.Information)
             ClearProduct()
         End If

@@ -22,7 +22,7 @@ Partial Public Class stockclass
         Dim dt As New DataTable
         da.Fill(dt)
         cmd = New SqlCommand("INSERT INTO STOCKREPORT (ItemCode, company, Item, subcategory, qty, rack, tax, s_price, p_price, batchcode, category, mrp, status) VALUES (@itemcode, @company, @item, @subcat, @qty, @rack, @tax, @sprice, @pprice, @bcode, @category, @mrp, 0)", cn, trans)
-        cmd.Parameters.Add("@itemcode", SqlDbType.VarChar, 500).Value = IIf(dt.Rows.Count > 0, dt.Rows(0)(0).ToString, "")
+        cmd.Parameters.Add("@itemcode", SqlDbType.VarChar, 500).Value = If(dt.Rows.Count > 0, dt.Rows(0)(0).ToString, "")
         cmd.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = company
         cmd.Parameters.Add("@item", SqlDbType.VarChar, 200).Value = item
         cmd.Parameters.Add("@subcat", SqlDbType.VarChar, 500).Value = subcat
@@ -32,7 +32,7 @@ Partial Public Class stockclass
         cmd.Parameters.Add("@sprice", SqlDbType.Money).Value = sprice
         cmd.Parameters.Add("@pprice", SqlDbType.Money).Value = pprice
         cmd.Parameters.Add("@bcode", SqlDbType.VarChar, 500).Value = bcode
-        cmd.Parameters.Add("@category", SqlDbType.VarChar, 500).Value = IIf(dt.Rows.Count > 0, dt.Rows(0)(1).ToString, "")
+        cmd.Parameters.Add("@category", SqlDbType.VarChar, 500).Value = If(dt.Rows.Count > 0, dt.Rows(0)(1).ToString, "")
         cmd.Parameters.Add("@mrp", SqlDbType.Money).Value = mrp
         cmd.ExecuteNonQuery()
     End Sub
