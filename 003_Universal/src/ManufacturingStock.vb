@@ -41,8 +41,12 @@ Public Class ManufacturingStock
     ''' </summary>
     Private Sub dgv_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv.CellContentClick
         If e.RowIndex < 0 OrElse dgv.Columns(e.ColumnIndex).Name <> "colSelect" Then Exit Sub
+        SelectRun(Convert.ToString(dgv.Rows(e.RowIndex).Cells("colid").Value))
+    End Sub
+
+    Public Sub SelectRun(ByVal id As String)
         Dim da As New SqlDataAdapter("SELECT p.ID, p.ItemCode, p.company, p.item, p.subcategory, p.qty, p.unitprice, i.Sp, i.Tax FROM MANUFACTURING_PRODUCT AS p LEFT OUTER JOIN ITEMMASTER AS i ON i.ItemCode = p.ItemCode AND i.status = 0 WHERE p.ID = @id AND p.status = 0 AND p.mfstatus = 0", con.dupcon)
-        da.SelectCommand.Parameters.Add("@id", SqlDbType.VarChar, 50).Value = Convert.ToString(dgv.Rows(e.RowIndex).Cells("colid").Value)
+        da.SelectCommand.Parameters.Add("@id", SqlDbType.VarChar, 50).Value = id
         Dim dt As DataTable = FillTable(da)
         If dt.Rows.Count = 0 Then Exit Sub
         run = dt.Rows(0)
