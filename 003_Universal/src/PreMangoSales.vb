@@ -19,14 +19,7 @@ Public Class PreMangoSales
     ''' The next bill number: "PS" and one more than the highest number used.
     ''' </summary>
     Public Function fetchpno() As String
-        Dim da As New SqlDataAdapter("SELECT pno FROM PRESALESMASTERMANGO", con.dupcon)
-        Dim dt As DataTable = FillTable(da)
-        Dim n As Long = 0
-        For Each r As DataRow In dt.Rows
-            Dim v As String = r(0).ToString
-            If v.StartsWith("PS") AndAlso IsNumeric(v.Substring(2)) AndAlso CLng(v.Substring(2)) > n Then n = CLng(v.Substring(2))
-        Next
-        Return "PS" & (n + 1)
+        Return NextNo("PS", "SELECT pno FROM PRESALESMASTERMANGO")
     End Function
 
     Sub clear()

@@ -1,8 +1,9 @@
 Imports Excel = Microsoft.Office.Interop.Excel
 
 ''' <summary>
-''' What the search and report forms share: the rows of their result grid as a table for the print
-''' preview, and the grid written to an Excel workbook, the way gstUtemwiseRep exports its grid.
+''' What the forms of the sales, purchase, stock and manufacturing menus share: their lists, the
+''' next number of an entry, the rows of a result grid as a table for the print preview, and the
+''' grid written to an Excel workbook, the way gstUtemwiseRep exports its grid.
 ''' </summary>
 Public Module ReportGrid
     ''' <summary>
@@ -18,11 +19,34 @@ Public Module ReportGrid
         con.dupcon.Close()
         cbo.Items.Clear()
         If withAll Then cbo.Items.Add("< ALL>")
+        FillList(cbo, dt)
+        If withAll Then cbo.SelectedIndex = 0
+    End Sub
+
+    ''' <summary>
+    ''' Adds the first column of the rows to the list; a list of names given anew has no text yet.
+    ''' </summary>
+    Public Sub FillList(ByVal cbo As ComboBox, ByVal dt As DataTable)
+        If cbo.Items.Count = 0 Then cbo.Text = ""
         For i As Integer = 0 To dt.Rows.Count - 1
             cbo.Items.Add(dt.Rows(i).Item(0).ToString)
         Next
-        If withAll Then cbo.SelectedIndex = 0
     End Sub
+
+    ''' <summary>
+    ''' The number of the next entry: the prefix and one more than the highest number of those the
+    ''' query lists that carry it ("QT" after QT1 and QT7 gives "QT8"; none gives "QT1").
+    ''' </summary>
+    Public Function NextNo(ByVal prefix As String, ByVal qry As String) As String
+        Dim con As New connection
+        Dim dt As DataTable = FillTable(New System.Data.SqlClient.SqlDataAdapter(qry, con.dupcon))
+        Dim n As Long = 0
+        For Each r As DataRow In dt.Rows
+            Dim v As String = r(0).ToString
+            If v.StartsWith(prefix) AndAlso v.Length > prefix.Length AndAlso IsNumeric(v.Substring(prefix.Length)) AndAlso CLng(v.Substring(prefix.Length)) > n Then n = CLng(v.Substring(prefix.Length))
+        Next
+        Return prefix & (n + 1)
+    End Function
 
     ''' <summary>
     ''' One row for each grid row, one column for each visible text column of the grid. A column is

@@ -17,20 +17,18 @@ Public Class otherstationstock
     End Sub
 
     Private Sub FillStock(ByVal cbo As ComboBox)
-        Dim qry As String = "SELECT DISTINCT company FROM STOCKREPORT WHERE status = 0"
-        If cbo Is cboitem Then qry = "SELECT DISTINCT Item FROM STOCKREPORT WHERE status = 0 AND company = @company"
-        If cbo Is cbosubcat Then qry = "SELECT DISTINCT subcategory FROM STOCKREPORT WHERE status = 0 AND company = @company AND Item = @item"
-        If cbo Is cbobatch Then qry = "SELECT DISTINCT batchcode FROM STOCKREPORT WHERE status = 0 AND company = @company AND Item = @item AND subcategory = @subcat"
-        Dim da As New SqlDataAdapter(qry & " ORDER BY 1", con.dupcon)
-        da.SelectCommand.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = cbocompany.Text.Trim
-        da.SelectCommand.Parameters.Add("@item", SqlDbType.VarChar, 500).Value = cboitem.Text.Trim
-        da.SelectCommand.Parameters.Add("@subcat", SqlDbType.VarChar, 500).Value = cbosubcat.Text.Trim
-        Dim dt As DataTable = FillTable(da)
+        Dim dt As DataTable
+        If cbo Is cbocompany Then
+            dt = stockclass.stocknames("", "", "")
+        ElseIf cbo Is cboitem Then
+            dt = stockclass.stocknames(cbocompany.Text.Trim, "", "")
+        ElseIf cbo Is cbosubcat Then
+            dt = stockclass.stocknames(cbocompany.Text.Trim, cboitem.Text.Trim, "")
+        Else
+            dt = stockclass.stocknames(cbocompany.Text.Trim, cboitem.Text.Trim, cbosubcat.Text.Trim)
+        End If
         cbo.Items.Clear()
-        cbo.Text = ""
-        For i As Integer = 0 To dt.Rows.Count - 1
-            cbo.Items.Add(dt.Rows(i).Item(0).ToString)
-        Next
+        FillList(cbo, dt)
     End Sub
 
     Private Sub cbocompany_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbocompany.SelectedIndexChanged

@@ -91,13 +91,7 @@ Public Class productmaster
     ''' The next product id: "MF" and one more than the highest number used.
     ''' </summary>
     Public Function NextMfid() As String
-        Dim dt As DataTable = FillTable(New SqlDataAdapter("SELECT mfid FROM ProductMaster", con.dupcon))
-        Dim n As Long = 0
-        For Each r As DataRow In dt.Rows
-            Dim v As String = r(0).ToString
-            If v.StartsWith("MF") AndAlso IsNumeric(v.Substring(2)) AndAlso CLng(v.Substring(2)) > n Then n = CLng(v.Substring(2))
-        Next
-        Return "MF" & (n + 1)
+        Return NextNo("MF", "SELECT mfid FROM ProductMaster")
     End Function
 
     Private Sub ClearProduct()

@@ -2,6 +2,23 @@ Imports System.Data.SqlClient
 
 Partial Public Class stockclass
     ''' <summary>
+    ''' The names in live stock one level below what is given: the companies (company ""), a
+    ''' company's items (item ""), an item's sub categories (subcat "") or its batch codes.
+    ''' </summary>
+    Public Shared Function stocknames(ByVal company As String, ByVal item As String, ByVal subcat As String) As DataTable
+        Dim qry As String = "SELECT DISTINCT batchcode FROM STOCKREPORT WHERE status = 0 AND company = @company AND Item = @item AND subcategory = @subcat"
+        If subcat = "" Then qry = "SELECT DISTINCT subcategory FROM STOCKREPORT WHERE status = 0 AND company = @company AND Item = @item"
+        If item = "" Then qry = "SELECT DISTINCT Item FROM STOCKREPORT WHERE status = 0 AND company = @company"
+        If company = "" Then qry = "SELECT DISTINCT company FROM STOCKREPORT WHERE status = 0"
+        Dim con As New connection
+        Dim da As New SqlDataAdapter(qry & " ORDER BY 1", con.dupcon)
+        da.SelectCommand.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = company
+        da.SelectCommand.Parameters.Add("@item", SqlDbType.VarChar, 500).Value = item
+        da.SelectCommand.Parameters.Add("@subcat", SqlDbType.VarChar, 500).Value = subcat
+        Return FillTable(da)
+    End Function
+
+    ''' <summary>
     ''' Adds qty to the company's stock row of this item, batch and rack; where it has none, a
     ''' stock row is made with the item code and category of its item master.
     ''' </summary>
