@@ -1,6 +1,6 @@
 ''' <summary>
-''' The stock report: the batches in stock (through stockclass), searched by company, item or rack
-''' and narrowed by category, with their total quantity; printed or exported as the grid shows
+''' The stock report: the batches in stock (through stockclass), searched by company or item and
+''' narrowed by subcategory and category, with their total quantity; printed or exported as the grid shows
 ''' them, and the way on to the expired stock, the stock conversion and the stock prints.
 ''' </summary>
 Partial Public Class StockReport
@@ -30,13 +30,13 @@ Partial Public Class StockReport
 
     ''' <summary>
     ''' Shows the stock rows (company, item, qty, rack, item code, batch, subcategory, category) of
-    ''' the chosen category and their total quantity.
+    ''' the chosen category and typed subcategory, and their total quantity.
     ''' </summary>
     Sub LoadGrid(ByVal dt As DataTable)
         dgv1.Rows.Clear()
         Dim total As Double = 0
         For Each r As DataRow In dt.Rows
-            If cbocategory.Text = "ALL" Or cbocategory.Text = "" Or r("category").ToString.ToUpper = cbocategory.Text.ToUpper Then
+            If (cbocategory.Text = "ALL" Or cbocategory.Text = "" Or r("category").ToString.ToUpper = cbocategory.Text.ToUpper) And r("subcategory").ToString.ToUpper.StartsWith(txtrack.Text.Trim.ToUpper) Then
                 Dim n As Integer = dgv1.Rows.Add()
                 dgv1.Rows(n).Cells("colItemCode").Value = r("itemcode")
                 dgv1.Rows(n).Cells("colcompany").Value = r("company")
@@ -61,7 +61,7 @@ Partial Public Class StockReport
     End Sub
 
     Private Sub txtrack_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtrack.TextChanged
-        LoadGrid(stk.loaddgvbyrackduplicate(txtrack.Text.Trim & "%"))
+        LoadGrid(stk.loaddgvbycompanyduplicate(txtcompany.Text.Trim & "%"))
     End Sub
 
     Private Sub cbocategory_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbocategory.SelectedIndexChanged
