@@ -38,7 +38,6 @@ Partial Public Class PurchaseEntryMango
         txtDistributer.AutoCompleteCustomSource = op.autocompletedealerdup()
         txtPlace.AutoCompleteCustomSource = op.autocompleteplace()
         ComboBoxEx1.DataSource = fetchTotItem()
-        ComboBoxEx1.SelectedIndex = -1
         cmbstate.Items.Clear()
         For Each r As DataRow In fc.fetch_state().Rows
             cmbstate.Items.Add(r(0))

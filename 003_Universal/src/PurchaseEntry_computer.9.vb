@@ -51,7 +51,6 @@ Partial Public Class PurchaseEntry_computer
         txtPlace.AutoCompleteCustomSource = op.autocompleteplace()
         txtRemarks.AutoCompleteCustomSource = op.autocompleteremarks()
         ComboBoxEx1.DataSource = fetchTotItem()
-        ComboBoxEx1.SelectedIndex = -1
         cmbstate.Items.Clear()
         For Each r As DataRow In fc.fetch_state().Rows
             cmbstate.Items.Add(r(0))

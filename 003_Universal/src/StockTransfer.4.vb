@@ -24,7 +24,6 @@ Partial Public Class StockTransfer
         cbocompany.DataSource = op.getitemcompanyduplicate1()
         cbocompany.SelectedIndex = -1
         ComboBoxEx1.DataSource = fetchTotItem()
-        ComboBoxEx1.SelectedIndex = -1
         btnmodify.Enabled = False
         btnonline_modify.Enabled = False
         txtTo.Focus()
