@@ -90,9 +90,13 @@ Public Class bankcreationclass
         Dim str As String
 
         Dim cmd As SqlCommand
-        ' This must run on con's connection while con.trans is active, because a command on a
-        ' connection with a pending local transaction must be given that transaction.
+        ' This runs on con's connection, with con.trans when one is active, because a command on a
+        ' connection with a pending local transaction must be given that transaction. The
+        ' connection is opened here when it is closed.
         cmd = New SqlCommand("select max(slno) from bankcreation", con.dupcon, con.trans)
+        If con.dupcon.State = ConnectionState.Closed Then
+            con.dupcon.Open()
+        End If
         id = cmd.ExecuteScalar
         ' An empty table makes max return NULL, so the first code is B1.
         If id Is DBNull.Value Then

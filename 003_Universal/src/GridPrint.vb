@@ -1,0 +1,101 @@
+''' <summary>
+''' Prints the rows of a report grid on the default printer, as the account and bank report forms
+''' do: the company's name, address and phone, the report's title and period, then the visible
+''' columns of every row, page after page.
+''' </summary>
+Public Class GridPrint
+    Dim grid As DataGridView
+    Dim title As String
+    Dim period As String
+    Dim company As New ArrayList
+    ''' <summary>
+    ''' The next grid row to print; it carries on from page to page.
+    ''' </summary>
+    Dim rowno As Integer
+
+    ''' <summary>
+    ''' Sends the grid to the default printer as one document named after the title.
+    ''' </summary>
+    Public Shared Sub PrintGrid(ByVal title As String, ByVal period As String, ByVal grid As DataGridView)
+        Dim p As New GridPrint
+        p.grid = grid
+        p.title = title
+        p.period = period
+        Dim com As New companyregisteration
+        Dim dt As DataTable = com.fetchcompanydetails()
+        If dt.Rows.Count > 0 Then
+            ' company, address, phone and mobile, in the order fetchcompanydetails selects them.
+            For i As Integer = 0 To 3
+                If Not IsDBNull(dt.Rows(0).Item(i)) AndAlso dt.Rows(0).Item(i).ToString.Trim <> "" Then
+                    p.company.Add(dt.Rows(0).Item(i).ToString.Trim)
+                End If
+            Next
+        End If
+        Dim doc As New Global.System.Drawing.Printing.PrintDocument
+        doc.DocumentName = title
+        AddHandler doc.PrintPage, AddressOf p.PrintPage
+        doc.Print()
+    End Sub
+
+    Private Sub PrintPage(ByVal sender As Object, ByVal e As Global.System.Drawing.Printing.PrintPageEventArgs)
+        Dim g As Graphics = e.Graphics
+        Dim area As Rectangle = e.MarginBounds
+        Dim fnt As New Font("Arial", 9)
+        Dim bold As New Font("Arial", 9, FontStyle.Bold)
+        Dim big As New Font("Arial", 13, FontStyle.Bold)
+        Dim y As Single = area.Top
+        Dim lineh As Single = fnt.GetHeight(g) + 3
+        For i As Integer = 0 To company.Count - 1
+            g.DrawString(company(i), IIf(i = 0, big, fnt), Brushes.Black, area.Left, y)
+            y = y + IIf(i = 0, big.GetHeight(g), lineh)
+        Next
+        y = y + 4
+        g.DrawString(title, bold, Brushes.Black, area.Left, y)
+        y = y + lineh
+        If period <> "" Then
+            g.DrawString(period, fnt, Brushes.Black, area.Left, y)
+            y = y + lineh
+        End If
+        y = y + 4
+        ' The visible columns share the page width in proportion to their widths on screen.
+        Dim cols As New List(Of DataGridViewColumn)
+        Dim total As Integer = 0
+        For Each c As DataGridViewColumn In grid.Columns
+            If c.Visible AndAlso Not TypeOf c Is DataGridViewButtonColumn Then
+                cols.Add(c)
+                total = total + c.Width
+            End If
+        Next
+        If total = 0 Then Exit Sub
+        Dim x As Single = area.Left
+        Dim w(cols.Count - 1) As Single
+        For i As Integer = 0 To cols.Count - 1
+            w(i) = area.Width * cols(i).Width / total
+            g.DrawString(cols(i).HeaderText, bold, Brushes.Black, New RectangleF(x, y, w(i), lineh))
+            x = x + w(i)
+        Next
+        y = y + lineh
+        g.DrawLine(Pens.Black, area.Left, y, area.Right, y)
+        y = y + 2
+        While rowno < grid.Rows.Count
+            If y + lineh > area.Bottom Then
+                e.HasMorePages = True
+                Exit Sub
+            End If
+            x = area.Left
+            For i As Integer = 0 To cols.Count - 1
+                Dim cell As DataGridViewCell = grid.Rows(rowno).Cells(cols(i).Index)
+                Dim s As String = cell.FormattedValue.ToString
+                Dim sf As New StringFormat
+                If cols(i).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight Then
+                    sf.Alignment = StringAlignment.Far
+                End If
+                g.DrawString(s, fnt, Brushes.Black, New RectangleF(x, y, w(i) - 2, lineh), sf)
+                x = x + w(i)
+            Next
+            y = y + lineh
+            rowno = rowno + 1
+        End While
+        e.HasMorePages = False
+    End Sub
+End Class
