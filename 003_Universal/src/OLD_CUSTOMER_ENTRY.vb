@@ -106,7 +106,7 @@ Public Class OLD_CUSTOMER_ENTRY
         loadgrid()
     End Sub
 
-    Private Sub rbcustomer_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbcustomer.CheckedChanged
+    Private Sub rbdealer_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbdealer.CheckedChanged
         clear()
     End Sub
 

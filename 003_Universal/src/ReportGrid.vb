@@ -1,9 +1,9 @@
 ''' <summary>
-''' Prints the rows of a report grid on the default printer, as the account and bank report forms
-''' do: the company's name, address and phone, the report's title and period, then the visible
-''' columns of every row, page after page.
+''' The grid of the account and bank report forms: Fill puts a query's rows into it, Print sends
+''' it to the default printer with the company's name, address and phone, the report's title and
+''' period, then the visible columns of every row, page after page.
 ''' </summary>
-Public Class GridPrint
+Public Class ReportGrid
     Dim grid As DataGridView
     Dim title As String
     Dim period As String
@@ -14,10 +14,29 @@ Public Class GridPrint
     Dim rowno As Integer
 
     ''' <summary>
+    ''' Replaces the grid's rows with the table's, column by column in order; a date shows without
+    ''' its time. Returns the sum of the table's column sumcol (-1: none).
+    ''' </summary>
+    Public Shared Function Fill(ByVal grid As DataGridView, ByVal dt As DataTable, Optional ByVal sumcol As Integer = -1) As Double
+        Dim total As Double = 0
+        grid.Rows.Clear()
+        For i As Integer = 0 To dt.Rows.Count - 1
+            Dim n As Integer = grid.Rows.Add()
+            For j As Integer = 0 To Math.Min(dt.Columns.Count, grid.Columns.Count) - 1
+                Dim v As Object = dt.Rows(i).Item(j)
+                If TypeOf v Is Date Then v = CDate(v).ToShortDateString
+                grid.Rows(n).Cells(j).Value = v
+            Next
+            If sumcol >= 0 AndAlso Not IsDBNull(dt.Rows(i).Item(sumcol)) Then total = total + dt.Rows(i).Item(sumcol)
+        Next
+        Return total
+    End Function
+
+    ''' <summary>
     ''' Sends the grid to the default printer as one document named after the title.
     ''' </summary>
-    Public Shared Sub PrintGrid(ByVal title As String, ByVal period As String, ByVal grid As DataGridView)
-        Dim p As New GridPrint
+    Public Shared Sub Print(ByVal title As String, ByVal period As String, ByVal grid As DataGridView)
+        Dim p As New ReportGrid
         p.grid = grid
         p.title = title
         p.period = period

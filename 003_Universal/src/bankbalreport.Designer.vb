@@ -1,0 +1,299 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class bankbalreport
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim DataGridViewCellStyle4 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle3 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle2 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Me.lblhead = New System.Windows.Forms.Label()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.dtpFrom = New System.Windows.Forms.DateTimePicker()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.dtpTo = New System.Windows.Forms.DateTimePicker()
+        Me.btnsearch = New System.Windows.Forms.Button()
+        Me.btnprint = New System.Windows.Forms.Button()
+        Me.dgv = New System.Windows.Forms.DataGridView()
+        Me.colbid = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colbank = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colbranch = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colaccno = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colholder = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colbalance = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.txttotal = New System.Windows.Forms.TextBox()
+        Me.lblaccount = New System.Windows.Forms.Label()
+        Me.dgvtrans = New System.Windows.Forms.DataGridView()
+        Me.coldate = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colparticular = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colwithdraw = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colinvest = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colbal = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        CType(Me.dgv, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dgvtrans, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'lblhead
+        '
+        Me.lblhead.AutoSize = True
+        Me.lblhead.Font = New System.Drawing.Font("Cambria", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblhead.ForeColor = System.Drawing.Color.Red
+        Me.lblhead.Location = New System.Drawing.Point(15, 11)
+        Me.lblhead.Name = "lblhead"
+        Me.lblhead.TabIndex = 0
+        Me.lblhead.Text = "Bank Balance Report"
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(15, 53)
+        Me.Label1.Name = "Label1"
+        Me.Label1.TabIndex = 1
+        Me.Label1.Text = "From :"
+        '
+        'dtpFrom
+        '
+        Me.dtpFrom.Format = System.Windows.Forms.DateTimePickerFormat.Short
+        Me.dtpFrom.Location = New System.Drawing.Point(120, 50)
+        Me.dtpFrom.Name = "dtpFrom"
+        Me.dtpFrom.Size = New System.Drawing.Size(200, 20)
+        Me.dtpFrom.TabIndex = 2
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Location = New System.Drawing.Point(380, 53)
+        Me.Label2.Name = "Label2"
+        Me.Label2.TabIndex = 3
+        Me.Label2.Text = "To :"
+        '
+        'dtpTo
+        '
+        Me.dtpTo.Format = System.Windows.Forms.DateTimePickerFormat.Short
+        Me.dtpTo.Location = New System.Drawing.Point(485, 50)
+        Me.dtpTo.Name = "dtpTo"
+        Me.dtpTo.Size = New System.Drawing.Size(200, 20)
+        Me.dtpTo.TabIndex = 4
+        '
+        'btnsearch
+        '
+        Me.btnsearch.Location = New System.Drawing.Point(15, 85)
+        Me.btnsearch.Name = "btnsearch"
+        Me.btnsearch.Size = New System.Drawing.Size(85, 27)
+        Me.btnsearch.TabIndex = 5
+        Me.btnsearch.Text = "Searc&h"
+        Me.btnsearch.UseVisualStyleBackColor = True
+        '
+        'btnprint
+        '
+        Me.btnprint.Location = New System.Drawing.Point(108, 85)
+        Me.btnprint.Name = "btnprint"
+        Me.btnprint.Size = New System.Drawing.Size(85, 27)
+        Me.btnprint.TabIndex = 6
+        Me.btnprint.Text = "&Print"
+        Me.btnprint.UseVisualStyleBackColor = True
+        '
+        'dgv
+        '
+        Me.dgv.AllowUserToAddRows = False
+        Me.dgv.AllowUserToDeleteRows = False
+        Me.dgv.BackgroundColor = System.Drawing.Color.White
+        Me.dgv.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.dgv.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colbid, Me.colbank, Me.colbranch, Me.colaccno, Me.colholder, Me.colbalance})
+        Me.dgv.Location = New System.Drawing.Point(15, 120)
+        Me.dgv.Name = "dgv"
+        Me.dgv.ReadOnly = True
+        Me.dgv.RowHeadersVisible = False
+        Me.dgv.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.dgv.Size = New System.Drawing.Size(800, 150)
+        Me.dgv.TabIndex = 7
+        '
+        'colbid
+        '
+        Me.colbid.HeaderText = "Id"
+        Me.colbid.Name = "colbid"
+        Me.colbid.Visible = False
+        Me.colbid.Width = 50
+        '
+        'colbank
+        '
+        Me.colbank.HeaderText = "Bank"
+        Me.colbank.Name = "colbank"
+        Me.colbank.Width = 180
+        '
+        'colbranch
+        '
+        Me.colbranch.HeaderText = "Branch"
+        Me.colbranch.Name = "colbranch"
+        Me.colbranch.Width = 150
+        '
+        'colaccno
+        '
+        Me.colaccno.HeaderText = "Account No"
+        Me.colaccno.Name = "colaccno"
+        Me.colaccno.Width = 130
+        '
+        'colholder
+        '
+        Me.colholder.HeaderText = "Holder"
+        Me.colholder.Name = "colholder"
+        Me.colholder.Width = 150
+        '
+        'colbalance
+        '
+        DataGridViewCellStyle1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
+        DataGridViewCellStyle1.Format = "N2"
+        Me.colbalance.DefaultCellStyle = DataGridViewCellStyle1
+        Me.colbalance.HeaderText = "Balance"
+        Me.colbalance.Name = "colbalance"
+        Me.colbalance.Width = 120
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Location = New System.Drawing.Point(15, 282)
+        Me.Label3.Name = "Label3"
+        Me.Label3.TabIndex = 8
+        Me.Label3.Text = "Total :"
+        '
+        'txttotal
+        '
+        Me.txttotal.Location = New System.Drawing.Point(110, 280)
+        Me.txttotal.Name = "txttotal"
+        Me.txttotal.ReadOnly = True
+        Me.txttotal.Size = New System.Drawing.Size(120, 20)
+        Me.txttotal.TabIndex = 9
+        Me.txttotal.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'lblaccount
+        '
+        Me.lblaccount.AutoSize = True
+        Me.lblaccount.ForeColor = System.Drawing.Color.Blue
+        Me.lblaccount.Location = New System.Drawing.Point(260, 282)
+        Me.lblaccount.Name = "lblaccount"
+        Me.lblaccount.TabIndex = 10
+        Me.lblaccount.Text = ""
+        '
+        'dgvtrans
+        '
+        Me.dgvtrans.AllowUserToAddRows = False
+        Me.dgvtrans.AllowUserToDeleteRows = False
+        Me.dgvtrans.BackgroundColor = System.Drawing.Color.White
+        Me.dgvtrans.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.dgvtrans.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.coldate, Me.colparticular, Me.colwithdraw, Me.colinvest, Me.colbal})
+        Me.dgvtrans.Location = New System.Drawing.Point(15, 310)
+        Me.dgvtrans.Name = "dgvtrans"
+        Me.dgvtrans.ReadOnly = True
+        Me.dgvtrans.RowHeadersVisible = False
+        Me.dgvtrans.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.dgvtrans.Size = New System.Drawing.Size(800, 220)
+        Me.dgvtrans.TabIndex = 11
+        '
+        'coldate
+        '
+        Me.coldate.HeaderText = "Date"
+        Me.coldate.Name = "coldate"
+        Me.coldate.Width = 90
+        '
+        'colparticular
+        '
+        Me.colparticular.HeaderText = "Particulars"
+        Me.colparticular.Name = "colparticular"
+        Me.colparticular.Width = 300
+        '
+        'colwithdraw
+        '
+        DataGridViewCellStyle2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
+        DataGridViewCellStyle2.Format = "N2"
+        Me.colwithdraw.DefaultCellStyle = DataGridViewCellStyle2
+        Me.colwithdraw.HeaderText = "Withdraw"
+        Me.colwithdraw.Name = "colwithdraw"
+        Me.colwithdraw.Width = 110
+        '
+        'colinvest
+        '
+        DataGridViewCellStyle3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
+        DataGridViewCellStyle3.Format = "N2"
+        Me.colinvest.DefaultCellStyle = DataGridViewCellStyle3
+        Me.colinvest.HeaderText = "Deposit"
+        Me.colinvest.Name = "colinvest"
+        Me.colinvest.Width = 110
+        '
+        'colbal
+        '
+        DataGridViewCellStyle4.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
+        DataGridViewCellStyle4.Format = "N2"
+        Me.colbal.DefaultCellStyle = DataGridViewCellStyle4
+        Me.colbal.HeaderText = "Balance"
+        Me.colbal.Name = "colbal"
+        Me.colbal.Width = 120
+        '
+        'bankbalreport
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(830, 550)
+        Me.Controls.Add(Me.dgvtrans)
+        Me.Controls.Add(Me.lblaccount)
+        Me.Controls.Add(Me.txttotal)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.dgv)
+        Me.Controls.Add(Me.btnprint)
+        Me.Controls.Add(Me.btnsearch)
+        Me.Controls.Add(Me.dtpTo)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.dtpFrom)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.lblhead)
+        Me.Name = "bankbalreport"
+        Me.Text = "Bank Balance Report"
+        CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dgvtrans, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents lblhead As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents dtpFrom As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents dtpTo As System.Windows.Forms.DateTimePicker
+    Friend WithEvents btnsearch As System.Windows.Forms.Button
+    Friend WithEvents btnprint As System.Windows.Forms.Button
+    Friend WithEvents dgv As System.Windows.Forms.DataGridView
+    Friend WithEvents colbid As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colbank As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colbranch As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colaccno As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colholder As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colbalance As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents txttotal As System.Windows.Forms.TextBox
+    Friend WithEvents lblaccount As System.Windows.Forms.Label
+    Friend WithEvents dgvtrans As System.Windows.Forms.DataGridView
+    Friend WithEvents coldate As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colparticular As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colwithdraw As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colinvest As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colbal As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class
