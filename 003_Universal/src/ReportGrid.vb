@@ -33,6 +33,92 @@ Public Class ReportGrid
     End Function
 
     ''' <summary>
+    ''' Sets out an account in the grid's four columns: the debit items (particulars, amount) on the
+    ''' left, the credit items on the right, the balancing figure on the smaller side under
+    ''' debitbal or creditbal, then the equal totals. Items with no amount are left out. Returns the
+    ''' credit total less the debit total.
+    ''' </summary>
+    Public Shared Function Account(ByVal grid As DataGridView, ByVal debit As DataTable, ByVal credit As DataTable, ByVal debitbal As String, ByVal creditbal As String) As Double
+        Dim sides() As DataTable = {debit, credit}
+        Dim tot(1) As Double
+        Dim rows(1) As Integer
+        grid.Rows.Clear()
+        For s As Integer = 0 To 1
+            For i As Integer = 0 To sides(s).Rows.Count - 1
+                If IsDBNull(sides(s).Rows(i).Item(1)) OrElse sides(s).Rows(i).Item(1) = 0 Then Continue For
+                If rows(s) = grid.Rows.Count Then grid.Rows.Add()
+                grid.Rows(rows(s)).Cells(s * 2).Value = IIf(s = 0, "To ", "By ") & sides(s).Rows(i).Item(0)
+                grid.Rows(rows(s)).Cells(s * 2 + 1).Value = Math.Round(CDbl(sides(s).Rows(i).Item(1)), 2)
+                tot(s) = tot(s) + sides(s).Rows(i).Item(1)
+                rows(s) = rows(s) + 1
+            Next
+        Next
+        Dim bal As Double = Math.Round(tot(1) - tot(0), 2)
+        ' The balance goes on the side with the smaller total, so that both sides add up the same.
+        Dim b As Integer = IIf(bal >= 0, 0, 1)
+        If bal <> 0 Then
+            If rows(b) = grid.Rows.Count Then grid.Rows.Add()
+            grid.Rows(rows(b)).Cells(b * 2).Value = IIf(b = 0, "To " & debitbal, "By " & creditbal)
+            grid.Rows(rows(b)).Cells(b * 2 + 1).Value = Math.Abs(bal)
+            grid.Rows(rows(b)).DefaultCellStyle.ForeColor = Color.Blue
+        End If
+        Dim n As Integer = grid.Rows.Add()
+        grid.Rows(n).Cells(0).Value = "Total"
+        grid.Rows(n).Cells(1).Value = Math.Round(Math.Max(tot(0), tot(1)), 2)
+        grid.Rows(n).Cells(2).Value = "Total"
+        grid.Rows(n).Cells(3).Value = Math.Round(Math.Max(tot(0), tot(1)), 2)
+        Return bal
+    End Function
+
+    ''' <summary>
+    ''' The account set out by Account as a print table: particulars, Debit, particulars1, Credit
+    ''' and the totals Damt and Camt on every row, with the company's details.
+    ''' </summary>
+    Public Shared Function AccountTable(ByVal grid As DataGridView) As DataTable
+        Dim dt As New DataTable
+        For Each c As String In New String() {"particulars", "Debit", "particulars1", "Credit", "Damt", "Camt"}
+            dt.Columns.Add(c)
+        Next
+        Dim last As Integer = grid.Rows.Count - 1
+        ' The last row holds the totals.
+        For i As Integer = 0 To last - 1
+            dt.Rows.Add(grid.Rows(i).Cells(0).Value, grid.Rows(i).Cells(1).Value, grid.Rows(i).Cells(2).Value, grid.Rows(i).Cells(3).Value, grid.Rows(last).Cells(1).Value, grid.Rows(last).Cells(3).Value)
+        Next
+        AddCompany(dt)
+        Return dt
+    End Function
+
+    ''' <summary>
+    ''' Runs a query of the company's database that takes the dates @from and @to.
+    ''' </summary>
+    Public Shared Function Table(ByVal qry As String, ByVal fromdate As Date, ByVal todate As Date) As DataTable
+        Dim con As New connection
+        Dim dt As New DataTable
+        Dim da As New SqlClient.SqlDataAdapter(qry, con.dupcon)
+        da.SelectCommand.Parameters.Add("@from", SqlDbType.DateTime).Value = fromdate.Date
+        da.SelectCommand.Parameters.Add("@to", SqlDbType.DateTime).Value = todate.Date
+        da.Fill(dt)
+        Return dt
+    End Function
+
+    ''' <summary>
+    ''' Adds the company's columns (cCompany, cAddress, cPhone, cMobile, cCst, cTin, cCaption) to a
+    ''' print table and fills them on every row, as the print tables of the reports carry them.
+    ''' </summary>
+    Public Shared Sub AddCompany(ByVal dt As DataTable)
+        Dim com As New companyregisteration
+        Dim dtc As DataTable = com.fetchcompanydetails()
+        Dim names() As String = {"cCompany", "cAddress", "cPhone", "cMobile", "cCst", "cTin", "cCaption"}
+        Dim cols() As String = {"company", "address", "phone", "mobile", "cst", "tin", "caption"}
+        For k As Integer = 0 To names.Length - 1
+            dt.Columns.Add(names(k))
+            For Each r As DataRow In dt.Rows
+                If dtc.Rows.Count > 0 Then r(names(k)) = dtc.Rows(0)(cols(k)).ToString
+            Next
+        Next
+    End Sub
+
+    ''' <summary>
     ''' Sends the grid to the default printer as one document named after the title.
     ''' </summary>
     Public Shared Sub Print(ByVal title As String, ByVal period As String, ByVal grid As DataGridView)

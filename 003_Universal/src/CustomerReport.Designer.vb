@@ -1,0 +1,246 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class CustomerReport
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim DataGridViewCellStyle4 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle3 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle2 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Me.lblhead = New System.Windows.Forms.Label()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.dtpFrom = New System.Windows.Forms.DateTimePicker()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.dtpTo = New System.Windows.Forms.DateTimePicker()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.txtname = New System.Windows.Forms.TextBox()
+        Me.btnsearch = New System.Windows.Forms.Button()
+        Me.btnprint = New System.Windows.Forms.Button()
+        Me.dgv = New System.Windows.Forms.DataGridView()
+        Me.colcustomer = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colbills = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colsales = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colpaid = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colbal = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.collast = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.txttotal = New System.Windows.Forms.TextBox()
+        CType(Me.dgv, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'lblhead
+        '
+        Me.lblhead.AutoSize = True
+        Me.lblhead.Font = New System.Drawing.Font("Cambria", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblhead.ForeColor = System.Drawing.Color.Red
+        Me.lblhead.Location = New System.Drawing.Point(15, 11)
+        Me.lblhead.Name = "lblhead"
+        Me.lblhead.TabIndex = 0
+        Me.lblhead.Text = "Customer Report"
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(15, 53)
+        Me.Label1.Name = "Label1"
+        Me.Label1.TabIndex = 1
+        Me.Label1.Text = "From :"
+        '
+        'dtpFrom
+        '
+        Me.dtpFrom.Format = System.Windows.Forms.DateTimePickerFormat.Short
+        Me.dtpFrom.Location = New System.Drawing.Point(120, 50)
+        Me.dtpFrom.Name = "dtpFrom"
+        Me.dtpFrom.Size = New System.Drawing.Size(200, 20)
+        Me.dtpFrom.TabIndex = 2
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Location = New System.Drawing.Point(380, 53)
+        Me.Label2.Name = "Label2"
+        Me.Label2.TabIndex = 3
+        Me.Label2.Text = "To :"
+        '
+        'dtpTo
+        '
+        Me.dtpTo.Format = System.Windows.Forms.DateTimePickerFormat.Short
+        Me.dtpTo.Location = New System.Drawing.Point(485, 50)
+        Me.dtpTo.Name = "dtpTo"
+        Me.dtpTo.Size = New System.Drawing.Size(200, 20)
+        Me.dtpTo.TabIndex = 4
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Location = New System.Drawing.Point(15, 83)
+        Me.Label3.Name = "Label3"
+        Me.Label3.TabIndex = 5
+        Me.Label3.Text = "Customer :"
+        '
+        'txtname
+        '
+        Me.txtname.Location = New System.Drawing.Point(120, 80)
+        Me.txtname.Name = "txtname"
+        Me.txtname.Size = New System.Drawing.Size(200, 20)
+        Me.txtname.TabIndex = 6
+        '
+        'btnsearch
+        '
+        Me.btnsearch.Location = New System.Drawing.Point(15, 115)
+        Me.btnsearch.Name = "btnsearch"
+        Me.btnsearch.Size = New System.Drawing.Size(85, 27)
+        Me.btnsearch.TabIndex = 7
+        Me.btnsearch.Text = "Searc&h"
+        Me.btnsearch.UseVisualStyleBackColor = True
+        '
+        'btnprint
+        '
+        Me.btnprint.Location = New System.Drawing.Point(108, 115)
+        Me.btnprint.Name = "btnprint"
+        Me.btnprint.Size = New System.Drawing.Size(85, 27)
+        Me.btnprint.TabIndex = 8
+        Me.btnprint.Text = "&Print"
+        Me.btnprint.UseVisualStyleBackColor = True
+        '
+        'dgv
+        '
+        Me.dgv.AllowUserToAddRows = False
+        Me.dgv.AllowUserToDeleteRows = False
+        Me.dgv.BackgroundColor = System.Drawing.Color.White
+        Me.dgv.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.dgv.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colcustomer, Me.colbills, Me.colsales, Me.colpaid, Me.colbal, Me.collast})
+        Me.dgv.Location = New System.Drawing.Point(15, 150)
+        Me.dgv.Name = "dgv"
+        Me.dgv.ReadOnly = True
+        Me.dgv.RowHeadersVisible = False
+        Me.dgv.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.dgv.Size = New System.Drawing.Size(760, 330)
+        Me.dgv.TabIndex = 9
+        '
+        'colcustomer
+        '
+        Me.colcustomer.HeaderText = "Customer"
+        Me.colcustomer.Name = "colcustomer"
+        Me.colcustomer.Width = 250
+        '
+        'colbills
+        '
+        DataGridViewCellStyle1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
+        Me.colbills.DefaultCellStyle = DataGridViewCellStyle1
+        Me.colbills.HeaderText = "Bills"
+        Me.colbills.Name = "colbills"
+        Me.colbills.Width = 60
+        '
+        'colsales
+        '
+        DataGridViewCellStyle2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
+        DataGridViewCellStyle2.Format = "N2"
+        Me.colsales.DefaultCellStyle = DataGridViewCellStyle2
+        Me.colsales.HeaderText = "Sales"
+        Me.colsales.Name = "colsales"
+        Me.colsales.Width = 120
+        '
+        'colpaid
+        '
+        DataGridViewCellStyle3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
+        DataGridViewCellStyle3.Format = "N2"
+        Me.colpaid.DefaultCellStyle = DataGridViewCellStyle3
+        Me.colpaid.HeaderText = "Paid"
+        Me.colpaid.Name = "colpaid"
+        Me.colpaid.Width = 120
+        '
+        'colbal
+        '
+        DataGridViewCellStyle4.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
+        DataGridViewCellStyle4.Format = "N2"
+        Me.colbal.DefaultCellStyle = DataGridViewCellStyle4
+        Me.colbal.HeaderText = "Balance"
+        Me.colbal.Name = "colbal"
+        Me.colbal.Width = 120
+        '
+        'collast
+        '
+        Me.collast.HeaderText = "Last Bill"
+        Me.collast.Name = "collast"
+        Me.collast.Width = 90
+        '
+        'Label4
+        '
+        Me.Label4.AutoSize = True
+        Me.Label4.Location = New System.Drawing.Point(15, 492)
+        Me.Label4.Name = "Label4"
+        Me.Label4.TabIndex = 10
+        Me.Label4.Text = "Total :"
+        '
+        'txttotal
+        '
+        Me.txttotal.Location = New System.Drawing.Point(110, 490)
+        Me.txttotal.Name = "txttotal"
+        Me.txttotal.ReadOnly = True
+        Me.txttotal.Size = New System.Drawing.Size(120, 20)
+        Me.txttotal.TabIndex = 11
+        Me.txttotal.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'CustomerReport
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(790, 530)
+        Me.Controls.Add(Me.txttotal)
+        Me.Controls.Add(Me.Label4)
+        Me.Controls.Add(Me.dgv)
+        Me.Controls.Add(Me.btnprint)
+        Me.Controls.Add(Me.btnsearch)
+        Me.Controls.Add(Me.txtname)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.dtpTo)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.dtpFrom)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.lblhead)
+        Me.Name = "CustomerReport"
+        Me.Text = "Customer Report"
+        CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents lblhead As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents dtpFrom As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents dtpTo As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents txtname As System.Windows.Forms.TextBox
+    Friend WithEvents btnsearch As System.Windows.Forms.Button
+    Friend WithEvents btnprint As System.Windows.Forms.Button
+    Friend WithEvents dgv As System.Windows.Forms.DataGridView
+    Friend WithEvents colcustomer As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colbills As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colsales As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colpaid As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colbal As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents collast As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents txttotal As System.Windows.Forms.TextBox
+End Class

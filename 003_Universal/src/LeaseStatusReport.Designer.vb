@@ -1,0 +1,183 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class LeaseStatusReport
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim DataGridViewCellStyle3 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle2 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Me.lblhead = New System.Windows.Forms.Label()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.txtname = New System.Windows.Forms.TextBox()
+        Me.btnsearch = New System.Windows.Forms.Button()
+        Me.btnprint = New System.Windows.Forms.Button()
+        Me.dgv = New System.Windows.Forms.DataGridView()
+        Me.colname = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colamount = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colpaid = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colbalance = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.txttotal = New System.Windows.Forms.TextBox()
+        CType(Me.dgv, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'lblhead
+        '
+        Me.lblhead.AutoSize = True
+        Me.lblhead.Font = New System.Drawing.Font("Cambria", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblhead.ForeColor = System.Drawing.Color.Red
+        Me.lblhead.Location = New System.Drawing.Point(15, 11)
+        Me.lblhead.Name = "lblhead"
+        Me.lblhead.TabIndex = 0
+        Me.lblhead.Text = "Lease Status Report"
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(15, 53)
+        Me.Label1.Name = "Label1"
+        Me.Label1.TabIndex = 1
+        Me.Label1.Text = "Party :"
+        '
+        'txtname
+        '
+        Me.txtname.Location = New System.Drawing.Point(120, 50)
+        Me.txtname.Name = "txtname"
+        Me.txtname.Size = New System.Drawing.Size(200, 20)
+        Me.txtname.TabIndex = 2
+        '
+        'btnsearch
+        '
+        Me.btnsearch.Location = New System.Drawing.Point(15, 85)
+        Me.btnsearch.Name = "btnsearch"
+        Me.btnsearch.Size = New System.Drawing.Size(85, 27)
+        Me.btnsearch.TabIndex = 3
+        Me.btnsearch.Text = "Searc&h"
+        Me.btnsearch.UseVisualStyleBackColor = True
+        '
+        'btnprint
+        '
+        Me.btnprint.Location = New System.Drawing.Point(108, 85)
+        Me.btnprint.Name = "btnprint"
+        Me.btnprint.Size = New System.Drawing.Size(85, 27)
+        Me.btnprint.TabIndex = 4
+        Me.btnprint.Text = "&Print"
+        Me.btnprint.UseVisualStyleBackColor = True
+        '
+        'dgv
+        '
+        Me.dgv.AllowUserToAddRows = False
+        Me.dgv.AllowUserToDeleteRows = False
+        Me.dgv.BackgroundColor = System.Drawing.Color.White
+        Me.dgv.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.dgv.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colname, Me.colamount, Me.colpaid, Me.colbalance})
+        Me.dgv.Location = New System.Drawing.Point(15, 120)
+        Me.dgv.Name = "dgv"
+        Me.dgv.ReadOnly = True
+        Me.dgv.RowHeadersVisible = False
+        Me.dgv.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.dgv.Size = New System.Drawing.Size(760, 330)
+        Me.dgv.TabIndex = 5
+        '
+        'colname
+        '
+        Me.colname.HeaderText = "Name"
+        Me.colname.Name = "colname"
+        Me.colname.Width = 280
+        '
+        'colamount
+        '
+        DataGridViewCellStyle1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
+        DataGridViewCellStyle1.Format = "N2"
+        Me.colamount.DefaultCellStyle = DataGridViewCellStyle1
+        Me.colamount.HeaderText = "Amount"
+        Me.colamount.Name = "colamount"
+        Me.colamount.Width = 130
+        '
+        'colpaid
+        '
+        DataGridViewCellStyle2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
+        DataGridViewCellStyle2.Format = "N2"
+        Me.colpaid.DefaultCellStyle = DataGridViewCellStyle2
+        Me.colpaid.HeaderText = "Paid"
+        Me.colpaid.Name = "colpaid"
+        Me.colpaid.Width = 130
+        '
+        'colbalance
+        '
+        DataGridViewCellStyle3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
+        DataGridViewCellStyle3.Format = "N2"
+        Me.colbalance.DefaultCellStyle = DataGridViewCellStyle3
+        Me.colbalance.HeaderText = "Balance"
+        Me.colbalance.Name = "colbalance"
+        Me.colbalance.Width = 130
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Location = New System.Drawing.Point(15, 462)
+        Me.Label2.Name = "Label2"
+        Me.Label2.TabIndex = 6
+        Me.Label2.Text = "Total Balance :"
+        '
+        'txttotal
+        '
+        Me.txttotal.Location = New System.Drawing.Point(110, 460)
+        Me.txttotal.Name = "txttotal"
+        Me.txttotal.ReadOnly = True
+        Me.txttotal.Size = New System.Drawing.Size(120, 20)
+        Me.txttotal.TabIndex = 7
+        Me.txttotal.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'LeaseStatusReport
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(790, 500)
+        Me.Controls.Add(Me.txttotal)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.dgv)
+        Me.Controls.Add(Me.btnprint)
+        Me.Controls.Add(Me.btnsearch)
+        Me.Controls.Add(Me.txtname)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.lblhead)
+        Me.Name = "LeaseStatusReport"
+        Me.Text = "Lease Status Report"
+        CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents lblhead As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents txtname As System.Windows.Forms.TextBox
+    Friend WithEvents btnsearch As System.Windows.Forms.Button
+    Friend WithEvents btnprint As System.Windows.Forms.Button
+    Friend WithEvents dgv As System.Windows.Forms.DataGridView
+    Friend WithEvents colname As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colamount As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colpaid As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colbalance As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents txttotal As System.Windows.Forms.TextBox
+End Class
