@@ -89,14 +89,15 @@ Public Class ReportGrid
     End Function
 
     ''' <summary>
-    ''' Runs a query of the company's database that takes the dates @from and @to.
+    ''' Runs a query of the company's database that takes the dates @from and @to and the text @name.
     ''' </summary>
-    Public Shared Function Table(ByVal qry As String, ByVal fromdate As Date, ByVal todate As Date) As DataTable
+    Public Shared Function Table(ByVal qry As String, ByVal fromdate As Date, ByVal todate As Date, Optional ByVal name As String = "") As DataTable
         Dim con As New connection
         Dim dt As New DataTable
         Dim da As New SqlClient.SqlDataAdapter(qry, con.dupcon)
         da.SelectCommand.Parameters.Add("@from", SqlDbType.DateTime).Value = fromdate.Date
         da.SelectCommand.Parameters.Add("@to", SqlDbType.DateTime).Value = todate.Date
+        da.SelectCommand.Parameters.Add("@name", SqlDbType.VarChar, 500).Value = name
         da.Fill(dt)
         Return dt
     End Function

@@ -1,0 +1,100 @@
+''' <summary>
+''' The profit or loss made on selling fixed assets (FX_PROFITLOSS), which the balance sheet and the
+''' machinery account read.
+''' </summary>
+Public Class FxDpnProfit
+    Dim fa As New fxaccountsclass
+    Dim fc As New Finantialclass
+
+    Private Sub FxDpnProfit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim dt As DataTable = fc.fetch_fina_year()
+        Try
+            txtfyear.Text = dt.Rows(0).Item(0) & "/" & dt.Rows(0).Item(1)
+        Catch ex As IndexOutOfRangeException
+        End Try
+        clear()
+    End Sub
+
+    Sub loadgrid()
+        Dim dt As DataTable = ReportGrid.Table("select id,entry_no,e_date,type,amt,remarks from fx_profitloss order by id", Date.Now, Date.Now)
+        ReportGrid.Fill(dgv, dt)
+    End Sub
+
+    Function saveentry() As Integer
+        Dim v As New Dictionary(Of String, Object)
+        v("e_date") = dtpdate.Value.Date
+        v("entry_no") = txtno.Text
+        v("type") = cbotype.Text
+        v("amt") = Val(txtamount.Text.Trim)
+        v("remarks") = txtremarks.Text.Trim
+        Return fa.saveentry("fx_profitloss", "id", Val(lblid.Text), v)
+    End Function
+
+    Function checkfields() As Boolean
+        If Val(txtamount.Text.Trim) <= 0 Then
+            MsgBox("Please enter the amount", MsgBoxStyle.Information)
+            Return False
+        End If
+        Return True
+    End Function
+
+    Private Sub btnsave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnsave.Click
+        lblid.Text = ""
+        If Not checkfields() Then Exit Sub
+        If saveentry() > 0 Then
+            MsgBox("Saved", MsgBoxStyle.Information)
+            clear()
+        End If
+    End Sub
+
+    Private Sub btnmodify_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnmodify.Click
+        If lblid.Text = "" Then
+            MsgBox("Please select an entry from the list", MsgBoxStyle.Information)
+            Exit Sub
+        End If
+        If Not checkfields() Then Exit Sub
+        If saveentry() > 0 Then
+            MsgBox("Modified", MsgBoxStyle.Information)
+            clear()
+        End If
+    End Sub
+
+    Private Sub btndelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btndelete.Click
+        If lblid.Text = "" Then
+            MsgBox("Please select an entry from the list", MsgBoxStyle.Information)
+            Exit Sub
+        End If
+        If MsgBox("Delete this entry?", MsgBoxStyle.YesNo + MsgBoxStyle.Question) = MsgBoxResult.Yes Then
+            If fa.deleteentry("fx_profitloss", "id", Val(lblid.Text)) > 0 Then clear()
+        End If
+    End Sub
+
+    Private Sub btnclear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnclear.Click
+        clear()
+    End Sub
+
+    Private Sub btnprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnprint.Click
+        ReportGrid.Print("Profit / Loss On Sale Of Assets", "", dgv)
+    End Sub
+
+    Sub clear()
+        lblid.Text = ""
+        txtno.Text = fa.nextno("fx_profitloss", "id")
+        cbotype.SelectedIndex = 0
+        txtamount.Text = ""
+        txtremarks.Text = ""
+        dtpdate.Value = Date.Now
+        loadgrid()
+    End Sub
+
+    Private Sub dgv_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv.CellClick
+        If e.RowIndex < 0 Then Exit Sub
+        Dim r As DataGridViewRow = dgv.Rows(e.RowIndex)
+        lblid.Text = r.Cells("colid").Value
+        dtpdate.Value = CDate(r.Cells("coldate").Value)
+        txtamount.Text = r.Cells("colamount").Value
+        txtremarks.Text = r.Cells("colremarks").Value.ToString
+        txtno.Text = r.Cells("colno").Value.ToString
+        cbotype.Text = r.Cells("coltype").Value
+    End Sub
+End Class
