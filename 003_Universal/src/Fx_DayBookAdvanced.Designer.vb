@@ -1,0 +1,187 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Fx_DayBookAdvanced
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim DataGridViewCellStyle2 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Me.lblhead = New System.Windows.Forms.Label()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.dtpFrom = New System.Windows.Forms.DateTimePicker()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.dtpTo = New System.Windows.Forms.DateTimePicker()
+        Me.btnsearch = New System.Windows.Forms.Button()
+        Me.btnprint = New System.Windows.Forms.Button()
+        Me.dgv = New System.Windows.Forms.DataGridView()
+        Me.coldate = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colparticulars = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.coltype = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.coldebit = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colcredit = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        CType(Me.dgv, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'lblhead
+        '
+        Me.lblhead.AutoSize = True
+        Me.lblhead.Font = New System.Drawing.Font("Cambria", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblhead.ForeColor = System.Drawing.Color.Red
+        Me.lblhead.Location = New System.Drawing.Point(15, 11)
+        Me.lblhead.Name = "lblhead"
+        Me.lblhead.TabIndex = 0
+        Me.lblhead.Text = "Day Book"
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(15, 53)
+        Me.Label1.Name = "Label1"
+        Me.Label1.TabIndex = 1
+        Me.Label1.Text = "From :"
+        '
+        'dtpFrom
+        '
+        Me.dtpFrom.Format = System.Windows.Forms.DateTimePickerFormat.Short
+        Me.dtpFrom.Location = New System.Drawing.Point(120, 50)
+        Me.dtpFrom.Name = "dtpFrom"
+        Me.dtpFrom.Size = New System.Drawing.Size(200, 20)
+        Me.dtpFrom.TabIndex = 2
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Location = New System.Drawing.Point(380, 53)
+        Me.Label2.Name = "Label2"
+        Me.Label2.TabIndex = 3
+        Me.Label2.Text = "To :"
+        '
+        'dtpTo
+        '
+        Me.dtpTo.Format = System.Windows.Forms.DateTimePickerFormat.Short
+        Me.dtpTo.Location = New System.Drawing.Point(485, 50)
+        Me.dtpTo.Name = "dtpTo"
+        Me.dtpTo.Size = New System.Drawing.Size(200, 20)
+        Me.dtpTo.TabIndex = 4
+        '
+        'btnsearch
+        '
+        Me.btnsearch.Location = New System.Drawing.Point(15, 85)
+        Me.btnsearch.Name = "btnsearch"
+        Me.btnsearch.Size = New System.Drawing.Size(85, 27)
+        Me.btnsearch.TabIndex = 5
+        Me.btnsearch.Text = "Searc&h"
+        Me.btnsearch.UseVisualStyleBackColor = True
+        '
+        'btnprint
+        '
+        Me.btnprint.Location = New System.Drawing.Point(108, 85)
+        Me.btnprint.Name = "btnprint"
+        Me.btnprint.Size = New System.Drawing.Size(85, 27)
+        Me.btnprint.TabIndex = 6
+        Me.btnprint.Text = "&Print"
+        Me.btnprint.UseVisualStyleBackColor = True
+        '
+        'dgv
+        '
+        Me.dgv.AllowUserToAddRows = False
+        Me.dgv.AllowUserToDeleteRows = False
+        Me.dgv.BackgroundColor = System.Drawing.Color.White
+        Me.dgv.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.dgv.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.coldate, Me.colparticulars, Me.coltype, Me.coldebit, Me.colcredit})
+        Me.dgv.Location = New System.Drawing.Point(15, 120)
+        Me.dgv.Name = "dgv"
+        Me.dgv.ReadOnly = True
+        Me.dgv.RowHeadersVisible = False
+        Me.dgv.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.dgv.Size = New System.Drawing.Size(800, 330)
+        Me.dgv.TabIndex = 7
+        '
+        'coldate
+        '
+        Me.coldate.HeaderText = "Date"
+        Me.coldate.Name = "coldate"
+        Me.coldate.Width = 90
+        '
+        'colparticulars
+        '
+        Me.colparticulars.HeaderText = "Particulars"
+        Me.colparticulars.Name = "colparticulars"
+        Me.colparticulars.Width = 260
+        '
+        'coltype
+        '
+        Me.coltype.HeaderText = "Type"
+        Me.coltype.Name = "coltype"
+        Me.coltype.Width = 170
+        '
+        'coldebit
+        '
+        DataGridViewCellStyle1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
+        DataGridViewCellStyle1.Format = "N2"
+        Me.coldebit.DefaultCellStyle = DataGridViewCellStyle1
+        Me.coldebit.HeaderText = "Debit"
+        Me.coldebit.Name = "coldebit"
+        Me.coldebit.Width = 120
+        '
+        'colcredit
+        '
+        DataGridViewCellStyle2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
+        DataGridViewCellStyle2.Format = "N2"
+        Me.colcredit.DefaultCellStyle = DataGridViewCellStyle2
+        Me.colcredit.HeaderText = "Credit"
+        Me.colcredit.Name = "colcredit"
+        Me.colcredit.Width = 120
+        '
+        'Fx_DayBookAdvanced
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(830, 470)
+        Me.Controls.Add(Me.dgv)
+        Me.Controls.Add(Me.btnprint)
+        Me.Controls.Add(Me.btnsearch)
+        Me.Controls.Add(Me.dtpTo)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.dtpFrom)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.lblhead)
+        Me.Name = "Fx_DayBookAdvanced"
+        Me.Text = "Daybook"
+        CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents lblhead As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents dtpFrom As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents dtpTo As System.Windows.Forms.DateTimePicker
+    Friend WithEvents btnsearch As System.Windows.Forms.Button
+    Friend WithEvents btnprint As System.Windows.Forms.Button
+    Friend WithEvents dgv As System.Windows.Forms.DataGridView
+    Friend WithEvents coldate As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colparticulars As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents coltype As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents coldebit As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colcredit As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class

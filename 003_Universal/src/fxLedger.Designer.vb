@@ -1,0 +1,233 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class fxLedger
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim DataGridViewCellStyle2 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Me.lblhead = New System.Windows.Forms.Label()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.dtpFrom = New System.Windows.Forms.DateTimePicker()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.dtpTo = New System.Windows.Forms.DateTimePicker()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.cboledger = New System.Windows.Forms.ComboBox()
+        Me.btnsearch = New System.Windows.Forms.Button()
+        Me.btnprint = New System.Windows.Forms.Button()
+        Me.dgv = New System.Windows.Forms.DataGridView()
+        Me.colslno = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colmonth = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.coltype = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.coldebit = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colcredit = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.txttotal = New System.Windows.Forms.TextBox()
+        CType(Me.dgv, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'lblhead
+        '
+        Me.lblhead.AutoSize = True
+        Me.lblhead.Font = New System.Drawing.Font("Cambria", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblhead.ForeColor = System.Drawing.Color.Red
+        Me.lblhead.Location = New System.Drawing.Point(15, 11)
+        Me.lblhead.Name = "lblhead"
+        Me.lblhead.TabIndex = 0
+        Me.lblhead.Text = "Display Ledgers"
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(15, 53)
+        Me.Label1.Name = "Label1"
+        Me.Label1.TabIndex = 1
+        Me.Label1.Text = "From :"
+        '
+        'dtpFrom
+        '
+        Me.dtpFrom.Format = System.Windows.Forms.DateTimePickerFormat.Short
+        Me.dtpFrom.Location = New System.Drawing.Point(120, 50)
+        Me.dtpFrom.Name = "dtpFrom"
+        Me.dtpFrom.Size = New System.Drawing.Size(200, 20)
+        Me.dtpFrom.TabIndex = 2
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Location = New System.Drawing.Point(380, 53)
+        Me.Label2.Name = "Label2"
+        Me.Label2.TabIndex = 3
+        Me.Label2.Text = "To :"
+        '
+        'dtpTo
+        '
+        Me.dtpTo.Format = System.Windows.Forms.DateTimePickerFormat.Short
+        Me.dtpTo.Location = New System.Drawing.Point(485, 50)
+        Me.dtpTo.Name = "dtpTo"
+        Me.dtpTo.Size = New System.Drawing.Size(200, 20)
+        Me.dtpTo.TabIndex = 4
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Location = New System.Drawing.Point(15, 83)
+        Me.Label3.Name = "Label3"
+        Me.Label3.TabIndex = 5
+        Me.Label3.Text = "Ledger :"
+        '
+        'cboledger
+        '
+        Me.cboledger.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboledger.FormattingEnabled = True
+        Me.cboledger.Location = New System.Drawing.Point(120, 80)
+        Me.cboledger.Name = "cboledger"
+        Me.cboledger.Size = New System.Drawing.Size(300, 21)
+        Me.cboledger.TabIndex = 6
+        '
+        'btnsearch
+        '
+        Me.btnsearch.Location = New System.Drawing.Point(15, 115)
+        Me.btnsearch.Name = "btnsearch"
+        Me.btnsearch.Size = New System.Drawing.Size(85, 27)
+        Me.btnsearch.TabIndex = 7
+        Me.btnsearch.Text = "Searc&h"
+        Me.btnsearch.UseVisualStyleBackColor = True
+        '
+        'btnprint
+        '
+        Me.btnprint.Location = New System.Drawing.Point(108, 115)
+        Me.btnprint.Name = "btnprint"
+        Me.btnprint.Size = New System.Drawing.Size(85, 27)
+        Me.btnprint.TabIndex = 8
+        Me.btnprint.Text = "&Print"
+        Me.btnprint.UseVisualStyleBackColor = True
+        '
+        'dgv
+        '
+        Me.dgv.AllowUserToAddRows = False
+        Me.dgv.AllowUserToDeleteRows = False
+        Me.dgv.BackgroundColor = System.Drawing.Color.White
+        Me.dgv.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.dgv.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colslno, Me.colmonth, Me.coltype, Me.coldebit, Me.colcredit})
+        Me.dgv.Location = New System.Drawing.Point(15, 150)
+        Me.dgv.Name = "dgv"
+        Me.dgv.ReadOnly = True
+        Me.dgv.RowHeadersVisible = False
+        Me.dgv.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.dgv.Size = New System.Drawing.Size(760, 330)
+        Me.dgv.TabIndex = 9
+        '
+        'colslno
+        '
+        Me.colslno.HeaderText = "Sl No"
+        Me.colslno.Name = "colslno"
+        Me.colslno.Width = 50
+        '
+        'colmonth
+        '
+        Me.colmonth.HeaderText = "Month"
+        Me.colmonth.Name = "colmonth"
+        Me.colmonth.Width = 120
+        '
+        'coltype
+        '
+        Me.coltype.HeaderText = "Type"
+        Me.coltype.Name = "coltype"
+        Me.coltype.Width = 90
+        '
+        'coldebit
+        '
+        DataGridViewCellStyle1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
+        DataGridViewCellStyle1.Format = "N2"
+        Me.coldebit.DefaultCellStyle = DataGridViewCellStyle1
+        Me.coldebit.HeaderText = "Debit"
+        Me.coldebit.Name = "coldebit"
+        Me.coldebit.Width = 130
+        '
+        'colcredit
+        '
+        DataGridViewCellStyle2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
+        DataGridViewCellStyle2.Format = "N2"
+        Me.colcredit.DefaultCellStyle = DataGridViewCellStyle2
+        Me.colcredit.HeaderText = "Credit"
+        Me.colcredit.Name = "colcredit"
+        Me.colcredit.Width = 130
+        '
+        'Label4
+        '
+        Me.Label4.AutoSize = True
+        Me.Label4.Location = New System.Drawing.Point(15, 492)
+        Me.Label4.Name = "Label4"
+        Me.Label4.TabIndex = 10
+        Me.Label4.Text = "Balance :"
+        '
+        'txttotal
+        '
+        Me.txttotal.Location = New System.Drawing.Point(110, 490)
+        Me.txttotal.Name = "txttotal"
+        Me.txttotal.ReadOnly = True
+        Me.txttotal.Size = New System.Drawing.Size(120, 20)
+        Me.txttotal.TabIndex = 11
+        Me.txttotal.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'fxLedger
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(790, 530)
+        Me.Controls.Add(Me.txttotal)
+        Me.Controls.Add(Me.Label4)
+        Me.Controls.Add(Me.dgv)
+        Me.Controls.Add(Me.btnprint)
+        Me.Controls.Add(Me.btnsearch)
+        Me.Controls.Add(Me.cboledger)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.dtpTo)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.dtpFrom)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.lblhead)
+        Me.Name = "fxLedger"
+        Me.Text = "Display Ledgers"
+        CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents lblhead As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents dtpFrom As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents dtpTo As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents cboledger As System.Windows.Forms.ComboBox
+    Friend WithEvents btnsearch As System.Windows.Forms.Button
+    Friend WithEvents btnprint As System.Windows.Forms.Button
+    Friend WithEvents dgv As System.Windows.Forms.DataGridView
+    Friend WithEvents colslno As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colmonth As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents coltype As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents coldebit As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colcredit As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents txttotal As System.Windows.Forms.TextBox
+End Class
