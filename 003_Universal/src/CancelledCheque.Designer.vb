@@ -32,6 +32,7 @@ Partial Class CancelledCheque
         Me.cbotype = New System.Windows.Forms.ComboBox()
         Me.btnsearch = New System.Windows.Forms.Button()
         Me.btnprint = New System.Windows.Forms.Button()
+        Me.btnexcel = New System.Windows.Forms.Button()
         Me.dgv = New System.Windows.Forms.DataGridView()
         Me.coltype = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.coldate = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -124,6 +125,15 @@ Partial Class CancelledCheque
         Me.btnprint.Text = "&Print"
         Me.btnprint.UseVisualStyleBackColor = True
         '
+        'btnexcel
+        '
+        Me.btnexcel.Location = New System.Drawing.Point(201, 115)
+        Me.btnexcel.Name = "btnexcel"
+        Me.btnexcel.Size = New System.Drawing.Size(85, 27)
+        Me.btnexcel.TabIndex = 9
+        Me.btnexcel.Text = "E&xcel"
+        Me.btnexcel.UseVisualStyleBackColor = True
+        '
         'dgv
         '
         Me.dgv.AllowUserToAddRows = False
@@ -137,7 +147,7 @@ Partial Class CancelledCheque
         Me.dgv.RowHeadersVisible = False
         Me.dgv.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.dgv.Size = New System.Drawing.Size(860, 330)
-        Me.dgv.TabIndex = 9
+        Me.dgv.TabIndex = 10
         '
         'coltype
         '
@@ -195,7 +205,7 @@ Partial Class CancelledCheque
         Me.Label4.AutoSize = True
         Me.Label4.Location = New System.Drawing.Point(15, 492)
         Me.Label4.Name = "Label4"
-        Me.Label4.TabIndex = 10
+        Me.Label4.TabIndex = 11
         Me.Label4.Text = "Total :"
         '
         'txttotal
@@ -204,7 +214,7 @@ Partial Class CancelledCheque
         Me.txttotal.Name = "txttotal"
         Me.txttotal.ReadOnly = True
         Me.txttotal.Size = New System.Drawing.Size(120, 20)
-        Me.txttotal.TabIndex = 11
+        Me.txttotal.TabIndex = 12
         Me.txttotal.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'CancelledCheque
@@ -215,6 +225,7 @@ Partial Class CancelledCheque
         Me.Controls.Add(Me.txttotal)
         Me.Controls.Add(Me.Label4)
         Me.Controls.Add(Me.dgv)
+        Me.Controls.Add(Me.btnexcel)
         Me.Controls.Add(Me.btnprint)
         Me.Controls.Add(Me.btnsearch)
         Me.Controls.Add(Me.cbotype)
@@ -240,6 +251,7 @@ Partial Class CancelledCheque
     Friend WithEvents cbotype As System.Windows.Forms.ComboBox
     Friend WithEvents btnsearch As System.Windows.Forms.Button
     Friend WithEvents btnprint As System.Windows.Forms.Button
+    Friend WithEvents btnexcel As System.Windows.Forms.Button
     Friend WithEvents dgv As System.Windows.Forms.DataGridView
     Friend WithEvents coltype As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents coldate As System.Windows.Forms.DataGridViewTextBoxColumn

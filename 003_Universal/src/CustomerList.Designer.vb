@@ -27,6 +27,7 @@ Partial Class CustomerList
         Me.txtname = New System.Windows.Forms.TextBox()
         Me.btnsearch = New System.Windows.Forms.Button()
         Me.btnprint = New System.Windows.Forms.Button()
+        Me.btnexcel = New System.Windows.Forms.Button()
         Me.dgv = New System.Windows.Forms.DataGridView()
         Me.colcode = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.colcustomer = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -82,6 +83,15 @@ Partial Class CustomerList
         Me.btnprint.Text = "&Print"
         Me.btnprint.UseVisualStyleBackColor = True
         '
+        'btnexcel
+        '
+        Me.btnexcel.Location = New System.Drawing.Point(201, 85)
+        Me.btnexcel.Name = "btnexcel"
+        Me.btnexcel.Size = New System.Drawing.Size(85, 27)
+        Me.btnexcel.TabIndex = 5
+        Me.btnexcel.Text = "E&xcel"
+        Me.btnexcel.UseVisualStyleBackColor = True
+        '
         'dgv
         '
         Me.dgv.AllowUserToAddRows = False
@@ -95,7 +105,7 @@ Partial Class CustomerList
         Me.dgv.RowHeadersVisible = False
         Me.dgv.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.dgv.Size = New System.Drawing.Size(840, 330)
-        Me.dgv.TabIndex = 5
+        Me.dgv.TabIndex = 6
         '
         'colcode
         '
@@ -138,7 +148,7 @@ Partial Class CustomerList
         Me.Label2.AutoSize = True
         Me.Label2.Location = New System.Drawing.Point(15, 462)
         Me.Label2.Name = "Label2"
-        Me.Label2.TabIndex = 6
+        Me.Label2.TabIndex = 7
         Me.Label2.Text = "Customers :"
         '
         'txttotal
@@ -147,7 +157,7 @@ Partial Class CustomerList
         Me.txttotal.Name = "txttotal"
         Me.txttotal.ReadOnly = True
         Me.txttotal.Size = New System.Drawing.Size(120, 20)
-        Me.txttotal.TabIndex = 7
+        Me.txttotal.TabIndex = 8
         Me.txttotal.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'CustomerList
@@ -158,6 +168,7 @@ Partial Class CustomerList
         Me.Controls.Add(Me.txttotal)
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.dgv)
+        Me.Controls.Add(Me.btnexcel)
         Me.Controls.Add(Me.btnprint)
         Me.Controls.Add(Me.btnsearch)
         Me.Controls.Add(Me.txtname)
@@ -175,6 +186,7 @@ Partial Class CustomerList
     Friend WithEvents txtname As System.Windows.Forms.TextBox
     Friend WithEvents btnsearch As System.Windows.Forms.Button
     Friend WithEvents btnprint As System.Windows.Forms.Button
+    Friend WithEvents btnexcel As System.Windows.Forms.Button
     Friend WithEvents dgv As System.Windows.Forms.DataGridView
     Friend WithEvents colcode As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colcustomer As System.Windows.Forms.DataGridViewTextBoxColumn

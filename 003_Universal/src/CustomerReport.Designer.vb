@@ -35,6 +35,7 @@ Partial Class CustomerReport
         Me.txtname = New System.Windows.Forms.TextBox()
         Me.btnsearch = New System.Windows.Forms.Button()
         Me.btnprint = New System.Windows.Forms.Button()
+        Me.btnexcel = New System.Windows.Forms.Button()
         Me.dgv = New System.Windows.Forms.DataGridView()
         Me.colcustomer = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.colbills = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -122,6 +123,15 @@ Partial Class CustomerReport
         Me.btnprint.Text = "&Print"
         Me.btnprint.UseVisualStyleBackColor = True
         '
+        'btnexcel
+        '
+        Me.btnexcel.Location = New System.Drawing.Point(201, 115)
+        Me.btnexcel.Name = "btnexcel"
+        Me.btnexcel.Size = New System.Drawing.Size(85, 27)
+        Me.btnexcel.TabIndex = 9
+        Me.btnexcel.Text = "E&xcel"
+        Me.btnexcel.UseVisualStyleBackColor = True
+        '
         'dgv
         '
         Me.dgv.AllowUserToAddRows = False
@@ -135,7 +145,7 @@ Partial Class CustomerReport
         Me.dgv.RowHeadersVisible = False
         Me.dgv.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.dgv.Size = New System.Drawing.Size(760, 330)
-        Me.dgv.TabIndex = 9
+        Me.dgv.TabIndex = 10
         '
         'colcustomer
         '
@@ -189,7 +199,7 @@ Partial Class CustomerReport
         Me.Label4.AutoSize = True
         Me.Label4.Location = New System.Drawing.Point(15, 492)
         Me.Label4.Name = "Label4"
-        Me.Label4.TabIndex = 10
+        Me.Label4.TabIndex = 11
         Me.Label4.Text = "Total :"
         '
         'txttotal
@@ -198,7 +208,7 @@ Partial Class CustomerReport
         Me.txttotal.Name = "txttotal"
         Me.txttotal.ReadOnly = True
         Me.txttotal.Size = New System.Drawing.Size(120, 20)
-        Me.txttotal.TabIndex = 11
+        Me.txttotal.TabIndex = 12
         Me.txttotal.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'CustomerReport
@@ -209,6 +219,7 @@ Partial Class CustomerReport
         Me.Controls.Add(Me.txttotal)
         Me.Controls.Add(Me.Label4)
         Me.Controls.Add(Me.dgv)
+        Me.Controls.Add(Me.btnexcel)
         Me.Controls.Add(Me.btnprint)
         Me.Controls.Add(Me.btnsearch)
         Me.Controls.Add(Me.txtname)
@@ -234,6 +245,7 @@ Partial Class CustomerReport
     Friend WithEvents txtname As System.Windows.Forms.TextBox
     Friend WithEvents btnsearch As System.Windows.Forms.Button
     Friend WithEvents btnprint As System.Windows.Forms.Button
+    Friend WithEvents btnexcel As System.Windows.Forms.Button
     Friend WithEvents dgv As System.Windows.Forms.DataGridView
     Friend WithEvents colcustomer As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colbills As System.Windows.Forms.DataGridViewTextBoxColumn

@@ -29,6 +29,7 @@ Partial Class FxStockValue
         Me.lblhead = New System.Windows.Forms.Label()
         Me.btnsearch = New System.Windows.Forms.Button()
         Me.btnprint = New System.Windows.Forms.Button()
+        Me.btnexcel = New System.Windows.Forms.Button()
         Me.dgv = New System.Windows.Forms.DataGridView()
         Me.colcode = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.colitem = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -70,6 +71,15 @@ Partial Class FxStockValue
         Me.btnprint.Text = "&Print"
         Me.btnprint.UseVisualStyleBackColor = True
         '
+        'btnexcel
+        '
+        Me.btnexcel.Location = New System.Drawing.Point(201, 55)
+        Me.btnexcel.Name = "btnexcel"
+        Me.btnexcel.Size = New System.Drawing.Size(85, 27)
+        Me.btnexcel.TabIndex = 3
+        Me.btnexcel.Text = "E&xcel"
+        Me.btnexcel.UseVisualStyleBackColor = True
+        '
         'dgv
         '
         Me.dgv.AllowUserToAddRows = False
@@ -83,7 +93,7 @@ Partial Class FxStockValue
         Me.dgv.RowHeadersVisible = False
         Me.dgv.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.dgv.Size = New System.Drawing.Size(820, 330)
-        Me.dgv.TabIndex = 3
+        Me.dgv.TabIndex = 4
         '
         'colcode
         '
@@ -142,7 +152,7 @@ Partial Class FxStockValue
         Me.Label1.AutoSize = True
         Me.Label1.Location = New System.Drawing.Point(15, 432)
         Me.Label1.Name = "Label1"
-        Me.Label1.TabIndex = 4
+        Me.Label1.TabIndex = 5
         Me.Label1.Text = "Total Value :"
         '
         'txttotal
@@ -151,7 +161,7 @@ Partial Class FxStockValue
         Me.txttotal.Name = "txttotal"
         Me.txttotal.ReadOnly = True
         Me.txttotal.Size = New System.Drawing.Size(120, 20)
-        Me.txttotal.TabIndex = 5
+        Me.txttotal.TabIndex = 6
         Me.txttotal.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'FxStockValue
@@ -162,6 +172,7 @@ Partial Class FxStockValue
         Me.Controls.Add(Me.txttotal)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.dgv)
+        Me.Controls.Add(Me.btnexcel)
         Me.Controls.Add(Me.btnprint)
         Me.Controls.Add(Me.btnsearch)
         Me.Controls.Add(Me.lblhead)
@@ -175,6 +186,7 @@ Partial Class FxStockValue
     Friend WithEvents lblhead As System.Windows.Forms.Label
     Friend WithEvents btnsearch As System.Windows.Forms.Button
     Friend WithEvents btnprint As System.Windows.Forms.Button
+    Friend WithEvents btnexcel As System.Windows.Forms.Button
     Friend WithEvents dgv As System.Windows.Forms.DataGridView
     Friend WithEvents colcode As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colitem As System.Windows.Forms.DataGridViewTextBoxColumn

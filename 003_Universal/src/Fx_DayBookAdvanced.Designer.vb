@@ -31,6 +31,7 @@ Partial Class Fx_DayBookAdvanced
         Me.dtpTo = New System.Windows.Forms.DateTimePicker()
         Me.btnsearch = New System.Windows.Forms.Button()
         Me.btnprint = New System.Windows.Forms.Button()
+        Me.btnexcel = New System.Windows.Forms.Button()
         Me.dgv = New System.Windows.Forms.DataGridView()
         Me.coldate = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.colparticulars = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -100,6 +101,15 @@ Partial Class Fx_DayBookAdvanced
         Me.btnprint.Text = "&Print"
         Me.btnprint.UseVisualStyleBackColor = True
         '
+        'btnexcel
+        '
+        Me.btnexcel.Location = New System.Drawing.Point(201, 85)
+        Me.btnexcel.Name = "btnexcel"
+        Me.btnexcel.Size = New System.Drawing.Size(85, 27)
+        Me.btnexcel.TabIndex = 7
+        Me.btnexcel.Text = "E&xcel"
+        Me.btnexcel.UseVisualStyleBackColor = True
+        '
         'dgv
         '
         Me.dgv.AllowUserToAddRows = False
@@ -113,7 +123,7 @@ Partial Class Fx_DayBookAdvanced
         Me.dgv.RowHeadersVisible = False
         Me.dgv.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.dgv.Size = New System.Drawing.Size(800, 330)
-        Me.dgv.TabIndex = 7
+        Me.dgv.TabIndex = 8
         '
         'coldate
         '
@@ -157,6 +167,7 @@ Partial Class Fx_DayBookAdvanced
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(830, 470)
         Me.Controls.Add(Me.dgv)
+        Me.Controls.Add(Me.btnexcel)
         Me.Controls.Add(Me.btnprint)
         Me.Controls.Add(Me.btnsearch)
         Me.Controls.Add(Me.dtpTo)
@@ -178,6 +189,7 @@ Partial Class Fx_DayBookAdvanced
     Friend WithEvents dtpTo As System.Windows.Forms.DateTimePicker
     Friend WithEvents btnsearch As System.Windows.Forms.Button
     Friend WithEvents btnprint As System.Windows.Forms.Button
+    Friend WithEvents btnexcel As System.Windows.Forms.Button
     Friend WithEvents dgv As System.Windows.Forms.DataGridView
     Friend WithEvents coldate As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colparticulars As System.Windows.Forms.DataGridViewTextBoxColumn

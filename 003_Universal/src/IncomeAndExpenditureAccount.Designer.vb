@@ -31,6 +31,7 @@ Partial Class IncomeAndExpenditureAccount
         Me.dtpTo = New System.Windows.Forms.DateTimePicker()
         Me.btnsearch = New System.Windows.Forms.Button()
         Me.btnprint = New System.Windows.Forms.Button()
+        Me.btnexcel = New System.Windows.Forms.Button()
         Me.dgv = New System.Windows.Forms.DataGridView()
         Me.colparticulars = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.colamount = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -99,6 +100,15 @@ Partial Class IncomeAndExpenditureAccount
         Me.btnprint.Text = "&Print"
         Me.btnprint.UseVisualStyleBackColor = True
         '
+        'btnexcel
+        '
+        Me.btnexcel.Location = New System.Drawing.Point(201, 85)
+        Me.btnexcel.Name = "btnexcel"
+        Me.btnexcel.Size = New System.Drawing.Size(85, 27)
+        Me.btnexcel.TabIndex = 7
+        Me.btnexcel.Text = "E&xcel"
+        Me.btnexcel.UseVisualStyleBackColor = True
+        '
         'dgv
         '
         Me.dgv.AllowUserToAddRows = False
@@ -112,7 +122,7 @@ Partial Class IncomeAndExpenditureAccount
         Me.dgv.RowHeadersVisible = False
         Me.dgv.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.dgv.Size = New System.Drawing.Size(760, 330)
-        Me.dgv.TabIndex = 7
+        Me.dgv.TabIndex = 8
         '
         'colparticulars
         '
@@ -150,6 +160,7 @@ Partial Class IncomeAndExpenditureAccount
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(790, 470)
         Me.Controls.Add(Me.dgv)
+        Me.Controls.Add(Me.btnexcel)
         Me.Controls.Add(Me.btnprint)
         Me.Controls.Add(Me.btnsearch)
         Me.Controls.Add(Me.dtpTo)
@@ -171,6 +182,7 @@ Partial Class IncomeAndExpenditureAccount
     Friend WithEvents dtpTo As System.Windows.Forms.DateTimePicker
     Friend WithEvents btnsearch As System.Windows.Forms.Button
     Friend WithEvents btnprint As System.Windows.Forms.Button
+    Friend WithEvents btnexcel As System.Windows.Forms.Button
     Friend WithEvents dgv As System.Windows.Forms.DataGridView
     Friend WithEvents colparticulars As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colamount As System.Windows.Forms.DataGridViewTextBoxColumn

@@ -30,6 +30,7 @@ Partial Class LeaseStatusReport
         Me.txtname = New System.Windows.Forms.TextBox()
         Me.btnsearch = New System.Windows.Forms.Button()
         Me.btnprint = New System.Windows.Forms.Button()
+        Me.btnexcel = New System.Windows.Forms.Button()
         Me.dgv = New System.Windows.Forms.DataGridView()
         Me.colname = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.colamount = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -83,6 +84,15 @@ Partial Class LeaseStatusReport
         Me.btnprint.Text = "&Print"
         Me.btnprint.UseVisualStyleBackColor = True
         '
+        'btnexcel
+        '
+        Me.btnexcel.Location = New System.Drawing.Point(201, 85)
+        Me.btnexcel.Name = "btnexcel"
+        Me.btnexcel.Size = New System.Drawing.Size(85, 27)
+        Me.btnexcel.TabIndex = 5
+        Me.btnexcel.Text = "E&xcel"
+        Me.btnexcel.UseVisualStyleBackColor = True
+        '
         'dgv
         '
         Me.dgv.AllowUserToAddRows = False
@@ -96,7 +106,7 @@ Partial Class LeaseStatusReport
         Me.dgv.RowHeadersVisible = False
         Me.dgv.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.dgv.Size = New System.Drawing.Size(760, 330)
-        Me.dgv.TabIndex = 5
+        Me.dgv.TabIndex = 6
         '
         'colname
         '
@@ -136,7 +146,7 @@ Partial Class LeaseStatusReport
         Me.Label2.AutoSize = True
         Me.Label2.Location = New System.Drawing.Point(15, 462)
         Me.Label2.Name = "Label2"
-        Me.Label2.TabIndex = 6
+        Me.Label2.TabIndex = 7
         Me.Label2.Text = "Total Balance :"
         '
         'txttotal
@@ -145,7 +155,7 @@ Partial Class LeaseStatusReport
         Me.txttotal.Name = "txttotal"
         Me.txttotal.ReadOnly = True
         Me.txttotal.Size = New System.Drawing.Size(120, 20)
-        Me.txttotal.TabIndex = 7
+        Me.txttotal.TabIndex = 8
         Me.txttotal.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'LeaseStatusReport
@@ -156,6 +166,7 @@ Partial Class LeaseStatusReport
         Me.Controls.Add(Me.txttotal)
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.dgv)
+        Me.Controls.Add(Me.btnexcel)
         Me.Controls.Add(Me.btnprint)
         Me.Controls.Add(Me.btnsearch)
         Me.Controls.Add(Me.txtname)
@@ -173,6 +184,7 @@ Partial Class LeaseStatusReport
     Friend WithEvents txtname As System.Windows.Forms.TextBox
     Friend WithEvents btnsearch As System.Windows.Forms.Button
     Friend WithEvents btnprint As System.Windows.Forms.Button
+    Friend WithEvents btnexcel As System.Windows.Forms.Button
     Friend WithEvents dgv As System.Windows.Forms.DataGridView
     Friend WithEvents colname As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colamount As System.Windows.Forms.DataGridViewTextBoxColumn

@@ -25,4 +25,8 @@ Public Class LeaseStatusReport
     Private Sub btnprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnprint.Click
         ReportGrid.Print("Lease Status Report", "As on " & Date.Now.ToShortDateString, dgv)
     End Sub
+
+    Private Sub btnexcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnexcel.Click
+        ReportGrid.Export(dgv)
+    End Sub
 End Class

@@ -34,6 +34,7 @@ Partial Class MonthlyReport
         Me.dtpTo = New System.Windows.Forms.DateTimePicker()
         Me.btnsearch = New System.Windows.Forms.Button()
         Me.btnprint = New System.Windows.Forms.Button()
+        Me.btnexcel = New System.Windows.Forms.Button()
         Me.dgv = New System.Windows.Forms.DataGridView()
         Me.colmonth = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.colsales = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -104,6 +105,15 @@ Partial Class MonthlyReport
         Me.btnprint.Text = "&Print"
         Me.btnprint.UseVisualStyleBackColor = True
         '
+        'btnexcel
+        '
+        Me.btnexcel.Location = New System.Drawing.Point(201, 85)
+        Me.btnexcel.Name = "btnexcel"
+        Me.btnexcel.Size = New System.Drawing.Size(85, 27)
+        Me.btnexcel.TabIndex = 7
+        Me.btnexcel.Text = "E&xcel"
+        Me.btnexcel.UseVisualStyleBackColor = True
+        '
         'dgv
         '
         Me.dgv.AllowUserToAddRows = False
@@ -117,7 +127,7 @@ Partial Class MonthlyReport
         Me.dgv.RowHeadersVisible = False
         Me.dgv.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.dgv.Size = New System.Drawing.Size(760, 330)
-        Me.dgv.TabIndex = 7
+        Me.dgv.TabIndex = 8
         '
         'colmonth
         '
@@ -176,6 +186,7 @@ Partial Class MonthlyReport
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(790, 470)
         Me.Controls.Add(Me.dgv)
+        Me.Controls.Add(Me.btnexcel)
         Me.Controls.Add(Me.btnprint)
         Me.Controls.Add(Me.btnsearch)
         Me.Controls.Add(Me.dtpTo)
@@ -197,6 +208,7 @@ Partial Class MonthlyReport
     Friend WithEvents dtpTo As System.Windows.Forms.DateTimePicker
     Friend WithEvents btnsearch As System.Windows.Forms.Button
     Friend WithEvents btnprint As System.Windows.Forms.Button
+    Friend WithEvents btnexcel As System.Windows.Forms.Button
     Friend WithEvents dgv As System.Windows.Forms.DataGridView
     Friend WithEvents colmonth As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colsales As System.Windows.Forms.DataGridViewTextBoxColumn

@@ -27,6 +27,7 @@ Partial Class PhoneBook
         Me.txtname = New System.Windows.Forms.TextBox()
         Me.btnsearch = New System.Windows.Forms.Button()
         Me.btnprint = New System.Windows.Forms.Button()
+        Me.btnexcel = New System.Windows.Forms.Button()
         Me.dgv = New System.Windows.Forms.DataGridView()
         Me.colname = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.colphone = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -79,6 +80,15 @@ Partial Class PhoneBook
         Me.btnprint.Text = "&Print"
         Me.btnprint.UseVisualStyleBackColor = True
         '
+        'btnexcel
+        '
+        Me.btnexcel.Location = New System.Drawing.Point(201, 85)
+        Me.btnexcel.Name = "btnexcel"
+        Me.btnexcel.Size = New System.Drawing.Size(85, 27)
+        Me.btnexcel.TabIndex = 5
+        Me.btnexcel.Text = "E&xcel"
+        Me.btnexcel.UseVisualStyleBackColor = True
+        '
         'dgv
         '
         Me.dgv.AllowUserToAddRows = False
@@ -92,7 +102,7 @@ Partial Class PhoneBook
         Me.dgv.RowHeadersVisible = False
         Me.dgv.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.dgv.Size = New System.Drawing.Size(760, 330)
-        Me.dgv.TabIndex = 5
+        Me.dgv.TabIndex = 6
         '
         'colname
         '
@@ -130,6 +140,7 @@ Partial Class PhoneBook
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(790, 470)
         Me.Controls.Add(Me.dgv)
+        Me.Controls.Add(Me.btnexcel)
         Me.Controls.Add(Me.btnprint)
         Me.Controls.Add(Me.btnsearch)
         Me.Controls.Add(Me.txtname)
@@ -147,6 +158,7 @@ Partial Class PhoneBook
     Friend WithEvents txtname As System.Windows.Forms.TextBox
     Friend WithEvents btnsearch As System.Windows.Forms.Button
     Friend WithEvents btnprint As System.Windows.Forms.Button
+    Friend WithEvents btnexcel As System.Windows.Forms.Button
     Friend WithEvents dgv As System.Windows.Forms.DataGridView
     Friend WithEvents colname As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colphone As System.Windows.Forms.DataGridViewTextBoxColumn

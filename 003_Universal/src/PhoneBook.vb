@@ -31,4 +31,8 @@ Public Class PhoneBook
     Private Sub btnprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnprint.Click
         ReportGrid.Print("Phone Book", "", dgv)
     End Sub
+
+    Private Sub btnexcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnexcel.Click
+        ReportGrid.Export(dgv)
+    End Sub
 End Class

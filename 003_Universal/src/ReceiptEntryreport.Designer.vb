@@ -35,6 +35,7 @@ Partial Class ReceiptEntryreport
         Me.cbxMode = New System.Windows.Forms.ComboBox()
         Me.btnsearch = New System.Windows.Forms.Button()
         Me.btnprint = New System.Windows.Forms.Button()
+        Me.btnexcel = New System.Windows.Forms.Button()
         Me.dgv = New System.Windows.Forms.DataGridView()
         Me.colid = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.coldate = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -146,6 +147,15 @@ Partial Class ReceiptEntryreport
         Me.btnprint.Text = "&Print"
         Me.btnprint.UseVisualStyleBackColor = True
         '
+        'btnexcel
+        '
+        Me.btnexcel.Location = New System.Drawing.Point(201, 115)
+        Me.btnexcel.Name = "btnexcel"
+        Me.btnexcel.Size = New System.Drawing.Size(85, 27)
+        Me.btnexcel.TabIndex = 11
+        Me.btnexcel.Text = "E&xcel"
+        Me.btnexcel.UseVisualStyleBackColor = True
+        '
         'dgv
         '
         Me.dgv.AllowUserToAddRows = False
@@ -159,7 +169,7 @@ Partial Class ReceiptEntryreport
         Me.dgv.RowHeadersVisible = False
         Me.dgv.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.dgv.Size = New System.Drawing.Size(900, 330)
-        Me.dgv.TabIndex = 11
+        Me.dgv.TabIndex = 12
         '
         'colid
         '
@@ -232,7 +242,7 @@ Partial Class ReceiptEntryreport
         Me.Label5.AutoSize = True
         Me.Label5.Location = New System.Drawing.Point(15, 492)
         Me.Label5.Name = "Label5"
-        Me.Label5.TabIndex = 12
+        Me.Label5.TabIndex = 13
         Me.Label5.Text = "Total :"
         '
         'txttotal
@@ -241,7 +251,7 @@ Partial Class ReceiptEntryreport
         Me.txttotal.Name = "txttotal"
         Me.txttotal.ReadOnly = True
         Me.txttotal.Size = New System.Drawing.Size(120, 20)
-        Me.txttotal.TabIndex = 13
+        Me.txttotal.TabIndex = 14
         Me.txttotal.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'ReceiptEntryreport
@@ -252,6 +262,7 @@ Partial Class ReceiptEntryreport
         Me.Controls.Add(Me.txttotal)
         Me.Controls.Add(Me.Label5)
         Me.Controls.Add(Me.dgv)
+        Me.Controls.Add(Me.btnexcel)
         Me.Controls.Add(Me.btnprint)
         Me.Controls.Add(Me.btnsearch)
         Me.Controls.Add(Me.cbxMode)
@@ -281,6 +292,7 @@ Partial Class ReceiptEntryreport
     Friend WithEvents cbxMode As System.Windows.Forms.ComboBox
     Friend WithEvents btnsearch As System.Windows.Forms.Button
     Friend WithEvents btnprint As System.Windows.Forms.Button
+    Friend WithEvents btnexcel As System.Windows.Forms.Button
     Friend WithEvents dgv As System.Windows.Forms.DataGridView
     Friend WithEvents colid As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents coldate As System.Windows.Forms.DataGridViewTextBoxColumn

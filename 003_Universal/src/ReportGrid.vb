@@ -1,7 +1,8 @@
 ''' <summary>
 ''' The grid of the account and bank report forms: Fill puts a query's rows into it, Print sends
 ''' it to the default printer with the company's name, address and phone, the report's title and
-''' period, then the visible columns of every row, page after page.
+''' period, then the visible columns of every row, page after page; Export writes it to an Excel
+''' file.
 ''' </summary>
 Public Class ReportGrid
     Dim grid As DataGridView
@@ -117,6 +118,45 @@ Public Class ReportGrid
                 If dtc.Rows.Count > 0 Then r(names(k)) = dtc.Rows(0)(cols(k)).ToString
             Next
         Next
+    End Sub
+
+    ''' <summary>
+    ''' Asks for a file and writes the grid to it as an Excel sheet, as the report forms export.
+    ''' </summary>
+    Public Shared Sub Export(ByVal grid As DataGridView)
+        Dim sfd As New SaveFileDialog
+        sfd.Filter = "(Excel)|*.xls|All files (*.*)|*.*"
+        If sfd.ShowDialog() <> DialogResult.OK Then Exit Sub
+        ExportTo(grid, sfd.FileName.Trim)
+        MsgBox("You can find the file " & sfd.FileName.Trim, MsgBoxStyle.Information)
+    End Sub
+
+    ''' <summary>
+    ''' Writes the visible columns of the grid to the Excel file path: the headers in bold on row 1,
+    ''' then the rows.
+    ''' </summary>
+    Public Shared Sub ExportTo(ByVal grid As DataGridView, ByVal path As String)
+        Dim xlApp As New Microsoft.Office.Interop.Excel.Application
+        Dim xlWorkBook As Microsoft.Office.Interop.Excel.Workbook = xlApp.Workbooks.Add(System.Reflection.Missing.Value)
+        Dim xlWorkSheet As Microsoft.Office.Interop.Excel.Worksheet = xlWorkBook.Sheets("sheet1")
+        Dim st As Microsoft.Office.Interop.Excel.Style = xlApp.ActiveWorkbook.Styles.Add("NewStyle")
+        st.Font.Bold = True
+        st.Interior.Color = System.Drawing.ColorTranslator.ToOle(Color.PowderBlue)
+        Dim c As Integer = 0
+        For Each col As DataGridViewColumn In grid.Columns
+            If Not col.Visible OrElse TypeOf col Is DataGridViewButtonColumn Then Continue For
+            c = c + 1
+            xlWorkSheet.Cells(1, c) = col.HeaderText
+            xlWorkSheet.Cells(1, c).style = "NewStyle"
+            For r As Integer = 0 To grid.Rows.Count - 1
+                Dim v As Object = grid.Rows(r).Cells(col.Index).Value
+                xlWorkSheet.Cells(r + 2, c) = IIf(v Is Nothing OrElse IsDBNull(v), "", v)
+            Next
+        Next
+        xlWorkSheet.Columns.AutoFit()
+        xlWorkSheet.SaveAs(path)
+        xlWorkBook.Close()
+        xlApp.Quit()
     End Sub
 
     ''' <summary>

@@ -37,6 +37,7 @@ Partial Class SalesReport
         Me.txtname = New System.Windows.Forms.TextBox()
         Me.btnsearch = New System.Windows.Forms.Button()
         Me.btnprint = New System.Windows.Forms.Button()
+        Me.btnexcel = New System.Windows.Forms.Button()
         Me.dgv = New System.Windows.Forms.DataGridView()
         Me.colinvoice = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.coldate = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -129,6 +130,15 @@ Partial Class SalesReport
         Me.btnprint.Text = "&Print"
         Me.btnprint.UseVisualStyleBackColor = True
         '
+        'btnexcel
+        '
+        Me.btnexcel.Location = New System.Drawing.Point(201, 115)
+        Me.btnexcel.Name = "btnexcel"
+        Me.btnexcel.Size = New System.Drawing.Size(85, 27)
+        Me.btnexcel.TabIndex = 9
+        Me.btnexcel.Text = "E&xcel"
+        Me.btnexcel.UseVisualStyleBackColor = True
+        '
         'dgv
         '
         Me.dgv.AllowUserToAddRows = False
@@ -142,7 +152,7 @@ Partial Class SalesReport
         Me.dgv.RowHeadersVisible = False
         Me.dgv.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.dgv.Size = New System.Drawing.Size(960, 330)
-        Me.dgv.TabIndex = 9
+        Me.dgv.TabIndex = 10
         '
         'colinvoice
         '
@@ -233,7 +243,7 @@ Partial Class SalesReport
         Me.Label4.AutoSize = True
         Me.Label4.Location = New System.Drawing.Point(15, 492)
         Me.Label4.Name = "Label4"
-        Me.Label4.TabIndex = 10
+        Me.Label4.TabIndex = 11
         Me.Label4.Text = "Total :"
         '
         'txttotal
@@ -242,7 +252,7 @@ Partial Class SalesReport
         Me.txttotal.Name = "txttotal"
         Me.txttotal.ReadOnly = True
         Me.txttotal.Size = New System.Drawing.Size(120, 20)
-        Me.txttotal.TabIndex = 11
+        Me.txttotal.TabIndex = 12
         Me.txttotal.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'SalesReport
@@ -253,6 +263,7 @@ Partial Class SalesReport
         Me.Controls.Add(Me.txttotal)
         Me.Controls.Add(Me.Label4)
         Me.Controls.Add(Me.dgv)
+        Me.Controls.Add(Me.btnexcel)
         Me.Controls.Add(Me.btnprint)
         Me.Controls.Add(Me.btnsearch)
         Me.Controls.Add(Me.txtname)
@@ -278,6 +289,7 @@ Partial Class SalesReport
     Friend WithEvents txtname As System.Windows.Forms.TextBox
     Friend WithEvents btnsearch As System.Windows.Forms.Button
     Friend WithEvents btnprint As System.Windows.Forms.Button
+    Friend WithEvents btnexcel As System.Windows.Forms.Button
     Friend WithEvents dgv As System.Windows.Forms.DataGridView
     Friend WithEvents colinvoice As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents coldate As System.Windows.Forms.DataGridViewTextBoxColumn

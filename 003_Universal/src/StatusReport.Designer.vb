@@ -33,6 +33,7 @@ Partial Class StatusReport
         Me.txtname = New System.Windows.Forms.TextBox()
         Me.btnsearch = New System.Windows.Forms.Button()
         Me.btnprint = New System.Windows.Forms.Button()
+        Me.btnexcel = New System.Windows.Forms.Button()
         Me.dgv = New System.Windows.Forms.DataGridView()
         Me.colname = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.colamount = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -113,6 +114,15 @@ Partial Class StatusReport
         Me.btnprint.Text = "&Print"
         Me.btnprint.UseVisualStyleBackColor = True
         '
+        'btnexcel
+        '
+        Me.btnexcel.Location = New System.Drawing.Point(201, 115)
+        Me.btnexcel.Name = "btnexcel"
+        Me.btnexcel.Size = New System.Drawing.Size(85, 27)
+        Me.btnexcel.TabIndex = 8
+        Me.btnexcel.Text = "E&xcel"
+        Me.btnexcel.UseVisualStyleBackColor = True
+        '
         'dgv
         '
         Me.dgv.AllowUserToAddRows = False
@@ -126,7 +136,7 @@ Partial Class StatusReport
         Me.dgv.RowHeadersVisible = False
         Me.dgv.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.dgv.Size = New System.Drawing.Size(760, 330)
-        Me.dgv.TabIndex = 8
+        Me.dgv.TabIndex = 9
         '
         'colname
         '
@@ -166,7 +176,7 @@ Partial Class StatusReport
         Me.Label3.AutoSize = True
         Me.Label3.Location = New System.Drawing.Point(15, 492)
         Me.Label3.Name = "Label3"
-        Me.Label3.TabIndex = 9
+        Me.Label3.TabIndex = 10
         Me.Label3.Text = "Total Balance :"
         '
         'txttotal
@@ -175,7 +185,7 @@ Partial Class StatusReport
         Me.txttotal.Name = "txttotal"
         Me.txttotal.ReadOnly = True
         Me.txttotal.Size = New System.Drawing.Size(120, 20)
-        Me.txttotal.TabIndex = 10
+        Me.txttotal.TabIndex = 11
         Me.txttotal.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'StatusReport
@@ -186,6 +196,7 @@ Partial Class StatusReport
         Me.Controls.Add(Me.txttotal)
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.dgv)
+        Me.Controls.Add(Me.btnexcel)
         Me.Controls.Add(Me.btnprint)
         Me.Controls.Add(Me.btnsearch)
         Me.Controls.Add(Me.txtname)
@@ -209,6 +220,7 @@ Partial Class StatusReport
     Friend WithEvents txtname As System.Windows.Forms.TextBox
     Friend WithEvents btnsearch As System.Windows.Forms.Button
     Friend WithEvents btnprint As System.Windows.Forms.Button
+    Friend WithEvents btnexcel As System.Windows.Forms.Button
     Friend WithEvents dgv As System.Windows.Forms.DataGridView
     Friend WithEvents colname As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colamount As System.Windows.Forms.DataGridViewTextBoxColumn

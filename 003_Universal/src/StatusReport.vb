@@ -37,4 +37,8 @@ Public Class StatusReport
     Private Sub btnprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnprint.Click
         ReportGrid.Print("Account Status Report - " & IIf(rbcustomer.Checked, "Customers", "Dealers"), "As on " & Date.Now.ToShortDateString, dgv)
     End Sub
+
+    Private Sub btnexcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnexcel.Click
+        ReportGrid.Export(dgv)
+    End Sub
 End Class

@@ -58,4 +58,8 @@ Public Class TradingAcc
     Private Sub btnprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnprint.Click
         ReportGrid.Print("Trading Account", "From " & dtpFrom.Value.ToShortDateString & " To " & dtpTo.Value.ToShortDateString, dgv)
     End Sub
+
+    Private Sub btnexcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnexcel.Click
+        ReportGrid.Export(dgv)
+    End Sub
 End Class

@@ -33,6 +33,7 @@ Partial Class bankbalreport
         Me.dtpTo = New System.Windows.Forms.DateTimePicker()
         Me.btnsearch = New System.Windows.Forms.Button()
         Me.btnprint = New System.Windows.Forms.Button()
+        Me.btnexcel = New System.Windows.Forms.Button()
         Me.dgv = New System.Windows.Forms.DataGridView()
         Me.colbid = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.colbank = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -113,6 +114,15 @@ Partial Class bankbalreport
         Me.btnprint.Text = "&Print"
         Me.btnprint.UseVisualStyleBackColor = True
         '
+        'btnexcel
+        '
+        Me.btnexcel.Location = New System.Drawing.Point(201, 85)
+        Me.btnexcel.Name = "btnexcel"
+        Me.btnexcel.Size = New System.Drawing.Size(85, 27)
+        Me.btnexcel.TabIndex = 7
+        Me.btnexcel.Text = "E&xcel"
+        Me.btnexcel.UseVisualStyleBackColor = True
+        '
         'dgv
         '
         Me.dgv.AllowUserToAddRows = False
@@ -126,7 +136,7 @@ Partial Class bankbalreport
         Me.dgv.RowHeadersVisible = False
         Me.dgv.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.dgv.Size = New System.Drawing.Size(800, 150)
-        Me.dgv.TabIndex = 7
+        Me.dgv.TabIndex = 8
         '
         'colbid
         '
@@ -173,7 +183,7 @@ Partial Class bankbalreport
         Me.Label3.AutoSize = True
         Me.Label3.Location = New System.Drawing.Point(15, 282)
         Me.Label3.Name = "Label3"
-        Me.Label3.TabIndex = 8
+        Me.Label3.TabIndex = 9
         Me.Label3.Text = "Total :"
         '
         'txttotal
@@ -182,7 +192,7 @@ Partial Class bankbalreport
         Me.txttotal.Name = "txttotal"
         Me.txttotal.ReadOnly = True
         Me.txttotal.Size = New System.Drawing.Size(120, 20)
-        Me.txttotal.TabIndex = 9
+        Me.txttotal.TabIndex = 10
         Me.txttotal.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'lblaccount
@@ -191,7 +201,7 @@ Partial Class bankbalreport
         Me.lblaccount.ForeColor = System.Drawing.Color.Blue
         Me.lblaccount.Location = New System.Drawing.Point(260, 282)
         Me.lblaccount.Name = "lblaccount"
-        Me.lblaccount.TabIndex = 10
+        Me.lblaccount.TabIndex = 11
         Me.lblaccount.Text = ""
         '
         'dgvtrans
@@ -207,7 +217,7 @@ Partial Class bankbalreport
         Me.dgvtrans.RowHeadersVisible = False
         Me.dgvtrans.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.dgvtrans.Size = New System.Drawing.Size(800, 220)
-        Me.dgvtrans.TabIndex = 11
+        Me.dgvtrans.TabIndex = 12
         '
         'coldate
         '
@@ -258,6 +268,7 @@ Partial Class bankbalreport
         Me.Controls.Add(Me.txttotal)
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.dgv)
+        Me.Controls.Add(Me.btnexcel)
         Me.Controls.Add(Me.btnprint)
         Me.Controls.Add(Me.btnsearch)
         Me.Controls.Add(Me.dtpTo)
@@ -280,6 +291,7 @@ Partial Class bankbalreport
     Friend WithEvents dtpTo As System.Windows.Forms.DateTimePicker
     Friend WithEvents btnsearch As System.Windows.Forms.Button
     Friend WithEvents btnprint As System.Windows.Forms.Button
+    Friend WithEvents btnexcel As System.Windows.Forms.Button
     Friend WithEvents dgv As System.Windows.Forms.DataGridView
     Friend WithEvents colbid As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colbank As System.Windows.Forms.DataGridViewTextBoxColumn

@@ -70,4 +70,8 @@ Public Class bankbalreport
             ReportGrid.Print("Bank Balance Report", "", dgv)
         End If
     End Sub
+
+    Private Sub btnexcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnexcel.Click
+        ReportGrid.Export(IIf(lblaccount.Text <> "", dgvtrans, dgv))
+    End Sub
 End Class

@@ -30,6 +30,7 @@ Partial Class bankpassedcheque
         Me.dtpTo = New System.Windows.Forms.DateTimePicker()
         Me.btnsearch = New System.Windows.Forms.Button()
         Me.btnprint = New System.Windows.Forms.Button()
+        Me.btnexcel = New System.Windows.Forms.Button()
         Me.dgv = New System.Windows.Forms.DataGridView()
         Me.coltype = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.coldate = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -104,6 +105,15 @@ Partial Class bankpassedcheque
         Me.btnprint.Text = "&Print"
         Me.btnprint.UseVisualStyleBackColor = True
         '
+        'btnexcel
+        '
+        Me.btnexcel.Location = New System.Drawing.Point(201, 85)
+        Me.btnexcel.Name = "btnexcel"
+        Me.btnexcel.Size = New System.Drawing.Size(85, 27)
+        Me.btnexcel.TabIndex = 7
+        Me.btnexcel.Text = "E&xcel"
+        Me.btnexcel.UseVisualStyleBackColor = True
+        '
         'dgv
         '
         Me.dgv.AllowUserToAddRows = False
@@ -117,7 +127,7 @@ Partial Class bankpassedcheque
         Me.dgv.RowHeadersVisible = False
         Me.dgv.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.dgv.Size = New System.Drawing.Size(860, 330)
-        Me.dgv.TabIndex = 7
+        Me.dgv.TabIndex = 8
         '
         'coltype
         '
@@ -175,7 +185,7 @@ Partial Class bankpassedcheque
         Me.Label3.AutoSize = True
         Me.Label3.Location = New System.Drawing.Point(15, 462)
         Me.Label3.Name = "Label3"
-        Me.Label3.TabIndex = 8
+        Me.Label3.TabIndex = 9
         Me.Label3.Text = "Total :"
         '
         'txttotal
@@ -184,7 +194,7 @@ Partial Class bankpassedcheque
         Me.txttotal.Name = "txttotal"
         Me.txttotal.ReadOnly = True
         Me.txttotal.Size = New System.Drawing.Size(120, 20)
-        Me.txttotal.TabIndex = 9
+        Me.txttotal.TabIndex = 10
         Me.txttotal.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'bankpassedcheque
@@ -195,6 +205,7 @@ Partial Class bankpassedcheque
         Me.Controls.Add(Me.txttotal)
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.dgv)
+        Me.Controls.Add(Me.btnexcel)
         Me.Controls.Add(Me.btnprint)
         Me.Controls.Add(Me.btnsearch)
         Me.Controls.Add(Me.dtpTo)
@@ -216,6 +227,7 @@ Partial Class bankpassedcheque
     Friend WithEvents dtpTo As System.Windows.Forms.DateTimePicker
     Friend WithEvents btnsearch As System.Windows.Forms.Button
     Friend WithEvents btnprint As System.Windows.Forms.Button
+    Friend WithEvents btnexcel As System.Windows.Forms.Button
     Friend WithEvents dgv As System.Windows.Forms.DataGridView
     Friend WithEvents coltype As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents coldate As System.Windows.Forms.DataGridViewTextBoxColumn

@@ -33,4 +33,8 @@ Public Class bankpassedcheque
     Private Sub btnprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnprint.Click
         ReportGrid.Print("Bank Passed Cheques", "From " & dtpFrom.Value.ToShortDateString & " To " & dtpTo.Value.ToShortDateString, dgv)
     End Sub
+
+    Private Sub btnexcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnexcel.Click
+        ReportGrid.Export(dgv)
+    End Sub
 End Class

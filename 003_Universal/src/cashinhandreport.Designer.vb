@@ -32,6 +32,7 @@ Partial Class cashinhandreport
         Me.dtpTo = New System.Windows.Forms.DateTimePicker()
         Me.btnsearch = New System.Windows.Forms.Button()
         Me.btnprint = New System.Windows.Forms.Button()
+        Me.btnexcel = New System.Windows.Forms.Button()
         Me.dgv = New System.Windows.Forms.DataGridView()
         Me.coldate = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.colparticular = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -103,6 +104,15 @@ Partial Class cashinhandreport
         Me.btnprint.Text = "&Print"
         Me.btnprint.UseVisualStyleBackColor = True
         '
+        'btnexcel
+        '
+        Me.btnexcel.Location = New System.Drawing.Point(201, 85)
+        Me.btnexcel.Name = "btnexcel"
+        Me.btnexcel.Size = New System.Drawing.Size(85, 27)
+        Me.btnexcel.TabIndex = 7
+        Me.btnexcel.Text = "E&xcel"
+        Me.btnexcel.UseVisualStyleBackColor = True
+        '
         'dgv
         '
         Me.dgv.AllowUserToAddRows = False
@@ -116,7 +126,7 @@ Partial Class cashinhandreport
         Me.dgv.RowHeadersVisible = False
         Me.dgv.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.dgv.Size = New System.Drawing.Size(760, 330)
-        Me.dgv.TabIndex = 7
+        Me.dgv.TabIndex = 8
         '
         'coldate
         '
@@ -162,7 +172,7 @@ Partial Class cashinhandreport
         Me.Label3.AutoSize = True
         Me.Label3.Location = New System.Drawing.Point(15, 462)
         Me.Label3.Name = "Label3"
-        Me.Label3.TabIndex = 8
+        Me.Label3.TabIndex = 9
         Me.Label3.Text = "Cash In Hand :"
         '
         'txttotal
@@ -171,7 +181,7 @@ Partial Class cashinhandreport
         Me.txttotal.Name = "txttotal"
         Me.txttotal.ReadOnly = True
         Me.txttotal.Size = New System.Drawing.Size(120, 20)
-        Me.txttotal.TabIndex = 9
+        Me.txttotal.TabIndex = 10
         Me.txttotal.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'cashinhandreport
@@ -182,6 +192,7 @@ Partial Class cashinhandreport
         Me.Controls.Add(Me.txttotal)
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.dgv)
+        Me.Controls.Add(Me.btnexcel)
         Me.Controls.Add(Me.btnprint)
         Me.Controls.Add(Me.btnsearch)
         Me.Controls.Add(Me.dtpTo)
@@ -203,6 +214,7 @@ Partial Class cashinhandreport
     Friend WithEvents dtpTo As System.Windows.Forms.DateTimePicker
     Friend WithEvents btnsearch As System.Windows.Forms.Button
     Friend WithEvents btnprint As System.Windows.Forms.Button
+    Friend WithEvents btnexcel As System.Windows.Forms.Button
     Friend WithEvents dgv As System.Windows.Forms.DataGridView
     Friend WithEvents coldate As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colparticular As System.Windows.Forms.DataGridViewTextBoxColumn
