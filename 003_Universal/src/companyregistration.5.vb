@@ -630,6 +630,7 @@ Partial Public Class companyregistration
         Dim icount As Integer = 0
         Com = New SqlCommand("CREATE TABLE [dbo].[FX_CAPITAL]( " & _
                           "[id] [bigint] IDENTITY(1,1) NOT FOR REPLICATION NOT NULL, " & _
+                          "[amt_date] [datetime] NULL, " & _
                           "[business_man] [varchar](500) NULL, " & _
                           "[remarks] [varchar](500) NULL, " & _
                           "[capital_amt] [money] NULL CONSTRAINT [DF_FX_CAPITAL_capital_amt]  DEFAULT (0), " & _
