@@ -23,7 +23,11 @@ Public Class Fx_ProfitLoss
         End If
         Dim divisible As Double = Val(credit.Compute("sum(" & credit.Columns(1).ColumnName & ")", "") & "") - Val(debit.Compute("sum(" & debit.Columns(1).ColumnName & ")", "") & "")
         Dim partners As DataTable = ReportGrid.Table("select business_man,max(coalesce(proportion,0)) from fx_capital group by business_man order by business_man", dtpFrom.Value, dtpTo.Value)
-        Dim shares As Double = Val(partners.Compute("sum(" & partners.Columns(1).ColumnName & ")", "") & "")
+        ' The profit shares are kept as text.
+        Dim shares As Double = 0
+        For Each p As DataRow In partners.Rows
+            shares = shares + Val(p(1) & "")
+        Next
         For Each p As DataRow In partners.Rows
             Dim part As Double = IIf(shares > 0, Val(p(1) & "") / shares, 1 / partners.Rows.Count)
             debit.Rows.Add(p(0) & " - Share of Profit", Math.Round(divisible * part, 2))

@@ -1698,6 +1698,8 @@ Public Class bankdetailsclass
             con.dupcon.Close()
         Catch ex As Exception
             total = 0.0
+            ' The throw leaves the reader open; closing the connection closes it too.
+            con.dupcon.Close()
         End Try
         Return total
     End Function
@@ -1749,6 +1751,8 @@ Public Class bankdetailsclass
             con.dupcon.Close()
         Catch ex As Exception
             total = 0.0
+            ' The throw leaves the reader open; closing the connection closes it too.
+            con.dupcon.Close()
         End Try
 
         Return total

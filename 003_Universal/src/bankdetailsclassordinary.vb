@@ -451,6 +451,8 @@ Public Class bankdetailsclassordinary
             con.sqlcon.Close()
         Catch ex As Exception
             i = 0
+            ' The throw leaves the reader open; closing the connection closes it too.
+            con.sqlcon.Close()
         End Try
 
         Return i
@@ -504,6 +506,8 @@ Public Class bankdetailsclassordinary
 
         Catch ex As Exception
             i = 0
+            ' The throw leaves the reader open; closing the connection closes it too.
+            con.sqlcon.Close()
         End Try
 
         Return i
