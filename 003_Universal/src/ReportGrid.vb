@@ -185,7 +185,10 @@ Public Class ReportGrid
 
     Private Sub PrintPage(ByVal sender As Object, ByVal e As Global.System.Drawing.Printing.PrintPageEventArgs)
         Dim g As Graphics = e.Graphics
-        Dim area As Rectangle = e.MarginBounds
+        ' The layout is in points; the margins come in hundredths of an inch.
+        g.PageUnit = GraphicsUnit.Point
+        Dim m As Rectangle = e.MarginBounds
+        Dim area As New RectangleF(m.X * 0.72F, m.Y * 0.72F, m.Width * 0.72F, m.Height * 0.72F)
         Dim fnt As New Font("Arial", 9)
         Dim bold As New Font("Arial", 9, FontStyle.Bold)
         Dim big As New Font("Arial", 13, FontStyle.Bold)
@@ -217,7 +220,7 @@ Public Class ReportGrid
         Dim w(cols.Count - 1) As Single
         For i As Integer = 0 To cols.Count - 1
             w(i) = area.Width * cols(i).Width / total
-            g.DrawString(cols(i).HeaderText, bold, Brushes.Black, New RectangleF(x, y, w(i), lineh))
+            drawcell(g, cols(i).HeaderText, bold, x, y, w(i), False)
             x = x + w(i)
         Next
         y = y + lineh
@@ -232,16 +235,24 @@ Public Class ReportGrid
             For i As Integer = 0 To cols.Count - 1
                 Dim cell As DataGridViewCell = grid.Rows(rowno).Cells(cols(i).Index)
                 Dim s As String = cell.FormattedValue.ToString
-                Dim sf As New StringFormat
-                If cols(i).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight Then
-                    sf.Alignment = StringAlignment.Far
-                End If
-                g.DrawString(s, fnt, Brushes.Black, New RectangleF(x, y, w(i) - 2, lineh), sf)
+                drawcell(g, s, fnt, x, y, w(i), cols(i).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight)
                 x = x + w(i)
             Next
             y = y + lineh
             rowno = rowno + 1
         End While
         e.HasMorePages = False
+    End Sub
+
+    ''' <summary>
+    ''' Writes a cell's text on one line within its column, cut short when it is too long, to the
+    ''' right of the column when alignright.
+    ''' </summary>
+    Private Sub drawcell(ByVal g As Graphics, ByVal s As String, ByVal fnt As Font, ByVal x As Single, ByVal y As Single, ByVal w As Single, ByVal alignright As Boolean)
+        While s.Length > 1 AndAlso g.MeasureString(s, fnt).Width > w - 2
+            s = s.Substring(0, s.Length - 1)
+        End While
+        If alignright Then x = x + w - 2 - g.MeasureString(s, fnt).Width
+        g.DrawString(s, fnt, Brushes.Black, x, y)
     End Sub
 End Class
