@@ -35,6 +35,6 @@ Public Class FxDpnAcc
     End Sub
 
     Private Sub btnexcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnexcel.Click
-        ReportGrid.Export(dgv)
+        ReportGrid.ExportToExcel(dgv)
     End Sub
 End Class

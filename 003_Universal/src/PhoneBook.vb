@@ -33,6 +33,6 @@ Public Class PhoneBook
     End Sub
 
     Private Sub btnexcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnexcel.Click
-        ReportGrid.Export(dgv)
+        ReportGrid.ExportToExcel(dgv)
     End Sub
 End Class

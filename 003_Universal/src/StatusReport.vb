@@ -39,6 +39,6 @@ Public Class StatusReport
     End Sub
 
     Private Sub btnexcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnexcel.Click
-        ReportGrid.Export(dgv)
+        ReportGrid.ExportToExcel(dgv)
     End Sub
 End Class

@@ -72,6 +72,6 @@ Public Class bankbalreport
     End Sub
 
     Private Sub btnexcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnexcel.Click
-        ReportGrid.Export(IIf(lblaccount.Text <> "", dgvtrans, dgv))
+        ReportGrid.ExportToExcel(IIf(lblaccount.Text <> "", dgvtrans, dgv))
     End Sub
 End Class

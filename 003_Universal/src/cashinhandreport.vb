@@ -54,6 +54,6 @@ Public Class cashinhandreport
     End Sub
 
     Private Sub btnexcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnexcel.Click
-        ReportGrid.Export(dgv)
+        ReportGrid.ExportToExcel(dgv)
     End Sub
 End Class
