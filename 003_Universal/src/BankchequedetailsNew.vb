@@ -70,7 +70,7 @@ Public Class BankchequedetailsNew
         End If
         Dim da As New SqlDataAdapter(qry, con.dupcon)
         da.Fill(dt)
-        ReportGrid.Fill(dgv, dt)
+        ReportGrid.FillGrid(dgv, dt)
     End Sub
 
     ''' <summary>

@@ -27,7 +27,7 @@ Public Class CancelledCheque
         da.SelectCommand.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTo.Value.Date
         da.SelectCommand.Parameters.Add("@type", SqlDbType.VarChar, 50).Value = cbotype.Text
         da.Fill(dt)
-        txttotal.Text = Format(ReportGrid.Fill(dgv, dt, 7), "0.00")
+        txttotal.Text = Format(ReportGrid.FillGrid(dgv, dt, 7), "0.00")
     End Sub
 
     Private Sub btnsearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnsearch.Click
@@ -35,7 +35,7 @@ Public Class CancelledCheque
     End Sub
 
     Private Sub btnprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnprint.Click
-        ReportGrid.Print("Bounced Cheque List", "From " & dtpFrom.Value.ToShortDateString & " To " & dtpTo.Value.ToShortDateString, dgv)
+        ReportGrid.PrintGrid("Bounced Cheque List", "From " & dtpFrom.Value.ToShortDateString & " To " & dtpTo.Value.ToShortDateString, dgv)
     End Sub
 
     Private Sub btnexcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnexcel.Click

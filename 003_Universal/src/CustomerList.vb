@@ -15,7 +15,7 @@ Public Class CustomerList
         Dim da As New SqlDataAdapter("select custcode,custname,address,cu_gst,cu_state,cu_st_code from customerrecords where status=0 and custname like @name order by custname", con.dupcon)
         da.SelectCommand.Parameters.Add("@name", SqlDbType.VarChar, 500).Value = txtname.Text.Trim & "%"
         da.Fill(dt)
-        ReportGrid.Fill(dgv, dt)
+        ReportGrid.FillGrid(dgv, dt)
         txttotal.Text = dt.Rows.Count
     End Sub
 
@@ -24,7 +24,7 @@ Public Class CustomerList
     End Sub
 
     Private Sub btnprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnprint.Click
-        ReportGrid.Print("Customer List", "", dgv)
+        ReportGrid.PrintGrid("Customer List", "", dgv)
     End Sub
 
     Private Sub btnexcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnexcel.Click

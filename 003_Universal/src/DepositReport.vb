@@ -32,7 +32,7 @@ Public Class DepositReport
         da.SelectCommand.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTo.Value.Date
         da.SelectCommand.Parameters.Add("@bank", SqlDbType.VarChar, 500).Value = cbobank.Text
         da.Fill(dt)
-        txttotal.Text = Format(ReportGrid.Fill(dgv, dt, 6), "0.00")
+        txttotal.Text = Format(ReportGrid.FillGrid(dgv, dt, 6), "0.00")
     End Sub
 
     Private Sub btnsearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnsearch.Click
@@ -40,7 +40,7 @@ Public Class DepositReport
     End Sub
 
     Private Sub btnprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnprint.Click
-        ReportGrid.Print("Deposit Report", "From " & dtpFrom.Value.ToShortDateString & " To " & dtpTo.Value.ToShortDateString, dgv)
+        ReportGrid.PrintGrid("Deposit Report", "From " & dtpFrom.Value.ToShortDateString & " To " & dtpTo.Value.ToShortDateString, dgv)
     End Sub
 
     Private Sub btnexcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnexcel.Click

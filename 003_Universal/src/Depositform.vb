@@ -58,7 +58,7 @@ Public Class Depositform
         Dim da As New SqlDataAdapter("select id,ddate,incharge,bank,branch,accno,amt from deposit_bank where status=0 and fina_year=@fina_year order by slno desc", con.dupcon)
         da.SelectCommand.Parameters.Add("@fina_year", SqlDbType.VarChar, 500).Value = txtfyear.Text.Trim
         da.Fill(dt)
-        ReportGrid.Fill(dgv, dt)
+        ReportGrid.FillGrid(dgv, dt)
     End Sub
 
     ''' <summary>

@@ -15,8 +15,8 @@ Public Class FxBadDebts
     End Sub
 
     Sub loadgrid()
-        Dim dt As DataTable = ReportGrid.Table("select id,d_date,amount,remarks from fx_baddebts order by id", Date.Now, Date.Now)
-        ReportGrid.Fill(dgv, dt)
+        Dim dt As DataTable = ReportGrid.QueryTable("select id,d_date,amount,remarks from fx_baddebts order by id", Date.Now, Date.Now)
+        ReportGrid.FillGrid(dgv, dt)
     End Sub
 
     Function saveentry() As Integer
@@ -71,7 +71,7 @@ Public Class FxBadDebts
     End Sub
 
     Private Sub btnprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnprint.Click
-        ReportGrid.Print("Bad Debts", "", dgv)
+        ReportGrid.PrintGrid("Bad Debts", "", dgv)
     End Sub
 
     Sub clear()

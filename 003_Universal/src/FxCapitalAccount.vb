@@ -17,8 +17,8 @@ Public Class FxCapitalAccount
     End Sub
 
     Sub loadgrid()
-        Dim dt As DataTable = ReportGrid.Table("select id,entry_no,amt_date,business_man,case when typ='OP' then 'Opening' else 'Additional' end,capital_amt,proportion,remarks from fx_capital order by id", Date.Now, Date.Now)
-        ReportGrid.Fill(dgv, dt)
+        Dim dt As DataTable = ReportGrid.QueryTable("select id,entry_no,amt_date,business_man,case when typ='OP' then 'Opening' else 'Additional' end,capital_amt,proportion,remarks from fx_capital order by id", Date.Now, Date.Now)
+        ReportGrid.FillGrid(dgv, dt)
     End Sub
 
     Function saveentry() As Integer
@@ -87,7 +87,7 @@ Public Class FxCapitalAccount
     End Sub
 
     Private Sub btnprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnprint.Click
-        ReportGrid.Print("Capital Entries", "", dgv)
+        ReportGrid.PrintGrid("Capital Entries", "", dgv)
     End Sub
 
     Sub clear()

@@ -26,8 +26,8 @@ Public Class FxCapitalInterest
     End Sub
 
     Sub loadgrid()
-        Dim dt As DataTable = ReportGrid.Table("select id,entry_no,inc_date,business_man,amt_per,amount,remarks from fx_capital_interest where trn_type=@name order by id", Date.Now, Date.Now, Trn_Type)
-        ReportGrid.Fill(dgv, dt)
+        Dim dt As DataTable = ReportGrid.QueryTable("select id,entry_no,inc_date,business_man,amt_per,amount,remarks from fx_capital_interest where trn_type=@name order by id", Date.Now, Date.Now, Trn_Type)
+        ReportGrid.FillGrid(dgv, dt)
     End Sub
 
     ''' <summary>
@@ -109,7 +109,7 @@ Public Class FxCapitalInterest
     End Sub
 
     Private Sub btnprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnprint.Click
-        ReportGrid.Print(lblCap.Text, "", dgv)
+        ReportGrid.PrintGrid(lblCap.Text, "", dgv)
     End Sub
 
     Sub clear()

@@ -16,8 +16,8 @@ Public Class FxDepreciation
     End Sub
 
     Sub loadgrid()
-        Dim dt As DataTable = ReportGrid.Table("select id,d_no,d_date,d_per,d_amt,remarks from fx_depreciation order by id", Date.Now, Date.Now)
-        ReportGrid.Fill(dgv, dt)
+        Dim dt As DataTable = ReportGrid.QueryTable("select id,d_no,d_date,d_per,d_amt,remarks from fx_depreciation order by id", Date.Now, Date.Now)
+        ReportGrid.FillGrid(dgv, dt)
     End Sub
 
     Function saveentry() As Integer
@@ -74,7 +74,7 @@ Public Class FxDepreciation
     End Sub
 
     Private Sub btnprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnprint.Click
-        ReportGrid.Print("Depreciation", "", dgv)
+        ReportGrid.PrintGrid("Depreciation", "", dgv)
     End Sub
 
     Sub clear()

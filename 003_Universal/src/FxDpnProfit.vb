@@ -16,8 +16,8 @@ Public Class FxDpnProfit
     End Sub
 
     Sub loadgrid()
-        Dim dt As DataTable = ReportGrid.Table("select id,entry_no,e_date,type,amt,remarks from fx_profitloss order by id", Date.Now, Date.Now)
-        ReportGrid.Fill(dgv, dt)
+        Dim dt As DataTable = ReportGrid.QueryTable("select id,entry_no,e_date,type,amt,remarks from fx_profitloss order by id", Date.Now, Date.Now)
+        ReportGrid.FillGrid(dgv, dt)
     End Sub
 
     Function saveentry() As Integer
@@ -74,7 +74,7 @@ Public Class FxDpnProfit
     End Sub
 
     Private Sub btnprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnprint.Click
-        ReportGrid.Print("Profit / Loss On Sale Of Assets", "", dgv)
+        ReportGrid.PrintGrid("Profit / Loss On Sale Of Assets", "", dgv)
     End Sub
 
     Sub clear()

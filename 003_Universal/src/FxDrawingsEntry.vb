@@ -16,8 +16,8 @@ Public Class FxDrawingsEntry
     End Sub
 
     Sub loadgrid()
-        Dim dt As DataTable = ReportGrid.Table("select id,dno,d_date,businesman,cash_good,d_value,remarks from fx_drawings order by id", Date.Now, Date.Now)
-        ReportGrid.Fill(dgv, dt)
+        Dim dt As DataTable = ReportGrid.QueryTable("select id,dno,d_date,businesman,cash_good,d_value,remarks from fx_drawings order by id", Date.Now, Date.Now)
+        ReportGrid.FillGrid(dgv, dt)
     End Sub
 
     Function saveentry() As Integer
@@ -79,7 +79,7 @@ Public Class FxDrawingsEntry
     End Sub
 
     Private Sub btnprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnprint.Click
-        ReportGrid.Print("Drawings", "", dgv)
+        ReportGrid.PrintGrid("Drawings", "", dgv)
     End Sub
 
     Sub clear()

@@ -9,7 +9,7 @@ Public Class FxMachineAcc
     Sub loadgrid()
         ' Before the first date: the opening assets, plus purchases and profits, less sales,
         ' depreciation and losses.
-        Dim dt As DataTable = ReportGrid.Table("select coalesce((select sum(os*p_price) from fx_stockreport where status=0),0)" & _
+        Dim dt As DataTable = ReportGrid.QueryTable("select coalesce((select sum(os*p_price) from fx_stockreport where status=0),0)" & _
             "+coalesce((select sum(netamount) from fx_purch_header where pdate<@from),0)-coalesce((select sum(netamount) from fx_sales_header where pdate<@from),0)" & _
             "-coalesce((select sum(d_amt) from fx_depreciation where d_date<@from),0)+coalesce((select sum(amt) from fx_profitloss where type='PROFIT' and e_date<@from),0)" & _
             "-coalesce((select sum(abs(amt)) from fx_profitloss where type='LOSS' and e_date<@from),0)," & _
@@ -27,7 +27,7 @@ Public Class FxMachineAcc
         credit.Rows.Add("Bank (Assets Sold)", r(3))
         credit.Rows.Add("Depreciation A/c", r(4))
         credit.Rows.Add("Loss on Sale", r(5))
-        ReportGrid.Account(dgv, debit, credit, "Balance c/d", "Balance c/d")
+        ReportGrid.FillAccount(dgv, debit, credit, "Balance c/d", "Balance c/d")
     End Sub
 
     Private Sub FxMachineAcc_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -45,7 +45,7 @@ Public Class FxMachineAcc
     End Sub
 
     Private Sub btnprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnprint.Click
-        ReportGrid.Print("Machinery Account", "From " & dtpFrom.Value.ToShortDateString & " To " & dtpTo.Value.ToShortDateString, dgv)
+        ReportGrid.PrintGrid("Machinery Account", "From " & dtpFrom.Value.ToShortDateString & " To " & dtpTo.Value.ToShortDateString, dgv)
     End Sub
 
     Private Sub btnexcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnexcel.Click

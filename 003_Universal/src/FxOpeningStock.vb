@@ -19,9 +19,9 @@ Public Class FxOpeningStock
     End Sub
 
     Sub loadgrid()
-        Dim dt As DataTable = ReportGrid.Table("select slno,itemcode,item,company,os,p_price,os*p_price from fx_stockreport where status=0 and os>0 order by slno", Date.Now, Date.Now)
+        Dim dt As DataTable = ReportGrid.QueryTable("select slno,itemcode,item,company,os,p_price,os*p_price from fx_stockreport where status=0 and os>0 order by slno", Date.Now, Date.Now)
         txtvalue.Text = ""
-        ReportGrid.Fill(dgv, dt)
+        ReportGrid.FillGrid(dgv, dt)
     End Sub
 
     Function saveasset() As Integer
@@ -101,7 +101,7 @@ Public Class FxOpeningStock
     End Sub
 
     Private Sub btnprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnprint.Click
-        ReportGrid.Print("Opening Fixed Assets", "", dgv)
+        ReportGrid.PrintGrid("Opening Fixed Assets", "", dgv)
     End Sub
 
     Sub clear()

@@ -16,8 +16,8 @@ Public Class FxPartnersPayment
     End Sub
 
     Sub loadgrid()
-        Dim dt As DataTable = ReportGrid.Table("select id,pno,d_date,businesman,purpose,d_value,remarks from fx_payment order by id", Date.Now, Date.Now)
-        ReportGrid.Fill(dgv, dt)
+        Dim dt As DataTable = ReportGrid.QueryTable("select id,pno,d_date,businesman,purpose,d_value,remarks from fx_payment order by id", Date.Now, Date.Now)
+        ReportGrid.FillGrid(dgv, dt)
     End Sub
 
     Function saveentry() As Integer
@@ -83,7 +83,7 @@ Public Class FxPartnersPayment
     End Sub
 
     Private Sub btnprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnprint.Click
-        ReportGrid.Print("Payment For Partners", "", dgv)
+        ReportGrid.PrintGrid("Payment For Partners", "", dgv)
     End Sub
 
     Sub clear()

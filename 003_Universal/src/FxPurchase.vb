@@ -16,8 +16,8 @@ Public Class FxPurchase
     End Sub
 
     Sub loadgrid()
-        Dim dt As DataTable = ReportGrid.Table("select pno,pdate,invno,dist,narration,netamount from fx_purch_header order by id", Date.Now, Date.Now)
-        ReportGrid.Fill(dgv, dt)
+        Dim dt As DataTable = ReportGrid.QueryTable("select pno,pdate,invno,dist,narration,netamount from fx_purch_header order by id", Date.Now, Date.Now)
+        ReportGrid.FillGrid(dgv, dt)
     End Sub
 
     Sub calctotal()
@@ -100,7 +100,7 @@ Public Class FxPurchase
     End Sub
 
     Private Sub btnprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnprint.Click
-        ReportGrid.Print(lblhead.Text, "", dgv)
+        ReportGrid.PrintGrid(lblhead.Text, "", dgv)
     End Sub
 
     Sub clear()

@@ -16,8 +16,8 @@ Public Class FxSales
     End Sub
 
     Sub loadgrid()
-        Dim dt As DataTable = ReportGrid.Table("select pno,pdate,invno,dist,narration,netamount from fx_sales_header order by id", Date.Now, Date.Now)
-        ReportGrid.Fill(dgv, dt)
+        Dim dt As DataTable = ReportGrid.QueryTable("select pno,pdate,invno,dist,narration,netamount from fx_sales_header order by id", Date.Now, Date.Now)
+        ReportGrid.FillGrid(dgv, dt)
     End Sub
 
     Sub calctotal()
@@ -116,7 +116,7 @@ Public Class FxSales
     End Sub
 
     Private Sub btnprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnprint.Click
-        ReportGrid.Print(lblhead.Text, "", dgv)
+        ReportGrid.PrintGrid(lblhead.Text, "", dgv)
     End Sub
 
     Sub clear()
@@ -124,7 +124,7 @@ Public Class FxSales
         For Each t As TextBox In New TextBox() {txtinvno, txtdist, txtplace, txtphone, txttin, txtnarration, txtcompany, txtqty, txtprice, txtextra, txtdiscount}
             t.Text = ""
         Next
-        stock = ReportGrid.Table("select slno,item,company,qty from fx_stockreport where status=0 and qty>0 order by item", Date.Now, Date.Now)
+        stock = ReportGrid.QueryTable("select slno,item,company,qty from fx_stockreport where status=0 and qty>0 order by item", Date.Now, Date.Now)
         cboitem.Items.Clear()
         For Each r As DataRow In stock.Rows
             cboitem.Items.Add(r("item") & " (" & r("company") & ")")

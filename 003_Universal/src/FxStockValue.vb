@@ -9,8 +9,8 @@ Public Class FxStockValue
     End Sub
 
     Sub loadgrid()
-        Dim dt As DataTable = ReportGrid.Table("select itemcode,item,company,os,qty,p_price,qty*p_price from fx_stockreport where status=0 order by item", Date.Now, Date.Now)
-        txttotal.Text = Format(ReportGrid.Fill(dgv, dt, 6), "0.00")
+        Dim dt As DataTable = ReportGrid.QueryTable("select itemcode,item,company,os,qty,p_price,qty*p_price from fx_stockreport where status=0 order by item", Date.Now, Date.Now)
+        txttotal.Text = Format(ReportGrid.FillGrid(dgv, dt, 6), "0.00")
     End Sub
 
     Private Sub btnsearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnsearch.Click
@@ -18,7 +18,7 @@ Public Class FxStockValue
     End Sub
 
     Private Sub btnprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnprint.Click
-        ReportGrid.Print("Fixed Assets Stock Value", "As on " & Date.Now.ToShortDateString, dgv)
+        ReportGrid.PrintGrid("Fixed Assets Stock Value", "As on " & Date.Now.ToShortDateString, dgv)
     End Sub
 
     Private Sub btnexcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnexcel.Click

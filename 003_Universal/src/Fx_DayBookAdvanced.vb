@@ -7,7 +7,7 @@ Public Class Fx_DayBookAdvanced
     Dim fc As New Finantialclass
 
     Sub loadgrid()
-        Dim dt As DataTable = ReportGrid.Table("select * from (" & _
+        Dim dt As DataTable = ReportGrid.QueryTable("select * from (" & _
             "select dop as vdate,customer as part,'Receipt' as vtype,0 as debit,coalesce(paidamt,0)+coalesce(camt,0) as credit from fx_salesaccounts where status=0 and sstatus=0 and coalesce(paidamt,0)+coalesce(camt,0)<>0" & _
             " union all select dop,dealer,'Payment',coalesce(paidamt,0)+coalesce(camt,0),0 from fx_purchaseaccounts where status=0 and sstatus=0 and coalesce(paidamt,0)+coalesce(camt,0)<>0" & _
             " union all select amt_date,business_man,'Capital',0,capital_amt from fx_capital" & _
@@ -22,7 +22,7 @@ Public Class Fx_DayBookAdvanced
             " union all select e_date,'Profit on Sale','Journal',0,amt from fx_profitloss where type='PROFIT'" & _
             " union all select e_date,'Loss on Sale','Journal',abs(amt),0 from fx_profitloss where type='LOSS'" & _
             ") t where vdate between @from and @to order by vdate", dtpFrom.Value, dtpTo.Value)
-        ReportGrid.Fill(dgv, dt)
+        ReportGrid.FillGrid(dgv, dt)
         Dim debit As Double = Val(dt.Compute("sum(debit)", "") & "")
         Dim credit As Double = Val(dt.Compute("sum(credit)", "") & "")
         Dim n As Integer = dgv.Rows.Add(Nothing, "Total", Nothing, debit, credit)
@@ -44,7 +44,7 @@ Public Class Fx_DayBookAdvanced
     End Sub
 
     Private Sub btnprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnprint.Click
-        ReportGrid.Print("Day Book", "From " & dtpFrom.Value.ToShortDateString & " To " & dtpTo.Value.ToShortDateString, dgv)
+        ReportGrid.PrintGrid("Day Book", "From " & dtpFrom.Value.ToShortDateString & " To " & dtpTo.Value.ToShortDateString, dgv)
     End Sub
 
     Private Sub btnexcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnexcel.Click

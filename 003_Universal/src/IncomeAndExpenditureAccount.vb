@@ -9,7 +9,7 @@ Public Class IncomeAndExpenditureAccount
     ''' The income by purpose: receipt entries, credits of the credit/debit entry, bank income.
     ''' </summary>
     Public Shared Function incomes(ByVal fromdate As Date, ByVal todate As Date) As DataTable
-        Return ReportGrid.Table("select stationname,sum(coalesce(paidamt,0)+coalesce(camt,0)) from payment where status=0 and cancelstate=0 and pdate between @from and @to group by stationname" & _
+        Return ReportGrid.QueryTable("select stationname,sum(coalesce(paidamt,0)+coalesce(camt,0)) from payment where status=0 and cancelstate=0 and pdate between @from and @to group by stationname" & _
             " union all select purpose,sum(amount) from other_expenses where status=0 and otherstatus=1 and amounttype='Credit' and pdate between @from and @to group by purpose" & _
             " union all select purpose,sum(amount) from bank_details where status=0 and otherstatus=1 and amounttype='Income' and pdate between @from and @to group by purpose", fromdate, todate)
     End Function
@@ -18,13 +18,13 @@ Public Class IncomeAndExpenditureAccount
     ''' The expenditure by purpose: payment entries, debits of the credit/debit entry, bank expenses.
     ''' </summary>
     Public Shared Function expenses(ByVal fromdate As Date, ByVal todate As Date) As DataTable
-        Return ReportGrid.Table("select purpose,sum(coalesce(amount,0)+coalesce(chamt,0)) from withdraw where status=0 and cancelstate=0 and wdate between @from and @to group by purpose" & _
+        Return ReportGrid.QueryTable("select purpose,sum(coalesce(amount,0)+coalesce(chamt,0)) from withdraw where status=0 and cancelstate=0 and wdate between @from and @to group by purpose" & _
             " union all select purpose,sum(amount) from other_expenses where status=0 and otherstatus=1 and amounttype='Debit' and pdate between @from and @to group by purpose" & _
             " union all select purpose,sum(amount) from bank_details where status=0 and otherstatus=1 and amounttype='Expense' and pdate between @from and @to group by purpose", fromdate, todate)
     End Function
 
     Sub loadgrid()
-        ReportGrid.Account(dgv, expenses(dtpFrom.Value, dtpTo.Value), incomes(dtpFrom.Value, dtpTo.Value), "Excess of Income over Expenditure", "Excess of Expenditure over Income")
+        ReportGrid.FillAccount(dgv, expenses(dtpFrom.Value, dtpTo.Value), incomes(dtpFrom.Value, dtpTo.Value), "Excess of Income over Expenditure", "Excess of Expenditure over Income")
     End Sub
 
     Private Sub IncomeAndExpenditureAccount_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -42,7 +42,7 @@ Public Class IncomeAndExpenditureAccount
     End Sub
 
     Private Sub btnprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnprint.Click
-        ReportGrid.Print("Income And Expenditure Account", "From " & dtpFrom.Value.ToShortDateString & " To " & dtpTo.Value.ToShortDateString, dgv)
+        ReportGrid.PrintGrid("Income And Expenditure Account", "From " & dtpFrom.Value.ToShortDateString & " To " & dtpTo.Value.ToShortDateString, dgv)
     End Sub
 
     Private Sub btnexcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnexcel.Click

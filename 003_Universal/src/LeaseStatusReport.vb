@@ -15,7 +15,7 @@ Public Class LeaseStatusReport
         Dim da As New SqlDataAdapter("select dealer,sum(actualamt),sum(paidamt),sum(actualamt)-sum(paidamt) from purchaseaccounts where status=0 and mangolease='LEASE' and dealer like @name group by dealer having sum(actualamt)>0 order by dealer", con.dupcon)
         da.SelectCommand.Parameters.Add("@name", SqlDbType.VarChar, 500).Value = txtname.Text.Trim & "%"
         da.Fill(dt)
-        txttotal.Text = Format(ReportGrid.Fill(dgv, dt, 3), "0.00")
+        txttotal.Text = Format(ReportGrid.FillGrid(dgv, dt, 3), "0.00")
     End Sub
 
     Private Sub btnsearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnsearch.Click
@@ -23,7 +23,7 @@ Public Class LeaseStatusReport
     End Sub
 
     Private Sub btnprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnprint.Click
-        ReportGrid.Print("Lease Status Report", "As on " & Date.Now.ToShortDateString, dgv)
+        ReportGrid.PrintGrid("Lease Status Report", "As on " & Date.Now.ToShortDateString, dgv)
     End Sub
 
     Private Sub btnexcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnexcel.Click

@@ -20,7 +20,7 @@ Public Class MonthlyReport
     ''' </summary>
     Function bymonth(ByVal qry As String) As Dictionary(Of String, Double)
         Dim d As New Dictionary(Of String, Double)
-        Dim dt As DataTable = ReportGrid.Table(qry, dtpFrom.Value, dtpTo.Value)
+        Dim dt As DataTable = ReportGrid.QueryTable(qry, dtpFrom.Value, dtpTo.Value)
         For Each r As DataRow In dt.Rows
             d(r(0) & "-" & r(1)) = Val(r(2) & "")
         Next
@@ -57,7 +57,7 @@ Public Class MonthlyReport
     End Sub
 
     Private Sub btnprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnprint.Click
-        ReportGrid.Print("Monthly Report", "From " & dtpFrom.Value.ToShortDateString & " To " & dtpTo.Value.ToShortDateString, dgv)
+        ReportGrid.PrintGrid("Monthly Report", "From " & dtpFrom.Value.ToShortDateString & " To " & dtpTo.Value.ToShortDateString, dgv)
     End Sub
 
     Private Sub btnexcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnexcel.Click

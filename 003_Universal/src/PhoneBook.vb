@@ -17,7 +17,7 @@ Public Class PhoneBook
             " union all select name,phone,'',address,'Staff' from staff_master where name like @name order by 1", con.dupcon)
         da.SelectCommand.Parameters.Add("@name", SqlDbType.VarChar, 500).Value = txtname.Text.Trim & "%"
         da.Fill(dt)
-        ReportGrid.Fill(dgv, dt)
+        ReportGrid.FillGrid(dgv, dt)
     End Sub
 
     Private Sub txtname_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtname.TextChanged
@@ -29,7 +29,7 @@ Public Class PhoneBook
     End Sub
 
     Private Sub btnprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnprint.Click
-        ReportGrid.Print("Phone Book", "", dgv)
+        ReportGrid.PrintGrid("Phone Book", "", dgv)
     End Sub
 
     Private Sub btnexcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnexcel.Click

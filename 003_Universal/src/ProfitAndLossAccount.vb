@@ -28,14 +28,14 @@ Public Class ProfitAndLossAccount
         Dim debit As DataTable = Nothing
         Dim credit As DataTable = Nothing
         profitsides(dtpFrom.Value, dtpTo.Value, debit, credit)
-        ReportGrid.Account(dgv, debit, credit, "Net Profit", "Net Loss")
+        ReportGrid.FillAccount(dgv, debit, credit, "Net Profit", "Net Loss")
     End Sub
 
     ''' <summary>
     ''' The account as the print table of profitAndlossdataset, for PrintPriview.
     ''' </summary>
     Public Function PrintProfitAndLoss() As DataTable
-        Return ReportGrid.AccountTable(dgv)
+        Return ReportGrid.AccountPrintTable(dgv)
     End Function
 
     Private Sub ProfitAndLossAccount_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -53,7 +53,7 @@ Public Class ProfitAndLossAccount
     End Sub
 
     Private Sub btnprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnprint.Click
-        ReportGrid.Print("Profit And Loss Account", "From " & dtpFrom.Value.ToShortDateString & " To " & dtpTo.Value.ToShortDateString, dgv)
+        ReportGrid.PrintGrid("Profit And Loss Account", "From " & dtpFrom.Value.ToShortDateString & " To " & dtpTo.Value.ToShortDateString, dgv)
     End Sub
 
     Private Sub btnexcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnexcel.Click

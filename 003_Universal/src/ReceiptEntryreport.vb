@@ -35,7 +35,7 @@ Public Class ReceiptEntryreport
         da.SelectCommand.Parameters.Add("@incharge", SqlDbType.VarChar, 500).Value = cbxName.Text
         da.SelectCommand.Parameters.Add("@mode", SqlDbType.VarChar, 500).Value = cbxMode.Text
         da.Fill(dt)
-        txttotal.Text = Format(ReportGrid.Fill(dgv, dt, 8) + Val(dt.Compute("sum(camt)", "") & ""), "0.00")
+        txttotal.Text = Format(ReportGrid.FillGrid(dgv, dt, 8) + Val(dt.Compute("sum(camt)", "") & ""), "0.00")
     End Sub
 
     ''' <summary>
@@ -50,7 +50,7 @@ Public Class ReceiptEntryreport
         For Each r As DataGridViewRow In dgv.Rows
             dt.Rows.Add(r.Cells("colname").Value, r.Cells("colpurpose").Value, r.Cells("coldate").Value, "From: " & dtpFrom.Value.ToShortDateString & " To: " & dtpTo.Value.ToShortDateString, Val(r.Cells("colcash").Value & "") + Val(r.Cells("colbankamt").Value & ""), r.Cells("colmode").Value, Val(r.Cells("colbankamt").Value & ""), Val(r.Cells("colcash").Value & ""), txttotal.Text)
         Next
-        ReportGrid.AddCompany(dt)
+        ReportGrid.AddCompanyColumns(dt)
         Return dt
     End Function
 
@@ -59,7 +59,7 @@ Public Class ReceiptEntryreport
     End Sub
 
     Private Sub btnprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnprint.Click
-        ReportGrid.Print("Receipt Entry Report", "From " & dtpFrom.Value.ToShortDateString & " To " & dtpTo.Value.ToShortDateString, dgv)
+        ReportGrid.PrintGrid("Receipt Entry Report", "From " & dtpFrom.Value.ToShortDateString & " To " & dtpTo.Value.ToShortDateString, dgv)
     End Sub
 
     Private Sub btnexcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnexcel.Click

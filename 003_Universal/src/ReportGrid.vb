@@ -190,7 +190,7 @@ Public Module ReportGrid
     ''' Shows the rows of a query in the grid as ShowRows does, a date without its time. Returns the
     ''' sum of the query's column sumcol (-1: none).
     ''' </summary>
-    Public Function Fill(ByVal grid As DataGridView, ByVal dt As DataTable, Optional ByVal sumcol As Integer = -1) As Double
+    Public Function FillGrid(ByVal grid As DataGridView, ByVal dt As DataTable, Optional ByVal sumcol As Integer = -1) As Double
         ShowRows(grid, dt)
         For Each r As DataGridViewRow In grid.Rows
             For Each c As DataGridViewCell In r.Cells
@@ -207,7 +207,7 @@ Public Module ReportGrid
     ''' debitbal or creditbal, then the equal totals. Items with no amount are left out. Returns the
     ''' credit total less the debit total.
     ''' </summary>
-    Public Function Account(ByVal grid As DataGridView, ByVal debit As DataTable, ByVal credit As DataTable, ByVal debitbal As String, ByVal creditbal As String) As Double
+    Public Function FillAccount(ByVal grid As DataGridView, ByVal debit As DataTable, ByVal credit As DataTable, ByVal debitbal As String, ByVal creditbal As String) As Double
         Dim sides() As DataTable = {debit, credit}
         Dim tot(1) As Double
         Dim rows(1) As Integer
@@ -240,10 +240,10 @@ Public Module ReportGrid
     End Function
 
     ''' <summary>
-    ''' The account set out by Account as a print table: particulars, Debit, particulars1, Credit
+    ''' The account set out by FillAccount as a print table: particulars, Debit, particulars1, Credit
     ''' and the totals Damt and Camt on every row, with the company's details.
     ''' </summary>
-    Public Function AccountTable(ByVal grid As DataGridView) As DataTable
+    Public Function AccountPrintTable(ByVal grid As DataGridView) As DataTable
         Dim dt As New DataTable
         For Each c As String In New String() {"particulars", "Debit", "particulars1", "Credit", "Damt", "Camt"}
             dt.Columns.Add(c)
@@ -253,14 +253,14 @@ Public Module ReportGrid
         For i As Integer = 0 To last - 1
             dt.Rows.Add(grid.Rows(i).Cells(0).Value, grid.Rows(i).Cells(1).Value, grid.Rows(i).Cells(2).Value, grid.Rows(i).Cells(3).Value, grid.Rows(last).Cells(1).Value, grid.Rows(last).Cells(3).Value)
         Next
-        AddCompany(dt)
+        AddCompanyColumns(dt)
         Return dt
     End Function
 
     ''' <summary>
     ''' Runs a query of the company's database that takes the dates @from and @to and the text @name.
     ''' </summary>
-    Public Function Table(ByVal qry As String, ByVal fromdate As Date, ByVal todate As Date, Optional ByVal name As String = "") As DataTable
+    Public Function QueryTable(ByVal qry As String, ByVal fromdate As Date, ByVal todate As Date, Optional ByVal name As String = "") As DataTable
         Dim con As New connection
         Dim da As New System.Data.SqlClient.SqlDataAdapter(qry, con.dupcon)
         da.SelectCommand.Parameters.Add("@from", SqlDbType.DateTime).Value = fromdate.Date
@@ -273,7 +273,7 @@ Public Module ReportGrid
     ''' Adds the company's columns (cCompany, cAddress, cPhone, cMobile, cCst, cTin, cCaption) to a
     ''' print table and fills them on every row, as the print tables of the reports carry them.
     ''' </summary>
-    Public Sub AddCompany(ByVal dt As DataTable)
+    Public Sub AddCompanyColumns(ByVal dt As DataTable)
         Dim com As New companyregisteration
         Dim dtc As DataTable = com.fetchcompanydetails()
         Dim names() As String = {"cCompany", "cAddress", "cPhone", "cMobile", "cCst", "cTin", "cCaption"}
@@ -289,7 +289,7 @@ Public Module ReportGrid
     ''' <summary>
     ''' Sends the grid to the default printer as one document named after the title.
     ''' </summary>
-    Public Sub Print(ByVal title As String, ByVal period As String, ByVal grid As DataGridView)
+    Public Sub PrintGrid(ByVal title As String, ByVal period As String, ByVal grid As DataGridView)
         Dim p As New GridPrinter
         p.grid = grid
         p.title = title

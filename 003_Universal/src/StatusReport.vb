@@ -23,7 +23,7 @@ Public Class StatusReport
         Dim da As New SqlDataAdapter(qry, con.dupcon)
         da.SelectCommand.Parameters.Add("@name", SqlDbType.VarChar, 500).Value = txtname.Text.Trim & "%"
         da.Fill(dt)
-        txttotal.Text = Format(ReportGrid.Fill(dgv, dt, 3), "0.00")
+        txttotal.Text = Format(ReportGrid.FillGrid(dgv, dt, 3), "0.00")
     End Sub
 
     Private Sub rbdealer_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbdealer.CheckedChanged
@@ -35,7 +35,7 @@ Public Class StatusReport
     End Sub
 
     Private Sub btnprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnprint.Click
-        ReportGrid.Print("Account Status Report - " & IIf(rbcustomer.Checked, "Customers", "Dealers"), "As on " & Date.Now.ToShortDateString, dgv)
+        ReportGrid.PrintGrid("Account Status Report - " & IIf(rbcustomer.Checked, "Customers", "Dealers"), "As on " & Date.Now.ToShortDateString, dgv)
     End Sub
 
     Private Sub btnexcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnexcel.Click

@@ -11,7 +11,7 @@ Public Class TradingAcc
     ''' Fills the two sides of the trading account; returns the gross profit (negative: loss).
     ''' </summary>
     Public Shared Function tradingsides(ByVal fromdate As Date, ByVal todate As Date, ByRef debit As DataTable, ByRef credit As DataTable) As Double
-        Dim dt As DataTable = ReportGrid.Table("select (select coalesce(sum(actualamt),0) from salesaccounts where status=0 and sstatus=0 and dop between @from and @to)," & _
+        Dim dt As DataTable = ReportGrid.QueryTable("select (select coalesce(sum(actualamt),0) from salesaccounts where status=0 and sstatus=0 and dop between @from and @to)," & _
             "(select coalesce(sum(actualamt),0) from purchaseaccounts where status=0 and sstatus=0 and dop between @from and @to)," & _
             "(select coalesce(sum(qty*p_price),0) from stockreport where status=0)," & _
             "(select coalesce(sum(a.qty*b.p_price),0) from salesdetails a,stockreport b where a.bcode=b.batchcode and a.status=0 and a.company=b.company and a.subcategory=b.subcategory and a.item=b.item and b.status=0 and a.sop between @from and @to)", fromdate, todate)
@@ -38,7 +38,7 @@ Public Class TradingAcc
         Dim debit As DataTable = Nothing
         Dim credit As DataTable = Nothing
         tradingsides(dtpFrom.Value, dtpTo.Value, debit, credit)
-        ReportGrid.Account(dgv, debit, credit, "Gross Profit", "Gross Loss")
+        ReportGrid.FillAccount(dgv, debit, credit, "Gross Profit", "Gross Loss")
     End Sub
 
     Private Sub TradingAcc_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -56,7 +56,7 @@ Public Class TradingAcc
     End Sub
 
     Private Sub btnprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnprint.Click
-        ReportGrid.Print("Trading Account", "From " & dtpFrom.Value.ToShortDateString & " To " & dtpTo.Value.ToShortDateString, dgv)
+        ReportGrid.PrintGrid("Trading Account", "From " & dtpFrom.Value.ToShortDateString & " To " & dtpTo.Value.ToShortDateString, dgv)
     End Sub
 
     Private Sub btnexcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnexcel.Click

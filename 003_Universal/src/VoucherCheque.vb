@@ -37,7 +37,7 @@ Public Class VoucherCheque
         da.SelectCommand.Parameters.Add("@type", SqlDbType.VarChar, 50).Value = IIf(cbomode.Text = "Payment", "Debit", "Credit")
         da.SelectCommand.Parameters.Add("@status", SqlDbType.Int).Value = status
         da.Fill(dt)
-        ReportGrid.Fill(dgv, dt)
+        ReportGrid.FillGrid(dgv, dt)
     End Sub
 
     Function passcheque(ByVal r As DataGridViewRow) As Integer
@@ -95,6 +95,6 @@ Public Class VoucherCheque
     End Sub
 
     Private Sub btnprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnprint.Click
-        ReportGrid.Print("Voucher Cheques - " & cbomode.Text, IIf(status = 1, "Passed cheques", "Cheques to clear"), dgv)
+        ReportGrid.PrintGrid("Voucher Cheques - " & cbomode.Text, IIf(status = 1, "Passed cheques", "Cheques to clear"), dgv)
     End Sub
 End Class

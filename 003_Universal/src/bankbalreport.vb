@@ -21,7 +21,7 @@ Public Class bankbalreport
         Dim dt As New DataTable
         Dim da As New SqlDataAdapter("select bid,bname,place,accno,acholder,camt from balance where status=0 order by bname,place", con.dupcon)
         da.Fill(dt)
-        txttotal.Text = Format(ReportGrid.Fill(dgv, dt, 5), "0.00")
+        txttotal.Text = Format(ReportGrid.FillGrid(dgv, dt, 5), "0.00")
         dgvtrans.Rows.Clear()
         lblaccount.Text = ""
     End Sub
@@ -65,9 +65,9 @@ Public Class bankbalreport
         Dim period As String = "From " & dtpFrom.Value.ToShortDateString & " To " & dtpTo.Value.ToShortDateString
         ' With an account chosen its history is printed, else the list of balances.
         If lblaccount.Text <> "" Then
-            ReportGrid.Print("Bank Account " & lblaccount.Text, period, dgvtrans)
+            ReportGrid.PrintGrid("Bank Account " & lblaccount.Text, period, dgvtrans)
         Else
-            ReportGrid.Print("Bank Balance Report", "", dgv)
+            ReportGrid.PrintGrid("Bank Balance Report", "", dgv)
         End If
     End Sub
 

@@ -11,7 +11,7 @@ Public Class fxLedger
     Dim ledgers As New DataTable
 
     Sub loadledgers()
-        ledgers = ReportGrid.Table("select distinct customer,'Income' from fx_salesaccounts where status=0 and sstatus=1 and acc_type=1" & _
+        ledgers = ReportGrid.QueryTable("select distinct customer,'Income' from fx_salesaccounts where status=0 and sstatus=1 and acc_type=1" & _
             " union select distinct dealer,'Expense' from fx_purchaseaccounts where status=0 and sstatus=1 and acc_type=1 order by 1", dtpFrom.Value, dtpTo.Value)
         cboledger.Items.Clear()
         For Each r As DataRow In ledgers.Rows
@@ -33,9 +33,9 @@ Public Class fxLedger
         Else
             qry = "select year(dop),month(dop),sum(coalesce(paidamt,0)+coalesce(camt,0)),sum(case when sstatus=0 then coalesce(actualamt,0) else 0 end) from fx_purchaseaccounts where status=0 and dealer=@name and dop between @from and @to group by year(dop),month(dop) order by 1,2"
         End If
-        Dim op As DataTable = ReportGrid.Table(IIf(typ = "Income", "select sum(actualamt) from fx_salesaccounts where status=0 and sstatus=1 and customer=@name", "select sum(actualamt) from fx_purchaseaccounts where status=0 and sstatus=1 and dealer=@name"), dtpFrom.Value, dtpTo.Value, name)
+        Dim op As DataTable = ReportGrid.QueryTable(IIf(typ = "Income", "select sum(actualamt) from fx_salesaccounts where status=0 and sstatus=1 and customer=@name", "select sum(actualamt) from fx_purchaseaccounts where status=0 and sstatus=1 and dealer=@name"), dtpFrom.Value, dtpTo.Value, name)
         Dim opening As Double = Val(op.Rows(0)(0) & "")
-        Dim dt As DataTable = ReportGrid.Table(qry, dtpFrom.Value, dtpTo.Value, name)
+        Dim dt As DataTable = ReportGrid.QueryTable(qry, dtpFrom.Value, dtpTo.Value, name)
         Dim debit As Double = IIf(typ = "Income", opening, 0)
         Dim credit As Double = IIf(typ = "Income", 0, opening)
         dgv.Rows.Add(Nothing, "Opening", typ, debit, credit)
@@ -54,7 +54,7 @@ Public Class fxLedger
     End Sub
 
     Private Sub btnprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnprint.Click
-        ReportGrid.Print("Ledger " & cboledger.Text, "From " & dtpFrom.Value.ToShortDateString & " To " & dtpTo.Value.ToShortDateString, dgv)
+        ReportGrid.PrintGrid("Ledger " & cboledger.Text, "From " & dtpFrom.Value.ToShortDateString & " To " & dtpTo.Value.ToShortDateString, dgv)
     End Sub
 
     Private Sub btnexcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnexcel.Click

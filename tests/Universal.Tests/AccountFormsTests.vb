@@ -16,13 +16,8 @@ Public Class AccountCompany
         connection.writesetting("ConnectionIdentifier.txt", "127.0.0.1")
         Dim n As String = "ACC" & Guid.NewGuid.ToString("N").Substring(0, 10).ToUpper
         Call New companyregistration().createcompany(n, "MAIN ROAD", "0471 2222222", "9999999999", "a@b.in", "", "", "", "KERALA", "32", "", "/tmp", "GOLD", "secret")
+        FormsCompany.ExecIn(n, "insert into financialyearsettings(fyear,tyear,state)values(@p0,@p1,1)", New Date(Date.Today.Year - 1, 1, 1), New Date(Date.Today.Year + 1, 12, 31))
         Call New SelectCompany().setcompany(n)
-        Dim cmd As New SqlCommand("insert into financialyearsettings(fyear,tyear,state)values(@f,@t,1)", New connection().dupcon)
-        cmd.Parameters.Add("@f", SqlDbType.DateTime).Value = New Date(Date.Today.Year - 1, 1, 1)
-        cmd.Parameters.Add("@t", SqlDbType.DateTime).Value = New Date(Date.Today.Year + 1, 12, 31)
-        cmd.Connection.Open()
-        cmd.ExecuteNonQuery()
-        cmd.Connection.Close()
         Return n
     End Function
 End Class
@@ -57,26 +52,15 @@ Public Class AccountFormsTests
         Return f
     End Function
 
+    ''' <summary>
+    ''' The first value of a query on the company that the forms work in now.
+    ''' </summary>
     Shared Function scalar(ByVal sql As String, ParamArray values() As Object) As Object
-        Using con As New SqlConnection(New connection().dupconstr)
-            Dim cmd As New SqlCommand(sql, con)
-            For i As Integer = 0 To values.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, values(i))
-            Next
-            con.Open()
-            Return cmd.ExecuteScalar
-        End Using
+        Return FormsCompany.QueryIn(New connection().dupcon.Database, sql, values).Rows(0)(0)
     End Function
 
-    Shared Sub exec(ByVal sql As String, ParamArray values() As Object)
-        Using con As New SqlConnection(New connection().dupconstr)
-            Dim cmd As New SqlCommand(sql, con)
-            For i As Integer = 0 To values.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, values(i))
-            Next
-            con.Open()
-            cmd.ExecuteNonQuery()
-        End Using
+    Sub exec(ByVal sql As String, ParamArray values() As Object)
+        FormsCompany.ExecIn(company, sql, values)
     End Sub
 
     Shared Function cells(ByVal grid As DataGridView, ByVal col As String) As List(Of String)
