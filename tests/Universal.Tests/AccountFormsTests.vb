@@ -157,6 +157,19 @@ Public Class AccountFormsTests
     End Sub
 
     <Fact>
+    Public Sub DebitOfTheYearIsListedAndTotalled()
+        Dim f = open(Of otherexpenses)()
+        Dim before As Double = Val(f.txtdebit.Text)
+        f.cbotype.Text = "Debit"
+        f.txtpurpose.Text = "POSTAGE"
+        f.txtamount.Text = "12"
+        Assert.Equal(1, f.saveentry())
+        f.clear()
+        Assert.Contains("POSTAGE", cells(f.dgv, "colpurpose"))
+        Assert.Equal(before + 12, Val(f.txtdebit.Text))
+    End Sub
+
+    <Fact>
     Public Sub CreditOfTheOrdinaryCreditDebitEntryCanBeDeleted()
         Dim f = open(Of otherexpensesordinary)()
         f.cbotype.Text = "Credit"
@@ -406,6 +419,11 @@ Public Class AccountFormsTests
         s.btnadd.PerformClick()
         Assert.Equal(1, s.savebill())
         Assert.Equal(2.0, CDbl(scalar("select qty from fx_stockreport where item=@p0", item)))
+        Dim rp As New RptFx_SalePurchase
+        rp.Trn_Type = "SAL"
+        rp.Show()
+        opened.Add(rp)
+        Assert.Contains("BUYER", cells(rp.dgv, "coldist"))
         Dim v = open(Of FxStockValue)()
         Assert.Contains(item, cells(v.dgv, "colitem"))
         Dim d = open(Of FxDepreciation)()
