@@ -1,6 +1,7 @@
 ''' <summary>
 ''' Income and expenses that pass through the bank (bank_details rows of amount type Income or
 ''' Expense), entered, listed by date and purpose, corrected and removed through bankdetailsclass.
+''' bankdetailsordinary is this form on bankdetailsclassordinary: it overrides the data calls.
 ''' </summary>
 Public Class bankdetails
     Dim bd As New bankdetailsclass
@@ -18,24 +19,47 @@ Public Class bankdetails
         clear()
     End Sub
 
+    ''' <summary>
+    ''' The rows of the dates whose purpose starts with the text searched for.
+    ''' </summary>
+    Overridable Function searchrows() As DataTable
+        Return bd.loaddgvbysearch(txtsearch.Text.Trim & "%", dtpFrom.Value.ToShortDateString, dtpTo.Value.ToShortDateString)
+    End Function
+
+    Overridable Function totalincome() As Double
+        Return bd.fetchcreditamountduplicate()
+    End Function
+
+    Overridable Function totalexpense() As Double
+        Return bd.fetchdebitamountduplicate()
+    End Function
+
+    Overridable Function purposes() As AutoCompleteStringCollection
+        Return bd.autocompletesearch()
+    End Function
+
+    Overridable Function savedetails() As Integer
+        Return bd.insertdetails1(dtpdate.Value.ToShortDateString, txtpurpose.Text.Trim.ToUpper, Val(txtamount.Text.Trim), cbotype.Text, txtfyear.Text.Trim)
+    End Function
+
+    Overridable Function modifydetails() As Integer
+        Return bd.modifydetails(Val(lblslno.Text), dtpdate.Value.ToShortDateString, txtpurpose.Text.Trim.ToUpper, Val(txtamount.Text.Trim), cbotype.Text, txtfyear.Text.Trim)
+    End Function
+
+    Overridable Function deletedetails() As Integer
+        Return bd.deletedetails(Val(lblslno.Text))
+    End Function
+
     Sub loadgrid()
-        ' The purpose filter is a prefix; an empty box lists every purpose.
-        Dim dt As DataTable = bd.loaddgvbysearch(txtsearch.Text.Trim & "%", dtpFrom.Value.ToShortDateString, dtpTo.Value.ToShortDateString)
+        Dim dt As DataTable = searchrows()
+        If dt Is Nothing Then dt = New DataTable
         dgv.Rows.Clear()
         For i As Integer = 0 To dt.Rows.Count - 1
             dgv.Rows.Add(dt.Rows(i)("slno"), Convert.ToDateTime(dt.Rows(i)("pdate")).ToShortDateString, dt.Rows(i)("purpose"), dt.Rows(i)("amount"), dt.Rows(i)("amounttype"))
         Next
-        txtincome.Text = Format(bd.fetchcreditamountduplicate(), "0.00")
-        txtexpense.Text = Format(bd.fetchdebitamountduplicate(), "0.00")
+        txtincome.Text = Format(totalincome(), "0.00")
+        txtexpense.Text = Format(totalexpense(), "0.00")
     End Sub
-
-    Function savedetails() As Integer
-        Return bd.insertdetails1(dtpdate.Value.ToShortDateString, txtpurpose.Text.Trim.ToUpper, Val(txtamount.Text.Trim), cbotype.Text, txtfyear.Text.Trim)
-    End Function
-
-    Function modifydetails() As Integer
-        Return bd.modifydetails(Val(lblslno.Text), dtpdate.Value.ToShortDateString, txtpurpose.Text.Trim.ToUpper, Val(txtamount.Text.Trim), cbotype.Text, txtfyear.Text.Trim)
-    End Function
 
     Function checkfields() As Boolean
         If txtpurpose.Text.Trim = "" Then
@@ -75,7 +99,7 @@ Public Class bankdetails
             Exit Sub
         End If
         If MsgBox("Delete this entry?", MsgBoxStyle.YesNo + MsgBoxStyle.Question) = MsgBoxResult.Yes Then
-            If bd.deletedetails(Val(lblslno.Text)) > 0 Then clear()
+            If deletedetails() > 0 Then clear()
         End If
     End Sub
 
@@ -89,7 +113,7 @@ Public Class bankdetails
         lblslno.Text = ""
         cbotype.SelectedIndex = 0
         dtpdate.Value = Date.Now
-        txtpurpose.AutoCompleteCustomSource = bd.autocompletesearch()
+        txtpurpose.AutoCompleteCustomSource = purposes()
         loadgrid()
     End Sub
 

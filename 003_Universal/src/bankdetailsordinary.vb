@@ -3,117 +3,33 @@
 ''' bankdetailsclassordinary, without a financial year.
 ''' </summary>
 Public Class bankdetailsordinary
-    Dim bd As New bankdetailsclassordinary
-    Dim fc As New Finantialclass
+    Dim bdo As New bankdetailsclassordinary
 
-    Private Sub bankdetailsordinary_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim dt As DataTable = fc.fetch_fina_year()
-        Try
-            dtpFrom.Value = dt.Rows(0).Item(0)
-        Catch ex As IndexOutOfRangeException
-        End Try
-        txtpurpose.AutoCompleteMode = AutoCompleteMode.SuggestAppend
-        txtpurpose.AutoCompleteSource = AutoCompleteSource.CustomSource
-        clear()
-    End Sub
-
-    Sub loadgrid()
-        ' The purpose filter is a prefix; an empty box lists every purpose. No rows give Nothing.
-        Dim dt As DataTable = bd.loaddgvbysearch(txtsearch.Text.Trim & "%", dtpFrom.Value.ToShortDateString, dtpTo.Value.ToShortDateString)
-        If dt Is Nothing Then dt = New DataTable
-        dgv.Rows.Clear()
-        For i As Integer = 0 To dt.Rows.Count - 1
-            dgv.Rows.Add(dt.Rows(i)("slno"), Convert.ToDateTime(dt.Rows(i)("pdate")).ToShortDateString, dt.Rows(i)("purpose"), dt.Rows(i)("amount"), dt.Rows(i)("amounttype"))
-        Next
-        txtincome.Text = Format(bd.fetchcreditamountduplicate(), "0.00")
-        txtexpense.Text = Format(bd.fetchdebitamountduplicate(), "0.00")
-    End Sub
-
-    Function savedetails() As Integer
-        Return bd.insertdetails1(dtpdate.Value.ToShortDateString, txtpurpose.Text.Trim.ToUpper, Val(txtamount.Text.Trim), cbotype.Text)
+    Overrides Function searchrows() As DataTable
+        Return bdo.loaddgvbysearch(txtsearch.Text.Trim & "%", dtpFrom.Value.ToShortDateString, dtpTo.Value.ToShortDateString)
     End Function
 
-    Function modifydetails() As Integer
-        Return bd.modifydetails(Val(lblslno.Text), dtpdate.Value.ToShortDateString, txtpurpose.Text.Trim.ToUpper, Val(txtamount.Text.Trim), cbotype.Text)
+    Overrides Function totalincome() As Double
+        Return bdo.fetchcreditamountduplicate()
     End Function
 
-    Function checkfields() As Boolean
-        If txtpurpose.Text.Trim = "" Then
-            MsgBox("Please enter the purpose", MsgBoxStyle.Information)
-            Return False
-        End If
-        If Val(txtamount.Text.Trim) <= 0 Then
-            MsgBox("Please enter the amount", MsgBoxStyle.Information)
-            Return False
-        End If
-        Return True
+    Overrides Function totalexpense() As Double
+        Return bdo.fetchdebitamountduplicate()
     End Function
 
-    Private Sub btnsave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnsave.Click
-        If Not checkfields() Then Exit Sub
-        If savedetails() > 0 Then
-            MsgBox("Saved", MsgBoxStyle.Information)
-            clear()
-        End If
-    End Sub
+    Overrides Function purposes() As AutoCompleteStringCollection
+        Return bdo.autocompletesearch()
+    End Function
 
-    Private Sub btnmodify_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnmodify.Click
-        If lblslno.Text = "" Then
-            MsgBox("Please select an income or expense entry from the list", MsgBoxStyle.Information)
-            Exit Sub
-        End If
-        If Not checkfields() Then Exit Sub
-        If modifydetails() > 0 Then
-            MsgBox("Modified", MsgBoxStyle.Information)
-            clear()
-        End If
-    End Sub
+    Overrides Function savedetails() As Integer
+        Return bdo.insertdetails1(dtpdate.Value.ToShortDateString, txtpurpose.Text.Trim.ToUpper, Val(txtamount.Text.Trim), cbotype.Text)
+    End Function
 
-    Private Sub btndelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btndelete.Click
-        If lblslno.Text = "" Then
-            MsgBox("Please select an income or expense entry from the list", MsgBoxStyle.Information)
-            Exit Sub
-        End If
-        If MsgBox("Delete this entry?", MsgBoxStyle.YesNo + MsgBoxStyle.Question) = MsgBoxResult.Yes Then
-            If bd.deletedetails(Val(lblslno.Text)) > 0 Then clear()
-        End If
-    End Sub
+    Overrides Function modifydetails() As Integer
+        Return bdo.modifydetails(Val(lblslno.Text), dtpdate.Value.ToShortDateString, txtpurpose.Text.Trim.ToUpper, Val(txtamount.Text.Trim), cbotype.Text)
+    End Function
 
-    Private Sub btnclear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnclear.Click
-        clear()
-    End Sub
-
-    Sub clear()
-        txtpurpose.Text = ""
-        txtamount.Text = ""
-        lblslno.Text = ""
-        cbotype.SelectedIndex = 0
-        dtpdate.Value = Date.Now
-        txtpurpose.AutoCompleteCustomSource = bd.autocompletesearch()
-        loadgrid()
-    End Sub
-
-    Private Sub btnsearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnsearch.Click
-        loadgrid()
-    End Sub
-
-    Private Sub btnprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnprint.Click
-        ReportGrid.PrintGrid("Bank Details", "From " & dtpFrom.Value.ToShortDateString & " To " & dtpTo.Value.ToShortDateString, dgv)
-    End Sub
-
-    Private Sub dgv_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv.CellClick
-        If e.RowIndex < 0 Then Exit Sub
-        Dim r As DataGridViewRow = dgv.Rows(e.RowIndex)
-        ' Only the entries of this form are changed here; cheque and payment rows belong to the
-        ' sales, purchase and payment entries that wrote them.
-        If cbotype.Items.Contains(r.Cells("coltype").Value.ToString) Then
-            lblslno.Text = r.Cells("colslno").Value
-            dtpdate.Value = CDate(r.Cells("coldate").Value)
-            txtpurpose.Text = r.Cells("colpurpose").Value
-            txtamount.Text = r.Cells("colamount").Value
-            cbotype.Text = r.Cells("coltype").Value
-        Else
-            lblslno.Text = ""
-        End If
-    End Sub
+    Overrides Function deletedetails() As Integer
+        Return bdo.deletedetails(Val(lblslno.Text))
+    End Function
 End Class

@@ -2,7 +2,8 @@ Imports System.Data.SqlClient
 ''' <summary>
 ''' Cash credits and debits that are not sales or purchases (other_expenses rows of amount type
 ''' Credit or Debit), entered and listed for the financial year through otherexpensesclass. The day
-''' book and the income and expenditure account read them.
+''' book and the income and expenditure account read them. otherexpensesordinary is this form on
+''' otherexpensesclassordinary: it overrides the data calls.
 ''' </summary>
 Public Class otherexpenses
     Dim oe As New otherexpensesclass
@@ -21,9 +22,34 @@ Public Class otherexpenses
         clear()
     End Sub
 
+    ''' <summary>
+    ''' The entries of the dates whose purpose starts with the text searched for; Nothing when
+    ''' there are none.
+    ''' </summary>
+    Overridable Function searchrows() As DataTable
+        Return oe.loaddgvbysearch(txtsearch.Text.Trim & "%", dtpFrom.Value.ToShortDateString, dtpTo.Value.ToShortDateString, txtfyear.Text.Trim)
+    End Function
+
+    Overridable Function purposes() As AutoCompleteStringCollection
+        Return oe.autocompletesearch()
+    End Function
+
+    ''' <summary>
+    ''' The entry's otherstatus: 1 (True) for the entries of this form.
+    ''' </summary>
+    Overridable Function entrystatus(ByVal slno As Integer) As String
+        Return oe.selectidfromoe(slno) & ""
+    End Function
+
+    ''' <summary>
+    ''' The connection that deleteentry writes through.
+    ''' </summary>
+    Overridable Function db() As SqlConnection
+        Return con.dupcon
+    End Function
+
     Sub loadgrid()
-        ' No matching rows give Nothing.
-        Dim dt As DataTable = oe.loaddgvbysearch(txtsearch.Text.Trim & "%", dtpFrom.Value.ToShortDateString, dtpTo.Value.ToShortDateString, txtfyear.Text.Trim)
+        Dim dt As DataTable = searchrows()
         If dt Is Nothing Then dt = New DataTable
         dgv.Rows.Clear()
         Dim credit, debit As Double
@@ -39,11 +65,11 @@ Public Class otherexpenses
         txtdebit.Text = Format(debit, "0.00")
     End Sub
 
-    Function saveentry() As Integer
+    Overridable Function saveentry() As Integer
         Return oe.insertdetails(dtpdate.Value.ToShortDateString, txtpurpose.Text.Trim.ToUpper, Val(txtamount.Text.Trim), cbotype.Text, txtfyear.Text.Trim)
     End Function
 
-    Function modifyentry() As Integer
+    Overridable Function modifyentry() As Integer
         Return oe.modifydetails(Val(lblslno.Text), dtpdate.Value.ToShortDateString, txtpurpose.Text.Trim.ToUpper, Val(txtamount.Text.Trim), cbotype.Text, txtfyear.Text.Trim)
     End Function
 
@@ -51,11 +77,11 @@ Public Class otherexpenses
     ''' Withdraws an entry of this form; the rows that sales and purchases wrote stay.
     ''' </summary>
     Function deleteentry() As Integer
-        Dim cmd As New SqlCommand("update other_expenses set status=1 where slno=@slno and status=0 and otherstatus=1", con.dupcon)
+        Dim cmd As New SqlCommand("update other_expenses set status=1 where slno=@slno and status=0 and otherstatus=1", db)
         cmd.Parameters.Add("@slno", SqlDbType.BigInt).Value = Val(lblslno.Text)
-        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
+        If db.State = ConnectionState.Closed Then db.Open()
         Dim i As Integer = cmd.ExecuteNonQuery
-        con.dupcon.Close()
+        db.Close()
         Return i
     End Function
 
@@ -111,7 +137,7 @@ Public Class otherexpenses
         lblslno.Text = ""
         cbotype.SelectedIndex = 0
         dtpdate.Value = Date.Now
-        txtpurpose.AutoCompleteCustomSource = oe.autocompletesearch()
+        txtpurpose.AutoCompleteCustomSource = purposes()
         loadgrid()
     End Sub
 
@@ -127,7 +153,7 @@ Public Class otherexpenses
         If e.RowIndex < 0 Then Exit Sub
         Dim r As DataGridViewRow = dgv.Rows(e.RowIndex)
         ' otherstatus 1 marks the entries made here; the others come from sales and purchases.
-        Dim st As String = oe.selectidfromoe(r.Cells("colslno").Value) & ""
+        Dim st As String = entrystatus(r.Cells("colslno").Value)
         If st = "True" Or st = "1" Then
             lblslno.Text = r.Cells("colslno").Value
             dtpdate.Value = CDate(r.Cells("coldate").Value)

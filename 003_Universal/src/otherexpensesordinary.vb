@@ -4,136 +4,30 @@ Imports System.Data.SqlClient
 ''' otherexpensesclassordinary, without a financial year.
 ''' </summary>
 Public Class otherexpensesordinary
-    Dim oe As New otherexpensesclassordinary
-    Dim fc As New Finantialclass
-    Dim con As New connection
+    Dim oeo As New otherexpensesclassordinary
+    Dim cono As New connection
 
-    Private Sub otherexpensesordinary_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim dt As DataTable = fc.fetch_fina_year()
-        Try
-            dtpFrom.Value = dt.Rows(0).Item(0)
-        Catch ex As IndexOutOfRangeException
-        End Try
-        txtpurpose.AutoCompleteMode = AutoCompleteMode.SuggestAppend
-        txtpurpose.AutoCompleteSource = AutoCompleteSource.CustomSource
-        clear()
-    End Sub
-
-    Sub loadgrid()
-        ' No matching rows give Nothing.
-        Dim dt As DataTable = oe.loaddgvbysearch(txtsearch.Text.Trim & "%", dtpFrom.Value.ToShortDateString, dtpTo.Value.ToShortDateString)
-        If dt Is Nothing Then dt = New DataTable
-        dgv.Rows.Clear()
-        Dim credit, debit As Double
-        For i As Integer = 0 To dt.Rows.Count - 1
-            dgv.Rows.Add(dt.Rows(i)("slno"), Convert.ToDateTime(dt.Rows(i)("pdate")).ToShortDateString, dt.Rows(i)("purpose"), dt.Rows(i)("amount"), dt.Rows(i)("amounttype"))
-            If dt.Rows(i)("amounttype").ToString.ToUpper = "CREDIT" Then
-                credit = credit + dt.Rows(i)("amount")
-            ElseIf dt.Rows(i)("amounttype").ToString.ToUpper = "DEBIT" Then
-                debit = debit + dt.Rows(i)("amount")
-            End If
-        Next
-        txtcredit.Text = Format(credit, "0.00")
-        txtdebit.Text = Format(debit, "0.00")
-    End Sub
-
-    Function saveentry() As Integer
-        Return oe.insertdetails(dtpdate.Value.ToShortDateString, txtpurpose.Text.Trim.ToUpper, Val(txtamount.Text.Trim), cbotype.Text)
+    Overrides Function searchrows() As DataTable
+        Return oeo.loaddgvbysearch(txtsearch.Text.Trim & "%", dtpFrom.Value.ToShortDateString, dtpTo.Value.ToShortDateString)
     End Function
 
-    Function modifyentry() As Integer
-        Return oe.modifydetails(Val(lblslno.Text), dtpdate.Value.ToShortDateString, txtpurpose.Text.Trim.ToUpper, Val(txtamount.Text.Trim), cbotype.Text)
+    Overrides Function purposes() As AutoCompleteStringCollection
+        Return oeo.autocompletesearch()
     End Function
 
-    ''' <summary>
-    ''' Withdraws an entry of this form; the rows that sales and purchases wrote stay.
-    ''' </summary>
-    Function deleteentry() As Integer
-        Dim cmd As New SqlCommand("update other_expenses set status=1 where slno=@slno and status=0 and otherstatus=1", con.sqlcon)
-        cmd.Parameters.Add("@slno", SqlDbType.BigInt).Value = Val(lblslno.Text)
-        If con.sqlcon.State = ConnectionState.Closed Then con.sqlcon.Open()
-        Dim i As Integer = cmd.ExecuteNonQuery
-        con.sqlcon.Close()
-        Return i
+    Overrides Function entrystatus(ByVal slno As Integer) As String
+        Return oeo.selectidfromoe(slno) & ""
     End Function
 
-    Function checkfields() As Boolean
-        If txtpurpose.Text.Trim = "" Then
-            MsgBox("Please enter the purpose", MsgBoxStyle.Information)
-            Return False
-        End If
-        If Val(txtamount.Text.Trim) <= 0 Then
-            MsgBox("Please enter the amount", MsgBoxStyle.Information)
-            Return False
-        End If
-        Return True
+    Overrides Function db() As SqlConnection
+        Return cono.sqlcon
     End Function
 
-    Private Sub btnsave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnsave.Click
-        If Not checkfields() Then Exit Sub
-        If saveentry() > 0 Then
-            MsgBox("Saved", MsgBoxStyle.Information)
-            clear()
-        End If
-    End Sub
+    Overrides Function saveentry() As Integer
+        Return oeo.insertdetails(dtpdate.Value.ToShortDateString, txtpurpose.Text.Trim.ToUpper, Val(txtamount.Text.Trim), cbotype.Text)
+    End Function
 
-    Private Sub btnmodify_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnmodify.Click
-        If lblslno.Text = "" Then
-            MsgBox("Please select an entry of this form from the list", MsgBoxStyle.Information)
-            Exit Sub
-        End If
-        If Not checkfields() Then Exit Sub
-        If modifyentry() > 0 Then
-            MsgBox("Modified", MsgBoxStyle.Information)
-            clear()
-        End If
-    End Sub
-
-    Private Sub btndelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btndelete.Click
-        If lblslno.Text = "" Then
-            MsgBox("Please select an entry of this form from the list", MsgBoxStyle.Information)
-            Exit Sub
-        End If
-        If MsgBox("Delete this entry?", MsgBoxStyle.YesNo + MsgBoxStyle.Question) = MsgBoxResult.Yes Then
-            If deleteentry() > 0 Then clear()
-        End If
-    End Sub
-
-    Private Sub btnclear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnclear.Click
-        clear()
-    End Sub
-
-    Sub clear()
-        txtpurpose.Text = ""
-        txtamount.Text = ""
-        lblslno.Text = ""
-        cbotype.SelectedIndex = 0
-        dtpdate.Value = Date.Now
-        txtpurpose.AutoCompleteCustomSource = oe.autocompletesearch()
-        loadgrid()
-    End Sub
-
-    Private Sub btnsearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnsearch.Click
-        loadgrid()
-    End Sub
-
-    Private Sub btnprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnprint.Click
-        ReportGrid.PrintGrid("Credit/Debit Report", "From " & dtpFrom.Value.ToShortDateString & " To " & dtpTo.Value.ToShortDateString, dgv)
-    End Sub
-
-    Private Sub dgv_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv.CellClick
-        If e.RowIndex < 0 Then Exit Sub
-        Dim r As DataGridViewRow = dgv.Rows(e.RowIndex)
-        ' otherstatus 1 marks the entries made here; the others come from sales and purchases.
-        Dim st As String = oe.selectidfromoe(r.Cells("colslno").Value) & ""
-        If st = "True" Or st = "1" Then
-            lblslno.Text = r.Cells("colslno").Value
-            dtpdate.Value = CDate(r.Cells("coldate").Value)
-            txtpurpose.Text = r.Cells("colpurpose").Value
-            txtamount.Text = r.Cells("colamount").Value
-            cbotype.Text = r.Cells("coltype").Value
-        Else
-            lblslno.Text = ""
-        End If
-    End Sub
+    Overrides Function modifyentry() As Integer
+        Return oeo.modifydetails(Val(lblslno.Text), dtpdate.Value.ToShortDateString, txtpurpose.Text.Trim.ToUpper, Val(txtamount.Text.Trim), cbotype.Text)
+    End Function
 End Class
