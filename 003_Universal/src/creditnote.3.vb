@@ -81,7 +81,6 @@ Partial Public Class creditnote
             Exit Sub
         End If
         lblid.Text = st.fetch_idforsr("S")
-        Dim newbatch As New List(Of Integer)
         Dim con1 As New SqlConnection(con.dupconstr)
         Dim trans As SqlTransaction = Nothing
         Try
@@ -94,8 +93,10 @@ Partial Public Class creditnote
                 Dim hsn As String = fetchhsn(r.Cells("colItem").Value, r.Cells("colnos").Value, r.Cells("colsubcategory").Value, r.Cells("colbatchcode").Value, r.Cells("COLitemcode").Value)
                 k = st.insertdetails1(lblid.Text.Trim.ToUpper, r.Cells("colItem").Value, r.Cells("colnos").Value, r.Cells("colbatchcode").Value, r.Cells("colrack").Value, dtppDate.Value.ToShortDateString, Val(r.Cells("colop").Value), txtfyear.Text.Trim, r.Cells("colsubcategory").Value, Val(r.Cells("coltax").Value), r.Cells("COLitemcode").Value, i + 1, 0, 0, hsn, Val(r.Cells("colup").Value), 0, 0, 0, 0, con1, trans)
                 If k = 0 Then Exit For
+                ' A batch that is not in stock here comes in as a batch of its own.
                 If op1.stockupdate2DUPLICATE(r.Cells("colItem").Value, r.Cells("colnos").Value, Val(r.Cells("colop").Value), r.Cells("colrack").Value, r.Cells("colbatchcode").Value, r.Cells("colsubcategory").Value, r.Cells("COLitemcode").Value, con1, trans) = 0 Then
-                    newbatch.Add(i)
+                    Dim tax As Double = Val(r.Cells("coltax").Value)
+                    k = pur.insertstockduplicate(r.Cells("colItem").Value, r.Cells("colnos").Value, Val(r.Cells("colop").Value), r.Cells("colrack").Value, r.Cells("COLitemcode").Value, tax, Val(r.Cells("colrsp").Value), Val(r.Cells("colup").Value), "", r.Cells("colbatchcode").Value, r.Cells("colcat").Value, txtfyear.Text.Trim, Val(r.Cells("colwsp").Value), "", 0, Val(r.Cells("colmrp").Value), Val(r.Cells("colcomm").Value), Val(r.Cells("colwcomm").Value), r.Cells("colsubcategory").Value, dtppDate.Value, Val(r.Cells("colup").Value), tax / 2, tax / 2, fetchcompanystate(), Val(r.Cells("colup").Value), 0, 0, con1, trans)
                 End If
             Next
             If result = 0 Or k = 0 Then
@@ -112,11 +113,6 @@ Partial Public Class creditnote
             con1.Close()
             Exit Sub
         End Try
-        ' A batch that is not in stock here comes in as a batch of its own.
-        For Each i In newbatch
-            Dim r As DataGridViewRow = dgv.Rows(i)
-            pur.insertstockduplicate(r.Cells("colItem").Value, r.Cells("colnos").Value, Val(r.Cells("colop").Value), r.Cells("colrack").Value, r.Cells("COLitemcode").Value, Val(r.Cells("coltax").Value), Val(r.Cells("colrsp").Value), Val(r.Cells("colup").Value), "", r.Cells("colbatchcode").Value, r.Cells("colcat").Value, txtfyear.Text.Trim, Val(r.Cells("colwsp").Value), Val(r.Cells("colcomm").Value), Val(r.Cells("colwcomm").Value), Val(r.Cells("colmrp").Value), 0)
-        Next
         For i = 0 To dgv.Rows.Count - 2
             act.insertactivitydetails(Now.Date, Now.TimeOfDay.ToString(), username, dgv.Rows(i).Cells("colnos").Value & "  " & dgv.Rows(i).Cells("colsubcategory").Value, dgv.Rows(i).Cells("colop").Value & "  Item(s) Returned using Stock Return", dgv.Rows(i).Cells("COLitemcode").Value, 0, "Purpose:" & txtpurpose.Text & " With Return Id:" & lblid.Text)
         Next
