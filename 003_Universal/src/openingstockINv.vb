@@ -322,17 +322,16 @@ Public Class openingstockINv
             txtExDuty.Focus()
         Else
             Dim s As String
-            Dim f() As String
             Dim i As Integer
             Dim dt1, dt2 As Date
             Dim box As String
             Dim cgst As Double
-            ' txtfyear must hold "start/end" as filled by Load. An empty or single-part value
+            ' txtfyear must hold "start/end" as filled by Load: two dates of one format, so the
+            ' halves are the two dates whatever separator the date format uses. An empty value
             ' makes the date conversion fail.
             s = txtfyear.Text.Trim
-            f = s.Split("/")
-            dt1 = f(0)
-            dt2 = f(1)
+            dt1 = s.Substring(0, s.Length \ 2)
+            dt2 = s.Substring(s.Length \ 2 + 1)
             ' This conversion needs txttax to hold a number, which the Tax check above ensures
             ' while that box is visible.
             cgst = txttax.Text.Trim
