@@ -174,7 +174,7 @@ Partial Public Class PurchaseEntry
             Dim reader As SqlDataReader
             reader = cmd.ExecuteReader
             While reader.Read
-                If Not IsDBNull(reader(0)) Then cate = reader(0)
+                cate = reader(0)
             End While
             reader.Close()
             con.dupcon.Close()

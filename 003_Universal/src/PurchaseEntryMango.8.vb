@@ -156,7 +156,7 @@ Partial Public Class PurchaseEntryMango
             End If
             Dim dr As SqlDataReader = cmd.ExecuteReader
             While dr.Read()
-                If Not IsDBNull(dr(0)) Then n = dr(0)
+                n = dr(0)
             End While
             dr.Close()
             con.dupcon.Close()
