@@ -32,7 +32,7 @@ Partial Public Class PurchaseSearchNew
         End If
     End Sub
 
-    Private Sub btnSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch.Click, cboDistributer.SelectedIndexChanged, dtpFrom.ValueChanged, dtpTo.ValueChanged
+    Private Sub btnSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch.Click, cb1.CheckedChanged, cboDistributer.SelectedIndexChanged, dtpFrom.ValueChanged, dtpTo.ValueChanged
         Dim qry As String = "SELECT PurchaseNo, InvoiceNo, Dealer, oldbalance, ActualAmt, PaidAmt, BalAmt, camt, fright, RoundOff, cu_state, DOP FROM PURCHASEMASTER WHERE status=0 AND DOP>=@from AND DOP<@to"
         If cboDistributer.Text.Trim <> "" And cboDistributer.Text.Trim <> "All" Then qry &= " AND Dealer=@dealer"
         Dim da As New SqlDataAdapter(qry & " ORDER BY DOP, Slno", con.dupcon)
@@ -52,20 +52,18 @@ Partial Public Class PurchaseSearchNew
     End Sub
 
     ''' <summary>
-    ''' The listed bills' total, paid, credit and bank amounts.
+    ''' The listed bills' total, paid and credit amounts.
     ''' </summary>
     Private Sub ShowTotals()
-        Dim total, paid, credit, bankamt As Double
+        Dim total, paid, credit As Double
         For Each r As DataGridViewRow In dgv.Rows
             total += Val(r.Cells(6).Value & "")
             paid += Val(r.Cells(7).Value & "")
             credit += Val(r.Cells(8).Value & "")
-            bankamt += Val(r.Cells(9).Value & "")
         Next
         txttotal.Text = Format(total, "0.00")
         txtpaid.Text = Format(paid, "0.00")
         txtcredit.Text = Format(credit, "0.00")
-        txtbank.Text = Format(bankamt, "0.00")
     End Sub
 
     Private Sub dgv_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv.CellContentClick
@@ -82,6 +80,17 @@ Partial Public Class PurchaseSearchNew
                 dgv1.Rows(n).Cells(c).Value = IIf(IsDBNull(r(c)), "", r(c))
             Next
         Next
+        ' The bill's payment through bank: bank, cheque number, amount and date.
+        Dim dm As New SqlDataAdapter("SELECT Bankname, cno, camt, chdate FROM PURCHASEMASTER WHERE PurchaseNo=@pno AND status=0", con.dupcon)
+        dm.SelectCommand.Parameters.Add("@pno", SqlDbType.VarChar, 100).Value = pno
+        Dim dtm As New DataTable
+        dm.Fill(dtm)
+        If dtm.Rows.Count > 0 Then
+            txtbank.Text = dtm.Rows(0)("Bankname") & ""
+            txtcno.Text = dtm.Rows(0)("cno") & ""
+            txtcamt.Text = Format(Val(dtm.Rows(0)("camt") & ""), "0.00")
+            If Not IsDBNull(dtm.Rows(0)("chdate")) Then dtpcdate.Value = dtm.Rows(0)("chdate")
+        End If
         lblremove.Text = pno
         btnRemove.Enabled = True
     End Sub
@@ -101,5 +110,24 @@ Partial Public Class PurchaseSearchNew
 
     Private Sub cboDistributer_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cboDistributer.KeyDown, dtpFrom.KeyDown, dtpTo.KeyDown
         If e.KeyCode = Keys.Enter Then btnSearch.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' The bank details are for a cheque payment only.
+    ''' </summary>
+    Private Sub rb1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rb1.CheckedChanged, rb2.CheckedChanged, rb3.CheckedChanged
+        txtcno.Enabled = rb2.Checked
+        txtcamt.Enabled = rb2.Checked
+        dtpcdate.Enabled = rb2.Checked
+    End Sub
+
+    Private Sub txtcno_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtcno.KeyDown
+        If e.KeyCode = Keys.Enter Then txtcamt.Focus()
+        If e.KeyCode = Keys.Escape Then txtbank.Focus()
+    End Sub
+
+    Private Sub txtcamt_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtcamt.KeyDown
+        If e.KeyCode = Keys.Enter Then dtpcdate.Focus()
+        If e.KeyCode = Keys.Escape Then txtcno.Focus()
     End Sub
 End Class
