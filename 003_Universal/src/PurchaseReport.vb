@@ -16,9 +16,9 @@ Public Class PurchaseReport
         Else
             qry = "SELECT  d.bcode FROM  PURCHASEDETAILS AS d INNER JOIN PURCHASEMASTER AS h ON h.PurchaseNo = d.PurchaseNo WHERE (d.status = 0) AND (h.Dealer = @dealer) and h.status=0"
         End If
-        ' ExecuteReader needs con.dupcon to be open already. Nothing in this class opens or closes
-        ' it.
+        ' ExecuteReader needs con.dupcon open; it is opened here when closed and left open.
         Dim selectCmd As New SqlCommand(qry, con.dupcon)
+        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
         ' Added for both queries. The dealer query does not reference it.
         selectCmd.Parameters.Add("@Dealer", SqlDbType.VarChar, 500).Value = cmbDist.Text.Trim
         Dim sdr As SqlDataReader = selectCmd.ExecuteReader()
