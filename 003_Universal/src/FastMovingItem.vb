@@ -33,6 +33,9 @@ Public Class FastMovingItem
             con.dupcon.Open()
         End If
         Dim tDr As SqlDataReader = cmd.ExecuteReader
+        ' The look-ups per item run on a connection of their own: tDr holds dupcon meanwhile.
+        Dim con1 As New SqlConnection(con.dupconstr)
+        con1.Open()
         If tDr.HasRows Then
             While tDr.Read = True
                 Dim rowno As Integer = dgviewdetails.NewRowIndex()
@@ -40,14 +43,12 @@ Public Class FastMovingItem
                 dgviewdetails.Rows(rowno).Cells("colitem").Value = tDr(0)
                 dgviewdetails.Rows(rowno).Cells("colcompany").Value = tDr(1)
                 dgviewdetails.Rows(rowno).Cells("colSubcategory").Value = tDr(2)
-                Dim cmd1 As New SqlCommand("SELECT sum(qty) FROM Salesdetails where status=0 and sop between @fdate and @tdate and company=@company and item=@item and subcategory=@subcategory", con.dupcon)
+                Dim cmd1 As New SqlCommand("SELECT sum(qty) FROM Salesdetails where status=0 and sop between @fdate and @tdate and company=@company and item=@item and subcategory=@subcategory", con1)
                 cmd1.Parameters.Add("@fdate", SqlDbType.DateTime, 300).Value = dtpFromdate.Value.ToShortDateString
                 cmd1.Parameters.Add("@tdate", SqlDbType.DateTime, 300).Value = dtpTodate.Value.ToShortDateString
                 cmd1.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = tDr(1)
                 cmd1.Parameters.Add("@item", SqlDbType.VarChar, 500).Value = tDr(0)
                 cmd1.Parameters.Add("@subcategory", SqlDbType.VarChar, 500).Value = tDr(2)
-                ' tDr is still open on the same connection here, so con.dupcon must allow multiple
-                ' active result sets for this second reader to open.
                 Dim tDr1 As SqlDataReader = cmd1.ExecuteReader
                 Do While tDr1.Read
                     dgviewdetails.Rows(rowno).Cells("colqty").Value = tDr1(0)
@@ -55,9 +56,10 @@ Public Class FastMovingItem
                     ' example, "12.5" plus 3 gives 15.5.
                     txttotal.Text = Math.Round(Val(txttotal.Text) + tDr1(0), 2)
                 Loop
+                tDr1.Close()
                 ' If several itemmaster rows match, the last one read sets the category. With no
                 ' match, the cell stays blank.
-                Dim cmd12 As New SqlCommand("SELECT category FROM itemmaster where status=0  and itemcode=@itemcode", con.dupcon)
+                Dim cmd12 As New SqlCommand("SELECT category FROM itemmaster where status=0  and itemcode=@itemcode", con1)
                 cmd12.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = tDr(1)
                 cmd12.Parameters.Add("@subcategory", SqlDbType.VarChar, 500).Value = tDr(2)
                 cmd12.Parameters.Add("@item", SqlDbType.VarChar, 500).Value = tDr(0)
@@ -66,15 +68,19 @@ Public Class FastMovingItem
                 While tdr12.Read = True
                     dgviewdetails.Rows(rowno).Cells("colCategory").Value = tdr12(0)
                 End While
+                tdr12.Close()
             End While
         Else
             MsgBox(" No items sold between these dates", MsgBoxStyle.Information, "No Items")
             txttotal.Clear()
+            tDr.Close()
+            con1.Close()
             Exit Sub
         End If
 
         tDr.Close()
         con.dupcon.Close()
+        con1.Close()
 
         ' Rows.Count includes the blank new-row placeholder, so Count - 1 is the real row count.
         ' Sorting starts only when there are two or more real rows.
