@@ -1,9 +1,10 @@
 Imports System.Data.SqlClient
 ''' <summary>
 ''' Production-entry form. dgv lists the components a run needs, and dgv1 holds the batches picked
-''' for them. Reads go through con.dupcon, and writes go through con1 inside a transaction.
+''' for them. Reads go through con.dupcon, and writes go through con1 inside a transaction. It is
+''' the code of ManufacturingItems, whose designer holds all of these controls.
 ''' </summary>
-Public Class ManufacturingItemsOld
+Partial Public Class ManufacturingItems
     Dim con As New connection
     Dim op As operations
     Dim trans As SqlTransaction
@@ -468,6 +469,7 @@ Public Class ManufacturingItemsOld
                         r3 = ReduceStockReport(dgv1.Rows(i).Cells("colitmcode1").Value, dgv1.Rows(i).Cells("colbatchcode").Value, dgv1.Rows(i).Cells("colQty1").Value, con1, trans)
                     End If
                 Next
+                SaveOrderNo(lblid.Text.Trim, txtOrderNo.Text.Trim, con1, trans)
             End If
             ' r1 and r3 come from the last detail row only. The commit below runs whether or not
             ' this message shows.
@@ -507,7 +509,7 @@ Public Class ManufacturingItemsOld
     ''' </summary>
     Function LoadStockQty(ByVal itemcode As String, ByVal batchcode As String) As Double
 
-        Dim cmd As New SqlCommand("select distinct(qty) from STOCKREPORT where status=0 and itemcode=@itemcode and batchcode=@batchcode", con.sqlcon)
+        Dim cmd As New SqlCommand("select distinct(qty) from STOCKREPORT where status=0 and itemcode=@itemcode and batchcode=@batchcode", con.dupcon)
         Dim dr As SqlDataReader
         Dim st As Double
         cmd.Parameters.Add("@itemcode", SqlDbType.VarChar, 50).Value = itemcode
@@ -518,10 +520,11 @@ Public Class ManufacturingItemsOld
         End If
 
         dr = cmd.ExecuteReader
-        con.dupcon.Close()
         While dr.Read
             st = dr(0)
         End While
+        dr.Close()
+        con.dupcon.Close()
 
         Return st
 
@@ -638,6 +641,7 @@ Public Class ManufacturingItemsOld
                         UpdateStockReport(dgv1.Rows(i).Cells("colbatchcode").Value, dgv1.Rows(i).Cells("colitmcode1").Value, dgv1.Rows(i).Cells("colQty1").Value, con1, trans)
                     End If
                 Next
+                SaveOrderNo(lblid.Text.Trim, txtOrderNo.Text.Trim, con1, trans)
             End If
 
             If r1 > 0 Then
@@ -896,6 +900,7 @@ Public Class ManufacturingItemsOld
         lblprice.Text = ""
         lbltotal.Text = ""
         lblUP.Text = ""
+        txtOrderNo.Text = ""
     End Function
     Private Sub btnrefresh_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnrefresh.Click
         clear()
@@ -950,6 +955,7 @@ Public Class ManufacturingItemsOld
                 txtsrchup.Text = "Price for 1" + cboitem.Text + " is " + Format(Val(dt.Rows(0).Item(8)), "0.00")
                 LoadGridProduct(cbosearch.Text.Trim)
                 LoadGridDetails(cbosearch.Text.Trim)
+                txtOrderNo.Text = RunOrderNo(cbosearch.Text.Trim)
                 ' Once a run is loaded, only modify and delete apply. Refresh or a finished modify
                 ' or delete returns to new-entry mode.
                 btnsubmit.Enabled = False
