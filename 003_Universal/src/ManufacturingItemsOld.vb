@@ -5,11 +5,6 @@ Imports System.Data.SqlClient
 ''' the code of ManufacturingItems, whose designer holds all of these controls.
 ''' </summary>
 Partial Public Class ManufacturingItems
-    Dim con As New connection
-    Dim op As operations
-    Dim trans As SqlTransaction
-    Dim con1 As New SqlConnection(con.dupconstr())
-    Dim Usr As New clsUserRights
     ''' <summary>
     ''' User rights are set before any button can be used. The form opens in new-entry mode.
     ''' </summary>
