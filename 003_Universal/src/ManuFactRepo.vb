@@ -43,9 +43,10 @@ Public Class ManuFactRepo
 
     End Sub
     Private Function FetchOrderNo(ByVal ID As String) As String
-        ' Unlike Fill, ExecuteScalar does not open the connection itself, so con.dupcon must
-        ' already be open here.
+        ' Unlike Fill, ExecuteScalar does not open the connection itself, so it is opened here
+        ' when closed; the customer look-up after it finds it open.
         Dim cmd As New SqlCommand("select max(orderno) from MANUFACTURING_DETAILS where id=@id", con.dupcon)
+        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
         cmd.Parameters.Add("@ID", SqlDbType.VarChar, 500).Value = ID
         ' MAX over no matching detail rows returns NULL, which becomes an empty string.
         Dim PoNo As String = IIf(IsDBNull(cmd.ExecuteScalar) = False, cmd.ExecuteScalar, "")
