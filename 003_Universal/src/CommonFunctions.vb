@@ -165,6 +165,30 @@ Public Module CommonFunctions
         con.dupcon.Close()
         Return a
     End Function
+    Public Function getcancelstatus(ByVal bankname As String, ByVal branch As String, ByVal accno As String, ByVal chno As String) As String
+        Dim Bid As String = ""
+        Dim command As New SqlCommand("select cancelstate from bank_details where status=0 and bankname=@bankname and branch=@branch and accno=@accno and chno=@chno", con.dupcon)
+        command.Parameters.Add("@bankname", SqlDbType.VarChar, 500).Value = bankname
+        command.Parameters.Add("@branch", SqlDbType.VarChar, 500).Value = branch
+        command.Parameters.Add("@accno", SqlDbType.VarChar, 500).Value = accno
+        command.Parameters.Add("@chno", SqlDbType.VarChar, 500).Value = chno
+        If con.dupcon.State = ConnectionState.Closed Then
+            con.dupcon.Open()
+        End If
+        Dim reader As SqlDataReader
+        reader = command.ExecuteReader
+        While reader.Read
+            ' A NULL cancelstate also yields "", so callers cannot tell it apart from a missing
+            ' cheque.
+            If reader(0) Is DBNull.Value Then
+            Else
+                Bid = reader(0)
+            End If
+        End While
+        reader.Close()
+        con.dupcon.Close()
+        Return Bid
+    End Function
     Public Function getchequestatus(ByVal bankname As String, ByVal branch As String, ByVal accno As String, ByVal chno As String) As String
         Dim Bid As String = ""
         Dim command As New SqlCommand("select chequestatus from bank_details where status=0 and bankname=@bankname and branch=@branch and accno=@accno and chno=@chno", con.dupcon)

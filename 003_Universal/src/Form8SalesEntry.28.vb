@@ -421,80 +421,24 @@ Partial Public Class Form8SalesEntry
     ''' gives 0.
     ''' </summary>
     Function getbalancesalesaccountsduplicate(ByVal dealer As String, ByVal type As String) As Double
-        Dim am, pamt, act As Double
-        Dim cmdtotam As New SqlCommand("select (sum(actualamt))-(sum(paidamt)+sum(camt)) as bal  from salesaccounts where  customer=@dealer and status=0", con1, trans)
-        cmdtotam.Parameters.Add("@dealer", SqlDbType.VarChar, 500).Value = dealer
-        Dim dr As SqlDataReader
-        dr = cmdtotam.ExecuteReader
-        While dr.Read
-            If dr(0) Is DBNull.Value Then
-                am = 0
-            Else
-                am = dr(0)
-            End If
-        End While
-        dr.Close()
-        Return am
+        Return SalesFunctions.getbalancesalesaccountsduplicate(dealer, type, con1, trans)
     End Function
     ''' <summary>
     ''' Runs inside trans. Returns the number of rows updated, which is 0 when no status-0 entry
     ''' matches name and type.
     ''' </summary>
     Function modifysundrydetailsduplicate(ByVal name As String, ByVal bal As Double, ByVal type As String) As Integer
-        Dim cmd As New SqlCommand("update sundry_details set bal=@bal  where name=@name and type=@type and status=0", con1, trans)
-        cmd.Parameters.Add("@name", SqlDbType.VarChar, 100).Value = name
-        cmd.Parameters.Add("@bal", SqlDbType.Money, 100).Value = bal
-        cmd.Parameters.Add("@type", SqlDbType.VarChar, 100).Value = type
-        i = cmd.ExecuteNonQuery
-        Return i
+        Return pe.modifysundrydetailsduplicate1(name, bal, type, con1, trans)
     End Function
     Function generete_id_dup_creditor() As String
-        Dim cmd As SqlCommand
-        Dim dr As SqlDataReader
-        Dim id As String = ""
-        ' Must run on the same transaction as the insert that uses the id.
-        cmd = New SqlCommand("Select max(slno) from sundry_details", con1, trans)
-        dr = cmd.ExecuteReader
-        While dr.Read
-            If dr(0) Is DBNull.Value Then
-                id = "Su" & 1
-            Else
-                ' + binds tighter than &, so the number is incremented before "Su" is prefixed:
-                ' max slno 41 gives "Su42". An empty table gives "Su1".
-                id = "Su" & dr(0) + 1
-            End If
-        End While
-        dr.Close()
-
-        Return id
+        Return SalesFunctions.generete_id_dup_creditor(con1, trans)
     End Function
     ''' <summary>
     ''' Runs inside trans and returns the rows inserted. Type, cashstate and checkstate go to Bit
     ''' columns, so any non-zero value is stored as 1.
     ''' </summary>
     Function insertdetails(ByVal id As String, ByVal pdate As Date, ByVal purpose As String, ByVal amount As Double, ByVal amounttype As String, ByVal bank As String, ByVal chno As String, ByVal chdate As Date, ByVal type As Integer, ByVal state As String, ByVal cashstate As Integer, ByVal checkstate As Integer, ByVal sid As Integer, ByVal pid As Integer, ByVal branch As String, ByVal accno As String, ByVal checktype As String, ByVal fyear As String) As Integer
-        qry = "insert into bank_details(id,pdate,purpose,amount,amounttype,Bankname,Chno,Chdate,Type,State,cashstate,checkstate,sid,pid,branch,accno,checktype,fina_year)values(@id,@pdate,@purpose,@amount,@amounttype,@Bankname,@Chno,@Chdate,@Type,@State,@cashstate,@checkstate,@sid,@pid,@branch,@accno,@checktype,@fina_year)"
-        Dim cmd As New SqlCommand(qry, con1, trans)
-        cmd.Parameters.Add("@pdate", SqlDbType.DateTime, 100).Value = pdate
-        cmd.Parameters.Add("@purpose", SqlDbType.VarChar, 500).Value = purpose
-        cmd.Parameters.Add("@id", SqlDbType.VarChar, 500).Value = id
-        cmd.Parameters.Add("@amount", SqlDbType.Money, 100).Value = amount
-        cmd.Parameters.Add("@amounttype", SqlDbType.VarChar, 100).Value = amounttype
-        cmd.Parameters.Add("@Chdate", SqlDbType.DateTime, 100).Value = chdate
-        cmd.Parameters.Add("@Chno", SqlDbType.VarChar, 500).Value = chno
-        cmd.Parameters.Add("@Bankname", SqlDbType.VarChar, 500).Value = bank
-        cmd.Parameters.Add("@Type", SqlDbType.Bit, 100).Value = type
-        cmd.Parameters.Add("@State", SqlDbType.VarChar, 500).Value = state
-        cmd.Parameters.Add("@cashstate", SqlDbType.Bit, 100).Value = cashstate
-        cmd.Parameters.Add("@checkstate", SqlDbType.Bit, 100).Value = checkstate
-        cmd.Parameters.Add("@sid", SqlDbType.BigInt, 100).Value = sid
-        cmd.Parameters.Add("@pid", SqlDbType.BigInt, 100).Value = pid
-        cmd.Parameters.Add("@branch", SqlDbType.VarChar, 500).Value = branch
-        cmd.Parameters.Add("@accno", SqlDbType.VarChar, 500).Value = accno
-        cmd.Parameters.Add("@checktype", SqlDbType.VarChar, 500).Value = checktype
-        cmd.Parameters.Add("@fina_year", SqlDbType.VarChar, 300).Value = fyear
-        i = cmd.ExecuteNonQuery
-        Return i
+        Return SalesFunctions.insertdetails(id, pdate, purpose, amount, amounttype, bank, chno, chdate, type, state, cashstate, checkstate, sid, pid, branch, accno, checktype, fyear, con1, trans)
     End Function
 #End Region
     Sub autocompletecompanyduplicatebcode()

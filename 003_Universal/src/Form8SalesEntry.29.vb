@@ -19,17 +19,7 @@ Partial Public Class Form8SalesEntry
     End Sub
 
     Function creditlimit() As Double
-        ' The customer name is upper-cased before the lookup, and only active Debtor entries with
-        ' status 0 match.
-        Dim cmd As New SqlCommand("Select creditlimit from sundry_details where name=@name and type=@type and status=0", con.dupcon)
-        cmd.Parameters.Add("@name", SqlDbType.VarChar, 450).Value = txtTo.Text.Trim.ToUpper
-        cmd.Parameters.Add("@type", SqlDbType.VarChar, 450).Value = "Debtor"
-        If con.dupcon.State = ConnectionState.Closed Then
-            con.dupcon.Open()
-        End If
-        ' When no row matches, ExecuteScalar returns Nothing, which converts to 0. A NULL credit
-        ' limit would throw instead. The shared connection is left open afterward.
-        Return Convert.ToDouble(cmd.ExecuteScalar)
+        Return SalesFunctions.creditlimit(txtTo.Text)
     End Function
 
     Private Sub txtCashreceived_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtCashreceived.TextChanged

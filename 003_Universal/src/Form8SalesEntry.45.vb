@@ -124,24 +124,7 @@ Partial Public Class Form8SalesEntry
     ''' </summary>
     Public Function insertactivitydetailsWithTrans(ByVal adate As Date, ByVal atime As String, ByVal who As String, _
                                                    ByVal purpose As String, ByVal activity As String, ByVal code As String, ByVal amount As Double, ByVal company As String) As Integer
-
-        Dim cmd As SqlCommand
-        Dim X As Integer = 0
-        Dim str As String
-        str = "INSERT INTO activity_details(adate,atime, who, purpose,activity,code,amount,company)VALUES(@adate,@atime, @who, @purpose, @activity,@code,@amount,@company)"
-
-        cmd = New SqlCommand(str, con1, trans)
-        cmd.Parameters.Add("@adate", SqlDbType.DateTime, 100).Value = adate
-        cmd.Parameters.Add("@atime", SqlDbType.VarChar, 200).Value = Date.Now
-        cmd.Parameters.Add("@who", SqlDbType.VarChar, 1200).Value = who
-        cmd.Parameters.Add("@purpose", SqlDbType.VarChar, 1300).Value = purpose
-        cmd.Parameters.Add("@activity", SqlDbType.VarChar, 1400).Value = activity
-        cmd.Parameters.Add("@code", SqlDbType.VarChar, 500).Value = code
-        cmd.Parameters.Add("@amount", SqlDbType.Money, 100).Value = amount
-        cmd.Parameters.Add("@company", SqlDbType.VarChar, 1500).Value = company
-        X = cmd.ExecuteNonQuery
-
-        Return X
+        Return SalesFunctions.insertactivitydetailsWithTrans(adate, atime, who, purpose, activity, code, amount, company, con1, trans)
     End Function
 
     Public Sub changelongpaper()

@@ -34,7 +34,7 @@ Partial Public Class Form8SalesReturnEntry
     ''' Enter looks up a manual order by its number and locks the distributor box to that order's
     ''' distributor.
     ''' </summary>
-    Private Sub txtManOrdNo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtManOrdNo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtManOrdNo.KeyDown
         If e.KeyCode = Windows.Forms.Keys.Enter Then
             txtSearch.Focus()
 
@@ -65,7 +65,7 @@ Partial Public Class Form8SalesReturnEntry
         End If
     End Sub
 
-    Private Sub txtManOrdNo_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtManOrdNo_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtManOrdNo.LostFocus
     End Sub
 
     ''' <summary>
@@ -73,7 +73,7 @@ Partial Public Class Form8SalesReturnEntry
     ''' stops a distributor from an earlier lookup staying with a different number. Clearing
     ''' txtManOrdNo in the KeyDown handler also passes through here.
     ''' </summary>
-    Private Sub txtManOrdNo_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtManOrdNo_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtManOrdNo.TextChanged
         txtOrderNo.Clear()
         txtTo.Clear()
         txtTo.Enabled = True
@@ -83,15 +83,15 @@ Partial Public Class Form8SalesReturnEntry
 
     End Sub
 
-    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
 
     End Sub
 
-    Private Sub Label21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label21.Click
 
     End Sub
 
-    Private Sub txtQty_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtQty_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtQty.TextChanged
 
     End Sub
 
@@ -99,11 +99,11 @@ Partial Public Class Form8SalesReturnEntry
 
     End Sub
 
-    Private Sub txtInvoiceNo_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtInvoiceNo_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtInvoiceNo.Leave
         txtPAmt.Enabled = True
     End Sub
 
-    Private Sub txtInvoiceNo_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtInvoiceNo_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtInvoiceNo.TextChanged
 
     End Sub
 
@@ -111,7 +111,7 @@ Partial Public Class Form8SalesReturnEntry
     ''' Enter runs the invoice lookup, then unlocks the amount and quantity boxes. The unlock runs
     ''' after the lookup returns, whatever the lookup found.
     ''' </summary>
-    Private Sub TextBoxX1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TextBoxX1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtSearch.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtInvoiceNo_KeyDown(sender, e)
             txtPAmt.ReadOnly = False

@@ -13,7 +13,7 @@ Partial Public Class Form8SalesReturnEntry
         Return str
     End Function
 
-    Private Sub btnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClear.Click
         clear()
         dgviewitem.Enabled = False
         txtdis.ReadOnly = False
@@ -115,7 +115,7 @@ Partial Public Class Form8SalesReturnEntry
         txtgst.Text = "" : cmbstate.Text = "KERALA"
     End Sub
 
-    Public Sub dgviewitem_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Public Sub dgviewitem_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgviewitem.CellContentClick
         Dim i As Integer
         ' An empty grid has nothing to remove or total.
         If dgviewitem.Rows.Count = 0 Then Exit Sub

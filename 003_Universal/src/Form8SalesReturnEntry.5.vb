@@ -9,7 +9,7 @@ Partial Public Class Form8SalesReturnEntry
     ''' entries and the debtor ledger in one transaction, and marks the original bill as returned.
     ''' Each write runs only when the one before it reported success.
     ''' </summary>
-    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         Dim chequeStatus As Integer
         Dim accountStatus, masterStatus, sd, sm, si, salesDetailStatus, detailsStatus, expenseStatus, sundryStatus, activityStatus, bankFlag As Integer
         Dim sundryCheck As String

@@ -47,7 +47,7 @@ Partial Public Class Form8SalesReturnEntry
             login.Txt_user.Focus()
         End Try
     End Sub
-    Private Sub txtInvoiceNo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtInvoiceNo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtInvoiceNo.KeyDown
 
         If e.KeyCode = Keys.Enter Then
             dgviewitem.AllowUserToAddRows = True
@@ -70,7 +70,7 @@ Partial Public Class Form8SalesReturnEntry
                         Dim cancelstatus As String
                         ' Only the first matching cheque row is checked. Any further cheques on
                         ' the bill are ignored.
-                        cancelstatus = getcancelstate(dt.Rows(0).Item(0), dt.Rows(0).Item(1), dt.Rows(0).Item(2), dt.Rows(0).Item(3))
+                        cancelstatus = getcancelstatus(dt.Rows(0).Item(0), dt.Rows(0).Item(1), dt.Rows(0).Item(2), dt.Rows(0).Item(3))
 
                         Dim chequestatus As String
                         chequestatus = getchequestatus(dt.Rows(0).Item(0), dt.Rows(0).Item(1), dt.Rows(0).Item(2), dt.Rows(0).Item(3))

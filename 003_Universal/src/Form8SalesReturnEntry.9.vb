@@ -210,7 +210,7 @@ Partial Public Class Form8SalesReturnEntry
 
     End Sub
 
-    Private Sub txtChange_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtChange_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtChange.TextChanged
 
     End Sub
 
@@ -314,7 +314,7 @@ Partial Public Class Form8SalesReturnEntry
         txtTo.Enabled = True
     End Sub
 
-    Private Sub txtItemDutyTax_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtItemDutyTax_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtItemDutyTax.KeyDown
         If e.KeyCode = Keys.Enter Then
             btnAdd.Focus()
         ElseIf e.KeyCode = Keys.Escape Then
@@ -322,7 +322,7 @@ Partial Public Class Form8SalesReturnEntry
         End If
     End Sub
 
-    Private Sub txtItemDutyTax_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtItemDutyTax_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtItemDutyTax.TextChanged
     End Sub
 
     Private Sub txtrack_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtrack.TextChanged

@@ -61,4 +61,405 @@ Public Module SalesFunctions
         con.dupcon.Close()
         Return IIf(o Is Nothing OrElse IsDBNull(o), "", o & "")
     End Function
+    ''' <summary>
+    ''' A NULL is skipped, so the result stays 0 or keeps an earlier row's value. No rows returns 0,
+    ''' and the other margin readers follow the same rule.
+    ''' </summary>
+    Function fetchtopmargin8() As Double
+        Dim cmd As New SqlClient.SqlCommand("select topmargin8 from companymaster where status=0", con.dupcon)
+        If con.dupcon.State = ConnectionState.Closed Then
+            con.dupcon.Open()
+        End If
+        Dim dr As SqlClient.SqlDataReader = cmd.ExecuteReader
+        Dim topmargin As Double
+        While dr.Read
+            If dr.Item(0) Is DBNull.Value Then
+            Else
+                topmargin = dr.Item(0)
+            End If
+        End While
+        dr.Close()
+        con.dupcon.Close()
+        Return (topmargin)
+    End Function
+    Function fetchleftmargin8() As Double
+        Dim cmd As New SqlClient.SqlCommand("select leftmargin8 from companymaster where status=0", con.dupcon)
+        If con.dupcon.State = ConnectionState.Closed Then
+            con.dupcon.Open()
+        End If
+        Dim dr As SqlClient.SqlDataReader = cmd.ExecuteReader
+        Dim leftmargin As Double
+        While dr.Read
+            If dr.Item(0) Is DBNull.Value Then
+            Else
+                leftmargin = dr.Item(0)
+            End If
+        End While
+        dr.Close()
+        con.dupcon.Close()
+        Return (leftmargin)
+    End Function
+    Function fetchbottommargin8() As Double
+        Dim cmd As New SqlClient.SqlCommand("select bottommargin8 from companymaster where status=0", con.dupcon)
+        If con.dupcon.State = ConnectionState.Closed Then
+            con.dupcon.Open()
+        End If
+        Dim dr As SqlClient.SqlDataReader = cmd.ExecuteReader
+        Dim bottommargin As Double
+        While dr.Read
+            If dr.Item(0) Is DBNull.Value Then
+            Else
+                bottommargin = dr.Item(0)
+            End If
+        End While
+        dr.Close()
+        con.dupcon.Close()
+        Return (bottommargin)
+    End Function
+    Function fetchrightmargin8() As Double
+        Dim cmd As New SqlClient.SqlCommand("select rightmargin8 from companymaster where status=0", con.dupcon)
+        If con.dupcon.State = ConnectionState.Closed Then
+            con.dupcon.Open()
+        End If
+        Dim dr As SqlClient.SqlDataReader = cmd.ExecuteReader
+        Dim rightmargin As Double
+        While dr.Read
+            If dr.Item(0) Is DBNull.Value Then
+            Else
+                rightmargin = dr.Item(0)
+            End If
+        End While
+        dr.Close()
+        con.dupcon.Close()
+        Return (rightmargin)
+    End Function
+    ''' <summary>
+    ''' The H format margins follow the same rules as fetchleftmargin8b: last non-null row wins, and
+    ''' 0 when nothing is set.
+    ''' </summary>
+    Function fetchtopmargin8h() As Double
+        Dim fetchwidth As Double
+        Dim comm As New SqlCommand("select topmarginH from companymaster where status=0", con.dupcon())
+        Dim drd As SqlDataReader
+        If con.dupcon().State = ConnectionState.Closed Then
+            con.dupcon().Open()
+        End If
+        drd = comm.ExecuteReader()
+        While drd.Read()
+            If drd(0) Is DBNull.Value Then
+
+            Else
+
+                fetchwidth = drd(0)
+            End If
+        End While
+        drd.Close()
+        con.dupcon().Close()
+        Return fetchwidth
+    End Function
+    Function fetchleftmargin8h() As Double
+        Dim fetchwidth As Double
+        Dim comm As New SqlCommand("select leftmarginH from companymaster where status=0", con.dupcon())
+        Dim drd As SqlDataReader
+        If con.dupcon().State = ConnectionState.Closed Then
+            con.dupcon().Open()
+        End If
+        drd = comm.ExecuteReader()
+        While drd.Read()
+            If drd(0) Is DBNull.Value Then
+
+            Else
+
+                fetchwidth = drd(0)
+            End If
+        End While
+        drd.Close()
+        con.dupcon().Close()
+        Return fetchwidth
+    End Function
+    Function fetchbottommargin8h() As Double
+        Dim fetchwidth As Double
+        Dim comm As New SqlCommand("select bottommarginH from companymaster where status=0", con.dupcon())
+        Dim drd As SqlDataReader
+        If con.dupcon().State = ConnectionState.Closed Then
+            con.dupcon().Open()
+        End If
+        drd = comm.ExecuteReader()
+        While drd.Read()
+            If drd(0) Is DBNull.Value Then
+
+            Else
+
+                fetchwidth = drd(0)
+            End If
+        End While
+        drd.Close()
+        con.dupcon().Close()
+        Return fetchwidth
+    End Function
+    Function fetchrightmargin8h() As Double
+        Dim fetchwidth As Double
+        Dim comm As New SqlCommand("select rightmarginH from companymaster where status=0", con.dupcon())
+        Dim drd As SqlDataReader
+        If con.dupcon().State = ConnectionState.Closed Then
+            con.dupcon().Open()
+        End If
+        drd = comm.ExecuteReader()
+        While drd.Read()
+            If drd(0) Is DBNull.Value Then
+
+            Else
+
+                fetchwidth = drd(0)
+            End If
+        End While
+        drd.Close()
+        con.dupcon().Close()
+        Return fetchwidth
+    End Function
+    ''' <summary>
+    ''' The 8d margins follow the same rules as fetchleftmargin8b.
+    ''' </summary>
+    Function fetchtopmargin8d() As Double
+        Dim fetchwidth As Double
+        Dim comm As New SqlCommand("select topmargin8d from companymaster where status=0", con.dupcon())
+        Dim drd As SqlDataReader
+        If con.dupcon().State = ConnectionState.Closed Then
+            con.dupcon().Open()
+        End If
+        drd = comm.ExecuteReader()
+        While drd.Read()
+            If drd(0) Is DBNull.Value Then
+
+            Else
+
+                fetchwidth = drd(0)
+            End If
+        End While
+        drd.Close()
+        con.dupcon().Close()
+        Return fetchwidth
+    End Function
+    Function fetchleftmargin8d() As Double
+        Dim fetchwidth As Double
+        Dim comm As New SqlCommand("select leftmargin8d from companymaster where status=0", con.dupcon())
+        Dim drd As SqlDataReader
+        If con.dupcon().State = ConnectionState.Closed Then
+            con.dupcon().Open()
+        End If
+        drd = comm.ExecuteReader()
+        While drd.Read()
+            If drd(0) Is DBNull.Value Then
+
+            Else
+
+                fetchwidth = drd(0)
+            End If
+        End While
+        drd.Close()
+        con.dupcon().Close()
+        Return fetchwidth
+    End Function
+    Function fetchbottommargin8d() As Double
+        Dim fetchwidth As Double
+        Dim comm As New SqlCommand("select bottommargin8d from companymaster where status=0", con.dupcon())
+        Dim drd As SqlDataReader
+        If con.dupcon().State = ConnectionState.Closed Then
+            con.dupcon().Open()
+        End If
+        drd = comm.ExecuteReader()
+        While drd.Read()
+            If drd(0) Is DBNull.Value Then
+
+            Else
+
+                fetchwidth = drd(0)
+            End If
+        End While
+        drd.Close()
+        con.dupcon().Close()
+        Return fetchwidth
+    End Function
+    Function fetchrightmargin8d() As Double
+        Dim fetchwidth As Double
+        Dim comm As New SqlCommand("select rightmargin8d from companymaster where status=0", con.dupcon())
+        Dim drd As SqlDataReader
+        If con.dupcon().State = ConnectionState.Closed Then
+            con.dupcon().Open()
+        End If
+        drd = comm.ExecuteReader()
+        While drd.Read()
+            If drd(0) Is DBNull.Value Then
+
+            Else
+
+                fetchwidth = drd(0)
+            End If
+        End While
+        drd.Close()
+        con.dupcon().Close()
+        Return fetchwidth
+    End Function
+    ''' <summary>
+    ''' The 8e margins follow the same rules as fetchleftmargin8b.
+    ''' </summary>
+    Function fetchtopmargin8e() As Double
+        Dim fetchwidth As Double
+        Dim comm As New SqlCommand("select topmargin8e from companymaster where status=0", con.dupcon())
+        Dim drd As SqlDataReader
+        If con.dupcon().State = ConnectionState.Closed Then
+            con.dupcon().Open()
+        End If
+        drd = comm.ExecuteReader()
+        While drd.Read()
+            If drd(0) Is DBNull.Value Then
+
+            Else
+
+                fetchwidth = drd(0)
+            End If
+        End While
+        drd.Close()
+        con.dupcon().Close()
+        Return fetchwidth
+    End Function
+    Function fetchleftmargin8e() As Double
+        Dim fetchwidth As Double
+        Dim comm As New SqlCommand("select leftmargin8e from companymaster where status=0", con.dupcon())
+        Dim drd As SqlDataReader
+        If con.dupcon().State = ConnectionState.Closed Then
+            con.dupcon().Open()
+        End If
+        drd = comm.ExecuteReader()
+        While drd.Read()
+            If drd(0) Is DBNull.Value Then
+
+            Else
+
+                fetchwidth = drd(0)
+            End If
+        End While
+        drd.Close()
+        con.dupcon().Close()
+        Return fetchwidth
+    End Function
+    Function fetchbottommargin8e() As Double
+        Dim fetchwidth As Double
+        Dim comm As New SqlCommand("select bottommargin8e from companymaster where status=0", con.dupcon())
+        Dim drd As SqlDataReader
+        If con.dupcon().State = ConnectionState.Closed Then
+            con.dupcon().Open()
+        End If
+        drd = comm.ExecuteReader()
+        While drd.Read()
+            If drd(0) Is DBNull.Value Then
+
+            Else
+
+                fetchwidth = drd(0)
+            End If
+        End While
+        drd.Close()
+        con.dupcon().Close()
+        Return fetchwidth
+    End Function
+    Function fetchrightmargin8e() As Double
+        Dim fetchwidth As Double
+        Dim comm As New SqlCommand("select rightmargin8e from companymaster where status=0", con.dupcon())
+        Dim drd As SqlDataReader
+        If con.dupcon().State = ConnectionState.Closed Then
+            con.dupcon().Open()
+        End If
+        drd = comm.ExecuteReader()
+        While drd.Read()
+            If drd(0) Is DBNull.Value Then
+
+            Else
+
+                fetchwidth = drd(0)
+            End If
+        End While
+        drd.Close()
+        con.dupcon().Close()
+        Return fetchwidth
+    End Function
+
+    ' The steps of a sales form's save that run on its open connection con1 inside its transaction
+    ' trans (the sales entry, the credit note, the sales modification and the mango entry).
+
+    ''' <summary>
+    ''' A debtor's balance over his sales account rows: actual minus paid minus cheque amounts; 0
+    ''' when he has none.
+    ''' </summary>
+    Function getbalancesalesaccountsduplicate(ByVal dealer As String, ByVal type As String, ByVal con1 As SqlConnection, ByVal trans As SqlTransaction) As Double
+        Dim cmd As New SqlCommand("select (sum(actualamt))-(sum(paidamt)+sum(camt)) as bal  from salesaccounts where  customer=@dealer and status=0", con1, trans)
+        cmd.Parameters.Add("@dealer", SqlDbType.VarChar, 500).Value = dealer
+        Dim o As Object = cmd.ExecuteScalar
+        Return IIf(o Is Nothing OrElse IsDBNull(o), 0, o)
+    End Function
+
+    ''' <summary>
+    ''' The next ledger id: "Su" and the highest slno of SUNDRY_DETAILS plus one ("Su1" when empty).
+    ''' </summary>
+    Function generete_id_dup_creditor(ByVal con1 As SqlConnection, ByVal trans As SqlTransaction) As String
+        Dim cmd As New SqlCommand("Select max(slno) from sundry_details", con1, trans)
+        Dim o As Object = cmd.ExecuteScalar
+        Return "Su" & (IIf(o Is Nothing OrElse IsDBNull(o), 0, o) + 1)
+    End Function
+
+    ''' <summary>
+    ''' One BANK_DETAILS row; type, cashstate and checkstate go to bit columns.
+    ''' </summary>
+    Function insertdetails(ByVal id As String, ByVal pdate As Date, ByVal purpose As String, ByVal amount As Double, ByVal amounttype As String, ByVal bank As String, ByVal chno As String, ByVal chdate As Date, ByVal type As Integer, ByVal state As String, ByVal cashstate As Integer, ByVal checkstate As Integer, ByVal sid As Integer, ByVal pid As Integer, ByVal branch As String, ByVal accno As String, ByVal checktype As String, ByVal fyear As String, ByVal con1 As SqlConnection, ByVal trans As SqlTransaction) As Integer
+        Dim qry As String = "insert into bank_details(id,pdate,purpose,amount,amounttype,Bankname,Chno,Chdate,Type,State,cashstate,checkstate,sid,pid,branch,accno,checktype,fina_year)values(@id,@pdate,@purpose,@amount,@amounttype,@Bankname,@Chno,@Chdate,@Type,@State,@cashstate,@checkstate,@sid,@pid,@branch,@accno,@checktype,@fina_year)"
+        Dim cmd As New SqlCommand(qry, con1, trans)
+        cmd.Parameters.Add("@pdate", SqlDbType.DateTime, 100).Value = pdate
+        cmd.Parameters.Add("@purpose", SqlDbType.VarChar, 500).Value = purpose
+        cmd.Parameters.Add("@id", SqlDbType.VarChar, 500).Value = id
+        cmd.Parameters.Add("@amount", SqlDbType.Money, 100).Value = amount
+        cmd.Parameters.Add("@amounttype", SqlDbType.VarChar, 100).Value = amounttype
+        cmd.Parameters.Add("@Chdate", SqlDbType.DateTime, 100).Value = chdate
+        cmd.Parameters.Add("@Chno", SqlDbType.VarChar, 500).Value = chno
+        cmd.Parameters.Add("@Bankname", SqlDbType.VarChar, 500).Value = bank
+        cmd.Parameters.Add("@Type", SqlDbType.Bit, 100).Value = type
+        cmd.Parameters.Add("@State", SqlDbType.VarChar, 500).Value = state
+        cmd.Parameters.Add("@cashstate", SqlDbType.Bit, 100).Value = cashstate
+        cmd.Parameters.Add("@checkstate", SqlDbType.Bit, 100).Value = checkstate
+        cmd.Parameters.Add("@sid", SqlDbType.BigInt, 100).Value = sid
+        cmd.Parameters.Add("@pid", SqlDbType.BigInt, 100).Value = pid
+        cmd.Parameters.Add("@branch", SqlDbType.VarChar, 500).Value = branch
+        cmd.Parameters.Add("@accno", SqlDbType.VarChar, 500).Value = accno
+        cmd.Parameters.Add("@checktype", SqlDbType.VarChar, 500).Value = checktype
+        cmd.Parameters.Add("@fina_year", SqlDbType.VarChar, 300).Value = fyear
+        Return cmd.ExecuteNonQuery
+    End Function
+
+    ''' <summary>
+    ''' One ACTIVITY_DETAILS row (who did what, with its code and amount), stamped with the time now.
+    ''' </summary>
+    Public Function insertactivitydetailsWithTrans(ByVal adate As Date, ByVal atime As String, ByVal who As String, ByVal purpose As String, ByVal activity As String, ByVal code As String, ByVal amount As Double, ByVal company As String, ByVal con1 As SqlConnection, ByVal trans As SqlTransaction) As Integer
+        Dim cmd As New SqlCommand("INSERT INTO activity_details(adate,atime, who, purpose,activity,code,amount,company)VALUES(@adate,@atime, @who, @purpose, @activity,@code,@amount,@company)", con1, trans)
+        cmd.Parameters.Add("@adate", SqlDbType.DateTime, 100).Value = adate
+        cmd.Parameters.Add("@atime", SqlDbType.VarChar, 200).Value = Date.Now
+        cmd.Parameters.Add("@who", SqlDbType.VarChar, 1200).Value = who
+        cmd.Parameters.Add("@purpose", SqlDbType.VarChar, 1300).Value = purpose
+        cmd.Parameters.Add("@activity", SqlDbType.VarChar, 1400).Value = activity
+        cmd.Parameters.Add("@code", SqlDbType.VarChar, 500).Value = code
+        cmd.Parameters.Add("@amount", SqlDbType.Money, 100).Value = amount
+        cmd.Parameters.Add("@company", SqlDbType.VarChar, 1500).Value = company
+        Return cmd.ExecuteNonQuery
+    End Function
+
+    ''' <summary>
+    ''' A customer's debit limit (SUNDRY_DETAILS.creditlimit of the active Debtor); 0 when none.
+    ''' </summary>
+    Function creditlimit(ByVal customer As String) As Double
+        Dim cmd As New SqlCommand("Select creditlimit from sundry_details where name=@name and type=@type and status=0", con.dupcon)
+        cmd.Parameters.Add("@name", SqlDbType.VarChar, 450).Value = customer.Trim.ToUpper
+        cmd.Parameters.Add("@type", SqlDbType.VarChar, 450).Value = "Debtor"
+        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
+        Dim o As Object = cmd.ExecuteScalar
+        con.dupcon.Close()
+        Return IIf(o Is Nothing OrElse IsDBNull(o), 0, o)
+    End Function
 End Module
