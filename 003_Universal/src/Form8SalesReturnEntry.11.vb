@@ -13,6 +13,7 @@ Partial Public Class Form8SalesReturnEntry
     ''' </summary>
     Private Sub Form8SalesEntry_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         username = UniversalMaster.UserName
+        Usr.SetUserRights(UniversalMaster.lblUser.Text.Trim)
         If TrnType = "" Then TrnType = "R"
         Dim dt As DataTable = op.selecttype(com.fetch_company)
         If dt.Rows.Count = 0 Then
@@ -100,6 +101,8 @@ Partial Public Class Form8SalesReturnEntry
         txtCST.Text = h("cst") & ""
         txtTin.Text = h("tin") & ""
         txtgst.Text = h("cu_gst") & ""
+        ' The list holds the states of STATEMASTER; a bill's own state is offered even when missing.
+        If Not cmbstate.Items.Contains(h("cu_state") & "") Then cmbstate.Items.Add(h("cu_state") & "")
         cmbstate.Text = h("cu_state") & ""
         txtst_code.Text = h("cu_st_code") & ""
         txtSubTotal.Text = Math.Round(Val(h("subtotal") & ""), 2)
@@ -118,37 +121,32 @@ Partial Public Class Form8SalesReturnEntry
         da.SelectCommand.Parameters.Add("@invoiceno", SqlDbType.VarChar, 500).Value = txtInvoiceNo.Text
         dt = New DataTable
         da.Fill(dt)
+        ' Grid column and salesdetails column of each field after the first ten, which follow the
+        ' grid's order.
+        Dim cols(,) As String = {{"colbcode", "bcode"}, {"colventor", "ventor"}, {"coltax_type", "tax_type"}, {"colmrp", "mrp1"}, {"coldis", "Discount"}, {"colbarcode", "barcode"}, {"colsubcategory", "subcategory"}, {"colQty", "nos"}, {"colPcs", "pcs"}, {"colfreeqty", "FreeQty"}, {"colExper", "extaxper"}, {"colEx", "extax"}, {"colTaxable", "taxableval"}, {"colBatterySlNo", "battery_slno"}, {"colCGST", "CGSTper"}, {"colcgstamt", "CGSTamt"}, {"colSGST", "SGSTper"}, {"colsgstamt", "SGSTamt"}, {"colitemcode", "itemcode"}}
         For Each r As DataRow In dt.Rows
-            Dim n As Integer = dgviewitem.Rows.Add()
-            Dim row As DataGridViewRow = dgviewitem.Rows(n)
+            Dim row As DataGridViewRow = dgviewitem.Rows(dgviewitem.Rows.Add())
             row.Cells(0).Value = "Remove"
             For c As Integer = 1 To 10
-                row.Cells(c).Value = r(c - 1)
+                row.Cells(c).Value = nz(r, c - 1)
             Next
-            row.Cells("colbcode").Value = r("bcode")
-            row.Cells("colventor").Value = r("ventor")
-            row.Cells("coltax_type").Value = r("tax_type")
-            row.Cells("colmrp").Value = r("mrp1")
-            row.Cells("coldis").Value = r("Discount")
-            row.Cells("colbarcode").Value = r("barcode")
-            row.Cells("colsubcategory").Value = r("subcategory")
-            row.Cells("colQty").Value = r("nos")
-            row.Cells("colPcs").Value = r("pcs")
-            row.Cells("colfreeqty").Value = r("FreeQty")
-            row.Cells("colExper").Value = r("extaxper")
-            row.Cells("colEx").Value = r("extax")
-            row.Cells("colTaxable").Value = r("taxableval")
-            row.Cells("colBatterySlNo").Value = IIf(IsDBNull(r("battery_slno")), "nill", r("battery_slno"))
-            row.Cells("colCGST").Value = r("CGSTper")
-            row.Cells("colcgstamt").Value = r("CGSTamt")
-            row.Cells("colSGST").Value = r("SGSTper")
-            row.Cells("colsgstamt").Value = r("SGSTamt")
-            row.Cells("colitemcode").Value = r("itemcode")
+            For c As Integer = 0 To cols.GetUpperBound(0)
+                row.Cells(cols(c, 0)).Value = nz(r, dt.Columns(cols(c, 1)).Ordinal)
+            Next
+            If IsDBNull(r("battery_slno")) Then row.Cells("colBatterySlNo").Value = "nill"
         Next
         dgviewitem.Enabled = True
         dgviewitem.ReadOnly = False
         total_changeRoundoff()
     End Sub
+
+    ''' <summary>
+    ''' A field of a bill line, with an empty text or 0 for a null.
+    ''' </summary>
+    Private Function nz(ByVal r As DataRow, ByVal i As Integer) As Object
+        If Not IsDBNull(r(i)) Then Return r(i)
+        Return IIf(r.Table.Columns(i).DataType Is GetType(String), "", 0)
+    End Function
 
     ''' <summary>
     ''' The discount of the bill's series: column col of the company settings says whether it is

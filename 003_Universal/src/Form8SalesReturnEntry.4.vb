@@ -76,8 +76,8 @@ Partial Public Class Form8SalesReturnEntry
         txtPAmt.Text = 0
         txtBAmt.Text = 0
         txtdis.Text = 0
-        dtpcdate.Text = Date.Today
-        dtpdate.Text = Date.Today
+        dtpcdate.Value = Date.Today
+        dtpdate.Value = Date.Today
         txtCashreceived.Text = 0 : txtChange.Text = 0
         Dim cmd As New SqlDataAdapter
         Dim dt As New DataTable

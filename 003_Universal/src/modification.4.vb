@@ -20,7 +20,7 @@ Partial Public Class modification
     ''' the entry fields. Every Rows(0) read assumes the company settings tables hold at least one
     ''' row.
     ''' </summary>
-    Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
 
         Dim frees As Double = 0
         Dim fee As Double

@@ -1,7 +1,7 @@
 Partial Public Class modification
     Inherits System.Windows.Forms.Form
 
-    Private Sub chkpricemode_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkpricemode_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkpricemode.CheckedChanged
 
         ' Unchecked means retail pricing.
         If chkpricemode.Checked = False Then
@@ -17,7 +17,7 @@ Partial Public Class modification
         Call Me.cbobcode_SelectedIndexChanged(sender, e)
     End Sub
 
-    Private Sub chkgridfill_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkgridfill_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkgridfill.CheckedChanged
 
         If chkgridfill.Checked = True Then
             dgviewitem.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
@@ -29,10 +29,10 @@ Partial Public Class modification
 
     End Sub
    
-    Private Sub btnAdd_ContextMenuStripChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAdd_ContextMenuStripChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.ContextMenuStripChanged
 
     End Sub
-    Private Sub chkuom_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub chkuom_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkuom.CheckedChanged
         ' In pack mode the quantity is entered as packs in txtbox, and txtQty is filled when
         ' txtbox loses focus.
         If chkuom.Checked = True Then
@@ -50,7 +50,7 @@ Partial Public Class modification
 
     End Sub
 
-    Private Sub txtbox_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtbox_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtbox.Leave
         If chkuom.Checked = True Then
 
             ' The equating unit is looked up on each leave so it follows the item code currently
@@ -66,7 +66,7 @@ Partial Public Class modification
 
     End Sub
 
-    Private Sub txtbox_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtbox_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtbox.KeyDown
 
         If e.KeyCode = Keys.Enter Then
 
@@ -98,7 +98,7 @@ Partial Public Class modification
 
     End Sub
 
-    Private Sub chkinc_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkinc_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkinc.CheckedChanged
         If chkinc.Checked = True Then
             chkinc.Text = "per"
         Else
@@ -106,7 +106,7 @@ Partial Public Class modification
         End If
     End Sub
 
-    Private Sub chkprice_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub chkprice_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkprice.CheckedChanged
         If chkprice.Checked = True Then
             chkprice.Text = "CPrice"
         Else
@@ -114,7 +114,7 @@ Partial Public Class modification
         End If
     End Sub
 
-    Private Sub chkshowbarcode_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub chkshowbarcode_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkshowbarcode.CheckedChanged
         If chkshowbarcode.Checked = True Then
             lblcode.Visible = True
             txtcode1.Visible = True
