@@ -267,6 +267,50 @@ Public Module CommonFunctions
             fetchunit = "Nos"
         End If
     End Function
+    Public Function getoeid(ByVal pid As Integer) As String
+        Dim retval As String = ""
+        ' Every lookup here opens the shared dupcon only if it is closed, and always closes it
+        ' afterwards. Callers should not expect the connection to stay open after one of these
+        ' calls.
+        Dim cmd As New SqlCommand("select oeid from other_expenses where  status=0 and sid=@sid and slno=(Select min(slno) from Other_expenses where status=0)", con.dupcon)
+        cmd.Parameters.Add("@sid", SqlDbType.BigInt, 200).Value = pid
+        If con.dupcon.State = ConnectionState.Closed Then
+            con.dupcon.Open()
+        End If
+        Dim dtr As SqlDataReader
+        dtr = cmd.ExecuteReader
+        ' Only the last row read is kept. If nothing matches, an empty string is returned.
+        While dtr.Read
+            retval = dtr(0)
+        End While
+        dtr.Close()
+        con.dupcon.Close()
+        Return retval
+    End Function
+    Public Function getbranch_dupe(ByVal bname As String) As DataTable
+        Dim dt As New DataTable
+        Dim da As New SqlDataAdapter("select distinct(place) from bankcreation where bname=@bname and status=0", con.dupcon)
+        da.SelectCommand.Parameters.Add("@bname", SqlDbType.VarChar, 500).Value = bname
+        If con.dupcon.State = ConnectionState.Closed Then
+            con.dupcon.Open()
+        End If
+        da.Fill(dt)
+        con.dupcon.Close()
+        Return dt
+    End Function
+    Public Function getaccno_dupe(ByVal bname As String, ByVal place As String) As DataTable
+        Dim dt As New DataTable
+        Dim da As New SqlDataAdapter("select distinct(accno) from bankcreation where bname=@bname and place=@place and status=0", con.dupcon)
+        da.SelectCommand.Parameters.Add("@bname", SqlDbType.VarChar, 500).Value = bname
+        da.SelectCommand.Parameters.Add("@place", SqlDbType.VarChar, 500).Value = place
+        If con.dupcon.State = ConnectionState.Closed Then
+            con.dupcon.Open()
+        End If
+        da.Fill(dt)
+        con.dupcon.Close()
+        Return dt
+
+    End Function
     Public Function getbal_dupe(ByVal bname As String, ByVal place As String, ByVal accno As String) As DataTable
         Dim dt As New DataTable
         Dim da As New SqlDataAdapter("select camt from balance  where bname=@bname and place=@place and accno=@accno  ", con.dupcon)

@@ -11,7 +11,7 @@ Partial Public Class salesaccounts1
     ''' Handles clicks on the select and print button columns. Only InvalidCastException is caught,
     ''' such as a DBNull cell read into a text box; any other exception leaves this handler.
     ''' </summary>
-    Private Sub dgv1_CellContentClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
+    Private Sub dgv1_CellContentClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles dgv1.CellContentClick
         Try
 
             ' Narration and reference number load for a click on any cell in the row, before the
@@ -38,7 +38,7 @@ Partial Public Class salesaccounts1
                     maxdate = fetchmaxdate(cbodistributer.Text.Trim)
                     ' Pay is disabled while an existing row is loaded for editing.
                     btnPay.Enabled = False
-                    dtpPaydate.Text = dgv1.CurrentRow.Cells("colPaydate1").Value
+                    dtpPaydate.Value = dgv1.CurrentRow.Cells("colPaydate1").Value
                     lblid.Text = dgv1.CurrentRow.Cells("colsid").Value
                     txtNarr.Text = dgv1.CurrentRow.Cells("colNarration").Value
                     txtrecno.Text = dgv1.CurrentRow.Cells("colInvoiceNo").Value

@@ -7,7 +7,7 @@ Imports DevComponents.DotNetBar.Controls
 Partial Public Class salesaccounts1
     Inherits System.Windows.Forms.Form
 
-    Private Sub btnprint1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnprint1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnprint1.Click
         Dim papersize As Integer
         Dim dttable As New DataTable
         Dim dt As New DataTable
@@ -109,14 +109,14 @@ Partial Public Class salesaccounts1
     ''' <summary>
     ''' The balance date picker is shown only while the box is checked.
     ''' </summary>
-    Private Sub chkBalance_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkBalance_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkBalance.CheckedChanged
         If chkBalance.Checked Then
             dtpBalance.Visible = True
         Else
             dtpBalance.Visible = False
         End If
     End Sub
-    Private Sub txtphone_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txtphone_TextChanged(sender As Object, e As EventArgs) Handles txtphone.TextChanged
 
     End Sub
 End Class

@@ -2,26 +2,6 @@ Imports System.Data.SqlClient
 Partial Public Class salesaccountsnew
     Inherits System.Windows.Forms.Form
 
-    Public Function getoeid(ByVal pid As Integer) As String
-        Dim retval As String = ""
-        ' Every lookup here opens the shared dupcon only if it is closed, and always closes it
-        ' afterwards. Callers should not expect the connection to stay open after one of these
-        ' calls.
-        Dim cmd As New SqlCommand("select oeid from other_expenses where  status=0 and sid=@sid and slno=(Select min(slno) from Other_expenses where status=0)", con.dupcon)
-        cmd.Parameters.Add("@sid", SqlDbType.BigInt, 200).Value = pid
-        If con.dupcon.State = ConnectionState.Closed Then
-            con.dupcon.Open()
-        End If
-        Dim dtr As SqlDataReader
-        dtr = cmd.ExecuteReader
-        ' Only the last row read is kept. If nothing matches, an empty string is returned.
-        While dtr.Read
-            retval = dtr(0)
-        End While
-        dtr.Close()
-        con.dupcon.Close()
-        Return retval
-    End Function
 #Region "Events of the datagrid texboxes  start from here"
     Private Sub txtbank_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtbank.KeyDown
         ' The order of the checks decides the target when several fields are enabled. Cheque
@@ -87,17 +67,6 @@ Partial Public Class salesaccountsnew
         loadbranch_dupe()
 
     End Sub
-    Function getbranch_dupe(ByVal bname As String) As DataTable
-        Dim dt As New DataTable
-        Dim da As New SqlDataAdapter("select distinct(place) from bankcreation where bname=@bname and status=0", con.dupcon)
-        da.SelectCommand.Parameters.Add("@bname", SqlDbType.VarChar, 500).Value = bname
-        If con.dupcon.State = ConnectionState.Closed Then
-            con.dupcon.Open()
-        End If
-        da.Fill(dt)
-        con.dupcon.Close()
-        Return dt
-    End Function
     Sub loadbranch_dupe()
         Dim dt As New DataTable
         dt = getbranch_dupe(txtbank.Text)
@@ -107,19 +76,6 @@ Partial Public Class salesaccountsnew
             txtbranch.Items.Add(dt.Rows(i).Item(0))
         Next
     End Sub
-    Function getaccno_dupe(ByVal bname As String, ByVal place As String) As DataTable
-        Dim dt As New DataTable
-        Dim da As New SqlDataAdapter("select distinct(accno) from bankcreation where bname=@bname and place=@place and status=0", con.dupcon)
-        da.SelectCommand.Parameters.Add("@bname", SqlDbType.VarChar, 500).Value = bname
-        da.SelectCommand.Parameters.Add("@place", SqlDbType.VarChar, 500).Value = place
-        If con.dupcon.State = ConnectionState.Closed Then
-            con.dupcon.Open()
-        End If
-        da.Fill(dt)
-        con.dupcon.Close()
-        Return dt
-
-    End Function
 
     Sub loadaccno_dupe1()
         Dim dt As New DataTable
@@ -160,20 +116,6 @@ Partial Public Class salesaccountsnew
 
         End Try
     End Sub
-    Function getbal_dupe(ByVal bname As String, ByVal place As String, ByVal accno As String) As DataTable
-        Dim dt As New DataTable
-        Dim da As New SqlDataAdapter("select camt from balance  where bname=@bname and place=@place and accno=@accno  ", con.dupcon)
-        da.SelectCommand.Parameters.Add("@bname", SqlDbType.VarChar, 500).Value = bname
-        da.SelectCommand.Parameters.Add("@place", SqlDbType.VarChar, 500).Value = place
-        da.SelectCommand.Parameters.Add("@accno", SqlDbType.VarChar, 500).Value = accno
-        If con.dupcon.State = ConnectionState.Closed Then
-            con.dupcon.Open()
-        End If
-        da.Fill(dt)
-        con.dupcon.Close()
-        Return dt
-
-    End Function
 
 #End Region
     Private Sub cbodistributer_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbodistributer.Leave
