@@ -298,7 +298,7 @@ Partial Public Class Service_direct
         con.dupcon.Close()
         Return rightmargin
     End Function
-    Private Sub ButtonX1_Click(sender As Object, e As EventArgs)
+    Private Sub ButtonX1_Click(sender As Object, e As EventArgs) Handles btnCust.Click
         ' A customer can only be chosen while the grid is empty, so the discount cannot change
         ' once services are added.
         If (dgviewitem.RowCount = 0) Then
@@ -311,11 +311,11 @@ Partial Public Class Service_direct
             MsgBox("Services are already added. Please Clear Items then try again... ", MsgBoxStyle.Information, "Service")
         End If
     End Sub
-    Private Sub txtName_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtName_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles txtName.Validating
 
     End Sub
 
-    Private Sub ButtonX1_Leave(sender As Object, e As System.EventArgs)
+    Private Sub ButtonX1_Leave(sender As Object, e As System.EventArgs) Handles btnCust.Leave
         ' This runs only when a customer id is set. With no match in bonus_master, the name and
         ' address are cleared and the discount drops to 0.
         If CustomerId <> "" Then
@@ -335,7 +335,7 @@ Partial Public Class Service_direct
         End If
     End Sub
 
-    Private Sub chkDis_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub chkDis_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles chkDis.CheckedChanged
         ' The check box switches the footer discount between an amount and a percentage; only the
         ' label changes here.
         If chkDis.Checked = True Then
@@ -345,7 +345,7 @@ Partial Public Class Service_direct
         End If
     End Sub
 
-    Private Sub txtCardNo_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtCardNo_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles txtCardNo.KeyDown
         If e.KeyCode = Keys.Enter Then
             If txtCardNo.Text.Trim <> "" Then
                 Dim adp As New SqlClient.SqlDataAdapter("select  CUSTNAME, ADDRESS,DISC_Per,CUSTID,exp_date,phone from bonus_master where card_no=@card_no", con.dupcon)
@@ -388,7 +388,7 @@ Partial Public Class Service_direct
             End If
         End If
     End Sub
-    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
         ' Turning on the new-row placeholder guarantees Rows(0) exists for the check below. It
         ' also makes the last row the empty placeholder, which both loops skip with Count - 2. It
         ' is switched off again at the end.

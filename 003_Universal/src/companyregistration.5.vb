@@ -1469,7 +1469,7 @@ Partial Public Class companyregistration
                           "[sgstper] [float] NULL CONSTRAINT [DF_SERVICE_HEADER_sgstper]  DEFAULT (0), " & _
                           "[sgstamt] [money] NULL CONSTRAINT [DF_SERVICE_HEADER_sgstamt]  DEFAULT (0), " & _
                           "[taxable] [money] NULL CONSTRAINT [DF_SERVICE_HEADER_taxable]  DEFAULT (0), " & _
-                          "[state] [bit] NULL CONSTRAINT [DF_SERVICE_HEADER_state]  DEFAULT (0), " & _
+                          "[state] [varchar](200) NULL, " & _
                           "[phone] [varchar](500) NULL, " & _
                           "[pass_cheque] [bit] NULL CONSTRAINT [DF_SERVICE_HEADER_pass_cheque]  DEFAULT (0), " & _
                           "[cancel_cheque] [bit] NULL CONSTRAINT [DF_SERVICE_HEADER_cancel_cheque]  DEFAULT (0) " & _
