@@ -5,7 +5,12 @@ Imports System.Data.SqlClient
 ''' the forms that had lost their copy share it.
 ''' </summary>
 Public Module CommonFunctions
-    Dim con As New connection
+    ' The connection of the company picked last, so the helpers follow a change of company.
+    Private ReadOnly Property con As connection
+        Get
+            Return connectionmodule.current()
+        End Get
+    End Property
 
     Public Function addTransation(ByVal transid As String, ByVal Bid As String, ByVal Bank As String, ByVal Branch As String, ByVal TransDate As Date, ByVal acNo As String, ByVal WithDrawamt As Double, ByVal PayAmt As Double, ByVal TotBal As Double, ByVal payid As String, ByVal particular As String, ByVal fyear As String) As Integer
         Dim isSuccess As Integer = 0

@@ -6,7 +6,12 @@ Imports System.Data.SqlClient
 ''' one definition serves all of them.
 ''' </summary>
 Public Module SalesFunctions
-    Dim con As New connection
+    ' The connection of the company picked last, so the helpers follow a change of company.
+    Private ReadOnly Property con As connection
+        Get
+            Return connectionmodule.current()
+        End Get
+    End Property
 
     ''' <summary>
     ''' Whether the company charges tax on free quantity (COMPANYMASTER.tax_on_free).
