@@ -109,13 +109,6 @@ Public Class SalesReturnAccountsServiceTests
         Invoke(f, handler, box, New KeyEventArgs(Keys.Enter))
     End Sub
 
-    ''' <summary>A quantity typed in a grid cell, as the cell's end of edit reports it.</summary>
-    Private Shared Sub EditCell(ByVal g As DataGridView, ByVal row As Integer, ByVal col As String, ByVal value As Object)
-        g.CurrentCell = g.Rows(row).Cells(col)
-        g.Rows(row).Cells(col).Value = value
-        Invoke(g, "OnCellEndEdit", New DataGridViewCellEventArgs(g.Columns(col).Index, row))
-    End Sub
-
     Private Shared Sub Click(ByVal g As DataGridView, ByVal col As Integer, ByVal row As Integer)
         g.CurrentCell = g.Rows(row).Cells(col)
         Invoke(g, "OnCellContentClick", New DataGridViewCellEventArgs(col, row))
@@ -133,21 +126,22 @@ Public Class SalesReturnAccountsServiceTests
             f.txtSearch.Text = inv
             f.btnsearch.PerformClick()
             Assert.Equal("RAVI", f.txtTo.Text)
-            EditCell(f.dgviewitem, 0, "colQuantity", 1)
-            f.txtPAmt.Text = "129.9"
+            ' The oil is kept: its line is removed, and the soap's is returned.
+            Click(f.dgviewitem, 0, 1)
+            f.txtPAmt.Text = "70.8"
             f.btnSave.PerformClick()
             Dim h As DataTable = Read("select crnno, granttotal, paidamt from creditnote_header where invoiceno=@i", "@i", inv)
             Assert.Equal(1, h.Rows.Count)
-            Assert.Equal(129.9, CDbl(h.Rows(0)("granttotal")), 2)
-            Assert.Equal(2, Read("select * from creditnote_details where invoiceno=@i", "@i", inv).Rows.Count)
-            Assert.Equal(11.0, Stock(soap))
-            Assert.Equal(11.0, Stock(oil))
+            Assert.Equal(70.8, CDbl(h.Rows(0)("granttotal")), 2)
+            Assert.Equal(1, Read("select * from creditnote_details where invoiceno=@i", "@i", inv).Rows.Count)
+            Assert.Equal(12.0, Stock(soap))
+            Assert.Equal(10.0, Stock(oil))
             Assert.True(CBool(Read("select return_status from salesmaster where invoiceno=@i", "@i", inv).Rows(0)(0)))
-            Assert.Equal(-129.9, CDbl(Read("select actualamt from salesaccounts where invoiceno=@i", "@i", "CR" & h.Rows(0)("crnno")).Rows(0)(0)), 2)
+            Assert.Equal(-70.8, CDbl(Read("select actualamt from salesaccounts where invoiceno=@i", "@i", "CR" & h.Rows(0)("crnno")).Rows(0)(0)), 2)
             ' The credit note's print is the bill layout headed CREDIT NOTE, with its own number.
             f.BtnPrint.PerformClick()
             Dim p As DataTable = Read("select CashCredit, Bill_No from All_Bill_Master")
-            Assert.Equal(2, p.Rows.Count)
+            Assert.Equal(1, p.Rows.Count)
             Assert.Equal("CREDIT NOTE", p.Rows(0)("CashCredit"))
             Assert.Equal(f.txtCrnNo.Text, p.Rows(0)("Bill_No"))
         End Using
