@@ -68,7 +68,7 @@ Partial Public Class MangoSales
         sqlRd.Close()
         Return dbal
     End Function
-    Private Sub btnclear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnclear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnclear.Click
         Me.clear()
         MangoSales_Load(sender, e)
     End Sub
@@ -116,7 +116,7 @@ Partial Public Class MangoSales
         btnModify.Enabled = False
         btnDelete.Enabled = False
     End Sub
-    Private Sub btnprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnprint.Click
 
 
         PurchasePrint.INVNO = Search.Text
@@ -131,48 +131,48 @@ Partial Public Class MangoSales
     ''' Every amount box below recalculates through addExp on each text change. txtOldBal's handler
     ''' does not.
     ''' </summary>
-    Private Sub txtNetamt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtNetamt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtNetamt.TextChanged
         addExp()
     End Sub
-    Private Sub txtExpense_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtExpense_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtExpense.TextChanged
         addExp()
     End Sub
-    Private Sub txtMTV1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtMTV1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMTV1.TextChanged
         addExp()
     End Sub
-    Private Sub txtMTV2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtMTV2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMTV2.TextChanged
         addExp()
     End Sub
-    Private Sub txtMTV3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtMTV3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMTV3.TextChanged
         addExp()
     End Sub
-    Private Sub txtMTV4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtMTV4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMTV4.TextChanged
         addExp()
     End Sub
-    Private Sub txtMTV5_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtMTV5_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMTV5.TextChanged
         addExp()
     End Sub
-    Private Sub txtMTV6_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtMTV6_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMTV6.TextChanged
         addExp()
     End Sub
-    Private Sub txtOldBal_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtOldBal_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtOldBal.TextChanged
 
     End Sub
-    Private Sub txtCashpaid_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtCashpaid_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCashpaid.TextChanged
         addExp()
     End Sub
-    Private Sub txtDis_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtDis_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDis.TextChanged
         addExp()
     End Sub
 
-    Private Sub Search_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Search_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Search.KeyDown
         If e.KeyCode = Keys.Enter Then
             ' Enter in the search box runs the same search as the button.
             btnSearch_Click(sender, e)
         End If
     End Sub
 
-    Private Sub Item_Grade_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Item_Grade_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Item_Grade.Leave
         Dim expence As String
 
         ' Asks only while the grid holds a single row, that is, for the first line of the sale.
@@ -195,7 +195,7 @@ Partial Public Class MangoSales
 
     End Sub
 
-    Private Sub chkExpChecker_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkExpChecker_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkExpChecker.CheckedChanged
         If chkExpChecker.Checked Then
             chkExpChecker.Text = "Add Expence"
         Else
@@ -203,10 +203,10 @@ Partial Public Class MangoSales
         End If
     End Sub
 
-    Private Sub Item_Description_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Item_Description_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Item_Description.Leave
         Item_Description.Text.ToUpper()
     End Sub
-    Private Sub dgv_CellLeave(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgv_CellLeave(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv.CellLeave
         Dim i, rowcount As Integer
         Dim sum As Double = 0.0
         Dim total As Double = 0.0
@@ -256,13 +256,13 @@ Partial Public Class MangoSales
         lblTotalQty.Text = qty
         Pkgs.Text = cunit
     End Sub
-    Private Sub dgv_CellValueChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgv_CellValueChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv.CellValueChanged
 
     End Sub
-    Private Sub dgv_DataMemberChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub dgv_DataMemberChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgv.DataMemberChanged
 
     End Sub
-    Private Sub dgv_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub dgv_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dgv.KeyDown
         If My.Computer.Keyboard.ShiftKeyDown And e.KeyCode = Keys.Space Then
             Dim i As Integer = dgv.CurrentRow.Index + 1
             Dim j As Integer = dgv.Rows(i).Cells("Rate").OwningColumn.Index

@@ -356,4 +356,42 @@ Public Class SalesReturnAccountsServiceTests
             Assert.Equal(0, Read("select * from service_header where cmp_no=@c and status=0", "@c", cmp).Rows.Count)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub MangoSalesSavesTheBillItsLinesAndThePartysAccountAndChangesIt()
+        Dim party As String = Unique("KUMAR")
+        Using a As New Answering
+            Dim f As New MangoSales
+            f.Show()
+            f.Item_Description.Text = "ALPHONSO" : f.Item_Grade.Text = "A" : f.Quantity.Text = "100" : f.ItemRate.Text = "50"
+            f.btnAdd.PerformClick()
+            f.Item_Description.Text = "NEELAM" : f.Item_Grade.Text = "B" : f.Quantity.Text = "x" : f.ItemRate.Text = "40"
+            f.btnAdd.PerformClick()
+            Assert.Contains("Please enter Numeric value!", a.Texts)
+            f.Quantity.Text = "50"
+            f.btnAdd.PerformClick()
+            f.txtmt1.Text = "LOADING" : f.txtMTV1.Text = "150"
+            f.txtCashpaid.Text = "3000"
+            Assert.Equal("6850", f.txtTotal.Text)
+            f.btnSubmit.PerformClick()
+            Assert.Contains("Please enter the party", a.Texts)
+            f.Party1.Text = party
+            f.btnSubmit.PerformClick()
+            Dim pno As String = f.lblPurchaseno.Text
+            Dim h As DataTable = Read("select netval, exp, total, cashpaid, totbal from salesmastermango where pno=@p", "@p", pno)
+            Assert.Equal(7000.0, CDbl(h.Rows(0)("netval")))
+            Assert.Equal(3850.0, CDbl(h.Rows(0)("totbal")))
+            Assert.Equal(2, Read("select * from mango_salesdetails where pno=@p", "@p", pno).Rows.Count)
+            Assert.Equal(3850.0, CDbl(Read("select balamt from salesaccounts where invoiceno=@p and customer=@c", "@p", pno, "@c", party).Rows(0)(0)))
+            Dim g As New MangoSales
+            g.Show()
+            g.Search.Text = pno
+            g.btnSearch.PerformClick()
+            Assert.Equal(party, g.Party1.Text)
+            g.txtCashpaid.Text = "3650"
+            g.btnModify.PerformClick()
+            Assert.Equal(3200.0, CDbl(Read("select totbal from salesmastermango where pno=@p", "@p", pno).Rows(0)(0)))
+            Assert.Equal(1, Read("select * from salesaccounts where invoiceno=@p", "@p", pno).Rows.Count)
+        End Using
+    End Sub
 End Class
