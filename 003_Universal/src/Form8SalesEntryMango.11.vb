@@ -5,7 +5,7 @@ Imports System.Math
 Partial Public Class Form8SalesEntryMango
     Inherits System.Windows.Forms.Form
 
-    Private Sub btesttotal_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btesttotal_Click(sender As System.Object, e As System.EventArgs) Handles btesttotal.Click
         Dim dt_iva As DataTable
         Dim tot, sprice, taxval, vatavg As Double
         Dim val_bill As Double
@@ -64,7 +64,7 @@ Partial Public Class Form8SalesEntryMango
         MsgBox("Total Estimate Value:" & val_bill, MsgBoxStyle.Information)
     End Sub
 
-    Private Sub cmbadv_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub cmbadv_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles cmbadv.KeyDown
         If e.KeyCode = Keys.Enter Then
             ' Enter only goes to the TDS/TCS box when a TCS or TDS option has made it visible.
             If txttds.Visible = True Then
@@ -75,7 +75,7 @@ Partial Public Class Form8SalesEntryMango
         End If
     End Sub
 
-    Private Sub cmbadv_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub cmbadv_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cmbadv.SelectedIndexChanged
         If cmbadv.Text = "TCS" Or cmbadv.Text = "TDS" Then
             Label64.Visible = True
             ' Choosing TCS or TDS resets the amount to 0, so switching between them clears any
@@ -96,7 +96,7 @@ Partial Public Class Form8SalesEntryMango
         End If
     End Sub
 
-    Private Sub txttds_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txttds_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles txttds.KeyDown
         If e.KeyCode = Keys.Enter Then
             ComboBoxEx1.Focus()
         End If
@@ -113,7 +113,7 @@ Partial Public Class Form8SalesEntryMango
 
     End Sub
 
-    Private Sub btnservice_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnservice_Click(sender As System.Object, e As System.EventArgs) Handles btnservice.Click
         ' For petty sales, only the name is passed to the service screen. Address and GST are left
         ' as they were.
         If txtTo.Text.ToUpper <> "PETTY SALES" Then
@@ -132,7 +132,7 @@ Partial Public Class Form8SalesEntryMango
 
     End Sub
 
-    Private Sub cbxestmate_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub cbxestmate_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles cbxestmate.CheckedChanged
         If cbxestmate.Checked = True Then
             txtcgst.Text = 0
             txtsgst.Text = 0
@@ -141,7 +141,7 @@ Partial Public Class Form8SalesEntryMango
 
     End Sub
 
-    Private Sub txtInvoiceNo_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub txtInvoiceNo_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtInvoiceNo.TextChanged
 
 
     End Sub
@@ -203,23 +203,23 @@ Partial Public Class Form8SalesEntryMango
         End If
     End Function
 
-    Private Sub txtaddress_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub txtaddress_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtaddress.TextChanged
 
     End Sub
 
-    Private Sub txtCST_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtCST_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txtCST.KeyPress
 
     End Sub
 
-    Private Sub txtCST_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub txtCST_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtCST.TextChanged
 
     End Sub
 
-    Private Sub txtgst_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub txtgst_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtgst.TextChanged
 
     End Sub
 
-    Private Sub btnFBill_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnFBill_Click(sender As System.Object, e As System.EventArgs) Handles btnFBill.Click
 
         ' The invoice number is trimmed and uppercased before the quick bill prints.
         txtInvoiceNo.Text = txtInvoiceNo.Text.Trim.ToUpper

@@ -4,29 +4,7 @@ Imports System.Text.RegularExpressions
 Partial Public Class Form8SalesEntryMango
     Inherits System.Windows.Forms.Form
 
-    Public Function fetch_uom(ByVal itemcode As String, ByVal fname As String) As String
-        ' fname is spliced into the SQL as a column name, which a parameter cannot carry, so only
-        ' a plain identifier is accepted; anything else returns Nothing without querying.
-        If fname Is Nothing OrElse Not Regex.IsMatch(fname, "^[A-Za-z_][A-Za-z0-9_]*$") Then
-            Return Nothing
-        End If
-        Dim dt As New DataTable
-        ' Only items with status 0 match, and only the first row's value is read.
-        Dim da1 As New SqlDataAdapter("select " & fname & " from itemmaster where itemcode=@itemcode and status=0 ", con.dupcon)
-        da1.SelectCommand.Parameters.Add("@itemcode", SqlDbType.VarChar, 500).Value = itemcode
-        da1.Fill(dt)
-
-        If dt.Rows.Count > 0 Then
-            If IsDBNull(dt.Rows(0).Item(0)) = False Then
-                Dim b As String
-                b = dt.Rows(0).Item(0)
-                Return b
-            End If
-        End If
-        Return Nothing
-    End Function
-
-    Private Sub chkuom_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkuom_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkuom.CheckedChanged
         If chkuom.Checked Then
             labelqty.Text = fetch_uom(Me.txtitemcode.Text, "punit")
             Me.txtbox.Visible = True
@@ -40,7 +18,7 @@ Partial Public Class Form8SalesEntryMango
         End If
     End Sub
 
-    Private Sub txtbox_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtbox_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtbox.Leave
         If chkuom.Checked Then
             eq = fetch_uom(Me.txtitemcode.Text, "equatingunit")
             ' Pieces = boxes × txtPcs × equating unit, e.g. 3 boxes, txtPcs 1, equatingunit 12
@@ -49,7 +27,7 @@ Partial Public Class Form8SalesEntryMango
         End If
     End Sub
 
-    Private Sub txtbox_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtbox_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtbox.KeyDown
         If e.KeyCode = Keys.Enter Then
             ' tmr must be set before Enter is pressed here, since ToUpper is called on it.
             If tmr.ToUpper = "YES" Then
@@ -70,7 +48,7 @@ Partial Public Class Form8SalesEntryMango
             End If
         End If
     End Sub
-    Private Sub txtbox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtbox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtbox.TextChanged
         ' Recomputing on every keystroke keeps txtQty in step with txtbox before the field is
         ' left.
         txtbox_Leave(sender, e)

@@ -44,7 +44,7 @@ Partial Public Class Form8SalesEntryMango
     ''' Acts only while txtcode is shown. The comparison is exact and case-sensitive after trimming,
     ''' so only "Petty Sales" sends focus on to the code box.
     ''' </summary>
-    Private Sub txtTo_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtTo_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTo.GotFocus
         If txtcode.Visible = True Then
 
 

@@ -5,7 +5,7 @@ Imports iTextSharp.text
 Partial Public Class Form8SalesEntryMango
     Inherits System.Windows.Forms.Form
 
-    Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
         Dim gg As Double
         Dim cess As Double
         ' A disabled Save button blocks every add. The duplicate-invoice check further down

@@ -21,7 +21,7 @@ Partial Public Class Form8SalesEntryMango
         End If
     End Function
 
-    Private Sub btnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClear.Click
         Call clear()
         ' Zeroes the invoice flag and the running bonus so nothing carries over from the previous
         ' invoice.
@@ -117,8 +117,8 @@ Partial Public Class Form8SalesEntryMango
         txtdis.Text = 0
         lblbonus.Text = ""
         chkdis.Checked = False
-        dtpcdate.Text = Date.Today
-        dtpdate.Text = Date.Today
+        dtpcdate.Value = Date.Today
+        dtpdate.Value = Date.Today
         txtCashreceived.Text = 0
         txtChange.Text = 0
         Dim adp As New SqlDataAdapter
@@ -207,7 +207,7 @@ Partial Public Class Form8SalesEntryMango
 
         If UCase(txtTo.Text.Trim) = "PETTY SALES" Then cbocompany.Focus()
     End Sub
-    Public Sub dgviewitem_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Public Sub dgviewitem_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgviewitem.CellContentClick
         If dgviewitem.Rows.Count = 0 Then Exit Sub
         Try
             ' Column 0 works as the delete button only when its cell reads "Remove".

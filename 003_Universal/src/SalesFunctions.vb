@@ -467,4 +467,115 @@ Public Module SalesFunctions
         con.dupcon.Close()
         Return IIf(o Is Nothing OrElse IsDBNull(o), 0, o)
     End Function
+
+    ''' <summary>
+    ''' Marks the web sales order orderno (SALESMASTER1 of the web database) Completed when every
+    ''' line of it is, else Partial, after adding the quantities of the bill's lines in grid.
+    ''' </summary>
+    Function update_web_satus(ByVal dgviewitem As DataGridView, ByVal orderno As String) As Integer
+        update_web_satus = 0
+        Try
+            Dim pmode As String
+            ' Count - 2 leaves out the grid's last row, which is the blank new-entry row when the
+            ' grid allows adding rows.
+            For i As Integer = 0 To dgviewitem.Rows.Count - 2
+                ' Each grid row adds its quantity to the matching web order line before the
+                ' order's overall status is worked out below.
+                Dim detailcount As Integer = update_web_sales_details(orderno, dgviewitem.Rows(i).Cells("colcompany").Value, dgviewitem.Rows(i).Cells("colItem").Value, dgviewitem.Rows(i).Cells("colQuantity").Value, dgviewitem.Rows(i).Cells("colsubcategory").Value)
+            Next
+            Dim dtp As New DataTable
+
+            Dim adps As New SqlDataAdapter("select ItemCode,company,Item,Qty as qt,UP,Discount,subcategory,invoicetype,tax_type,FreeQty,taxPercent,bcode,Qty from SALESDETAILS1 where  Order_No=@Order_No", con.sqlconweb)
+
+            adps.SelectCommand.Parameters.Add("@Order_No", SqlDbType.VarChar, 100).Value = orderno
+            adps.Fill(dtp)
+            If dtp.Rows.Count > 0 Then
+                If IsDBNull(dtp.Rows(0).Item(0)) = False Then
+                    ' The order counts as Completed only if every one of its lines reads
+                    ' Completed. The first line that is null or has any other value makes it
+                    ' partial and ends the scan.
+                    For k = 0 To dtp.Rows.Count - 1
+                        If IsDBNull(dtp.Rows(k).Item(7)) = False Then
+                            Dim moss As Boolean = (dtp.Rows(k).Item(7) = "Completed")
+
+                            If moss Then
+                                pmode = "Completed"
+                            Else
+                                pmode = "partial"
+                                Exit For
+
+                            End If
+                        Else
+                            pmode = "partial"
+                            Exit For
+
+                        End If
+
+                    Next
+                End If
+            End If
+
+            ' With no order lines, pmode is never set, so the order falls through to Partial.
+            If pmode = "Completed" Then
+                Dim cmd As New SqlCommand("update SALESMASTER1 set status=1,invoicetype='Completed' where Order_No=@Order_No", con.sqlconweb)
+                cmd.Parameters.Add("@Order_No", SqlDbType.VarChar, 500).Value = orderno
+                ' Only this branch sets the return value. A partial update, or a caught exception,
+                ' returns 0.
+                update_web_satus = cmd.ExecuteNonQuery
+            Else
+                Dim partialcount As Integer = 0
+                Dim cmd As New SqlCommand("update SALESMASTER1 set invoicetype='Partial' where Order_No=@Order_No", con.sqlconweb)
+                cmd.Parameters.Add("@Order_No", SqlDbType.VarChar, 500).Value = orderno
+                partialcount = cmd.ExecuteNonQuery
+            End If
+        Catch ex As Exception
+            MsgBox("Please check your Internet connection to place sales order")
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Adds the quantity just invoiced to the running nos total of the matching order line and sets
+    ''' that line's invoicetype. Lines are matched on order number, item, company and subcategory.
+    ''' </summary>
+    Function update_web_sales_details(ByVal orderno As String, ByVal company As String, ByVal item As String, ByVal qty As Double, ByVal subcategory As String) As Integer
+        Dim dt As New DataTable
+        Dim adp As New SqlDataAdapter("select Qty,nos  from SALESDETAILS1 where   Order_No=@Order_No and Item=@item and company=@company and subcategory=@subcategory", con.sqlconweb)
+        adp.SelectCommand.Parameters.Add("@Order_No", SqlDbType.VarChar, 100).Value = orderno
+        adp.SelectCommand.Parameters.Add("@qty", SqlDbType.Float).Value = qty
+        adp.SelectCommand.Parameters.Add("@item", SqlDbType.VarChar, 500).Value = item
+        adp.SelectCommand.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = company
+        adp.SelectCommand.Parameters.Add("@subcategory", SqlDbType.VarChar, 500).Value = subcategory
+        adp.Fill(dt)
+        Dim cmd As SqlCommand
+        Dim str As String
+        If dt.Rows.Count > 0 Then
+            If IsDBNull(dt.Rows(0).Item(0)) = False Then
+                Dim q As Double
+                q = dt.Rows(0).Item(0)
+                Dim ns As Double
+                ns = dt.Rows(0).Item(1)
+                If q <= ns + qty Then
+                    ' The line is marked Completed once everything invoiced so far covers the
+                    ' ordered quantity. For example, ordered 10 with 6 already invoiced: invoicing
+                    ' 4 more gives 10 <= 10, so Completed; invoicing 3 gives 10 <= 9, which is
+                    ' false, so Partial.
+                    str = "update SALESDETAILS1 set nos=(nos+@qty),invoicetype='Completed' where Order_No=@Order_No and Item=@item and company=@company and subcategory=@subcategory"
+                Else
+
+                    str = "update SALESDETAILS1 set nos=(nos+@qty),invoicetype='Partial' where Order_No=@Order_No and Item=@item and company=@company and subcategory=@subcategory"
+                End If
+            End If
+        End If
+        cmd = New SqlCommand(str, con.sqlconweb)
+        Dim mqty As SqlParameter = cmd.Parameters.Add("@qty", SqlDbType.Float, 300)
+        mqty.Value = qty
+        Dim mitem As SqlParameter = cmd.Parameters.Add("@item", SqlDbType.VarChar, 500)
+        mitem.Value = item
+        Dim mcomp As SqlParameter = cmd.Parameters.Add("@company", SqlDbType.VarChar, 500)
+        mcomp.Value = company
+        cmd.Parameters.Add("@subcategory", SqlDbType.VarChar, 500).Value = subcategory
+        cmd.Parameters.Add("@Order_No", SqlDbType.VarChar, 500).Value = orderno
+        update_web_sales_details = cmd.ExecuteNonQuery
+
+    End Function
 End Module
