@@ -144,6 +144,7 @@ Public Class service_report
         Dim cmd5 As SqlCommand
         Dim dr5 As SqlDataReader
         cmd5 = New SqlCommand("select distinct NAME from SERVICE_HEADER where status=0", con.dupcon)
+        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
         dr5 = cmd5.ExecuteReader
         cboCustomer.Items.Clear()
         cboCustomer.Items.Add("< ALL>")
@@ -167,8 +168,8 @@ Public Class service_report
 
     End Sub
     Private Sub service_report_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' LoadCustomer and Loadservices run readers on con.dupcon without opening it. They must
-        ' come before fetchcompanystate, which closes that connection.
+        ' LoadCustomer opens con.dupcon and Loadservices reads on it; they come before
+        ' fetchcompanystate, which closes that connection.
         LoadCustomer()
         Loadservices()
         ' state must be set before any SelectedIndex assignment below. Each assignment fires its
