@@ -23,16 +23,8 @@ Partial Public Class Form8SalesEntryMango
         group_by_print = dt.Rows(0)("group_by_print") & ""
         state = fetchcompanystate()
         stcode = fetchcompanystatecode()
-        Dim dtf As DataTable = fc.fetch_fina_year()
-        If dtf.Rows.Count > 0 Then txtfyear.Text = dtf.Rows(0)(0) & "/" & dtf.Rows(0)(1)
-        Dim da As New SqlDataAdapter("select state from StateMaster order by state", con.dupcon)
-        Dim dts As New DataTable
-        da.Fill(dts)
-        cmbstate.Items.Clear()
-        For Each r As DataRow In dts.Rows
-            cmbstate.Items.Add(r(0) & "")
-        Next
-        If Not cmbstate.Items.Contains(state) Then cmbstate.Items.Add(state)
+        txtfyear.Text = financialyear()
+        fillstates(cmbstate)
         cbocompany.Items.Clear()
         For Each c As Object In IIf(dt.Rows(0)(19) = "NO", op.getitemcompanyduplicate1(), op.getitemcompanyduplicate11())
             cbocompany.Items.Add(c)

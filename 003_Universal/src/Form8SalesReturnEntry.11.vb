@@ -24,15 +24,8 @@ Partial Public Class Form8SalesReturnEntry
         DecNo = IIf(UCase(dt.Rows(0)(22) & "") = "NO", 2, 3)
         state = fetchcompanystate()
         stcode = fetchcompanystatecode()
-        Dim dtf As DataTable = fc.fetch_fina_year()
-        If dtf.Rows.Count > 0 Then txtfyear.Text = dtf.Rows(0)(0) & "/" & dtf.Rows(0)(1)
-        Dim da As New SqlDataAdapter("select state from StateMaster order by state", con.dupcon)
-        Dim dts As New DataTable
-        da.Fill(dts)
-        cmbstate.Items.Clear()
-        For Each r As DataRow In dts.Rows
-            cmbstate.Items.Add(r(0) & "")
-        Next
+        txtfyear.Text = financialyear()
+        fillstates(cmbstate)
         cb1.Checked = True
         If rb1.Checked = False And rb2.Checked = False And rb3.Checked = False And rb4.Checked = False Then rb1.Checked = True
         clear()

@@ -12,8 +12,7 @@ Partial Public Class MangoSales
     Private Sub MangoSales_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         username = UniversalMaster.UserName
         action = ""
-        Dim dtf As DataTable = New Finantialclass().fetch_fina_year()
-        If dtf.Rows.Count > 0 Then FINA = dtf.Rows(0)(0) & "/" & dtf.Rows(0)(1)
+        FINA = financialyear()
         Dim parties As New AutoCompleteStringCollection
         Dim phones As New AutoCompleteStringCollection
         Dim da As New SqlDataAdapter("select distinct party, phone from SALESMASTERMANGO where status=0", con.dupcon)

@@ -578,4 +578,28 @@ Public Module SalesFunctions
         update_web_sales_details = cmd.ExecuteNonQuery
 
     End Function
+
+    ''' <summary>
+    ''' The running financial year as the entry forms show it ("2024/2025"); "" when none is set.
+    ''' </summary>
+    Public Function financialyear() As String
+        Dim dtf As DataTable = New Finantialclass().fetch_fina_year()
+        If dtf.Rows.Count = 0 Then Return ""
+        Return dtf.Rows(0)(0) & "/" & dtf.Rows(0)(1)
+    End Function
+
+    ''' <summary>
+    ''' Fills a customer's state list with the states of STATEMASTER and the company's own state.
+    ''' </summary>
+    Public Sub fillstates(ByVal list As ComboBox)
+        Dim da As New SqlDataAdapter("select state from StateMaster order by state", con.dupcon)
+        Dim dt As New DataTable
+        da.Fill(dt)
+        list.Items.Clear()
+        For Each r As DataRow In dt.Rows
+            list.Items.Add(r(0) & "")
+        Next
+        Dim own As String = fetchcompanystate()
+        If own <> "" And Not list.Items.Contains(own) Then list.Items.Add(own)
+    End Sub
 End Module

@@ -10,8 +10,7 @@ Partial Public Class Serv_Complete
 
     Private Sub Serv_Complete_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         usr.SetUserRights(UniversalMaster.lblUser.Text.Trim)
-        Dim dtf As DataTable = fc.fetch_fina_year()
-        If dtf.Rows.Count > 0 Then txtfyear.Text = dtf.Rows(0)(0) & "/" & dtf.Rows(0)(1)
+        txtfyear.Text = financialyear()
         Dim op As New operations
         Dim da As DataTable = op.selecttype(com.fetch_company)
         cbocompany.Items.Clear()

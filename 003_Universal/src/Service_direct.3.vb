@@ -14,19 +14,11 @@ Partial Public Class Service_direct
         If dt.Rows.Count > 0 Then SoftType = dt.Rows(0)(9) & ""
         state = fetchcompanystate()
         stcode = fetchcompanystatecode()
-        Dim dtf As DataTable = fc.fetch_fina_year()
-        If dtf.Rows.Count > 0 Then fyear = dtf.Rows(0)(0) & "/" & dtf.Rows(0)(1)
-        Dim da As New SqlDataAdapter("select state from StateMaster order by state", con.dupcon)
-        Dim dts As New DataTable
-        da.Fill(dts)
-        cmbstate.Items.Clear()
-        For Each r As DataRow In dts.Rows
-            cmbstate.Items.Add(r(0) & "")
-        Next
-        If Not cmbstate.Items.Contains(state) Then cmbstate.Items.Add(state)
+        fyear = financialyear()
+        fillstates(cmbstate)
         Dim services As New AutoCompleteStringCollection
-        da = New SqlDataAdapter("select servicename from SERVICE_MASTER where status=0 order by servicename", con.dupcon)
-        dts = New DataTable
+        Dim dts As New DataTable
+        Dim da As New SqlDataAdapter("select servicename from SERVICE_MASTER where status=0 order by servicename", con.dupcon)
         da.Fill(dts)
         For Each r As DataRow In dts.Rows
             services.Add(r(0) & "")

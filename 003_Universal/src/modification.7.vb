@@ -27,15 +27,8 @@ Partial Public Class modification
         neg = IIf(dtc.Rows.Count > 0, dtc.Rows(0)(1) & "", "")
         state = fetchcompanystate()
         stcode = fetchcompanystatecode()
-        Dim dtf As DataTable = fc.fetch_fina_year()
-        If dtf.Rows.Count > 0 Then txtfyear.Text = dtf.Rows(0)(0) & "/" & dtf.Rows(0)(1)
-        da = New SqlDataAdapter("select state from StateMaster order by state", con.dupcon)
-        Dim dts As New DataTable
-        da.Fill(dts)
-        cmbstate.Items.Clear()
-        For Each r As DataRow In dts.Rows
-            cmbstate.Items.Add(r(0) & "")
-        Next
+        txtfyear.Text = financialyear()
+        fillstates(cmbstate)
         da = New SqlDataAdapter("SELECT name,emp_id FROM Staff_master", con.dupcon)
         Dim dtst As New DataTable
         da.Fill(dtst)

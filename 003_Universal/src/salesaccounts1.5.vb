@@ -11,8 +11,7 @@ Partial Public Class salesaccounts1
         username = UniversalMaster.UserName
         Usr.SetUserRights(UniversalMaster.lblUser.Text.Trim)
         cb1.Checked = True
-        Dim dtf As DataTable = fc.fetch_fina_year()
-        If dtf.Rows.Count > 0 Then txtfyear.Text = dtf.Rows(0)(0) & "/" & dtf.Rows(0)(1)
+        txtfyear.Text = financialyear()
         Dim customers As New AutoCompleteStringCollection
         Dim da As New SqlDataAdapter("select distinct customer from salesaccounts where status=0 and customer is not null", con.dupcon)
         Dim dt As New DataTable
