@@ -13,7 +13,7 @@ Partial Public Class Form8SalesReturnEntry
         Return str
     End Function
 
-    Private Sub btnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClear.Click
         clear()
         dgviewitem.Enabled = False
         txtdis.ReadOnly = False
@@ -76,8 +76,8 @@ Partial Public Class Form8SalesReturnEntry
         txtPAmt.Text = 0
         txtBAmt.Text = 0
         txtdis.Text = 0
-        dtpcdate.Text = Date.Today
-        dtpdate.Text = Date.Today
+        dtpcdate.Value = Date.Today
+        dtpdate.Value = Date.Today
         txtCashreceived.Text = 0 : txtChange.Text = 0
         Dim cmd As New SqlDataAdapter
         Dim dt As New DataTable
@@ -115,7 +115,7 @@ Partial Public Class Form8SalesReturnEntry
         txtgst.Text = "" : cmbstate.Text = "KERALA"
     End Sub
 
-    Public Sub dgviewitem_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Public Sub dgviewitem_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgviewitem.CellContentClick
         Dim i As Integer
         ' An empty grid has nothing to remove or total.
         If dgviewitem.Rows.Count = 0 Then Exit Sub
