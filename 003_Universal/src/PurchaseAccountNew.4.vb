@@ -254,7 +254,7 @@ Partial Public Class PurchaseAccountNew
         Dim paid As Double = Val(txtPayment.Text)
         Dim bankamt As Double = Val(txtamt.Text)
         If paid > 0 Then
-            updatecashstatus(com.fetch_company, paid)
+            updatecashstatusfordelete_formodify(com.fetch_company, paid)
             oe.insertotherexpenseswithidduplicate("PA" & pid, dtpPaydate.Value.Date, paid, who & "-Purchase Accounts by cash", "Debit", "Purchase Accounts", pid, "ca" & generate_otherexp_Id(), txtfyear.Text.Trim, trans, con1)
         End If
         If bankamt > 0 Then
