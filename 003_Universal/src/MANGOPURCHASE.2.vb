@@ -219,6 +219,7 @@ Partial Public Class MangoPurchase
             ' DISTINCT applies to the phone and party pair, so one phone listed under several
             ' parties is added once per pair. Only rows with status 0 are offered.
             Dim cmd As New SqlClient.SqlCommand("select distinct phone,party from  PurchaseMasterMango where status=0 ", con.dupcon)
+            If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
             da = cmd.ExecuteReader
 
             Do While da.Read
@@ -242,6 +243,7 @@ Partial Public Class MangoPurchase
             ' UNION ALL keeps duplicates, so a particular found in both tables is suggested twice.
             ' ToString turns a NULL particular into an empty entry.
             Dim cmd As New SqlClient.SqlCommand("select distinct PARTICULARS from  MANGO_PURCHASEDETAILS where status=0 union all  select distinct PARTICULARS from  PREMANGO_SALESDETAILS where status=0", con.dupcon)
+            If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
             da = cmd.ExecuteReader
 
             Do While da.Read
