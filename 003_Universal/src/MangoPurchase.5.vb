@@ -2,7 +2,7 @@ Imports System.Data.SqlClient
 
 ''' <summary>
 ''' The mango purchase's bill found by its number (Search, Enter), its print, Clear, the expense
-''' rule and the old balance recalculating the totals, and the vendor kind (lease or party
+''' rule and the amounts recalculating the totals, and the vendor kind (lease or party
 ''' advance) starting a fresh entry.
 ''' </summary>
 Partial Public Class MangoPurchase
@@ -71,7 +71,10 @@ Partial Public Class MangoPurchase
         addExp()
     End Sub
 
-    Private Sub txtOldBal_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtOldBal.TextChanged, txtOldBal.Leave
+    ''' <summary>
+    ''' Every amount of the bill recalculates its total and balance, as the mango sale's do.
+    ''' </summary>
+    Private Sub txtOldBal_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtOldBal.TextChanged, txtOldBal.Leave, txtNetamt.TextChanged, txtDis.TextChanged, txtExpense.TextChanged, txtCashpaid.TextChanged, txtMTV1.TextChanged, txtMTV2.TextChanged, txtMTV3.TextChanged, txtMTV4.TextChanged, txtMTV5.TextChanged, txtMTV6.TextChanged
         addExp()
     End Sub
 
