@@ -35,7 +35,7 @@ Partial Public Class MangoPurchase
             names(i).Text = h("mt" & (i + 1)).ToString
             values(i).Text = h("mt" & (i + 1) & "v").ToString
         Next
-        Dim dd As New SqlDataAdapter("SELECT slno, particulars, grade, qty, rate, amt FROM MANGO_PURCHASEDETAILS WHERE pno=@pno and status=0 ORDER BY slno", con.dupcon)
+        Dim dd As New SqlDataAdapter("SELECT slno, particulars, grade, qty, rate, amt FROM MANGO_PURCHASEDETAILS WHERE pno=@pno ORDER BY slno", con.dupcon)
         dd.SelectCommand.Parameters.Add("@pno", SqlDbType.VarChar, 500).Value = lblPurchaseno.Text
         Dim dtd As New DataTable
         dd.Fill(dtd)
