@@ -67,7 +67,7 @@ Partial Public Class Form8SalesEntry
 
 
 
-                    dtpdate.Text = dr(0)
+                    dtpdate.Value = dr(0)
 
                     txtaddress.Text = dr(3)
                     txtTin.Text = dr(5)

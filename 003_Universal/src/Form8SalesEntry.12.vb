@@ -41,7 +41,7 @@ Partial Public Class Form8SalesEntry
         Dim Num2Words As String
         Dim dt As New DataTable
         Dim dt1 As New DataTable
-        dt = com.fetchcompanydetails()
+        dt = co.fetchcompanydetails()
         dt1 = op.selecttype(fetch_company)
         minimize_round = dt1.Rows(0)("minimize_roundoff")
 
@@ -75,10 +75,10 @@ Partial Public Class Form8SalesEntry
                 Dim GST_Status As String = fc.load_GST_Status()
 
                 ' Both staging tables are emptied whole, not by bill number, so they hold one bill
-                ' at a time and any rows left by another print are lost. This command runs on
-                ' dupcon without opening it, so dupcon must already be open when cb1 is checked.
-                ' Each insert below closes it again.
+                ' at a time and any rows left by another print are lost. Each insert below closes
+                ' dupcon again.
                 Dim cmd2 As New SqlClient.SqlCommand("truncate table All_Bill_Master;truncate table All_Bill_Master1", dupcon)
+                If dupcon.State = ConnectionState.Closed Then dupcon.Open()
                 cmd2.ExecuteNonQuery()
 
                 slno = ""

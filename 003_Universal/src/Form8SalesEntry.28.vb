@@ -343,11 +343,11 @@ Partial Public Class Form8SalesEntry
 #Region "duplicate"
     Public Function maxlimit() As Integer
         Dim c As New SqlCommand("select limit from demolimit1", con.sqlcon)
-        If con.dupcon.State = ConnectionState.Closed Then
-            con.dupcon.Close()
+        If con.sqlcon.State = ConnectionState.Closed Then
+            con.sqlcon.Open()
         End If
         maxlimit = c.ExecuteScalar
-        con.dupcon.Close()
+        con.sqlcon.Close()
     End Function
     ''' <summary>
     ''' Petty-sales mode: fills in the next 8h invoice numbers, fixes tax at 0, and sets the

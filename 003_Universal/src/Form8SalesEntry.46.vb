@@ -12,6 +12,7 @@ Partial Public Class Form8SalesEntry
     ''' </summary>
     Private Sub Form8SalesEntry_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         username = UniversalMaster.UserName
+        Usr.SetUserRights(UniversalMaster.lblUser.Text.Trim)
         If TrnType = "" Then TrnType = "R"
         Dim dt As DataTable = op.selecttype(com.fetch_company)
         If dt.Rows.Count = 0 Then
@@ -23,6 +24,15 @@ Partial Public Class Form8SalesEntry
         DecNo = IIf(UCase(dt.Rows(0)(22) & "") = "NO", 2, 3)
         FormatStr = IIf(DecNo = 2, "0.00", "0.000")
         group_by_print = dt.Rows(0)("group_by_print") & ""
+        ' Selling below stock (negative_stock) and the box count on the print, which selecttype
+        ' does not read.
+        Dim dts As New DataTable
+        Call New SqlDataAdapter("select negative_stock, box_in_print from COMPANYMASTER where status=0", con.dupcon).Fill(dts)
+        neg = dts.Rows(0)(0) & ""
+        box_in_print = dts.Rows(0)(1) & ""
+        ' Prices are taken inclusive of tax when the settings say so; lines are charged, not free.
+        cboinex.SelectedIndex = IIf(UCase(dt.Rows(0)("IncludeTax") & "") = "YES", 0, 1)
+        cboFreeQty.SelectedIndex = 0
         state = fetchcompanystate()
         stcode = fetchcompanystatecode()
         fetchstate()
@@ -32,6 +42,7 @@ Partial Public Class Form8SalesEntry
         autocompletecompanyduplicate()
         autocompletename()
         loadbankname()
+        LoadStaffs()
         dtpdate.Value = Today
         dtpcdate.Value = Today
         txtfright.Text = 0
@@ -178,6 +189,15 @@ Partial Public Class Form8SalesEntry
         txtventor.Text = al(2) & ""
         txtrack.Text = al(3) & ""
         txtmrp.Text = fetchmrp(cbocompany.Text.Trim.ToUpper, cboitem.Text.Trim.ToUpper, cbobcode.Text.Trim, txtitemcode.Text.Trim)
+        ' The batch's CGST and SGST rates within the company's state (cmbstate's layout enables
+        ' txtcgst); IGST, the whole rate, in the SGST box for another state.
+        If txtcgst.Enabled Then
+            txtcgst.Text = Val(al(5) & "")
+            txtsgst.Text = Val(al(6) & "")
+        Else
+            txtcgst.Text = 0
+            txtsgst.Text = Val(al(1) & "")
+        End If
     End Sub
 
     Private Sub cbobcode_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbobcode.Leave

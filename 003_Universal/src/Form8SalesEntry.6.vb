@@ -133,8 +133,8 @@ Partial Public Class Form8SalesEntry
         txtdis.Text = 0
         lblbonus.Text = ""
         chkdis.Checked = False
-        dtpcdate.Text = System.DateTime.Today()
-        dtpdate.Text = System.DateTime.Today()
+        dtpcdate.Value = System.DateTime.Today()
+        dtpdate.Value = System.DateTime.Today()
         txtCashreceived.Text = 0
         txtChange.Text = 0
         ' If the terms table has any row, btnPrintNew is shown; otherwise BtnPrint1 is shown.

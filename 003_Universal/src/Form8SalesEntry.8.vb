@@ -45,7 +45,7 @@ Partial Public Class Form8SalesEntry
                         End If
                         ' Columns read here without a DBNull check must hold values. A null raises
                         ' an exception, the Catch ends the load, and the form stays partly filled.
-                        dtpdate.Text = read(0)
+                        dtpdate.Value = read(0)
                         txtaddress.Text = read(3)
                         txtTin.Text = read(5)
                         txtCST.Text = read(4)

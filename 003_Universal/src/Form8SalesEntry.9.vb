@@ -67,7 +67,7 @@ Partial Public Class Form8SalesEntry
                             If Not txtTo.Text = "" Then
                                 txtphone.Text = fetchphone(txtTo.Text)
                             End If
-                            dtpdate.Text = dr.Item(0)
+                            dtpdate.Value = dr.Item(0)
                             txtaddress.Text = dr.Item(3)
                             txtTin.Text = dr.Item(5)
                             txtCST.Text = dr.Item(4)

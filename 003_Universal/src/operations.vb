@@ -599,6 +599,7 @@ Partial Public Class operations
             cmd.Parameters.Add("@batchcode", SqlDbType.VarChar, 100).Value = batchcode
             cmd.Parameters.Add("@subcategory", SqlDbType.VarChar, 100).Value = subcategory
             cmd.Parameters.Add("@itemcode", SqlDbType.VarChar, 100).Value = itemcode
+            If con.sqlcon.State = ConnectionState.Closed Then con.sqlcon.Open()
             Try
                 Dim dr As SqlDataReader
                 dr = cmd.ExecuteReader

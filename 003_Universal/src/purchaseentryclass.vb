@@ -1354,8 +1354,10 @@ Public Class purchaseentryclass
             con.sqlcon.Open()
         End If
         Dim rd As SqlDataReader = cmd.ExecuteReader
-
-        If rd.HasRows Then
+        ' The reader is closed before returning, so the connection can run the next command.
+        Dim found As Boolean = rd.HasRows
+        rd.Close()
+        If found Then
             Return 1
         Else
             Return 0
@@ -1378,8 +1380,10 @@ Public Class purchaseentryclass
             con.sqlcon.Open()
         End If
         Dim rd As SqlDataReader = cmd.ExecuteReader
-
-        If rd.HasRows Then
+        ' The reader is closed before returning, so the connection can run the next command.
+        Dim found As Boolean = rd.HasRows
+        rd.Close()
+        If found Then
             Return 1
         Else
             Return 0
@@ -1403,8 +1407,10 @@ Public Class purchaseentryclass
             con.dupcon.Open()
         End If
         Dim rd As SqlDataReader = cmd.ExecuteReader
-
-        If rd.HasRows Then
+        ' The reader is closed before returning, so the connection can run the next command.
+        Dim found As Boolean = rd.HasRows
+        rd.Close()
+        If found Then
             Return 1
         Else
             Return 0
