@@ -46,7 +46,7 @@ Partial Public Class Form8SalesEntry
                 ' table held before.
                 Dim bill As New SqlCommand("truncate table thermalprint", con.dupcon())
                 If con.dupcon().State = ConnectionState.Closed Then
-                    con.dupcon().Close()
+                    con.dupcon().Open()
                 End If
                 Dim count As Integer = bill.ExecuteNonQuery
                 con.dupcon().Close()
@@ -95,7 +95,7 @@ Partial Public Class Form8SalesEntry
                             billdetails.Parameters.Add("@discount", SqlDbType.Money, 8).Value = txtdis.Text.Trim
                             billdetails.Parameters.Add("@CESS_NEW", SqlDbType.Money, 8).Value = txtCess.Text.Trim
                             If con.dupcon().State = ConnectionState.Closed Then
-                                con.dupcon().Close()
+                                con.dupcon().Open()
                             End If
                             result = billdetails.ExecuteNonQuery
                             con.dupcon().Close()
@@ -380,7 +380,7 @@ Partial Public Class Form8SalesEntry
                                 billdetails.Parameters.Add("@sgstamt", SqlDbType.VarChar, 500).Value = staxnames & IIf(sstaxi = 0 Or sstaxi = 0, "", " 2.5%:" & Math.Round(sstaxi, 2)) & " " & IIf(cstaxi = 0 Or cstaxi = 0, "", " 6%:" & Math.Round(cstaxi, 2)) & " " & IIf(gst18i = 0 Or gst18i = 0, "", " 9%:" & Math.Round(gst18i, 2)) & " " & IIf(gst28i = 0 Or gst28i = 0, "", " 14%:" & Math.Round(gst28i, 2))
                             End If
                             If con.dupcon().State = ConnectionState.Closed Then
-                                con.dupcon().Close()
+                                con.dupcon().Open()
                             End If
                             result = billdetails.ExecuteNonQuery
                             con.dupcon().Close()

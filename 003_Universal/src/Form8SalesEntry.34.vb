@@ -26,7 +26,7 @@ Partial Public Class Form8SalesEntry
         End If
         Dim cmd7 As New SqlCommand("truncate table thermalprint", con.dupcon)
         If con.dupcon.State = ConnectionState.Closed Then
-            con.dupcon.Close()
+            con.dupcon.Open()
         End If
         Dim i7 As Integer
         Dim i As Integer
@@ -150,7 +150,7 @@ Partial Public Class Form8SalesEntry
                     cmd.Parameters.Add("@sgsttot", SqlDbType.Money, 8).Value = Val(txtsgstt.Text.Trim)
                 End If
                 If con.dupcon.State = ConnectionState.Closed Then
-                    con.dupcon.Close()
+                    con.dupcon.Open()
                 End If
                 i = cmd.ExecuteNonQuery
                 con.dupcon.Close()

@@ -51,7 +51,7 @@ Partial Public Class Form8SalesEntry
         ' bill are staged.
         cmdclear = New SqlCommand("truncate table thermalprint", con.dupcon)
         If con.dupcon.State = ConnectionState.Closed Then
-            con.dupcon.Close()
+            con.dupcon.Open()
         End If
         Dim iclear As Integer
         ' ExecuteNonQuery returns -1 for TRUNCATE because it reports no row count, and the inserts
@@ -116,7 +116,7 @@ Partial Public Class Form8SalesEntry
                     cmd.Parameters.Add("@change", SqlDbType.Money, 8).Value = txtChange.Text.Trim
                     cmd.Parameters.Add("@CU_GST", SqlDbType.VarChar, 50).Value = txtgst.Text.Trim
                     If con.dupcon.State = ConnectionState.Closed Then
-                        con.dupcon.Close()
+                        con.dupcon.Open()
                     End If
 
                     ' isert keeps only the count of the last insert. With no item rows it stays 0
@@ -474,7 +474,7 @@ Partial Public Class Form8SalesEntry
                     End If
                     ''*****************CALCULATION OF TAX BREAKUP ENDED********************
                     If con.dupcon.State = ConnectionState.Closed Then
-                        con.dupcon.Close()
+                        con.dupcon.Open()
                     End If
                     isert = cmd.ExecuteNonQuery
                     con.dupcon.Close()
@@ -521,7 +521,7 @@ Partial Public Class Form8SalesEntry
                 End If
 
                 If con.dupcon.State = ConnectionState.Closed Then
-                    con.dupcon.Close()
+                    con.dupcon.Open()
                 End If
                 xy = cmd1.ExecuteNonQuery
                 con.dupcon.Close()

@@ -1,0 +1,150 @@
+Imports System.Data.SqlClient
+Imports System.Windows.Forms
+Imports Universal
+
+''' <summary>
+''' The sales bill entry (Form8SalesEntry) used as a user uses it, in a company made by the
+''' program's own start, with its states, a salesman, cash in hand and stocked items.
+''' </summary>
+Public Class SalesEntryTests
+    Shared ReadOnly company As String = "E" & Guid.NewGuid.ToString("N").Substring(0, 10).ToUpper
+
+    Shared Sub New()
+        connection.writesetting("ConnectionIdentifier.txt", "127.0.0.1")
+        Call New companyregistration().createcompany(company, "MAIN ROAD", "0471 2222222", "+919999999999", "a@b.in", "", "", "", "KERALA", "32", "", "/tmp", "GOLD", "secret")
+        Call New SelectCompany().setcompany(company)
+        Call New AddState().Insert("KERALA", "32", "")
+        Call New AddState().Insert("TAMIL NADU", "33", "")
+        Run("insert into FINANCIALYEARSETTINGS(fyear,tyear,status,state) values('2024','2025',0,1)",
+            "insert into STAFF_MASTER(emp_id,name) values('E1','ANIL')",
+            "insert into CASHSTATUS(cashinhand,status,company) values(1000,0,'" & company & "')")
+    End Sub
+
+    Public Sub New()
+        Call New SelectCompany().setcompany(company)
+        SignIn("SuperAdmin")
+    End Sub
+
+    Shared Sub Run(ByVal ParamArray statements() As String)
+        Using con As New SqlConnection(connection.serverstr(company))
+            con.Open()
+            For Each s In statements
+                Call New SqlCommand(s, con).ExecuteNonQuery()
+            Next
+        End Using
+    End Sub
+
+    Shared Function Read(ByVal sql As String, ByVal ParamArray p() As Object) As DataTable
+        Dim da As New SqlDataAdapter(sql, connection.serverstr(company))
+        For i As Integer = 0 To p.Length - 1 Step 2
+            da.SelectCommand.Parameters.AddWithValue(p(i), p(i + 1))
+        Next
+        Dim dt As New DataTable
+        da.Fill(dt)
+        Return dt
+    End Function
+
+    ''' <summary>
+    ''' An item as the item master keeps it, with 10 in stock in one batch: retail price, wholesale
+    ''' price and GST rate (half CGST, half SGST).
+    ''' </summary>
+    Shared Function NewItem(ByVal name As String, ByVal price As Double, ByVal wsprice As Double, ByVal tax As Double) As String
+        Dim item As String = name & Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
+        Dim code As String = CStr(Read("select count(*) from ITEMMASTER").Rows(0)(0) + 1)
+        Run("insert into ITEMMASTER(ItemCode,company,item,category,subcategory,hsncode,Tax,Sp,fina_year,status,barcode1,punit,sunit,equatingunit) values('" & code & "','ACME','" & item & "','FMCG','STD','3401'," & tax & "," & price & ",'2024/2025',0,'" & code & "','NOS','NOS','1')",
+            "insert into STOCKREPORT(ItemCode,company,Item,qty,s_price,w_s_price,p_price,tax,CGST,SGST,mrp,batchcode,category,subcategory,status,rack) values('" & code & "','ACME','" & item & "',10," & price & "," & wsprice & "," & wsprice - 5 & "," & tax & "," & tax / 2 & "," & tax / 2 & "," & price + 5 & ",'B1','FMCG','STD',0,'0')")
+        Return item
+    End Function
+
+    Shared Function Entry(ByVal trntype As String) As Form8SalesEntry
+        Dim f As New Form8SalesEntry
+        f.TrnType = trntype
+        f.Show()
+        Find(Of TextBox)(f, "txtTo").Text = "RAVI"
+        Find(Of TextBox)(f, "txtaddress").Text = "MARKET ROAD"
+        Find(Of ComboBox)(f, "cmbEngg").SelectedIndex = 0
+        Return f
+    End Function
+
+    ''' <summary>The item picked from company to item (its batch follows) and its quantity added.</summary>
+    Shared Sub AddItem(ByVal f As Form, ByVal item As String, ByVal qty As String)
+        Find(Of ComboBox)(f, "cbocompany").SelectedItem = "ACME"
+        Find(Of ComboBox)(f, "cboitem").SelectedItem = item
+        Find(Of TextBox)(f, "txtQty").Text = qty
+        Click(f, "btnAdd")
+    End Sub
+
+    <Fact>
+    Public Sub BillOfTwoItemsIsSavedTakesTheStockAndIsPrinted()
+        Dim soap As String = NewItem("SOAP", 30, 25, 18)
+        Dim oil As String = NewItem("OIL", 90, 80, 5)
+        Using boxes As New MessageBoxes, f = Entry("R")
+            AddItem(f, soap, "2")
+            AddItem(f, oil, "1")
+            Find(Of TextBox)(f, "txtPAmt").Text = Find(Of TextBox)(f, "txtGrandTotal").Text
+            Click(f, "btnSave")
+            Assert.Equal({"Inserted successfully"}, boxes.Texts)
+            Dim bill As String = Find(Of TextBox)(f, "txtInvoiceNo").Text
+            Dim master As DataRow = Read("select GrantTotal, paidamt, custname, cu_state, CGST, SGST from SALESMASTER where invoiceNo=@b", "@b", bill).Rows(0)
+            Assert.Equal({165.3D, 165.3D, "RAVI", "KERALA", 7.65D, 7.65D}, master.ItemArray.Select(Function(v) If(TypeOf v Is String, v, CDec(v))).ToArray)
+            Dim lines = Read("select Item, Qty, TaxableVal, taxamt from SALESDETAILS where invoiceNo=@b order by ItemSlno", "@b", bill)
+            Assert.Equal({soap & " 2 60 10.8", oil & " 1 90 4.5"}, lines.Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & CDbl(r(1)) & " " & CDbl(r(2)) & " " & CDbl(r(3))).ToArray)
+            Assert.Equal({8.0, 9.0}, Read("select qty from STOCKREPORT where Item in (@s, @o) order by qty", "@s", soap, "@o", oil).Rows.Cast(Of DataRow).Select(Function(r) CDbl(r(0))).ToArray)
+
+            ' Print stages the bill for the Form 8 layout and prints it.
+            Click(f, "BtnPrint1")
+            Dim staged = Read("select subcategory, Item_Name, Qty, company, Cus_name from All_Bill_Master order by Sl_No")
+            Assert.Equal({soap & " HSN 3401 2 Intra State RAVI", oil & " HSN 3401 1 Intra State RAVI"}, staged.Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0)).Split(" "c)(0) & " HSN " & r(1) & " " & CDbl(r(2)) & " " & r(3) & " " & r(4)).ToArray)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The wholesale entry prices a batch from its wholesale column.
+    ''' </summary>
+    <Fact>
+    Public Sub WholesaleEntryTakesTheWholesalePrice()
+        Dim soap As String = NewItem("SOAP", 30, 25, 18)
+        Using boxes As New MessageBoxes, f = Entry("W")
+            AddItem(f, soap, "2")
+            Dim row As DataGridViewRow = Find(Of DataGridView)(f, "dgviewitem").Rows(0)
+            Assert.Equal(25.0, CDbl(row.Cells("colUP").Value))
+            Assert.Equal("59", Find(Of TextBox)(f, "txtGrandTotal").Text)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' A customer of another state pays IGST, the whole rate, and no CGST.
+    ''' </summary>
+    <Fact>
+    Public Sub CustomerOfAnotherStatePaysIgst()
+        Dim soap As String = NewItem("SOAP", 30, 25, 18)
+        Using boxes As New MessageBoxes, f = Entry("R")
+            Find(Of ComboBox)(f, "cmbstate").SelectedItem = "TAMIL NADU"
+            AddItem(f, soap, "1")
+            Dim row As DataGridViewRow = Find(Of DataGridView)(f, "dgviewitem").Rows(0)
+            Assert.Equal({0.0, 18.0, 5.4}, {CDbl(row.Cells("colCGST").Value), CDbl(row.Cells("colSGST").Value), CDbl(row.Cells("colsgstamt").Value)})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub BillWithoutCustomerIsNotSaved()
+        Dim soap As String = NewItem("SOAP", 30, 25, 18)
+        Using boxes As New MessageBoxes, f = Entry("R")
+            Find(Of TextBox)(f, "txtTo").Text = ""
+            AddItem(f, soap, "1")
+            Click(f, "btnSave")
+            Assert.Equal({"please select a customer "}, boxes.Texts)
+            Assert.Equal(0, Read("select count(*) from SALESDETAILS where Item=@s", "@s", soap).Rows(0)(0))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub QuantityAboveTheStockIsRefused()
+        Dim soap As String = NewItem("SOAP", 30, 25, 18)
+        Using boxes As New MessageBoxes, f = Entry("R")
+            AddItem(f, soap, "11")
+            Assert.Equal({"Quantity is more than stock"}, boxes.Texts)
+            Assert.Equal(0, Find(Of DataGridView)(f, "dgviewitem").Rows.Cast(Of DataGridViewRow).Count(Function(r) r.Cells("colItem").Value IsNot Nothing))
+        End Using
+    End Sub
+End Class
