@@ -2,8 +2,8 @@ Imports System.Data.SqlClient
 
 ''' <summary>
 ''' Look-ups that the sales entry and its sibling forms (the mango sales entry, the credit note, the
-''' sales modification) call unqualified: moved here from Form8SalesEntry, which held them, so that
-''' one definition serves all of them.
+''' sales modification, the GST reports) call unqualified: moved here from the form that held them,
+''' so that one definition serves all of them.
 ''' </summary>
 Public Module SalesFunctions
     Dim con As New connection
@@ -60,5 +60,19 @@ Public Module SalesFunctions
         Dim o As Object = cmd.ExecuteScalar
         con.dupcon.Close()
         Return IIf(o Is Nothing OrElse IsDBNull(o), "", o & "")
+    End Function
+
+    ''' <summary>
+    ''' Reads after_tax from the first active COMPANYMASTER row. With no such row the function
+    ''' returns False, the Boolean default. Fill opens and closes dupcon itself. (The GST item-wise
+    ''' and bill-wise reports both call it; it stood in gstUtemwiseRep.)
+    ''' </summary>
+    Function fetchaftertax() As Boolean
+        Dim dt As New DataTable
+        Dim da As New SqlDataAdapter("select after_tax from COMPANYMASTER where status=0", dupcon)
+        da.Fill(dt)
+        If dt.Rows.Count > 0 Then
+            fetchaftertax = dt.Rows(0)(0)
+        End If
     End Function
 End Module

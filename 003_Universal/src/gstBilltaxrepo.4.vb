@@ -249,14 +249,14 @@ Partial Public Class gstBilltaxrepo
         cmbTin.SelectedIndex = 0
     End Sub
 
-    Private Sub btncopotax_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btncopotax_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btncopotax.Click
         Me.Close()
         composition_tax_report.Show()
         Shortcuts.SendToBack()
         composition_tax_report.Location = New Point(0, 25)
     End Sub
 
-    Private Sub btnExprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnExprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExprint.Click
         SaveFileDialog1.Filter = "(Excel)|.xls|All files (*.*)|*.*"
         Dim path As String
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then

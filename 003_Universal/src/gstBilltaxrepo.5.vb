@@ -4,7 +4,7 @@ Partial Public Class gstBilltaxrepo
     ''' <summary>
     ''' Grid column 5 is not copied; Company comes from column 6.
     ''' </summary>
-    Private Sub Button3_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button3_Click(sender As System.Object, e As System.EventArgs) Handles Button3.Click
         Dim dtexp As New DataTable
         dtexp.Columns.Add("Date")
         dtexp.Columns.Add("InvoiceNo")
@@ -55,7 +55,7 @@ Partial Public Class gstBilltaxrepo
 
     End Sub
 
-    Private Sub btngstr1_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btngstr1_Click(sender As System.Object, e As System.EventArgs) Handles btngstr1.Click
 
         ' FLAG is set before Show so the view has it when it opens.
         H1.FLAG = "GSTR1"

@@ -98,7 +98,8 @@ Partial Public Class gstUtemwiseRep
             da.SelectCommand.Parameters.Add("@subcategory", SqlDbType.VarChar, 500).Value = cmbSubcat.Text.Trim
             da.Fill(dt)
             ' Grid row i is meant to line up with result row i. The grid is emptied here and one
-            ' grid row is added per result row.
+            ' grid row is added per result row, each at the new-row placeholder's index.
+            dgv.AllowUserToAddRows = True
             dgv.Rows.Clear()
 
             Dim ponov As String = "", navi As String = ""
@@ -271,7 +272,10 @@ Partial Public Class gstUtemwiseRep
 
             Next
 
-            dgv.Rows.Add(1)
+            ' A blank row, then the totals on a row of their own: Mono keeps no values set on
+            ' the new-row placeholder, so it goes before the totals are written.
+            dgv.AllowUserToAddRows = False
+            dgv.Rows.Add(2)
 
             dgv.Rows(dgv.Rows.Count - 1).Cells("Column18").Value = taxablevalue
             dgv.Rows(dgv.Rows.Count - 1).Cells("Column19").Value = totnetvalue
@@ -293,18 +297,6 @@ Partial Public Class gstUtemwiseRep
             MsgBox(ex.Message)
         End Try
     End Sub
-    ''' <summary>
-    ''' Reads after_tax from the first active COMPANYMASTER row. With no such row the function
-    ''' returns False, the Boolean default. Fill opens and closes dupcon itself.
-    ''' </summary>
-    Function fetchaftertax() As Boolean
-        Dim dt As New DataTable
-        Dim da As New SqlDataAdapter("select after_tax from COMPANYMASTER where status=0", dupcon)
-        da.Fill(dt)
-        If dt.Rows.Count > 0 Then
-            fetchaftertax = dt.Rows(0)(0)
-        End If
-    End Function
     ''' <summary>
     ''' Returns the hsncode of the first active ITEMMASTER row matching all four fields. It returns
     ''' "" when no row matches or the code is null. dupcon is closed on return even if it was open

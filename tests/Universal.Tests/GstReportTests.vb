@@ -1,0 +1,130 @@
+Imports System.Data.SqlClient
+Imports System.Windows.Forms
+Imports Universal
+
+''' <summary>
+''' The GST reports of the sales (bill-wise, item-wise, GSTR1 and HSN views) over bills saved as
+''' the sales entry saves them, in a company of KERALA made by the program's own start: a bill to
+''' a local customer of two rates, one to a registered customer of TAMIL NADU, and a cancelled one.
+''' </summary>
+Public Class GstReportTests
+    Shared ReadOnly company As String = "G" & Guid.NewGuid.ToString("N").Substring(0, 10).ToUpper
+
+    Shared Sub New()
+        connection.writesetting("ConnectionIdentifier.txt", "127.0.0.1")
+        Call New companyregistration().createcompany(company, "MAIN ROAD", "0471 2222222", "+919999999999", "a@b.in", "", "", "", "KERALA", "32", "", "/tmp", "GOLD", "secret")
+        Call New SelectCompany().setcompany(company)
+        Call New AddState().Insert("KERALA", "32", "")
+        Call New AddState().Insert("TAMIL NADU", "33", "")
+        Using con As New SqlConnection(connection.serverstr(company))
+            con.Open()
+            For Each s In {"insert into FINANCIALYEARSETTINGS(fyear,tyear,status,state) values('2024','2025',0,1)",
+                           "insert into ITEMMASTER(ItemCode,company,item,subcategory,category,hsncode,status) values('1','ACME','SOAP','SMALL','FMCG','3401',0)",
+                           "insert into ITEMMASTER(ItemCode,company,item,subcategory,category,hsncode,status) values('2','ACME','OIL','1L','FMCG','1512',0)",
+                           "insert into SALESMASTER(invoiceNo,BillDate,inno,custname,address,cu_state,cu_st_code,cu_gst,SubTotal,TaxAmt,CGST,SGST,discount,fright,RoundOff,CessAmt,GrantTotal,status) values('A1','2024-12-10',1,'RAVI','MARKET ROAD','KERALA','32','',150,15.3,7.65,7.65,0,0,0,0,165.3,0)",
+                           "insert into SALESDETAILS(invoiceNo,ItemSlno,ItemCode,company,Item,subcategory,bcode,Qty,UP,TaxableVal,taxPercent,taxamt,CGSTper,CGSTamt,SGSTper,SGSTamt,total,Discount,cess,s_qty,s_unit,status) values('A1',1,'1','ACME','SOAP','SMALL','B1',2,30,60,18,10.8,9,5.4,9,5.4,70.8,0,0,2,'NOS',0)",
+                           "insert into SALESDETAILS(invoiceNo,ItemSlno,ItemCode,company,Item,subcategory,bcode,Qty,UP,TaxableVal,taxPercent,taxamt,CGSTper,CGSTamt,SGSTper,SGSTamt,total,Discount,cess,s_qty,s_unit,status) values('A1',2,'2','ACME','OIL','1L','B7',1,90,90,5,4.5,2.5,2.25,2.5,2.25,94.5,0,0,1,'LTR',0)",
+                           "insert into SALESMASTER(invoiceNo,BillDate,inno,custname,address,cu_state,cu_st_code,cu_gst,SubTotal,TaxAmt,CGST,SGST,discount,fright,RoundOff,CessAmt,GrantTotal,status) values('A2','2024-12-11',2,'ANU TRADERS','CHENNAI','TAMIL NADU','33','33AAACA1234A1Z5',100,18,0,18,0,0,0,0,118,0)",
+                           "insert into SALESDETAILS(invoiceNo,ItemSlno,ItemCode,company,Item,subcategory,bcode,Qty,UP,TaxableVal,taxPercent,taxamt,CGSTper,CGSTamt,SGSTper,SGSTamt,total,Discount,cess,s_qty,s_unit,status) values('A2',1,'1','ACME','SOAP','SMALL','B1',4,25,100,18,18,0,0,18,18,118,0,0,4,'NOS',0)",
+                           "insert into SALESMASTER(invoiceNo,BillDate,inno,custname,address,cu_state,cu_st_code,cu_gst,SubTotal,TaxAmt,CGST,SGST,discount,fright,RoundOff,CessAmt,GrantTotal,status) values('A3','2024-12-11',3,'RAVI','MARKET ROAD','KERALA','32','',300,54,27,27,0,0,0,0,354,1)",
+                           "insert into SALESDETAILS(invoiceNo,ItemSlno,ItemCode,company,Item,subcategory,bcode,Qty,UP,TaxableVal,taxPercent,taxamt,CGSTper,CGSTamt,SGSTper,SGSTamt,total,Discount,cess,s_qty,s_unit,status) values('A3',1,'1','ACME','SOAP','SMALL','B1',10,30,300,18,54,9,27,9,27,354,0,0,10,'NOS',1)"}
+                Call New SqlCommand(s, con).ExecuteNonQuery()
+            Next
+        End Using
+    End Sub
+
+    Public Sub New()
+        Call New SelectCompany().setcompany(company)
+    End Sub
+
+    Private Shared Function Cells(ByVal g As DataGridView, ByVal ParamArray columns() As String) As String()
+        Return g.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) String.Join(" ", columns.Select(Function(c) CStr(If(r.Cells(c).Value, ""))))).ToArray
+    End Function
+
+    Private Shared Sub Dates(ByVal f As Form)
+        Find(Of DateTimePicker)(f, "dtfrom").Value = New Date(2024, 12, 1)
+        Find(Of DateTimePicker)(f, "dtTo").Value = New Date(2024, 12, 31)
+    End Sub
+
+    ''' <summary>
+    ''' Bill-wise: each live bill with CGST and SGST in the company's state, IGST for another, and
+    ''' the totals; B2B keeps the bill of the registered customer only.
+    ''' </summary>
+    <Fact>
+    Public Sub BillWiseReportSplitsTheTaxByTheCustomersState()
+        Using boxes As New MessageBoxes, f As New gstBilltaxrepo
+            f.Trn_Type = "SAL"
+            f.Show()
+            Dates(f)
+            Click(f, "btnSearch")
+            Dim g = Find(Of DataGridView)(f, "dgv1")
+            Dim shown = Cells(g, "DataGridViewTextBoxColumn29", "DataGridViewTextBoxColumn30", "DataGridViewTextBoxColumn38", "colcgstamt1", "colsgstamt1", "DataGridViewTextBoxColumn40", "DataGridViewTextBoxColumn52", "colPNo", "coltype1")
+            Assert.Equal({"A1 RAVI 150 7.65 7.65 0 165.3 165.3 Intra State", "A2 ANU TRADERS 100 0 0 18 118 118 Inter State"}, shown.Take(2))
+            Assert.Equal("  250 7.65 7.65 18 283.3 283.3 ", shown(3))
+            Find(Of ComboBox)(f, "cmbinvty").SelectedItem = "B2B"
+            Assert.Equal("A2", g.Rows(0).Cells(1).Value)
+            Assert.Equal("Inter State", g.Rows(0).Cells("coltype1").Value)
+            Assert.Equal(118.0, g.Rows(2).Cells("colPNo").Value)
+            Assert.Empty(boxes.Texts)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Item-wise: each line of the live bills with its HSN code, the tax split by state, the bill's
+    ''' amounts on its first line, and the totals on the last row.
+    ''' </summary>
+    <Fact>
+    Public Sub ItemWiseReportListsTheLinesWithTheirHsnAndTaxSplit()
+        Using boxes As New MessageBoxes, f As New gstUtemwiseRep
+            f.Trn_Type = "SAL"
+            f.Show()
+            Dates(f)
+            Click(f, "btnSearch")
+            Dim g = Find(Of DataGridView)(f, "dgv1")
+            Assert.Equal({"A1 SOAP 3401 60 5.4 5.4 0 165.3", " OIL 1512 90 2.25 2.25 0 ", "A2 SOAP 3401 100 0 0 18 118"},
+                         Cells(g, "colinvoice", "colitem", "colhsn2", "coltaxable", "colcgstamt1", "colsgstamt1", "coligstamt", "colnet").Take(3))
+            Dim total As DataGridViewRow = g.Rows(g.Rows.Count - 1)
+            Assert.Equal("Total =========> 250 7.65 7.65 18 283.3", String.Join(" ", {"colup", "coltaxable", "colcgstamt1", "colsgstamt1", "coligstamt", "colnet"}.Select(Function(c) total.Cells(c).Value)))
+            Assert.Empty(boxes.Texts)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' GSTR1: one row for each live bill and tax rate, B2B with the recipient's GSTIN, B2C without.
+    ''' </summary>
+    <Fact>
+    Public Sub Gstr1HasARowForEachBillAndRate()
+        Using f As New HSNInvoiceTaxReprt
+            f.FLAG = "GSTR1"
+            f.Show()
+            Dates(f)
+            Click(f, "btnSearch")
+            Assert.Equal({" A1 B2C 5 90 0 2.25 2.25", " A1 B2C 18 60 0 5.4 5.4", "33AAACA1234A1Z5 A2 B2B 18 100 18 0 0"},
+                         Cells(Find(Of DataGridView)(f, "dgv"), "GSTIN_UIN_of_Recipient", "Invoice_Number", "Type", "Rate", "Taxable_Value", "IGST", "CGST", "SGST"))
+            Assert.Equal("33-TAMIL NADU", Find(Of DataGridView)(f, "dgv").Rows(2).Cells("Place_Of_Supply").Value)
+            ' Its export: the same rows under the same names.
+            Dim path As String = IO.Path.Combine(IO.Path.GetTempPath, company & "-gstr1.xls")
+            Using boxes As New MessageBoxes
+                f.export(path)
+            End Using
+            Dim sheet As Microsoft.Office.Interop.Excel.Worksheet = New Microsoft.Office.Interop.Excel.Application().Workbooks.Open(path).Sheets(1)
+            Assert.Equal({"Invoice_Number", "A1", "A1", "A2"}, Enumerable.Range(1, 4).Select(Function(r) CStr(sheet.Cells(r, 3).Value)))
+            Assert.Equal(100.0, CDbl(sheet.Cells(4, 9).Value))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' HSN TAX: the lines summed by HSN code and rate.
+    ''' </summary>
+    <Fact>
+    Public Sub HsnSummarySumsTheLinesOfEachCodeAndRate()
+        Using f As New HSNInvoiceTaxReprt
+            f.FLAG = "HSN"
+            f.Show()
+            Dates(f)
+            Click(f, "btnSearch")
+            Assert.Equal({"1512 1 94.5 5 90 0 2.25 2.25", "3401 6 188.8 18 160 18 5.4 5.4"},
+                         Cells(Find(Of DataGridView)(f, "dgv"), "HSN", "Total_Quantity", "Total_Value", "Rate", "Taxable_Value", "IGST", "CGST", "SGST"))
+        End Using
+    End Sub
+End Class
