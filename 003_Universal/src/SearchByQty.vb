@@ -6,6 +6,7 @@ Public Class SearchByQty
     Private Sub LoadCustomer()
         Dim cmd As New SqlCommand("select distinct custname from salesmaster where status=0", con.dupcon)
         Dim dr As SqlDataReader
+        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
         dr = cmd.ExecuteReader
         cboCustomer.Items.Clear()
         ' The search treats whatever sits at index 0 as all customers.
@@ -15,6 +16,7 @@ Public Class SearchByQty
 
         End While
         dr.Close()
+        con.dupcon.Close()
     End Sub
 
     Private Sub SearchByQty_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -47,6 +49,7 @@ Public Class SearchByQty
             ' This is added for both queries; the all-customers query never reads it.
             cmd.Parameters.Add("@custname", SqlDbType.VarChar, 500).Value = cboCustomer.Text.Trim.ToUpper
             Dim dr As SqlDataReader
+            If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
             dr = cmd.ExecuteReader
             txttotal.Text = "" : txttotamt.Text = ""
             Dim j As Integer
@@ -66,13 +69,16 @@ Public Class SearchByQty
                 txttotamt.Text = Val(txttotamt.Text) + (dr(3) * dr(4))
                 j = j + 1
             End While
+            dr.Close()
+            con.dupcon.Close()
         Catch ex As Exception
 
         End Try
     End Sub
 
     Private Function fetchCategory(ByVal company As String, ByVal item As String, ByVal subcat As String) As String
-        Dim cmd As New SqlClient.SqlCommand("select category from itemmaster where company=@COMPANY and item=@item and subcategory=@subcat", con.dupcon)
+        ' A connection of its own: the search's reader holds dupcon while this runs.
+        Dim cmd As New SqlClient.SqlCommand("select category from itemmaster where company=@COMPANY and item=@item and subcategory=@subcat", New SqlConnection(con.dupconstr))
         cmd.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = company
         cmd.Parameters.Add("@item", SqlDbType.VarChar, 500).Value = item
         cmd.Parameters.Add("@subcat", SqlDbType.VarChar, 500).Value = subcat
@@ -80,10 +86,12 @@ Public Class SearchByQty
         Dim P As String = ""
         Try
             ' A failed lookup leaves the empty string as the result.
+            cmd.Connection.Open()
             P = cmd.ExecuteScalar
         Catch ex As Exception
 
         End Try
+        cmd.Connection.Close()
         fetchCategory = P
     End Function
 

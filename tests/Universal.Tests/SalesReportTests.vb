@@ -3,11 +3,11 @@ Imports System.Windows.Forms
 Imports Universal
 
 ''' <summary>
-''' The GST reports of the sales (bill-wise, item-wise, GSTR1 and HSN views) over bills saved as
-''' the sales entry saves them, in a company of KERALA made by the program's own start: a bill to
+''' The sales reports (GST bill-wise, item-wise, GSTR1 and HSN views; search by quantity) over
+''' bills saved as the sales entry saves them, in a company of KERALA made by the program's own start: a bill to
 ''' a local customer of two rates, one to a registered customer of TAMIL NADU, and a cancelled one.
 ''' </summary>
-Public Class GstReportTests
+Public Class SalesReportTests
     Shared ReadOnly company As String = "G" & Guid.NewGuid.ToString("N").Substring(0, 10).ToUpper
 
     Shared Sub New()
@@ -110,6 +110,27 @@ Public Class GstReportTests
             Dim sheet As Microsoft.Office.Interop.Excel.Worksheet = New Microsoft.Office.Interop.Excel.Application().Workbooks.Open(path).Sheets(1)
             Assert.Equal({"Invoice_Number", "A1", "A1", "A2"}, Enumerable.Range(1, 4).Select(Function(r) CStr(sheet.Cells(r, 3).Value)))
             Assert.Equal(100.0, CDbl(sheet.Cells(4, 9).Value))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Search by quantity: the quantities sold of each item and rate, with the item's category, for
+    ''' all customers or one.
+    ''' </summary>
+    <Fact>
+    Public Sub SearchByQuantitySumsTheQuantitiesSoldOfEachItemAndRate()
+        Using f As New SearchByQty
+            f.Show()
+            Find(Of DateTimePicker)(f, "dtpFromdate").Value = New Date(2024, 12, 1)
+            Find(Of DateTimePicker)(f, "dtpTodate").Value = New Date(2024, 12, 31)
+            Find(Of ComboBox)(f, "cboCustomer").SelectedIndex = 0
+            Click(f, "bntSearch")
+            Dim g = Find(Of DataGridView)(f, "dgv")
+            Assert.Equal({"OIL 1 90.0000 FMCG", "SOAP 2 30.0000 FMCG", "SOAP 4 25.0000 FMCG"}, Cells(g, "colitem", "colqty", "colamt", "colCategory").OrderBy(Function(x) x))
+            Assert.Equal({"7", "250"}, {Find(Of TextBox)(f, "txttotal").Text, Find(Of TextBox)(f, "txttotamt").Text})
+            Find(Of ComboBox)(f, "cboCustomer").SelectedItem = "RAVI"
+            Click(f, "bntSearch")
+            Assert.Equal({"OIL 1", "SOAP 2"}, Cells(g, "colitem", "colqty").OrderBy(Function(x) x))
         End Using
     End Sub
 
