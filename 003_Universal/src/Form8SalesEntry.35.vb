@@ -28,9 +28,8 @@ Partial Public Class Form8SalesEntry
 
                 'Billing table
                 Dim cmdclear As New SqlCommand("truncate table All_Bill_Master", con.dupcon())
-                ' No open check comes before this truncate, so con.dupcon() must already give an
-                ' open connection here; the duplicate-bill branch checks first. Clearing the table
-                ' leaves it holding only this invoice's lines.
+                ' Clearing the table leaves it holding only this invoice's lines.
+                If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
                 cmdclear.ExecuteNonQuery()
                 For i As Integer = 0 To dgviewitem.Rows.Count - 2
                     Dim cmd As New SqlCommand("INSERT INTO All_Bill_Master(company1,Caption,address1,phone1,mobile,email,tin,cst,Bill_No, Sl_No, Cus_name, Cus_Tin, Cus_Cst, Bill_Date,company, Item_Name, Tax, Qty, Unit_Price,total, Vat_Amount, Cess_Amount,SubTotal, Grant_Total,Discount,taxable,tax_amt,total1,address,dis,mrp,nos,pcs,batchcode,subcategory,roundoff,decno,num2words,BillTypeInPrint,CashCredit,forCom,roundto_one,remarks) VALUES (@company1,@Caption,@address1,@phone1,@mobile,@email,@tin,@cst,@Bill_No, @Sl_No, @Cus_name, @Cus_Tin, @Cus_Cst, @Bill_Date,@company, @Item_Name, @Tax, @Qty, @Unit_Price,@total, @Vat_Amount, @Cess_Amount,@SubTotal, @Grant_Total,@Discount,@taxable,@tax_amt,@total1,@address,@dis,@mrp,@nos,@pcs,@batchcode,@subcategory,@roundoff,@decno,@num2words,@BillTypeInPrint,@CashCredit,@forCom,@roundto_one,@remarks)", con.dupcon())
@@ -162,6 +161,7 @@ Partial Public Class Form8SalesEntry
                 ' This layout shares All_Bill_Master with the first one, and the truncate means
                 ' only one layout's rows are staged at a time.
                 Dim cmd As New SqlCommand("truncate table All_Bill_Master", con.dupcon())
+                If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
                 cmd.ExecuteNonQuery()
                 For i As Integer = 0 To dgviewitem.Rows.Count - 2
                     Dim cmd1 As New SqlCommand("INSERT INTO All_Bill_Master(company1,Caption,address1,phone1,mobile,email,tin,cst,Bill_No, Sl_No, Cus_name, Cus_Tin, Cus_Cst, Bill_Date,company, Item_Name, Tax, Qty, Unit_Price,total, Vat_Amount, Cess_Amount,SubTotal, Grant_Total,Discount,taxable,tax_amt,total1,dis,address,mrp,nos,pcs,batchcode,subcategory,roundoff,decno,num2words,BillTypeInPrint,CashCredit,forcom,roundto_one,remarks) VALUES (@company1,@Caption,@address1,@phone1,@mobile,@email,@tin,@cst,@Bill_No, @Sl_No, @Cus_name, @Cus_Tin, @Cus_Cst, @Bill_Date,@company, @Item_Name, @Tax, @Qty, @Unit_Price,@total, @Vat_Amount, @Cess_Amount,@SubTotal, @Grant_Total,@Discount,@taxable,@tax_amt,@total1,@dis,@address,@mrp,@nos,@pcs,@batchcode,@subcategory,@roundoff,@decno,@num2words,@BillTypeInPrint,@CashCredit,@forcom,@roundto_one,@remarks)", con.dupcon())
@@ -281,6 +281,7 @@ Partial Public Class Form8SalesEntry
             ElseIf rbopt2.Checked = True Then
                 ' This layout stages into All_Bill_Master1, not All_Bill_Master.
                 Dim cmd As New SqlCommand("truncate table All_Bill_Master1", con.dupcon())
+                If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
                 cmd.ExecuteNonQuery()
                 For i As Integer = 0 To dgviewitem.Rows.Count - 2
                     ' Here dis is written as the literal 0 and there is no mrp column. The MRP
@@ -401,6 +402,7 @@ Partial Public Class Form8SalesEntry
                 ' This layout also writes to All_Bill_Master, so staging it replaces whatever the
                 ' first two layouts left there.
                 Dim cmd As New SqlCommand("truncate table All_Bill_Master", con.dupcon())
+                If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
                 cmd.ExecuteNonQuery()
                 For i As Integer = 0 To dgviewitem.Rows.Count - 2
 

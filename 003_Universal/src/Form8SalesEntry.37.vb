@@ -45,6 +45,7 @@ Partial Public Class Form8SalesEntry
                         ' time. This command runs on con.dupcon before the loop opens it, so the
                         ' connection must already be open here.
                         Dim cmdclearbil As New SqlClient.SqlCommand("truncate table All_Bill_Master", con.dupcon)
+                        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
                         cmdclearbil.ExecuteNonQuery()
                         For i As Integer = 0 To dgviewitem.Rows.Count - 2
                             Dim cmdinsert As New SqlClient.SqlCommand("INSERT INTO All_Bill_Master(company1,Caption,address1,phone1,mobile,email,tin,cst,Bill_No, Sl_No, Cus_name, Cus_Tin, Cus_Cst, Bill_Date,company, Item_Name, Tax, Qty, Unit_Price,total, Vat_Amount, Cess_Amount,SubTotal, Grant_Total,Discount,taxable,tax_amt,total1,address,dis,mrp,nos,pcs,batchcode,subcategory,roundoff,decno,num2words,BillTypeInPrint,CashCredit,forCom,roundto_one,remarks,gsd_no) VALUES (@company1,@Caption,@address1,@phone1,@mobile,@email,@tin,@cst,@Bill_No, @Sl_No, @Cus_name, @Cus_Tin, @Cus_Cst, @Bill_Date,@company, @Item_Name, @Tax, @Qty, @Unit_Price,@total, @Vat_Amount, @Cess_Amount,@SubTotal, @Grant_Total,@Discount,@taxable,@tax_amt,@total1,@address,@dis,@mrp,@nos,@pcs,@batchcode,@subcategory,@roundoff,@decno,@num2words,@BillTypeInPrint,@CashCredit,@forCom,@roundto_one,@remarks,@gsd_no)", con.dupcon)
@@ -195,6 +196,7 @@ Partial Public Class Form8SalesEntry
 
                     ElseIf rbopt3.Checked = True Then
                         Dim cmdclearbil As New SqlClient.SqlCommand("truncate table All_Bill_Master", con.dupcon)
+                        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
                         cmdclearbil.ExecuteNonQuery()
                         Dim tamt As Double
                         Dim tamt1 As Double
@@ -377,6 +379,7 @@ Partial Public Class Form8SalesEntry
                         ' This form type stages into All_Bill_Master1, a separate table, so
                         ' clearing it leaves All_Bill_Master untouched.
                         Dim cmdclearbil As New SqlClient.SqlCommand("truncate table All_Bill_Master1", con.dupcon)
+                        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
                         cmdclearbil.ExecuteNonQuery()
                         Dim tamt As Double
                         Dim tamt1 As Double
@@ -529,6 +532,7 @@ Partial Public Class Form8SalesEntry
                         ' This form type fills All_Bill_Master the same way as rbopt1, from grid
                         ' and screen totals, but prints through the H reports.
                         Dim cmdclearbil As New SqlClient.SqlCommand("truncate table All_Bill_Master", con.dupcon)
+                        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
                         cmdclearbil.ExecuteNonQuery()
                         For i As Integer = 0 To dgviewitem.Rows.Count - 2
                             Dim cmdinsert As New SqlClient.SqlCommand("INSERT INTO All_Bill_Master(company1,Caption,address1,phone1,mobile,email,tin,cst,Bill_No, Sl_No, Cus_name, Cus_Tin, Cus_Cst, Bill_Date,company, Item_Name, Tax, Qty, Unit_Price,total, Vat_Amount, Cess_Amount,SubTotal, Grant_Total,Discount,taxable,tax_amt,total1,address,dis,mrp,nos,pcs,batchcode,subcategory,roundoff,decno,BillTypeInPrint,CashCredit,forcom,roundto_one,remarks,gsd_no) VALUES (@company1,@Caption,@address1,@phone1,@mobile,@email,@tin,@cst,@Bill_No, @Sl_No, @Cus_name, @Cus_Tin, @Cus_Cst, @Bill_Date,@company, @Item_Name, @Tax, @Qty, @Unit_Price,@total, @Vat_Amount, @Cess_Amount,@SubTotal, @Grant_Total,@Discount,@taxable,@tax_amt,@total1,@address,@dis,@mrp,@nos,@pcs,@batchcode,@subcategory,@roundoff,@decno,@BillTypeInPrint,@CashCredit,@forcom,@roundto_one,@remarks,@gsd_no)", con.dupcon)
@@ -642,6 +646,7 @@ Partial Public Class Form8SalesEntry
                 Else
 
                     Dim cmdclearbil As New SqlClient.SqlCommand("truncate table All_Bill_Master", con.dupcon)
+                    If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
                     cmdclearbil.ExecuteNonQuery()
                     Dim xx As String
                     ' The customer state is compared with the company's state as trimmed text, and
@@ -809,7 +814,7 @@ Partial Public Class Form8SalesEntry
                     btnReprint.Enabled = True
                     ' The GST layout always goes to the width-8 GST report, with no width lookup
                     ' and no Direct or preview check.
-                    report8print_withsize8GST("sale", "", CDate(""))
+                    report8print_withsize8GST("sale", "", Today)
                 End If
             Else
                 Dim curbal As Double = 0
