@@ -6,7 +6,15 @@ Imports System.Data.SqlClient
 ''' so that one definition serves all of them.
 ''' </summary>
 Public Module SalesFunctions
-    Dim con As New connection
+    ''' <summary>
+    ''' The chosen company's connections (connectionmodule's), so that a company picked later in
+    ''' the run is followed.
+    ''' </summary>
+    ReadOnly Property con As connection
+        Get
+            Return current()
+        End Get
+    End Property
 
     ''' <summary>
     ''' Whether the company charges tax on free quantity (COMPANYMASTER.tax_on_free).
