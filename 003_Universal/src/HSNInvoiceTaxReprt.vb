@@ -32,6 +32,17 @@ Public Class HSNInvoiceTaxReprt
         btnSearch_Click(sender, e)
     End Sub
 
+    ''' <summary>
+    ''' The bill-wise report keeps one instance (its field H1) and shows it again on each click, so
+    ''' closing hides it.
+    ''' </summary>
+    Private Sub HSNInvoiceTaxReprt_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
+            Hide()
+        End If
+    End Sub
+
     Private Sub btnSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch.Click
         Dim state As String = UCase(fetchcompanystate())
         Dim da As New SqlDataAdapter("SELECT h.cu_gst, h.custname, h.invoiceNo, h.BillDate, h.GrantTotal, h.cu_st_code, h.cu_state, i.hsncode, d.taxPercent, " & _
