@@ -217,7 +217,7 @@ Public Class service_tax_bill
         Dim sql As SqlCommand
 
         sql = New SqlCommand("select distinct NAME from SERVICE_HEADER where status=0", con.dupcon)
-
+        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
         reader = sql.ExecuteReader
         cboCustomer.Items.Clear()
         cboCustomer.Items.Add("< ALL>")
@@ -226,6 +226,7 @@ Public Class service_tax_bill
         End While
 
         reader.Close()
+        con.dupcon.Close()
     End Sub
     Function fetchstate()
         Dim dt As New DataTable
@@ -435,6 +436,7 @@ Public Class service_tax_bill
         ' Each print replaces the whole content of All_Bill_Master, so the report shows only this
         ' run's rows.
         Dim cmdp As New SqlCommand("truncate table All_Bill_Master", con.dupcon)
+        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
         cmdp.ExecuteNonQuery()
         Dim cg As Double = 0
         Dim sg As Double = 0
