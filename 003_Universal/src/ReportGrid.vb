@@ -1,9 +1,10 @@
 Imports Excel = Microsoft.Office.Interop.Excel
 
 ''' <summary>
-''' What the forms of the sales, purchase, stock and manufacturing menus share: their lists, the
-''' next number of an entry, the rows of a result grid as a table for the print preview, and the
-''' grid written to an Excel workbook, the way gstUtemwiseRep exports its grid.
+''' What the forms of the sales, purchase, stock and manufacturing menus and of the accounts share:
+''' their lists, the next number of an entry, the rows of a result grid as a table for the print
+''' preview, the grid written to an Excel workbook, the way gstUtemwiseRep exports its grid, an
+''' account set out in two sides, and the grid printed on the default printer.
 ''' </summary>
 Public Module ReportGrid
     ''' <summary>
@@ -185,4 +186,212 @@ Public Module ReportGrid
             MsgBox("You can find the file " & sfd.FileName, MsgBoxStyle.Information)
         End If
     End Sub
+    ''' <summary>
+    ''' Shows the rows of a query in the grid as ShowRows does, a date without its time. Returns the
+    ''' sum of the query's column sumcol (-1: none).
+    ''' </summary>
+    Public Function FillGrid(ByVal grid As DataGridView, ByVal dt As DataTable, Optional ByVal sumcol As Integer = -1) As Double
+        ShowRows(grid, dt)
+        For Each r As DataGridViewRow In grid.Rows
+            For Each c As DataGridViewCell In r.Cells
+                If TypeOf c.Value Is Date Then c.Value = CDate(c.Value).ToShortDateString
+            Next
+        Next
+        If sumcol < 0 Then Return 0
+        Return Val(dt.Compute("sum(" & dt.Columns(sumcol).ColumnName & ")", "") & "")
+    End Function
+
+    ''' <summary>
+    ''' Sets out an account in the grid's four columns: the debit items (particulars, amount) on the
+    ''' left, the credit items on the right, the balancing figure on the smaller side under
+    ''' debitbal or creditbal, then the equal totals. Items with no amount are left out. Returns the
+    ''' credit total less the debit total.
+    ''' </summary>
+    Public Function FillAccount(ByVal grid As DataGridView, ByVal debit As DataTable, ByVal credit As DataTable, ByVal debitbal As String, ByVal creditbal As String) As Double
+        Dim sides() As DataTable = {debit, credit}
+        Dim tot(1) As Double
+        Dim rows(1) As Integer
+        grid.Rows.Clear()
+        For s As Integer = 0 To 1
+            For i As Integer = 0 To sides(s).Rows.Count - 1
+                If IsDBNull(sides(s).Rows(i).Item(1)) OrElse sides(s).Rows(i).Item(1) = 0 Then Continue For
+                If rows(s) = grid.Rows.Count Then grid.Rows.Add()
+                grid.Rows(rows(s)).Cells(s * 2).Value = IIf(s = 0, "To ", "By ") & sides(s).Rows(i).Item(0)
+                grid.Rows(rows(s)).Cells(s * 2 + 1).Value = Math.Round(CDbl(sides(s).Rows(i).Item(1)), 2)
+                tot(s) = tot(s) + sides(s).Rows(i).Item(1)
+                rows(s) = rows(s) + 1
+            Next
+        Next
+        Dim bal As Double = Math.Round(tot(1) - tot(0), 2)
+        ' The balance goes on the side with the smaller total, so that both sides add up the same.
+        Dim b As Integer = IIf(bal >= 0, 0, 1)
+        If bal <> 0 Then
+            If rows(b) = grid.Rows.Count Then grid.Rows.Add()
+            grid.Rows(rows(b)).Cells(b * 2).Value = IIf(b = 0, "To " & debitbal, "By " & creditbal)
+            grid.Rows(rows(b)).Cells(b * 2 + 1).Value = Math.Abs(bal)
+            grid.Rows(rows(b)).DefaultCellStyle.ForeColor = Color.Blue
+        End If
+        Dim n As Integer = grid.Rows.Add()
+        grid.Rows(n).Cells(0).Value = "Total"
+        grid.Rows(n).Cells(1).Value = Math.Round(Math.Max(tot(0), tot(1)), 2)
+        grid.Rows(n).Cells(2).Value = "Total"
+        grid.Rows(n).Cells(3).Value = Math.Round(Math.Max(tot(0), tot(1)), 2)
+        Return bal
+    End Function
+
+    ''' <summary>
+    ''' The account set out by FillAccount as a print table: particulars, Debit, particulars1, Credit
+    ''' and the totals Damt and Camt on every row, with the company's details.
+    ''' </summary>
+    Public Function AccountPrintTable(ByVal grid As DataGridView) As DataTable
+        Dim dt As New DataTable
+        For Each c As String In New String() {"particulars", "Debit", "particulars1", "Credit", "Damt", "Camt"}
+            dt.Columns.Add(c)
+        Next
+        Dim last As Integer = grid.Rows.Count - 1
+        ' The last row holds the totals.
+        For i As Integer = 0 To last - 1
+            dt.Rows.Add(grid.Rows(i).Cells(0).Value, grid.Rows(i).Cells(1).Value, grid.Rows(i).Cells(2).Value, grid.Rows(i).Cells(3).Value, grid.Rows(last).Cells(1).Value, grid.Rows(last).Cells(3).Value)
+        Next
+        AddCompanyColumns(dt)
+        Return dt
+    End Function
+
+    ''' <summary>
+    ''' Runs a query of the company's database that takes the dates @from and @to and the text @name.
+    ''' </summary>
+    Public Function QueryTable(ByVal qry As String, ByVal fromdate As Date, ByVal todate As Date, Optional ByVal name As String = "") As DataTable
+        Dim con As New connection
+        Dim da As New System.Data.SqlClient.SqlDataAdapter(qry, con.dupcon)
+        da.SelectCommand.Parameters.Add("@from", SqlDbType.DateTime).Value = fromdate.Date
+        da.SelectCommand.Parameters.Add("@to", SqlDbType.DateTime).Value = todate.Date
+        da.SelectCommand.Parameters.Add("@name", SqlDbType.VarChar, 500).Value = name
+        Return FillTable(da)
+    End Function
+
+    ''' <summary>
+    ''' Adds the company's columns (cCompany, cAddress, cPhone, cMobile, cCst, cTin, cCaption) to a
+    ''' print table and fills them on every row, as the print tables of the reports carry them.
+    ''' </summary>
+    Public Sub AddCompanyColumns(ByVal dt As DataTable)
+        Dim com As New companyregisteration
+        Dim dtc As DataTable = com.fetchcompanydetails()
+        Dim names() As String = {"cCompany", "cAddress", "cPhone", "cMobile", "cCst", "cTin", "cCaption"}
+        Dim cols() As String = {"company", "address", "phone", "mobile", "cst", "tin", "caption"}
+        For k As Integer = 0 To names.Length - 1
+            dt.Columns.Add(names(k))
+            For Each r As DataRow In dt.Rows
+                If dtc.Rows.Count > 0 Then r(names(k)) = dtc.Rows(0)(cols(k)).ToString
+            Next
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Sends the grid to the default printer as one document named after the title.
+    ''' </summary>
+    Public Sub PrintGrid(ByVal title As String, ByVal period As String, ByVal grid As DataGridView)
+        Dim p As New GridPrinter
+        p.grid = grid
+        p.title = title
+        p.period = period
+        Dim com As New companyregisteration
+        Dim dt As DataTable = com.fetchcompanydetails()
+        If dt.Rows.Count > 0 Then
+            ' company, address, phone and mobile, in the order fetchcompanydetails selects them.
+            For i As Integer = 0 To 3
+                If Not IsDBNull(dt.Rows(0).Item(i)) AndAlso dt.Rows(0).Item(i).ToString.Trim <> "" Then
+                    p.company.Add(dt.Rows(0).Item(i).ToString.Trim)
+                End If
+            Next
+        End If
+        Dim doc As New Global.System.Drawing.Printing.PrintDocument
+        doc.DocumentName = title
+        AddHandler doc.PrintPage, AddressOf p.PrintPage
+        doc.Print()
+    End Sub
+
+    ''' <summary>
+    ''' One print of a grid: what goes on every page and the next row to print, which carries on
+    ''' from page to page.
+    ''' </summary>
+    Private Class GridPrinter
+        Public grid As DataGridView
+        Public title As String
+        Public period As String
+        Public company As New ArrayList
+        Dim rowno As Integer
+
+        Friend Sub PrintPage(ByVal sender As Object, ByVal e As Global.System.Drawing.Printing.PrintPageEventArgs)
+            Dim g As Graphics = e.Graphics
+            ' The layout is in points; the margins come in hundredths of an inch.
+            g.PageUnit = GraphicsUnit.Point
+            Dim m As Rectangle = e.MarginBounds
+            Dim area As New RectangleF(m.X * 0.72F, m.Y * 0.72F, m.Width * 0.72F, m.Height * 0.72F)
+            Dim fnt As New Font("Arial", 9)
+            Dim bold As New Font("Arial", 9, FontStyle.Bold)
+            Dim big As New Font("Arial", 13, FontStyle.Bold)
+            Dim y As Single = area.Top
+            Dim lineh As Single = fnt.GetHeight(g) + 3
+            For i As Integer = 0 To company.Count - 1
+                g.DrawString(company(i), IIf(i = 0, big, fnt), Brushes.Black, area.Left, y)
+                y = y + IIf(i = 0, big.GetHeight(g), lineh)
+            Next
+            y = y + 4
+            g.DrawString(title, bold, Brushes.Black, area.Left, y)
+            y = y + lineh
+            If period <> "" Then
+                g.DrawString(period, fnt, Brushes.Black, area.Left, y)
+                y = y + lineh
+            End If
+            y = y + 4
+            ' The visible columns share the page width in proportion to their widths on screen.
+            Dim cols As New List(Of DataGridViewColumn)
+            Dim total As Integer = 0
+            For Each c As DataGridViewColumn In grid.Columns
+                If c.Visible AndAlso Not TypeOf c Is DataGridViewButtonColumn Then
+                    cols.Add(c)
+                    total = total + c.Width
+                End If
+            Next
+            If total = 0 Then Exit Sub
+            Dim x As Single = area.Left
+            Dim w(cols.Count - 1) As Single
+            For i As Integer = 0 To cols.Count - 1
+                w(i) = area.Width * cols(i).Width / total
+                drawcell(g, cols(i).HeaderText, bold, x, y, w(i), False)
+                x = x + w(i)
+            Next
+            y = y + lineh
+            g.DrawLine(Pens.Black, area.Left, y, area.Right, y)
+            y = y + 2
+            While rowno < grid.Rows.Count
+                If y + lineh > area.Bottom Then
+                    e.HasMorePages = True
+                    Exit Sub
+                End If
+                x = area.Left
+                For i As Integer = 0 To cols.Count - 1
+                    Dim cell As DataGridViewCell = grid.Rows(rowno).Cells(cols(i).Index)
+                    Dim s As String = cell.FormattedValue.ToString
+                    drawcell(g, s, fnt, x, y, w(i), cols(i).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight)
+                    x = x + w(i)
+                Next
+                y = y + lineh
+                rowno = rowno + 1
+            End While
+            e.HasMorePages = False
+        End Sub
+
+        ''' <summary>
+        ''' Writes a cell's text on one line within its column, cut short when it is too long, to the
+        ''' right of the column when alignright.
+        ''' </summary>
+        Private Sub drawcell(ByVal g As Graphics, ByVal s As String, ByVal fnt As Font, ByVal x As Single, ByVal y As Single, ByVal w As Single, ByVal alignright As Boolean)
+            While s.Length > 1 AndAlso g.MeasureString(s, fnt).Width > w - 2
+                s = s.Substring(0, s.Length - 1)
+            End While
+            If alignright Then x = x + w - 2 - g.MeasureString(s, fnt).Width
+            g.DrawString(s, fnt, Brushes.Black, x, y)
+        End Sub
+    End Class
 End Module
