@@ -5,13 +5,10 @@ Imports System.Data.SqlClient
 ''' the forms that had lost their copy share it.
 ''' </summary>
 Public Module CommonFunctions
-    ''' <summary>
-    ''' The chosen company's connections (connectionmodule's), so that a company picked later in
-    ''' the run is followed.
-    ''' </summary>
-    ReadOnly Property con As connection
+    ' The connection of the company picked last, so the helpers follow a change of company.
+    Private ReadOnly Property con As connection
         Get
-            Return current()
+            Return connectionmodule.current()
         End Get
     End Property
 
@@ -173,6 +170,30 @@ Public Module CommonFunctions
         con.dupcon.Close()
         Return a
     End Function
+    Public Function getcancelstatus(ByVal bankname As String, ByVal branch As String, ByVal accno As String, ByVal chno As String) As String
+        Dim Bid As String = ""
+        Dim command As New SqlCommand("select cancelstate from bank_details where status=0 and bankname=@bankname and branch=@branch and accno=@accno and chno=@chno", con.dupcon)
+        command.Parameters.Add("@bankname", SqlDbType.VarChar, 500).Value = bankname
+        command.Parameters.Add("@branch", SqlDbType.VarChar, 500).Value = branch
+        command.Parameters.Add("@accno", SqlDbType.VarChar, 500).Value = accno
+        command.Parameters.Add("@chno", SqlDbType.VarChar, 500).Value = chno
+        If con.dupcon.State = ConnectionState.Closed Then
+            con.dupcon.Open()
+        End If
+        Dim reader As SqlDataReader
+        reader = command.ExecuteReader
+        While reader.Read
+            ' A NULL cancelstate also yields "", so callers cannot tell it apart from a missing
+            ' cheque.
+            If reader(0) Is DBNull.Value Then
+            Else
+                Bid = reader(0)
+            End If
+        End While
+        reader.Close()
+        con.dupcon.Close()
+        Return Bid
+    End Function
     Public Function getchequestatus(ByVal bankname As String, ByVal branch As String, ByVal accno As String, ByVal chno As String) As String
         Dim Bid As String = ""
         Dim command As New SqlCommand("select chequestatus from bank_details where status=0 and bankname=@bankname and branch=@branch and accno=@accno and chno=@chno", con.dupcon)
@@ -250,6 +271,50 @@ Public Module CommonFunctions
         Else
             fetchunit = "Nos"
         End If
+    End Function
+    Public Function getoeid(ByVal pid As Integer) As String
+        Dim retval As String = ""
+        ' Every lookup here opens the shared dupcon only if it is closed, and always closes it
+        ' afterwards. Callers should not expect the connection to stay open after one of these
+        ' calls.
+        Dim cmd As New SqlCommand("select oeid from other_expenses where  status=0 and sid=@sid and slno=(Select min(slno) from Other_expenses where status=0)", con.dupcon)
+        cmd.Parameters.Add("@sid", SqlDbType.BigInt, 200).Value = pid
+        If con.dupcon.State = ConnectionState.Closed Then
+            con.dupcon.Open()
+        End If
+        Dim dtr As SqlDataReader
+        dtr = cmd.ExecuteReader
+        ' Only the last row read is kept. If nothing matches, an empty string is returned.
+        While dtr.Read
+            retval = dtr(0)
+        End While
+        dtr.Close()
+        con.dupcon.Close()
+        Return retval
+    End Function
+    Public Function getbranch_dupe(ByVal bname As String) As DataTable
+        Dim dt As New DataTable
+        Dim da As New SqlDataAdapter("select distinct(place) from bankcreation where bname=@bname and status=0", con.dupcon)
+        da.SelectCommand.Parameters.Add("@bname", SqlDbType.VarChar, 500).Value = bname
+        If con.dupcon.State = ConnectionState.Closed Then
+            con.dupcon.Open()
+        End If
+        da.Fill(dt)
+        con.dupcon.Close()
+        Return dt
+    End Function
+    Public Function getaccno_dupe(ByVal bname As String, ByVal place As String) As DataTable
+        Dim dt As New DataTable
+        Dim da As New SqlDataAdapter("select distinct(accno) from bankcreation where bname=@bname and place=@place and status=0", con.dupcon)
+        da.SelectCommand.Parameters.Add("@bname", SqlDbType.VarChar, 500).Value = bname
+        da.SelectCommand.Parameters.Add("@place", SqlDbType.VarChar, 500).Value = place
+        If con.dupcon.State = ConnectionState.Closed Then
+            con.dupcon.Open()
+        End If
+        da.Fill(dt)
+        con.dupcon.Close()
+        Return dt
+
     End Function
     Public Function getbal_dupe(ByVal bname As String, ByVal place As String, ByVal accno As String) As DataTable
         Dim dt As New DataTable

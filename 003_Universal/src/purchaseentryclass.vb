@@ -1354,7 +1354,7 @@ Public Class purchaseentryclass
             con.sqlcon.Open()
         End If
         Dim rd As SqlDataReader = cmd.ExecuteReader
-        ' The reader is closed before returning, so the connection can run the next command.
+        ' Closed before returning, so the connection can run the caller's next command.
         Dim found As Boolean = rd.HasRows
         rd.Close()
         If found Then
@@ -1380,7 +1380,7 @@ Public Class purchaseentryclass
             con.sqlcon.Open()
         End If
         Dim rd As SqlDataReader = cmd.ExecuteReader
-        ' The reader is closed before returning, so the connection can run the next command.
+        ' Closed before returning, so the connection can run the caller's next command.
         Dim found As Boolean = rd.HasRows
         rd.Close()
         If found Then
@@ -1407,7 +1407,7 @@ Public Class purchaseentryclass
             con.dupcon.Open()
         End If
         Dim rd As SqlDataReader = cmd.ExecuteReader
-        ' The reader is closed before returning, so the connection can run the next command.
+        ' Closed before returning, so the connection can run the caller's next command.
         Dim found As Boolean = rd.HasRows
         rd.Close()
         If found Then
