@@ -15,7 +15,7 @@ Public Class SalesEntryTests
         Call New SelectCompany().setcompany(company)
         Call New AddState().Insert("KERALA", "32", "")
         Call New AddState().Insert("TAMIL NADU", "33", "")
-        Run("insert into FINANCIALYEARSETTINGS(fyear,tyear,status,state) values('2024','2025',0,1)",
+        Run("insert into FINANCIALYEARSETTINGS(fyear,tyear,status,state) values('2024-04-01','2025-03-31',0,1)",
             "insert into STAFF_MASTER(emp_id,name) values('E1','ANIL')",
             "insert into CASHSTATUS(cashinhand,status,company) values(1000,0,'" & company & "')")
     End Sub

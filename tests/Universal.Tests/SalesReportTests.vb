@@ -3,7 +3,8 @@ Imports System.Windows.Forms
 Imports Universal
 
 ''' <summary>
-''' The sales reports (GST bill-wise, item-wise, GSTR1 and HSN views; search by quantity) over
+''' The sales reports (GST bill-wise, item-wise, GSTR1 and HSN views; search by quantity; the
+''' removed bills) over
 ''' bills saved as the sales entry saves them, in a company of KERALA made by the program's own start: a bill to
 ''' a local customer of two rates, one to a registered customer of TAMIL NADU, and a cancelled one.
 ''' </summary>
@@ -18,7 +19,7 @@ Public Class SalesReportTests
         Call New AddState().Insert("TAMIL NADU", "33", "")
         Using con As New SqlConnection(connection.serverstr(company))
             con.Open()
-            For Each s In {"insert into FINANCIALYEARSETTINGS(fyear,tyear,status,state) values('2024','2025',0,1)",
+            For Each s In {"insert into FINANCIALYEARSETTINGS(fyear,tyear,status,state) values('2024-04-01','2025-03-31',0,1)",
                            "insert into ITEMMASTER(ItemCode,company,item,subcategory,category,hsncode,status) values('1','ACME','SOAP','SMALL','FMCG','3401',0)",
                            "insert into ITEMMASTER(ItemCode,company,item,subcategory,category,hsncode,status) values('2','ACME','OIL','1L','FMCG','1512',0)",
                            "insert into SALESMASTER(invoiceNo,BillDate,inno,custname,address,cu_state,cu_st_code,cu_gst,SubTotal,TaxAmt,CGST,SGST,discount,fright,RoundOff,CessAmt,GrantTotal,status) values('A1','2024-12-10',1,'RAVI','MARKET ROAD','KERALA','32','',150,15.3,7.65,7.65,0,0,0,0,165.3,0)",
@@ -131,6 +132,39 @@ Public Class SalesReportTests
             Find(Of ComboBox)(f, "cboCustomer").SelectedItem = "RAVI"
             Click(f, "bntSearch")
             Assert.Equal({"OIL 1", "SOAP 2"}, Cells(g, "colitem", "colqty").OrderBy(Function(x) x))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Sales remove list: a removed bill is listed by its removal date, and Reuse hands its number
+    ''' to the sales modification for a new bill under it.
+    ''' </summary>
+    <Fact>
+    Public Sub RemovedBillIsListedAndItsNumberReused()
+        Using con As New SqlConnection(connection.serverstr(company))
+            con.Open()
+            Call New SqlCommand("insert into SALESMASTER(invoiceNo,invoicetype,BillDate,inno,custname,GrantTotal,status) values('A9','8','2024-12-12',9,'MANU',59,0)", con).ExecuteNonQuery()
+            ' The financial year as the sales entry writes it: its first and last day.
+            Dim cmd As New SqlCommand("insert into SALESACCOUNTS(invoiceno,DOP,Customer,ActualAmt,PaidAmt,balAmt,fina_year,sale_mode,status) values('A9','2024-12-12','MANU',59,59,0,@fy,'R',0)", con)
+            cmd.Parameters.AddWithValue("@fy", New Date(2024, 4, 1) & "/" & New Date(2025, 3, 31))
+            cmd.ExecuteNonQuery()
+        End Using
+        Assert.Equal(0, invoicereturnnew.RemoveBill("A9", New Date(2024, 12, 13)))
+        SignIn("SuperAdmin")
+        Using boxes As New MessageBoxes, f As New SalesReturnList
+            f.Show()
+            Find(Of DateTimePicker)(f, "dtp1").Value = New Date(2024, 12, 1)
+            Find(Of DateTimePicker)(f, "dtp2").Value = New Date(2024, 12, 31)
+            Dim g = Find(Of DataGridView)(f, "dgv")
+            Assert.Equal({"A9 MANU"}, Cells(g, "colpno", "coldealer"))
+            g.CurrentCell = g.Rows(0).Cells("colbtnReuse")
+            GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(g.Columns("colbtnReuse").Index, 0)})
+            Dim m As Form = DefaultForm("modification")
+            Assert.Equal("A9", Find(Of TextBox)(m, "txtInvoiceNo").Text)
+            Assert.False(Find(Of TextBox)(m, "txtInvoiceNo").Enabled)
+            Assert.True(Find(Of Control)(m, "btnSaveRet").Enabled)
+            Assert.True(Find(Of RadioButton)(m, "rbopt3").Checked)
+            m.Close()
         End Using
     End Sub
 

@@ -34,7 +34,7 @@ Public Class SecondaryCompanyTests
     End Function
 
     Shared Sub New()
-        Run(source, "insert into FINANCIALYEARSETTINGS(fyear,tyear,status,state) values('2024','2025',0,1)",
+        Run(source, "insert into FINANCIALYEARSETTINGS(fyear,tyear,status,state) values('2024-04-01','2025-03-31',0,1)",
             "insert into SALESMASTER(invoiceNo,invoicetype,BillDate,inno,custname,address,cu_state,cu_gst,SubTotal,TaxAmt,CGST,SGST,discount,fright,RoundOff,CessAmt,GrantTotal,paidamt,balamt,mode,status) values('A7','8','2024-12-10',7,'RAVI','MARKET ROAD','KERALA','',60,10.8,5.4,5.4,0,0,0,0,70.8,70.8,0,'Cash',0)",
             "insert into SALESDETAILS(invoiceNo,ItemSlno,ItemCode,company,Item,subcategory,bcode,rack,Qty,nos,pcs,UP,TaxableVal,taxPercent,taxamt,CGSTper,CGSTamt,SGSTper,SGSTamt,total,netvalue,Discount,ventor,tax_type,FreeQty,mrp1,s_qty,s_unit,status) values('A7',1,'1','ACME','SOAP','SMALL','B1','0',2,2,1,30,60,18,10.8,9,5.4,9,5.4,70.8,60,0,'','Ex','With Cost',35,2,'NOS',0)")
         Run(target, "insert into STOCKREPORT(ItemCode,company,Item,qty,batchcode,subcategory,rack,status) values('1','ACME','SOAP',10,'B1','SMALL','0',0)")
