@@ -18,7 +18,6 @@ Public Class Trial
         End If
         Dim readerd As SqlDataReader
         readerd = adp.SelectCommand.ExecuteReader
-        con.dupcon.Close()
         Try
             While readerd.Read
                 Dim diff As TimeSpan = Convert.ToDateTime(datet) - Convert.ToDateTime(datef)
@@ -28,6 +27,7 @@ Public Class Trial
 
                     lblMsg.Text = "Your Trial Software version is expired on :" & Convert.ToDateTime(datet).ToShortDateString + vbCrLf + ". Please Purchase the Original Version.."
                     Dim idd As Integer = 1
+                    btnContinue.Enabled = False
 
                     pb.Value = pb.Maximum
 
@@ -44,6 +44,7 @@ Public Class Trial
 
 
         End Try
+        con.dupcon.Close()
     End Sub
     Public Function dateto() As Date
         Dim dt1 As New DataTable
@@ -88,7 +89,6 @@ Public Class Trial
                 End If
                 Dim reader As SqlDataReader
                 reader = adp.SelectCommand.ExecuteReader
-                conn.onlinecon.Close()
                 If reader.HasRows Then
                     While reader.Read()
 
@@ -124,6 +124,7 @@ Public Class Trial
                     MsgBox("This is not a registered company")
                     UniversalMaster.Close()
                 End If
+                conn.onlinecon.Close()
 
             Catch ex As Exception
                 MsgBox("Please check your Internet connection to Activate the software")
@@ -166,7 +167,7 @@ Public Class Trial
     Private Sub btnquit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnquit.Click
         Me.Hide()
         UniversalMaster.Hide()
-        selectcom_name.Close()
+        SelectCompany.Close()
 
     End Sub
 

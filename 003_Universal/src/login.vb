@@ -53,8 +53,22 @@ Public Class login
             usertype = "Staff"
         End If
         a = usertype
-        ' The main window takes over here when it joins the build (family M): the Trial form while
-        ' the trial runs, then UniversalMaster.UserName = user, UniversalMaster.Show() and Me.Hide().
+        ' The main window takes over. Until the software is activated (Textile_Table status False)
+        ' the trial shows over it; a trial that has run out offers no Continue, so unless it was
+        ' activated meanwhile the main window closes again and the login comes back, as it does
+        ' when Trial hid the main window.
+        UniversalMaster.UserName = user
+        UniversalMaster.Show()
+        Me.Hide()
+        Dim op As New operations
+        If op.checktextilestatus() = "False" Then
+            Dim tr As New Trial
+            tr.ShowDialog()
+            If Not UniversalMaster.Visible OrElse (Not tr.btnContinue.Enabled AndAlso op.checktextilestatus() = "False") Then
+                UniversalMaster.Close()
+                Me.Show()
+            End If
+        End If
     End Sub
 
     ''' <summary>
