@@ -388,7 +388,7 @@ Partial Public Class CompanySettingsInNewFinancialYear
         sr.Close()
         Return line
     End Function
-    Private Sub CompanySettingsInNewFinancialYear_Load(sender As Object, e As EventArgs)
+    Private Sub CompanySettingsInNewFinancialYear_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim dt As DataTable = New DataTable
         Dim ds As DataTable = New DataTable
         Dim dtgrd As DataTable = New DataTable
@@ -421,7 +421,7 @@ Partial Public Class CompanySettingsInNewFinancialYear
     ''' Changing the source company refreshes the target list, so the two can never be the same
     ''' company.
     ''' </summary>
-    Private Sub cboFromdb_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cboFromdb_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboFromdb.SelectedIndexChanged
         selectdatabase1()
     End Sub
 #End Region

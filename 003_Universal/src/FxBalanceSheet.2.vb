@@ -300,7 +300,7 @@ Partial Public Class FxBalanceSheet
     End Function
 
 
-    Private Sub btnPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPrint.Click
         btnPrint.Visible = False
         bntSearch.Visible = False
         Button1.Visible = False

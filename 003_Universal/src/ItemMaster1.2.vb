@@ -177,7 +177,7 @@ Partial Public Class ItemMaster1
     ''' When cb1 is checked, the second data set is searched. Only that branch sends the user back
     ''' to login on a query error.
     ''' </summary>
-    Private Sub btnSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch.Click
         If cb1.Checked = False Then
             LoadGrid()
         Else
@@ -196,11 +196,11 @@ Partial Public Class ItemMaster1
         End If
     End Sub
 
-    Private Sub btnSearch1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSearch1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch1.Click
         LoadGridbyitem()
     End Sub
 
-    Private Sub cboITem_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboITem_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboITem.SelectedIndexChanged
         If cb1.Checked = False Then
             LoadGridbyitem()
         Else
@@ -286,10 +286,10 @@ Partial Public Class ItemMaster1
     ''' <summary>
     ''' End stops the whole application at once, without the normal form closing steps.
     ''' </summary>
-    Private Sub Label11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label11.Click
         End
     End Sub
-    Private Sub txtTax_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtTax_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTax.TextChanged
         ' The price is recomputed only when the tax box changes. Editing the unit price or
         ' commission alone leaves the old price shown.
         txtSPrice.Text = ""
@@ -302,7 +302,7 @@ Partial Public Class ItemMaster1
     ''' <summary>
     ''' Enter moves on to the save button. Escape goes back to the tax box.
     ''' </summary>
-    Private Sub txtSPrice_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtSPrice_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtSPrice.KeyDown
         If e.KeyCode = Keys.Enter Then
             btnEnter.Focus()
         End If
@@ -311,7 +311,7 @@ Partial Public Class ItemMaster1
         End If
     End Sub
 
-    Private Sub cb1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cb1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cb1.CheckedChanged
         ' The item text is cleared first so that no selection from the other data set stays in
         ' place.
         cboITem.Text = ""
@@ -420,7 +420,7 @@ Partial Public Class ItemMaster1
     End Sub
 
 
-    Private Sub cbocatagory_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub cbocatagory_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cbocatagory.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtcompany.Focus()
         End If
@@ -430,7 +430,7 @@ Partial Public Class ItemMaster1
     ''' <summary>
     ''' A query runs on every keystroke, so each character typed reloads the grid.
     ''' </summary>
-    Private Sub txtsearchcompany_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtsearchcompany_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtsearchcompany.TextChanged
         If cb1.Checked = False Then
             LoadGridbycompany()
         Else
@@ -453,7 +453,7 @@ Partial Public Class ItemMaster1
     ''' <summary>
     ''' Like the company search, each keystroke reloads the grid from the data set chosen by cb1.
     ''' </summary>
-    Private Sub txtsearchcategory_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtsearchcategory_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtsearchcategory.TextChanged
         If cb1.Checked = False Then
             LoadGridbycategory()
         Else
@@ -473,7 +473,7 @@ Partial Public Class ItemMaster1
 
     End Sub
 
-    Private Sub btnEnter_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub btnEnter_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles btnEnter.KeyDown
         If e.KeyCode = Keys.Escape Then
             txtitem.Focus()
         End If

@@ -8,7 +8,7 @@ Partial Public Class ItemsMaster
     ''' Modifying needs Right_To_Mod_Mst. Fields are checked in a fixed order, and only the first
     ''' failing field is reported, cleared where shown, and focused.
     ''' </summary>
-    Private Sub btnModify_Click(sender As Object, e As EventArgs)
+    Private Sub btnModify_Click(sender As Object, e As EventArgs) Handles btnModify.Click
         If Usr.Right_To_Mod_Mst = False Then
             MsgBox("You Have No Rights To Modify Masters", MsgBoxStyle.Information)
 
@@ -229,7 +229,7 @@ Partial Public Class ItemsMaster
     ''' Removing needs Right_To_Del_Mst. It checks only company, tax, item name and the two prices
     ''' before looking at usage.
     ''' </summary>
-    Private Sub btnRemove_Click(sender As Object, e As EventArgs)
+    Private Sub btnRemove_Click(sender As Object, e As EventArgs) Handles btnRemove.Click
         If Usr.Right_To_Del_Mst = False Then
             MsgBox("You Have No Rights To Delete Masters", MsgBoxStyle.Information)
 
@@ -316,7 +316,7 @@ Partial Public Class ItemsMaster
     ''' cb1 selects whether the grid reloads from the main or the duplicate source. A database error
     ''' on the duplicate path returns the user to the login form, as in removal.
     ''' </summary>
-    Private Sub txtItemGroup_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txtItemGroup_TextChanged(sender As Object, e As EventArgs) Handles txtItemGroup.TextChanged
         If cb1.Checked = False Then
             LoadGridbygroup()
         Else

@@ -156,7 +156,7 @@ Partial Public Class ItemsMaster
 
         End Try
     End Sub
-    Private Sub btnSearch_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnSearch_Click(sender As System.Object, e As System.EventArgs) Handles btnSearch.Click
 
 
         ' The check box chooses between the per-item list and the batch-wise list.
@@ -181,14 +181,14 @@ Partial Public Class ItemsMaster
 
     End Sub
 
-    Private Sub btnSearch1_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnSearch1_Click(sender As System.Object, e As System.EventArgs) Handles btnSearch1.Click
         LoadGridbyitem()
     End Sub
 
     ''' <summary>
     ''' Picking an item refreshes the grid at once, in whichever view is active.
     ''' </summary>
-    Private Sub cboITem_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub cboITem_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cboITem.SelectedIndexChanged
         If cb1.Checked = False Then
             LoadGridbyitem()
         Else
@@ -260,13 +260,13 @@ Partial Public Class ItemsMaster
         Catch ex As System.NullReferenceException
         End Try
     End Sub
-    Private Sub Label11_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Label11_Click(sender As System.Object, e As System.EventArgs) Handles Label11.Click
         End
     End Sub
 
 
 
-    Private Sub txtTax_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub txtTax_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtTax.TextChanged
         txtSPrice.Text = ""
         ' Selling price is unit cost plus tax and commission, both taken as percentages of unit
         ' cost and added, not compounded. Example: cost 100, tax 5, commission 10 gives 100 + 5 +
@@ -276,7 +276,7 @@ Partial Public Class ItemsMaster
         txtSPrice.Text = (Val(txtup.Text.Trim)) + ((Val(txtup.Text.Trim)) * (Val(txtTax.Text.Trim)) / 100) + ((Val(txtcom.Text.Trim)) * (Val(txtup.Text.Trim)) / 100)
     End Sub
 
-    Private Sub txtSPrice_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtSPrice_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles txtSPrice.KeyDown
         ' Enter moves forward through the entry fields and Escape moves back. The handlers below
         ' follow the same pattern.
         If e.KeyCode = Keys.Enter Then
@@ -292,7 +292,7 @@ Partial Public Class ItemsMaster
     ''' Switching modes clears the item box, then reloads both the item list and the grid for the
     ''' chosen view. Unchecked means one row per item, checked means the batch-wise view.
     ''' </summary>
-    Private Sub cb1_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub cb1_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles cb1.CheckedChanged
         cboITem.Text = ""
         If cb1.Checked = False Then
             loadcombo()
@@ -396,7 +396,7 @@ Partial Public Class ItemsMaster
         End If
     End Sub
 
-    Private Sub cbocatagory_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub cbocatagory_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles cbocatagory.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtcompany.Focus()
 
@@ -404,7 +404,7 @@ Partial Public Class ItemsMaster
 
     End Sub
 
-    Private Sub txtsearchcompany_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub txtsearchcompany_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtsearchcompany.TextChanged
         If cb1.Checked = False Then
             LoadGridbycompany()
         Else
@@ -423,7 +423,7 @@ Partial Public Class ItemsMaster
         End If
     End Sub
 
-    Private Sub txtsearchcategory_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub txtsearchcategory_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtsearchcategory.TextChanged
         If cb1.Checked = False Then
             LoadGridbycategory()
         Else
@@ -442,13 +442,13 @@ Partial Public Class ItemsMaster
         End If
     End Sub
 
-    Private Sub btnEnter_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub btnEnter_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles btnEnter.KeyDown
         If e.KeyCode = Keys.Escape Then
             txtitem.Focus()
         End If
     End Sub
 
-    Private Sub txtcom_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtcom_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles txtcom.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtwcomm.Focus()
             ' Blanking the price before recomputing leaves it empty if the calculation throws.
@@ -462,18 +462,18 @@ Partial Public Class ItemsMaster
         End If
     End Sub
 
-    Private Sub txtup_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub txtup_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtup.TextChanged
         ' Unlike the tax and commission handlers, this one does not blank the price first. The
         ' result is the same, because the whole text is replaced.
         txtSPrice.Text = (Val(txtup.Text)) + (Val(txtcom.Text) * (Val(txtup.Text)) / 100) + ((Val(txtTax.Text)) * (Val(txtup.Text)) / 100)
     End Sub
 
-    Private Sub txtcom_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub txtcom_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtcom.TextChanged
         txtSPrice.Text = ""
         txtSPrice.Text = (Val(txtup.Text)) + (Val(txtcom.Text) * (Val(txtup.Text)) / 100) + ((Val(txtTax.Text)) * (Val(txtup.Text)) / 100)
     End Sub
 
-    Private Sub txtwcomm_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtwcomm_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles txtwcomm.KeyDown
         If e.KeyCode = Keys.Enter Then
             btnEnter.Focus()
         End If
@@ -482,17 +482,17 @@ Partial Public Class ItemsMaster
         End If
     End Sub
 
-    Private Sub btnModify_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub btnModify_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles btnModify.KeyDown
         If e.KeyCode = Keys.Escape Then
             txtitem.Focus()
         End If
     End Sub
 
-    Private Sub Label2_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Label2_Click(sender As System.Object, e As System.EventArgs) Handles Label2.Click
 
     End Sub
 
-    Private Sub cbosubcategory_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub cbosubcategory_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles cbosubcategory.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtitem.Focus()
 
@@ -502,7 +502,7 @@ Partial Public Class ItemsMaster
         End If
     End Sub
 
-    Private Sub txtPunit_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtPunit_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles txtPunit.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtSunit.Focus()
         End If
@@ -512,7 +512,7 @@ Partial Public Class ItemsMaster
         End If
     End Sub
 
-    Private Sub txtSunit_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtSunit_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles txtSunit.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtequatingqty.Focus()
         End If
@@ -522,7 +522,7 @@ Partial Public Class ItemsMaster
         End If
     End Sub
 
-    Private Sub txtequatingqty_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtequatingqty_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles txtequatingqty.KeyDown
         If e.KeyCode = Keys.Enter Then
             txthsn.Focus()
         End If
@@ -532,7 +532,7 @@ Partial Public Class ItemsMaster
         End If
     End Sub
 
-    Private Sub txtPunit_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub txtPunit_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtPunit.TextChanged
         ' Units are compared trimmed and case-insensitively, so "kg" and " KG " count as the same
         ' unit. When purchase and sale units match, the equating quantity is forced to 1 and
         ' locked. The txtSunit handler mirrors this, so both must change together.
@@ -546,7 +546,7 @@ Partial Public Class ItemsMaster
         End If
     End Sub
 
-    Private Sub txtSunit_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub txtSunit_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtSunit.TextChanged
         If txtSunit.Text.Trim.ToUpper <> txtPunit.Text.Trim.ToUpper Then
             txtequatingqty.ReadOnly = False
         Else
@@ -558,7 +558,7 @@ Partial Public Class ItemsMaster
     Private Sub ItemsMaster_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
     End Sub
 
-    Private Sub btnitemimage_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnitemimage_Click(sender As System.Object, e As System.EventArgs) Handles btnitemimage.Click
         ' The other form is hosted as an MDI child inside the main window's panel, and this form
         ' then closes.
         ItemMaster1.MdiParent = UniversalMaster

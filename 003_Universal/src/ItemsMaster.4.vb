@@ -3,7 +3,7 @@ Imports System.Data.SqlClient
 Partial Public Class ItemsMaster
     Inherits System.Windows.Forms.Form
 
-    Private Sub btngst_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btngst_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btngst.Click
         Me.Close()
         Dim dt As New DataTable
         dt = op.selecttype(com.fetch_company())
@@ -27,7 +27,7 @@ Partial Public Class ItemsMaster
             AddGstItem.WindowState = FormWindowState.Normal
         End If
     End Sub
-    Private Sub btngstmodi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btngstmodi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btngstmodi.Click
         Me.Close()
         AddGST.MdiParent = UniversalMaster
         AddGST.Label4.Text = 1
@@ -37,7 +37,7 @@ Partial Public Class ItemsMaster
         AddGST.WindowState = FormWindowState.Normal
     End Sub
 
-    Private Sub txthsn_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txthsn_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txthsn.KeyDown
         If (e.KeyCode = Keys.Enter) Then
             ' Enter goes to Enter when it can take focus, otherwise to Modify.
             If btnEnter.CanFocus Then
@@ -51,7 +51,7 @@ Partial Public Class ItemsMaster
         End If
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         If Usr.Right_To_Mod_Mst = False Then
             MsgBox("You Have No Rights To Modify Masters", MsgBoxStyle.Information)
             Exit Sub
@@ -91,7 +91,7 @@ Partial Public Class ItemsMaster
         Return ackk
     End Function
 
-    Private Sub txtitem_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtitem_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtitem.TextChanged
         Dim autofetch As New AutoCompleteStringCollection()
 
         Dim totty As Integer = Val(cbosubcategory.Text.Length) + Val(txtitem.Text.Length)
@@ -107,11 +107,11 @@ Partial Public Class ItemsMaster
         End If
     End Sub
 
-    Private Sub txtRsper_Invalidated(ByVal sender As System.Object, ByVal e As System.Windows.Forms.InvalidateEventArgs)
+    Private Sub txtRsper_Invalidated(ByVal sender As System.Object, ByVal e As System.Windows.Forms.InvalidateEventArgs) Handles txtRsper.Invalidated
 
     End Sub
 
-    Private Sub txtRsper_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtRsper_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtRsper.KeyDown
         If (e.KeyCode = Keys.Enter) Then
             txtPunit.Focus()
         End If
@@ -120,11 +120,11 @@ Partial Public Class ItemsMaster
         End If
     End Sub
 
-    Private Sub txtRsper_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtRsper_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtRsper.TextChanged
 
     End Sub
 
-    Private Sub txtwsper_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtwsper_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtwsper.KeyDown
         ' Enter moves forward from WS to RS to unit; Escape steps back.
         If (e.KeyCode = Keys.Enter) Then
             txtRsper.Focus()
@@ -134,15 +134,15 @@ Partial Public Class ItemsMaster
         End If
     End Sub
 
-    Private Sub txtwsper_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtwsper_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtwsper.TextChanged
 
     End Sub
 
-    Private Sub txtcompany_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtcompany_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtcompany.TextChanged
 
     End Sub
 
-    Private Sub chksell_mode_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chksell_mode_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chksell_mode.CheckedChanged
         If chksell_mode.Checked = True Then
             lblWsper.Text = "WSP:"
             lblRsper.Text = "RSP:"
@@ -163,15 +163,15 @@ Partial Public Class ItemsMaster
     ''' A subcategory change reruns the item length check because the subcategory counts toward the
     ''' limit.
     ''' </summary>
-    Private Sub cbosubcategory_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cbosubcategory_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbosubcategory.SelectedIndexChanged
         txtitem_TextChanged(sender, e)
     End Sub
 
-    Private Sub cbosubcategory_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cbosubcategory_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbosubcategory.TextChanged
         txtitem_TextChanged(sender, e)
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Dim dt As New DataTable
         Dim count As Integer = 0
         Dim totupdated As Integer = 0
@@ -186,7 +186,7 @@ Partial Public Class ItemsMaster
         MsgBox(totupdated)
     End Sub
 
-    Private Sub btnbarcode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnbarcode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnbarcode.Click
         ItemsMasterBarcode.MdiParent = UniversalMaster
         UniversalMaster.Panel1.Controls.Add(ItemsMasterBarcode)
         ItemsMasterBarcode.Location = New Point(0, 25)

@@ -50,7 +50,7 @@ Partial Public Class ItemsMaster
         End If
     End Sub
 
-    Private Sub txtTax_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtTax_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtTax.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtSPrice.Text = ""
             ' Same formula as in txtPPrice_KeyDown; change both together.
@@ -69,7 +69,7 @@ Partial Public Class ItemsMaster
             btnEnter.Focus()
         End If
     End Sub
-    Private Sub btnRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRefresh.Click
         Try
             clear()
             ' clear() runs before the reload so no stale edit values survive the refresh.
@@ -131,7 +131,7 @@ Partial Public Class ItemsMaster
         dgv.Refresh()
         dgv.DataSource = dt
     End Sub
-    Private Sub dgv_CellContentClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgv_CellContentClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv.CellContentClick
         Try
 
             If Me.dgv.Columns(e.ColumnIndex).Name = "colbtnSelect" Then

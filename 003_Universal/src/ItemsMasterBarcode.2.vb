@@ -128,7 +128,7 @@ Partial Public Class ItemsMasterBarcode
         Catch ex As NullReferenceException
         End Try
     End Sub
-    Private Sub btnSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch.Click
         If cb1.Checked = False Then
             LoadGrid()
         Else
@@ -145,10 +145,10 @@ Partial Public Class ItemsMasterBarcode
             End Try
         End If
     End Sub
-    Private Sub btnSearch1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSearch1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch1.Click
         LoadGridbyitem()
     End Sub
-    Private Sub cboITem_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboITem_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboITem.SelectedIndexChanged
         If cb1.Checked = False Then
             LoadGridbyitem()
         Else
@@ -207,14 +207,14 @@ Partial Public Class ItemsMasterBarcode
         Catch ex As NullReferenceException
         End Try
     End Sub
-    Private Sub Label11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label11.Click
         End
     End Sub
-    Private Sub txtTax_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtTax_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTax.TextChanged
         txtSPrice.Text = ""
         txtSPrice.Text = (Val(txtup.Text.Trim)) + ((Val(txtup.Text.Trim)) * Val(txtTax.Text.Trim) / 100) + ((Val(txtcom.Text.Trim)) * Val(txtup.Text.Trim) / 100)
     End Sub
-    Private Sub txtSPrice_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtSPrice_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtSPrice.KeyDown
         If e.KeyCode = Keys.Enter Then
             btnEnter.Focus()
         End If
@@ -223,7 +223,7 @@ Partial Public Class ItemsMasterBarcode
         End If
     End Sub
 
-    Private Sub cb1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cb1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cb1.CheckedChanged
         cboITem.Text = ""
         If cb1.Checked = False Then
             loadcombo()
@@ -289,7 +289,7 @@ Partial Public Class ItemsMasterBarcode
         End If
     End Sub
 
-    Private Sub cbocatagory_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub cbocatagory_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cbocatagory.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtcompany.Focus()
         End If
@@ -298,7 +298,7 @@ Partial Public Class ItemsMasterBarcode
         End If
     End Sub
 
-    Private Sub txtsearchcompany_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtsearchcompany_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtsearchcompany.TextChanged
         If cb1.Checked = False Then
             LoadGridbycompany()
         Else
@@ -315,7 +315,7 @@ Partial Public Class ItemsMasterBarcode
             End Try
         End If
     End Sub
-    Private Sub txtsearchcategory_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtsearchcategory_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtsearchcategory.TextChanged
         If cb1.Checked = False Then
             LoadGridbycategory()
         Else
@@ -333,13 +333,13 @@ Partial Public Class ItemsMasterBarcode
         End If
     End Sub
 
-    Private Sub btnEnter_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub btnEnter_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles btnEnter.KeyDown
         If e.KeyCode = Keys.Escape Then
             txtequatingqty.Focus()
         End If
     End Sub
 
-    Private Sub txtcom_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtcom_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtcom.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtwcomm.Focus()
             txtSPrice.Text = ""
@@ -350,16 +350,16 @@ Partial Public Class ItemsMasterBarcode
         End If
     End Sub
 
-    Private Sub txtup_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtup_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtup.TextChanged
         txtSPrice.Text = (Val(txtup.Text)) + ((Val(txtcom.Text)) * Val(txtup.Text) / 100) + ((Val(txtTax.Text)) * Val(txtup.Text) / 100)
     End Sub
 
-    Private Sub txtcom_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtcom_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtcom.TextChanged
         txtSPrice.Text = ""
         txtSPrice.Text = (Val(txtup.Text)) + ((Val(txtcom.Text)) * Val(txtup.Text) / 100) + ((Val(txtTax.Text)) * Val(txtup.Text) / 100)
     End Sub
 
-    Private Sub txtwcomm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtwcomm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtwcomm.KeyDown
         If e.KeyCode = Keys.Enter Then
             btnEnter.Focus()
         End If
@@ -368,14 +368,14 @@ Partial Public Class ItemsMasterBarcode
         End If
     End Sub
 
-    Private Sub btnModify_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub btnModify_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles btnModify.KeyDown
         If e.KeyCode = Keys.Escape Then
             txtequatingqty.Focus()
         End If
     End Sub
-    Private Sub Label2_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Label2_Click(sender As System.Object, e As System.EventArgs) Handles Label2.Click
     End Sub
-    Private Sub cbosubcategory_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub cbosubcategory_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cbosubcategory.KeyDown
 
         If e.KeyCode = Keys.Enter Then
             txtitem.Focus()
@@ -384,7 +384,7 @@ Partial Public Class ItemsMasterBarcode
             txtcompany.Focus()
         End If
     End Sub
-    Private Sub btnupdate_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnupdate_Click(sender As System.Object, e As System.EventArgs) Handles btnupdate.Click
         If Usr.Right_To_Mod_Mst = False Then
             MsgBox("You Have No Rights To Modify Masters", MsgBoxStyle.Information)
             Exit Sub
@@ -454,12 +454,12 @@ Partial Public Class ItemsMasterBarcode
         con.dupcon.Close()
         Return value2
     End Function
-    Private Sub txtbarcode_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtbarcode_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles txtbarcode.KeyDown
         If e.KeyCode = Keys.Enter Then
             cbocatagory.Focus()
         End If
     End Sub
-    Private Sub txtequatingqty_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtequatingqty_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtequatingqty.KeyDown
         If e.KeyCode = Keys.Enter Then
             txthsn.Focus()
         End If

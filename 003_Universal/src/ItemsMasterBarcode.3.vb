@@ -10,7 +10,7 @@ Partial Public Class ItemsMasterBarcode
     ''' txthsn, then btnEnter or btnModify. To move a field in the chain, update the handlers of
     ''' both of its neighbours.
     ''' </summary>
-    Private Sub txtcompany_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtcompany_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtcompany.KeyDown
         If e.KeyCode = Keys.Enter Then
             cbosubcategory.Focus()
             Exit Sub
@@ -20,7 +20,7 @@ Partial Public Class ItemsMasterBarcode
         End If
     End Sub
 
-    Private Sub txtitem_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtitem_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtitem.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtwsper.Focus()
             Exit Sub
@@ -40,7 +40,7 @@ Partial Public Class ItemsMasterBarcode
         End If
     End Sub
 
-    Private Sub txtSunit_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtSunit_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtSunit.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtequatingqty.Focus()
             Exit Sub
@@ -69,7 +69,7 @@ Partial Public Class ItemsMasterBarcode
     ''' <summary>
     ''' This repeats the purchase-unit rule, so an edit to either unit field gives the same result.
     ''' </summary>
-    Private Sub txtSunit_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtSunit_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSunit.TextChanged
 
         If txtSunit.Text.Trim.ToUpper <> txtPunit.Text.Trim.ToUpper Then
             txtequatingqty.ReadOnly = False
@@ -84,11 +84,11 @@ Partial Public Class ItemsMasterBarcode
         ExportAcess.ShowDialog()
     End Sub
 
-    Private Sub Label17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label17.Click
 
     End Sub
 
-    Private Sub txtequatingqty_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtequatingqty_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtequatingqty.TextChanged
 
     End Sub
 
@@ -197,7 +197,7 @@ Partial Public Class ItemsMasterBarcode
     ''' and triggers the warning. Setting lengthstatus to "Changed" shows the warning once and
     ''' suppresses it until lengthstatus is "normal" again.
     ''' </summary>
-    Private Sub txtitem_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtitem_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtitem.TextChanged
         Dim valid As Integer
         valid = Val(cbosubcategory.Text.Length) + Val(txtitem.Text.Length)
         If lengthstatus = "normal" Then
@@ -256,14 +256,14 @@ Partial Public Class ItemsMasterBarcode
         txtwsper.Focus()
     End Sub
 
-    Private Sub cbosubcategory_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub cbosubcategory_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cbosubcategory.SelectedIndexChanged
 
     End Sub
 
     ''' <summary>
     ''' The length check counts subcategory and item together, so a subcategory edit reruns it.
     ''' </summary>
-    Private Sub cbosubcategory_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub cbosubcategory_TextChanged(sender As System.Object, e As System.EventArgs) Handles cbosubcategory.TextChanged
         txtitem_TextChanged(sender, e)
 
     End Sub

@@ -158,7 +158,7 @@ Partial Public Class Shortcuts
 
         MonthlyReport.WindowState = FormWindowState.Normal
     End Sub
-    Private Sub btnPaymentRepo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnPaymentRepo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPaymentRepo.Click
         paymentreport.MdiParent = UniversalMaster
         paymentreport.Show()
         UniversalMaster.Panel1.Controls.Add(paymentreport)
@@ -168,7 +168,7 @@ Partial Public Class Shortcuts
 
     End Sub
 
-    Private Sub btnReceiptrepo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnReceiptrepo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReceiptrepo.Click
         ReceiptEntryreport.MdiParent = UniversalMaster
         ReceiptEntryreport.Show()
         UniversalMaster.Panel1.Controls.Add(ReceiptEntryreport)

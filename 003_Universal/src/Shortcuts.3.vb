@@ -158,7 +158,7 @@ Partial Public Class Shortcuts
     End Sub
 
 
-    Private Sub btnFDpnRepo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnFDpnRepo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFDpnRepo.Click
         FxDpnAcc.MdiParent = UniversalMaster
         FxDpnAcc.Show()
         UniversalMaster.Panel1.Controls.Add(FxDpnAcc)
@@ -167,7 +167,7 @@ Partial Public Class Shortcuts
         FxDpnAcc.WindowState = FormWindowState.Normal
 
     End Sub
-    Private Sub btnfCapRepo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnfCapRepo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnfCapRepo.Click
         RptCapitalAcc.MdiParent = UniversalMaster
         RptCapitalAcc.Show()
         UniversalMaster.Panel1.Controls.Add(RptCapitalAcc)
@@ -176,7 +176,7 @@ Partial Public Class Shortcuts
         RptCapitalAcc.WindowState = FormWindowState.Normal
     End Sub
 
-    Private Sub btnFmahine_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnFmahine_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFmahine.Click
         FxMachineAcc.MdiParent = UniversalMaster
         FxMachineAcc.Show()
         UniversalMaster.Panel1.Controls.Add(FxMachineAcc)
@@ -185,7 +185,7 @@ Partial Public Class Shortcuts
         FxMachineAcc.WindowState = FormWindowState.Normal
     End Sub
 
-    Private Sub btnfTrade_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnfTrade_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnfTrade.Click
         TradingAcc.MdiParent = UniversalMaster
         TradingAcc.Show()
         UniversalMaster.Panel1.Controls.Add(TradingAcc)
@@ -194,7 +194,7 @@ Partial Public Class Shortcuts
         TradingAcc.WindowState = FormWindowState.Normal
     End Sub
 
-    Private Sub btnfPl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnfPl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnfPl.Click
         Fx_ProfitLoss.MdiParent = UniversalMaster
         Fx_ProfitLoss.Show()
         UniversalMaster.Panel1.Controls.Add(Fx_ProfitLoss)
@@ -203,7 +203,7 @@ Partial Public Class Shortcuts
         Fx_ProfitLoss.WindowState = FormWindowState.Normal
     End Sub
 
-    Private Sub btnftrail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnftrail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnftrail.Click
         Fx_TrialBalance.MdiParent = UniversalMaster
         Fx_TrialBalance.Show()
         UniversalMaster.Panel1.Controls.Add(Fx_TrialBalance)
@@ -212,7 +212,7 @@ Partial Public Class Shortcuts
         Fx_TrialBalance.WindowState = FormWindowState.Normal
     End Sub
 
-    Private Sub btnfBal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnfBal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnfBal.Click
         FxBalanceSheet.MdiParent = UniversalMaster
         FxBalanceSheet.Show()
         UniversalMaster.Panel1.Controls.Add(FxBalanceSheet)
@@ -221,7 +221,7 @@ Partial Public Class Shortcuts
         FxBalanceSheet.WindowState = FormWindowState.Normal
     End Sub
 
-    Private Sub btnfDispayLedger_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnfDispayLedger_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnfDispayLedger.Click
         fxLedger.MdiParent = UniversalMaster
         fxLedger.Show()
         ' MaximizeBox is turned off after Show. The same is done for the SMS and bonus screens.
@@ -240,13 +240,13 @@ Partial Public Class Shortcuts
 
     End Sub
 
-    Private Sub ButtonX2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonX2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX2.Click
         ' Shell starts the calculator minimized with focus. It throws if calc.exe cannot be found,
         ' and nothing here catches that.
         Call Shell("calc.exe", AppWinStyle.MinimizedFocus)
     End Sub
 
-    Private Sub btnSmsSettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSmsSettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSmsSettings.Click
 
 
         MyNewSmsform.MdiParent = UniversalMaster
@@ -262,7 +262,7 @@ Partial Public Class Shortcuts
     End Sub
 
 
-    Private Sub btnBonusMaster_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnBonusMaster_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBonusMaster.Click
 
 
         BonusCardMaster.MdiParent = UniversalMaster
@@ -276,7 +276,7 @@ Partial Public Class Shortcuts
     End Sub
 
 
-    Private Sub btnBonusTran_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnBonusTran_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBonusTran.Click
 
         BonusTransactions.MdiParent = UniversalMaster
         BonusTransactions.Show()
@@ -287,11 +287,11 @@ Partial Public Class Shortcuts
         BonusTransactions.WindowState = FormWindowState.Normal
     End Sub
 
-    Private Sub NavigationPanePanel7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NavigationPanePanel7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NavigationPanePanel7.Click
 
     End Sub
 
-    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         ' Logging out closes the main window and any child screens it hosts, then shows the login
         ' form again.
         UniversalMaster.Close()
@@ -306,7 +306,7 @@ Partial Public Class Shortcuts
         login.Txt_user.Focus()
     End Sub
 
-    Private Sub ButtonX1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonX1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.Click
 
     End Sub
 
@@ -321,7 +321,7 @@ Partial Public Class Shortcuts
         BonusCard.WindowState = FormWindowState.Normal
     End Sub
 
-    Private Sub ButtonX3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonX3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX3.Click
         bonusreport.MdiParent = UniversalMaster
         bonusreport.Show()
         bonusreport.MaximizeBox = False

@@ -2,7 +2,7 @@ Imports System.Data.SqlClient
 Partial Public Class Staff_Salary
     Inherits System.Windows.Forms.Form
 
-    Private Sub ButtonX1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonX1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.Click
         Dim cmd As SqlClient.SqlCommand
         Dim cmd2 As SqlClient.SqlCommand
         Dim cmd3 As SqlClient.SqlCommand
@@ -105,7 +105,7 @@ Partial Public Class Staff_Salary
     ''' Advance mode has no attendance-based figure, so the counts are zeroed and the date range and
     ''' calculate button are locked.
     ''' </summary>
-    Private Sub rbAdavance_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub rbAdavance_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbAdavance.CheckedChanged
         txtNoDays.Text = "0"
         txtExtra.Text = "0"
         txtAdvance.Text = "0"
@@ -119,7 +119,7 @@ Partial Public Class Staff_Salary
     ''' Salary mode clears the results and reopens the range and calculate button for a fresh
     ''' calculation.
     ''' </summary>
-    Private Sub rbSalary_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub rbSalary_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbSalary.CheckedChanged
         txtNoDays.Text = ""
         txtExtra.Text = ""
         txtAdvance.Text = ""
@@ -149,7 +149,7 @@ Partial Public Class Staff_Salary
         Return paid
     End Function
 
-    Private Sub dtpFrom_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub dtpFrom_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpFrom.ValueChanged
         If rbSalary.Checked = True Then
             txtNoDays.Text = ""
             txtExtra.Text = ""
@@ -171,7 +171,7 @@ Partial Public Class Staff_Salary
     ''' Any change to the end date invalidates the figures shown, so they are cleared or zeroed
     ''' according to the selected mode.
     ''' </summary>
-    Private Sub dtpTo_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub dtpTo_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpTo.ValueChanged
         If rbSalary.Checked = True Then
             txtNoDays.Text = ""
             txtExtra.Text = ""
@@ -197,7 +197,7 @@ Partial Public Class Staff_Salary
     ''' The net figure is copied into the cash box for rb1, or into txtcamt for rb2 and rb3. With
     ''' none of them checked, nothing is copied.
     ''' </summary>
-    Private Sub txtNetSal_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtNetSal_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtNetSal.TextChanged
         If rb1.Checked = True Then
             txtCash.Text = txtNetSal.Text
         ElseIf rb2.Checked = True Or rb3.Checked = True Then

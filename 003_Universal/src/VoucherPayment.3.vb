@@ -1,7 +1,7 @@
 Partial Public Class VoucherPayment
     Inherits System.Windows.Forms.Form
 
-    Private Sub BtnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrint.Click
         Dim tAmt As Double
         Dim TotCamt, totalPayment As Double
         Dim totCashpayment As Double
@@ -132,11 +132,11 @@ Partial Public Class VoucherPayment
         Return noofpayslip - 1
 
     End Function
-    Private Sub Panel2_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub Panel2_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel2.Paint
 
     End Sub
 
-    Private Sub cbodistributer_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cbodistributer_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbodistributer.TextChanged
     End Sub
     Private Sub FetchSalesAccount()
 

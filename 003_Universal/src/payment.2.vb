@@ -19,18 +19,18 @@ Partial Public Class payment
         txtTotal.Text = Format(Amt + Val(txtSGST.Text) + Val(txtCGST.Text), "0.00")
     End Sub
 
-    Private Sub txtTaxper_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtTaxper_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTaxper.TextChanged
         CalcTotal()
     End Sub
-    Private Sub txtcamt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtcamt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtcamt.TextChanged
         CalcTotal()
     End Sub
-    Private Sub txtPayment_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtPayment_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPayment.TextChanged
         CalcTotal()
     End Sub
 #End Region
 
-    Private Sub txtTaxper_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub txtTaxper_KeyDown(sender As Object, e As KeyEventArgs) Handles txtTaxper.KeyDown
         If e.KeyCode = Keys.Enter Then
             ' Enter moves to whichever of pay or delete is enabled. Escape goes back to the first
             ' enabled amount field.

@@ -13,7 +13,7 @@ Partial Public Class sundrydetailsNew
         End If
     End Sub
 
-    Private Sub txtBalance_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtBalance_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtBalance.KeyDown
         If e.KeyCode = Keys.Enter Then
             ' Enter skips to the save button when the credit limit box is hidden.
             If txtCreditLimit.Visible = True Then
@@ -29,7 +29,7 @@ Partial Public Class sundrydetailsNew
         End If
     End Sub
 
-    Private Sub bnEnter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub bnEnter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bnEnter.Click
         ' The rights check runs before any validation, so users without the right see only this
         ' message.
         If Not Usr.Right_To_Add_Trn Then
@@ -172,7 +172,7 @@ Partial Public Class sundrydetailsNew
         End If
     End Sub
 
-    Private Sub btnclear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnclear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnclear.Click
         txtname.Enabled = True
         bnEnter.Enabled = True
         btnmodify.Enabled = False
