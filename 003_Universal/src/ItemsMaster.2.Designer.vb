@@ -97,6 +97,18 @@ Partial Class ItemsMaster
         Me.DataGridViewTextBoxColumn15 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.DataGridViewTextBoxColumn16 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.colbtnSelect = New System.Windows.Forms.DataGridViewButtonColumn()
+        Me.COLitemcode = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colcategory = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colItem = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colnos = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colSubCategory = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colTaxPercent = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colcom = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colSellingPrice = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colhsn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colwsellng = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colreper = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colbtnCancel = New System.Windows.Forms.DataGridViewButtonColumn()
         Me.PanelEx1.SuspendLayout()
         Me.GroupBox1.SuspendLayout()
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -646,7 +658,7 @@ Partial Class ItemsMaster
         DataGridViewCellStyle2.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.dgv.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle2
         Me.dgv.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.dgv.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colbtnSelect})
+        Me.dgv.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colbtnSelect, Me.COLitemcode, Me.colcategory, Me.colItem, Me.colnos, Me.colSubCategory, Me.colTaxPercent, Me.colcom, Me.colSellingPrice, Me.colhsn, Me.colwsellng, Me.colreper, Me.colbtnCancel})
         Me.dgv.Location = New System.Drawing.Point(0, 152)
         Me.dgv.Name = "dgv"
         Me.dgv.ReadOnly = True
@@ -969,6 +981,91 @@ Partial Class ItemsMaster
         Me.colbtnSelect.Text = "Select"
         Me.colbtnSelect.UseColumnTextForButtonValue = True
         '
+        'COLitemcode
+        '
+        Me.COLitemcode.DataPropertyName = "itemcode"
+        Me.COLitemcode.HeaderText = "Item Code"
+        Me.COLitemcode.Name = "COLitemcode"
+        Me.COLitemcode.ReadOnly = True
+        '
+        'colcategory
+        '
+        Me.colcategory.DataPropertyName = "category"
+        Me.colcategory.HeaderText = "Category"
+        Me.colcategory.Name = "colcategory"
+        Me.colcategory.ReadOnly = True
+        '
+        'colItem
+        '
+        Me.colItem.DataPropertyName = "company"
+        Me.colItem.HeaderText = "Company"
+        Me.colItem.Name = "colItem"
+        Me.colItem.ReadOnly = True
+        '
+        'colnos
+        '
+        Me.colnos.DataPropertyName = "item"
+        Me.colnos.HeaderText = "Item"
+        Me.colnos.Name = "colnos"
+        Me.colnos.ReadOnly = True
+        '
+        'colSubCategory
+        '
+        Me.colSubCategory.DataPropertyName = "subcategory"
+        Me.colSubCategory.HeaderText = "SubCategory"
+        Me.colSubCategory.Name = "colSubCategory"
+        Me.colSubCategory.ReadOnly = True
+        '
+        'colTaxPercent
+        '
+        Me.colTaxPercent.DataPropertyName = "tax"
+        Me.colTaxPercent.HeaderText = "Tax %"
+        Me.colTaxPercent.Name = "colTaxPercent"
+        Me.colTaxPercent.ReadOnly = True
+        '
+        'colcom
+        '
+        Me.colcom.DataPropertyName = "commission"
+        Me.colcom.HeaderText = "Commission"
+        Me.colcom.Name = "colcom"
+        Me.colcom.ReadOnly = True
+        '
+        'colSellingPrice
+        '
+        Me.colSellingPrice.DataPropertyName = "sp"
+        Me.colSellingPrice.HeaderText = "S Price"
+        Me.colSellingPrice.Name = "colSellingPrice"
+        Me.colSellingPrice.ReadOnly = True
+        '
+        'colhsn
+        '
+        Me.colhsn.DataPropertyName = "hsncode"
+        Me.colhsn.HeaderText = "HSN Code"
+        Me.colhsn.Name = "colhsn"
+        Me.colhsn.ReadOnly = True
+        '
+        'colwsellng
+        '
+        Me.colwsellng.DataPropertyName = "wsper"
+        Me.colwsellng.HeaderText = "WS%"
+        Me.colwsellng.Name = "colwsellng"
+        Me.colwsellng.ReadOnly = True
+        '
+        'colreper
+        '
+        Me.colreper.DataPropertyName = "rsper"
+        Me.colreper.HeaderText = "RS%"
+        Me.colreper.Name = "colreper"
+        Me.colreper.ReadOnly = True
+        '
+        'colbtnCancel
+        '
+        Me.colbtnCancel.HeaderText = ""
+        Me.colbtnCancel.Name = "colbtnCancel"
+        Me.colbtnCancel.ReadOnly = True
+        Me.colbtnCancel.Text = "Cancel"
+        Me.colbtnCancel.UseColumnTextForButtonValue = True
+        '
         'ItemsMaster
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(8.0!, 18.0!)
@@ -1006,4 +1103,16 @@ Partial Class ItemsMaster
 
     End Sub
 
+    Friend WithEvents COLitemcode As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colcategory As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colItem As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colnos As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colSubCategory As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colTaxPercent As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colcom As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colSellingPrice As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colhsn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colwsellng As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colreper As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colbtnCancel As System.Windows.Forms.DataGridViewButtonColumn
 End Class

@@ -273,7 +273,7 @@ Partial Public Class ItemsMasterBarcode
     ''' and numeric sales price, checked in that order. After that the item must have no sale,
     ''' purchase or stock, and the user must confirm.
     ''' </summary>
-    Private Sub btndelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btndelete.Click
+    Private Sub btndelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btndelete.Click, btnRemove.Click
 
         If Usr.Right_To_Del_Mst = False Then
             MsgBox("You Have No Rights To Delete Masters", MsgBoxStyle.Information)
