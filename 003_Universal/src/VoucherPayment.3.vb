@@ -9,6 +9,7 @@ Partial Public Class VoucherPayment
         ' The table is a per-print work area. It is emptied first so the report holds only this
         ' party's rows.
         Dim cmddelpurbill As New SqlClient.SqlCommand("truncate table PurchaseaccountBill", con.dupcon)
+        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
         cmddelpurbill.ExecuteNonQuery()
 
         ' The grid's last row is the empty new-row placeholder, so the loop stops one row short of
