@@ -163,7 +163,7 @@ Partial Public Class Form8SalesEntry
             ZENROTORCustomPrintForm.ZENROTORCustomPrintForm.AddCustomPaperSizeToDefaultPrinter(prtpgsize, 85, CSng(totalheight * 2))
         Catch ex As Exception
         End Try
-        Dim pd As New Printing.PrintDocument
+        Dim pd As New Drawing.Printing.PrintDocument
         For i = 0 To pd.PrinterSettings.PaperSizes.Count - 1
             If pd.PrinterSettings.PaperSizes(i).PaperName = prtpgsize Then
 
@@ -415,20 +415,6 @@ Partial Public Class Form8SalesEntry
 
     End Sub
 
-    ''' <summary>
-    ''' Returns the company from the first row with status 0, or an empty string when no row
-    ''' matches.
-    ''' </summary>
-    Function fetch_company() As String
-        Dim companygc As String = ""
-        Dim dtgc As New DataTable
-        Dim dagc As New SqlDataAdapter("select company from companymaster where status=0", con.dupcon)
-        dagc.Fill(dtgc)
-        If dtgc.Rows.Count > 0 Then
-            companygc = dtgc.Rows(0).Item(0)
-        End If
-        Return companygc
-    End Function
     ''' <summary>
     ''' Runs on con1 inside trans, so the caller must have that transaction open. Balance is actual
     ''' minus paid minus camt: 1000 - 600 - 100 = 300. A NULL result, such as no matching rows,

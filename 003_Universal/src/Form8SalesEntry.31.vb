@@ -74,25 +74,6 @@ Partial Public Class Form8SalesEntry
         Print("DUPLICATE")
     End Sub
 
-    ''' <summary>
-    ''' Next slno is MAX + 1, or 1 when the table is empty and MAX returns NULL. The connection is
-    ''' closed afterwards even if it was open before.
-    ''' </summary>
-    Public Function AutoGenerate() As Integer
-        Dim cno As Integer = 0
-        Dim slcmd As New SqlCommand("select max (slno) from CUSTOMERRECORDS", con.dupcon)
-        If con.dupcon.State = ConnectionState.Closed Then
-            con.dupcon.Open()
-        End If
-        Dim cno1 As Object = slcmd.ExecuteScalar()
-        If cno1 Is DBNull.Value Then
-            cno = 1
-        Else
-            cno = cno1 + 1
-        End If
-        con.dupcon.Close()
-        Return cno
-    End Function
 
     Private Sub txtOrderNo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtOrderNo.KeyDown
         If e.KeyCode = Keys.Enter Then
@@ -341,14 +322,6 @@ Partial Public Class Form8SalesEntry
         PriceDetails.Location = New Point(0, 25)
         PriceDetails.WindowState = FormWindowState.Normal
     End Sub
-
-    Private Function IsAllowTaxOnFree() As Boolean
-        ' ExecuteScalar gives the first column of the first status-0 company row.
-        Dim cmd As New SqlCommand("select tax_on_free from companymaster where status=0", con.dupcon)
-        Dim val As Boolean = cmd.ExecuteScalar
-
-        Return val
-    End Function
 
     Private Sub LoadStaffs()
         Dim da As New SqlClient.SqlDataAdapter("SELECT name,emp_id FROM Staff_master", con.dupcon)
