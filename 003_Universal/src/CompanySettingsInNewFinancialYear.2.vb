@@ -10,7 +10,7 @@ Partial Public Class CompanySettingsInNewFinancialYear
     Friend WithEvents btnset As System.Windows.Forms.Button
 
 #Region "Copy data from old DB to new DB with financial year"
-    Dim com As companyregisteration
+    Dim com As New companyregisteration
     Dim fina_year As String
     Public servername As String
 

@@ -2,7 +2,7 @@ Imports System.Data.SqlClient
 Partial Public Class CompanySettingsInNewFinancialYear
     Inherits System.Windows.Forms.Form
 
-    Dim cn As SqlConnection
+    Dim cn As New SqlConnection(selectcom_name.cnstr)
     Friend WithEvents cboFromdb As System.Windows.Forms.ComboBox
     Friend WithEvents cboTodb As System.Windows.Forms.ComboBox
 
