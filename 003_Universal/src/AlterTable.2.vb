@@ -38,7 +38,7 @@ Partial Public Class AlterTable
 
     Public Function fetch_dbpath(ByVal company As String) As DataTable
 
-        Dim con As New SqlConnection(" Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\sdb.mdf;Integrated Security=True;User Instance=True")
+        Dim con As New SqlConnection(selectcom_name.cnstr)
         Dim da As New SqlDataAdapter("Select dbpath,company from dbpath where  company=@company and  status=0 ", con)
         da.SelectCommand.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = company
         If con.State = ConnectionState.Closed Then con.Open()
@@ -51,7 +51,7 @@ Partial Public Class AlterTable
     End Function
     Public Function fetch_company() As DataTable
 
-        Dim con As New SqlConnection(" Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\sdb.mdf;Integrated Security=True;User Instance=True")
+        Dim con As New SqlConnection(selectcom_name.cnstr)
         Dim da As New SqlDataAdapter("Select company from dbpath where status=0 ", con)
 
         If con.State = ConnectionState.Closed Then con.Open()
@@ -312,7 +312,7 @@ Partial Public Class AlterTable
     End Sub
 
     Private Sub lbldbpath_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbldbpath.TextChanged
-        Dim newconnection As New SqlConnection(" Data Source=.\SQLEXPRESS;AttachDbFilename=|DataDirectory|\sdb.mdf;Integrated Security=True;User Instance=True")
+        Dim newconnection As New SqlConnection(selectcom_name.cnstr)
         newconnection.Dispose()
 
     End Sub

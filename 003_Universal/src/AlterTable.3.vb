@@ -10,8 +10,9 @@ Partial Public Class AlterTable
     ''' Copies 42 business tables from the SQL Server database behind dupcon into the MySQL database
     ''' behind mysqlcon. It works one table at a time, in the fixed order of the blocks below. For
     ''' each table it truncates the MySQL target, reads the source rows into a DataTable, writes
-    ''' them as pipe-delimited lines to d:\data_collection.txt, bulk-loads that file, and then
-    ''' updates the per-table and overall labels and workers. Nothing here uses a Try block or a
+    ''' them as pipe-delimited lines to d:\data_collection.txt, bulk-loads that file (the client
+    ''' sends it, LOCAL, as the server need not see the client's disk), and then updates the
+    ''' per-table and overall labels and workers. Nothing here uses a Try block or a
     ''' transaction. An exception ends the run at that point: earlier tables stay replaced, the
     ''' current one is already truncated and may be empty or partly loaded, and later tables are
     ''' left as they were.
@@ -141,6 +142,7 @@ Partial Public Class AlterTable
                 ' The file has no header line, so nothing is skipped. If a header were ever
                 ' written above, it would be loaded as a data row.
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -216,6 +218,7 @@ Partial Public Class AlterTable
                 bulk.LineTerminator = "\n"
                 bulk.FileName = "d:\data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -295,6 +298,7 @@ Partial Public Class AlterTable
                 bulk.LineTerminator = "\n"
                 bulk.FileName = "d:\data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -356,6 +360,7 @@ Partial Public Class AlterTable
                 bulk.LineTerminator = "\n"
                 bulk.FileName = "d:\data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -415,6 +420,7 @@ Partial Public Class AlterTable
                 bulk.LineTerminator = "\n"
                 bulk.FileName = "d:\data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -473,6 +479,7 @@ Partial Public Class AlterTable
                 bulk.LineTerminator = "\n"
                 bulk.FileName = "d:\data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -530,6 +537,7 @@ Partial Public Class AlterTable
                 bulk.LineTerminator = "\n"
                 bulk.FileName = "d:\data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -588,6 +596,7 @@ Partial Public Class AlterTable
                 bulk.LineTerminator = "\n"
                 bulk.FileName = "d:\data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -645,6 +654,7 @@ Partial Public Class AlterTable
                 bulk.LineTerminator = "\n"
                 bulk.FileName = "d:\data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -702,6 +712,7 @@ Partial Public Class AlterTable
                 bulk.LineTerminator = "\n"
                 bulk.FileName = "d:\data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -761,6 +772,7 @@ Partial Public Class AlterTable
                 bulk.LineTerminator = "\n"
                 bulk.FileName = "d:\data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -827,6 +839,7 @@ Partial Public Class AlterTable
                 bulk.LineTerminator = "\n"
                 bulk.FileName = "d:\data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -893,6 +906,7 @@ Partial Public Class AlterTable
                 bulk.LineTerminator = "\n"
                 bulk.FileName = "d:\data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -951,6 +965,7 @@ Partial Public Class AlterTable
                 bulk.LineTerminator = "\n"
                 bulk.FileName = "d:\data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -1010,6 +1025,7 @@ Partial Public Class AlterTable
                 bulk.LineTerminator = "\n"
                 bulk.FileName = "d:\data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -1069,6 +1085,7 @@ Partial Public Class AlterTable
                 bulk.LineTerminator = "\n"
                 bulk.FileName = "d:\data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -1128,6 +1145,7 @@ Partial Public Class AlterTable
                 bulk.LineTerminator = "\n"
                 bulk.FileName = "d:\data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -1187,6 +1205,7 @@ Partial Public Class AlterTable
                 bulk.LineTerminator = "\n"
                 bulk.FileName = "d:\data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -1245,6 +1264,7 @@ Partial Public Class AlterTable
                 bulk.LineTerminator = "\n"
                 bulk.FileName = "d:\data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -1303,6 +1323,7 @@ Partial Public Class AlterTable
                 bulk.LineTerminator = "\n"
                 bulk.FileName = "d:\data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -1361,6 +1382,7 @@ Partial Public Class AlterTable
                 bulk.LineTerminator = "\n"
                 bulk.FileName = "d:\data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -1420,6 +1442,7 @@ Partial Public Class AlterTable
                 bulk.LineTerminator = "\n"
                 bulk.FileName = "d:\data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -1477,6 +1500,7 @@ Partial Public Class AlterTable
                 bulk.LineTerminator = "\n"
                 bulk.FileName = "d:\data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -1535,6 +1559,7 @@ Partial Public Class AlterTable
                 bulk.LineTerminator = "\n"
                 bulk.FileName = "d:\data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -1593,6 +1618,7 @@ Partial Public Class AlterTable
                 bulk.LineTerminator = "\n"
                 bulk.FileName = "d:\data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -1653,6 +1679,7 @@ Partial Public Class AlterTable
                 bulk.LineTerminator = "\n"
                 bulk.FileName = "d:\data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -1712,6 +1739,7 @@ Partial Public Class AlterTable
                 bulk.LineTerminator = "\n"
                 bulk.FileName = "d:\data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -1772,6 +1800,7 @@ Partial Public Class AlterTable
                 bulk.LineTerminator = "\n"
                 bulk.FileName = "d:\data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -1830,6 +1859,7 @@ Partial Public Class AlterTable
                 bulk.LineTerminator = "\n"
                 bulk.FileName = "d:\data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -1888,6 +1918,7 @@ Partial Public Class AlterTable
                 bulk.LineTerminator = "\n"
                 bulk.FileName = "d:\data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -1947,6 +1978,7 @@ Partial Public Class AlterTable
                 bulk.LineTerminator = "\n"
                 bulk.FileName = "d:\data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -2006,6 +2038,7 @@ Partial Public Class AlterTable
                 bulk.LineTerminator = "\n"
                 bulk.FileName = "d:\data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -2067,6 +2100,7 @@ Partial Public Class AlterTable
                 bulk.LineTerminator = "\n"
                 bulk.FileName = "d:\data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -2126,6 +2160,7 @@ Partial Public Class AlterTable
                 bulk.LineTerminator = "\n"
                 bulk.FileName = "d:\data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -2183,6 +2218,7 @@ Partial Public Class AlterTable
                 bulk.LineTerminator = "\n"
                 bulk.FileName = "d:\data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -2241,6 +2277,7 @@ Partial Public Class AlterTable
                 bulk.LineTerminator = "\n"
                 bulk.FileName = "d:\data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -2300,6 +2337,7 @@ Partial Public Class AlterTable
                 bulk.LineTerminator = "\n"
                 bulk.FileName = "d:\data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -2358,6 +2396,7 @@ Partial Public Class AlterTable
                 bulk.LineTerminator = "\n"
                 bulk.FileName = "d:\data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -2416,6 +2455,7 @@ Partial Public Class AlterTable
                 bulk.LineTerminator = "\n"
                 bulk.FileName = "d:\data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -2474,6 +2514,7 @@ Partial Public Class AlterTable
                 bulk.LineTerminator = "\n"
                 bulk.FileName = "d:\data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -2533,6 +2574,7 @@ Partial Public Class AlterTable
                 bulk.LineTerminator = "\n"
                 bulk.FileName = "d:\data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -2598,6 +2640,7 @@ Partial Public Class AlterTable
                 bulk.LineTerminator = "\n"
                 bulk.FileName = "d:\data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If

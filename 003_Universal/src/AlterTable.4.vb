@@ -1,0 +1,234 @@
+Imports System.Data.SqlClient
+Imports System.IO
+
+''' <summary>
+''' The alter-table tool's buttons: a new table, the fields of the list added to every table, a
+''' column's size changed, a table emptied, a company taken off the company list, the online
+''' connection of the company, and the item master and stock put right from each other.
+''' </summary>
+Partial Public Class AlterTable
+    Inherits System.Windows.Forms.Form
+
+    Private Sub cmbtable_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbtable.SelectedIndexChanged
+        txttable.Text = cmbtable.Text
+    End Sub
+
+    ''' <summary>
+    ''' Enter moves on through the field entry: table, field, type, size, then add.
+    ''' </summary>
+    Private Sub entrykeys(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txttable.KeyDown, txtfname.KeyDown, cmdtype.KeyDown, txtsize.KeyDown, cmbauto.KeyDown, txtdefault.KeyDown, btnadd.KeyDown
+        If e.KeyCode <> Keys.Enter Then Exit Sub
+        If sender Is txttable Then
+            txtfname.Focus()
+        ElseIf sender Is txtfname Then
+            cmdtype.Focus()
+        ElseIf sender Is cmdtype Then
+            txtsize.Focus()
+        ElseIf sender Is txtsize Then
+            If cmbauto.Visible Then
+                cmbauto.Focus()
+            ElseIf txtdefault.Visible Then
+                txtdefault.Focus()
+            Else
+                btnadd.Focus()
+            End If
+        ElseIf sender Is btnadd Then
+            btnadd.PerformClick()
+            txtfname.Focus()
+        Else
+            btnadd.Focus()
+        End If
+    End Sub
+
+    Private Sub btninsert_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btninsert.Click
+        If txttable.Text.Trim = "" Then
+            MsgBox("Please specify the table", MsgBoxStyle.Information)
+            txttable.Focus()
+            Exit Sub
+        End If
+        If Createtable() = -1 Then
+            MsgBox("The Table Created Successfully", MsgBoxStyle.Information)
+            AlterTable_Load(sender, e)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The fields of the list go into every table of the company, as Update puts them into one.
+    ''' </summary>
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        If dgv.Rows.Count < 2 Then
+            MsgBox("please enter any field", MsgBoxStyle.Information)
+            Exit Sub
+        End If
+        Dim changed As Integer = 0
+        For Each t As Object In cmbtable.Items
+            For i As Integer = 0 To dgv.Rows.Count - 2
+                Dim f As String = "[" & (dgv.Rows(i).Cells("colfname").Value & "").Replace("]", "]]") & "] " & dgv.Rows(i).Cells("coltype").Value
+                If dgv.Rows(i).Cells("coltype").Value = "Varchar" Then f &= "(" & Val(dgv.Rows(i).Cells("colsize").Value & "") & ")"
+                If Altertable(t.ToString, f) = -1 Then changed += 1
+            Next
+        Next
+        MsgBox(changed & " fields added", MsgBoxStyle.Information)
+    End Sub
+
+    ''' <summary>
+    ''' A new size for the field of the table: its type from the list of types, its size typed.
+    ''' </summary>
+    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
+        If txttable.Text.Trim = "" Or txtfname.Text.Trim = "" Or cmdtype.Text = "" Then
+            MsgBox("Please enter the table, field and type", MsgBoxStyle.Information)
+            Exit Sub
+        End If
+        Dim f As String = "[" & txtfname.Text.Trim.Replace("]", "]]") & "] " & cmdtype.Text & IIf(cmdtype.Text = "Varchar" Or cmdtype.Text = "Decimal", "(" & Val(txtsize.Text) & ")", "")
+        Dim cmd As New SqlCommand("alter table [" & txttable.Text.Trim.Replace("]", "]]") & "] alter column " & f, sqlcon)
+        cmd.ExecuteNonQuery()
+        cmd.Connection.Close()
+        MsgBox("The field size changed", MsgBoxStyle.Information)
+    End Sub
+
+    Private Sub btntruncate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btntruncate.Click
+        If txttable.Text.Trim = "" Then
+            MsgBox("Please specify the table", MsgBoxStyle.Information)
+            Exit Sub
+        End If
+        If MsgBox("Remove all records of " & txttable.Text & " ?", MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then Exit Sub
+        Dim cmd As New SqlCommand("truncate table [" & txttable.Text.Trim.Replace("]", "]]") & "]", sqlcon)
+        cmd.ExecuteNonQuery()
+        cmd.Connection.Close()
+        MsgBox("All records removed", MsgBoxStyle.Information)
+    End Sub
+
+    ''' <summary>
+    ''' Takes a company off the company list; its database is left on the server. The list to
+    ''' choose from shows on the first click.
+    ''' </summary>
+    Private Sub btndelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btndelete.Click
+        If Not GroupBox1.Visible Or cmbcompany.Text = "" Then
+            GroupBox1.Visible = True
+            cmbcompany.Items.Clear()
+            For Each r As DataRow In fetch_company.Rows
+                cmbcompany.Items.Add(r(0))
+            Next
+            MsgBox("Select the database to delete", MsgBoxStyle.Information)
+            Exit Sub
+        End If
+        If cmbcompany.Text = txtCompanyName.Text Then
+            MsgBox("The company in use can't be deleted", MsgBoxStyle.Information)
+            Exit Sub
+        End If
+        If MsgBox("Delete " & cmbcompany.Text & " from the company list?", MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then Exit Sub
+        Dim cn As New SqlConnection(selectcom_name.cnstr)
+        Dim cmd As New SqlCommand("update dbpath set status=1 where company=@company and status=0", cn)
+        cmd.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = cmbcompany.Text
+        cn.Open()
+        cmd.ExecuteNonQuery()
+        cn.Close()
+        SelectCompany.loadcompany()
+        MsgBox("Database deleted from the list", MsgBoxStyle.Information)
+        GroupBox1.Visible = False
+    End Sub
+
+    ''' <summary>
+    ''' The connection string of the company's online database.
+    ''' </summary>
+    Private Sub btn_conn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_conn.Click
+        Dim cmd As New SqlCommand("update companymaster set online_conn_str=@conn where company=@company", con.dupcon)
+        cmd.Parameters.Add("@conn", SqlDbType.VarChar, 500).Value = txtonline.Text.Trim
+        cmd.Parameters.Add("@company", SqlDbType.VarChar, 250).Value = com.fetch_company
+        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
+        cmd.ExecuteNonQuery()
+        con.dupcon.Close()
+        MsgBox("Online connection updated", MsgBoxStyle.Information)
+    End Sub
+
+    ''' <summary>
+    ''' Stock rows whose item code the item master lacks get the code of the item master's item of
+    ''' the same company, name and sub category.
+    ''' </summary>
+    Private Sub btnitemcode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnitemcode.Click
+        Dim cmd As New SqlCommand("update stockreport set itemcode=(select max(i.itemcode) from itemmaster i where i.company=stockreport.company and i.item=stockreport.item and i.subcategory=stockreport.subcategory and i.status=0) where itemcode not in (select itemcode from itemmaster) and exists (select 1 from itemmaster i where i.company=stockreport.company and i.item=stockreport.item and i.subcategory=stockreport.subcategory and i.status=0)", con.dupcon)
+        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
+        Dim n As Integer = cmd.ExecuteNonQuery
+        con.dupcon.Close()
+        MsgBox(n & " stock rows updated", MsgBoxStyle.Information)
+    End Sub
+
+    ''' <summary>
+    ''' The items of the stock that the item master lacks are added to it, under their codes.
+    ''' </summary>
+    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
+        Dim dt As DataTable = check_ItemCode_Stock_ItemMaster()
+        con.dupcon.Close()
+        Dim added As Integer = 0
+        For Each r As DataRow In dt.Rows
+            If r("ItemCode") & "" <> "" AndAlso item.CheckduplicateNew(r("company") & "", r("item") & "", r("category") & "", r("subcategory") & "", r("ItemCode") & "") = "" Then
+                added += item.insertitemmaster(r("ItemCode"), r("company") & "", r("item") & "", 0, 0, 0, r("category") & "", 0, 0, r("subcategory") & "", "Nos", "Nos", "1", "", "0", "0", "per", r("ItemCode"), "")
+            End If
+        Next
+        MsgBox(added & " items added to the item master", MsgBoxStyle.Information)
+    End Sub
+
+    Private Sub btnupdate_stock_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnupdate_stock.Click
+        Dim cmd As New SqlCommand("update stockreport set qty=0 where qty<0 and status=0", con.dupcon)
+        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
+        Dim n As Integer = cmd.ExecuteNonQuery
+        con.dupcon.Close()
+        MsgBox(n & " negative stock rows set to 0", MsgBoxStyle.Information)
+    End Sub
+
+    ''' <summary>
+    ''' The stock counted again from the purchases (Update Stock_PUR) or taken down by the sales
+    ''' (Update Stock_SAL), item by item and batch by batch; the bars show the rows done.
+    ''' </summary>
+    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
+        restock(PURCHASE(), "quantity", "bcode", "update stockreport set qty=isnull(qty,0)+@qty where itemcode=@itemcode and isnull(batchcode,'')=@batch and status=0")
+    End Sub
+    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
+        restock(sales(), "qty", "bcode", "update stockreport set qty=isnull(qty,0)-@qty where itemcode=@itemcode and isnull(batchcode,'')=@batch and status=0")
+    End Sub
+    Private Sub restock(ByVal dt As DataTable, ByVal qtycol As String, ByVal batchcol As String, ByVal sql As String)
+        con.dupcon.Close()
+        Dim codecol As String = IIf(dt.Columns.Contains("itemcode"), "itemcode", "clientid")
+        pb.Maximum = Math.Max(dt.Rows.Count, 1)
+        Dim n As Integer = 0
+        con.dupcon.Open()
+        For Each r As DataRow In dt.Rows
+            Dim cmd As New SqlCommand(sql, con.dupcon)
+            cmd.Parameters.Add("@qty", SqlDbType.Float).Value = Val(r(qtycol) & "")
+            cmd.Parameters.Add("@itemcode", SqlDbType.VarChar, 50).Value = r(codecol) & ""
+            cmd.Parameters.Add("@batch", SqlDbType.VarChar, 300).Value = r(batchcol) & ""
+            n += cmd.ExecuteNonQuery
+            BackgroundWorker1.ReportProgress(Math.Min(pb.Maximum, n))
+        Next
+        con.dupcon.Close()
+        MsgBox(n & " stock rows updated", MsgBoxStyle.Information)
+    End Sub
+
+    ''' <summary>
+    ''' The item pictures whose files the item master names are put into the item master itself.
+    ''' </summary>
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+        Dim dt As New DataTable
+        Dim da As New SqlDataAdapter("select itemcode,imgpath from itemmaster where status=0 and imgpath is not null", con.dupcon)
+        da.Fill(dt)
+        Dim n As Integer = 0
+        For Each r As DataRow In dt.Rows
+            If File.Exists(r(1) & "") Then
+                Dim cmd As New SqlCommand("update itemmaster set photo=@photo where itemcode=@itemcode", con.dupcon)
+                cmd.Parameters.Add("@photo", SqlDbType.Image).Value = File.ReadAllBytes(r(1) & "")
+                cmd.Parameters.Add("@itemcode", SqlDbType.VarChar, 50).Value = r(0)
+                If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
+                n += cmd.ExecuteNonQuery
+                con.dupcon.Close()
+            End If
+        Next
+        MsgBox(n & " images transfered", MsgBoxStyle.Information)
+    End Sub
+
+    Private Sub BackgroundWorker1_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles BackgroundWorker1.ProgressChanged
+        pb.Value = Math.Min(e.ProgressPercentage, pb.Maximum)
+    End Sub
+    Private Sub BackgroundWorker2_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles BackgroundWorker2.ProgressChanged
+        PB1.Value = Math.Min(e.ProgressPercentage, PB1.Maximum)
+    End Sub
+End Class
