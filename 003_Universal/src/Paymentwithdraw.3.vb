@@ -36,12 +36,12 @@ Partial Public Class Paymentwithdraw
     ''' </summary>
     Sub loadpayments()
         Dim dt As New DataTable
-        Dim da As New SqlDataAdapter("select id,slno,wdate,purpose,incharge,bname,place,accno,mode,amount,chno,chdate,chamt,paymode from withdraw where status=0 order by wdate desc,slno desc", con.dupcon)
+        Dim da As New SqlDataAdapter("select id,slno,wdate,purpose,incharge,bname,place,accno,mode,amount,chno,chdate,chamt,paymode,taxper,cgst,sgst,taxable from withdraw where status=0 order by wdate desc,slno desc", con.dupcon)
         da.Fill(dt)
         dgv1.Rows.Clear()
         For Each r As DataRow In dt.Rows
             Dim n As Integer = dgv1.Rows.Add()
-            Dim cols() As String = {"colid", "colslno", "coldate", "colpurpose", "colincharge", "colbank", "colbranch", "colaccno", "colmode", "colamt", "colchequeno", "colchequedate", "colchequeamt", "colpaymode"}
+            Dim cols() As String = {"colid", "colslno", "coldate", "colpurpose", "colincharge", "colbank", "colbranch", "colaccno", "colmode", "colamt", "colchequeno", "colchequedate", "colchequeamt", "colpaymode", "colTaxper", "colCgst", "colSgst", "colTaxable"}
             For c As Integer = 0 To cols.Length - 1
                 dgv1.Rows(n).Cells(cols(c)).Value = r(c)
             Next
@@ -81,6 +81,16 @@ Partial Public Class Paymentwithdraw
         If rbc2.Checked Then txtAmt.Text = "0" Else txtchamt.Text = "0"
     End Sub
 
+    ''' <summary>
+    ''' The tax on the amount, half CGST and half SGST, and the total with it.
+    ''' </summary>
+    Private Sub taxtotal(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTaxper.TextChanged, txtAmt.TextChanged, txtchamt.TextChanged
+        Dim amt As Double = Val(txtAmt.Text) + Val(txtchamt.Text)
+        txtCGST.Text = Format(amt * Val(txtTaxper.Text) / 100 / 2, "0.00")
+        txtSGST.Text = Format(amt * Val(txtTaxper.Text) / 100 / 2, "0.00")
+        txtTotal.Text = Format(amt + Val(txtCGST.Text) + Val(txtSGST.Text), "0.00")
+    End Sub
+
     Private Sub btnsave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnsave.Click
         If Usr.Right_To_Add_Trn = False Then
             MsgBox("You Have No Rights To Add Transactions", MsgBoxStyle.Information)
@@ -105,7 +115,7 @@ Partial Public Class Paymentwithdraw
             Dim cmd As New SqlCommand("select isnull(max(slno),0)+1 from withdraw", con.dupcon)
             If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
             Dim id As String = "WD" & cmd.ExecuteScalar
-            cmd = New SqlCommand("insert into withdraw(id,purpose,incharge,bname,accno,place,mode,wdate,chno,chdate,amount,chamt,paymode,checkstate,chequestatus,bankstate,cancelstate,fina_year,status) values(@id,@purpose,@incharge,@bname,@accno,@place,@mode,@wdate,@chno,@chdate,@amount,@chamt,@paymode,@checkstate,0,@bankstate,0,@fina_year,0)", con.dupcon)
+            cmd = New SqlCommand("insert into withdraw(id,purpose,incharge,bname,accno,place,mode,wdate,chno,chdate,amount,chamt,paymode,checkstate,chequestatus,bankstate,cancelstate,fina_year,status,taxper,taxable,cgst,sgst,emp) values(@id,@purpose,@incharge,@bname,@accno,@place,@mode,@wdate,@chno,@chdate,@amount,@chamt,@paymode,@checkstate,0,@bankstate,0,@fina_year,0,@taxper,@taxable,@cgst,@sgst,@emp)", con.dupcon)
             cmd.Parameters.Add("@id", SqlDbType.VarChar, 500).Value = id
             cmd.Parameters.Add("@purpose", SqlDbType.VarChar, 500).Value = txtpurpose.Text.Trim.ToUpper
             cmd.Parameters.Add("@incharge", SqlDbType.VarChar, 500).Value = txtincharge.Text.Trim.ToUpper
@@ -122,6 +132,11 @@ Partial Public Class Paymentwithdraw
             cmd.Parameters.Add("@checkstate", SqlDbType.Bit).Value = rbc2.Checked
             cmd.Parameters.Add("@bankstate", SqlDbType.Bit).Value = rb1.Checked Or rbc2.Checked
             cmd.Parameters.Add("@fina_year", SqlDbType.VarChar, 500).Value = txtfyear.Text.Trim
+            cmd.Parameters.Add("@taxper", SqlDbType.Float).Value = Val(txtTaxper.Text)
+            cmd.Parameters.Add("@taxable", SqlDbType.Money).Value = Val(txtAmt.Text) + Val(txtchamt.Text)
+            cmd.Parameters.Add("@cgst", SqlDbType.Money).Value = Val(txtCGST.Text)
+            cmd.Parameters.Add("@sgst", SqlDbType.Money).Value = Val(txtSGST.Text)
+            cmd.Parameters.Add("@emp", SqlDbType.VarChar, 500).Value = emp
             Dim n As Integer = cmd.ExecuteNonQuery
             con.dupcon.Close()
             If n = 1 Then
