@@ -28,6 +28,7 @@ Partial Public Class FxBalanceSheet
                 opstock = dr.Item(0)
             End If
         End While
+        dr.Close()
         debcomm = 0
         Dim da1 As SqlCommand
         Dim dr1 As SqlDataReader
@@ -38,6 +39,7 @@ Partial Public Class FxBalanceSheet
                 debcomm = dr1.Item(0)
             End If
         End While
+        dr1.Close()
         'CAPITAL
 
         capital = 0
@@ -50,6 +52,7 @@ Partial Public Class FxBalanceSheet
                 capital = dr5.Item(0)
             End If
         End While
+        dr5.Close()
         Dim da6 As SqlCommand
         Dim dr6 As SqlDataReader
         da6 = New SqlCommand("select sum(iamt) from bankcreation where status=0", con.dupcon)
@@ -60,6 +63,7 @@ Partial Public Class FxBalanceSheet
                 capital = capital + dr6.Item(0)
             End If
         End While
+        dr6.Close()
 
         'FX
 
@@ -73,6 +77,7 @@ Partial Public Class FxBalanceSheet
                 opstock15 = dr15.Item(0)
             End If
         End While
+        dr15.Close()
         Dim debcomm15 As Double
         Dim da15sa As SqlCommand
         Dim dr15sa As SqlDataReader
@@ -83,6 +88,7 @@ Partial Public Class FxBalanceSheet
                 debcomm15 = dr15sa.Item(0)
             End If
         End While
+        dr15sa.Close()
 
         'Payment TO Sales Accounts
 
@@ -103,6 +109,7 @@ Partial Public Class FxBalanceSheet
                 PaymentTo = dr4.Item(0)
             End If
         End While
+        dr4.Close()
 
 
         'Receipt FROM SalesAccounts
@@ -122,6 +129,7 @@ Partial Public Class FxBalanceSheet
                 rcpt = dr22ss.Item(0)
             End If
         End While
+        dr22ss.Close()
 
 
         'Cash Receipt FROM SalesAccounts
@@ -140,6 +148,7 @@ Partial Public Class FxBalanceSheet
                 rcptCash = dr27ss.Item(0)
             End If
         End While
+        dr27ss.Close()
 
         'Payment TO PurchaseAccounts
 
@@ -156,6 +165,7 @@ Partial Public Class FxBalanceSheet
                 PaymentToP = dr4p.Item(0)
             End If
         End While
+        dr4p.Close()
 
         'Receipt FROM PurchaseAccounts
 
@@ -173,6 +183,7 @@ Partial Public Class FxBalanceSheet
                 rcptP = dr22ssP.Item(0)
             End If
         End While
+        dr22ssP.Close()
 
         'Receipt FROM PurchaseAccounts CASH
 
@@ -190,6 +201,7 @@ Partial Public Class FxBalanceSheet
                 rcptPC = dr22ssPC.Item(0)
             End If
         End While
+        dr22ssPC.Close()
 
         'CAPITAL INTEREST
 
@@ -208,6 +220,7 @@ Partial Public Class FxBalanceSheet
                 capint = dr17.Item(0)
             End If
         End While
+        dr17.Close()
 
         'STOCK 
 
@@ -276,6 +289,7 @@ Partial Public Class FxBalanceSheet
                 fr = dr.Item(0)
             End If
         End While
+        dr.Close()
 
 
         Return fr
@@ -295,6 +309,7 @@ Partial Public Class FxBalanceSheet
             If IsDBNull(dr.Item(0)) = False Then
             End If
         End While
+        dr.Close()
 
         Return fr
     End Function
@@ -304,7 +319,7 @@ Partial Public Class FxBalanceSheet
         btnPrint.Visible = False
         bntSearch.Visible = False
         Button1.Visible = False
-
+        PrintDocument1.Print()
         btnPrint.Visible = True
         bntSearch.Visible = True
         Button1.Visible = True
@@ -332,6 +347,7 @@ Partial Public Class FxBalanceSheet
                 fr = dr.Item(0)
             End If
         End While
+        dr.Close()
 
         'Debit Note Freight
         Dim del As Double = 0
@@ -345,6 +361,7 @@ Partial Public Class FxBalanceSheet
                 del = dr1.Item(0)
             End If
         End While
+        dr1.Close()
         ' Freight is reported net of debit notes. Purchase freight of 500 with 120 on debit notes
         ' returns 380, and the result can be negative.
         Return fr - del
@@ -365,6 +382,7 @@ Partial Public Class FxBalanceSheet
                 fr = dr.Item(0)
             End If
         End While
+        dr.Close()
 
         'Credit Note Freight
         Dim del As Double = 0
@@ -378,6 +396,7 @@ Partial Public Class FxBalanceSheet
                 del = dr1.Item(0)
             End If
         End While
+        dr1.Close()
         ' Sales freight is reported net of credit notes, so the same subtraction applies and the
         ' result can go below zero.
         Return fr - del

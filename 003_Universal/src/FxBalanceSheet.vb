@@ -9,7 +9,7 @@ Partial Public Class FxBalanceSheet
     ''' The totals in this form take their date range from the two pickers. When no rows match, each
     ''' one returns 0.
     ''' </summary>
-    Dim con As connection
+    Dim con As New connection
     Friend WithEvents dtpTodate As System.Windows.Forms.DateTimePicker
     Friend WithEvents dtpFromdate As System.Windows.Forms.DateTimePicker
 
@@ -137,6 +137,7 @@ Partial Public Class FxBalanceSheet
                 Val1 = rd1(0)
             End If
         End While
+        rd1.Close()
 
         Return Val1
     End Function
@@ -155,6 +156,7 @@ Partial Public Class FxBalanceSheet
                 Val = rd4(0)
             End If
         End While
+        rd4.Close()
 
         Return Val
     End Function
@@ -170,6 +172,7 @@ Partial Public Class FxBalanceSheet
                 Val = rd4(0)
             End If
         End While
+        rd4.Close()
 
         Return Val
     End Function
@@ -191,6 +194,7 @@ Partial Public Class FxBalanceSheet
                 Val = rd4(0)
             End If
         End While
+        rd4.Close()
 
         Return Val
     End Function
@@ -313,6 +317,7 @@ Partial Public Class FxBalanceSheet
                 Val = rd1(0)
             End If
         End While
+        rd1.Close()
         Return Val
     End Function
 
@@ -330,6 +335,7 @@ Partial Public Class FxBalanceSheet
                 Val = rd34(0)
             End If
         End While
+        rd34.Close()
         Return Val
 
     End Function
@@ -345,6 +351,7 @@ Partial Public Class FxBalanceSheet
                 Val = rd34(0)
             End If
         End While
+        rd34.Close()
         Return Val
 
     End Function
@@ -360,6 +367,7 @@ Partial Public Class FxBalanceSheet
                 Val = rd34(0)
             End If
         End While
+        rd34.Close()
         Return Val
     End Function
     ''' <summary>
@@ -379,6 +387,7 @@ Partial Public Class FxBalanceSheet
                 sval = rd(0)
             End If
         End While
+        rd.Close()
 
         'Calculatig Credit note sales tax
         Dim cstock As Double = 0
@@ -392,6 +401,7 @@ Partial Public Class FxBalanceSheet
                 cstock = rd2(0)
             End If
         End While
+        rd2.Close()
 
         Return sval - cstock
 
@@ -413,6 +423,7 @@ Partial Public Class FxBalanceSheet
             End If
 
         End While
+        rd.Close()
         'Total Debit note
         Dim dstock As Double = 0
         Dim cmd3 As New SqlCommand("Select sum(taxamt) from debitnote_header where  status=0 and dop between @from and @to", con.dupcon)
@@ -424,6 +435,7 @@ Partial Public Class FxBalanceSheet
                 dstock = rd3(0)
             End If
         End While
+        rd3.Close()
         Return sval - dstock
 
     End Function
@@ -457,30 +469,35 @@ Partial Public Class FxBalanceSheet
                 stock = rd1(0)
             End If
         End While
+        rd1.Close()
 
         While rd2.Read
             If Not IsDBNull(rd2(0)) Then
                 stock1 = rd2(0)
             End If
         End While
+        rd2.Close()
 
         While rd4.Read
             If Not IsDBNull(rd4(0)) Then
                 stock2 = rd4(0)
             End If
         End While
+        rd4.Close()
 
         While rd3.Read
             If Not IsDBNull(rd3(0)) Then
                 stock3 = rd3(0)
             End If
         End While
+        rd3.Close()
 
         While rd5.Read
             If Not IsDBNull(rd5(0)) Then
                 stock4 = rd5(0)
             End If
         End While
+        rd5.Close()
 
         rd1.Close()
         rd2.Close()

@@ -2,7 +2,7 @@ Imports System.Data.SqlClient
 Partial Public Class Fx_TrialBalance
     Inherits System.Windows.Forms.Form
 
-    Dim oper As operations
+    Dim oper As New operations
 
     Friend WithEvents dgv As System.Windows.Forms.DataGridView
     Friend WithEvents colParticulers As System.Windows.Forms.DataGridViewTextBoxColumn
@@ -30,6 +30,7 @@ Partial Public Class Fx_TrialBalance
                 d = dr.Item(0)
             End If
         End While
+        dr.Close()
         Dim d1 As Double = 0.0
         Dim dr1 As SqlClient.SqlDataReader
         Dim cmd1 As New SqlClient.SqlCommand("Select sum(taxamt) from debitnote_header where  status=0 and dop between @from and @to", con.dupcon)
@@ -42,6 +43,7 @@ Partial Public Class Fx_TrialBalance
                 d1 = dr1.Item(0)
             End If
         End While
+        dr1.Close()
         ' This is net purchase tax. 500 on purchases and 120 on debit notes gives 380. A NULL sum
         ' on either side counts as 0.
         Return d - d1
@@ -62,6 +64,7 @@ Partial Public Class Fx_TrialBalance
                 di = dr.Item(0)
             End If
         End While
+        dr.Close()
         Return di
     End Function
     Function fetchPurchaseCheck() As Double
@@ -81,6 +84,7 @@ Partial Public Class Fx_TrialBalance
                 di = dr.Item(0)
             End If
         End While
+        dr.Close()
         Return di
     End Function
     Function fetchExpenseCheck() As Double
@@ -100,6 +104,7 @@ Partial Public Class Fx_TrialBalance
                 di = dr.Item(0)
             End If
         End While
+        dr.Close()
         Return di
     End Function
     Function fetchIncomeCheck() As Double
@@ -117,10 +122,11 @@ Partial Public Class Fx_TrialBalance
                 di = dr.Item(0)
             End If
         End While
+        dr.Close()
         Return di
     End Function
 
-    Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
         PrintPriview.lblprint.Text = 10
         PrintPriview.Show()
     End Sub
@@ -250,7 +256,7 @@ Partial Public Class Fx_TrialBalance
         da.Fill(dt)
         Return dt
     End Function
-    Private Sub btnDetailed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnDetailed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDetailed.Click
         dgv.Rows.Clear()
         Dim iniBal As Double = fetchopeningbalance()
         Dim drSun, drSun2 As New DataTable
@@ -397,6 +403,7 @@ Partial Public Class Fx_TrialBalance
                 d = dr.Item(0)
             End If
         End While
+        dr.Close()
         Return d
     End Function
 
@@ -415,6 +422,7 @@ Partial Public Class Fx_TrialBalance
                 d = dr.Item(0)
             End If
         End While
+        dr.Close()
         Dim r As Double = 0.0
         Return d + r
     End Function
@@ -432,6 +440,7 @@ Partial Public Class Fx_TrialBalance
                 d = dr.Item(0)
             End If
         End While
+        dr.Close()
         Dim r As Double = 0.0
         Return d + r
     End Function
@@ -472,6 +481,7 @@ Partial Public Class Fx_TrialBalance
                 d = dr.Item(0)
             End If
         End While
+        dr.Close()
         Return d
     End Function
     Private Function FetchPurch() As Double

@@ -7,7 +7,7 @@ Partial Public Class Fx_TrialBalance
     ''' Every query runs on the shared con.dupcon, and each method reads the pickers at the moment
     ''' it is called.
     ''' </summary>
-    Dim con As connection
+    Dim con As New connection
     Friend WithEvents dtpTodate As System.Windows.Forms.DateTimePicker
     Friend WithEvents dtpFromdate As System.Windows.Forms.DateTimePicker
 
@@ -35,6 +35,7 @@ Partial Public Class Fx_TrialBalance
                 pendingAmount = dtr.Item(0)
             End If
         End While
+        dtr.Close()
 
         Dim cmd4 As New SqlClient.SqlCommand("Select (sum(actualamt)) from purchaseaccounts where   sstatus=0 and dop between @from and @to and acc_type=0", con.dupcon)
         ' @from is bound from the picker's displayed text, which must parse as a date under the
@@ -53,6 +54,7 @@ Partial Public Class Fx_TrialBalance
                 pendingAmount1 = dtr2.Item(0)
             End If
         End While
+        dtr2.Close()
 
         Dim cmd5 As New SqlClient.SqlCommand("Select (sum(paidamt)+sum(camt)) from purchaseaccounts where   dop between @from and @to and acc_type=0", con.dupcon)
         cmd5.Parameters.Add("@from", SqlDbType.DateTime, 12).Value = dtpFromdate.Text
@@ -69,6 +71,7 @@ Partial Public Class Fx_TrialBalance
                 pendingAmount2 = dtr3.Item(0)
             End If
         End While
+        dtr3.Close()
 
         ' Worked example: 1000 from the unfiltered rows plus 400 new in the range, less 300 paid
         ' and credited in the range, gives 1100.
@@ -121,6 +124,7 @@ Partial Public Class Fx_TrialBalance
                 pendingAmount = dtr.Item(0)
             End If
         End While
+        dtr.Close()
 
         Dim cmd4 As New SqlClient.SqlCommand("Select (sum(actualamt)) from fx_purchaseaccounts  where   sstatus=0 and dop between @from and @to and acc_type=1", con.dupcon)
         cmd4.Parameters.Add("@from", SqlDbType.DateTime, 12).Value = dtpFromdate.Text
@@ -135,6 +139,7 @@ Partial Public Class Fx_TrialBalance
                 pendingAmount1 = dtr2.Item(0)
             End If
         End While
+        dtr2.Close()
 
         Dim cmd5 As New SqlClient.SqlCommand("Select (sum(paidamt)+sum(camt)) from fx_purchaseaccounts where   dop between @from and @to and acc_type=1", con.dupcon)
         cmd5.Parameters.Add("@from", SqlDbType.DateTime, 12).Value = dtpFromdate.Text
@@ -176,6 +181,7 @@ Partial Public Class Fx_TrialBalance
                 pendingAmount = dtr.Item(0)
             End If
         End While
+        dtr.Close()
 
         Dim cmd4 As New SqlClient.SqlCommand("Select sum(Actualamt) from salesaccounts where sstatus=0 and dop between @from and @to and status=0", con.dupcon)
         cmd4.Parameters.Add("@from", SqlDbType.DateTime).Value = dtpFromdate.Text.Trim
@@ -191,6 +197,7 @@ Partial Public Class Fx_TrialBalance
                 pendingAmount1 = dtr2.Item(0)
             End If
         End While
+        dtr2.Close()
 
         ' Unlike the paid and bank amounts, this sum is added to the balance.
         Dim cmdt5 As New SqlClient.SqlCommand("Select sum(camt) from salesaccounts where sstatus=0 and dop between @from and @to AND (acc_type = 0) and chno='nill' and status=1", con.dupcon)
@@ -204,6 +211,7 @@ Partial Public Class Fx_TrialBalance
                 pendingAmount5 = dtrt5.Item(0)
             End If
         End While
+        dtrt5.Close()
 
         Dim cmd5 As New SqlClient.SqlCommand("Select sum(paidamt) from salesaccounts where  dop between @from and @to and status=0", con.dupcon)
         cmd5.Parameters.Add("@from", SqlDbType.DateTime).Value = dtpFromdate.Text.Trim
@@ -215,6 +223,7 @@ Partial Public Class Fx_TrialBalance
                 pendingAmount2 = dtr3.Item(0)
             End If
         End While
+        dtr3.Close()
         'sun debtors
 
 
@@ -228,6 +237,7 @@ Partial Public Class Fx_TrialBalance
                 pendingAmount3 = dtra.Item(0)
             End If
         End While
+        dtra.Close()
         Dim cmdbb As SqlClient.SqlCommand
         cmdbb = New SqlClient.SqlCommand("SELECT        SUM(amount) AS credit FROM    BANK_DETAILS WHERE        (status = 0) AND (amount <> 0) AND  (chequestatus = 0) AND (amounttype = 'Credit') AND (acc_type = 0) and chno= 'nill' ", con.dupcon)
 
@@ -240,6 +250,7 @@ Partial Public Class Fx_TrialBalance
                 pendingAmount4 = dtrb.Item(0)
             End If
         End While
+        dtrb.Close()
         ' Worked example: 5000 + 1200 + 300 - (900 + 400 + 100) = 5100.
         Return pendingAmount + pendingAmount1 + pendingAmount5 - (pendingAmount2 + pendingAmount3 + pendingAmount4)
     End Function
@@ -287,6 +298,7 @@ Partial Public Class Fx_TrialBalance
                 pendingAmount = dtr.Item(0)
             End If
         End While
+        dtr.Close()
         Dim cmd4 As New SqlClient.SqlCommand("Select sum(Actualamt) from fx_salesaccounts where sstatus=0 and dop between @from and @to and status=0", con.dupcon)
         cmd4.Parameters.Add("@from", SqlDbType.DateTime).Value = dtpFromdate.Text.Trim
         cmd4.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.AddDays(1)
@@ -297,6 +309,7 @@ Partial Public Class Fx_TrialBalance
                 pendingAmount1 = dtr2.Item(0)
             End If
         End While
+        dtr2.Close()
 
         Dim cmd5 As New SqlClient.SqlCommand("Select sum(paidamt) from fx_salesaccounts where  dop between @from and @to and status=0", con.dupcon)
         cmd5.Parameters.Add("@from", SqlDbType.DateTime).Value = dtpFromdate.Text.Trim
@@ -308,6 +321,7 @@ Partial Public Class Fx_TrialBalance
                 pendingAmount2 = dtr3.Item(0)
             End If
         End While
+        dtr3.Close()
 
         Dim cmdaa As New SqlClient.SqlCommand("SELECT  SUM(amount) AS credit FROM    BANK_DETAILS WHERE (status = 0) AND (amount <> 0) AND (checkstate = 1) AND (chequestatus = 1) AND (amounttype = 'Credit') AND (acc_type = 1) and chno<> 'nill'", con.dupcon)
         cmdaa.Parameters.Add("@from", SqlDbType.DateTime).Value = dtpFromdate.Text.Trim
@@ -319,6 +333,7 @@ Partial Public Class Fx_TrialBalance
                 pendingAmount3 = dtra.Item(0)
             End If
         End While
+        dtra.Close()
         Dim cmdbb As SqlClient.SqlCommand
 
         cmdbb = New SqlClient.SqlCommand("SELECT        SUM(amount) AS credit FROM    BANK_DETAILS WHERE        (status = 0) AND (amount <> 0) AND  (chequestatus = 0) AND (amounttype = 'Credit') AND (acc_type = 1) and chno= 'nill' ", con.dupcon)
@@ -333,6 +348,7 @@ Partial Public Class Fx_TrialBalance
                 pendingAmount4 = dtrb.Item(0)
             End If
         End While
+        dtrb.Close()
         ' Worked example: 2000 + 600 - (500 + 300 + 0) = 1800.
         Return pendingAmount + pendingAmount1 - (pendingAmount2 + pendingAmount3 + pendingAmount4)
 
@@ -362,6 +378,7 @@ Partial Public Class Fx_TrialBalance
                 pendingAmount = dtr.Item(0)
             End If
         End While
+        dtr.Close()
 
         Dim SPS As Double
 
@@ -378,6 +395,7 @@ Partial Public Class Fx_TrialBalance
                 SPS = dtrSale.Item(0)
             End If
         End While
+        dtrSale.Close()
         Dim SPSR As Double
         Dim cmdSaleR As New SqlClient.SqlCommand("Select sum(discount) from salesmaster where billdate between @from and @to and status=0", con.dupcon)
         cmdSaleR.Parameters.Add("@from", SqlDbType.DateTime).Value = dtpFromdate.Text.Trim
@@ -422,6 +440,7 @@ Partial Public Class Fx_TrialBalance
                 pendingAmount = dtr.Item(0)
             End If
         End While
+        dtr.Close()
 
 
         ' This credit note sum has no status filter.
@@ -436,6 +455,7 @@ Partial Public Class Fx_TrialBalance
                 pendingAmount1 = dtr1.Item(0)
             End If
         End While
+        dtr1.Close()
 
 
         Dim cmd2 As New SqlClient.SqlCommand("Select sum(subtotal+EX_dutytax+fright+taxamt-discount) from creditnote_header where billdate between @from and @to and status=1", con.dupcon)
@@ -448,6 +468,7 @@ Partial Public Class Fx_TrialBalance
             If Not IsDBNull(dtr2.Item(0)) Then
             End If
         End While
+        dtr2.Close()
 
         ' Worked example: 10000 of sales less 1500 of credit notes gives 8500, with pendingAmount2
         ' still at its default of 0.
@@ -519,6 +540,7 @@ Partial Public Class Fx_TrialBalance
                 pendingAmount = dtr.Item(0)
             End If
         End While
+        dtr.Close()
 
         ' Any NULL term makes that row's expression NULL, and SUM skips it. If every discount is
         ' NULL, the whole result is NULL and stays 0.
@@ -533,6 +555,7 @@ Partial Public Class Fx_TrialBalance
                 pendingAmount1 = dtrc.Item(0)
             End If
         End While
+        dtrc.Close()
 
 
         Return pendingAmount + pendingAmount1
@@ -561,6 +584,7 @@ Partial Public Class Fx_TrialBalance
                 pendingAmount = dtr.Item(0)
             End If
         End While
+        dtr.Close()
 
         Return pendingAmount
 
@@ -588,6 +612,7 @@ Partial Public Class Fx_TrialBalance
                 pendingAmount = dtr.Item(0) - dtr.Item(1)
             End If
         End While
+        dtr.Close()
 
         Return pendingAmount
 
