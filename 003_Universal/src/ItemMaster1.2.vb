@@ -38,7 +38,7 @@ Partial Public Class ItemMaster1
                 Dgv.Rows(C).Cells("name").Value = dtgrid.Rows(b)(13)
                 Dgv.Rows(C).Cells("colhsn").Value = dtgrid.Rows(b)(16)
                 Dgv.Rows(C).Cells("colwsellng").Value = dtgrid.Rows(b)("wsper")
-                Dgv.Rows(C).Cells("colrsper").Value = dtgrid.Rows(b)("rsper")
+                Dgv.Rows(C).Cells("colreper").Value = dtgrid.Rows(b)("rsper")
 
             Next
         Catch vk As NullReferenceException
@@ -71,7 +71,7 @@ Partial Public Class ItemMaster1
                 Dgv.Rows(C).Cells(8).Value = dtgrid.Rows(b)(7)
                 Dgv.Rows(C).Cells("colhsn").Value = dtgrid.Rows(b)(8)
                 Dgv.Rows(C).Cells("colwsellng").Value = dtgrid.Rows(b)("wsper")
-                Dgv.Rows(C).Cells("colrsper").Value = dtgrid.Rows(b)("rsper")
+                Dgv.Rows(C).Cells("colreper").Value = dtgrid.Rows(b)("rsper")
 
             Next
         Catch vk As NullReferenceException
@@ -110,7 +110,7 @@ Partial Public Class ItemMaster1
                 Dgv.Rows(C).Cells("name").Value = dtgrid.Rows(b)(13)
                 Dgv.Rows(C).Cells("colhsn").Value = dtgrid.Rows(b)(16)
                 Dgv.Rows(C).Cells("colwsellng").Value = dtgrid.Rows(b)("wsper")
-                Dgv.Rows(C).Cells("colrsper").Value = dtgrid.Rows(b)("rsper")
+                Dgv.Rows(C).Cells("colreper").Value = dtgrid.Rows(b)("rsper")
             Next
         Catch vv As System.Data.SqlClient.SqlException
             ' On a database error the session ends. The main menu is disabled, this form closes,
@@ -156,7 +156,7 @@ Partial Public Class ItemMaster1
                 Dgv.Rows(C).Cells("name").Value = dtgrid.Rows(b)(15)
                 Dgv.Rows(C).Cells("colhsn").Value = dtgrid.Rows(b)(16)
                 Dgv.Rows(C).Cells("colwsellng").Value = dtgrid.Rows(b)("wsper")
-                Dgv.Rows(C).Cells("colrsper").Value = dtgrid.Rows(b)("rsper")
+                Dgv.Rows(C).Cells("colreper").Value = dtgrid.Rows(b)("rsper")
 
             Next
         Catch vv As System.Data.SqlClient.SqlException

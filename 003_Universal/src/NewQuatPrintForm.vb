@@ -11,7 +11,7 @@ Public TrnType As String
 
 
 
-        Dim dpageSettings As Printing.PageSettings = New Printing.PageSettings()
+        Dim dpageSettings As System.Drawing.Printing.PageSettings = New System.Drawing.Printing.PageSettings()
 
 
         dpageSettings.Landscape = False
