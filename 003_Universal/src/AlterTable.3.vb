@@ -35,9 +35,10 @@ Partial Public Class AlterTable
 
         PB1.Maximum = pbmax
         ' Most truncates run without checking the state of mysqlcon; only SALESACCOUNTS and
-        ' BANK_DETAILS open it first. The connection must therefore already be open when the
-        ' button is clicked. The load steps reopen it when they find it closed. Truncating before
-        ' the load means each target ends up holding only the rows loaded from the source.
+        ' BANK_DETAILS open it first, so it is opened here. The load steps reopen it when they
+        ' find it closed. Truncating before the load means each target ends up holding only the
+        ' rows loaded from the source.
+        If mysqlcon.State = ConnectionState.Closed Then mysqlcon.Open()
         Dim cmd1 As New MySqlCommand("truncate table StockReport", mysqlcon)
         cmd1.ExecuteNonQuery()
         Dim MySqlDA, MySqlDA1, MySqlDA2, MySqlDA3, MySqlDA4, MySqlDA5, MySqlDA6, MySqlDA7, MySqlDA8, MySqlDA9, _
@@ -134,11 +135,10 @@ Partial Public Class AlterTable
                 ' feed, so the carriage return stays in front of the terminator, inside the last
                 ' field.
                 bulk.LineTerminator = "\n"
-                ' Local is left at the loader's default of False, so LOAD DATA INFILE asks the
-                ' MySQL server process itself to open this path. The server must run where
-                ' d:\data_collection.txt can be read at this same path, and it must be allowed to
-                ' load files.
-                bulk.FileName = "d:\data_collection.txt"
+                ' Local is set below, so the client reads this file and sends it to the server,
+                ' which must allow LOCAL loads. The path has a forward slash: a backslash in the
+                ' LOAD DATA statement's quoted name is taken as an escape.
+                bulk.FileName = "d:/data_collection.txt"
                 ' The file has no header line, so nothing is skipped. If a header were ever
                 ' written above, it would be loaded as a data row.
                 bulk.NumberOfLinesToSkip = 0
@@ -216,7 +216,7 @@ Partial Public Class AlterTable
                 bulk.TableName = "FINANCIALYEARSETTINGS"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
                 bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
@@ -296,7 +296,7 @@ Partial Public Class AlterTable
                 bulk.TableName = "SALESDETAILS"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
                 bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
@@ -358,7 +358,7 @@ Partial Public Class AlterTable
                 bulk.TableName = "SALESMASTER"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
                 bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
@@ -418,7 +418,7 @@ Partial Public Class AlterTable
                 bulk.TableName = "COMPANYMASTER"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
                 bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
@@ -477,7 +477,7 @@ Partial Public Class AlterTable
                 bulk.TableName = "STOCKTRANSFERMASTER"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
                 bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
@@ -535,7 +535,7 @@ Partial Public Class AlterTable
                 bulk.TableName = "STOCKTRANSFERDETAILS"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
                 bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
@@ -594,7 +594,7 @@ Partial Public Class AlterTable
                 bulk.TableName = "ITEMMASTER"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
                 bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
@@ -652,7 +652,7 @@ Partial Public Class AlterTable
                 bulk.TableName = "CASHTRANSACTIONHISTORY"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
                 bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
@@ -710,7 +710,7 @@ Partial Public Class AlterTable
                 bulk.TableName = "CASHSTATUS"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
                 bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
@@ -770,7 +770,7 @@ Partial Public Class AlterTable
                 bulk.TableName = "STAFF_MASTER"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
                 bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
@@ -837,7 +837,7 @@ Partial Public Class AlterTable
                 bulk.TableName = "SALESACCOUNTS"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
                 bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
@@ -863,8 +863,7 @@ Partial Public Class AlterTable
         End If
         cmd7a.ExecuteNonQuery()
         ' mysqlcon stays closed until the load step below reopens it, and that step runs only when
-        ' BANK_DETAILS has rows. The PURCHASEMASTER truncate that follows has no Open check of its
-        ' own.
+        ' BANK_DETAILS has rows; the PURCHASEMASTER truncate that follows opens it if not.
         mysqlcon.Close()
 
         rec = 0
@@ -904,7 +903,7 @@ Partial Public Class AlterTable
                 bulk.TableName = "BANK_DETAILS"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
                 bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
@@ -924,6 +923,7 @@ Partial Public Class AlterTable
 
         'PURCHASEMASTER
         Dim cmd8a As New MySqlCommand("truncate table PURCHASEMASTER", mysqlcon)
+        If mysqlcon.State = ConnectionState.Closed Then mysqlcon.Open()
         cmd8a.ExecuteNonQuery()
 
         rec = 0
@@ -963,7 +963,7 @@ Partial Public Class AlterTable
                 bulk.TableName = "PURCHASEMASTER"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
                 bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
@@ -1023,7 +1023,7 @@ Partial Public Class AlterTable
                 bulk.TableName = "PURCHASEDETAILS"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
                 bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
@@ -1083,7 +1083,7 @@ Partial Public Class AlterTable
                 bulk.TableName = "OTHER_EXPENSES"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
                 bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
@@ -1143,7 +1143,7 @@ Partial Public Class AlterTable
                 bulk.TableName = "PURCHASEACCOUNTS"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
                 bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
@@ -1203,7 +1203,7 @@ Partial Public Class AlterTable
                 bulk.TableName = "cash"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
                 bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
@@ -1262,7 +1262,7 @@ Partial Public Class AlterTable
                 bulk.TableName = "bankcreation"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
                 bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
@@ -1321,7 +1321,7 @@ Partial Public Class AlterTable
                 bulk.TableName = "FX_CAPITAL"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
                 bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
@@ -1380,7 +1380,7 @@ Partial Public Class AlterTable
                 bulk.TableName = "FX_PURCHASEACCOUNTS"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
                 bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
@@ -1440,7 +1440,7 @@ Partial Public Class AlterTable
                 bulk.TableName = "FX_SALESACCOUNTS"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
                 bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
@@ -1498,7 +1498,7 @@ Partial Public Class AlterTable
                 bulk.TableName = "TRANSCATIONHISTORY"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
                 bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
@@ -1557,7 +1557,7 @@ Partial Public Class AlterTable
                 bulk.TableName = "debitnote_header"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
                 bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
@@ -1616,7 +1616,7 @@ Partial Public Class AlterTable
                 bulk.TableName = "creditnote_details"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
                 bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
@@ -1677,7 +1677,7 @@ Partial Public Class AlterTable
                 bulk.TableName = "AMCRECORD"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
                 bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
@@ -1737,7 +1737,7 @@ Partial Public Class AlterTable
                 bulk.TableName = "SERVICE_HEADER"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
                 bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
@@ -1798,7 +1798,7 @@ Partial Public Class AlterTable
                 bulk.TableName = "FX_DRAWINGS"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
                 bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
@@ -1857,7 +1857,7 @@ Partial Public Class AlterTable
                 bulk.TableName = "FX_SALES_HEADER"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
                 bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
@@ -1916,7 +1916,7 @@ Partial Public Class AlterTable
                 bulk.TableName = "FX_PURCH_HEADER"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
                 bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
@@ -1976,7 +1976,7 @@ Partial Public Class AlterTable
                 bulk.TableName = "STAFF_SALARY"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
                 bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
@@ -2036,7 +2036,7 @@ Partial Public Class AlterTable
                 bulk.TableName = "FX_PAYMENT"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
                 bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
@@ -2098,7 +2098,7 @@ Partial Public Class AlterTable
                 bulk.TableName = "WITHDRAW"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
                 bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
@@ -2158,7 +2158,7 @@ Partial Public Class AlterTable
                 bulk.TableName = "PAYMENT"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
                 bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
@@ -2216,7 +2216,7 @@ Partial Public Class AlterTable
                 bulk.TableName = "FX_DEPRECIATION"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
                 bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
@@ -2275,7 +2275,7 @@ Partial Public Class AlterTable
                 bulk.TableName = "FX_PROFITLOSS"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
                 bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
@@ -2335,7 +2335,7 @@ Partial Public Class AlterTable
                 bulk.TableName = "FX_STOCKREPORT"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
                 bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
@@ -2394,7 +2394,7 @@ Partial Public Class AlterTable
                 bulk.TableName = "MANUFACTURING_PRODUCT"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
                 bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
@@ -2453,7 +2453,7 @@ Partial Public Class AlterTable
                 bulk.TableName = "FX_BADDEBTS"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
                 bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
@@ -2512,7 +2512,7 @@ Partial Public Class AlterTable
                 bulk.TableName = "FX_CAPITAL_INTEREST"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
                 bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
@@ -2572,7 +2572,7 @@ Partial Public Class AlterTable
                 bulk.TableName = "Purch_Order_Header"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
                 bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
@@ -2638,7 +2638,7 @@ Partial Public Class AlterTable
                 bulk.TableName = "SUNDRY_DETAILS"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
                 bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
