@@ -47,6 +47,7 @@ End Class
 Public Class FamilyMTests
     Public Sub New()
         FormsCompany.Use()
+        Main.UserName = "SuperAdmin"
         Main.lblUser.Text = "SuperAdmin"
     End Sub
 
@@ -68,6 +69,30 @@ Public Class FamilyMTests
         f.Txt_pwd.Text = password
         f.btnlogin.PerformClick()
         Return f
+    End Function
+
+    ''' <summary>Runs a handler of a form that no public member reaches (an Enter key, a grid click).</summary>
+    Private Shared Sub Raise(ByVal form As Object, ByVal handler As String, ByVal e As EventArgs)
+        form.GetType.GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {form, e})
+    End Sub
+
+    Private Shared Sub Enter(ByVal form As Object, ByVal handler As String)
+        Raise(form, handler, New KeyEventArgs(Keys.Enter))
+    End Sub
+
+    ''' <summary>Clicks the cell of column in the first grid row whose cell match holds value.</summary>
+    Private Shared Sub ClickRow(ByVal form As Object, ByVal handler As String, ByVal grid As DataGridView, ByVal column As String, ByVal match As Integer, ByVal value As String)
+        For Each r As DataGridViewRow In grid.Rows
+            If r.Cells(match).Value & "" = value Then
+                Raise(form, handler, New DataGridViewCellEventArgs(grid.Columns(column).Index, r.Index))
+                Exit Sub
+            End If
+        Next
+        Throw New Xunit.Sdk.XunitException(value & " is not in the list")
+    End Sub
+
+    Private Shared Function Unique(ByVal prefix As String) As String
+        Return prefix & Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
     End Function
 
 #Region "The start: login, trial, package, rights"
@@ -174,6 +199,192 @@ Public Class FamilyMTests
             f.btnEnter.PerformClick()
             Assert.Contains("You Have No Rights To Add Masters", s.Messages)
             Assert.Equal(0, Count("select * from itemmaster where item=@p0", name))
+            f.Close()
+        End Using
+    End Sub
+#End Region
+#Region "Masters"
+    <Fact>
+    Public Sub ItemMasterSavesAnItemWithItsBarcode()
+        Dim name As String = Unique("SOAP")
+        Using s As New Answers
+            Dim f As New ItemsMasterBarcode
+            f.Show()
+            f.cbocatagory.Text = "GENERAL"
+            f.txtcompany.Text = "ACME"
+            f.cbosubcategory.Text = "STD"
+            f.txtitem.Text = name
+            f.txtbarcode.Text = name & "BC"
+            f.txtSPrice.Text = "25"
+            f.btnEnter.PerformClick()
+            Assert.Contains("Item saved Sucessfully!", s.Messages)
+            Dim row As DataRow = FormsCompany.Query("select barcode1,sp from itemmaster where item=@p0", name).Rows(0)
+            Assert.Equal(name & "BC", row(0))
+            Assert.Equal(25.0, CDbl(row(1)))
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ItemMasterWithPicturesKeepsThePicture()
+        Dim name As String = Unique("LAMP")
+        Dim picture As String = IO.Path.Combine(IO.Path.GetTempPath, name & ".png")
+        Using b As New Drawing.Bitmap(4, 4)
+            b.Save(picture, Drawing.Imaging.ImageFormat.Png)
+        End Using
+        Using s As New Answers
+            Dim f As New ItemMaster1
+            f.Show()
+            f.cbocatagory.Text = "GENERAL"
+            f.txtcompany.Text = "ACME"
+            f.cbosubcategory.Text = "STD"
+            f.txtitem.Text = name
+            f.txtphoto.Text = picture
+            f.btnEnter.PerformClick()
+            Assert.Contains("Item saved Sucessfully!", s.Messages)
+            Dim row As DataRow = FormsCompany.Query("select photo_name,photo from itemmaster where item=@p0", name).Rows(0)
+            Assert.Equal(name & ".png", row(0))
+            Assert.Equal(IO.File.ReadAllBytes(picture), CType(row(1), Byte()))
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DebtorIsEnteredAndItsBalanceModifiedFromTheList()
+        Dim name As String = Unique("DEBTOR")
+        Using s As New Answers
+            Dim f As New sundrydetailsNew
+            f.Show()
+            f.cboCD.Text = "Debtor"
+            f.txtname.Text = name
+            f.txtBalance.Text = "100"
+            f.bnEnter.PerformClick()
+            Assert.Contains("Account details entered successfully to the database", s.Messages)
+            ClickRow(f, "dgvcreditor_CellContentClick", f.dgvcreditor, "colselect1", 1, name)
+            f.txtBalance.Text = "250"
+            f.btnmodify.PerformClick()
+            Assert.Contains("Account details modified successfully to the database", s.Messages)
+            Assert.Equal(250.0, CDbl(FormsCompany.Query("select bal from sundry_details where name=@p0 and status=0", name).Rows(0)(0)))
+            f.Close()
+        End Using
+    End Sub
+#End Region
+
+#Region "Vouchers and payments"
+    ''' <summary>An income or expense ledger, made in the ledger creation form.</summary>
+    Private Shared Sub Ledger(ByVal type As String, ByVal name As String)
+        Using s As New Answers
+            Dim f As New VoucherLedgerCreation
+            f.Show()
+            f.cboCD.Text = type
+            f.txtname.Text = name
+            f.txtBalance.Text = "0"
+            f.bnEnter.PerformClick()
+            Assert.Contains("Account details entered successfully to the database", s.Messages)
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub VoucherReceiptIsSavedAgainstAnIncomeLedger()
+        Dim name As String = Unique("RENT")
+        Ledger("Income", name)
+        Using s As New Answers
+            Dim f As New VoucherReceipt
+            f.Show()
+            f.cbodistributer.Text = name
+            Enter(f, "cbodistributer_KeyDown")
+            f.txtPayment.Text = "500"
+            f.btnPay.PerformClick()
+            Assert.Contains("Receipt saved successfully", s.Messages)
+            Dim row As DataRow = FormsCompany.Query("select paidamt,mode from fx_salesaccounts where customer=@p0 and particulers='Receipt'", name).Rows(0)
+            Assert.Equal(500.0, CDbl(row(0)))
+            Assert.Equal("Cash", row(1))
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub VoucherPaymentByChequeIsSavedAgainstAnExpenseLedger()
+        Dim name As String = Unique("POWER")
+        Ledger("Expense", name)
+        Using s As New Answers
+            Dim f As New VoucherPayment
+            f.Show()
+            f.cbodistributer.Text = name
+            Enter(f, "cbodistributer_KeyDown")
+            f.rb2.Checked = True
+            f.txtamt.Text = "300"
+            f.txtcno.Text = "CH77"
+            f.txtbank.Text = "SBI"
+            f.btnPay.PerformClick()
+            Assert.Contains("Payment saved successfully", s.Messages)
+            Dim row As DataRow = FormsCompany.Query("select camt,paidamt,mode,cno from fx_purchaseaccounts where dealer=@p0 and acc_type='1' and sstatus=0", name).Rows(0)
+            Assert.Equal({300.0, 0.0}, {CDbl(row(0)), CDbl(row(1))})
+            Assert.Equal({"Cheque", "CH77"}, {row(2), row(3)})
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PaymentEntryKeepsItsTaxHalfCgstHalfSgst()
+        Dim purpose As String = Unique("REPAIR")
+        Using s As New Answers
+            Dim f As New Paymentwithdraw
+            f.Show()
+            f.rb3.Checked = True
+            f.txtpurpose.Text = purpose
+            f.txtincharge.Text = "RAVI"
+            f.txtAmt.Text = "1000"
+            f.txtTaxper.Text = "18"
+            Assert.Equal("1180.00", f.txtTotal.Text)
+            f.btnsave.PerformClick()
+            Assert.Contains("Payment saved successfully", s.Messages)
+            Dim row As DataRow = FormsCompany.Query("select amount,taxper,cgst,sgst,mode from withdraw where purpose=@p0", purpose).Rows(0)
+            Assert.Equal({1000.0, 18.0, 90.0, 90.0}, {CDbl(row(0)), CDbl(row(1)), CDbl(row(2)), CDbl(row(3))})
+            Assert.Equal("Cash", row(4))
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ReceiptEntryIsSavedAndRemoved()
+        Dim purpose As String = Unique("DONATION")
+        Using s As New Answers
+            Dim f As New payment
+            f.Show()
+            f.cbostation.Text = purpose
+            f.txtincharge.Text = "MANU"
+            f.txtPayment.Text = "400"
+            f.btnPay.PerformClick()
+            Assert.Contains("Receipt saved successfully", s.Messages)
+            Assert.Equal(400.0, CDbl(FormsCompany.Query("select paidamt from payment where stationname=@p0 and status=0", purpose).Rows(0)(0)))
+            ClickRow(f, "dgv1_CellContentClick", f.dgv1, "btnselect", 2, purpose)
+            s.Answer = DialogResult.Yes
+            f.btndelete.PerformClick()
+            Assert.Contains("Receipt removed", s.Messages)
+            Assert.Equal(0, Count("select * from payment where stationname=@p0 and status=0", purpose))
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SalaryForAPeriodIsPaidOnce()
+        Dim staff As New Staff_Details
+        Dim id As String = staff.NewEmpId
+        staff.InsertStaff(id, Unique("STAFF"), New Date(2024, 4, 1), "SSLC", "ROAD", "9999", "CLERK", True, 12000)
+        Using s As New Answers
+            Dim f As New Staff_Salary
+            f.Show()
+            For i As Integer = 1 To 2
+                f.cmbName.SelectedValue = id
+                f.dtpFrom.Value = New Date(2024, 5, 1)
+                f.dtpTo.Value = New Date(2024, 5, 31)
+                f.txtCash.Text = "12000"
+                f.btnSave.PerformClick()
+            Next
+            Assert.Equal({"Salary details saved", "Salary already paid for this period"}, s.Messages)
+            Assert.Equal(1, Count("select * from staff_salary where emp_id=@p0", id))
             f.Close()
         End Using
     End Sub
