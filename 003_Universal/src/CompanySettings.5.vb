@@ -62,7 +62,7 @@ Partial Public Class CompanySettings
 
     Private Sub showcolumns(ByVal o As Object(,), ByVal r As DataRow, ByVal bit As Boolean)
         For i As Integer = 0 To o.GetLength(0) - 1
-            If Not IsDBNull(r(o(i, 1))) Then CType(o(i, 0), Control).Text = IIf(bit, IIf(r(o(i, 1)), "YES", "NO"), r(o(i, 1)) & "")
+            If Not IsDBNull(r(o(i, 1))) Then CType(o(i, 0), Control).Text = If(bit, IIf(r(o(i, 1)), "YES", "NO"), r(o(i, 1)) & "")
         Next
     End Sub
 
@@ -182,7 +182,7 @@ Partial Public Class CompanySettings
         If Not copyready() Then Exit Sub
         Dim fy As DataTable = New Finantialclass().fetch_fina_year
         Dim nf As New CompanySettingsInNewFinancialYear
-        nf.copyitemmaster(IIf(fy.Rows.Count > 0, fy.Rows(0)(0) & "/" & fy.Rows(0)(1), ""), New SqlConnection(connection.serverstr(cboFromdb.Text)), New SqlConnection(connection.serverstr(cboTodb.Text)))
+        nf.copyitemmaster(If(fy.Rows.Count > 0, fy.Rows(0)(0) & "/" & fy.Rows(0)(1), ""), New SqlConnection(connection.serverstr(cboFromdb.Text)), New SqlConnection(connection.serverstr(cboTodb.Text)))
     End Sub
 
     ''' <summary>

@@ -15,7 +15,7 @@ Partial Public Class CompanySettingsInNewFinancialYear
 
     Private Sub btnset_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnset.Click
         Dim fy As DataTable = New Finantialclass().fetch_fina_year
-        fina_year = IIf(fy.Rows.Count > 0, fy.Rows(0)(0) & "/" & fy.Rows(0)(1), "")
+        fina_year = If(fy.Rows.Count > 0, fy.Rows(0)(0) & "/" & fy.Rows(0)(1), "")
         Dim cn1 As New SqlConnection(connection.serverstr(cboFromdb.Text.Trim))
         Dim cn2 As New SqlConnection(connection.serverstr(cboTodb.Text.Trim))
         copystates(cn1, cn2)

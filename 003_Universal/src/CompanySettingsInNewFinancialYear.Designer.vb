@@ -49,7 +49,6 @@ Partial Class CompanySettingsInNewFinancialYear
         '
         'cboFromdb
         '
-        Me.cboFromdb.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboFromdb.Location = New System.Drawing.Point(60, 27)
         Me.cboFromdb.Name = "cboFromdb"
         Me.cboFromdb.Size = New System.Drawing.Size(340, 21)

@@ -190,6 +190,7 @@ Partial Public Class PrinterSettingsNew
             ' The printer-name box is stored in fina_year, trimmed and upper-cased. For example, "
             ' hp laser " becomes "HP LASER".
             cmd.Parameters.Add("@fina_year", SqlDbType.VarChar, 250).Value = txtPrinterName.Text.Trim.ToUpper
+            If con1.dupcon.State = ConnectionState.Closed Then con1.dupcon.Open()
             cmd.ExecuteNonQuery()
             MsgBox("Printer settings done successfully")
             ' Reloads the screen from the database so it shows what was actually stored.

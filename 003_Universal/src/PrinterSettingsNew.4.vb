@@ -58,7 +58,12 @@ Partial Public Class PrinterSettingsNew
         Dim o As Object = cmd.ExecuteScalar
         con1.dupcon.Close()
         If o Is Nothing OrElse IsDBNull(o) OrElse CType(o, Byte()).Length = 0 Then Return Nothing
-        Return Image.FromStream(New MemoryStream(CType(o, Byte())))
+        ' A column that holds no picture ('NO', the purchase seal's default) shows none.
+        Try
+            Return Image.FromStream(New MemoryStream(CType(o, Byte())))
+        Catch ex As ArgumentException
+            Return Nothing
+        End Try
     End Function
     Sub getPhoto()
         PictureBox1.Image = storedimage("logo")

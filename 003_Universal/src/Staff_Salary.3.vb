@@ -112,7 +112,7 @@ Partial Public Class Staff_Salary
     End Sub
     Private Sub cboaccno_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboaccno.SelectedIndexChanged
         Dim dt As DataTable = getbal_dupe(cbobank.Text, cbobranch.Text, cboaccno.Text)
-        txtcbal.Text = IIf(dt.Rows.Count > 0, dt.Rows(0)(0) & "", "0")
+        txtcbal.Text = If(dt.Rows.Count > 0, dt.Rows(0)(0) & "", "0")
     End Sub
     Private Function bankrows(ByVal sql As String) As DataTable
         Dim dt As New DataTable
