@@ -389,4 +389,131 @@ Public Class FamilyMTests
         End Using
     End Sub
 #End Region
+#Region "Settings and tools"
+    ''' <summary>
+    ''' A company of the tests' own, made through the program's company registration, for the jobs
+    ''' that change a whole company: its settings, its tables, a copy into it.
+    ''' </summary>
+    Private Shared ReadOnly Own As String = NewCompany()
+
+    Private Shared Function NewCompany() As String
+        connection.writesetting("ConnectionIdentifier.txt", "127.0.0.1")
+        Dim name As String = Unique("M")
+        Call New companyregistration().createcompany(name, "MAIN ROAD", "", "", "", "", "", "", "KERALA", "32", "", "/tmp", "GOLD", "secret")
+        Return name
+    End Function
+
+    Private Shared Sub UseOwn()
+        Call New SelectCompany().setcompany(Own)
+    End Sub
+
+    Private Shared Function Picture(ByVal name As String) As String
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath, name & ".png")
+        Using b As New Drawing.Bitmap(4, 4)
+            b.Save(file, Drawing.Imaging.ImageFormat.Png)
+        End Using
+        Return file
+    End Function
+
+    <Fact>
+    Public Sub CompanySettingsAreSavedAndShownAgain()
+        UseOwn()
+        Using s As New Answers
+            Dim f As New CompanySettings
+            f.Show()
+            f.cmbnegative.Text = "Yes"
+            f.cmbFast.Text = "YES"
+            f.txtbonusper.Text = "3"
+            f.btnSubmit.PerformClick()
+            Assert.Contains("Settings saved successfully", s.Messages)
+            f.Close()
+            Dim again As New CompanySettings
+            again.Show()
+            Assert.Equal({"Yes", "YES", "3"}, {again.cmbnegative.Text, again.cmbFast.Text, again.txtbonusper.Text})
+            again.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NewFinancialYearTakesTheItemMaster()
+        Dim item As String = Unique("TEA")
+        FormsCompany.StockItem(Unique("IC"), item, 1, "B1", "R1")
+        Using s As New Answers
+            Dim f As New CompanySettingsInNewFinancialYear
+            f.Show()
+            f.cboFromdb.SelectedItem = FormsCompany.Name
+            f.cboTodb.SelectedItem = Own
+            f.btnset.PerformClick()
+            Assert.Contains("Successfully transfered Itemmaster", s.Messages)
+            Assert.Equal(1, FormsCompany.QueryIn(Own, "select * from itemmaster where item=@p0", item).Rows.Count)
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PrinterSettingsKeepTheMarginsAndTheLogo()
+        UseOwn()
+        Using s As New Answers
+            Dim f As New PrinterSettingsNew
+            f.Show()
+            f.cboForm8.Checked = True
+            f.cbowidth8.Text = "8"
+            f.txttop8.Text = "12"
+            f.txtBottom8.Text = "5"
+            f.txtLeft8.Text = "4"
+            f.txtRight8.Text = "3"
+            f.bntset.PerformClick()
+            f.txtpath.Text = Picture(Unique("LOGO"))
+            f.Button3.PerformClick()
+            Assert.Contains("Image saved successfully", s.Messages)
+            f.Close()
+            Dim again As New PrinterSettingsNew
+            again.Show()
+            Assert.Equal({"12", "5", "4", "3"}, {again.txttop8.Text, again.txtBottom8.Text, again.txtLeft8.Text, again.txtRight8.Text})
+            Assert.NotNull(again.PictureBox1.Image)
+            again.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AlterTableMakesATableAndAddsAField()
+        UseOwn()
+        Dim table As String = Unique("TB")
+        Using s As New Answers
+            Dim f As New AlterTable
+            f.Show()
+            f.txttable.Text = table
+            f.btninsert.PerformClick()
+            Assert.Contains("The Table Created Successfully", s.Messages)
+            f.txttable.Text = table
+            f.txtfname.Text = "remarks"
+            f.cmdtype.Text = "Varchar"
+            f.txtsize.Text = "40"
+            f.btnadd.PerformClick()
+            f.btnupdate.PerformClick()
+            FormsCompany.ExecIn(Own, "insert into " & table & "(slno,remarks) values(1,'FIRST')")
+            Assert.Equal("FIRST", FormsCompany.QueryIn(Own, "select remarks from " & table).Rows(0)(0))
+            s.Answer = DialogResult.Yes
+            f.btntruncate.PerformClick()
+            Assert.Equal(0, FormsCompany.QueryIn(Own, "select * from " & table).Rows.Count)
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ShedExpenseIsSavedInItsOwnColumn()
+        Using s As New Answers
+            Dim f As New PaymentExpense
+            f.Show()
+            Dim peno As String = f.txtPayId.Text
+            f.TabControl1.SelectedTab = f.SHEDEXPENCE
+            f.txtShedExp.Text = "750"
+            f.btnShedSave.PerformClick()
+            Dim row As DataRow = FormsCompany.Query("select shedexpence,laboursalary from paymentexpense where peno=@p0", peno).Rows(0)
+            Assert.Equal({750.0, 0.0}, {CDbl(row(0)), CDbl(row(1))})
+            Assert.Contains(f.dgvShed.Rows.Cast(Of DataGridViewRow), Function(r) r.Cells(0).Value & "" = peno)
+            f.Close()
+        End Using
+    End Sub
+#End Region
 End Class
