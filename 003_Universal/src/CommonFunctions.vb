@@ -5,17 +5,7 @@ Imports System.Data.SqlClient
 ''' the forms that had lost their copy share it.
 ''' </summary>
 Public Module CommonFunctions
-    Dim picked As connection
-    ''' <summary>
-    ''' The picked company's connections, new when another company is picked (a module outlives
-    ''' the company chosen when it was first used).
-    ''' </summary>
-    Private ReadOnly Property con() As connection
-        Get
-            If picked Is Nothing OrElse picked.dupconstr <> connection.readsetting("connectionduplicate.txt") Then picked = New connection
-            Return picked
-        End Get
-    End Property
+    Dim con As New connection
 
     Public Function addTransation(ByVal transid As String, ByVal Bid As String, ByVal Bank As String, ByVal Branch As String, ByVal TransDate As Date, ByVal acNo As String, ByVal WithDrawamt As Double, ByVal PayAmt As Double, ByVal TotBal As Double, ByVal payid As String, ByVal particular As String, ByVal fyear As String) As Integer
         Dim isSuccess As Integer = 0

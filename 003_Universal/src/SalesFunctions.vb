@@ -6,17 +6,7 @@ Imports System.Data.SqlClient
 ''' one definition serves all of them.
 ''' </summary>
 Public Module SalesFunctions
-    Dim picked As connection
-    ''' <summary>
-    ''' The picked company's connections, new when another company is picked (a module outlives
-    ''' the company chosen when it was first used).
-    ''' </summary>
-    Private ReadOnly Property con() As connection
-        Get
-            If picked Is Nothing OrElse picked.dupconstr <> connection.readsetting("connectionduplicate.txt") Then picked = New connection
-            Return picked
-        End Get
-    End Property
+    Dim con As New connection
 
     ''' <summary>
     ''' Whether the company charges tax on free quantity (COMPANYMASTER.tax_on_free).
