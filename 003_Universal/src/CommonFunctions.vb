@@ -5,7 +5,15 @@ Imports System.Data.SqlClient
 ''' the forms that had lost their copy share it.
 ''' </summary>
 Public Module CommonFunctions
-    Dim con As New connection
+    ''' <summary>
+    ''' The chosen company's connections (connectionmodule's), so that a company picked later in
+    ''' the run is followed.
+    ''' </summary>
+    ReadOnly Property con As connection
+        Get
+            Return current()
+        End Get
+    End Property
 
     Public Function addTransation(ByVal transid As String, ByVal Bid As String, ByVal Bank As String, ByVal Branch As String, ByVal TransDate As Date, ByVal acNo As String, ByVal WithDrawamt As Double, ByVal PayAmt As Double, ByVal TotBal As Double, ByVal payid As String, ByVal particular As String, ByVal fyear As String) As Integer
         Dim isSuccess As Integer = 0

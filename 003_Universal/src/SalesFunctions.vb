@@ -2,11 +2,19 @@ Imports System.Data.SqlClient
 
 ''' <summary>
 ''' Look-ups that the sales entry and its sibling forms (the mango sales entry, the credit note, the
-''' sales modification) call unqualified: moved here from Form8SalesEntry, which held them, so that
-''' one definition serves all of them.
+''' sales modification, the GST reports) call unqualified: moved here from the form that held them,
+''' so that one definition serves all of them.
 ''' </summary>
 Public Module SalesFunctions
-    Dim con As New connection
+    ''' <summary>
+    ''' The chosen company's connections (connectionmodule's), so that a company picked later in
+    ''' the run is followed.
+    ''' </summary>
+    ReadOnly Property con As connection
+        Get
+            Return current()
+        End Get
+    End Property
 
     ''' <summary>
     ''' Whether the company charges tax on free quantity (COMPANYMASTER.tax_on_free).

@@ -100,7 +100,7 @@ Public Module connectionmodule
     Dim con As connection
     Dim mycon As MySqlConnection
 
-    Private Function current() As connection
+    Friend Function current() As connection
         If con Is Nothing OrElse con.dupconstr <> connection.readsetting("connectionduplicate.txt") Then con = New connection
         Return con
     End Function
