@@ -106,7 +106,7 @@ Public Class FamilyMTests
                          End Sub
             Dim l As login = Login("SuperAdmin", "secret", s)
             Assert.StartsWith("Remaining", trialseen)
-            Assert.True(Main.Visible)
+            Assert.True(Main.Visible And Main.Enabled)
             Assert.Equal("SuperAdmin", Main.UserName)
             Assert.False(l.Visible)
             Main.Close()
@@ -141,7 +141,7 @@ Public Class FamilyMTests
                 Dim l As login = Login("SuperAdmin", "secret", s)
                 Assert.True(expired)
                 Assert.False(Main.Visible)
-                Assert.True(l.Visible)
+                Assert.True(l.Visible And l.Enabled)
                 l.Close()
             End Using
         Finally
