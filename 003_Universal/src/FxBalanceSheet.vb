@@ -450,19 +450,15 @@ Partial Public Class FxBalanceSheet
 
         ' Sales of opening stock, valued at the batch purchase price.
         Dim cmd2 As New SqlCommand("Select sum(a.qty*b.p_price) from salesdetails a,stockreport b where a.bcode =b.batchcode and a.status=0 and a.company=b.company and a.subcategory=b.subcategory and a.item=b.item and b.status=0 and a.ventor='OP' ", con.dupcon)
-        Dim rd2 As SqlDataReader = cmd2.ExecuteReader
 
         'Stock transfer OP 
         Dim cmd4 As New SqlCommand("Select sum(a.qty*b.p_price) from STOCKTRANSFERDETAILS a,stockreport b where a.bcode =b.batchcode and a.status=0 and a.company=b.company and a.subcategory=b.subcategory and a.item=b.item and b.status=0 and a.bcode like '%OP'", con.dupcon)
-        Dim rd4 As SqlDataReader = cmd4.ExecuteReader
 
         ' Credit-note returns of opening stock are subtracted in the total below.
         Dim cmd3 As New SqlCommand("Select sum(a.qty*b.p_price) from creditnote_details a,stockreport b where a.bcode =b.batchcode and a.status=0 and a.company=b.company and a.subcategory=b.subcategory and a.item=b.item and b.status=0 and a.ventor='OP' ", con.dupcon)
-        Dim rd3 As SqlDataReader = cmd3.ExecuteReader
 
         'Calculating manufacture Product stock manufactured 
         Dim cmd5 As New SqlCommand("SELECT SUM(s.qty * s.p_price) AS  mstock FROM  STOCKREPORT AS s INNER JOIN MANUFACTURING_PRODUCT AS m ON s.ItemCode = m.ItemCode AND s.batchcode = m.ID AND s.qty > 0 AND s.status = 0", con.dupcon)
-        Dim rd5 As SqlDataReader = cmd5.ExecuteReader
 
         While rd1.Read
             If Not IsDBNull(rd1(0)) Then
@@ -471,6 +467,7 @@ Partial Public Class FxBalanceSheet
         End While
         rd1.Close()
 
+        Dim rd2 As SqlDataReader = cmd2.ExecuteReader
         While rd2.Read
             If Not IsDBNull(rd2(0)) Then
                 stock1 = rd2(0)
@@ -478,6 +475,7 @@ Partial Public Class FxBalanceSheet
         End While
         rd2.Close()
 
+        Dim rd4 As SqlDataReader = cmd4.ExecuteReader
         While rd4.Read
             If Not IsDBNull(rd4(0)) Then
                 stock2 = rd4(0)
@@ -485,6 +483,7 @@ Partial Public Class FxBalanceSheet
         End While
         rd4.Close()
 
+        Dim rd3 As SqlDataReader = cmd3.ExecuteReader
         While rd3.Read
             If Not IsDBNull(rd3(0)) Then
                 stock3 = rd3(0)
@@ -492,6 +491,7 @@ Partial Public Class FxBalanceSheet
         End While
         rd3.Close()
 
+        Dim rd5 As SqlDataReader = cmd5.ExecuteReader
         While rd5.Read
             If Not IsDBNull(rd5(0)) Then
                 stock4 = rd5(0)

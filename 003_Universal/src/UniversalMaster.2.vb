@@ -24,6 +24,31 @@ Partial Public Class UniversalMaster
 
     Public Sub New()
         InitializeComponent()
+        AddHandler Controls.OfType(Of MdiClient)().First().ControlAdded, AddressOf mdichildadded
+    End Sub
+
+    ''' <summary>
+    ''' The menus open their forms as MDI children, move them into Panel1 and mostly set them
+    ''' Normal. Mono keeps no size to restore for a form maximized in its designer before it is
+    ''' shown, so Normal would shrink it to its caption: such a form comes in Normal instead, at
+    ''' the size its designer gives it.
+    ''' </summary>
+    Private Sub mdichildadded(ByVal sender As Object, ByVal e As ControlEventArgs)
+        Dim f As Form = TryCast(e.Control, Form)
+        If f IsNot Nothing AndAlso f.WindowState = FormWindowState.Maximized Then f.WindowState = FormWindowState.Normal
+    End Sub
+
+    ''' <summary>
+    ''' The menus show a form under the MDI client and then move it into Panel1. Mono moves the
+    ''' control but leaves its window under the MDI client, behind Panel1, where it can't be seen;
+    ''' its window is put under Panel1 here, as Windows does. (XplatUI is Mono's window layer; on
+    ''' .NET there is none and nothing is done.)
+    ''' </summary>
+    Private Sub panel1formadded(ByVal sender As Object, ByVal e As ControlEventArgs) Handles Panel1.ControlAdded
+        Dim xplat As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI")
+        If xplat IsNot Nothing AndAlso TypeOf e.Control Is Form AndAlso e.Control.IsHandleCreated Then
+            xplat.GetMethod("SetParent", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Invoke(Nothing, New Object() {e.Control.Handle, Panel1.Handle})
+        End If
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>

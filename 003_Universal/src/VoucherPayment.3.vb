@@ -243,6 +243,7 @@ Partial Public Class VoucherPayment
                     LedgerType = Rd.Item(0)
                 End While
             Else
+                Rd.Close()
                 Dim cmd2 As New SqlClient.SqlCommand("select [type] from fx_PURCHASEACCOUNTS p inner join sundry_details su on p.dealer=su.name where dealer=@name and p.status=0 and p.acc_type=1 and p.sstatus=1 and su.status=0 ", con.dupcon)
                 cmd2.Parameters.Add("@Name", SqlDbType.VarChar, 500).Value = cbodistributer.Text.Trim().ToUpper()
                 Dim rd2 As SqlClient.SqlDataReader
