@@ -21,6 +21,9 @@ Partial Public Class Fx_TrialBalance
 
     Private Function sheet() As FxBalanceSheet
         Dim s As New FxBalanceSheet
+        ' The sheet's figures read its date boxes' text, which a box gives only once its window
+        ' is made; the sheet is not shown here, so their windows are made now.
+        Dim made() As IntPtr = {s.dtpFromdate.Handle, s.dtpTodate.Handle}
         s.forrange(dtpFromdate.Value, dtpTodate.Value)
         Return s
     End Function

@@ -406,13 +406,13 @@ Partial Public Class Fx_TrialBalance
         End If
         Dim dtrSaleR As SqlClient.SqlDataReader
         dtrSaleR = cmdSaleR.ExecuteReader
-        con.dupcon.Close()
         While dtrSaleR.Read
             If Not IsDBNull(dtrSaleR.Item(0)) Then
                 SPSR = dtrSaleR.Item(0)
             End If
         End While
         dtrSaleR.Close()
+        con.dupcon.Close()
 
         Return pendingAmount
 
