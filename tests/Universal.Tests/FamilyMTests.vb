@@ -516,4 +516,63 @@ Public Class FamilyMTests
         End Using
     End Sub
 #End Region
+
+#Region "Main window and accounts"
+    <Fact>
+    Public Sub RefreshedMenusGiveTheSuperAdminThePackagesMenusOnly()
+        UseOwn()
+        ' The main window is made after the company is picked, as at the start, so it works in Own.
+        Universal.My.MyProject.Forms.UniversalMaster = Nothing
+        Main.UserName = "SuperAdmin"
+        Using s As New Answers
+            s.Answer = DialogResult.Yes
+            Main.Show()
+            Main.RefreshMenusToolStripMenuItem.PerformClick()
+            Main.Close()
+        End Using
+        Dim gold As Integer = FormsCompany.QueryIn(Own, "select * from user_menus where gold=1").Rows.Count
+        Assert.True(gold > 100)
+        Assert.Equal(gold, FormsCompany.QueryIn(Own, "select * from user_roles where user_id=-1").Rows.Count)
+        Assert.Equal(0, FormsCompany.QueryIn(Own, "select * from user_roles r inner join user_menus m on m.menu_id=r.menu_id where r.user_id=-1 and m.gold=0").Rows.Count)
+    End Sub
+
+    ''' <summary>A debtor's opening balance, as the sundry form keeps it.</summary>
+    Private Shared Sub Debtor(ByVal amount As Double)
+        FormsCompany.ExecIn(Own, "insert into salesaccounts(customer,actualamt,sstatus,status) values(@p0,@p1,1,0)", Unique("DEB"), amount)
+    End Sub
+
+    Private Shared Function Cell(ByVal grid As DataGridView, ByVal label As String, ByVal labelcol As String, ByVal valuecol As String) As Double
+        For Each r As DataGridViewRow In grid.Rows
+            If r.Cells(labelcol).Value & "" = label Then Return Val(r.Cells(valuecol).Value & "")
+        Next
+        Throw New Xunit.Sdk.XunitException(label & " is not in the list")
+    End Function
+
+    <Fact>
+    Public Sub BalanceSheetCountsADebtorsOpeningBalance()
+        UseOwn()
+        Dim f As New FxBalanceSheet
+        f.Show()
+        f.bntSearch.PerformClick()
+        Dim before As Double = Cell(f.dgv, "Opening Balance", "colLiability", "colLAmt")
+        Debtor(500)
+        f.bntSearch.PerformClick()
+        Assert.Equal(before + 500, Cell(f.dgv, "Opening Balance", "colLiability", "colLAmt"))
+        Assert.Equal(Cell(f.dgv, "Total", "colLiability", "colLAmt"), f.dgv.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Cells("colLiability").Value & "" <> "Total").Sum(Function(r) Val(r.Cells("colLAmt").Value & "")))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub TrialBalanceCreditsADebtorsOpeningBalance()
+        UseOwn()
+        Dim f As New Fx_TrialBalance
+        f.Show()
+        f.btnDetailed.PerformClick()
+        Dim before As Double = Cell(f.dgv, "Opening Balance", "colParticulers", "colCredit")
+        Debtor(300)
+        f.btnDetailed.PerformClick()
+        Assert.Equal(before + 300, Cell(f.dgv, "Opening Balance", "colParticulers", "colCredit"))
+        f.Close()
+    End Sub
+#End Region
 End Class
