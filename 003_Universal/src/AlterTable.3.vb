@@ -10,8 +10,9 @@ Partial Public Class AlterTable
     ''' Copies 42 business tables from the SQL Server database behind dupcon into the MySQL database
     ''' behind mysqlcon. It works one table at a time, in the fixed order of the blocks below. For
     ''' each table it truncates the MySQL target, reads the source rows into a DataTable, writes
-    ''' them as pipe-delimited lines to d:\data_collection.txt, bulk-loads that file, and then
-    ''' updates the per-table and overall labels and workers. Nothing here uses a Try block or a
+    ''' them as pipe-delimited lines to d:\data_collection.txt, bulk-loads that file (the client
+    ''' sends it, LOCAL, as the server need not see the client's disk), and then updates the
+    ''' per-table and overall labels and workers. Nothing here uses a Try block or a
     ''' transaction. An exception ends the run at that point: earlier tables stay replaced, the
     ''' current one is already truncated and may be empty or partly loaded, and later tables are
     ''' left as they were.
@@ -34,9 +35,10 @@ Partial Public Class AlterTable
 
         PB1.Maximum = pbmax
         ' Most truncates run without checking the state of mysqlcon; only SALESACCOUNTS and
-        ' BANK_DETAILS open it first. The connection must therefore already be open when the
-        ' button is clicked. The load steps reopen it when they find it closed. Truncating before
-        ' the load means each target ends up holding only the rows loaded from the source.
+        ' BANK_DETAILS open it first, so it is opened here. The load steps reopen it when they
+        ' find it closed. Truncating before the load means each target ends up holding only the
+        ' rows loaded from the source.
+        If mysqlcon.State = ConnectionState.Closed Then mysqlcon.Open()
         Dim cmd1 As New MySqlCommand("truncate table StockReport", mysqlcon)
         cmd1.ExecuteNonQuery()
         Dim MySqlDA, MySqlDA1, MySqlDA2, MySqlDA3, MySqlDA4, MySqlDA5, MySqlDA6, MySqlDA7, MySqlDA8, MySqlDA9, _
@@ -133,14 +135,14 @@ Partial Public Class AlterTable
                 ' feed, so the carriage return stays in front of the terminator, inside the last
                 ' field.
                 bulk.LineTerminator = "\n"
-                ' Local is left at the loader's default of False, so LOAD DATA INFILE asks the
-                ' MySQL server process itself to open this path. The server must run where
-                ' d:\data_collection.txt can be read at this same path, and it must be allowed to
-                ' load files.
-                bulk.FileName = "d:\data_collection.txt"
+                ' Local is set below, so the client reads this file and sends it to the server,
+                ' which must allow LOCAL loads. The path has a forward slash: a backslash in the
+                ' LOAD DATA statement's quoted name is taken as an escape.
+                bulk.FileName = "d:/data_collection.txt"
                 ' The file has no header line, so nothing is skipped. If a header were ever
                 ' written above, it would be loaded as a data row.
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -214,8 +216,9 @@ Partial Public Class AlterTable
                 bulk.TableName = "FINANCIALYEARSETTINGS"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -293,8 +296,9 @@ Partial Public Class AlterTable
                 bulk.TableName = "SALESDETAILS"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -354,8 +358,9 @@ Partial Public Class AlterTable
                 bulk.TableName = "SALESMASTER"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -413,8 +418,9 @@ Partial Public Class AlterTable
                 bulk.TableName = "COMPANYMASTER"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -471,8 +477,9 @@ Partial Public Class AlterTable
                 bulk.TableName = "STOCKTRANSFERMASTER"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -528,8 +535,9 @@ Partial Public Class AlterTable
                 bulk.TableName = "STOCKTRANSFERDETAILS"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -586,8 +594,9 @@ Partial Public Class AlterTable
                 bulk.TableName = "ITEMMASTER"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -643,8 +652,9 @@ Partial Public Class AlterTable
                 bulk.TableName = "CASHTRANSACTIONHISTORY"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -700,8 +710,9 @@ Partial Public Class AlterTable
                 bulk.TableName = "CASHSTATUS"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -759,8 +770,9 @@ Partial Public Class AlterTable
                 bulk.TableName = "STAFF_MASTER"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -825,8 +837,9 @@ Partial Public Class AlterTable
                 bulk.TableName = "SALESACCOUNTS"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -850,8 +863,7 @@ Partial Public Class AlterTable
         End If
         cmd7a.ExecuteNonQuery()
         ' mysqlcon stays closed until the load step below reopens it, and that step runs only when
-        ' BANK_DETAILS has rows. The PURCHASEMASTER truncate that follows has no Open check of its
-        ' own.
+        ' BANK_DETAILS has rows; the PURCHASEMASTER truncate that follows opens it if not.
         mysqlcon.Close()
 
         rec = 0
@@ -891,8 +903,9 @@ Partial Public Class AlterTable
                 bulk.TableName = "BANK_DETAILS"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -910,6 +923,7 @@ Partial Public Class AlterTable
 
         'PURCHASEMASTER
         Dim cmd8a As New MySqlCommand("truncate table PURCHASEMASTER", mysqlcon)
+        If mysqlcon.State = ConnectionState.Closed Then mysqlcon.Open()
         cmd8a.ExecuteNonQuery()
 
         rec = 0
@@ -949,8 +963,9 @@ Partial Public Class AlterTable
                 bulk.TableName = "PURCHASEMASTER"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -1008,8 +1023,9 @@ Partial Public Class AlterTable
                 bulk.TableName = "PURCHASEDETAILS"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -1067,8 +1083,9 @@ Partial Public Class AlterTable
                 bulk.TableName = "OTHER_EXPENSES"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -1126,8 +1143,9 @@ Partial Public Class AlterTable
                 bulk.TableName = "PURCHASEACCOUNTS"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -1185,8 +1203,9 @@ Partial Public Class AlterTable
                 bulk.TableName = "cash"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -1243,8 +1262,9 @@ Partial Public Class AlterTable
                 bulk.TableName = "bankcreation"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -1301,8 +1321,9 @@ Partial Public Class AlterTable
                 bulk.TableName = "FX_CAPITAL"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -1359,8 +1380,9 @@ Partial Public Class AlterTable
                 bulk.TableName = "FX_PURCHASEACCOUNTS"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -1418,8 +1440,9 @@ Partial Public Class AlterTable
                 bulk.TableName = "FX_SALESACCOUNTS"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -1475,8 +1498,9 @@ Partial Public Class AlterTable
                 bulk.TableName = "TRANSCATIONHISTORY"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -1533,8 +1557,9 @@ Partial Public Class AlterTable
                 bulk.TableName = "debitnote_header"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -1591,8 +1616,9 @@ Partial Public Class AlterTable
                 bulk.TableName = "creditnote_details"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -1651,8 +1677,9 @@ Partial Public Class AlterTable
                 bulk.TableName = "AMCRECORD"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -1710,8 +1737,9 @@ Partial Public Class AlterTable
                 bulk.TableName = "SERVICE_HEADER"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -1770,8 +1798,9 @@ Partial Public Class AlterTable
                 bulk.TableName = "FX_DRAWINGS"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -1828,8 +1857,9 @@ Partial Public Class AlterTable
                 bulk.TableName = "FX_SALES_HEADER"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -1886,8 +1916,9 @@ Partial Public Class AlterTable
                 bulk.TableName = "FX_PURCH_HEADER"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -1945,8 +1976,9 @@ Partial Public Class AlterTable
                 bulk.TableName = "STAFF_SALARY"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -2004,8 +2036,9 @@ Partial Public Class AlterTable
                 bulk.TableName = "FX_PAYMENT"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -2065,8 +2098,9 @@ Partial Public Class AlterTable
                 bulk.TableName = "WITHDRAW"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -2124,8 +2158,9 @@ Partial Public Class AlterTable
                 bulk.TableName = "PAYMENT"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -2181,8 +2216,9 @@ Partial Public Class AlterTable
                 bulk.TableName = "FX_DEPRECIATION"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -2239,8 +2275,9 @@ Partial Public Class AlterTable
                 bulk.TableName = "FX_PROFITLOSS"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -2298,8 +2335,9 @@ Partial Public Class AlterTable
                 bulk.TableName = "FX_STOCKREPORT"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -2356,8 +2394,9 @@ Partial Public Class AlterTable
                 bulk.TableName = "MANUFACTURING_PRODUCT"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -2414,8 +2453,9 @@ Partial Public Class AlterTable
                 bulk.TableName = "FX_BADDEBTS"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -2472,8 +2512,9 @@ Partial Public Class AlterTable
                 bulk.TableName = "FX_CAPITAL_INTEREST"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -2531,8 +2572,9 @@ Partial Public Class AlterTable
                 bulk.TableName = "Purch_Order_Header"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
@@ -2596,8 +2638,9 @@ Partial Public Class AlterTable
                 bulk.TableName = "SUNDRY_DETAILS"
                 bulk.FieldTerminator = "|"
                 bulk.LineTerminator = "\n"
-                bulk.FileName = "d:\data_collection.txt"
+                bulk.FileName = "d:/data_collection.txt"
                 bulk.NumberOfLinesToSkip = 0
+                bulk.Local = True
                 If mysqlcon.State = ConnectionState.Closed Then
                     mysqlcon.Open()
                 End If
