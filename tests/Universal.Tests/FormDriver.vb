@@ -17,10 +17,13 @@ Friend Module FormDriver
         Return CType(forms.GetType.GetProperty(name).GetValue(forms), Form)
     End Function
 
-    ''' <summary>A click on a button, whether a Windows Forms or a DotNetBar one.</summary>
+    ''' <summary>
+    ''' A click on a button, whether a Windows Forms or a DotNetBar one; raised as the control's own
+    ''' click, since a form inside the main window that the tests do not show counts as hidden.
+    ''' </summary>
     Sub Click(ByVal f As Control, ByVal name As String)
         Dim b As Control = f.Controls.Find(name, True)(0)
-        b.GetType.GetMethod("PerformClick", Type.EmptyTypes).Invoke(b, Nothing)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
     End Sub
 
     ''' <summary>The user the main window shows once logged in (UniversalMaster's UserName, lblUser).</summary>

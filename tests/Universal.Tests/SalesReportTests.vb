@@ -42,6 +42,18 @@ Public Class SalesReportTests
         Return g.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) String.Join(" ", columns.Select(Function(c) CStr(If(r.Cells(c).Value, ""))))).ToArray
     End Function
 
+    ''' <summary>
+    ''' The report the shared print preview shows and the table handed to it; the preview is closed
+    ''' so that the next print loads it again.
+    ''' </summary>
+    Private Shared Function Preview() As Tuple(Of Object, DataTable)
+        Dim pp As Form = DefaultForm("PrintPriview")
+        Dim shown As Object = Find(Of CrystalDecisions.Windows.Forms.CrystalReportViewer)(pp, "CrystalReportViewer1").ReportSource
+        Dim dt As DataTable = pp.GetType.GetField("dtSal").GetValue(pp)
+        pp.Close()
+        Return Tuple.Create(shown, dt)
+    End Function
+
     Private Shared Sub Dates(ByVal f As Form)
         Find(Of DateTimePicker)(f, "dtfrom").Value = New Date(2024, 12, 1)
         Find(Of DateTimePicker)(f, "dtTo").Value = New Date(2024, 12, 31)
@@ -62,6 +74,11 @@ Public Class SalesReportTests
             Dim shown = Cells(g, "DataGridViewTextBoxColumn29", "DataGridViewTextBoxColumn30", "DataGridViewTextBoxColumn38", "colcgstamt1", "colsgstamt1", "DataGridViewTextBoxColumn40", "DataGridViewTextBoxColumn52", "colPNo", "coltype1")
             Assert.Equal({"A1 RAVI 150 7.65 7.65 0 165.3 165.3 Intra State", "A2 ANU TRADERS 100 0 0 18 118 118 Inter State"}, shown.Take(2))
             Assert.Equal("  250 7.65 7.65 18 283.3 283.3 ", shown(3))
+            ' Print: the bills in the GST bill-wise layout.
+            Click(f, "btnPrint")
+            Dim printed = Preview()
+            Assert.IsType(Of taxreportsalebillgst)(printed.Item1)
+            Assert.Equal({"A1 150.00 7.65", "A2 100.00 0.00"}, printed.Item2.Rows.Cast(Of DataRow).Take(2).Select(Function(r) r("InvoiceNo") & " " & r("Taxable") & " " & r("DutyTax")))
             Find(Of ComboBox)(f, "cmbinvty").SelectedItem = "B2B"
             Assert.Equal("A2", g.Rows(0).Cells(1).Value)
             Assert.Equal("Inter State", g.Rows(0).Cells("coltype1").Value)
@@ -86,6 +103,11 @@ Public Class SalesReportTests
                          Cells(g, "colinvoice", "colitem", "colhsn2", "coltaxable", "colcgstamt1", "colsgstamt1", "coligstamt", "colnet").Take(3))
             Dim total As DataGridViewRow = g.Rows(g.Rows.Count - 1)
             Assert.Equal("Total =========> 250 7.65 7.65 18 283.3", String.Join(" ", {"colup", "coltaxable", "colcgstamt1", "colsgstamt1", "coligstamt", "colnet"}.Select(Function(c) total.Cells(c).Value)))
+            ' Print: the lines, and the totals from the last row.
+            Click(f, "Button1")
+            Dim printed = Preview()
+            Assert.IsType(Of TaxReportSalesItem)(printed.Item1)
+            Assert.Equal("Total===> 250", printed.Item2.Rows(4)("UnitPrice") & " " & printed.Item2.Rows(4)("Taxable"))
             Assert.Empty(boxes.Texts)
         End Using
     End Sub
@@ -95,9 +117,12 @@ Public Class SalesReportTests
     ''' </summary>
     <Fact>
     Public Sub Gstr1HasARowForEachBillAndRate()
-        Using f As New HSNInvoiceTaxReprt
-            f.FLAG = "GSTR1"
-            f.Show()
+        Using report As New gstBilltaxrepo, boxes As New MessageBoxes
+            report.Trn_Type = "SAL"
+            report.Show()
+            Click(report, "btnSearch")
+            Click(report, "btngstr1")
+            Dim f As HSNInvoiceTaxReprt = Application.OpenForms.OfType(Of HSNInvoiceTaxReprt).Single
             Dates(f)
             Click(f, "btnSearch")
             Assert.Equal({" A1 B2C 5 90 0 2.25 2.25", " A1 B2C 18 60 0 5.4 5.4", "33AAACA1234A1Z5 A2 B2B 18 100 18 0 0"},
@@ -105,9 +130,7 @@ Public Class SalesReportTests
             Assert.Equal("33-TAMIL NADU", Find(Of DataGridView)(f, "dgv").Rows(2).Cells("Place_Of_Supply").Value)
             ' Its export: the same rows under the same names.
             Dim path As String = IO.Path.Combine(IO.Path.GetTempPath, company & "-gstr1.xls")
-            Using boxes As New MessageBoxes
-                f.export(path)
-            End Using
+            f.export(path)
             Dim sheet As Microsoft.Office.Interop.Excel.Worksheet = New Microsoft.Office.Interop.Excel.Application().Workbooks.Open(path).Sheets(1)
             Assert.Equal({"Invoice_Number", "A1", "A1", "A2"}, Enumerable.Range(1, 4).Select(Function(r) CStr(sheet.Cells(r, 3).Value)))
             Assert.Equal(100.0, CDbl(sheet.Cells(4, 9).Value))
@@ -120,7 +143,7 @@ Public Class SalesReportTests
     ''' </summary>
     <Fact>
     Public Sub SearchByQuantitySumsTheQuantitiesSoldOfEachItemAndRate()
-        Using f As New SearchByQty
+        Using f As Form = DefaultForm("SearchByQty")
             f.Show()
             Find(Of DateTimePicker)(f, "dtpFromdate").Value = New Date(2024, 12, 1)
             Find(Of DateTimePicker)(f, "dtpTodate").Value = New Date(2024, 12, 31)
@@ -132,6 +155,19 @@ Public Class SalesReportTests
             Find(Of ComboBox)(f, "cboCustomer").SelectedItem = "RAVI"
             Click(f, "bntSearch")
             Assert.Equal({"OIL 1", "SOAP 2"}, Cells(g, "colitem", "colqty").OrderBy(Function(x) x))
+            Click(f, "btnPrint")
+            Assert.IsType(Of salessearchqtyprint)(Preview().Item1)
+            ' By group: the quantities of each item whatever its rate, and their print.
+            Click(f, "Button1")
+            Dim grouped As Form = DefaultForm("SearchByGroupQty")
+            Find(Of DateTimePicker)(grouped, "dtpFromdate").Value = New Date(2024, 12, 1)
+            Find(Of DateTimePicker)(grouped, "dtpTodate").Value = New Date(2024, 12, 31)
+            Click(grouped, "bntSearch")
+            Assert.Equal({"OIL 1", "SOAP 6"}, Cells(Find(Of DataGridView)(grouped, "dgv"), "colitem", "colqty").OrderBy(Function(x) x))
+            Assert.Equal("7.00", Find(Of TextBox)(grouped, "txttotal").Text)
+            Click(grouped, "btnPrint")
+            Assert.IsType(Of SalesSearchQtyNew)(Preview().Item1)
+            grouped.Close()
         End Using
     End Sub
 
