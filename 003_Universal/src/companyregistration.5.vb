@@ -1486,7 +1486,9 @@ Partial Public Class companyregistration
                           "[sid] [varchar](300) NULL, " & _
                           "[charge] [money] NULL CONSTRAINT [DF_SERVICE_MASTER_charge]  DEFAULT (0), " & _
                           "[servicename] [varchar](500) NULL, " & _
-                          "[tax] [money] NULL CONSTRAINT [DF_SERVICE_MASTER_tax]  DEFAULT (0) " & _
+                          "[tax] [money] NULL CONSTRAINT [DF_SERVICE_MASTER_tax]  DEFAULT (0), " & _
+                          "[taxable] [money] NULL CONSTRAINT [DF_SERVICE_MASTER_taxable]  DEFAULT (0), " & _
+                          "[commision] [money] NULL CONSTRAINT [DF_SERVICE_MASTER_commision]  DEFAULT (0) " & _
                           ") ON [PRIMARY]", con1, tabletrans)
         icount = Com.ExecuteNonQuery
         Return icount
