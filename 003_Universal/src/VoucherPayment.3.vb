@@ -1,7 +1,7 @@
 Partial Public Class VoucherPayment
     Inherits System.Windows.Forms.Form
 
-    Private Sub BtnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrint.Click
         Dim tAmt As Double
         Dim TotCamt, totalPayment As Double
         Dim totCashpayment As Double
@@ -9,6 +9,7 @@ Partial Public Class VoucherPayment
         ' The table is a per-print work area. It is emptied first so the report holds only this
         ' party's rows.
         Dim cmddelpurbill As New SqlClient.SqlCommand("truncate table PurchaseaccountBill", con.dupcon)
+        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
         cmddelpurbill.ExecuteNonQuery()
 
         ' The grid's last row is the empty new-row placeholder, so the loop stops one row short of
@@ -132,11 +133,11 @@ Partial Public Class VoucherPayment
         Return noofpayslip - 1
 
     End Function
-    Private Sub Panel2_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub Panel2_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel2.Paint
 
     End Sub
 
-    Private Sub cbodistributer_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cbodistributer_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbodistributer.TextChanged
     End Sub
     Private Sub FetchSalesAccount()
 
@@ -242,6 +243,7 @@ Partial Public Class VoucherPayment
                     LedgerType = Rd.Item(0)
                 End While
             Else
+                Rd.Close()
                 Dim cmd2 As New SqlClient.SqlCommand("select [type] from fx_PURCHASEACCOUNTS p inner join sundry_details su on p.dealer=su.name where dealer=@name and p.status=0 and p.acc_type=1 and p.sstatus=1 and su.status=0 ", con.dupcon)
                 cmd2.Parameters.Add("@Name", SqlDbType.VarChar, 500).Value = cbodistributer.Text.Trim().ToUpper()
                 Dim rd2 As SqlClient.SqlDataReader
