@@ -13,7 +13,9 @@ Partial Public Class PurchaseEntryMango
         Usr.SetUserRights(UniversalMaster.lblUser.Text.Trim())
         state = fetchcompanystate()
         stcode = fetchcompanystatecode()
-        Dim dt As DataTable = op.selecttype(com.fetch_company())
+        ' The company's settings row, which the line entry reads as dtDec.
+        dtDec = op.selecttype(com.fetch_company())
+        Dim dt As DataTable = dtDec
         If dt.Rows.Count = 0 Then
             MsgBox("Please complete the company settings", MsgBoxStyle.Information)
             Exit Sub
