@@ -275,29 +275,6 @@ Partial Public Class PurchaseEntryMango
     End Sub
     Private Sub lblexp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblexp.Click
     End Sub
-    ''' <summary>
-    ''' Reads every active company row and keeps the last non-null state. A null state shows the
-    ''' message and returns Nothing.
-    ''' </summary>
-    Function fetchcompanystate() As String
-        Dim state As String
-        Dim cmd As New SqlClient.SqlCommand("select state from companymaster where status=0", con.dupcon)
-        Dim rd As SqlClient.SqlDataReader
-        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
-        rd = cmd.ExecuteReader()
-        While rd.Read
-            If rd.Item(0) Is DBNull.Value Then
-                MsgBox("Company GST No is not inserted", MsgBoxStyle.Information)
-                Exit Function
-            Else
-                state = rd.Item(0)
-            End If
-
-        End While
-        rd.Close()
-        con.dupcon.Close()
-        fetchcompanystate = state
-    End Function
     Private Sub cmbstate_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbstate.SelectedIndexChanged
         Try
             ' If no state comes back, the ToUpper calls below throw and the Catch clears the state

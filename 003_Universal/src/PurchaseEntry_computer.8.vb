@@ -266,33 +266,6 @@ Partial Public Class PurchaseEntry_computer
     Private Sub lblexp_Click(sender As System.Object, e As System.EventArgs) Handles lblexp.Click
 
     End Sub
-    ''' <summary>
-    ''' Reads every active companymaster row, and the last non-null state wins. With no rows, or a
-    ''' null state (after the message), it returns Nothing, and callers that call ToUpper on the
-    ''' result then throw.
-    ''' </summary>
-    Function fetchcompanystate() As String
-        Dim scm2 As New SqlCommand("select state from companymaster where status=0", con.dupcon())
-
-        If con.dupcon().State = ConnectionState.Closed Then
-            con.dupcon().Open()
-        End If
-        Dim companystate As String
-        Dim drp2 As SqlDataReader = scm2.ExecuteReader
-        Do While drp2.Read
-            If drp2(0) Is DBNull.Value Then
-
-                MsgBox("Company GST No is not inserted", vbInformation + vbOKOnly)
-                Exit Function
-
-            Else
-                companystate = drp2(0)
-            End If
-        Loop
-        drp2.Close()
-        con.dupcon().Close()
-        Return companystate
-    End Function
     Private Sub cmbstate_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cmbstate.SelectedIndexChanged
         Try
             Dim cmpstate As String = ""
