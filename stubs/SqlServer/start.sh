@@ -16,11 +16,16 @@ waitfor() { for _ in $(seq 1 "$2"); do listening "$1" && return 0; sleep 0.5; do
 
 [ -f "$exe" ] || { echo "start.sh: $exe is missing; run dotnet build Universal.sln first" >&2; exit 1; }
 
+# The licence server stands in as catalog `online` (connection.onlinecon) with an empty REGTABLE:
+# it holds no registration, so every activation and registration check is refused.
 login="CREATE USER IF NOT EXISTS 'universal'@'127.0.0.1' IDENTIFIED BY 'universal';
 CREATE USER IF NOT EXISTS 'universal'@'localhost' IDENTIFIED BY 'universal';
 GRANT ALL PRIVILEGES ON *.* TO 'universal'@'127.0.0.1' WITH GRANT OPTION;
 GRANT ALL PRIVILEGES ON *.* TO 'universal'@'localhost' WITH GRANT OPTION;
-CREATE DATABASE IF NOT EXISTS universal;"
+CREATE DATABASE IF NOT EXISTS universal;
+CREATE DATABASE IF NOT EXISTS online;
+CREATE TABLE IF NOT EXISTS online.regtable (uid varchar(150), company varchar(500), address varchar(1000),
+  softtype varchar(50), recordlimit int, stopdate datetime, package varchar(200), macid varchar(100), gst varchar(50));"
 
 if ! listening 3306; then
   cnf="$data/my.cnf"
