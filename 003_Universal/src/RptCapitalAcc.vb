@@ -23,12 +23,14 @@ Public Class RptCapitalAcc
         strcolls.Clear()
         Dim cmd As New SqlCommand("select distinct(business_man) from  fx_Capital ", con.dupcon)
         Dim rs As SqlDataReader
+        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
         rs = cmd.ExecuteReader
         cmbMan.Items.Clear()
         While rs.Read
             cmbMan.Items.Add(rs.Item(0))
         End While
         rs.Close()
+        con.dupcon.Close()
 
     End Sub
     Private Sub Clear()

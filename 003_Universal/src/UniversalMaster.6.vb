@@ -75,10 +75,12 @@ Partial Public Class UniversalMaster
     ''' </summary>
     Private Sub CompanyMasterToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CompanyMasterToolStripMenuItem1.Click
         Dim c As SqlClient.SqlCommand
-        ' con.dupcon must already be open, because SqlCommand.ExecuteScalar does not open its
-        ' connection. With no matching row the result is Nothing.
+        ' SqlCommand.ExecuteScalar does not open its connection, so con.dupcon is opened here.
+        ' With no matching row the result is Nothing.
         c = New SqlCommand("SELECT package FROM COMPANYMASTER WHERE (STATUS = 0) ", con.dupcon)
+        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
         Dim co As String = c.ExecuteScalar
+        con.dupcon.Close()
         ' This local array hides the com field for the rest of this method, so com here is never
         ' the companyregisteration object.
         Dim com() As String

@@ -38,6 +38,7 @@ Public Class VatPaid
                 _total = CDbl(dr.Item(0))
             End If
         End While
+        dr.Close()
         Return _total
     End Function
     Public Function fetchPurchasetax() As Double
@@ -55,6 +56,7 @@ Public Class VatPaid
                 _total = CDbl(dr.Item(0))
             End If
         End While
+        dr.Close()
         Return _total
     End Function
 
