@@ -29,6 +29,13 @@ Public Class paymentreport
         cbxName.SelectedIndex = 0
         cbxPurpose.SelectedIndex = 0
         dtfy = fy.fetch_fina_year()
+        ' With no financial year set the user is told and the form closes, as the capital account
+        ' report does.
+        If dtfy.Rows.Count = 0 Then
+            MsgBox("Please set the financial year", MsgBoxStyle.Information)
+            Me.Close()
+            Exit Sub
+        End If
         Dim da As New SqlDataAdapter("SELECT DISTINCT TAXPER FROM withdraw WHERE (status = 0)", con.dupcon)
         da.Fill(dt)
         cmbTax.Items.Clear()
@@ -44,7 +51,7 @@ Public Class paymentreport
             cmbTax.SelectedIndex = 0
         End If
         ' The hidden txtfyear joins the first two fields of the first financial-year row with "/",
-        ' and the incharge and purpose lookups use it as their key. An empty result throws here.
+        ' and the incharge and purpose lookups use it as their key.
         txtfyear.Text = dtfy.Rows(0).Item(0) & "/" & dtfy.Rows(0).Item(1)
         dti = op.fetch_incharge(txtfyear.Text.Trim)
         For i = 0 To dti.Rows.Count - 1

@@ -36,6 +36,31 @@ Partial Public Class UniversalMaster
     Private Sub mdichildadded(ByVal sender As Object, ByVal e As ControlEventArgs)
         Dim f As Form = TryCast(e.Control, Form)
         If f IsNot Nothing AndAlso f.WindowState = FormWindowState.Maximized Then f.WindowState = FormWindowState.Normal
+        If f IsNot Nothing AndAlso watched.Add(f) Then
+            If f.IsHandleCreated Then loaded.Add(f)
+            AddHandler f.FormClosing, AddressOf mdichildclosing
+            AddHandler f.Load, Sub() loaded.Add(f)
+            AddHandler f.Disposed, Sub()
+                                       watched.Remove(f)
+                                       loaded.Remove(f)
+                                   End Sub
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' A form that closes itself in its Load (a report with no financial year set) is closed once
+    ''' Show has finished, as on Windows: Mono disposes it at once, and the rest of Show then fails.
+    ''' The Load handler added above runs after the form's own, so until it has run (for a form not
+    ''' shown before) the form is still loading; a close put off once goes through the next time.
+    ''' </summary>
+    Private ReadOnly watched As New HashSet(Of Form), loaded As New HashSet(Of Form)
+
+    Private Sub mdichildclosing(ByVal sender As Object, ByVal e As FormClosingEventArgs)
+        Dim f As Form = sender
+        If e.CloseReason = CloseReason.UserClosing AndAlso loaded.Add(f) AndAlso f.IsHandleCreated Then
+            e.Cancel = True
+            f.BeginInvoke(New MethodInvoker(AddressOf f.Close))
+        End If
     End Sub
 
     ''' <summary>

@@ -8,7 +8,13 @@ Public Class vendorStock
         Dim dt As New DataTable
         Dim da As SqlDataAdapter
         dt = fy.fetch_fina_year
-        ' Needs at least one row with two columns; an empty table throws here.
+        ' With no financial year set the user is told and the form closes, as the capital account
+        ' report does.
+        If dt.Rows.Count = 0 Then
+            MsgBox("Please set the financial year", MsgBoxStyle.Information)
+            Me.Close()
+            Exit Sub
+        End If
         txtfyear.Text = dt.Rows(0)(0) & "/" & dt.Rows(0)(1)
         da = New SqlDataAdapter("select distinct(ventor) from stockreport where fina_year=@fina_year and status=0", con.dupcon)
         ' The filter reuses the displayed year text, so fina_year must be stored in the same
