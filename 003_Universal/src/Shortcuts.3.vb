@@ -311,7 +311,7 @@ Partial Public Class Shortcuts
     End Sub
 
 
-    Private Sub ButtonX1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonX1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.Click
         BonusCard.MdiParent = UniversalMaster
         BonusCard.Show()
         BonusCard.MaximizeBox = False
