@@ -34,10 +34,11 @@ Public Class MenuUpdation
     End Sub
 
     ''' <summary>
-    ''' master_form and menu_id of the menus the package and sub-package give.
+    ''' master_form and menu_id of the menus the package and sub-package give, in the company in
+    ''' use: Refresh Menus calls this on the default instance, which outlives a change of company.
     ''' </summary>
     Public Function SelectUserMenusPackage(ByVal Package As String, ByVal SubPackage As String) As DataTable
-        Return act.SelectUserMenusPackage(Package, SubPackage)
+        Return New Activation1().SelectUserMenusPackage(Package, SubPackage)
     End Function
 
     ''' <summary>
