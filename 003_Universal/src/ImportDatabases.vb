@@ -11,7 +11,7 @@ Public Class ImportDatabases
     ''' <summary>
     ''' The tables offered, in the order of chkTables' items.
     ''' </summary>
-    Dim tables() As String = {"ITEMMASTER", "STOCKREPORT", "SUNDRY_DETAILS", "CUSTOMERRECORDS", "STATEMASTER", "STAFF_MASTER", "SERVICE_MASTER", "BONUS_MASTER"}
+    Dim tables() As String = {"ITEMMASTER", "STOCKREPORT", "SUNDRY_DETAILS", "CUSTOMERRECORDS", "STATEMASTER", "STAFF_MASTER", "BONUS_MASTER"}
 
     Private Sub ImportDatabases_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim sc As New selectcom_name
@@ -22,7 +22,7 @@ Public Class ImportDatabases
             If dt.Rows(i)(0).ToString.ToUpper <> current.ToUpper Then cboFromdb.Items.Add(dt.Rows(i)(0))
         Next
         chkTables.Items.Clear()
-        chkTables.Items.AddRange(New Object() {"Item Master", "Stock", "Sundry Debtors/Creditors", "Customers", "States", "Staff", "Services", "Bonus Cards"})
+        chkTables.Items.AddRange(New Object() {"Item Master", "Stock", "Sundry Debtors/Creditors", "Customers", "States", "Staff", "Bonus Cards"})
         lblMsg.Text = ""
     End Sub
 

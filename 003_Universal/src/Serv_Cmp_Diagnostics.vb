@@ -20,7 +20,8 @@ Public Class Serv_Cmp_Diagnostics
         cmbEngineer.DisplayMember = "name"
         cmbEngineer.ValueMember = "emp_id"
         svc = New DataTable
-        da = New SqlDataAdapter("select servicename, charge, tax from SERVICE_MASTER where status=0 order by servicename", con.dupcon)
+        ' The services offered are those billed before, with their highest charge and tax rate.
+        da = New SqlDataAdapter("select service_name as servicename, max(srv_charge) as charge, max(srv_tax) as tax from SERVICE_HEADER where status=0 and service_name is not null group by service_name order by service_name", con.dupcon)
         da.Fill(svc)
         cmbService.Items.Clear()
         For i As Integer = 0 To svc.Rows.Count - 1

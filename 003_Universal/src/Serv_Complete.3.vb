@@ -99,8 +99,10 @@ Partial Public Class Serv_Complete
         dt = New DataTable
         da.Fill(dt)
         dgv1.Rows.Clear()
+        ' The SID of each service done is the bill's, the complaint number (SERVICE_MASTER.sid is
+        ' SERVICE_HEADER.cmp_no).
         For Each r As DataRow In dt.Rows
-            dgv1.Rows.Add(True, engineer, r("servicename") & "", emp, sidof(r("servicename") & ""), Format(Val(r("charge") & ""), "0.00"), Val(r("tax") & ""), 0)
+            dgv1.Rows.Add(True, engineer, r("servicename") & "", emp, cmp, Format(Val(r("charge") & ""), "0.00"), Val(r("tax") & ""), 0)
         Next
         dgv.Rows.Clear()
         Dim done As New SqlCommand("select count(*) from SERVICE_HEADER where cmp_no=@cmp and status=0", con.dupcon)
@@ -114,15 +116,6 @@ Partial Public Class Serv_Complete
         If saved Then MsgBox("This work is completed already", MsgBoxStyle.Information)
         totals()
     End Sub
-
-    Private Function sidof(ByVal service As String) As String
-        Dim cmd As New SqlCommand("select sid from SERVICE_MASTER where servicename=@name and status=0", con.dupcon)
-        cmd.Parameters.Add("@name", SqlDbType.VarChar, 500).Value = service
-        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
-        Dim o As Object = cmd.ExecuteScalar
-        con.dupcon.Close()
-        Return IIf(o Is Nothing OrElse IsDBNull(o), "", o & "")
-    End Function
 
     ' Spare pick: company, item, subcategory, then the batch, whose stock row gives price and tax.
     Private Sub cbocompany_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbocompany.SelectedIndexChanged

@@ -2,9 +2,9 @@ Imports System.Data.SqlClient
 
 ''' <summary>
 ''' The service entry: a bill of services (SERVICE_HEADER, one row per service with the bill's
-''' customer and total) for a customer, taken by bonus card or typed; its lines taxed CGST/SGST in
-''' the company's state and IGST outside it; saved, reloaded by its id to be changed or printed
-''' again, and printed on laser or receipt paper through DUPLICATEBILLMASTER.
+''' customer; SERVICE_MASTER, one row per bill) for a customer, taken by bonus card or typed; its
+''' lines taxed CGST/SGST in the company's state and IGST outside it; saved, reloaded by its id to
+''' be changed or printed again, and printed on laser or receipt paper through DUPLICATEBILLMASTER.
 ''' </summary>
 Partial Public Class Service_direct
 
@@ -18,7 +18,7 @@ Partial Public Class Service_direct
         fillstates(cmbstate)
         Dim services As New AutoCompleteStringCollection
         Dim dts As New DataTable
-        Dim da As New SqlDataAdapter("select servicename from SERVICE_MASTER where status=0 order by servicename", con.dupcon)
+        Dim da As New SqlDataAdapter("select distinct service_name from SERVICE_HEADER where status=0 and service_name is not null order by service_name", con.dupcon)
         da.Fill(dts)
         For Each r As DataRow In dts.Rows
             services.Add(r(0) & "")
@@ -30,19 +30,20 @@ Partial Public Class Service_direct
     End Sub
 
     ''' <summary>
-    ''' An empty bill with the next service id: "S" and the highest number used plus one.
+    ''' An empty bill with the next service id: "SR" and the highest number used plus one (the
+    ''' service tax bill reads the number from the id's third character).
     ''' </summary>
     Private Sub newservice()
-        Dim cmd As New SqlCommand("select cmp_no from service_header where cmp_no like 'S%'", con.dupcon)
+        Dim cmd As New SqlCommand("select cmp_no from service_header where cmp_no like 'SR%'", con.dupcon)
         If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
         Dim dr As SqlDataReader = cmd.ExecuteReader
         Dim n As Integer = 0
         While dr.Read
-            n = Math.Max(n, Val(Mid(dr(0) & "", 2)))
+            n = Math.Max(n, Val(Mid(dr(0) & "", 3)))
         End While
         dr.Close()
         con.dupcon.Close()
-        txtserid.Text = "S" & (n + 1)
+        txtserid.Text = "SR" & (n + 1)
         txtserid.ReadOnly = False
         dgviewitem.Rows.Clear()
         For Each t As TextBox In {txtName, txtAddress, txtgst, txtphone, txtrema, txtCardNo, txtservice, txtcharge}
@@ -69,11 +70,11 @@ Partial Public Class Service_direct
     End Sub
 
     ''' <summary>
-    ''' A service of the master brings its charge and tax rate, split CGST/SGST in the company's
-    ''' state and IGST outside it.
+    ''' A service billed before brings its latest charge and tax rate, split CGST/SGST in the
+    ''' company's state and IGST outside it.
     ''' </summary>
     Private Sub txtservice_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtservice.Leave
-        Dim da As New SqlDataAdapter("select charge, tax from SERVICE_MASTER where servicename=@name and status=0", con.dupcon)
+        Dim da As New SqlDataAdapter("select top 1 srv_charge, srv_tax from SERVICE_HEADER where service_name=@name and status=0 order by id desc", con.dupcon)
         da.SelectCommand.Parameters.Add("@name", SqlDbType.VarChar, 500).Value = txtservice.Text.Trim
         Dim dt As New DataTable
         da.Fill(dt)
@@ -174,8 +175,11 @@ Partial Public Class Service_direct
     End Function
 
     ''' <summary>
-    ''' Saves the bill: its lines as SERVICE_HEADER rows (a bill changed replaces its old rows), the
-    ''' customer in CUSTOMERRECORDS when new, in one transaction; then the cash received.
+    ''' Saves the bill: its lines as SERVICE_HEADER rows, each with its own total, and the bill as a
+    ''' SERVICE_MASTER row (sid the service id, servicename the customer, charge the net amount,
+    ''' tax the tax amount), as the service report and the service tax bill read them; a bill
+    ''' changed replaces its old rows; the customer in CUSTOMERRECORDS when new, in one
+    ''' transaction; then the cash received.
     ''' </summary>
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         If usr.Right_To_Add_Trn = False Then
@@ -209,6 +213,15 @@ Partial Public Class Service_direct
             Dim del As New SqlCommand("delete from service_header where cmp_no=@cmp_no", con1, trans)
             del.Parameters.Add("@cmp_no", SqlDbType.VarChar, 500).Value = sid
             del.ExecuteNonQuery()
+            del.CommandText = "delete from SERVICE_MASTER where sid=@cmp_no"
+            del.ExecuteNonQuery()
+            Dim master As New SqlCommand("insert into SERVICE_MASTER(status,sid,charge,servicename,tax,taxable,commision) values(0,@sid,@charge,@servicename,@tax,@taxable,0)", con1, trans)
+            master.Parameters.Add("@sid", SqlDbType.VarChar, 300).Value = sid
+            master.Parameters.Add("@charge", SqlDbType.Money).Value = Val(txtNetAmt.Text)
+            master.Parameters.Add("@servicename", SqlDbType.VarChar, 500).Value = txtName.Text.Trim.ToUpper
+            master.Parameters.Add("@tax", SqlDbType.Money).Value = Val(txtTotalTax.Text)
+            master.Parameters.Add("@taxable", SqlDbType.Money).Value = Val(txtSubTotal.Text)
+            master.ExecuteNonQuery()
             If CustomerId = "" Then CustomerId = customerof(txtName.Text.Trim.ToUpper)
             If CustomerId = "" Then
                 CustomerId = "Cust" & AutoGenerate()
@@ -224,7 +237,7 @@ Partial Public Class Service_direct
                     .Add("@srv_tax", SqlDbType.Money).Value = Val(r.Cells("coltaxper").Value & "")
                     .Add("@discount", SqlDbType.Money).Value = Val(r.Cells("coldis").Value & "")
                     .Add("@tot_tax", SqlDbType.Money).Value = Val(r.Cells("coltaxamt").Value & "")
-                    .Add("@net_amt", SqlDbType.Money).Value = Val(txtNetAmt.Text)
+                    .Add("@net_amt", SqlDbType.Money).Value = Val(r.Cells("coltot").Value & "")
                     .Add("@remarks", SqlDbType.VarChar, 500).Value = txtrema.Text.Trim.ToUpper
                     .Add("@service_name", SqlDbType.VarChar, 500).Value = r.Cells("colname").Value & ""
                     .Add("@cust_address", SqlDbType.VarChar, 1000).Value = txtAddress.Text.Trim
@@ -292,7 +305,6 @@ Partial Public Class Service_direct
         If Not cmbstate.Items.Contains(h("state") & "") Then cmbstate.Items.Add(h("state") & "")
         cmbstate.Text = h("state") & ""
         dtpdate.Value = CDate(h("entry_date"))
-        oldCash = Val(h("net_amt") & "")
         dgviewitem.Rows.Clear()
         For Each r As DataRow In dt.Rows
             Dim taxable As Double = Val(r("taxable") & "")
@@ -300,6 +312,7 @@ Partial Public Class Service_direct
             dgviewitem.Rows.Add("Remove", dgviewitem.Rows.Count + 1, r("service_name") & "", Format(Val(r("srv_charge") & ""), "0.00"), Val(r("quantity") & ""), Format(Val(r("srv_charge") & "") * Val(r("quantity") & ""), "0.00"), Format(taxable, "0.00"), Val(r("cgstper") & ""), Format(Val(r("cgstamt") & ""), "0.00"), Val(r("sgstper") & ""), Format(Val(r("sgstamt") & ""), "0.00"), Val(r("srv_tax") & ""), Format(tax, "0.00"), Format(Val(r("discount") & ""), "0.00"), Format(taxable + tax, "0.00"), 0)
         Next
         totals()
+        oldCash = Val(txtNetAmt.Text)
         txtserid.ReadOnly = True
         btnSave.Enabled = False
         btnmodi.Enabled = True
@@ -331,7 +344,7 @@ Partial Public Class Service_direct
         For Each r As DataGridViewRow In dgviewitem.Rows
             cmd = New SqlCommand("INSERT INTO duplicatebillmaster(billno,name,company,qty,rate,total,dis,taxamt,granttotal,netbalance,paidamt,phone,subcategory,invoiceno,billdate,subtotal,num2words)values(@billno,@name,@company,@qty,@rate,@total,@dis,@taxamt,@granttotal,@netbalance,@paidamt,@phone,@subcategory,@invoiceno,@billdate,@subtotal,@num2words)", con.dupcon)
             With cmd.Parameters
-                .AddWithValue("@billno", Mid(txtserid.Text.Trim, 2))
+                .AddWithValue("@billno", Mid(txtserid.Text.Trim, 3))
                 .AddWithValue("@invoiceno", txtserid.Text.Trim.ToUpper)
                 .AddWithValue("@company", dt.Rows(0)(0) & "")
                 .AddWithValue("@phone", (dt.Rows(0)(1) & "").Replace(vbCr, ",").Replace(vbLf, ",") & vbNewLine & " Ph:" & dt.Rows(0)(2) & ", Mob:" & dt.Rows(0)(3))

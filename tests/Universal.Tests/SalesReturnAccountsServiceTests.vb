@@ -293,7 +293,7 @@ Public Class SalesReturnAccountsServiceTests
             Assert.Equal(2, h.Rows.Count)
             Assert.Equal(400.0, CDbl(h.Rows(0)("taxable")))
             Assert.Equal(36.0, CDbl(h.Rows(0)("cgstamt")))
-            Assert.Equal(590.0, CDbl(h.Rows(0)("net_amt")))
+            Assert.Equal(472.0, CDbl(h.Rows(0)("net_amt")))
             Assert.Equal("KERALA", h.Rows(0)("state"))
             Assert.Equal(name, Read("select custname from customerrecords where CustomerID=@i", "@i", h.Rows(0)("cust_id")).Rows(0)(0))
             Dim g As New Service_direct
@@ -302,6 +302,27 @@ Public Class SalesReturnAccountsServiceTests
             Enter(g, "txtserid_KeyDown", g.txtserid)
             Assert.Equal(2, g.dgviewitem.Rows.Count)
             Assert.Equal(name, g.txtName.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ServiceTaxBillListsASavedServiceBillWithItsTaxes()
+        Dim name As String = Unique("ASHA")
+        Using a As New Answering
+            Dim f As New Service_direct
+            f.Show()
+            Dim sid As String = f.txtserid.Text
+            f.txtservice.Text = "SERVICING" : f.txtcharge.Text = "500"
+            f.txtcgst.Text = "9" : f.txtsgst.Text = "9"
+            f.Button2.PerformClick()
+            f.txtName.Text = name
+            f.btnSave.PerformClick()
+            Dim t As New service_tax_bill
+            t.Show()
+            Dim r As DataGridViewRow = t.dgvH.Rows.Cast(Of DataGridViewRow).Single(Function(x) x.Cells(3).Value & "" = name)
+            Assert.Equal(Mid(sid, 3), r.Cells(1).Value & "")
+            Assert.Equal({45.0, 45.0, 590.0}, {Val(r.Cells("colcgstamt").Value & ""), Val(r.Cells("colsgstamt").Value & ""), Val(r.Cells("colnet").Value & "")})
+            Assert.Equal(590.0, New service_report().fetchnet(sid))
         End Using
     End Sub
 
