@@ -39,6 +39,7 @@ Partial Public Class AlterTable
         ' find it closed. Truncating before the load means each target ends up holding only the
         ' rows loaded from the source.
         If mysqlcon.State = ConnectionState.Closed Then mysqlcon.Open()
+        mysqltables()
         Dim cmd1 As New MySqlCommand("truncate table StockReport", mysqlcon)
         cmd1.ExecuteNonQuery()
         Dim MySqlDA, MySqlDA1, MySqlDA2, MySqlDA3, MySqlDA4, MySqlDA5, MySqlDA6, MySqlDA7, MySqlDA8, MySqlDA9, _

@@ -1,5 +1,6 @@
 Imports System.Data.SqlClient
 Imports System.IO
+Imports MySql.Data.MySqlClient
 
 ''' <summary>
 ''' The alter-table tool's buttons: a new table, the fields of the list added to every table, a
@@ -223,6 +224,31 @@ Partial Public Class AlterTable
             End If
         Next
         MsgBox(n & " images transfered", MsgBoxStyle.Information)
+    End Sub
+
+    ''' <summary>
+    ''' The company's tables that the MySQL database (mysqlcon) lacks are made there, with the
+    ''' company's columns in their order, as Synchronize-M loads its files into them by position.
+    ''' </summary>
+    Private Sub mysqltables()
+        For Each t As DataRow In fetch_table().Rows
+            Dim dt As New DataTable
+            Call New SqlDataAdapter("select * from [" & t(0).ToString.Replace("]", "]]") & "] where 1=0", dupcon).Fill(dt)
+            Dim cols As New List(Of String)
+            For Each c As DataColumn In dt.Columns
+                Dim sqltype As String = "text"
+                Select Case Type.GetTypeCode(c.DataType)
+                    Case TypeCode.Boolean, TypeCode.Byte, TypeCode.Int16, TypeCode.Int32 : sqltype = "int"
+                    Case TypeCode.Int64 : sqltype = "bigint"
+                    Case TypeCode.Decimal : sqltype = "decimal(19,4)"
+                    Case TypeCode.Double, TypeCode.Single : sqltype = "double"
+                    Case TypeCode.DateTime : sqltype = "datetime"
+                    Case TypeCode.Object : sqltype = "longblob"
+                End Select
+                cols.Add("`" & c.ColumnName & "` " & sqltype)
+            Next
+            Call New MySqlCommand("create table if not exists `" & t(0) & "` (" & String.Join(", ", cols) & ")", mysqlcon).ExecuteNonQuery()
+        Next
     End Sub
 
     Private Sub BackgroundWorker1_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles BackgroundWorker1.ProgressChanged

@@ -319,10 +319,12 @@ Partial Public Class companyregistration
                           "[address] [varchar](500) NULL, " & _
                           "[phone] [varchar](500) NULL, " & _
                           "[withspare] [varchar](500) NULL, " & _
+                          "[fromdate] [datetime] NULL, " & _
+                          "[todate] [datetime] NULL, " & _
                           "[amcstatus] [bit] NULL CONSTRAINT [DF_AMCRECORD_amcstatus]  DEFAULT (0), " & _
                           "[amcamount] [money] NULL CONSTRAINT [DF_AMCRECORD_amcamount]  DEFAULT (0), " & _
-                          "[fromdate] [datetime] NULL, " & _
-                          "[status] [bit] NULL CONSTRAINT [DF_AMCRECORD_status]  DEFAULT (0) " & _
+                          "[status] [bit] NULL CONSTRAINT [DF_AMCRECORD_status]  DEFAULT (0), " & _
+                          "[renewstatus] [bit] NULL CONSTRAINT [DF_AMCRECORD_renewstatus]  DEFAULT (0) " & _
                           ") ON [PRIMARY]", con1, tabletrans)
         icount = Com.ExecuteNonQuery
         Return icount
@@ -431,7 +433,9 @@ Partial Public Class companyregistration
                           "[rate] [money] NULL CONSTRAINT [DF_CREDITNOTE_DETAILS_rate]  DEFAULT (0), " & _
                           "[rack] [varchar](500) NULL, " & _
                           "[mrp] [money] NULL CONSTRAINT [DF_CREDITNOTE_DETAILS_mrp]  DEFAULT (0), " & _
+                          "[status] [bit] NULL CONSTRAINT [DF_CREDITNOTE_DETAILS_status]  DEFAULT (0), " & _
                           "[camt] [money] NULL CONSTRAINT [DF_CREDITNOTE_DETAILS_camt]  DEFAULT (0), " & _
+                          "[sop] [datetime] NULL, " & _
                           "[bcode] [varchar](500) NULL, " & _
                           "[ventor] [varchar](500) NULL, " & _
                           "[subcategory] [varchar](500) NULL, " & _
@@ -446,13 +450,12 @@ Partial Public Class companyregistration
                           "[companyname] [varchar](500) NULL, " & _
                           "[uid] [varchar](500) NULL, " & _
                           "[macid] [varchar](500) NULL, " & _
+                          "[OnlineOrderStatus] [bit] NULL CONSTRAINT [DF_CREDITNOTE_DETAILS_OnlineOrderStatus]  DEFAULT (0), " & _
                           "[freeqty] [float] NULL CONSTRAINT [DF_CREDITNOTE_DETAILS_freeqty]  DEFAULT (0), " & _
                           "[roundoff] [varchar](500) NULL, " & _
                           "[extaxper] [float] NULL CONSTRAINT [DF_CREDITNOTE_DETAILS_extaxper]  DEFAULT (0), " & _
                           "[extax] [money] NULL CONSTRAINT [DF_CREDITNOTE_DETAILS_extax]  DEFAULT (0), " & _
                           "[battery_slno] [varchar](500) NULL, " & _
-                          "[status] [bit] NULL CONSTRAINT [DF_CREDITNOTE_DETAILS_status]  DEFAULT (0), " & _
-                          "[sop] [datetime] NULL, " & _
                           "[cgstper] [float] NULL CONSTRAINT [DF_CREDITNOTE_DETAILS_cgstper]  DEFAULT (0), " & _
                           "[cgstamt] [money] NULL CONSTRAINT [DF_CREDITNOTE_DETAILS_cgstamt]  DEFAULT (0), " & _
                           "[sgstper] [float] NULL CONSTRAINT [DF_CREDITNOTE_DETAILS_sgstper]  DEFAULT (0), " & _
@@ -563,6 +566,7 @@ Partial Public Class companyregistration
                           "[slno] [bigint] IDENTITY(1,1) NOT FOR REPLICATION NOT NULL, " & _
                           "[purchaseno] [varchar](100) NULL, " & _
                           "[invoiceno] [varchar](100) NULL, " & _
+                          "[dop] [datetime] NULL, " & _
                           "[dealer] [varchar](100) NULL, " & _
                           "[clientid] [varchar](500) NULL, " & _
                           "[clientname] [varchar](100) NULL, " & _
@@ -576,6 +580,7 @@ Partial Public Class companyregistration
                           "[mode] [varchar](100) NULL, " & _
                           "[cno] [varchar](100) NULL, " & _
                           "[camt] [money] NULL CONSTRAINT [DF_DEBITNOTE_HEADER_camt]  DEFAULT (0), " & _
+                          "[chdate] [datetime] NULL, " & _
                           "[netvalue] [money] NULL CONSTRAINT [DF_DEBITNOTE_HEADER_netvalue]  DEFAULT (0), " & _
                           "[taxamt] [money] NULL CONSTRAINT [DF_DEBITNOTE_HEADER_taxamt]  DEFAULT (0), " & _
                           "[cess] [money] NULL CONSTRAINT [DF_DEBITNOTE_HEADER_cess]  DEFAULT (0), " & _
@@ -583,15 +588,19 @@ Partial Public Class companyregistration
                           "[paidamt] [money] NULL CONSTRAINT [DF_DEBITNOTE_HEADER_paidamt]  DEFAULT (0), " & _
                           "[balamt] [money] NULL CONSTRAINT [DF_DEBITNOTE_HEADER_balamt]  DEFAULT (0), " & _
                           "[oldbalance] [money] NULL CONSTRAINT [DF_DEBITNOTE_HEADER_oldbalance]  DEFAULT (0), " & _
+                          "[status] [bit] NULL CONSTRAINT [DF_DEBITNOTE_HEADER_status]  DEFAULT (0), " & _
                           "[remarks] [varchar](100) NULL, " & _
                           "[totalamt] [money] NULL CONSTRAINT [DF_DEBITNOTE_HEADER_totalamt]  DEFAULT (0), " & _
                           "[expense] [money] NULL CONSTRAINT [DF_DEBITNOTE_HEADER_expense]  DEFAULT (0), " & _
+                          "[pstate] [bit] NULL CONSTRAINT [DF_DEBITNOTE_HEADER_pstate]  DEFAULT (0), " & _
                           "[pid] [varchar](500) NULL, " & _
                           "[bankname] [varchar](200) NULL, " & _
+                          "[checkstate] [bit] NULL CONSTRAINT [DF_DEBITNOTE_HEADER_checkstate]  DEFAULT (0), " & _
                           "[discount] [money] NULL CONSTRAINT [DF_DEBITNOTE_HEADER_discount]  DEFAULT (0), " & _
                           "[fright] [money] NULL CONSTRAINT [DF_DEBITNOTE_HEADER_fright]  DEFAULT (0), " & _
                           "[accno] [varchar](200) NULL, " & _
                           "[branch] [varchar](300) NULL, " & _
+                          "[bankstate] [bit] NULL CONSTRAINT [DF_DEBITNOTE_HEADER_bankstate]  DEFAULT (0), " & _
                           "[tin] [varchar](500) NULL, " & _
                           "[fina_year] [varchar](500) NULL, " & _
                           "[roundoff] [float] NULL CONSTRAINT [DF_DEBITNOTE_HEADER_roundoff]  DEFAULT (0), " & _
@@ -602,10 +611,7 @@ Partial Public Class companyregistration
                           "[hed_cess] [float] NULL CONSTRAINT [DF_DEBITNOTE_HEADER_hed_cess]  DEFAULT (0), " & _
                           "[hed_cessper] [float] NULL CONSTRAINT [DF_DEBITNOTE_HEADER_hed_cessper]  DEFAULT (0), " & _
                           "[dbnno] [varchar](500) NULL, " & _
-                          "[dop] [datetime] NULL, " & _
-                          "[status] [bit] NULL CONSTRAINT [DF_DEBITNOTE_HEADER_status]  DEFAULT (0), " & _
-                          "[chdate] [datetime] NULL, " & _
-                          "[checkstate] [bit] NULL CONSTRAINT [DF_DEBITNOTE_HEADER_checkstate]  DEFAULT (0), " & _
+                          "[dbndate] [datetime] NULL, " & _
                           "[cu_gst] [varchar](50) NULL, " & _
                           "[cu_state] [varchar](50) NULL, " & _
                           "[cu_st_code] [varchar](50) NULL " & _
@@ -618,9 +624,9 @@ Partial Public Class companyregistration
         Dim icount As Integer = 0
         Com = New SqlCommand("CREATE TABLE [dbo].[FX_BADDEBTS]( " & _
                           "[id] [bigint] IDENTITY(1,1) NOT FOR REPLICATION NOT NULL, " & _
+                          "[d_date] [datetime] NULL, " & _
                           "[amount] [money] NULL CONSTRAINT [DF_FX_BADDEBTS_amount]  DEFAULT (0), " & _
-                          "[remarks] [varchar](500) NULL, " & _
-                          "[d_date] [datetime] NULL " & _
+                          "[remarks] [varchar](500) NULL " & _
                           ") ON [PRIMARY]", con1, tabletrans)
         icount = Com.ExecuteNonQuery
         Return icount
@@ -647,13 +653,13 @@ Partial Public Class companyregistration
         Dim icount As Integer = 0
         Com = New SqlCommand("CREATE TABLE [dbo].[FX_CAPITAL_INTEREST]( " & _
                           "[id] [bigint] IDENTITY(1,1) NOT FOR REPLICATION NOT NULL, " & _
+                          "[inc_date] [datetime] NULL, " & _
                           "[amt_per] [float] NULL CONSTRAINT [DF_FX_CAPITAL_INTEREST_amt_per]  DEFAULT (0), " & _
                           "[amount] [money] NULL CONSTRAINT [DF_FX_CAPITAL_INTEREST_amount]  DEFAULT (0), " & _
                           "[business_man] [varchar](500) NULL, " & _
                           "[remarks] [varchar](500) NULL, " & _
                           "[trn_type] [varchar](500) NULL, " & _
-                          "[entry_no] [varchar](500) NULL, " & _
-                          "[inc_date] [datetime] NULL " & _
+                          "[entry_no] [varchar](500) NULL " & _
                           ") ON [PRIMARY]", con1, tabletrans)
         icount = Com.ExecuteNonQuery
         Return icount
@@ -663,11 +669,11 @@ Partial Public Class companyregistration
         Dim icount As Integer = 0
         Com = New SqlCommand("CREATE TABLE [dbo].[FX_DEPRECIATION]( " & _
                           "[id] [bigint] IDENTITY(1,1) NOT FOR REPLICATION NOT NULL, " & _
+                          "[d_date] [datetime] NULL, " & _
                           "[d_per] [float] NULL CONSTRAINT [DF_FX_DEPRECIATION_d_per]  DEFAULT (0), " & _
                           "[d_amt] [money] NULL CONSTRAINT [DF_FX_DEPRECIATION_d_amt]  DEFAULT (0), " & _
                           "[remarks] [varchar](500) NULL, " & _
-                          "[d_no] [varchar](500) NULL, " & _
-                          "[d_date] [datetime] NULL " & _
+                          "[d_no] [varchar](500) NULL " & _
                           ") ON [PRIMARY]", con1, tabletrans)
         icount = Com.ExecuteNonQuery
         Return icount
@@ -677,12 +683,12 @@ Partial Public Class companyregistration
         Dim icount As Integer = 0
         Com = New SqlCommand("CREATE TABLE [dbo].[FX_DRAWINGS]( " & _
                           "[id] [bigint] IDENTITY(1,1) NOT FOR REPLICATION NOT NULL, " & _
+                          "[d_date] [datetime] NULL, " & _
                           "[dno] [varchar](500) NULL, " & _
                           "[businesman] [varchar](500) NULL, " & _
                           "[d_value] [money] NULL CONSTRAINT [DF_FX_DRAWINGS_d_value]  DEFAULT (0), " & _
                           "[cash_good] [varchar](500) NULL, " & _
-                          "[remarks] [varchar](500) NULL, " & _
-                          "[d_date] [datetime] NULL " & _
+                          "[remarks] [varchar](500) NULL " & _
                           ") ON [PRIMARY]", con1, tabletrans)
         icount = Com.ExecuteNonQuery
         Return icount
@@ -692,12 +698,12 @@ Partial Public Class companyregistration
         Dim icount As Integer = 0
         Com = New SqlCommand("CREATE TABLE [dbo].[FX_PAYMENT]( " & _
                           "[id] [bigint] IDENTITY(1,1) NOT FOR REPLICATION NOT NULL, " & _
+                          "[d_date] [datetime] NULL, " & _
                           "[purpose] [varchar](500) NULL, " & _
                           "[businesman] [varchar](500) NULL, " & _
                           "[d_value] [money] NULL CONSTRAINT [DF_FX_PAYMENT_d_value]  DEFAULT (0), " & _
                           "[remarks] [varchar](500) NULL, " & _
-                          "[pno] [varchar](500) NULL, " & _
-                          "[d_date] [datetime] NULL " & _
+                          "[pno] [varchar](500) NULL " & _
                           ") ON [PRIMARY]", con1, tabletrans)
         icount = Com.ExecuteNonQuery
         Return icount
@@ -707,11 +713,11 @@ Partial Public Class companyregistration
         Dim icount As Integer = 0
         Com = New SqlCommand("CREATE TABLE [dbo].[FX_PROFITLOSS]( " & _
                           "[id] [bigint] IDENTITY(1,1) NOT FOR REPLICATION NOT NULL, " & _
+                          "[e_date] [datetime] NULL, " & _
                           "[entry_no] [varchar](500) NULL, " & _
                           "[amt] [money] NULL CONSTRAINT [DF_FX_PROFITLOSS_amt]  DEFAULT (0), " & _
                           "[type] [varchar](500) NULL, " & _
-                          "[remarks] [varchar](500) NULL, " & _
-                          "[e_date] [datetime] NULL " & _
+                          "[remarks] [varchar](500) NULL " & _
                           ") ON [PRIMARY]", con1, tabletrans)
         icount = Com.ExecuteNonQuery
         Return icount
@@ -722,35 +728,35 @@ Partial Public Class companyregistration
         Com = New SqlCommand("CREATE TABLE [dbo].[FX_PURCHASEACCOUNTS]( " & _
                           "[slno] [bigint] IDENTITY(1,1) NOT FOR REPLICATION NOT NULL, " & _
                           "[pno] [varchar](500) NULL, " & _
+                          "[dop] [datetime] NULL, " & _
                           "[dealer] [varchar](500) NULL, " & _
                           "[dealercode] [varchar](500) NULL, " & _
                           "[paidamt] [money] NULL CONSTRAINT [DF_FX_PURCHASEACCOUNTS_paidamt]  DEFAULT (0), " & _
                           "[actualamt] [money] NULL CONSTRAINT [DF_FX_PURCHASEACCOUNTS_actualamt]  DEFAULT (0), " & _
                           "[balamt] [money] NULL CONSTRAINT [DF_FX_PURCHASEACCOUNTS_balamt]  DEFAULT (0), " & _
                           "[place] [varchar](500) NULL, " & _
+                          "[sstatus] [bit] NULL CONSTRAINT [DF_FX_PURCHASEACCOUNTS_sstatus]  DEFAULT (0), " & _
+                          "[status] [bit] NULL CONSTRAINT [DF_FX_PURCHASEACCOUNTS_status]  DEFAULT (0), " & _
                           "[camt] [money] NULL CONSTRAINT [DF_FX_PURCHASEACCOUNTS_camt]  DEFAULT (0), " & _
                           "[billno] [varchar](500) NULL, " & _
                           "[billamt] [money] NULL CONSTRAINT [DF_FX_PURCHASEACCOUNTS_billamt]  DEFAULT (0), " & _
                           "[clientid] [varchar](500) NULL, " & _
                           "[clientname] [varchar](500) NULL, " & _
                           "[site] [varchar](500) NULL, " & _
+                          "[pstate] [bit] NULL CONSTRAINT [DF_FX_PURCHASEACCOUNTS_pstate]  DEFAULT (0), " & _
                           "[pid] [varchar](100) NULL, " & _
                           "[cno] [varchar](100) NULL, " & _
                           "[bankname] [varchar](100) NULL, " & _
                           "[extrapayamt] [money] NULL CONSTRAINT [DF_FX_PURCHASEACCOUNTS_extrapayamt]  DEFAULT (0), " & _
                           "[mode] [varchar](100) NULL, " & _
+                          "[chdate] [varchar](100) NULL, " & _
                           "[fright] [money] NULL CONSTRAINT [DF_FX_PURCHASEACCOUNTS_fright]  DEFAULT (0), " & _
                           "[discount] [money] NULL CONSTRAINT [DF_FX_PURCHASEACCOUNTS_discount]  DEFAULT (0), " & _
                           "[branch] [varchar](100) NULL, " & _
                           "[accno] [varchar](100) NULL, " & _
                           "[particulers] [varchar](500) NULL, " & _
                           "[fina_year] [varchar](500) NULL, " & _
-                          "[sstatus] [bit] NULL CONSTRAINT [DF_FX_PURCHASEACCOUNTS_sstatus]  DEFAULT (0), " & _
-                          "[status] [bit] NULL CONSTRAINT [DF_FX_PURCHASEACCOUNTS_status]  DEFAULT (0), " & _
-                          "[dop] [datetime] NULL, " & _
                           "[acc_type] [varchar](500) NULL, " & _
-                          "[pstate] [bit] NULL CONSTRAINT [DF_FX_PURCHASEACCOUNTS_pstate]  DEFAULT (0), " & _
-                          "[chdate] [varchar](100) NULL, " & _
                           "[type] [varchar](500) NULL " & _
                           ") ON [PRIMARY]", con1, tabletrans)
         icount = Com.ExecuteNonQuery
@@ -761,6 +767,7 @@ Partial Public Class companyregistration
         Dim icount As Integer = 0
         Com = New SqlCommand("CREATE TABLE [dbo].[FX_PURCH_HEADER]( " & _
                           "[id] [bigint] IDENTITY(1,1) NOT FOR REPLICATION NOT NULL, " & _
+                          "[pdate] [datetime] NULL, " & _
                           "[pno] [varchar](500) NULL, " & _
                           "[invno] [varchar](500) NULL, " & _
                           "[dist] [varchar](500) NULL, " & _
@@ -771,8 +778,7 @@ Partial Public Class companyregistration
                           "[subtotal] [money] NULL CONSTRAINT [DF_FX_PURCH_HEADER_subtotal]  DEFAULT (0), " & _
                           "[extra] [varchar](500) NULL, " & _
                           "[discount] [money] NULL CONSTRAINT [DF_FX_PURCH_HEADER_discount]  DEFAULT (0), " & _
-                          "[netamount] [money] NULL CONSTRAINT [DF_FX_PURCH_HEADER_netamount]  DEFAULT (0), " & _
-                          "[pdate] [datetime] NULL " & _
+                          "[netamount] [money] NULL CONSTRAINT [DF_FX_PURCH_HEADER_netamount]  DEFAULT (0) " & _
                           ") ON [PRIMARY]", con1, tabletrans)
         icount = Com.ExecuteNonQuery
         Return icount
@@ -783,12 +789,15 @@ Partial Public Class companyregistration
         Com = New SqlCommand("CREATE TABLE [dbo].[FX_SALESACCOUNTS]( " & _
                           "[slno] [bigint] IDENTITY(1,1) NOT FOR REPLICATION NOT NULL, " & _
                           "[invoiceno] [varchar](500) NULL, " & _
+                          "[dop] [datetime] NULL, " & _
                           "[customer] [varchar](500) NULL, " & _
                           "[custcode] [varchar](500) NULL, " & _
                           "[actualamt] [money] NULL CONSTRAINT [DF_FX_SALESACCOUNTS_actualamt]  DEFAULT (0), " & _
                           "[paidamt] [money] NULL CONSTRAINT [DF_FX_SALESACCOUNTS_paidamt]  DEFAULT (0), " & _
                           "[balamt] [money] NULL CONSTRAINT [DF_FX_SALESACCOUNTS_balamt]  DEFAULT (0), " & _
                           "[place] [varchar](500) NULL, " & _
+                          "[sstatus] [bit] NULL CONSTRAINT [DF_FX_SALESACCOUNTS_sstatus]  DEFAULT (0), " & _
+                          "[status] [bit] NULL CONSTRAINT [DF_FX_SALESACCOUNTS_status]  DEFAULT (0), " & _
                           "[camt] [money] NULL CONSTRAINT [DF_FX_SALESACCOUNTS_camt]  DEFAULT (0), " & _
                           "[billno] [varchar](500) NULL, " & _
                           "[billamt] [money] NULL CONSTRAINT [DF_FX_SALESACCOUNTS_billamt]  DEFAULT (0), " & _
@@ -796,24 +805,22 @@ Partial Public Class companyregistration
                           "[bankname] [varchar](500) NULL, " & _
                           "[sid] [varchar](500) NULL, " & _
                           "[mode] [varchar](500) NULL, " & _
+                          "[sstate] [bit] NULL CONSTRAINT [DF_FX_SALESACCOUNTS_sstate]  DEFAULT (0), " & _
+                          "[chdate] [datetime] NULL, " & _
                           "[fright] [money] NULL CONSTRAINT [DF_FX_SALESACCOUNTS_fright]  DEFAULT (0), " & _
                           "[branch] [varchar](500) NULL, " & _
                           "[accno] [varchar](500) NULL, " & _
                           "[fina_year] [varchar](500) NULL, " & _
                           "[particulers] [varchar](500) NULL, " & _
+                          "[acc_type] [varchar](500) NULL, " & _
                           "[narration] [varchar](500) NULL, " & _
-                          "[sstatus] [bit] NULL CONSTRAINT [DF_FX_SALESACCOUNTS_sstatus]  DEFAULT (0), " & _
-                          "[status] [bit] NULL CONSTRAINT [DF_FX_SALESACCOUNTS_status]  DEFAULT (0), " & _
-                          "[dop] [datetime] NULL, " & _
                           "[vdate] [datetime] NULL, " & _
                           "[amount] [money] NULL CONSTRAINT [DF_FX_SALESACCOUNTS_amount]  DEFAULT (0), " & _
                           "[checkstate] [bit] NULL CONSTRAINT [DF_FX_SALESACCOUNTS_checkstate]  DEFAULT (0), " & _
                           "[chequestatus] [bit] NULL CONSTRAINT [DF_FX_SALESACCOUNTS_chequestatus]  DEFAULT (0), " & _
                           "[amounttype] [money] NULL CONSTRAINT [DF_FX_SALESACCOUNTS_amounttype]  DEFAULT (0), " & _
-                          "[acc_type] [varchar](500) NULL, " & _
                           "[credit] [varchar](500) NULL, " & _
-                          "[type] [varchar](500) NULL, " & _
-                          "[sstate] [bit] NULL CONSTRAINT [DF_FX_SALESACCOUNTS_sstate]  DEFAULT (0) " & _
+                          "[type] [varchar](500) NULL " & _
                           ") ON [PRIMARY]", con1, tabletrans)
         icount = Com.ExecuteNonQuery
         Return icount
@@ -823,6 +830,7 @@ Partial Public Class companyregistration
         Dim icount As Integer = 0
         Com = New SqlCommand("CREATE TABLE [dbo].[FX_SALES_HEADER]( " & _
                           "[id] [bigint] IDENTITY(1,1) NOT FOR REPLICATION NOT NULL, " & _
+                          "[pdate] [datetime] NULL, " & _
                           "[pno] [varchar](500) NULL, " & _
                           "[invno] [varchar](500) NULL, " & _
                           "[dist] [varchar](500) NULL, " & _
@@ -833,8 +841,7 @@ Partial Public Class companyregistration
                           "[subtotal] [money] NULL CONSTRAINT [DF_FX_SALES_HEADER_subtotal]  DEFAULT (0), " & _
                           "[extra] [varchar](500) NULL, " & _
                           "[discount] [money] NULL CONSTRAINT [DF_FX_SALES_HEADER_discount]  DEFAULT (0), " & _
-                          "[netamount] [money] NULL CONSTRAINT [DF_FX_SALES_HEADER_netamount]  DEFAULT (0), " & _
-                          "[pdate] [datetime] NULL " & _
+                          "[netamount] [money] NULL CONSTRAINT [DF_FX_SALES_HEADER_netamount]  DEFAULT (0) " & _
                           ") ON [PRIMARY]", con1, tabletrans)
         icount = Com.ExecuteNonQuery
         Return icount
@@ -849,6 +856,7 @@ Partial Public Class companyregistration
                           "[item] [varchar](500) NULL, " & _
                           "[qty] [float] NULL CONSTRAINT [DF_FX_STOCKREPORT_qty]  DEFAULT (0), " & _
                           "[rack] [varchar](500) NULL, " & _
+                          "[status] [bit] NULL CONSTRAINT [DF_FX_STOCKREPORT_status]  DEFAULT (0), " & _
                           "[dupqty] [float] NULL CONSTRAINT [DF_FX_STOCKREPORT_dupqty]  DEFAULT (0), " & _
                           "[tax] [money] NULL CONSTRAINT [DF_FX_STOCKREPORT_tax]  DEFAULT (0), " & _
                           "[s_price] [money] NULL CONSTRAINT [DF_FX_STOCKREPORT_s_price]  DEFAULT (0), " & _
@@ -862,6 +870,7 @@ Partial Public Class companyregistration
                           "[wcomm] [varchar](500) NULL, " & _
                           "[discountper] [float] NULL CONSTRAINT [DF_FX_STOCKREPORT_discountper]  DEFAULT (0), " & _
                           "[mrp] [money] NULL CONSTRAINT [DF_FX_STOCKREPORT_mrp]  DEFAULT (0), " & _
+                          "[stockstatus] [bit] NULL CONSTRAINT [DF_FX_STOCKREPORT_stockstatus]  DEFAULT (0), " & _
                           "[barcode] [varchar](500) NULL, " & _
                           "[fina_year] [varchar](500) NULL, " & _
                           "[uid] [varchar](500) NULL, " & _
@@ -869,11 +878,11 @@ Partial Public Class companyregistration
                           "[companyname] [varchar](500) NULL, " & _
                           "[id] [bigint] NULL, " & _
                           "[onlineorder] [varchar](500) NULL, " & _
+                          "[expirydate] [datetime] NULL, " & _
                           "[prate] [money] NULL CONSTRAINT [DF_FX_STOCKREPORT_prate]  DEFAULT (0), " & _
                           "[ex_duty] [varchar](500) NULL, " & _
                           "[orderno] [varchar](500) NULL, " & _
-                          "[os] [varchar](500) NULL, " & _
-                          "[status] [bit] NULL CONSTRAINT [DF_FX_STOCKREPORT_status]  DEFAULT (0) " & _
+                          "[os] [varchar](500) NULL " & _
                           ") ON [PRIMARY]", con1, tabletrans)
         icount = Com.ExecuteNonQuery
         Return icount
@@ -967,10 +976,10 @@ Partial Public Class companyregistration
                           "[totalprice] [money] NULL CONSTRAINT [DF_MANUFACTURING_PRODUCT_totalprice]  DEFAULT (0), " & _
                           "[unitprice] [money] NULL CONSTRAINT [DF_MANUFACTURING_PRODUCT_unitprice]  DEFAULT (0), " & _
                           "[mfqty] [float] NULL CONSTRAINT [DF_MANUFACTURING_PRODUCT_mfqty]  DEFAULT (0), " & _
-                          "[orderno] [varchar](500) NULL, " & _
                           "[mfdate] [datetime] NULL, " & _
-                          "[status] [bit] NULL CONSTRAINT [DF_MANUFACTURING_PRODUCT_status]  DEFAULT (0), " & _
                           "[mfstatus] [bit] NULL CONSTRAINT [DF_MANUFACTURING_PRODUCT_mfstatus]  DEFAULT (0), " & _
+                          "[status] [bit] NULL CONSTRAINT [DF_MANUFACTURING_PRODUCT_status]  DEFAULT (0), " & _
+                          "[orderno] [varchar](500) NULL, " & _
                           "[itmslno] [varchar](500) NULL, " & _
                           "[sparecomp] [varchar](500) NULL, " & _
                           "[spareitem] [varchar](500) NULL, " & _
@@ -1243,14 +1252,14 @@ Partial Public Class companyregistration
         Com = New SqlCommand("CREATE TABLE [dbo].[PURCH_ORDER_HEADER]( " & _
                           "[id] [bigint] IDENTITY(1,1) NOT FOR REPLICATION NOT NULL, " & _
                           "[pno] [varchar](500) NULL, " & _
+                          "[pdate] [datetime] NULL, " & _
                           "[distributor] [varchar](500) NULL, " & _
+                          "[status] [bit] NULL CONSTRAINT [DF_PURCH_ORDER_HEADER_status]  DEFAULT (0), " & _
                           "[narration] [varchar](500) NULL, " & _
                           "[typ] [varchar](500) NULL, " & _
                           "[refno] [varchar](500) NULL, " & _
                           "[orderno] [varchar](500) NULL, " & _
-                          "[advance] [money] NULL CONSTRAINT [DF_PURCH_ORDER_HEADER_advance]  DEFAULT (0), " & _
-                          "[pdate] [datetime] NULL, " & _
-                          "[status] [bit] NULL CONSTRAINT [DF_PURCH_ORDER_HEADER_status]  DEFAULT (0) " & _
+                          "[advance] [money] NULL CONSTRAINT [DF_PURCH_ORDER_HEADER_advance]  DEFAULT (0) " & _
                           ") ON [PRIMARY]", con1, tabletrans)
         icount = Com.ExecuteNonQuery
         Return icount
@@ -1441,6 +1450,7 @@ Partial Public Class companyregistration
         Com = New SqlCommand("CREATE TABLE [dbo].[SERVICE_HEADER]( " & _
                           "[id] [bigint] IDENTITY(1,1) NOT FOR REPLICATION NOT NULL, " & _
                           "[cmp_no] [varchar](500) NULL, " & _
+                          "[entry_date] [datetime] NULL, " & _
                           "[name] [varchar](500) NULL, " & _
                           "[srv_charge] [money] NULL CONSTRAINT [DF_SERVICE_HEADER_srv_charge]  DEFAULT (0), " & _
                           "[srv_tax] [money] NULL CONSTRAINT [DF_SERVICE_HEADER_srv_tax]  DEFAULT (0), " & _
@@ -1457,10 +1467,11 @@ Partial Public Class companyregistration
                           "[branch] [varchar](500) NULL, " & _
                           "[acc] [varchar](500) NULL, " & _
                           "[cheque] [varchar](500) NULL, " & _
+                          "[ch_date] [datetime] NULL, " & _
+                          "[pass_cheque] [bit] NULL CONSTRAINT [DF_SERVICE_HEADER_pass_cheque]  DEFAULT (0), " & _
+                          "[cancel_cheque] [bit] NULL CONSTRAINT [DF_SERVICE_HEADER_cancel_cheque]  DEFAULT (0), " & _
                           "[remarks] [varchar](500) NULL, " & _
                           "[status] [bit] NULL CONSTRAINT [DF_SERVICE_HEADER_status]  DEFAULT (0), " & _
-                          "[entry_date] [datetime] NULL, " & _
-                          "[ch_date] [datetime] NULL, " & _
                           "[service_name] [varchar](500) NULL, " & _
                           "[cust_address] [varchar](500) NULL, " & _
                           "[cust_id] [varchar](500) NULL, " & _
@@ -1471,9 +1482,7 @@ Partial Public Class companyregistration
                           "[sgstamt] [money] NULL CONSTRAINT [DF_SERVICE_HEADER_sgstamt]  DEFAULT (0), " & _
                           "[taxable] [money] NULL CONSTRAINT [DF_SERVICE_HEADER_taxable]  DEFAULT (0), " & _
                           "[state] [varchar](200) NULL, " & _
-                          "[phone] [varchar](500) NULL, " & _
-                          "[pass_cheque] [bit] NULL CONSTRAINT [DF_SERVICE_HEADER_pass_cheque]  DEFAULT (0), " & _
-                          "[cancel_cheque] [bit] NULL CONSTRAINT [DF_SERVICE_HEADER_cancel_cheque]  DEFAULT (0) " & _
+                          "[phone] [varchar](500) NULL " & _
                           ") ON [PRIMARY]", con1, tabletrans)
         icount = Com.ExecuteNonQuery
         Return icount

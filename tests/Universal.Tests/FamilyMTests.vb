@@ -501,6 +501,32 @@ Public Class FamilyMTests
     End Sub
 
     <Fact>
+    Public Sub SynchronizeMCopiesTheTablesToMySql()
+        Dim code As String = Unique("SY")
+        FormsCompany.StockItem(code, "SYNC" & code, 7, "B1", "R1")
+        ' The MySQL database named by the connectionmysql.txt shipped beside the program; the copy goes
+        ' through the file d:\data_collection.txt, kept in a folder d: here.
+        connection.writesetting("connectionmysql.txt", IO.File.ReadAllText(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(AlterTable).Assembly.Location), "connectionmysql.txt")))
+        IO.Directory.CreateDirectory("d:")
+        Using s As New Answers
+            Dim f As New AlterTable
+            f.Show()
+            ' Synchronize-M is a hidden button of the form.
+            Click(f, "btnsyn")
+            f.Close()
+            Assert.Contains("Inserted Successfully", s.Messages)
+        End Using
+        Using my As New MySql.Data.MySqlClient.MySqlConnection(connection.readsetting("connectionmysql.txt"))
+            my.Open()
+            Dim cmd As New MySql.Data.MySqlClient.MySqlCommand("select item, qty from stockreport where itemcode=@code", my)
+            cmd.Parameters.AddWithValue("@code", code)
+            Dim r As MySql.Data.MySqlClient.MySqlDataReader = cmd.ExecuteReader
+            Assert.True(r.Read)
+            Assert.Equal({"SYNC" & code, "7"}, {r(0).ToString, Val(r(1).ToString).ToString})
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ShedExpenseIsSavedInItsOwnColumn()
         Using s As New Answers
             Dim f As New PaymentExpense
