@@ -211,8 +211,8 @@ Partial Public Class companyregistration
     ''' <summary>
     ''' Creates the company's database and fills its first rows. Every table and row goes in
     ''' through tabletrans: any failure rolls the whole database back and is raised to the caller.
-    ''' The company is listed in dbpath only once its database is committed. Gives the number of
-    ''' tables made.
+    ''' The company is listed in dbpath only once its database is committed. The web database gets
+    ''' the same tables when it has none. Gives the number of tables made.
     ''' </summary>
     Public Function createcompany(ByVal company As String, ByVal address As String, ByVal phone As String, ByVal mobile As String, ByVal email As String, ByVal tin As String, ByVal cst As String, ByVal gsd_no As String, ByVal state As String, ByVal state_code As String, ByVal caption As String, ByVal dbpath As String, ByVal package As String, ByVal password As String) As Integer
         Dim tables() As Func(Of Integer) = {AddressOf Createbankdetails, AddressOf Createbankbalance, AddressOf Createbankcreation, AddressOf Createbarcodedetails, _
@@ -269,6 +269,18 @@ Partial Public Class companyregistration
             con1.Close()
             Throw
         End Try
+        con1.Close()
+        ' The web database (sqlconweb), which OnlineSales copies the company's bills and accounts to
+        ' and the online orders are read from, gets the same tables when it has none yet.
+        con1 = New SqlConnection(connection.serverstr("web"))
+        con1.Open()
+        If New SqlCommand("select count(*) from INFORMATION_SCHEMA.tables", con1).ExecuteScalar = 0 Then
+            tabletrans = con1.BeginTransaction
+            For i As Integer = 0 To tables.Length - 1
+                tables(i)()
+            Next
+            tabletrans.Commit()
+        End If
         con1.Close()
         Dim sc As New selectcom_name
         Dim cn As SqlConnection = sc.opensdb()

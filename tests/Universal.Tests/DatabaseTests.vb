@@ -23,15 +23,6 @@ Public Class DatabaseTests
             "[state] [varchar](300) NULL, [checkstate] [bit] NULL CONSTRAINT [DF_bank_details_checkstate]  DEFAULT (0), [sid] [varchar] (500) NULL, " &
             "[branch] [varchar](500) NULL, [accno] [varchar](500) NULL, [checktype] [varchar](500) NULL, [fina_year] [varchar](500) NULL, " &
             "[ACC_TYPE] bit default(0)) ON [PRIMARY]")
-        ' The bill tables that OnlineSales copies to the web database, in both databases.
-        For Each catalog In {Company, "web"}
-            Run(catalog, "DROP TABLE IF EXISTS [dbo].[SALESMASTER]", "DROP TABLE IF EXISTS [dbo].[SALESDETAILS]",
-                "DROP TABLE IF EXISTS [dbo].[BillMaster]", "DROP TABLE IF EXISTS [dbo].[customer_invoice]",
-                "CREATE TABLE [dbo].[SALESMASTER]([slno] [bigint] IDENTITY(1,1) NOT NULL, [invoiceno] [varchar](50) NULL, [billdate] [datetime] NULL, [granttotal] [money] NULL, [status] [bit] NULL) ON [PRIMARY]",
-                "CREATE TABLE [dbo].[SALESDETAILS]([slno] [bigint] IDENTITY(1,1) NOT NULL, [invoiceno] [varchar](50) NULL, [item] [varchar](100) NULL, [qty] [float] NULL, [total] [money] NULL) ON [PRIMARY]",
-                "CREATE TABLE [dbo].[BillMaster]([slno] [bigint] IDENTITY(1,1) NOT NULL, [invoiceno] [varchar](50) NULL) ON [PRIMARY]",
-                "CREATE TABLE [dbo].[customer_invoice]([slno] [bigint] IDENTITY(1,1) NOT NULL, [invoiceno] [varchar](50) NULL) ON [PRIMARY]")
-        Next
     End Sub
 
     Shared Sub Run(catalog As String, ParamArray statements() As String)
@@ -83,24 +74,5 @@ Public Class DatabaseTests
             trans.Rollback()
         End Using
         Assert.Equal(0, bank.checkinvoicenoexists("B-200"))
-    End Sub
-
-    <Fact>
-    Public Sub OnlineSalesCopiesABillToTheWebDatabase()
-        Run(Company, "insert into SALESMASTER(invoiceno, billdate, granttotal, status) values('S-7', '2024-12-15 09:00:00', 330.25, 0)",
-            "insert into SALESDETAILS(invoiceno, item, qty, total) values('S-7', 'SOAP', 2, 30.25)",
-            "insert into SALESDETAILS(invoiceno, item, qty, total) values('S-7', 'RICE', 10, 300)",
-            "insert into SALESDETAILS(invoiceno, item, qty, total) values('S-8', 'SALT', 1, 12)")
-
-        Call New OnlineSales().EntryTowebVariants("S-7")
-
-        Dim master = Read("web", "select invoiceno, billdate, granttotal, status from SALESMASTER")
-        Assert.Equal(1, master.Rows.Count)
-        Assert.Equal(New Date(2024, 12, 15, 9, 0, 0), Typed(Of Date)(master.Rows(0)("billdate")))
-        Assert.Equal(330.25D, Typed(Of Decimal)(master.Rows(0)("granttotal")))
-        Assert.False(Typed(Of Boolean)(master.Rows(0)("status")))
-        Dim details = Read("web", "select item, qty, total from SALESDETAILS order by item")
-        Assert.Equal({"RICE", "SOAP"}, details.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("item"))).ToArray())
-        Assert.Equal(30.25D, Typed(Of Decimal)(details.Rows(1)("total")))
     End Sub
 End Class

@@ -99,6 +99,35 @@ Public Class SalesEntryTests
     End Sub
 
     ''' <summary>
+    ''' A company that sells online has its saved bill and its stock copied to the web database,
+    ''' whose tables the first company's registration made.
+    ''' </summary>
+    <Fact>
+    Public Sub BillOfACompanySellingOnlineReachesTheWebDatabase()
+        Dim soap As String = NewItem("SOAP", 30, 25, 18)
+        Dim customer As String = "WEB" & Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
+        Run("update COMPANYMASTER set OnlineSales='YES'")
+        Try
+            Using boxes As New MessageBoxes, f = Entry("R")
+                Find(Of TextBox)(f, "txtTo").Text = customer
+                AddItem(f, soap, "2")
+                Find(Of TextBox)(f, "txtPAmt").Text = Find(Of TextBox)(f, "txtGrandTotal").Text
+                Click(f, "btnSave")
+            End Using
+        Finally
+            Run("update COMPANYMASTER set OnlineSales='NO'")
+        End Try
+        Dim web As New SqlDataAdapter("select m.GrantTotal, d.Item, d.Qty from SALESMASTER m inner join SALESDETAILS d on d.invoiceNo=m.invoiceNo where m.custname=@c", connection.serverstr("web"))
+        web.SelectCommand.Parameters.AddWithValue("@c", customer)
+        Dim bill As New DataTable
+        web.Fill(bill)
+        Assert.Equal({"70.8 " & soap & " 2"}, bill.Rows.Cast(Of DataRow).Select(Function(r) CDbl(r(0)) & " " & r(1) & " " & CDbl(r(2))).ToArray)
+        Dim stock As New DataTable
+        Call New SqlDataAdapter("select qty from STOCKREPORT where Item='" & soap & "'", connection.serverstr("web")).Fill(stock)
+        Assert.Equal(8.0, CDbl(stock.Rows(0)(0)))
+    End Sub
+
+    ''' <summary>
     ''' The wholesale entry prices a batch from its wholesale column.
     ''' </summary>
     <Fact>
