@@ -5,65 +5,6 @@ Imports CrystalDecisions.CrystalReports.Engine
 Partial Public Class PurchaseEntry
     Inherits System.Windows.Forms.Form
 
-    Public Function getbalancepurchaseaccountsduplicate(ByVal dealer As String, ByVal type As String) As Double
-        ' Runs on con1 inside trans, so the caller must already have opened con1 and begun trans.
-        ' For one dealer with actual 1000, paid 600 and camt 100 the result is 300. The aggregate
-        ' always returns one row, and with no matching rows the sum is NULL, which gives 0.
-        Dim cmd As New SqlCommand("select sum(actualamt)-(sum(paidamt)+sum(camt)) as bal from purchaseaccounts where status=0 and dealer=@dealer", con1, trans)
-        cmd.Parameters.Add("@dealer", SqlDbType.VarChar, 100).Value = dealer
-        Dim reader As SqlDataReader = cmd.ExecuteReader
-        While reader.Read
-            If reader(0) Is DBNull.Value Then
-                getbalancepurchaseaccountsduplicate = 0.0
-            Else
-                getbalancepurchaseaccountsduplicate = reader(0)
-            End If
-        End While
-        reader.Close()
-    End Function
-    Public Function getextrapaypurchaseaccountsduplicate(ByVal dealer As String, ByVal type As String) As Double
-        ' This has no status filter, unlike the balance query, so it sums extra payments across
-        ' every row for the dealer. With no rows the result is NULL and it returns 0.
-        Dim cmd As New SqlCommand("select sum(extrapayamt)  from purchaseaccounts where  dealer=@dealer", con1, trans)
-        cmd.Parameters.Add("@dealer", SqlDbType.VarChar, 100).Value = dealer
-        Dim reader As SqlDataReader = cmd.ExecuteReader
-        While reader.Read
-            If reader(0) Is DBNull.Value Then
-                getextrapaypurchaseaccountsduplicate = 0.0
-            Else
-                getextrapaypurchaseaccountsduplicate = reader(0)
-            End If
-        End While
-        reader.Close()
-    End Function
-    Public Function modifysundrydetailsduplicate(ByVal name As String, ByVal bal As Double, ByVal type As String) As Integer
-        ' This overwrites the balance with the given value instead of adding to it, so the caller
-        ' must pass the new total. It returns the number of rows changed, which is 0 when no
-        ' active row matches both name and type.
-        Dim cmd As New SqlCommand("update sundry_details set bal=@bal  where name=@name and type=@type and status=0", con1, trans)
-        cmd.Parameters.Add("@name", SqlDbType.VarChar, 100).Value = name
-        cmd.Parameters.Add("@bal", SqlDbType.Money, 100).Value = bal
-        cmd.Parameters.Add("@type", SqlDbType.VarChar, 100).Value = type
-        Dim a As Integer = cmd.ExecuteNonQuery()
-        Return a
-    End Function
-    Public Function generete_id_dup_creditor() As String
-        Dim id As String = ""
-        Dim cmd As New SqlCommand("Select max(slno) from sundry_details", con1, trans)
-        Dim reader As SqlDataReader = cmd.ExecuteReader
-        While reader.Read
-            If reader(0) Is DBNull.Value Then
-                id = "Su" & 1
-            Else
-                ' + binds tighter than &, so reader(0) + 1 is added as a number before the prefix
-                ' is joined. If max(slno) is 41 the result is "Su42". An empty table gives "Su1".
-                ' The ID follows the numeric slno column and ignores any existing ID text.
-                id = "Su" & reader(0) + 1
-            End If
-        End While
-        reader.Close()
-        Return id
-    End Function
     ''' <summary>
     ''' Inserts one stock row without barcode, subcategory or the tax split. It returns the number
     ''' of rows inserted.
@@ -92,50 +33,6 @@ Partial Public Class PurchaseEntry
         cmd.Parameters.Add("@mrp", SqlDbType.Money, 300).Value = mrp
         cmd.Parameters.Add("@discountper", SqlDbType.Float, 300).Value = disper
         cmd.Parameters.Add("@ExpiryDate", SqlDbType.DateTime).Value = expdate
-
-        a = cmd.ExecuteNonQuery()
-        Return a
-    End Function
-    ''' <summary>
-    ''' Inserts one stock row with barcode, subcategory and the tax split. It returns the number of
-    ''' rows inserted.
-    ''' </summary>
-    Public Function insertstockduplicate(ByVal company As String, ByVal item As String, ByVal qty As Double, ByVal rack As String, ByVal itemcode As String, ByVal tax As Double, ByVal sp As Double, ByVal pamt As Double, ByVal ventor As String, ByVal bcode As String, ByVal category As String, ByVal fyear As String, ByVal wsp As Double, ByVal barcode As String, ByVal disper As Double, ByVal mrp As Double, ByVal comm As Double, ByVal wcomm As Double, ByVal subcategory As String, ByVal expdate As Date, ByVal PRate As Double, ByVal CGST As Double, ByVal SGST As Double, ByVal state As String, ByVal landing_cost As Double, ByVal cprice As Double, ByVal cess As Double) As Integer
-        Dim a As Integer
-        Dim str As String
-        str = "insert into stockreport(company,item,qty,rack,ItemCode,tax,s_price,p_price,batchcode,ventor,category,fina_year,w_s_price,barcode,discountper,mrp,comm,wcomm,subcategory,ExpiryDate,PRate,CGST,SGST,state,landing_cost,cprice,cess)values(@company,@item,@qty,@rack,@ItemCode,@tax,@s_price,@p_price,@batchcode,@ventor,@category,@fina_year,@w_s_price,@barcode,@discountper,@mrp,@comm,@wcomm,@subcategory,@ExpiryDate,@PRate,@CGST,@SGST,@state,@landing_cost,@cprice,@cess)"
-        Dim cmd As New SqlCommand(str, con1, trans)
-
-        cmd.Parameters.Add("@cess", SqlDbType.Money, 100).Value = cess
-        cmd.Parameters.Add("@rack", SqlDbType.VarChar, 100).Value = rack
-        cmd.Parameters.Add("@company", SqlDbType.VarChar, 100).Value = company
-        cmd.Parameters.Add("@ItemCode", SqlDbType.VarChar, 100).Value = itemcode
-        cmd.Parameters.Add("@item", SqlDbType.VarChar, 100).Value = item
-        cmd.Parameters.Add("@qty", SqlDbType.Float, 100).Value = qty
-        cmd.Parameters.Add("@tax", SqlDbType.Float, 100).Value = tax
-        cmd.Parameters.Add("@s_price", SqlDbType.Money, 100).Value = sp
-        cmd.Parameters.Add("@p_price", SqlDbType.Money, 100).Value = pamt
-        cmd.Parameters.Add("@batchcode", SqlDbType.VarChar, 300).Value = bcode
-        cmd.Parameters.Add("@ventor", SqlDbType.VarChar, 300).Value = ventor
-        cmd.Parameters.Add("@category", SqlDbType.VarChar, 300).Value = category
-        cmd.Parameters.Add("@subcategory", SqlDbType.VarChar, 300).Value = subcategory
-        cmd.Parameters.Add("@fina_year", SqlDbType.VarChar, 500).Value = fyear
-        cmd.Parameters.Add("@w_s_price", SqlDbType.Money, 300).Value = wsp
-        ' Only the barcode is trimmed here. Every other string is stored exactly as passed.
-        cmd.Parameters.Add("@barcode", SqlDbType.VarChar, 500).Value = Trim(barcode)
-        cmd.Parameters.Add("@discountper", SqlDbType.Float, 500).Value = disper
-        cmd.Parameters.Add("@mrp", SqlDbType.Money, 500).Value = mrp
-        cmd.Parameters.Add("@comm", SqlDbType.Float, 500).Value = comm
-
-        cmd.Parameters.Add("@wcomm", SqlDbType.Float, 500).Value = wcomm
-
-        cmd.Parameters.Add("@ExpiryDate", SqlDbType.DateTime).Value = expdate
-        cmd.Parameters.Add("@PRate", SqlDbType.Money, 500).Value = PRate
-        cmd.Parameters.Add("@CGST", SqlDbType.Float, 100).Value = CGST
-        cmd.Parameters.Add("@SGST", SqlDbType.Float, 100).Value = SGST
-        cmd.Parameters.Add("@state", SqlDbType.VarChar, 150).Value = state
-        cmd.Parameters.Add("@landing_cost", SqlDbType.Money).Value = landing_cost
-        cmd.Parameters.Add("@cprice", SqlDbType.Money).Value = cprice
 
         a = cmd.ExecuteNonQuery()
         Return a
@@ -254,7 +151,7 @@ Partial Public Class PurchaseEntry
         Return a
     End Function
 
-    Private Sub cboitem_Leave(sender As Object, e As EventArgs)
+    Private Sub cboitem_Leave(sender As Object, e As EventArgs) Handles cboitem.Leave
 
     End Sub
     Public Function fetch_barcode(ByVal company As String, ByVal item As String, ByVal subcategory As String, ByVal itemcode As String) As String
@@ -381,26 +278,7 @@ Partial Public Class PurchaseEntry
         con.dupcon.Close()
         Return flg
     End Function
-    Public Function getequatingunit(ByVal item As String, ByVal company As String, ByVal subcategory As String, ByVal itemcode As String) As Double
-        ' With no matching row the function returns the Double default of 0, so the equation label
-        ' shows "=0".
-        Dim cmd As New SqlCommand("select equatingunit from itemmaster where  status=0 and itemcode=@itemcode", con.dupcon)
-        cmd.Parameters.Add("@company", SqlDbType.VarChar, 200).Value = company
-        cmd.Parameters.Add("@item", SqlDbType.VarChar, 200).Value = item
-        cmd.Parameters.Add("@subcategory", SqlDbType.VarChar, 200).Value = subcategory
-        cmd.Parameters.Add("@itemcode", SqlDbType.VarChar, 100).Value = itemcode
-        Dim reader As SqlDataReader
-        If con.dupcon.State = ConnectionState.Closed Then
-            con.dupcon.Open()
-        End If
-        reader = cmd.ExecuteReader
-        While reader.Read
-            getequatingunit = reader(0)
-        End While
-        reader.Close()
-        con.dupcon.Close()
-    End Function
-    Private Sub cbosubcat_Leave(sender As Object, e As EventArgs)
+    Private Sub cbosubcat_Leave(sender As Object, e As EventArgs) Handles cbosubcat.Leave
         ' The item code must be filled first, because every lookup below is keyed only on
         ' txtitemcode.
         txtitemcode.Text = fetchitemcode(cbocompany.Text.Trim.ToUpper, cboitem.Text.Trim.ToUpper, cbosubcat.Text.Trim.ToUpper)
@@ -442,7 +320,7 @@ Partial Public Class PurchaseEntry
     ''' This refreshes the item code and unit labels on selection. The barcode and batch code are
     ''' left to the Leave handler.
     ''' </summary>
-    Private Sub cbosubcat_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cbosubcat_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbosubcat.SelectedIndexChanged
         txtitemcode.Text = fetchitemcode(cbocompany.Text.Trim.ToUpper, cboitem.Text.Trim.ToUpper, cbosubcat.Text.Trim.ToUpper)
         If chkuom.Checked = False Then
             lblQty.Text = "(" + getpurchaesUnit(cboitem.Text.Trim.ToUpper, cbocompany.Text.Trim.ToUpper, cbosubcat.Text.Trim, txtitemcode.Text.Trim) + ")"
@@ -456,7 +334,7 @@ Partial Public Class PurchaseEntry
 
     End Sub
 
-    Private Sub cbosubcat_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub cbosubcat_KeyDown(sender As Object, e As KeyEventArgs) Handles cbosubcat.KeyDown
         If e.KeyCode = Keys.Enter Then
 
             ' Enter skips the batch code box when it is locked by automatic batch codes.

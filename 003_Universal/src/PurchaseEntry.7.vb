@@ -8,52 +8,14 @@ Imports iTextSharp.text.html
 Partial Public Class PurchaseEntry
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' Returns the price, tax and commission columns of purchasedetails rows that match the item
-    ''' code and batch code.
-    ''' </summary>
-    Public Function FetchPriceValues(ByVal finyear As String, ByVal company As String, ByVal item As String, ByVal subcat As String, ByVal batch As String, ByVal itedmcode As String) As DataTable
-        Dim da2 As SqlDataAdapter
-        Dim dt2 As New DataTable
-        da2 = New SqlDataAdapter("select Prate,tax,sp,wsp,mrp1,comm,wcomm from purchasedetails where clientid=@itemcode and bcode=@bcode", dupcon)
-        da2.SelectCommand.Parameters.Add("@company", SqlDbType.VarChar, 900).Value = company
-        da2.SelectCommand.Parameters.Add("@item", SqlDbType.VarChar, 900).Value = item
-        da2.SelectCommand.Parameters.Add("@subcat", SqlDbType.VarChar, 900).Value = subcat
-        da2.SelectCommand.Parameters.Add("@bcode", SqlDbType.VarChar, 900).Value = batch
-        da2.SelectCommand.Parameters.Add("@finyear", SqlDbType.VarChar, 900).Value = finyear
-        da2.SelectCommand.Parameters.Add("@itemcode", SqlDbType.VarChar, 100).Value = itedmcode
-        If dupcon.State = ConnectionState.Closed Then dupcon.Close()
-        da2.Fill(dt2)
-        dupcon.Close()
-        Return dt2
-    End Function
-    Public Function fetch_category(ByVal item As String, ByVal company As String, ByVal itemcode As String) As String
-        Dim str As String = ""
-        Dim cmd As SqlCommand
-        cmd = New SqlCommand("Select category from itemmaster where itemcode=@itemcode and status=0 ", dupcon)
-        cmd.Parameters.Add("@item", SqlDbType.VarChar, 500).Value = item
-        cmd.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = company
-        cmd.Parameters.Add("@itemcode", SqlDbType.VarChar, 500).Value = itemcode
-        Dim rdr As SqlDataReader
-        If dupcon.State = ConnectionState.Closed Then dupcon.Open()
-        rdr = cmd.ExecuteReader
-        ' If several rows match, the last category wins. If none match, "" is returned.
-        While rdr.Read
-            str = rdr.Item(0)
-        End While
-        rdr.Close()
-        dupcon.Close()
-        Return str
-    End Function
-
-    Private Sub txtPAmt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtPAmt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPAmt.TextChanged
 
         ' Val turns non-numeric text into 0. For example, a total of 500 and a payment of 200
         ' gives 300.
         txtBAmt.Text = Val(txtTAmt.Text) - Val(txtPAmt.Text)
     End Sub
 
-    Private Sub dgv_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgv_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv.CellContentClick
         txtfright.Text = 0
         ' Clicks on a row whose third cell is empty do nothing.
         If dgv.CurrentRow.Cells(2).Value = vbNullString Then
@@ -163,13 +125,13 @@ Partial Public Class PurchaseEntry
 
     End Sub
 
-    Private Sub txtTAmt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtTAmt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTAmt.TextChanged
         ' Unlike the paid-amount handler, this balance includes the old balance and both cash and
         ' cheque payments.
         txtBAmt.Text = Format(Val(txtTAmt.Text) + Val(txtoldbalance.Text) - ((Val(txtPAmt.Text)) + (Val(txtcamt.Text))), FormatStr)
     End Sub
 
-    Private Sub txtItem_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtItem_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbocompany.SelectedIndexChanged
         Dim Items As New ArrayList
         ' cb1 selects which item list loads into the item box.
         If cb1.Checked = False Then
@@ -305,11 +267,11 @@ Partial Public Class PurchaseEntry
         End Try
         Return returnstring
     End Function
-    Private Sub Label9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label9.Click
         End
     End Sub
 
-    Private Sub rb1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rb1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rb1.CheckedChanged
         ' This handler also fires when the option is unchecked. Only the round-off reset after
         ' this block runs in that case.
         If rb1.Checked = True Then
@@ -345,7 +307,7 @@ Partial Public Class PurchaseEntry
             cboaccno.Enabled = False
             dtpcdate.Enabled = False
             txtPAmt.Text = ""
-            Dim cashstatusadheck As Integer = cashstatuscheckload(com.fetch_company())
+            Dim cashstatusadheck As Integer = cashstatuscheck(com.fetch_company())
             ' A status of 0 means no cash in hand is recorded. Cash payment is disabled, and Exit
             ' Sub skips the round-off reset below.
             If cashstatusadheck = 0 Then
@@ -368,7 +330,7 @@ Partial Public Class PurchaseEntry
         changesforRounding()
     End Sub
 
-    Private Sub rb2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rb2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rb2.CheckedChanged
         If rb2.Checked = True Then
             cbobank.Enabled = True
             If flag = 0 Then
@@ -401,7 +363,7 @@ Partial Public Class PurchaseEntry
         changesforRounding()
     End Sub
 
-    Private Sub rb3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rb3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rb3.CheckedChanged
         If rb3.Checked = True Then
             txtcno.Clear()
             cbobank.Text = ""

@@ -2,75 +2,6 @@ Imports System.Data.SqlClient
 Partial Public Class PurchaseEntryMango
     Inherits System.Windows.Forms.Form
 
-    Public Function getbalancepurchaseaccountsduplicate(ByVal dealer As String, ByVal type As String) As Double
-        ' Open balance over rows with status 0, for example 5000 actual - (3000 paid + 500 camt) =
-        ' 1500. If any of the three sums is NULL, including when the dealer has no rows, the whole
-        ' expression is NULL and 0 is returned.
-        Dim cmd As New SqlClient.SqlCommand("select sum(actualamt)-(sum(paidamt)+sum(camt)) as bal from purchaseaccounts where status=0 and dealer=@dealer", con1, trans)
-        cmd.Parameters.Add("@dealer", SqlDbType.VarChar, 100).Value = dealer
-        Dim dr As SqlClient.SqlDataReader = cmd.ExecuteReader
-        Dim bal As Double
-        While dr.Read
-            ' The aggregate always gives one row, so the loop runs once. DBNull here means nothing
-            ' could be summed.
-            If dr(0) Is DBNull.Value Then
-                bal = 0
-            Else
-                bal = dr(0)
-            End If
-
-        End While
-        dr.Close()
-        Return bal
-
-    End Function
-    Public Function getextrapaypurchaseaccountsduplicate(ByVal dealer As String, ByVal type As String) As Double
-        ' Unlike the balance query, this sums over every row for the dealer, whatever its status.
-        ' With no rows it returns 0.
-        Dim cmd As New SqlClient.SqlCommand("select sum(extrapayamt)  from purchaseaccounts where  dealer=@dealer", con1, trans)
-        cmd.Parameters.Add("@dealer", SqlDbType.VarChar, 100).Value = dealer
-        Dim dr As SqlClient.SqlDataReader = cmd.ExecuteReader
-        Dim bal As Double
-        While dr.Read
-            If dr(0) Is DBNull.Value Then
-                bal = 0
-            Else
-                bal = dr(0)
-            End If
-        End While
-        dr.Close()
-        Return bal
-
-    End Function
-
-    Public Function modifysundrydetailsduplicate(ByVal name As String, ByVal bal As Double, ByVal type As String) As Integer
-        ' The bal value is written only to the open row that matches both name and type. The
-        ' return is the affected row count, 0 when no such row exists.
-        Dim cmd As New SqlClient.SqlCommand("update sundry_details set bal=@bal  where name=@name and type=@type and status=0", con1, trans)
-        cmd.Parameters.Add("@name", SqlDbType.VarChar, 100).Value = name
-        cmd.Parameters.Add("@bal", SqlDbType.Money, 100).Value = bal
-        cmd.Parameters.Add("@type", SqlDbType.VarChar, 100).Value = type
-        Dim rows As Integer = cmd.ExecuteNonQuery
-        Return rows
-    End Function
-    Public Function generete_id_dup_creditor() As String
-        Dim id As String = ""
-        ' The next id is "Su" followed by max(slno) + 1. For example, a max of 41 gives "Su42",
-        ' and an empty table gives "Su1". The read happens inside trans.
-        Dim cmd1 As New SqlClient.SqlCommand("Select max(slno) from sundry_details", con1, trans)
-        Dim dr1 As SqlClient.SqlDataReader = cmd1.ExecuteReader
-        While dr1.Read
-            If dr1(0) Is DBNull.Value Then
-                id = "Su" + CStr(1)
-            Else
-                ' The + is numeric addition on the column value. The result is then joined to the
-                ' prefix with &.
-                id = "Su" & (dr1(0) + 1)
-            End If
-        End While
-        dr1.Close()
-        Return id
-    End Function
     ''' <summary>
     ''' This is the shorter stockreport insert. It has no barcode, subcategory, GST, state, landing
     ''' cost or cprice columns, so those are left to their column defaults.
@@ -96,42 +27,6 @@ Partial Public Class PurchaseEntryMango
         cmd.Parameters.Add("@mrp", SqlDbType.Money, 300).Value = mrp
         cmd.Parameters.Add("@discountper", SqlDbType.Float, 300).Value = disper
         cmd.Parameters.Add("@ExpiryDate", SqlDbType.DateTime).Value = expdate
-        Dim rows As Integer = cmd.ExecuteNonQuery
-        Return rows
-    End Function
-    Public Function insertstockduplicate(ByVal company As String, ByVal item As String, ByVal qty As Double, ByVal rack As String, ByVal itemcode As String, ByVal tax As Double, ByVal sp As Double, ByVal pamt As Double, ByVal ventor As String, ByVal bcode As String, ByVal category As String, ByVal fyear As String, ByVal wsp As Double, ByVal barcode As String, ByVal disper As Double, ByVal mrp As Double, ByVal comm As Double, ByVal wcomm As Double, ByVal subcategory As String, ByVal expdate As Date, ByVal PRate As Double, ByVal CGST As Double, ByVal SGST As Double, ByVal state As String, ByVal landing_cost As Double, ByVal cprice As Double) As Integer
-        ' Each column here has a matching parameter added below. A new column needs an entry both
-        ' in this list and as a parameter.
-        Dim v As String = "insert into stockreport(company,item,qty,rack,ItemCode,tax,s_price,p_price,batchcode,ventor,category,fina_year,w_s_price,barcode,discountper,mrp,comm,wcomm,subcategory,ExpiryDate,PRate,CGST,SGST,state,landing_cost,cprice)values(@company,@item,@qty,@rack,@ItemCode,@tax,@s_price,@p_price,@batchcode,@ventor,@category,@fina_year,@w_s_price,@barcode,@discountper,@mrp,@comm,@wcomm,@subcategory,@ExpiryDate,@PRate,@CGST,@SGST,@state,@landing_cost,@cprice)"
-        Dim cmd As New SqlClient.SqlCommand(v, con1, trans)
-        cmd.Parameters.Add("@rack", SqlDbType.VarChar, 100).Value = rack
-        cmd.Parameters.Add("@company", SqlDbType.VarChar, 100).Value = company
-        cmd.Parameters.Add("@ItemCode", SqlDbType.VarChar, 100).Value = itemcode
-        cmd.Parameters.Add("@item", SqlDbType.VarChar, 100).Value = item
-        cmd.Parameters.Add("@qty", SqlDbType.Float, 100).Value = qty
-        cmd.Parameters.Add("@tax", SqlDbType.Float, 100).Value = tax
-        cmd.Parameters.Add("@s_price", SqlDbType.Money, 100).Value = sp
-        cmd.Parameters.Add("@p_price", SqlDbType.Money, 100).Value = pamt
-        cmd.Parameters.Add("@batchcode", SqlDbType.VarChar, 300).Value = bcode
-        cmd.Parameters.Add("@ventor", SqlDbType.VarChar, 300).Value = ventor
-        cmd.Parameters.Add("@category", SqlDbType.VarChar, 300).Value = category
-        cmd.Parameters.Add("@subcategory", SqlDbType.VarChar, 300).Value = subcategory
-        cmd.Parameters.Add("@fina_year", SqlDbType.VarChar, 500).Value = fyear
-        cmd.Parameters.Add("@w_s_price", SqlDbType.Money, 300).Value = wsp
-        ' Only the barcode is trimmed before it is stored. Every other string goes in exactly as
-        ' passed.
-        cmd.Parameters.Add("@barcode", SqlDbType.VarChar, 500).Value = Trim(barcode)
-        cmd.Parameters.Add("@discountper", SqlDbType.Float, 500).Value = disper
-        cmd.Parameters.Add("@mrp", SqlDbType.Money, 500).Value = mrp
-        cmd.Parameters.Add("@comm", SqlDbType.Float, 500).Value = comm
-        cmd.Parameters.Add("@wcomm", SqlDbType.Float, 500).Value = wcomm
-        cmd.Parameters.Add("@ExpiryDate", SqlDbType.DateTime).Value = expdate
-        cmd.Parameters.Add("@PRate", SqlDbType.Money, 500).Value = PRate
-        cmd.Parameters.Add("@CGST", SqlDbType.Float, 100).Value = CGST
-        cmd.Parameters.Add("@SGST", SqlDbType.Float, 100).Value = SGST
-        cmd.Parameters.Add("@state", SqlDbType.VarChar, 150).Value = state
-        cmd.Parameters.Add("@landing_cost", SqlDbType.Money).Value = landing_cost
-        cmd.Parameters.Add("@cprice", SqlDbType.Money).Value = cprice
         Dim rows As Integer = cmd.ExecuteNonQuery
         Return rows
     End Function
@@ -242,7 +137,7 @@ Partial Public Class PurchaseEntryMango
         Return rows
     End Function
 
-    Private Sub cboitem_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboitem_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboitem.Leave
     End Sub
     Public Function fetch_barcode(ByVal company As String, ByVal item As String, ByVal subcategory As String, ByVal itemcode As String) As String
         ' "nil" is returned when no open item row has this item code. When several rows match, the
@@ -360,28 +255,8 @@ Partial Public Class PurchaseEntryMango
 
         Return v
     End Function
-    Public Function getequatingunit(ByVal item As String, ByVal company As String, ByVal subcategory As String, ByVal itemcode As String) As Double
-        ' Stays 0 when no open item row exists, so the equation label then shows 0.
-        Dim v As Double
-        Dim cmd As New SqlClient.SqlCommand("select equatingunit from itemmaster where  status=0 and itemcode=@itemcode", con.dupcon)
-        cmd.Parameters.Add("@company", SqlDbType.VarChar, 200).Value = company
-        cmd.Parameters.Add("@item", SqlDbType.VarChar, 200).Value = item
-        cmd.Parameters.Add("@subcategory", SqlDbType.VarChar, 200).Value = subcategory
-        cmd.Parameters.Add("@itemcode", SqlDbType.VarChar, 100).Value = itemcode
-        Dim dr As SqlDataReader
-        If con.dupcon.State = ConnectionState.Closed Then
-            con.dupcon.Open()
-        End If
-        dr = cmd.ExecuteReader
-        While dr.Read()
-            v = dr(0)
-        End While
-        dr.Close()
-        con.dupcon.Close()
-        Return v
-    End Function
 
-    Private Sub cbosubcat_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cbosubcat_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbosubcat.Leave
         ' The item code must be filled first, because every lookup below is keyed on txtitemcode.
         txtitemcode.Text = fetchitemcode(cbocompany.Text.Trim.ToUpper, cboitem.Text.Trim.ToUpper, cbosubcat.Text.Trim.ToUpper)
         ' Cleared first so that, if the barcode lookup throws, the previous item's barcode is not
@@ -418,7 +293,7 @@ Partial Public Class PurchaseEntryMango
             txtQty.Focus()
         End If
     End Sub
-    Private Sub cbosubcat_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cbosubcat_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbosubcat.SelectedIndexChanged
         ' Same unit and equation refresh as on Leave. The barcode and batch code are refreshed
         ' only on Leave.
         txtitemcode.Text = fetchitemcode(cbocompany.Text.Trim.ToUpper, cboitem.Text.Trim.ToUpper, cbosubcat.Text.Trim.ToUpper)
@@ -433,7 +308,7 @@ Partial Public Class PurchaseEntryMango
         lblEquation.Text = "1" + lblQty.Text + "=" + CStr(getequatingunit(cboitem.Text.Trim.ToUpper, cbocompany.Text.Trim.ToUpper, cbosubcat.Text.Trim.ToUpper, txtitemcode.Text.Trim)) + lblsqty.Text
     End Sub
 
-    Private Sub cbosubcat_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub cbosubcat_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cbosubcat.KeyDown
         If e.KeyCode = Keys.Enter Then
             ' Enter skips the batch code box when it is locked for a reused batch.
             If txtbcode.Enabled = True Then

@@ -14,7 +14,7 @@ Partial Public Class PurchaseEntryReturn
     ''' line with its discount, tax, cess and duty, then rebuilds the bill totals from every grid
     ''' row.
     ''' </summary>
-    Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
 
         Dim state As String = ""
         state = fetchcompanystate()
@@ -123,7 +123,7 @@ Partial Public Class PurchaseEntryReturn
 
             'stock checking through qty
 
-            Dim maxqty = op.getmaximumqty(cbocompany.Text.Trim.ToUpper, cboitem.Text.Trim.ToUpper, txtrack.Text.Trim, txtbcode.Text.Trim, cbosubcat.Text.Trim.ToUpper, Me.txtitemcode.Text.Trim)
+            Dim maxqty As Object = op.getmaximumqty(cbocompany.Text.Trim.ToUpper, cboitem.Text.Trim.ToUpper, txtrack.Text.Trim, txtbcode.Text.Trim, cbosubcat.Text.Trim.ToUpper, Me.txtitemcode.Text.Trim)
             ' The return may take current stock plus the quantity recorded for this bill in
             ' purchase modify, e.g. stock 8 + 2 allows up to 10.
             Dim maxqtyfrompurchasemodify = op.getmaximumqtyFromPurchaseModify(cbocompany.Text.Trim.ToUpper, cboitem.Text.Trim.ToUpper, txtrack.Text.Trim, txtbcode.Text.Trim, cbosubcat.Text.Trim.ToUpper, lblPNo.Text.Trim, txtitemcode.Text.Trim)
@@ -141,7 +141,7 @@ Partial Public Class PurchaseEntryReturn
             End If
 
             'stock checking through qty
-            Dim maxqtyPurchase = getmaximumqtyFromPurchase(cbocompany.Text.Trim.ToUpper, cboitem.Text.Trim.ToUpper, txtrack.Text.Trim, txtbcode.Text.Trim, cbosubcat.Text.Trim.ToUpper, Me.txtitemcode.Text.Trim)
+            Dim maxqtyPurchase As Object = getmaximumqtyFromPurchase(cbocompany.Text.Trim.ToUpper, cboitem.Text.Trim.ToUpper, txtrack.Text.Trim, txtbcode.Text.Trim, cbosubcat.Text.Trim.ToUpper, Me.txtitemcode.Text.Trim)
             ' The same limit applies against the purchased quantity, plus the same purchase-modify
             ' amount.
             If Not maxqtyPurchase Is DBNull.Value Then
@@ -274,7 +274,7 @@ Partial Public Class PurchaseEntryReturn
             dgv.Rows(gcurrentrow).Cells(9).Value = (dgv.Rows(gcurrentrow).Cells(9).Value * 0) / 100
             dgv.Rows(gcurrentrow).Cells(11).Value = txtrack.Text.Trim.ToUpper
             dgv.Rows(gcurrentrow).Cells(10).Value = Format(Val(dgv.Rows(gcurrentrow).Cells("colup").Value) * Val(dgv.Rows(gcurrentrow).Cells("colQuantity").Value), FormatStr)
-            dgv.Rows(gcurrentrow).Cells("colcategory").Value = fetch_category(cboitem.Text.Trim.ToUpper, cbocompany.Text.Trim.ToUpper)
+            dgv.Rows(gcurrentrow).Cells("colcategory").Value = fetch_category(cboitem.Text.Trim.ToUpper, cbocompany.Text.Trim.ToUpper, txtitemcode.Text.Trim)
             dgv.Rows(gcurrentrow).Cells("colSubcategory").Value = cbosubcat.Text.Trim.ToUpper
             dgv.Rows(gcurrentrow).Cells(14).Value = dgv.Rows(gcurrentrow).Cells(8).Value
             dgv.Rows(gcurrentrow).Cells("colfree").Value = 0

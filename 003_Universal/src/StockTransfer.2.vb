@@ -4,7 +4,7 @@ Partial Public Class StockTransfer
     Inherits System.Windows.Forms.Form
 
     Private Sub btnmodify_Click(sender As Object, e As EventArgs) Handles btnmodify.Click
-        Dim con1 As New SqlConnection(dupconstr())
+        Dim con1 As New SqlConnection(con.dupconstr())
         Dim i, ro, k, result, result1, id As Integer
         Dim trans As SqlTransaction
 
@@ -55,7 +55,7 @@ Partial Public Class StockTransfer
                 ' Columns 0 to 6 are passed by position, so the column order from fetchtranfer
                 ' must match the parameter order of stockupdate2DUPLICATE. Only the last row's
                 ' count stays in result.
-                result = stockupdate2DUPLICATE(dt.Rows(r).Item(0), dt.Rows(r).Item(1), dt.Rows(r).Item(2), dt.Rows(r).Item(3), dt.Rows(r).Item(4), dt.Rows(r).Item(5), dt.Rows(r).Item(6), con1, trans)
+                result = op.stockupdate2DUPLICATE(dt.Rows(r).Item(0), dt.Rows(r).Item(1), dt.Rows(r).Item(2), dt.Rows(r).Item(3), dt.Rows(r).Item(4), dt.Rows(r).Item(5), dt.Rows(r).Item(6), con1, trans)
             Next
 
             '--------------- delete all  data from transfer  details and insert updated data same id--------------------
@@ -381,7 +381,7 @@ Partial Public Class StockTransfer
 
     End Sub
 
-    Private Sub btnAdd_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub btnAdd_KeyDown(sender As Object, e As KeyEventArgs) Handles btnAdd.KeyDown
         If e.KeyCode = Keys.Enter Then
             ComboBoxEx1.Focus()
 
@@ -405,7 +405,7 @@ Partial Public Class StockTransfer
         End If
     End Sub
 
-    Private Sub ComboBoxEx1_Leave(sender As Object, e As EventArgs)
+    Private Sub ComboBoxEx1_Leave(sender As Object, e As EventArgs) Handles ComboBoxEx1.Leave
         cbobcode.Focus()
     End Sub
     Public Function fetchitemcode(ByVal company As String, ByVal item As String, ByVal subcat As String) As String

@@ -1733,6 +1733,12 @@ Partial Public Class companyregistration
         icount = Com.ExecuteNonQuery
         Com = New SqlCommand("alter  table [PURCHASEMASTER] add [acno] [varchar](500) NULL", con1, tabletrans)
         icount = Com.ExecuteNonQuery
+        Com = New SqlCommand("alter  table [PURCHASEDETAILS] add [bcess] [float] NULL", con1, tabletrans)
+        icount = Com.ExecuteNonQuery
+        Com = New SqlCommand("alter  table [PURCHASEDETAILS] add [cprice] [money] NULL", con1, tabletrans)
+        icount = Com.ExecuteNonQuery
+        Com = New SqlCommand("alter  table [PURCHASEDETAILS] add [purchasetype] [varchar](100) NULL", con1, tabletrans)
+        icount = Com.ExecuteNonQuery
         Com = New SqlCommand("alter  table [WITHDRAW] add [taxper] [float] NULL", con1, tabletrans)
         icount = Com.ExecuteNonQuery
         Com = New SqlCommand("alter  table [WITHDRAW] add [taxable] [money] NULL", con1, tabletrans)

@@ -138,7 +138,7 @@ Public Class openingstockINv
         chkautosell.Checked = True
         Usr.SetUserRights(UniversalMaster.lblUser.Text.Trim)
         If dts.Rows(0).Item(28) = True Then
-            txtbcode.Text = PurchaseEntry.AutoGenerateBcode(1)
+            txtbcode.Text = AutoGenerateBcode(1)
         End If
 
     End Sub
@@ -322,17 +322,16 @@ Public Class openingstockINv
             txtExDuty.Focus()
         Else
             Dim s As String
-            Dim f() As String
             Dim i As Integer
             Dim dt1, dt2 As Date
             Dim box As String
             Dim cgst As Double
-            ' txtfyear must hold "start/end" as filled by Load. An empty or single-part value
+            ' txtfyear must hold "start/end" as filled by Load: two dates of one format, so the
+            ' halves are the two dates whatever separator the date format uses. An empty value
             ' makes the date conversion fail.
             s = txtfyear.Text.Trim
-            f = s.Split("/")
-            dt1 = f(0)
-            dt2 = f(1)
+            dt1 = s.Substring(0, s.Length \ 2)
+            dt2 = s.Substring(s.Length \ 2 + 1)
             ' This conversion needs txttax to hold a number, which the Tax check above ensures
             ' while that box is visible.
             cgst = txttax.Text.Trim
@@ -424,14 +423,14 @@ Public Class openingstockINv
         txtwsper.Text = 0
         txtRsper.Text = 0
 
-        dtexpiry.Text = Date.Today
+        dtexpiry.Value = Date.Today
         txtExDuty.Text = 0
         txtcgst.Text = 0
         txtsgst.Text = 0
         txtsgst.Enabled = False
         txtcgst.Enabled = False
         If dts.Rows(0).Item(28) = True Then
-            txtbcode.Text = PurchaseEntry.AutoGenerateBcode(1)
+            txtbcode.Text = AutoGenerateBcode(1)
         End If
     End Sub
 
@@ -912,7 +911,7 @@ Public Class openingstockINv
             txtmrp.Text = dt.Rows(i).Item(3)
             txtwsp.Text = dt.Rows(i).Item(4)
             ' A NULL expiry falls back to today, and a NULL duty to "0".
-            dtexpiry.Text = IIf(IsDBNull(dt.Rows(i).Item(5)) = False, dt.Rows(i).Item(5).ToString, Date.Today.ToString)
+            dtexpiry.Value = IIf(IsDBNull(dt.Rows(i).Item(5)) = False, dt.Rows(i).Item(5).ToString, Date.Today.ToString)
             txtExDuty.Text = IIf(IsDBNull(dt.Rows(i).Item(6)) = False, dt.Rows(i).Item(6), "0")
         Next
         If txtpprice.Text.Trim = 0 Or txtpprice.Text.Trim = "" Then

@@ -602,6 +602,7 @@ Partial Public Class operations
             If con.sqlcon.State = ConnectionState.Closed Then con.sqlcon.Open()
             Try
                 Dim dr As SqlDataReader
+                If con.sqlcon.State = ConnectionState.Closed Then con.sqlcon.Open()
                 dr = cmd.ExecuteReader
                 While dr.Read
                     qty = dr(0)
@@ -636,6 +637,7 @@ Partial Public Class operations
 
             Try
                 Dim dr As SqlDataReader
+                If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
                 dr = cmd.ExecuteReader
                 While dr.Read
                     qty = dr(0)
