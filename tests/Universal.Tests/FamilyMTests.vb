@@ -506,7 +506,7 @@ Public Class FamilyMTests
         FormsCompany.StockItem(code, "SYNC" & code, 7, "B1", "R1")
         ' The MySQL database named by the connectionmysql.txt shipped beside the program; the copy goes
         ' through the file d:\data_collection.txt, kept in a folder d: here.
-        connection.writesetting("connectionmysql.txt", IO.File.ReadAllText(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(AlterTable).Assembly.Location), "connectionmysql.txt")))
+        connection.writesetting("connectionmysql.txt", IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "connectionmysql.txt")))
         IO.Directory.CreateDirectory("d:")
         Using s As New Answers
             Dim f As New AlterTable

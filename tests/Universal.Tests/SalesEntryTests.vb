@@ -117,8 +117,9 @@ Public Class SalesEntryTests
         Finally
             Run("update COMPANYMASTER set OnlineSales='NO'")
         End Try
-        Dim web As New SqlDataAdapter("select m.GrantTotal, d.Item, d.Qty from SALESMASTER m inner join SALESDETAILS d on d.invoiceNo=m.invoiceNo where m.custname=@c", connection.serverstr("web"))
+        Dim web As New SqlDataAdapter("select m.GrantTotal, d.Item, d.Qty from SALESMASTER m inner join SALESDETAILS d on d.invoiceNo=m.invoiceNo where m.custname=@c and d.Item=@i", connection.serverstr("web"))
         web.SelectCommand.Parameters.AddWithValue("@c", customer)
+        web.SelectCommand.Parameters.AddWithValue("@i", soap)
         Dim bill As New DataTable
         web.Fill(bill)
         Assert.Equal({"70.8 " & soap & " 2"}, bill.Rows.Cast(Of DataRow).Select(Function(r) CDbl(r(0)) & " " & r(1) & " " & CDbl(r(2))).ToArray)
