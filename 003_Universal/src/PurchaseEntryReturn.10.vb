@@ -45,6 +45,10 @@ Partial Public Class PurchaseEntryReturn
         txtcamt.Text = 0
         btnmodify.Enabled = False
         btnPurchase.Enabled = True
+        ' The form's keys (Ctrl+S, Ctrl+F, F5) reach it from whichever box has the focus.
+        KeyPreview = True
+        lblDbNo.Text = nextdbnno()
+        DTDnNo.Value = Today
         txtsearchpno.Focus()
     End Sub
 
@@ -58,6 +62,8 @@ Partial Public Class PurchaseEntryReturn
             btnPurchase.PerformClick()
         ElseIf e.KeyCode = Keys.F5 Then
             btnrefresh.PerformClick()
+        ElseIf e.Control AndAlso e.KeyCode = Keys.F AndAlso ActiveControl IsNot ComboBoxEx1 Then
+            showsearch()
         End If
     End Sub
 

@@ -209,6 +209,7 @@ Partial Public Class PurchaseEntryReturn
         ' 1, not itemslno.
         Dim cmd1 As New SqlCommand("select itemslno,company,item,quantity,up,tax,taxamt,cess,total,rack,category,free_qty,bcode,sp,ventor,wsp,discountper,discountamt,comm,wcomm,mrp1,subcategory,ExpiryDate,DutyTaxPer,DutyTaxAmt,NetDutyTax,prate,CGSTper,CGSTamt,SGSTper,SGSTamt,clientid from purchasedetails where purchaseno=@purchaseno and status=0 order by itemslno", con.dupcon)
         cmd1.Parameters.Add("@purchaseno", SqlDbType.VarChar, 500).Value = txtsearchpno.Text
+        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
         Dim rea1 As SqlDataReader = cmd1.ExecuteReader
         While rea1.Read
             Dim n As Integer

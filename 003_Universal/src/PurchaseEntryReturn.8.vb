@@ -16,9 +16,10 @@ Partial Public Class PurchaseEntryReturn
         Dim status As Object = 1
         ' The fields below are read by ordinal, so this column list must keep its order. actualamt
         ' appears three times (ordinals 4, 7 and 16).
-        Dim bal As New SqlCommand("select dop,invoiceno,dealer,place, actualamt, Cess, taxamt,actualamt,status,paidamt,balamt,oldbalance,mode,cno,camt,chdate,actualamt,remarks,netvalue,bankname,checkstate,branch,accno,fright,discount,tin,clientname,purchaseno,RoundOff,decno,orderno,ed_cess,hed_cess,ed_cessper,hed_cessper,cu_gst,cu_state,cu_st_code from debitnote_header where dbnno=@dbnno and fina_year=@fina_year ", dupcon)
+        Dim bal As New SqlCommand("select dop,invoiceno,dealer,place, actualamt, Cess, taxamt,actualamt,status,paidamt,balamt,oldbalance,mode,cno,camt,chdate,actualamt,remarks,netvalue,bankname,checkstate,branch,accno,fright,discount,tin,clientname,purchaseno,RoundOff,decno,orderno,ed_cess,hed_cess,ed_cessper,hed_cessper,cu_gst,cu_state,cu_st_code from debitnote_header where dbnno=@dbnno and fina_year=@fina_year ", con.dupcon)
         bal.Parameters.Add("@dbnno", SqlDbType.VarChar, 500).Value = DBNno
         bal.Parameters.Add("@fina_year", SqlDbType.VarChar, 500).Value = txtfyear.Text.Trim
+        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
         Dim bal_read As SqlDataReader = bal.ExecuteReader
         If bal_read.HasRows = True Then
             While bal_read.Read
@@ -168,6 +169,7 @@ Partial Public Class PurchaseEntryReturn
                     Dim dupppayment As New SqlCommand("select paidamt,camt from purchasemaster where purchaseno=@pno and fina_year=@fina_year ", dupcon)
                     dupppayment.Parameters.Add("@pno", SqlDbType.VarChar, 500).Value = lblPNo.Text.Trim
                     dupppayment.Parameters.Add("@fina_year", SqlDbType.VarChar, 500).Value = txtfyear.Text.Trim
+                    If dupcon.State = ConnectionState.Closed Then dupcon.Open()
                     Dim dupppayment_read As SqlDataReader = dupppayment.ExecuteReader
                     OldPayment = 0
                     While dupppayment_read.Read
@@ -197,6 +199,7 @@ Partial Public Class PurchaseEntryReturn
         ' ordered by itemslno so that the grid serial numbers follow the saved order.
         Dim items As New SqlCommand("select itemslno,company,item,quantity,up,tax,taxamt,cess,total,rack,category,free_qty,bcode,sp,ventor,wsp,discountper,discountamt,comm,wcomm,mrp1,subcategory,ExpiryDate,DutyTaxPer,DutyTaxAmt,NetDutyTax,prate,CGSTper,CGSTamt,SGSTper,SGSTamt,clientid  from debitnote_details where purchaseno=@pno and status=0 order by itemslno", dupcon)
         items.Parameters.Add("@pno", SqlDbType.VarChar, 500).Value = lblPNo.Text.Trim.ToUpper
+        If dupcon.State = ConnectionState.Closed Then dupcon.Open()
         Dim itemsread As SqlDataReader = items.ExecuteReader
         While itemsread.Read = True
             ' NewRowIndex read before Rows.Add is the index the added row takes. Serial numbers
