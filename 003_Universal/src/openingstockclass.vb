@@ -139,8 +139,9 @@ Public Class openingstockclass
         str = "update ItemMaster set nameStatus=0 where itemcode=@itemcode and status=0"
         Dim cmd As New SqlCommand(str, con.dupcon)
         cmd.Parameters.Add("@itemcode", SqlDbType.VarChar, 300).Value = itemcode
-        ' Runs without opening or closing the connection, so con.dupcon must already be open.
+        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
         result = cmd.ExecuteNonQuery
+        con.dupcon.Close()
         Return result
     End Function
     ''' <summary>

@@ -94,4 +94,75 @@ Public Class DebitNoteTests
             f.Close()
         End Using
     End Sub
+
+    <Fact>
+    Public Sub DebitNoteRefusesARefundAbovePaidOnThePurchase()
+        Dim pno As String = unique("P"), dealer As String = unique("DEAL"), soap As String = unique("S"), oil As String = unique("O")
+        Using boxes As New MessageBoxes
+            Dim f As New PurchaseEntryReturn
+            f.Show()
+            purchase(pno, dealer, f.txtfyear.Text, soap, oil)
+            f.txtsearchpno.Text = pno
+            f.btnsearch.PerformClick()
+            f.txtPAmt.Text = "150"
+            f.btnPurchase.PerformClick()
+            Assert.Contains("Paid amount should be less than or equal to the paid bill amount!", boxes.Texts)
+            Assert.Equal(0, query("select * from debitnote_header where purchaseno=@p0", pno).Rows.Count)
+            Assert.Equal(10.0, stock(soap))
+            f.Close()
+        End Using
+    End Sub
+
+    Shared Sub selectrow(ByVal g As DataGridView, ByVal itemcode As String)
+        Dim row As Integer = g.Rows.Cast(Of DataGridViewRow).First(Function(x) x.Cells(1).Value & "" = itemcode).Index
+        g.CurrentCell = g.Rows(row).Cells(0)
+        g.GetType.GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(0, row)})
+    End Sub
+
+    <Fact>
+    Public Sub ComputerOpeningStockEntersTheBatchWithItsSerialNumber()
+        Dim code As String = unique("L")
+        exec("insert into ITEMMASTER(ItemCode,company,item,category,subcategory,Tax,Sp,up,status,barcode1,sunit,sp_mode) values(@p0,'DELL',@p1,'LAPTOP','I5',18,45000,40000,0,'','Nos','per')", code, "VOSTRO" & code)
+        Using boxes As New MessageBoxes
+            Dim f As New OpeningStockEntry_compu
+            f.Show()
+            selectrow(f.dgv, code)
+            Assert.Equal("VOSTRO" & code, f.txtitem.Text)
+            f.txtup.Text = "3"
+            f.txtpprice.Text = "40000"
+            f.txtsprice.Text = "45000"
+            f.txtwsp.Text = "44000"
+            f.txtmrp.Text = "50000"
+            f.txtcgst.Text = "9"
+            f.txtsgst.Text = "9"
+            f.txtSlNo.Text = "SN7781"
+            f.btnEnter.PerformClick()
+            Assert.Contains("Inserted successfully", boxes.Texts)
+            Dim s As DataTable = query("select qty, batchcode, computer_slno, p_price from stockreport where itemcode=@p0 and status=0", code)
+            Assert.Equal(3.0, CDbl(s.Rows(0)("qty")))
+            Assert.Equal(code & "OP", s.Rows(0)("batchcode"))
+            Assert.Equal("SN7781", s.Rows(0)("computer_slno"))
+            ' The item has its stock now and leaves the list of items to enter.
+            Assert.DoesNotContain(f.dgv.Rows.Cast(Of DataGridViewRow), Function(x) x.Cells(1).Value & "" = code)
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ComputerOpeningStockKeepsABatchAlreadySoldFrom()
+        Dim code As String = unique("L")
+        exec("insert into ITEMMASTER(ItemCode,company,item,category,subcategory,Tax,Sp,up,status,barcode1,sunit,sp_mode) values(@p0,'HP',@p1,'LAPTOP','I3',18,30000,25000,0,'','Nos','per')", code, "PAVILION" & code)
+        Using boxes As New MessageBoxes
+            Dim f As New OpeningStockEntry_compu
+            f.Show()
+            ' Entered meanwhile from another window, and one sold.
+            exec("insert into STOCKREPORT(ItemCode,company,Item,qty,batchcode,status,rack) values(@p0,'HP',@p1,2,@p2,0,'0')", code, "PAVILION" & code, code & "OP")
+            exec("insert into salesdetails(invoiceno,itemcode,bcode,qty,status) values(@p0,@p1,@p2,1,0)", unique("B"), code, code & "OP")
+            selectrow(f.dgv, code)
+            f.Button1.PerformClick()
+            Assert.Contains("This Record Cannot be Removed", boxes.Texts)
+            Assert.Equal(2.0, stock(code))
+            f.Close()
+        End Using
+    End Sub
 End Class
