@@ -17,6 +17,8 @@ Partial Public Class PurchaseEntryReturn
             Exit Sub
         End If
         SoftType = dt.Rows(0)(9) & ""
+        ' The line entry reads the company's settings row from dtDec, as the purchase entry's does.
+        dtDec = dt
         Try
             AfterTax = dt.Rows(0)(36)
         Catch ex As Exception
@@ -32,10 +34,7 @@ Partial Public Class PurchaseEntryReturn
         Else
             MsgBox("Please set the financial year", MsgBoxStyle.Information)
         End If
-        cmbstate.Items.Clear()
-        For Each r As DataRow In fc.fetch_state().Rows
-            cmbstate.Items.Add(r(0))
-        Next
+        fillstates(cmbstate)
         cmbstate.Text = state
         dtppDate.Value = Today
         dtpcdate.Value = Today

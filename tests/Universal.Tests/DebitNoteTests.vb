@@ -66,6 +66,20 @@ Public Class DebitNoteTests
             f.txtsearchpno.Text = pno
             f.btnsearch.PerformClick()
             Assert.Equal(2, f.dgv.Rows.Count - 1)
+            ' One oil of the two is returned: its line is removed and entered again with 1.
+            Dim row As Integer = f.dgv.Rows.Cast(Of DataGridViewRow).First(Function(x) x.Cells("colitemcode").Value & "" = oil).Index
+            f.dgv.GetType.GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.dgv, {New DataGridViewCellEventArgs(0, row)})
+            f.ComboBoxEx1.Text = "OIL" & oil & ",STD,ACME"
+            f.GetType.GetMethod("ComboBoxEx1_Leave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {f.ComboBoxEx1, EventArgs.Empty})
+            f.txtbcode.Text = "B1"
+            f.txtQty.Text = "1"
+            f.txtup.Text = "150"
+            f.txtdisper.Text = "0"
+            f.txtcgst.Text = "2.5"
+            f.txtsgst.Text = "2.5"
+            f.btnAdd.PerformClick()
+            Assert.Equal(2, f.dgv.Rows.Count - 1)
+            Assert.Equal("251.90", f.txtTAmt.Text)
             ' The supplier pays 50 of the 100 paid back in cash.
             f.txtPAmt.Text = "50"
             f.btnPurchase.PerformClick()
@@ -73,16 +87,16 @@ Public Class DebitNoteTests
             Dim h As DataTable = query("select * from debitnote_header where purchaseno=@p0", pno)
             Assert.Equal(1, h.Rows.Count)
             Assert.Equal(f.lblDbNo.Text, h.Rows(0)("dbnno"))
-            Assert.Equal(409.4, CDbl(h.Rows(0)("actualamt")), 2)
+            Assert.Equal(251.9, CDbl(h.Rows(0)("actualamt")), 2)
             Assert.Equal(50.0, CDbl(h.Rows(0)("paidamt")))
             Dim d As DataTable = query("select clientid, quantity, total from debitnote_details where purchaseno=@p0 order by itemslno", pno)
             Assert.Equal({soap, oil}, d.Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString).ToArray)
             Assert.Equal(6.0, stock(soap))
-            Assert.Equal(8.0, stock(oil))
+            Assert.Equal(9.0, stock(oil))
             Assert.Equal(before + 50, cash())
             Assert.True(CBool(query("select return_status from purchasemaster where purchaseno=@p0", pno).Rows(0)(0)))
-            ' The supplier is owed 409.4 - 100 on the purchase, less 409.4 - 50 returned: -50.
-            Assert.Equal(-50.0, CDbl(query("select bal from sundry_details where name=@p0", dealer).Rows(0)(0)), 2)
+            ' The supplier is owed 409.4 - 100 on the purchase, less 251.9 - 50 returned: 107.5.
+            Assert.Equal(107.5, CDbl(query("select bal from sundry_details where name=@p0", dealer).Rows(0)(0)), 2)
             ' The saved note, picked from the Ctrl+F list, comes back with its lines.
             f.btnrefresh.PerformClick()
             Dim dbn As String = h.Rows(0)("dbnno")
