@@ -55,6 +55,8 @@ Partial Public Class OpeningStockEntry_compu
         txttax.Clear()
         txtsprice.Clear()
         txtpprice.Text = 0
+        txtcgst.Text = 0
+        txtsgst.Text = 0
         txtup.Clear()
         txtwsp.Clear()
         txtmrp.Clear()
