@@ -154,6 +154,7 @@ Partial Public Class Form8SalesEntry
     End Sub
 
     Public Sub PD_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PD.PrintPage
+        scalepage(sender, e)
 
         'Print Details
         Dim Font8 As New Font("Calibri", 8, FontStyle.Regular)

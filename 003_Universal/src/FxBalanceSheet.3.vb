@@ -86,6 +86,7 @@ Partial Public Class FxBalanceSheet
     End Sub
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        scalepage(sender, e)
         Dim bmp As New Bitmap(Me.Width, Me.Height)
         Me.DrawToBitmap(bmp, New Rectangle(0, 0, Me.Width, Me.Height))
         e.Graphics.DrawImage(bmp, e.MarginBounds.Location)

@@ -192,6 +192,7 @@ Partial Public Class Fx_TrialBalance
 
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+        scalepage(sender, e)
         Dim bmp As Bitmap
         bmp = New Bitmap(dgv.Width, dgv.Height)
         Me.DrawToBitmap(bmp, New Rectangle(0, 0, dgv.Width, dgv.Height))

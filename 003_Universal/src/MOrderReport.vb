@@ -78,6 +78,7 @@ Public Class MOrderReport
     End Sub
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        scalepage(sender, e)
         ' The page shows the report as it is on screen: the list with its totals line.
         Dim bmp As New Bitmap(dgv.Width, dgv.Height)
         dgv.DrawToBitmap(bmp, New Rectangle(0, 0, dgv.Width, dgv.Height))

@@ -143,6 +143,7 @@ Partial Public Class PrinterSettingsNew
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim p As New PrintDocument
         If txtPrinterName.Text.Trim <> "" Then p.PrinterSettings.PrinterName = txtPrinterName.Text.Trim
+        AddHandler p.PrintPage, AddressOf scalepage
         AddHandler p.PrintPage, Sub(s As Object, pe As PrintPageEventArgs) pe.Graphics.DrawString(com.fetch_company & vbCrLf & "Printer test page", New Font("Arial", 12), Brushes.Black, pe.MarginBounds)
         p.DocumentName = "Printer test"
         p.Print()

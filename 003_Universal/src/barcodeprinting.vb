@@ -36,6 +36,7 @@ Public Class barcodeprinting
     End Sub
 
     Private Sub PrintDocument1_PrintPage(sender As Object, e As PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        scalepage(sender, e)
         Dim font8 As New Font("Calibri", 8, FontStyle.Regular)
         Dim labelwidth As Integer = e.MarginBounds.Width / 3
         Dim labelheight As Integer = 100

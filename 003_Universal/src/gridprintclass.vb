@@ -25,6 +25,7 @@ Public Class gridprintclass
     End Sub
 
     Private Sub pd_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles pd.PrintPage
+        scalepage(sender, e)
         Dim f As New Font("Cambria", 9)
         Dim fb As New Font("Cambria", 9, FontStyle.Bold)
         Dim ft As New Font("Cambria", 12, FontStyle.Bold)

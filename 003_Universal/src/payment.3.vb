@@ -228,6 +228,7 @@ Partial Public Class payment
         pd.Print()
     End Sub
     Private Sub pd_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles pd.PrintPage
+        scalepage(sender, e)
         e.Graphics.DrawString(receipt, New System.Drawing.Font("Courier New", 10), Brushes.Black, e.MarginBounds)
     End Sub
 End Class

@@ -179,6 +179,7 @@ Public Class salesreturndetails
     ''' The return note: bill, customer and dates over the returned lines and the bill total.
     ''' </summary>
     Private Sub PrintDocument1_PrintPage(sender As Object, e As PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        scalepage(sender, e)
         Dim font9 As New Font("Calibri", 9)
         Dim font12B As New Font("Calibri", 12, FontStyle.Bold)
         Dim x As Integer = e.MarginBounds.Left

@@ -174,6 +174,7 @@ Partial Public Class salessearch1
     End Sub
 
     Private Sub PrintList(ByVal sender As Object, ByVal e As PrintPageEventArgs)
+        scalepage(sender, e)
         Dim f As New Font("Arial", 9)
         Dim y As Single = e.MarginBounds.Top
         Dim x() As Single = {0, 70, 200, 280, 360, 440, 520}

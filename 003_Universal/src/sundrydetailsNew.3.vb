@@ -160,6 +160,7 @@ Partial Public Class sundrydetailsNew
         printDocument1.Print()
     End Sub
     Private Sub printDocument1_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs)
+        scalepage(sender, e)
         Dim chars, lines As Integer
         Dim f As New System.Drawing.Font("Courier New", 10)
         e.Graphics.MeasureString(stringToPrint, f, e.MarginBounds.Size, StringFormat.GenericTypographic, chars, lines)

@@ -206,6 +206,8 @@ namespace CrystalDecisions.CrystalReports.Engine
                 int page = first - 1;
                 pd.PrintPage += (s, e) =>
                 {
+                    // Mono draws the page's hundredths of an inch as points, on one Graphics for all pages.
+                    if (Type.GetType("Mono.Runtime") != null) { e.Graphics.ResetTransform(); e.Graphics.ScaleTransform(0.72f, 0.72f); }
                     float y = e.MarginBounds.Top;
                     foreach (var line in pages[page])
                     {
