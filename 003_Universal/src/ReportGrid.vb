@@ -322,11 +322,9 @@ Public Module ReportGrid
         Dim rowno As Integer
 
         Friend Sub PrintPage(ByVal sender As Object, ByVal e As Global.System.Drawing.Printing.PrintPageEventArgs)
+            scalepage(sender, e)
             Dim g As Graphics = e.Graphics
-            ' The layout is in points; the margins come in hundredths of an inch.
-            g.PageUnit = GraphicsUnit.Point
-            Dim m As Rectangle = e.MarginBounds
-            Dim area As New RectangleF(m.X * 0.72F, m.Y * 0.72F, m.Width * 0.72F, m.Height * 0.72F)
+            Dim area As RectangleF = e.MarginBounds
             Dim fnt As New Font("Arial", 9)
             Dim bold As New Font("Arial", 9, FontStyle.Bold)
             Dim big As New Font("Arial", 13, FontStyle.Bold)

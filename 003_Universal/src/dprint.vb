@@ -51,6 +51,7 @@ Public Class dprint
     End Sub
 
     Private Sub PrintDocument1_PrintPage(sender As Object, e As PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        scalepage(sender, e)
         Dim g As Graphics = e.Graphics
         Dim font8 As New Font("Calibri", 8, FontStyle.Regular)
         Dim font10B As New Font("Calibri", 10, FontStyle.Bold)
@@ -58,48 +59,42 @@ Public Class dprint
         Dim right As Integer = e.MarginBounds.Right
         Dim middle As Integer = (left + right) / 2
         Dim y As Integer = e.MarginBounds.Top + 5
+        Dim far As New StringFormat With {.Alignment = StringAlignment.Far}
+        Dim centre As New StringFormat With {.Alignment = StringAlignment.Center}
         If dtcom.Rows.Count > 0 Then
-            drawat(g, dtcom.Rows(0)(0).ToString, font10B, middle, y, 0.5)
+            g.DrawString(dtcom.Rows(0)(0).ToString, font10B, Brushes.Black, middle, y, centre)
             y += 18
-            drawat(g, dtcom.Rows(0)(1).ToString.Replace(vbCrLf, ", "), font8, middle, y, 0.5)
+            g.DrawString(dtcom.Rows(0)(1).ToString.Replace(vbCrLf, ", "), font8, Brushes.Black, middle, y, centre)
             y += 14
-            drawat(g, "Ph: " & dtcom.Rows(0)(2).ToString, font8, middle, y, 0.5)
+            g.DrawString("Ph: " & dtcom.Rows(0)(2).ToString, font8, Brushes.Black, middle, y, centre)
             y += 18
         End If
         If dt.Rows.Count > 0 Then
             g.DrawString("Bill No: " & dt.Rows(0)("billno").ToString, font8, Brushes.Black, left, y)
             If Not IsDBNull(dt.Rows(0)("billdate")) Then
-                drawat(g, CDate(dt.Rows(0)("billdate")).ToShortDateString, font8, right, y, 1)
+                g.DrawString(CDate(dt.Rows(0)("billdate")).ToShortDateString, font8, Brushes.Black, right, y, far)
             End If
             y += 14
         End If
         g.DrawString("Qty  Item", font8, Brushes.Black, left, y)
-        drawat(g, "Rate", font8, right - 60, y, 1)
-        drawat(g, "Total", font8, right, y, 1)
+        g.DrawString("Rate", font8, Brushes.Black, right - 60, y, far)
+        g.DrawString("Total", font8, Brushes.Black, right, y, far)
         y += 12
         g.DrawLine(Pens.Black, left, y, right, y)
         y += 3
         Dim total As Double = 0
         For Each r As DataRow In dt.Rows
             g.DrawString(r("qty").ToString & "  " & r("item").ToString, font8, Brushes.Black, left, y)
-            drawat(g, Format(Val(r("rate").ToString), "0.00"), font8, right - 60, y, 1)
-            drawat(g, Format(Val(r("total").ToString), "0.00"), font8, right, y, 1)
+            g.DrawString(Format(Val(r("rate").ToString), "0.00"), font8, Brushes.Black, right - 60, y, far)
+            g.DrawString(Format(Val(r("total").ToString), "0.00"), font8, Brushes.Black, right, y, far)
             total = total + Val(r("total").ToString)
             y += 15
         Next
         g.DrawLine(Pens.Black, left, y, right, y)
         y += 5
-        drawat(g, "Total: " & Format(total, "0.00"), font10B, right, y, 1)
+        g.DrawString("Total: " & Format(total, "0.00"), font10B, Brushes.Black, right, y, far)
         y += 30
-        drawat(g, "~ Thank you ~", font8, middle, y, 0.5)
+        g.DrawString("~ Thank you ~", font8, Brushes.Black, middle, y, centre)
         e.HasMorePages = False
-    End Sub
-
-    ''' <summary>
-    ''' Draws the text with the given share of its width (0.5 centred, 1 right-aligned) before x,
-    ''' measured here, as not every printer lays out aligned text itself.
-    ''' </summary>
-    Private Sub drawat(ByVal g As Graphics, ByVal text As String, ByVal font As Font, ByVal x As Single, ByVal y As Single, ByVal share As Single)
-        g.DrawString(text, font, Brushes.Black, x - g.MeasureString(text, font).Width * share, y)
     End Sub
 End Class
