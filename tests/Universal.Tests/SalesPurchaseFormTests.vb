@@ -2,6 +2,7 @@ Imports System.Data.SqlClient
 Imports System.Drawing
 Imports System.Drawing.Printing
 Imports System.IO
+Imports System.Text.RegularExpressions
 Imports System.Windows.Forms
 Imports CrystalDecisions.CrystalReports.Engine
 Imports Universal
@@ -179,6 +180,41 @@ Public Class SalesPurchaseFormTests
         Assert.Equal(5.0, CDbl(soap("qty")))
         Assert.Equal(1, preview.GetPreviewPageInfo().Length)
     End Sub
+
+    <Fact>
+    Public Sub DprintReceiptLiesWithinItsRoll()
+        Dim bill As String = Unique("T")
+        Exec("delete from THERMALPRINT")
+        Exec("insert into THERMALPRINT(billno, billdate, item, subcategory, rate, Mrp, qty, total, billtotal) values(@b, @d, 'SOAP', '', 10, 12, 2, 20, 20)", "@b", bill, "@d", Today)
+        Dim d As New dprint
+        d.BTNFN()
+        ' The receipt roll is 2.5 inches (180 points) wide; the amounts stand against its right edge.
+        Dim page As String = Printed(bill)
+        Assert.Contains("<page width=""180.", page)
+        Dim total As Match = Regex.Match(page, "xMax=""([\d.]+)""[^>]*>20\.00<")
+        Assert.True(total.Success)
+        Assert.InRange(Val(total.Groups(1).Value), 150, 180)
+    End Sub
+
+    ''' <summary>
+    ''' What the printer put on paper for the job that printed marker, as pdftotext -bbox reads it:
+    ''' CUPS' PDF printer writes each job to ~/PDF.
+    ''' </summary>
+    Private Shared Function Printed(ByVal marker As String) As String
+        Dim folder As New DirectoryInfo(Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF"))
+        For i As Integer = 1 To 40
+            If folder.Exists Then
+                For Each f As FileInfo In folder.GetFiles("*.pdf").OrderByDescending(Function(x) x.LastWriteTime).Take(5)
+                    Dim p As Process = Process.Start(New ProcessStartInfo("pdftotext", "-bbox """ & f.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                    Dim text As String = p.StandardOutput.ReadToEnd
+                    p.WaitForExit()
+                    If text.Contains(marker) Then Return text
+                Next
+            End If
+            Threading.Thread.Sleep(500)
+        Next
+        Throw New Xunit.Sdk.XunitException("No printed page holds " & marker)
+    End Function
 
     <Fact>
     Public Sub SalesReturnPutsTheBillBackInStockOnce()
