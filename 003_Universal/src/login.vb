@@ -64,11 +64,6 @@ Public Class login
         If op.checktextilestatus() = "False" Then
             Dim tr As New Trial
             tr.ShowDialog()
-            ' Trial's buttons end the dialog by hiding it; Mono then leaves the other windows
-            ' disabled, so they are enabled again, as .NET does when a dialog ends.
-            For Each f As Form In Application.OpenForms
-                f.Enabled = True
-            Next
             If Not UniversalMaster.Visible OrElse (Not tr.btnContinue.Enabled AndAlso op.checktextilestatus() = "False") Then
                 UniversalMaster.Close()
                 Me.Show()

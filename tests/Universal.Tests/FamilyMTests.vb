@@ -47,6 +47,8 @@ End Class
 Public Class FamilyMTests
     Public Sub New()
         FormsCompany.Use()
+        ' The program watches its dialogs from its start (My.Application's Startup).
+        Universal.My.MyApplication.watchdialogs()
         Main.UserName = "SuperAdmin"
         Main.lblUser.Text = "SuperAdmin"
     End Sub
