@@ -1,5 +1,6 @@
 // Stand-in for CrystalDecisions.Windows.Forms (Crystal Reports): the report viewer control. It
-// shows its report source's name and text objects above a tab for each data table, in a grid.
+// shows its report source's name and text objects above a tab for each data table, in a grid, under
+// a toolbar whose Print button prints the report.
 using System.ComponentModel;
 using System.Drawing;
 using System.Linq;
@@ -14,12 +15,15 @@ namespace CrystalDecisions.Windows.Forms
     {
         private readonly TextBox header = new TextBox { Multiline = true, ReadOnly = true, Dock = DockStyle.Top, Height = 60, ScrollBars = ScrollBars.Vertical };
         private readonly TabControl tabs = new TabControl { Dock = DockStyle.Fill };
+        private readonly ToolStrip toolbar = new ToolStrip { Dock = DockStyle.Top };
         private object reportSource;
 
         public CrystalReportViewer()
         {
+            toolbar.Items.Add("Print", null, (s, e) => (reportSource as ReportDocument)?.PrintToPrinter(1, false, 0, 0));
             Controls.Add(tabs);
             Controls.Add(header);
+            Controls.Add(toolbar);
         }
 
         public int ActiveViewIndex { get; set; } = -1;
