@@ -64,6 +64,9 @@ Public Class login
         If op.checktextilestatus() = "False" Then
             Dim tr As New Trial
             tr.ShowDialog()
+            ' Quit ends the program: its windows are closed by then, but under Mono the program's
+            ' own loop does not end with them.
+            If Me.IsDisposed Then End
             If Not UniversalMaster.Visible OrElse (Not tr.btnContinue.Enabled AndAlso op.checktextilestatus() = "False") Then
                 UniversalMaster.Close()
                 Me.Show()
