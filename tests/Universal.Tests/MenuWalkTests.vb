@@ -177,6 +177,8 @@ Public Class MenuWalkTests
         ' The program runs from its own folder, as the README's start command has it.
         Dim folder As String = Environment.CurrentDirectory
         Environment.CurrentDirectory = IO.Path.GetDirectoryName(GetType(connection).Assembly.Location)
+        ' The program watches its dialogs from its start (My.Application's Startup).
+        Universal.My.MyApplication.watchdialogs()
         Using w As New Walk
             w.Click("Select company", Sub()
                                           Picker.Show()
@@ -210,6 +212,8 @@ Public Class MenuWalkTests
                 output.WriteLine(line)
             Next
             Assert.True(w.Faults.Count = 0, String.Join(vbLf, w.Faults))
+            ' The refreshed menus are there: the sales entry opens the kind of business's own form.
+            Assert.Contains(w.Lines, Function(l) l.StartsWith("Sales (SalesToolStripMenuItem) › Sales Entry (SalesEntrToolStripMenuItem) -> " & If(type = "MANGO", "MangoSales", "Form8SalesEntry")))
         End Using
         Environment.CurrentDirectory = folder
     End Sub
