@@ -174,48 +174,52 @@ Public Class MenuWalkTests
         Universal.My.MyProject.Forms.SelectCompany = Nothing
         Universal.My.MyProject.Forms.login = Nothing
         Universal.My.MyProject.Forms.UniversalMaster = Nothing
-        ' The program runs from its own folder, as the README's start command has it.
+        ' The program runs from its own folder, as the README's start command has it (the test's
+        ' folder holds the program's output; the program's assembly may run from a shadow copy).
         Dim folder As String = Environment.CurrentDirectory
-        Environment.CurrentDirectory = IO.Path.GetDirectoryName(GetType(connection).Assembly.Location)
+        Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
         ' The program watches its dialogs from its start (My.Application's Startup).
         Universal.My.MyApplication.watchdialogs()
-        Using w As New Walk
-            w.Click("Select company", Sub()
-                                          Picker.Show()
-                                          Picker.cmbcompany.Text = name
-                                          Picker.btnok.PerformClick()
-                                      End Sub, True)
-            SignIn(w)
-            w.Click("Settings › Refresh Menus", Sub() Main.RefreshMenusToolStripMenuItem.PerformClick())
-            w.Click("Log out", Sub() Main.LogOutToolStripMenuItem.PerformClick(), True)
-            Assert.True(TheLogin.Visible)
-            SignIn(w)
-            For Each i In Items(Main.MenuStrip.Items, "").ToList
-                If i.Item2 Is Main.LogOutToolStripMenuItem OrElse i.Item2 Is Main.ExitToolStripMenuItem Then Continue For
-                w.Click(i.Item1, Sub() i.Item2.PerformClick())
-            Next
-            ' The buttons of the panes, and the pane bar's buttons, which stand for the pane items.
-            For Each b As Button In AllControls(Universal.My.MyProject.Forms.Shortcuts).OfType(Of Button).ToList
-                Dim label As String = "Shortcuts " & If(b.Name = "", "pane " & CallByName(b.Tag, "Text", CallType.Get), b.Text.Replace("&&", "&") & " (" & b.Name & ")")
-                If b.Enabled Then
-                    w.Click(label, Sub() GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(b, {EventArgs.Empty}))
-                Else
-                    w.Lines.Add(label & " -> disabled")
-                End If
-            Next
-            w.Click("Log out", Sub() Main.LogOutToolStripMenuItem.PerformClick(), True)
-            Assert.True(TheLogin.Visible)
-            SignIn(w)
-            w.Click("Exit", Sub() Main.ExitToolStripMenuItem.PerformClick(), True)
-            Assert.True(Picker.Visible)
-            For Each line As String In w.Lines
-                output.WriteLine(line)
-            Next
-            Assert.True(w.Faults.Count = 0, String.Join(vbLf, w.Faults))
-            ' The refreshed menus are there: the sales entry opens the kind of business's own form.
-            Assert.Contains(w.Lines, Function(l) l.StartsWith("Sales (SalesToolStripMenuItem) › Sales Entry (SalesEntrToolStripMenuItem) -> " & If(type = "MANGO", "MangoSales", "Form8SalesEntry")))
-        End Using
-        Environment.CurrentDirectory = folder
+        Try
+            Using w As New Walk
+                w.Click("Select company", Sub()
+                                              Picker.Show()
+                                              Picker.cmbcompany.Text = name
+                                              Picker.btnok.PerformClick()
+                                          End Sub, True)
+                SignIn(w)
+                w.Click("Settings › Refresh Menus", Sub() Main.RefreshMenusToolStripMenuItem.PerformClick())
+                w.Click("Log out", Sub() Main.LogOutToolStripMenuItem.PerformClick(), True)
+                Assert.True(TheLogin.Visible)
+                SignIn(w)
+                For Each i In Items(Main.MenuStrip.Items, "").ToList
+                    If i.Item2 Is Main.LogOutToolStripMenuItem OrElse i.Item2 Is Main.ExitToolStripMenuItem Then Continue For
+                    w.Click(i.Item1, Sub() i.Item2.PerformClick())
+                Next
+                ' The buttons of the panes, and the pane bar's buttons, which stand for the pane items.
+                For Each b As Button In AllControls(Universal.My.MyProject.Forms.Shortcuts).OfType(Of Button).ToList
+                    Dim label As String = "Shortcuts " & If(b.Name = "", "pane " & CallByName(b.Tag, "Text", CallType.Get), b.Text.Replace("&&", "&") & " (" & b.Name & ")")
+                    If b.Enabled Then
+                        w.Click(label, Sub() GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(b, {EventArgs.Empty}))
+                    Else
+                        w.Lines.Add(label & " -> disabled")
+                    End If
+                Next
+                w.Click("Log out", Sub() Main.LogOutToolStripMenuItem.PerformClick(), True)
+                Assert.True(TheLogin.Visible)
+                SignIn(w)
+                w.Click("Exit", Sub() Main.ExitToolStripMenuItem.PerformClick(), True)
+                Assert.True(Picker.Visible)
+                For Each line As String In w.Lines
+                    output.WriteLine(line)
+                Next
+                Assert.True(w.Faults.Count = 0, String.Join(vbLf, w.Faults))
+                ' The refreshed menus are there: the sales entry opens the kind of business's own form.
+                Assert.Contains(w.Lines, Function(l) l.StartsWith("Sales (SalesToolStripMenuItem) › Sales Entry (SalesEntrToolStripMenuItem) -> " & If(type = "MANGO", "MangoSales", "Form8SalesEntry")))
+            End Using
+        Finally
+            Environment.CurrentDirectory = folder
+        End Try
     End Sub
 
     Private Shared Iterator Function AllControls(ByVal c As Control) As IEnumerable(Of Control)
