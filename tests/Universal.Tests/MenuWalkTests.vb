@@ -174,10 +174,10 @@ Public Class MenuWalkTests
         Universal.My.MyProject.Forms.SelectCompany = Nothing
         Universal.My.MyProject.Forms.login = Nothing
         Universal.My.MyProject.Forms.UniversalMaster = Nothing
-        ' The program runs from its own folder, as the README's start command has it (the test's
-        ' folder holds the program's output; the program's assembly may run from a shadow copy).
+        ' The program runs from its own folder, as the README's start command has it (its assembly
+        ' may run from a shadow copy, so the folder is the one it was copied from).
         Dim folder As String = Environment.CurrentDirectory
-        Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
+        Environment.CurrentDirectory = IO.Path.GetDirectoryName(New Uri(GetType(connection).Assembly.CodeBase).LocalPath)
         ' The program watches its dialogs from its start (My.Application's Startup).
         Universal.My.MyApplication.watchdialogs()
         Try
