@@ -15,7 +15,12 @@ Public Class CallerFormTests
     <Fact>
     Public Sub PickingASupplierFillsThePurchaseEntrysSupplier()
         Dim name As String = "SUPPLIER " & Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
-        FormsCompany.Exec("insert into CUSTOMERRECORDS(custname,address,phone,cu_gst,cu_state,cu_st_code,tin,mode,status) values(@p0,'PORT ROAD','0484','32AAACS1234A1Z5','KERALA','32','TIN77',1,0)", name)
+        ' A company of its own, whose purchases are only those the program saved (the shared one
+        ' holds rows that other tests wrote by hand).
+        Dim company As String = NewCompany()
+        FormsCompany.ExecIn(company, "insert into CUSTOMERRECORDS(custname,address,phone,cu_gst,cu_state,cu_st_code,tin,mode,status) values(@p0,'PORT ROAD','0484','32AAACS1234A1Z5','KERALA','32','TIN77',1,0)", name)
+        ' The picker fills the purchase entry's default instance; a new one is opened, as after the program's start.
+        Universal.My.MyProject.Forms.PurchaseEntry = Nothing
         Dim entry As PurchaseEntry = Universal.My.MyProject.Forms.PurchaseEntry
         Using s As New Answers
             s.OnWindow = Sub(f)
@@ -98,10 +103,7 @@ Public Class CallerFormTests
 
     <Fact>
     Public Sub CompanyDetailsAreSavedInTheCompanyMaster()
-        connection.writesetting("ConnectionIdentifier.txt", "127.0.0.1")
-        Dim company As String = "D" & Guid.NewGuid.ToString("N").Substring(0, 10).ToUpper
-        Call New companyregistration().createcompany(company, "MAIN ROAD", "0471 2222222", "+919999999999", "a@b.in", "", "", "", "KERALA", "32", "", "/tmp", "GOLD", "secret")
-        Call New SelectCompany().setcompany(company)
+        Dim company As String = NewCompany()
         Using s As New Answers
             Dim f As New technocompanyregisteration
             f.Show()
@@ -115,4 +117,13 @@ Public Class CallerFormTests
         Dim row As DataRow = FormsCompany.QueryIn(company, "select company,address,phone from companymaster where status=0").Rows(0)
         Assert.Equal({company, "NEW BAZAAR", "0471 3333333"}, {row(0), row(1), row(2)})
     End Sub
+
+    ''' <summary>A new company, made and picked as at the program's start.</summary>
+    Private Shared Function NewCompany() As String
+        connection.writesetting("ConnectionIdentifier.txt", "127.0.0.1")
+        Dim company As String = "D" & Guid.NewGuid.ToString("N").Substring(0, 10).ToUpper
+        Call New companyregistration().createcompany(company, "MAIN ROAD", "0471 2222222", "+919999999999", "a@b.in", "", "", "", "KERALA", "32", "", "/tmp", "GOLD", "secret")
+        Call New SelectCompany().setcompany(company)
+        Return company
+    End Function
 End Class

@@ -73,7 +73,7 @@ Public Class FormsCompany
     ''' A purchase bill of one line on the day given.
     ''' </summary>
     Public Shared Sub PurchaseBill(ByVal pno As String, ByVal day As Date, ByVal dealer As String, ByVal item As String, ByVal qty As Double, ByVal rate As Double, ByVal tax As Double, ByVal sp As Double)
-        Exec("INSERT INTO PURCHASEMASTER (PurchaseNo, InvoiceNo, DOP, Dealer, netvalue, taxamt, ActualAmt, PaidAmt, BalAmt, status) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p6, 0, 0)",
+        Exec("INSERT INTO PURCHASEMASTER (PurchaseNo, InvoiceNo, DOP, Dealer, place, netvalue, taxamt, ActualAmt, PaidAmt, BalAmt, status) VALUES (@p0, @p1, @p2, @p3, 'TOWN', @p4, @p5, @p6, @p6, 0, 0)",
              pno, "INV-" & pno, day, dealer, qty * rate, qty * rate * tax / 100, qty * rate * (1 + tax / 100))
         Exec("INSERT INTO PURCHASEDETAILS (PurchaseNo, ItemSlno, company, item, subcategory, bcode, rack, Quantity, up, tax, taxamt, total, sp, DOP, status) VALUES (@p0, 1, 'ACME', @p1, 'STD', 'B1', 'R1', @p2, @p3, @p4, @p5, @p6, @p7, @p8, 0)",
              pno, item, qty, rate, tax, qty * rate * tax / 100, qty * rate * (1 + tax / 100), sp, day)

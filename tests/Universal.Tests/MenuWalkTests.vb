@@ -199,7 +199,11 @@ Public Class MenuWalkTests
                 ' The buttons of the panes, and the pane bar's buttons, which stand for the pane items.
                 For Each b As Button In AllControls(Universal.My.MyProject.Forms.Shortcuts).OfType(Of Button).ToList
                     Dim label As String = "Shortcuts " & If(b.Name = "", "pane " & CallByName(b.Tag, "Text", CallType.Get), b.Text.Replace("&&", "&") & " (" & b.Name & ")")
-                    If b.Enabled Then
+                    If b Is Universal.My.MyProject.Forms.Shortcuts.ButtonX2 Then
+                        ' The calculator is an outside program (stubs/Calculator), tried by hand: the
+                        ' test host does not start programs of its own.
+                        w.Lines.Add(label & " -> calc.exe (not started here)")
+                    ElseIf b.Enabled Then
                         w.Click(label, Sub() GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(b, {EventArgs.Empty}))
                     Else
                         w.Lines.Add(label & " -> disabled")
