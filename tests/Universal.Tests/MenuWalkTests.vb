@@ -77,7 +77,6 @@ Public Class MenuWalkTests
         ''' </summary>
         Public Sub Click(ByVal name As String, ByVal act As Action, Optional ByVal leave As Boolean = False)
             Dim before As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible))
-            Dim programs As Dictionary(Of Integer, String) = Children()
             Screen.Messages.Clear()
             dialogs.Clear()
             current = name
@@ -88,8 +87,7 @@ Public Class MenuWalkTests
                 Faults.Add(name & ": " & Describe(ex))
             End Try
             Dim opened As List(Of Form) = Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible AndAlso Not before.Contains(f) AndAlso Not f.GetType.Name.Contains("MessageBox")).ToList
-            Dim started = Children().Where(Function(p) Not programs.ContainsKey(p.Key)).ToList
-            Lines.Add(name & " -> " & String.Join(", ", opened.Select(Function(f) f.GetType.Name).Concat(dialogs.Select(Function(d) d & " (dialog)")).Concat(started.Select(Function(p) p.Value & " (program)"))) &
+            Lines.Add(name & " -> " & String.Join(", ", opened.Select(Function(f) f.GetType.Name).Concat(dialogs.Select(Function(d) d & " (dialog)"))) &
                       If(Screen.Messages.Count > 0, " [" & String.Join(" | ", Screen.Messages) & "]", ""))
             For Each f As Form In If(leave, New List(Of Form), opened)
                 Try
@@ -98,26 +96,8 @@ Public Class MenuWalkTests
                     Faults.Add(name & " (closing " & f.GetType.Name & "): " & Describe(ex))
                 End Try
             Next
-            For Each p In started
-                Process.GetProcessById(p.Key).Kill()
-            Next
             current = ""
         End Sub
-
-        ''' <summary>The programs this one has started and that still run: id and name.</summary>
-        Private Shared Function Children() As Dictionary(Of Integer, String)
-            Dim found As New Dictionary(Of Integer, String)
-            For Each task As String In IO.Directory.GetDirectories("/proc/self/task")
-                Try
-                    For Each pid As String In IO.File.ReadAllText(task & "/children").Split({" "c}, StringSplitOptions.RemoveEmptyEntries)
-                        found(CInt(pid)) = IO.File.ReadAllText("/proc/" & pid & "/comm").Trim
-                    Next
-                Catch ex As IO.IOException
-                    ' A thread or program that has ended meanwhile.
-                End Try
-            Next
-            Return found
-        End Function
 
         Public Sub Dispose() Implements IDisposable.Dispose
             RemoveHandler Application.ThreadException, AddressOf thrown
