@@ -120,9 +120,7 @@ Public Class CallerFormTests
 
     ''' <summary>A new company, made and picked as at the program's start.</summary>
     Private Shared Function NewCompany() As String
-        connection.writesetting("ConnectionIdentifier.txt", "127.0.0.1")
-        Dim company As String = "D" & Guid.NewGuid.ToString("N").Substring(0, 10).ToUpper
-        Call New companyregistration().createcompany(company, "MAIN ROAD", "0471 2222222", "+919999999999", "a@b.in", "", "", "", "KERALA", "32", "", "/tmp", "GOLD", "secret")
+        Dim company As String = FormsCompany.Create("D")
         Call New SelectCompany().setcompany(company)
         Return company
     End Function

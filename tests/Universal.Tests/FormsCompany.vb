@@ -13,9 +13,10 @@ Public Class FormsCompany
     ''' </summary>
     Public Shared ReadOnly Other As String = Create()
 
-    Private Shared Function Create() As String
+    ''' <summary>A new company, made as the company registration makes it; its name starts with prefix.</summary>
+    Public Shared Function Create(Optional ByVal prefix As String = "F") As String
         connection.writesetting("ConnectionIdentifier.txt", "127.0.0.1")
-        Dim company As String = "F" & Guid.NewGuid.ToString("N").Substring(0, 10).ToUpper
+        Dim company As String = prefix & Guid.NewGuid.ToString("N").Substring(0, 10).ToUpper
         Dim reg As New companyregistration
         reg.createcompany(company, "MAIN ROAD", "0471 2222222", "+919999999999", "a@b.in", "", "", "", "KERALA", "32", "", "/tmp", "GOLD", "secret")
         Return company

@@ -131,9 +131,7 @@ Public Class MenuWalkTests
     End Sub
 
     Private Shared Function Company(ByVal type As String) As String
-        connection.writesetting("ConnectionIdentifier.txt", "127.0.0.1")
-        Dim name As String = "W" & Guid.NewGuid.ToString("N").Substring(0, 10).ToUpper
-        Call New companyregistration().createcompany(name, "MAIN ROAD", "0471 2222222", "+919999999999", "a@b.in", "", "", "", "KERALA", "32", "", "/tmp", "GOLD", "secret")
+        Dim name As String = FormsCompany.Create("W")
         Call New SelectCompany().setcompany(name)
         FormsCompany.ExecIn(name, "update companymaster set softwaretype=@p0", type)
         Return name
