@@ -82,6 +82,29 @@ Partial Public Class Paymentwithdraw
     End Sub
 
     ''' <summary>
+    ''' The branches of the bank picked, then the accounts of the branch, as the sales entry lists
+    ''' them; the first of each is taken, and the account's current balance shown.
+    ''' </summary>
+    Private Sub cbobank_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbobank.SelectedIndexChanged
+        cbobranch.Items.Clear()
+        For Each r As DataRow In getbranch_dupe(cbobank.Text).Rows
+            cbobranch.Items.Add(r(0))
+        Next
+        If cbobranch.Items.Count > 0 Then cbobranch.SelectedIndex = 0
+    End Sub
+    Private Sub cbobranch_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbobranch.SelectedIndexChanged
+        cboaccno.Items.Clear()
+        For Each r As DataRow In getaccno_dupe(cbobank.Text, cbobranch.Text).Rows
+            cboaccno.Items.Add(r(0))
+        Next
+        If cboaccno.Items.Count > 0 Then cboaccno.SelectedIndex = 0
+    End Sub
+    Private Sub cboaccno_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboaccno.SelectedIndexChanged
+        Dim dt As DataTable = getbal_dupe(cbobank.Text, cbobranch.Text, cboaccno.Text)
+        txtcbal.Text = If(dt.Rows.Count > 0, dt.Rows(0)(0) & "", "0")
+    End Sub
+
+    ''' <summary>
     ''' The tax on the amount, half CGST and half SGST, and the total with it.
     ''' </summary>
     Private Sub taxtotal(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTaxper.TextChanged, txtAmt.TextChanged, txtchamt.TextChanged

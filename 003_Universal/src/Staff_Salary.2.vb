@@ -94,6 +94,9 @@ Partial Public Class Staff_Salary
             Catch ex As Exception
                 txtNetSal.Text = 0
             End Try
+            ' The form's queries share the open connection, which takes no command while this
+            ' reader is open.
+            reader.Close()
         End If
         ' This runs whether or not a staff member was chosen, so it recomputes from whatever the
         ' boxes hold. Val turns an empty box into 0. For example, a daily wage of 500 over 20 days

@@ -2,8 +2,8 @@ Imports System.Data.SqlClient
 
 ''' <summary>
 ''' The voucher payment's entry: a ledger picked by name (Enter lists its rows), a payment in
-''' cash, by cheque or both saved as a row of FX_PURCHASEACCOUNTS, and a row picked from the list
-''' for Modify.
+''' cash, by cheque or both saved as a row of FX_PURCHASEACCOUNTS (its cheque also in BANK_DETAILS),
+''' and a row picked from the list for Modify.
 ''' </summary>
 Partial Public Class VoucherPayment
     Inherits System.Windows.Forms.Form
@@ -111,7 +111,8 @@ Partial Public Class VoucherPayment
         If Not paymentvalid() Then Exit Sub
         If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
         Dim pid As String = "VP" & gen_id_dup()
-        Dim cmd As New SqlCommand("insert into fx_purchaseaccounts(dealer,dop,paidamt,camt,balamt,mode,cno,bankname,branch,accno,chdate,pid,pno,pstate,fina_year,particulers,acc_type,sstatus,status) values(@dealer,@dop,@paidamt,@camt,@balamt,@mode,@cno,@bankname,@branch,@accno,@chdate,@pid,@pid,1,@fina_year,@particulers,'1',0,0)", con.dupcon)
+        con.dupcon.Close()
+        Dim cmd As New SqlCommand("insert into fx_purchaseaccounts(dealer,dop,paidamt,camt,balamt,mode,cno,bankname,branch,accno,chdate,pid,pno,pstate,fina_year,particulers,acc_type,sstatus,status) values(@dealer,@dop,@paidamt,@camt,@balamt,@mode,@cno,@bankname,@branch,@accno,@chdate,@pid,@pid,1,@fina_year,@particulers,'1',0,0)", con1)
         cmd.Parameters.Add("@dealer", SqlDbType.VarChar, 500).Value = cbodistributer.Text.Trim.ToUpper
         cmd.Parameters.Add("@dop", SqlDbType.DateTime).Value = dtpPaydate.Value.Date
         cmd.Parameters.Add("@paidamt", SqlDbType.Money).Value = Val(txtPayment.Text)
@@ -126,8 +127,23 @@ Partial Public Class VoucherPayment
         cmd.Parameters.Add("@pid", SqlDbType.VarChar, 100).Value = pid
         cmd.Parameters.Add("@fina_year", SqlDbType.VarChar, 500).Value = txtfyear.Text.Trim
         cmd.Parameters.Add("@particulers", SqlDbType.VarChar, 500).Value = "Payment"
-        Dim n As Integer = cmd.ExecuteNonQuery
-        con.dupcon.Close()
+        Dim n As Integer
+        Try
+            con1.Open()
+            trans = con1.BeginTransaction
+            cmd.Transaction = trans
+            n = cmd.ExecuteNonQuery
+            ' A cheque is listed in BANK_DETAILS as a voucher's (acc_type 1), where Voucher Cheques
+            ' passes it into the bank.
+            If Val(txtamt.Text) > 0 Then bank.insertdetailsoriginalPANew(pid, dtpPaydate.Value.Date, cbodistributer.Text.Trim.ToUpper & "-Voucher Payment", Val(txtamt.Text), "Debit", txtbank.Text.Trim, txtcno.Text.Trim, dtpcdate.Value.Date, 1, "False", 0, 1, pid, txtbranch.Text.Trim, txtaccno.Text.Trim, "Voucher Payment", txtfyear.Text.Trim, con1, trans)
+            trans.Commit()
+            con1.Close()
+        Catch ex As Exception
+            If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then trans.Rollback()
+            con1.Close()
+            MsgBox(ex.Message)
+            Exit Sub
+        End Try
         If n = 1 Then
             act.insertactivitydetails(Now.Date, Now.TimeOfDay.ToString, UniversalMaster.UserName, "Voucher Payment to " & cbodistributer.Text, "Voucher Payment", pid, Val(txtPayment.Text) + Val(txtamt.Text), " ")
             MsgBox("Payment saved successfully", MsgBoxStyle.Information)

@@ -3,8 +3,8 @@ Imports System.Drawing.Printing
 
 ''' <summary>
 ''' The voucher receipt's entry: an income ledger picked by name (Enter lists its rows), a receipt
-''' in cash, by cheque or both saved as a row of FX_SALESACCOUNTS, a row picked from the list for
-''' Modify, and the ledger's rows printed.
+''' in cash, by cheque or both saved as a row of FX_SALESACCOUNTS (its cheque also in
+''' BANK_DETAILS), a row picked from the list for Modify, and the ledger's rows printed.
 ''' </summary>
 Partial Public Class VoucherReceipt
     Inherits System.Windows.Forms.Form
@@ -113,14 +113,29 @@ Partial Public Class VoucherReceipt
             txtcno.Focus()
             Exit Sub
         End If
-        Dim cmd As New SqlCommand("insert into fx_salesaccounts(customer,dop,paidamt,camt,balamt,mode,chno,bankname,branch,accno,sid,sstate,fina_year,particulers,acc_type,sstatus,status) values(@customer,@dop,@paidamt,@camt,@balamt,@mode,@chno,@bankname,@branch,@accno,@sid,1,@fina_year,@particulers,'1',0,0)", con.dupcon)
+        Dim sid As String = "VR" & nextslno()
+        Dim cmd As New SqlCommand("insert into fx_salesaccounts(customer,dop,paidamt,camt,balamt,mode,chno,bankname,branch,accno,sid,sstate,fina_year,particulers,acc_type,sstatus,status) values(@customer,@dop,@paidamt,@camt,@balamt,@mode,@chno,@bankname,@branch,@accno,@sid,1,@fina_year,@particulers,'1',0,0)", con1)
         cmd.Parameters.Add("@customer", SqlDbType.VarChar, 500).Value = cbodistributer.Text.Trim.ToUpper
-        cmd.Parameters.Add("@sid", SqlDbType.VarChar, 500).Value = "VR" & nextslno()
+        cmd.Parameters.Add("@sid", SqlDbType.VarChar, 500).Value = sid
         cmd.Parameters.Add("@particulers", SqlDbType.VarChar, 500).Value = "Receipt"
         receiptvalues(cmd)
-        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
-        Dim n As Integer = cmd.ExecuteNonQuery
-        con.dupcon.Close()
+        Dim n As Integer
+        Try
+            con1.Open()
+            trans = con1.BeginTransaction
+            cmd.Transaction = trans
+            n = cmd.ExecuteNonQuery
+            ' A cheque is listed in BANK_DETAILS as a voucher's (acc_type 1), where Voucher Cheques
+            ' passes it into the bank.
+            If Val(txtcamt.Text) > 0 Then bank.insertdetailsoriginalNew(sid, dtpPaydate.Value.Date, cbodistributer.Text.Trim.ToUpper & "-Voucher Receipt", Val(txtcamt.Text), "Credit", txtbank.Text.Trim, txtcno.Text.Trim, dtpcdate.Value.Date, 1, "False", 0, 1, sid, "0", txtbranch.Text.Trim, txtaccno.Text.Trim, "Voucher Receipt", txtfyear.Text.Trim, con1, trans)
+            trans.Commit()
+            con1.Close()
+        Catch ex As Exception
+            If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then trans.Rollback()
+            con1.Close()
+            MsgBox(ex.Message)
+            Exit Sub
+        End Try
         If n = 1 Then
             act.insertactivitydetails(Now.Date, Now.TimeOfDay.ToString, UniversalMaster.UserName, "Voucher Receipt from " & cbodistributer.Text, "Voucher Receipt", cbodistributer.Text, Val(txtPayment.Text) + Val(txtcamt.Text), " ")
             MsgBox("Receipt saved successfully", MsgBoxStyle.Information)

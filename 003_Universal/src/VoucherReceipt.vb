@@ -117,6 +117,7 @@ Partial Public Class VoucherReceipt
     ''' </summary>
     Dim con As New connection
     Dim oe As New otherexpensesclass
+    Dim bank As New bankdetailsclass
     Dim act As New activityclass
     Dim pe As New purchaseentryclass
     Dim sp As New salespricelistclass

@@ -82,6 +82,25 @@ Partial Public Class payment
         Return IIf(rb2.Checked, "Cheque", IIf(rb4.Checked, "Both", "Cash"))
     End Function
 
+    ''' <summary>
+    ''' The branches of the bank picked, then the accounts of the branch, as the sales entry lists
+    ''' them; the first of each is taken.
+    ''' </summary>
+    Private Sub txttobank_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txttobank.SelectedIndexChanged
+        cbobranch.Items.Clear()
+        For Each r As DataRow In getbranch_dupe(txttobank.Text).Rows
+            cbobranch.Items.Add(r(0))
+        Next
+        If cbobranch.Items.Count > 0 Then cbobranch.SelectedIndex = 0
+    End Sub
+    Private Sub cbobranch_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbobranch.SelectedIndexChanged
+        txtaccno.Items.Clear()
+        For Each r As DataRow In getaccno_dupe(txttobank.Text, cbobranch.Text).Rows
+            txtaccno.Items.Add(r(0))
+        Next
+        If txtaccno.Items.Count > 0 Then txtaccno.SelectedIndex = 0
+    End Sub
+
     Private Function receiptvalid() As Boolean
         If cbostation.Text.Trim = "" Then
             MsgBox("Please enter the purpose", MsgBoxStyle.Information)

@@ -173,6 +173,8 @@ Partial Public Class sundrydetailsNew
     End Sub
 
     Private Sub btnclear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnclear.Click
+        ' Each save ends here, so the next account takes the next id.
+        lblid.Text = sun.generete_id_dup_creditor()
         txtname.Enabled = True
         bnEnter.Enabled = True
         btnmodify.Enabled = False

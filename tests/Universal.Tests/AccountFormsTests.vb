@@ -1,4 +1,5 @@
 Imports System.Data.SqlClient
+Imports System.Reflection
 Imports System.Windows.Forms
 
 ''' <summary>
@@ -249,6 +250,85 @@ Public Class AccountFormsTests
         f.status = 1
         f.loadgrid()
         Assert.Contains("303", cells(f.dgv, "colchno"))
+    End Sub
+
+    ''' <summary>
+    ''' Enter pressed in the box, as a user confirms what is typed there.
+    ''' </summary>
+    Shared Sub enter(ByVal box As Control)
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {New KeyEventArgs(Keys.Enter)})
+    End Sub
+
+    <Fact>
+    Public Sub ChequeVouchersAreListedInVoucherChequesAndPassed()
+        Dim accno As String = newbank(1000)
+        Dim chq As String = Guid.NewGuid.ToString("N").Substring(0, 6)
+        SignIn("SuperAdmin")
+        exec("insert into fx_purchaseaccounts(dealer,actualamt,sstatus,acc_type)values('VOUCHER RENT',0,1,1)")
+        exec("insert into fx_salesaccounts(customer,actualamt,sstatus,acc_type)values('VOUCHER RENT',0,1,1)")
+        Dim p = open(Of VoucherPayment)()
+        Dim r = open(Of VoucherReceipt)()
+        Using boxes As New MessageBoxes
+            For Each f As Form In {p, r}
+                Find(Of TextBox)(f, "cbodistributer").Text = "VOUCHER RENT"
+                enter(Find(Of TextBox)(f, "cbodistributer"))
+                Find(Of RadioButton)(f, "rb2").Checked = True
+                Find(Of TextBox)(f, "txtcno").Text = chq
+                Find(Of ComboBox)(f, "txtbank").Text = "SBI"
+                Find(Of ComboBox)(f, "txtbranch").Text = "MG ROAD"
+                Find(Of ComboBox)(f, "txtaccno").Text = accno
+            Next
+            p.txtamt.Text = "300"
+            r.txtcamt.Text = "500"
+            Click(p, "btnPay")
+            Click(r, "btnPay")
+            Assert.Equal({"Payment saved successfully", "Receipt saved successfully"}, boxes.Texts)
+        End Using
+        Dim c = open(Of VoucherCheque)()
+        For Each mode In {"Payment", "Receipt"}
+            c.cbomode.Text = mode
+            Assert.Equal(1, c.passcheque(c.dgv.Rows.Cast(Of DataGridViewRow).First(Function(row) row.Cells("colchno").Value = chq)))
+        Next
+        Assert.Equal(1200D, CDec(scalar("select camt from balance where accno=@p0", accno)))
+    End Sub
+
+    <Fact>
+    Public Sub ReceiptChequeIntoTheBankPickedIsInTheBankBalanceOncePassed()
+        Dim accno As String = newbank(0)
+        SignIn("SuperAdmin")
+        Dim f = open(Of payment)()
+        f.rb2.Checked = True
+        f.txttobank.SelectedItem = "SBI"
+        Assert.Equal("MG ROAD", f.cbobranch.Text)
+        f.txtaccno.SelectedItem = accno
+        Assert.Equal(accno, f.txtaccno.Text)
+        f.cbostation.Text = "ADVANCE"
+        f.txtincharge.Text = "MANU"
+        f.txtcamt.Text = "275"
+        f.txtcno.Text = "4711"
+        f.txtbank.Text = "CANARA"
+        Using New MessageBoxes
+            Click(f, "btnPay")
+        End Using
+        Dim id As String = scalar("select id from payment where accno=@p0", accno)
+        Dim c = open(Of BankchequedetailsNew)()
+        Assert.Equal(1, c.passcheque(c.dgv.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("colid").Value = id)))
+        Dim b = open(Of bankbalreport)()
+        Dim row = b.dgv.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("colaccno").Value = accno)
+        Assert.Equal("275.00", row.Cells("colbalance").FormattedValue)
+        b.loadtransactions(row.Cells("colbid").Value)
+        Assert.Contains("MANU-Cheque 4711", cells(b.dgvtrans, "colparticular"))
+    End Sub
+
+    <Fact>
+    Public Sub PaymentEntryShowsTheBranchAccountAndBalanceOfTheBankPicked()
+        Dim accno As String = newbank(420)
+        Dim f = open(Of Paymentwithdraw)()
+        f.rbc2.Checked = True
+        f.cbobank.SelectedItem = "SBI"
+        Assert.Equal("MG ROAD", f.cbobranch.Text)
+        f.cboaccno.SelectedItem = accno
+        Assert.Equal(420.0, Val(f.txtcbal.Text))
     End Sub
 
     <Fact>

@@ -100,6 +100,40 @@ Public Class StaffServiceSettingsTests
     End Sub
 
     <Fact>
+    Public Sub ProcessedSalaryIsSaved()
+        pick(company)
+        SignIn("SuperAdmin")
+        Dim a As String = addstaff("KAVYA", True, 9000)
+        Dim f As New Staff_Salary
+        f.Show()
+        Using New MessageBoxes
+            f.cmbName.SelectedValue = a
+            Click(f, "ButtonX1")
+            Click(f, "btnSave")
+        End Using
+        f.Close()
+        Assert.Equal(9000D, CDec(scalar("select paidamt from STAFF_SALARY where emp_id='" & a & "'")))
+    End Sub
+
+    <Fact>
+    Public Sub SundryCreditorsEnteredOneAfterAnotherGetIdsOfTheirOwn()
+        pick(company)
+        SignIn("SuperAdmin")
+        Dim f As New sundrydetailsNew
+        f.Show()
+        f.cboCD.Text = "Creditor"
+        Using New MessageBoxes
+            For Each name In {"SUNDRY ONE", "SUNDRY TWO"}
+                f.txtname.Text = name
+                f.txtBalance.Text = "100"
+                Click(f, "bnEnter")
+            Next
+        End Using
+        f.Close()
+        Assert.Equal(2, CInt(scalar("select count(distinct id) from sundry_details where name in ('SUNDRY ONE','SUNDRY TWO')")))
+    End Sub
+
+    <Fact>
     Public Sub ComplaintIsRegisteredAssignedAndHandedToAnotherEngineer()
         pick(company)
         Dim a As String = addstaff("GIRISH", False, 500)
