@@ -1,7 +1,9 @@
 // Stand-in for Microsoft SQL Server: one SqlClient connection, from PRELOGIN and LOGIN7 to SQL
-// batches, sp_executesql, transaction requests and bulk loads, each handed on to a MariaDB session.
+// batches, sp_executesql, transaction requests and bulk loads, each handed on to a MariaDB session
+// (a backup to mariadb-dump).
 using System;
 using System.Collections.Generic;
+using System.Diagnostics;
 using System.Globalization;
 using System.IO;
 using System.Linq;
@@ -340,6 +342,23 @@ namespace SqlServerStandIn
                     return TableCollations(s.FirstOrDefault(x => x.Kind == Kind.Str)?.Text ?? "");
                 throw new SqlError(2812, "Could not find stored procedure '" + (proc?.Text ?? "") + "'.");
             }
+            if (first.IsWord("BACKUP") && second != null && second.IsWord("DATABASE"))
+            {
+                // BACKUP DATABASE name TO DISK = 'file': the catalog's database dumped into the file.
+                var disk = s.Last();
+                string file = disk.Kind == Kind.Param ? Translator(parameters).Parameter(disk.Text.ToLowerInvariant()) : "'" + disk.Text.Replace("'", "''") + "'";
+                Dump(s[2].Text, file.Substring(1, file.Length - 2).Replace("''", "'"));
+                return null;
+            }
+            if (first.IsWord("DBCC") && second != null && second.IsWord("SHRINKDATABASE"))
+            {
+                // DBCC SHRINKDATABASE (name or 0 for the current one): its tables rebuilt compact.
+                var arg = s[2].Items[0];
+                string name = Backend.DatabaseName(arg.Kind == Kind.Num ? db.Catalog : arg.Text);
+                var tables = db.Run("SELECT TABLE_NAME FROM information_schema.TABLES WHERE TABLE_TYPE = 'BASE TABLE' AND TABLE_SCHEMA = " + Backend.Literal(name)).Rows;
+                if (tables.Count > 0) db.Run("OPTIMIZE TABLE " + string.Join(", ", tables.Select(t => "`" + name + "`.`" + t[0] + "`")));
+                return null;
+            }
             if (first.IsWord("INSERT") && second != null && second.IsWord("BULK"))
             {
                 // INSERT BULK table (columns) [WITH (…)]: the rows follow in a bulk-load message.
@@ -392,6 +411,21 @@ namespace SqlServerStandIn
                 result.Rows.Add(new object[] { Convert.ToInt32(c[0]), c[1], text ? (object)Tds.Collation : DBNull.Value, text ? (object)"SQL_Latin1_General_CP1_CI_AS" : DBNull.Value });
             }
             return result;
+        }
+
+        /// <summary>A catalog's database written into a file by mariadb-dump, through the MariaDB login of the settings.</summary>
+        static void Dump(string catalog, string file)
+        {
+            var login = new MySqlConnectionStringBuilder(Program.MariaDb);
+            var start = new ProcessStartInfo("mariadb-dump", "-h" + login.Server + " -P" + login.Port + " -u" + login.UserID +
+                " --result-file=\"" + file + "\" \"" + Backend.DatabaseName(catalog) + "\"") { UseShellExecute = false, RedirectStandardError = true };
+            start.EnvironmentVariables["MYSQL_PWD"] = login.Password;
+            using (var dump = Process.Start(start))
+            {
+                string error = dump.StandardError.ReadToEnd();
+                dump.WaitForExit();
+                if (dump.ExitCode != 0) throw new SqlError(3201, "Cannot open backup device '" + file + "'. " + error.Trim());
+            }
         }
 
         void Begin(TdsWriter w)
