@@ -7,6 +7,7 @@ Partial Public Class AlterTable
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
+    ''' Synchronize-M and Synchronize (both hidden buttons).
     ''' Copies 42 business tables from the SQL Server database behind dupcon into the MySQL database
     ''' behind mysqlcon. It works one table at a time, in the fixed order of the blocks below. For
     ''' each table it truncates the MySQL target, reads the source rows into a DataTable, writes
@@ -17,7 +18,7 @@ Partial Public Class AlterTable
     ''' current one is already truncated and may be empty or partly loaded, and later tables are
     ''' left as they were.
     ''' </summary>
-    Private Sub btnsyn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnsyn.Click
+    Private Sub btnsyn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnsyn.Click, Btnsync.Click
         Dim rows As Integer = 0
         Dim ms As Integer
         Dim c As Integer = 0

@@ -5,7 +5,9 @@ Imports MySql.Data.MySqlClient
 ''' <summary>
 ''' The alter-table tool's buttons: a new table, the fields of the list added to every table, a
 ''' column's size changed, a table emptied, a company taken off the company list, the online
-''' connection of the company, and the item master and stock put right from each other.
+''' connection of the company, the item master and stock put right from each other, the stock
+''' transfers' state, the rows' shop, the database compressed and backed up, and the copy to the
+''' web database.
 ''' </summary>
 Partial Public Class AlterTable
     Inherits System.Windows.Forms.Form
@@ -249,6 +251,128 @@ Partial Public Class AlterTable
             Next
             Call New MySqlCommand("create table if not exists `" & t(0) & "` (" & String.Join(", ", cols) & ")", mysqlcon).ExecuteNonQuery()
         Next
+    End Sub
+
+    ''' <summary>
+    ''' StockTans State Add: the stock transfers saved without a state get the letter their number
+    ''' starts with (T a transfer, S a stock return), by which the transfer report lists them.
+    ''' </summary>
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        Dim cmd As New SqlCommand("update stocktransfermaster set state=substring(id,1,1) where isnull(state,'')=''", con.dupcon)
+        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
+        Dim n As Integer = cmd.ExecuteNonQuery
+        con.dupcon.Close()
+        MsgBox(n & " stock transfers given their state", MsgBoxStyle.Information)
+    End Sub
+
+    ''' <summary>
+    ''' The rows that carry the company, uid and macid of their shop (bills, returns and stock, as the
+    ''' entries save them) get this company's: Add To Database3 the rows without them, Modifydb3 all.
+    ''' </summary>
+    Private Sub btnAddrOW_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddrOW.Click
+        shoprows(" where isnull(companyname,'')=''")
+    End Sub
+    Private Sub btnModify_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnModify.Click
+        shoprows("")
+    End Sub
+    Private Sub shoprows(ByVal where As String)
+        Dim n As Integer = 0
+        For Each t As DataRow In fetch_table().Rows
+            Dim table As String = "[" & t(0).ToString.Replace("]", "]]") & "]"
+            Dim dt As New DataTable
+            Call New SqlDataAdapter("select * from " & table & " where 1=0", con.dupcon).Fill(dt)
+            If dt.Columns.Contains("companyname") And dt.Columns.Contains("uid") And dt.Columns.Contains("macid") Then
+                Dim cmd As New SqlCommand("update " & table & " set companyname=@company,uid=@uid,macid=@macid" & where, con.dupcon)
+                cmd.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = txtCompanyName.Text.Trim.ToUpper
+                cmd.Parameters.Add("@uid", SqlDbType.VarChar, 500).Value = txtUid.Text.Trim
+                cmd.Parameters.Add("@macid", SqlDbType.VarChar, 500).Value = txtMacid.Text.Trim
+                If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
+                n += cmd.ExecuteNonQuery
+                con.dupcon.Close()
+            End If
+        Next
+        MsgBox(n & " rows given the company's ids", MsgBoxStyle.Information)
+    End Sub
+
+    ''' <summary>
+    ''' UpdateExpDate: the trial's end moves with the licence alone, so it stays where it is, and the
+    ''' date it stays at is shown.
+    ''' </summary>
+    Private Sub btnexp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnexp.Click
+        Dim cmd As New SqlCommand("select expdate from demolimit1 where status=0", con.dupcon)
+        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
+        Dim expdate As Object = cmd.ExecuteScalar
+        con.dupcon.Close()
+        MsgBox("The expiry date stays " & Format(expdate, "dd/MM/yyyy"), MsgBoxStyle.Information)
+    End Sub
+
+    ''' <summary>
+    ''' Bulk Compress: the company's database shrunk, all its tables at once.
+    ''' </summary>
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+        Dim cmd As New SqlCommand("dbcc shrinkdatabase(0)", con.dupcon)
+        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
+        cmd.ExecuteNonQuery()
+        con.dupcon.Close()
+        MsgBox("The database is compressed", MsgBoxStyle.Information)
+    End Sub
+
+    ''' <summary>
+    ''' Backup: the company's database into a file of its name in the company's folder of the company
+    ''' list.
+    ''' </summary>
+    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
+        Dim file As String = Path.Combine(fetch_dbpath(txtCompanyName.Text.Trim.ToUpper).Rows(0)(0) & "", txtDbname.Text & ".bak")
+        Dim cmd As New SqlCommand("backup database [" & txtDbname.Text.Replace("]", "]]") & "] to disk=@file", con.dupcon)
+        cmd.Parameters.Add("@file", SqlDbType.VarChar, 1000).Value = file
+        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
+        cmd.ExecuteNonQuery()
+        con.dupcon.Close()
+        MsgBox("Backup saved to " & file, MsgBoxStyle.Information)
+    End Sub
+
+    ''' <summary>
+    ''' Synchronize-S copies the accounts and stock to the web database (OnlineSales) on the first
+    ''' worker, Sales the bills that the web database lacks yet on the second, whose bar shows them
+    ''' going; the end is told.
+    ''' </summary>
+    Private Sub Btnsynsql_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btnsynsql.Click
+        If Not BackgroundWorker1.IsBusy Then BackgroundWorker1.RunWorkerAsync()
+    End Sub
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        PB1.Maximum = 100
+        If Not BackgroundWorker2.IsBusy Then BackgroundWorker2.RunWorkerAsync()
+    End Sub
+    Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
+        Call New OnlineSales().copyFromDesktopToWeb()
+    End Sub
+    Private Sub BackgroundWorker2_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker2.DoWork
+        Dim web As New DataTable, bills As New DataTable
+        Call New SqlDataAdapter("select invoiceno from salesmaster", connection.serverstr("web")).Fill(web)
+        Call New SqlDataAdapter("select invoiceno from salesmaster where status=0", con.dupconstr).Fill(bills)
+        Dim sent As New List(Of String)
+        For Each r As DataRow In web.Rows
+            sent.Add(r(0) & "")
+        Next
+        Dim online As New OnlineSales
+        Dim n As Integer = 0
+        For i As Integer = 0 To bills.Rows.Count - 1
+            If Not sent.Contains(bills.Rows(i)(0) & "") Then
+                online.EntryTowebVariants(bills.Rows(i)(0) & "")
+                n += 1
+            End If
+            BackgroundWorker2.ReportProgress((i + 1) * 100 \ bills.Rows.Count)
+        Next
+        e.Result = n
+    End Sub
+    Private Sub BackgroundWorker_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted, BackgroundWorker2.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message, MsgBoxStyle.Information)
+        ElseIf sender Is BackgroundWorker1 Then
+            MsgBox("Synchronized with the web database", MsgBoxStyle.Information)
+        Else
+            MsgBox(e.Result & " bills sent to the web database", MsgBoxStyle.Information)
+        End If
     End Sub
 
     Private Sub BackgroundWorker1_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles BackgroundWorker1.ProgressChanged
