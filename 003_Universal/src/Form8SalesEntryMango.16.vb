@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 
 ''' <summary>
-''' The start of this copy of the sales entry (Load, Activated, KeyDown), its Form 8 series
+''' The start of this copy of the sales entry (Load, Activated, KeyDown, Click), its Form 8 series
 ''' options, totals, batch pick and state's tax columns, and the save's look-ups and transaction
 ''' steps on its own connection (con1) and transaction (trans); its direct prints of the staged bill
 ''' are the sales entry's.
@@ -41,6 +41,61 @@ Partial Public Class Form8SalesEntryMango
         ElseIf e.KeyCode = Keys.F5 Then
             btnClear.PerformClick()
         End If
+    End Sub
+
+    Private Sub Form8SalesEntryMango_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+        ' Customers entered in another window since the last visit are offered too.
+        txtTo.AutoCompleteSource = AutoCompleteSource.CustomSource
+        txtTo.AutoCompleteCustomSource = op.autocompletename
+        txtTo.AutoCompleteMode = AutoCompleteMode.Suggest
+    End Sub
+
+    Private Sub Form8SalesEntryMango_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Click
+        Me.Location = New Point(0, 25)
+    End Sub
+
+    ''' <summary>
+    ''' Enter on the route offers its customers (every customer for none) in the name box.
+    ''' </summary>
+    Private Sub txtroute_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtroute.KeyDown
+        If e.KeyCode = Keys.Enter Then
+            txtTo.AutoCompleteSource = AutoCompleteSource.CustomSource
+            txtTo.AutoCompleteCustomSource = If(txtroute.Text.Trim = "", op.autocompletecustomernameduplicate, op.autocompletecustomename_route(txtroute.Text.Trim))
+            txtTo.AutoCompleteMode = AutoCompleteMode.Suggest
+            txtTo.Focus()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The customer's bonus left after the bonus items of this bill: paid out on the payment screen,
+    ''' or told when there is none.
+    ''' </summary>
+    Private Sub btnpaybonus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnpaybonus.Click
+        totbonus = 0
+        For l As Integer = 0 To dgviewitem.Rows.Count - 1
+            totbonus = totbonus + dgviewitem.Rows(l).Cells("colbonus").Value
+        Next
+        If currentbonus = 0 Then
+            MsgBox("Your balance Bonus is " & Val(currentbonus - totbonus))
+        Else
+            Paymentwithdraw.MdiParent = UniversalMaster
+            Paymentwithdraw.bonus = "yes"
+            Paymentwithdraw.name = txtTo.Text.Trim.ToUpper
+            Paymentwithdraw.totbonus = Val(currentbonus - totbonus)
+            Paymentwithdraw.invno = txtInvoiceNo.Text
+            Paymentwithdraw.Show()
+            UniversalMaster.Panel1.Controls.Add(Paymentwithdraw)
+            Shortcuts.SendToBack()
+            Paymentwithdraw.Location = New Point(0, 25)
+            Paymentwithdraw.WindowState = FormWindowState.Normal
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Dprint: the receipt staged for the direct print, on its own form.
+    ''' </summary>
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        dprint.Show()
     End Sub
 
     ''' <summary>

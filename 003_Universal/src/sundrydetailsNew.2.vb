@@ -29,6 +29,17 @@ Partial Public Class sundrydetailsNew
         End If
     End Sub
 
+    ''' <summary>
+    ''' Ctrl+S submits the account, F5 clears the entry and shows the lists again.
+    ''' </summary>
+    Private Sub sundrydetailsNew_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+        If e.Control AndAlso e.KeyCode = Keys.S AndAlso bnEnter.Enabled Then
+            bnEnter.PerformClick()
+        ElseIf e.KeyCode = Keys.F5 Then
+            btnclear.PerformClick()
+        End If
+    End Sub
+
     Private Sub bnEnter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bnEnter.Click
         ' The rights check runs before any validation, so users without the right see only this
         ' message.
