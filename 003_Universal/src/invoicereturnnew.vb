@@ -3,7 +3,9 @@ Imports System.Data.SqlClient
 ''' <summary>
 ''' Removes a whole sales bill (the "Sales Remove" menu): the bill, its lines and its sales account
 ''' row get status 1, the account row the day of removal as rtn_date (SalesReturnList lists these),
-''' and every line's quantity goes back into the stock row it was sold from.
+''' and every line's quantity goes back into the stock row it was sold from. The money the bill's
+''' save wrote goes too: the cash it received leaves the cash in hand and the cash book, and its
+''' customer's balance is summed again from his live sales accounts.
 ''' </summary>
 Public Class invoicereturnnew
     Dim con As New connection
@@ -64,6 +66,7 @@ Public Class invoicereturnnew
     ''' </summary>
     Public Shared Function RemoveBill(ByVal invoiceno As String, ByVal rtndate As Date) As Integer
         Dim con As New connection
+        Dim company As String = fetch_company()
         Dim con1 As New SqlConnection(con.dupconstr)
         con1.Open()
         Dim trans As SqlTransaction = con1.BeginTransaction
@@ -97,6 +100,20 @@ Public Class invoicereturnnew
             cmd.Parameters.Add("@invoiceno", SqlDbType.VarChar, 50).Value = invoiceno
             cmd.Parameters.Add("@rtn_date", SqlDbType.DateTime).Value = rtndate
             cmd.ExecuteNonQuery()
+            ' What the bill's save wrote of its money: the cash it received, in the cash book and the
+            ' cash in hand, goes out of both; its customer's balance is summed again as the save sums it.
+            cmd = New SqlCommand("SELECT coalesce(sum(cashinc) - sum(cashexp), 0) FROM cashtransactionhistory WHERE payid = @payid AND status = 0", con1, trans)
+            cmd.Parameters.Add("@payid", SqlDbType.VarChar, 250).Value = invoiceno
+            Dim cash As Double = Val(cmd.ExecuteScalar & "")
+            cmd = New SqlCommand("UPDATE cashstatus SET cashinhand = cashinhand - @cashinhand WHERE company = @company AND status = 0", con1, trans)
+            cmd.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = company
+            cmd.Parameters.Add("@cashinhand", SqlDbType.Money).Value = cash
+            cmd.ExecuteNonQuery()
+            Call New operations().updatecashtrans(invoiceno, con1, trans)
+            cmd = New SqlCommand("SELECT Customer FROM SALESACCOUNTS WHERE invoiceno = @invoiceno", con1, trans)
+            cmd.Parameters.Add("@invoiceno", SqlDbType.VarChar, 50).Value = invoiceno
+            Dim customer As String = cmd.ExecuteScalar & ""
+            Call New purchaseentryclass().modifysundrydetailsduplicate1(customer, getbalancesalesaccountsduplicate(customer, "Debtor", con1, trans), "Debtor", con1, trans)
             trans.Commit()
             con1.Close()
             Return dt.Rows.Count
