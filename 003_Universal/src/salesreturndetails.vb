@@ -78,7 +78,7 @@ Public Class salesreturndetails
     End Function
 
     Function fetchlines(ByVal invoiceno As String) As DataTable
-        Dim da As New SqlDataAdapter("SELECT company, Item, subcategory, bcode, Qty, UP, total, ItemCode FROM SALESDETAILS WHERE invoiceNo=@invoiceno and status=0 order by ItemSlno", con.dupcon)
+        Dim da As New SqlDataAdapter("SELECT company, Item, subcategory, bcode, Qty, UP, total, ItemCode FROM SALESDETAILS WHERE invoiceNo=@invoiceno and status>=0 order by ItemSlno", con.dupcon)
         da.SelectCommand.Parameters.Add("@invoiceno", SqlDbType.VarChar, 100).Value = invoiceno
         Dim dt As New DataTable
         da.Fill(dt)
