@@ -254,10 +254,27 @@ Partial Public Class modification
     End Sub
 
     Private Sub dgviewitem_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgviewitem.CellContentClick
-        If e.RowIndex < 0 OrElse dgviewitem.Columns(e.ColumnIndex).Name <> "bntremove" OrElse btnAdd.Enabled = False Then Exit Sub
-        If MsgBox("Do you want to remove this row?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+        If e.RowIndex < 0 OrElse btnAdd.Enabled = False Then Exit Sub
+        If dgviewitem.Columns(e.ColumnIndex).Name = "bntremove" Then
+            If MsgBox("Do you want to remove this row?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+                dgviewitem.Rows.RemoveAt(e.RowIndex)
+                totals()
+            End If
+        ElseIf dgviewitem.Columns(e.ColumnIndex).Name = "btnselect" Then
+            ' The line goes back into the entry boxes that Add reads (the item pick first, as its
+            ' batch fills price and tax), and off the grid, to be added again once changed.
+            Dim r As DataGridViewRow = dgviewitem.Rows(e.RowIndex)
+            Dim boxes(,) As Object = {{cbocompany, "colcompany"}, {cboitem, "colItem"}, {cbosubcat, "colSubcategory"}, {cbobcode, "colbcode"}, {txtitemcode, "colitemcode"}, {txtQty, "colnos"}, {txtPcs, "colPcs"}, {txtrack, "colrack"}, {txtUP, "colUP"}, {txtTax, "colTaxP"}, {txtcgst, "colCGST"}, {txtsgst, "colSGST"}, {txtventor, "colventor"}, {txtcode1, "colbarcode"}, {cboFreeQty, "colfreeqty"}, {txtItemDutyTax, "colExper"}, {txtBatterySlNo, "colBatterySlNo"}, {cboinex, "coltax_type"}, {txtbox, "colbox"}}
+            For c As Integer = 0 To boxes.GetUpperBound(0)
+                CType(boxes(c, 0), Control).Text = r.Cells(boxes(c, 1)).Value & ""
+            Next
+            ' The line's discount amount, as Add takes it: the amount itself, or its percent of the line.
+            Dim dis As Double = Val(r.Cells("coldis").Value & "")
+            txtItemdis.Text = IIf(chkdis.Checked Or dis = 0, dis, dis * 100 / (Val(txtUP.Text) * Val(txtQty.Text) * Val(txtPcs.Text)))
             dgviewitem.Rows.RemoveAt(e.RowIndex)
             totals()
+            ' Shows and focuses the box the quantity is changed in, by the unit chosen (chkuom).
+            chkuom_CheckedChanged(sender, e)
         End If
     End Sub
 
