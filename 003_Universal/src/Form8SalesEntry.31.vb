@@ -271,9 +271,9 @@ Partial Public Class Form8SalesEntry
     ''' </summary>
     Function fetcholdbalancesalesaccounts(ByVal dealer As String) As Double
         If Not btnSave.Enabled Then
-            ' Expects con.dupcon to be open already. If several rows match, the last one read
-            ' wins; no row returns 0.
+            ' If several rows match, the last one read wins; no row returns 0.
             Dim cmd As New SqlCommand("select granttotal-(paidamt+camt),balamt from salesmaster where invoiceno=@invoiceno and fina_year=@fina_year", con.dupcon)
+            If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
             cmd.Parameters.Add("@invoiceno", SqlDbType.VarChar, 500).Value = txtInvoiceNo.Text.Trim.ToUpper
             cmd.Parameters.Add("@fina_year", SqlDbType.VarChar, 500).Value = txtfyear.Text.Trim
             Dim reader As SqlDataReader = cmd.ExecuteReader
@@ -284,8 +284,9 @@ Partial Public Class Form8SalesEntry
             reader.Close()
             Return od
         Else
-            ' Expects con.sqlcon to be open already. No matching debtor returns 0.
+            ' No matching debtor returns 0.
             Dim com1 As New SqlCommand("select bal from sundry_details where  name=@dealer and status=0 and type=@type", con.sqlcon)
+            If con.sqlcon.State = ConnectionState.Closed Then con.sqlcon.Open()
             com1.Parameters.Add("@dealer", SqlDbType.VarChar, 300).Value = dealer
             com1.Parameters.Add("@type", SqlDbType.VarChar, 500).Value = "Debtor"
             Dim od As Double
