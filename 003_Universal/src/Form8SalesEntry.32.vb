@@ -19,6 +19,7 @@ Partial Public Class Form8SalesEntry
         sql.Parameters.Add("@inv", SqlDbType.VarChar, 500).Value = txtInvoiceNo.Text.Trim
         sql.Parameters.Add("@itemcode", SqlDbType.VarChar, 100).Value = itemcode
 
+        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
         Dim rs As SqlClient.SqlDataReader = sql.ExecuteReader
         Dim bl As Boolean
 

@@ -19,6 +19,7 @@ Partial Public Class Form8SalesEntryMango
         cmd.Parameters.Add("@slno", SqlDbType.VarChar, 500).Value = slno
         cmd.Parameters.Add("@inv", SqlDbType.VarChar, 500).Value = txtInvoiceNo.Text.Trim
         cmd.Parameters.Add("@itemcode", SqlDbType.VarChar, 100).Value = itemcode
+        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
         Dim rw As SqlDataReader = cmd.ExecuteReader
         Dim found As Boolean
         If rw.HasRows = True Then
