@@ -447,6 +447,8 @@ Partial Public Class Form8SalesEntry
     Public Sub loadbankname()
         Dim dt As New DataTable
         dt = getbankname1()
+        cbobank.DisplayMember = "bname"
+        cbobank.ValueMember = "bname"
         cbobank.DataSource = dt
     End Sub
     Public Function getbranch(ByVal bname As String) As DataTable

@@ -46,7 +46,8 @@ Public Class chequedetailsNew
             qry = "SELECT chdate, cno, Bankname, branch, DOP, pno, Dealer, camt FROM PURCHASEACCOUNTS WHERE status = 0 AND camt > 0 AND ISNULL(cno, '') <> '' AND chdate >= @sdate AND chdate < @edate"
             If cboDistributer.SelectedIndex > 0 Then qry = qry & " AND Dealer = @party"
         Else
-            qry = "SELECT chdate, Chno, bankname, branch, DOP, invoiceno, Customer, camt FROM SALESACCOUNTS WHERE status = 0 AND camt > 0 AND ISNULL(Chno, '') <> '' AND chdate >= @sdate AND chdate < @edate"
+            ' A bill's account row has no cheque date: the sales entry keeps it with the bill.
+            qry = "SELECT * FROM (SELECT ISNULL(a.chdate, m.chdate) AS chdate, a.Chno, a.bankname, a.branch, a.DOP, a.invoiceno, a.Customer, a.camt, a.slno FROM SALESACCOUNTS a LEFT JOIN SALESMASTER m ON m.invoiceNo = a.invoiceno AND m.fina_year = a.fina_year AND m.status = 0 WHERE a.status = 0 AND a.camt > 0 AND ISNULL(a.Chno, '') <> '') c WHERE chdate >= @sdate AND chdate < @edate"
             If cboDistributer.SelectedIndex > 0 Then qry = qry & " AND Customer = @party"
         End If
         Dim da As New SqlDataAdapter(qry & " ORDER BY chdate, slno", con.dupcon)
