@@ -40,6 +40,7 @@ Partial Public Class Form8SalesEntry
         If dtf.Rows.Count > 0 Then txtfyear.Text = dtf.Rows(0)(0) & "/" & dtf.Rows(0)(1)
         cb1.Checked = True
         autocompletecompanyduplicate()
+        ComboBoxEx1.DataSource = op.loadCompanyItemSubCat("")
         autocompletename()
         loadbankname()
         LoadStaffs()
