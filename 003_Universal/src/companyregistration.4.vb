@@ -133,7 +133,7 @@ Partial Public Class companyregistration
         End If
         bntsubmit.Enabled = False
         pb.Value = 0
-        BackgroundWorker1.RunWorkerAsync(New String() {txtcompany.Text.Trim.ToUpper, txtaddress.Text.Trim, txtphone.Text.Trim, txtmobile.Text.Trim, txtemail.Text.Trim, txttin.Text.Trim, txtcst.Text.Trim, txtGsd_no.Text.Trim, txtState.Text.Trim, txtscode.Text.Trim, txtCaption.Text.Trim, txtdbpath.Text.Trim, package(), pwd.Trim})
+        BackgroundWorker1.RunWorkerAsync(New String() {txtcompany.Text.Trim.ToUpper, txtaddress.Text.Trim, txtphone.Text.Trim, txtmobile.Text.Trim, txtemail.Text.Trim, txttin.Text.Trim, txtcst.Text.Trim, txtGsd_no.Text.Trim, txtState.Text.Trim.ToUpper, txtscode.Text.Trim, txtCaption.Text.Trim, txtdbpath.Text.Trim, package(), pwd.Trim})
     End Sub
 
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
