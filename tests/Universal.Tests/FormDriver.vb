@@ -36,11 +36,12 @@ End Module
 
 ''' <summary>
 ''' Answers every message box a form shows while it lives (OK, or Yes to a question) and keeps
-''' their texts, as a user reading them would.
+''' their texts, as a user reading them would; an input box (InputBox) gets Answer, when set.
 ''' </summary>
 Friend Class MessageBoxes
     Implements IDisposable
     Public ReadOnly Texts As New List(Of String)
+    Public Answer As String
     Private WithEvents timer As New Timer With {.Interval = 100}
 
     Sub New()
@@ -54,6 +55,9 @@ Friend Class MessageBoxes
                 Texts.Add(If(text Is Nothing, f.Text, CStr(text.GetValue(f))))
                 f.DialogResult = DialogResult.Yes
                 f.Close()
+            ElseIf Answer IsNot Nothing AndAlso f.GetType Is GetType(Form) AndAlso f.Modal Then
+                f.Controls.OfType(Of TextBox).First.Text = Answer
+                f.DialogResult = DialogResult.OK
             End If
         Next
     End Sub

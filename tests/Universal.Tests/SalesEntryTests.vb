@@ -1,4 +1,5 @@
 Imports System.Data.SqlClient
+Imports System.Reflection
 Imports System.Windows.Forms
 Imports Universal
 
@@ -9,9 +10,25 @@ Imports Universal
 Public Class SalesEntryTests
     Shared ReadOnly company As String = "E" & Guid.NewGuid.ToString("N").Substring(0, 10).ToUpper
 
+    ''' <summary>
+    ''' The company is registered through the registration form with its state typed as a user
+    ''' types it ("Kerala"); a sale within KERALA is then intra-state.
+    ''' </summary>
     Shared Sub New()
         connection.writesetting("ConnectionIdentifier.txt", "127.0.0.1")
-        Call New companyregistration().createcompany(company, "MAIN ROAD", "0471 2222222", "+919999999999", "a@b.in", "", "", "", "KERALA", "32", "", "/tmp", "GOLD", "secret")
+        Using boxes As New MessageBoxes With {.Answer = "secret"}, reg As New companyregistration
+            reg.Show()
+            Find(Of TextBox)(reg, "txtcompany").Text = company
+            Find(Of RichTextBox)(reg, "txtaddress").Text = "MAIN ROAD"
+            Find(Of TextBox)(reg, "txtState").Text = "Kerala"
+            Find(Of TextBox)(reg, "txtscode").Text = "32"
+            Find(Of TextBox)(reg, "txtdbpath").Text = "/tmp"
+            Find(Of RadioButton)(reg, "rbPackage3").Checked = True
+            Click(reg, "bntsubmit")
+            Do Until boxes.Texts.Count > 0
+                Application.DoEvents()
+            Loop
+        End Using
         Call New SelectCompany().setcompany(company)
         Call New AddState().Insert("KERALA", "32", "")
         Call New AddState().Insert("TAMIL NADU", "33", "")
@@ -46,13 +63,16 @@ Public Class SalesEntryTests
 
     ''' <summary>
     ''' An item as the item master keeps it, with 10 in stock in one batch: retail price, wholesale
-    ''' price and GST rate (half CGST, half SGST).
+    ''' price and GST rate (half CGST, half SGST). Given serial numbers, it is one unit of each
+    ''' instead, in a batch of its own, as the computer purchase stocks it.
     ''' </summary>
-    Shared Function NewItem(ByVal name As String, ByVal price As Double, ByVal wsprice As Double, ByVal tax As Double) As String
+    Shared Function NewItem(ByVal name As String, ByVal price As Double, ByVal wsprice As Double, ByVal tax As Double, ByVal ParamArray serials() As String) As String
         Dim item As String = name & Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
         Dim code As String = CStr(Read("select count(*) from ITEMMASTER").Rows(0)(0) + 1)
-        Run("insert into ITEMMASTER(ItemCode,company,item,category,subcategory,hsncode,Tax,Sp,fina_year,status,barcode1,punit,sunit,equatingunit) values('" & code & "','ACME','" & item & "','FMCG','STD','3401'," & tax & "," & price & ",'2024/2025',0,'" & code & "','NOS','NOS','1')",
-            "insert into STOCKREPORT(ItemCode,company,Item,qty,s_price,w_s_price,p_price,tax,CGST,SGST,mrp,batchcode,category,subcategory,status,rack) values('" & code & "','ACME','" & item & "',10," & price & "," & wsprice & "," & wsprice - 5 & "," & tax & "," & tax / 2 & "," & tax / 2 & "," & price + 5 & ",'B1','FMCG','STD',0,'0')")
+        Run("insert into ITEMMASTER(ItemCode,company,item,category,subcategory,hsncode,Tax,Sp,fina_year,status,barcode1,punit,sunit,equatingunit) values('" & code & "','ACME','" & item & "','FMCG','STD','3401'," & tax & "," & price & ",'2024/2025',0,'" & code & "','NOS','NOS','1')")
+        For Each batch As String In If(serials.Length = 0, {"10,'B1',NULL"}, serials.Select(Function(s) "1,'" & code & s & "','" & s & "'").ToArray)
+            Run("insert into STOCKREPORT(ItemCode,company,Item,qty,batchcode,computer_slno,s_price,w_s_price,p_price,tax,CGST,SGST,mrp,category,subcategory,status,rack) values('" & code & "','ACME','" & item & "'," & batch & "," & price & "," & wsprice & "," & wsprice - 5 & "," & tax & "," & tax / 2 & "," & tax / 2 & "," & price + 5 & ",'FMCG','STD',0,'0')")
+        Next
         Return item
     End Function
 
@@ -175,6 +195,92 @@ Public Class SalesEntryTests
             AddItem(f, soap, "11")
             Assert.Equal({"Quantity is more than stock"}, boxes.Texts)
             Assert.Equal(0, Find(Of DataGridView)(f, "dgviewitem").Rows.Cast(Of DataGridViewRow).Count(Function(r) r.Cells("colItem").Value IsNot Nothing))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ClearAfterASaveOpensTheNextBill()
+        Dim soap As String = NewItem("SOAP", 30, 25, 18)
+        Using boxes As New MessageBoxes, f = Entry("R")
+            AddItem(f, soap, "1")
+            Find(Of TextBox)(f, "txtPAmt").Text = Find(Of TextBox)(f, "txtGrandTotal").Text
+            Click(f, "btnSave")
+            Dim bill As String = Find(Of TextBox)(f, "txtInvoiceNo").Text
+            Click(f, "btnClear")
+            Assert.Equal({"Petty Sales", "0"}, {Find(Of TextBox)(f, "txtTo").Text, Find(Of TextBox)(f, "txtGrandTotal").Text})
+            Assert.NotEqual(bill, Find(Of TextBox)(f, "txtInvoiceNo").Text)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' A computer shop scans each serial number into a line of its own; the saved bill takes those
+    ''' serials out of stock.
+    ''' </summary>
+    <Fact>
+    Public Sub BillOfTwoScannedSerialsTakesThemOutOfStock()
+        Dim serials() As String = {"SN" & Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper, "SN" & Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper}
+        Dim laptop As String = NewItem("LAPTOP", 500, 450, 18, serials)
+        Run("update COMPANYMASTER set softwaretype='COMPUTER'")
+        Try
+            Using boxes As New MessageBoxes, f = Entry("R")
+                Find(Of CheckBox)(f, "chkslno").Checked = True
+                Dim box As TextBox = Find(Of TextBox)(f, "txtBatterySlNo")
+                For Each serial In serials
+                    ' Scanned into the serial box, which has the focus, and ended with Enter.
+                    box.Focus()
+                    box.Text = serial
+                    f.GetType.GetMethod("txtBatterySlNo_KeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {box, New KeyEventArgs(Keys.Enter)})
+                    Find(Of TextBox)(f, "txtQty").Text = "1"
+                    Click(f, "btnAdd")
+                Next
+                Find(Of TextBox)(f, "txtPAmt").Text = Find(Of TextBox)(f, "txtGrandTotal").Text
+                Click(f, "btnSave")
+                Assert.Equal({"Inserted successfully"}, boxes.Texts)
+            End Using
+        Finally
+            Run("update COMPANYMASTER set softwaretype='BARCODE'")
+        End Try
+        Assert.Equal(serials, Read("select battery_slno from SALESDETAILS where Item=@i order by ItemSlno", "@i", laptop).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))).ToArray)
+        Assert.Equal({0.0, 0.0}, Read("select qty from STOCKREPORT where Item=@i", "@i", laptop).Rows.Cast(Of DataRow).Select(Function(r) CDbl(r(0))).ToArray)
+    End Sub
+
+    ''' <summary>
+    ''' A bill paid by cheque keeps the bank, branch and account picked from the lists, and the
+    ''' cheque is listed in Sales › Cheque Details.
+    ''' </summary>
+    <Fact>
+    Public Sub BillPaidByChequeKeepsItsBankAndIsListedWithTheCheques()
+        Dim soap As String = NewItem("SOAP", 30, 25, 18)
+        Dim bill As String
+        Run("insert into BANKCREATION(bid,bname,accno,place,status) values('B1','FEDERAL BANK','111222','KOCHI',0)",
+            "insert into BALANCE(bid,bname,accno,place,camt,status) values('B1','FEDERAL BANK','111222','KOCHI',5000,0)")
+        Using boxes As New MessageBoxes, f = Entry("R")
+            AddItem(f, soap, "2")
+            Find(Of RadioButton)(f, "rb2").Checked = True
+            Find(Of TextBox)(f, "txtcno").Text = "456789"
+            Find(Of TextBox)(f, "txtcamt").Text = Find(Of TextBox)(f, "txtGrandTotal").Text
+            Click(f, "btnSave")
+            Assert.Equal({"Inserted successfully"}, boxes.Texts)
+            bill = Find(Of TextBox)(f, "txtInvoiceNo").Text
+        End Using
+        Assert.Equal({"FEDERAL BANK", "KOCHI", "111222", "456789"}, Read("select bankname, branch, accno, cno from SALESMASTER where invoiceNo=@b", "@b", bill).Rows(0).ItemArray)
+        Using boxes As New MessageBoxes, cheques As New chequedetailsNew With {.status = 0}
+            cheques.Show()
+            Click(cheques, "btnSearch")
+            Dim row As DataGridViewRow = Find(Of DataGridView)(cheques, "dgv").Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("colbillno").Value) = bill)
+            Assert.Equal({"456789", "FEDERAL BANK", "KOCHI"}, {row.Cells("colchno").Value, row.Cells("colbank").Value, row.Cells("colbranch").Value})
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The Item list offers the item master's items; picking one fills the line's item and price.
+    ''' </summary>
+    <Fact>
+    Public Sub ItemPickedFromTheItemListFillsTheLine()
+        Dim soap As String = NewItem("SOAP", 30, 25, 18)
+        Using boxes As New MessageBoxes, f = Entry("R")
+            Find(Of ComboBox)(f, "ComboBoxEx1").SelectedItem = soap & ",STD,ACME"
+            Assert.Equal({soap, "30"}, {Find(Of ComboBox)(f, "cboitem").Text, Val(Find(Of TextBox)(f, "txtUP").Text).ToString})
         End Using
     End Sub
 End Class
