@@ -206,6 +206,7 @@ Partial Class AddGstItem
         Me.Controls.Add(Me.Label48)
         Me.Controls.Add(Me.cmbcate)
         Me.Controls.Add(Me.Label1)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "AddGstItem"
         Me.Text = "Add GST To Items"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()

@@ -207,6 +207,7 @@ Partial Class BankchequedetailsNew
         Me.Controls.Add(Me.rbreceipt)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.lblhead)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "BankchequedetailsNew"
         Me.Text = "Cheque Details"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()

@@ -333,6 +333,7 @@ Partial Class Bankcreation
         Me.Controls.Add(Me.txtbank)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.lblhead)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "Bankcreation"
         Me.Text = "Bank Creation"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()

@@ -243,6 +243,7 @@ Partial Class Cashinhand
         Me.Controls.Add(Me.txtcompany)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.lblhead)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "Cashinhand"
         Me.Text = "Cash In Hand Entry"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()

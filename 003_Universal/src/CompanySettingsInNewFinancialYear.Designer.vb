@@ -100,6 +100,7 @@ Partial Class CompanySettingsInNewFinancialYear
         Me.ClientSize = New System.Drawing.Size(444, 184)
         Me.Controls.Add(Me.gbxcopystock)
         Me.Controls.Add(Me.lblMsg)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.Name = "CompanySettingsInNewFinancialYear"

@@ -309,6 +309,7 @@ Partial Class Depositform
         Me.Controls.Add(Me.txtincharge)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.lblhead)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "Depositform"
         Me.Text = "Deposit Form"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()

@@ -99,6 +99,7 @@ Partial Class ExportAcess
         Me.Controls.Add(Me.txtpath)
         Me.Controls.Add(Me.Label1)
         Me.CancelButton = Me.btnClose
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False

@@ -227,6 +227,7 @@ Partial Class FxBadDebts
         Me.Controls.Add(Me.dtpdate)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.lblhead)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "FxBadDebts"
         Me.Text = "Bad Debts"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()

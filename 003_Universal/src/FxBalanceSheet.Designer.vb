@@ -136,6 +136,7 @@ Partial Class FxBalanceSheet
         Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.btnPrint)
         Me.Controls.Add(Me.dgv)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "FxBalanceSheet"
         Me.Text = ":: :: BALANCE SHEET :: ::"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()

@@ -332,6 +332,7 @@ Partial Class FxCapitalInterest
         Me.Controls.Add(Me.lblid)
         Me.Controls.Add(Me.txtfyear)
         Me.Controls.Add(Me.lblCap)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "FxCapitalInterest"
         Me.Text = "Interest On Capital"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()

@@ -295,6 +295,7 @@ Partial Class FxOpeningStock
         Me.Controls.Add(Me.txtitem)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.lblhead)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "FxOpeningStock"
         Me.Text = "Opening Fixed Assets"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()

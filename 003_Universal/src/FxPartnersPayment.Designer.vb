@@ -309,6 +309,7 @@ Partial Class FxPartnersPayment
         Me.Controls.Add(Me.txtno)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.lblhead)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "FxPartnersPayment"
         Me.Text = "Payment For Partners"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()

@@ -64,6 +64,7 @@ Partial Class FxPrintPriview
         Me.Controls.Add(Me.CrystalReportViewer1)
         Me.Controls.Add(Me.Bt_Exit)
         Me.Controls.Add(Me.Bt_Print)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "FxPrintPriview"
         Me.Text = "Print Preview"
         Me.ResumeLayout(False)

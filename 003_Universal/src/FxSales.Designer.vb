@@ -558,6 +558,7 @@ Partial Class FxSales
         Me.Controls.Add(Me.txtno)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.lblhead)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "FxSales"
         Me.Text = "Sales"
         CType(Me.dgvitems, System.ComponentModel.ISupportInitialize).EndInit()

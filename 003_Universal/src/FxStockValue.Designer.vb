@@ -176,6 +176,7 @@ Partial Class FxStockValue
         Me.Controls.Add(Me.btnprint)
         Me.Controls.Add(Me.btnsearch)
         Me.Controls.Add(Me.lblhead)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "FxStockValue"
         Me.Text = "Stock Value"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()

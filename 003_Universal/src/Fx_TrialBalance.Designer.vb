@@ -132,6 +132,7 @@ Partial Class Fx_TrialBalance
         Me.Controls.Add(Me.btnDetailed)
         Me.Controls.Add(Me.btnPrint)
         Me.Controls.Add(Me.dgv)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "Fx_TrialBalance"
         Me.Text = ":: :: TRIAL BALANCE :: ::"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()

@@ -172,6 +172,7 @@ Partial Class LeaseStatusReport
         Me.Controls.Add(Me.txtname)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.lblhead)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "LeaseStatusReport"
         Me.Text = "Lease Status Report"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()

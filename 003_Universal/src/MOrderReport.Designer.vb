@@ -228,6 +228,7 @@ Partial Class MOrderReport
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.dtFrom)
         Me.Controls.Add(Me.Label1)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "MOrderReport"
         Me.Text = "Manufacturing Order Report"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()

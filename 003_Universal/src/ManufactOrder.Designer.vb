@@ -46,9 +46,6 @@ Partial Class ManufactOrder
         '
         'ManufactOrder
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1010, 560)
         Me.Controls.Add(Me.txtAdvance)
         Me.Controls.Add(Me.lblAdvance)
         Me.Name = "ManufactOrder"

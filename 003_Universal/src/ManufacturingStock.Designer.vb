@@ -354,6 +354,7 @@ Partial Class ManufacturingStock
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.dgv)
         Me.Controls.Add(Me.Label1)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "ManufacturingStock"
         Me.Text = "Finished Product Entry"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()

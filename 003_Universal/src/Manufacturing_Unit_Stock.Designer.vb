@@ -200,6 +200,7 @@ Partial Class Manufacturing_Unit_Stock
         Me.Controls.Add(Me.btnExport)
         Me.Controls.Add(Me.btnRefresh)
         Me.Controls.Add(Me.Label1)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "Manufacturing_Unit_Stock"
         Me.Text = "Raw Material Details"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()

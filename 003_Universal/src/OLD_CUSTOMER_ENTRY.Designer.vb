@@ -220,6 +220,7 @@ Partial Class OLD_CUSTOMER_ENTRY
         Me.Controls.Add(Me.rbcustomer)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.lblhead)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "OLD_CUSTOMER_ENTRY"
         Me.Text = "Old Customer Entry"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()

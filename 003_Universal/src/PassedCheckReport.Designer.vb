@@ -235,6 +235,7 @@ Partial Class PassedCheckReport
         Me.Controls.Add(Me.dtpFrom)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.lblhead)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "PassedCheckReport"
         Me.Text = "Passed Cheque List"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()

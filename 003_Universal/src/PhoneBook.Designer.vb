@@ -146,6 +146,7 @@ Partial Class PhoneBook
         Me.Controls.Add(Me.txtname)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.lblhead)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "PhoneBook"
         Me.Text = "Phone Book"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()

@@ -832,6 +832,7 @@ Partial Class PreMangoSales
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.lblPurchaseno)
         Me.Controls.Add(Me.Label1)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "PreMangoSales"
         Me.Text = "Pre Sales"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()

@@ -189,6 +189,7 @@ Partial Class PriceDetails
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.txtcompany)
         Me.Controls.Add(Me.Label1)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "PriceDetails"
         Me.Text = "Price List"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()

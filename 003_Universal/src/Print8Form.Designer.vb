@@ -90,6 +90,7 @@ Partial Class Print8Form
         Me.Controls.Add(Me.btPrint)
         Me.Controls.Add(Me.btngrp)
         Me.Controls.Add(Me.CrystalReportViewer1)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "Print8Form"
         Me.Text = "Form 8 Print"
         Me.ResumeLayout(False)

@@ -78,6 +78,7 @@ Partial Class Print8bForm
         Me.Controls.Add(Me.Bt_Print)
         Me.Controls.Add(Me.btPrint)
         Me.Controls.Add(Me.CrystalReportViewer1)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "Print8bForm"
         Me.Text = "Form 8B Print"
         Me.ResumeLayout(False)

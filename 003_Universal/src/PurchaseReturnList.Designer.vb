@@ -244,6 +244,7 @@ Partial Class PurchaseReturnList
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.dtpFrom)
         Me.Controls.Add(Me.Label2)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "PurchaseReturnList"
         Me.Text = "Purchase Return List"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()

@@ -482,6 +482,7 @@ Partial Class PurchaseSaleOrder
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.lblpno)
         Me.Controls.Add(Me.Label1)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "PurchaseSaleOrder"
         Me.Text = "Order"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()

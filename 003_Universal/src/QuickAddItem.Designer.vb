@@ -193,6 +193,7 @@ Partial Class QuickAddItem
         Me.Controls.Add(Me.txtcompany)
         Me.Controls.Add(Me.Label1)
         Me.CancelButton = Me.btnCancel
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False

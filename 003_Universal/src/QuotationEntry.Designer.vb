@@ -554,6 +554,7 @@ Partial Class QuotationEntry
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.lblentryno)
         Me.Controls.Add(Me.Label1)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "QuotationEntry"
         Me.Text = "Quotation"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()

@@ -168,6 +168,7 @@ Partial Class ReceiptAndPaymentReport
         Me.Controls.Add(Me.dtpFrom)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.lblhead)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "ReceiptAndPaymentReport"
         Me.Text = "Receipt and Payment Account"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()

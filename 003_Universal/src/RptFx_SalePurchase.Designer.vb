@@ -239,6 +239,7 @@ Partial Class RptFx_SalePurchase
         Me.Controls.Add(Me.dtpFrom)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.lblCap)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "RptFx_SalePurchase"
         Me.Text = "Fixed Asset Purchase / Sales Report"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()

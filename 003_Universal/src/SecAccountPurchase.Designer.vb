@@ -336,6 +336,7 @@ Partial Class SecAccountPurchase
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.cboFromdb)
         Me.Controls.Add(Me.Label1)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "SecAccountPurchase"
         Me.Text = "Secondary Account Purchase"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()

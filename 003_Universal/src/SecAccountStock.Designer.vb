@@ -238,6 +238,7 @@ Partial Class SecAccountStock
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.cboFromdb)
         Me.Controls.Add(Me.Label1)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "SecAccountStock"
         Me.Text = "Secondary Account Stock"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()

@@ -142,6 +142,7 @@ Partial Class SelectAupplier
         Me.Controls.Add(Me.txtsearch)
         Me.Controls.Add(Me.Label1)
         Me.CancelButton = Me.btnClose
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.ShowInTaskbar = False

@@ -31,8 +31,6 @@ Partial Class Serv_cheque
         '
         'Serv_cheque
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 15.0!)
-        Me.ClientSize = New System.Drawing.Size(860, 470)
         Me.Name = "Serv_cheque"
         Me.Text = "Service Cheque"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()

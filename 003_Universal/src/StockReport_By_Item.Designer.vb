@@ -335,6 +335,7 @@ Partial Class StockReport_By_Item
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.cbocompany)
         Me.Controls.Add(Me.Label1)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "StockReport_By_Item"
         Me.Text = "Item Stock Report"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()

@@ -315,6 +315,7 @@ Partial Class StocktransferReport
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.cbostatus)
         Me.Controls.Add(Me.Label7)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "StocktransferReport"
         Me.Text = "Stock Transfer Report"
         CType(Me.dgviewitem, System.ComponentModel.ISupportInitialize).EndInit()

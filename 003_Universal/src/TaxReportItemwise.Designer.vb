@@ -320,6 +320,7 @@ Partial Class TaxReportItemwise
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.dtpFrom)
         Me.Controls.Add(Me.Label1)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "TaxReportItemwise"
         Me.Text = "Tax Report Item Wise"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()

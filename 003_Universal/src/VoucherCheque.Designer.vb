@@ -194,6 +194,7 @@ Partial Class VoucherCheque
         Me.Controls.Add(Me.cbomode)
         Me.Controls.Add(Me.lblSelect)
         Me.Controls.Add(Me.lblhead)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "VoucherCheque"
         Me.Text = "Voucher Cheques"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()

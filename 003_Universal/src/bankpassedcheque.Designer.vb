@@ -213,6 +213,7 @@ Partial Class bankpassedcheque
         Me.Controls.Add(Me.dtpFrom)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.lblhead)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "bankpassedcheque"
         Me.Text = "Bank Passed Cheque"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()

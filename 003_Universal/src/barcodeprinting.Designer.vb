@@ -79,6 +79,7 @@ Partial Class barcodeprinting
         Me.ClientSize = New System.Drawing.Size(700, 600)
         Me.Controls.Add(Me.PrintPreviewControl1)
         Me.Controls.Add(Me.Panel1)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "barcodeprinting"
         Me.Text = "Barcode Printing"
         Me.Panel1.ResumeLayout(False)

@@ -223,6 +223,7 @@ Partial Class chequedetailsNew
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.dtpFrom)
         Me.Controls.Add(Me.Label2)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "chequedetailsNew"
         Me.Text = "Cheque Details"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()

@@ -188,6 +188,7 @@ Partial Class discountlist
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.dtp1)
         Me.Controls.Add(Me.Label1)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "discountlist"
         Me.Text = "Discount List"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()

@@ -79,6 +79,7 @@ Partial Class dprint
         Me.ClientSize = New System.Drawing.Size(384, 561)
         Me.Controls.Add(Me.PrintPreviewControl1)
         Me.Controls.Add(Me.Panel1)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "dprint"
         Me.Text = "Receipt Print"
         Me.Panel1.ResumeLayout(False)

@@ -253,6 +253,7 @@ Partial Class invoicereturnnew
         Me.Controls.Add(Me.btnSearch)
         Me.Controls.Add(Me.txtInvoiceNo)
         Me.Controls.Add(Me.Label1)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "invoicereturnnew"
         Me.Text = "Sales Remove"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()

@@ -253,6 +253,7 @@ Partial Class invoicereturnspares1
         Me.Controls.Add(Me.btnSearch)
         Me.Controls.Add(Me.txtPurchaseNo)
         Me.Controls.Add(Me.Label1)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "invoicereturnspares1"
         Me.Text = "Purchase Return"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()

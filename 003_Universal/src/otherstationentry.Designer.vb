@@ -195,6 +195,7 @@ Partial Class otherstationentry
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.cbostation)
         Me.Controls.Add(Me.Label1)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "otherstationentry"
         Me.Text = "Other Station Entry"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()

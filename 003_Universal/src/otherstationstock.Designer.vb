@@ -269,6 +269,7 @@ Partial Class otherstationstock
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.cbostation)
         Me.Controls.Add(Me.Label1)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "otherstationstock"
         Me.Text = "Other Station Stock"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()

@@ -441,6 +441,7 @@ Partial Class productmaster
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.lblmfid)
         Me.Controls.Add(Me.Label1)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "productmaster"
         Me.Text = "Product Master"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()

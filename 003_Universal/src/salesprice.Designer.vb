@@ -210,6 +210,7 @@ Partial Class salesprice
         Me.Controls.Add(Me.rbcategory)
         Me.Controls.Add(Me.rbcompany)
         Me.Controls.Add(Me.rbitem)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "salesprice"
         Me.Text = "Items Price List"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()

@@ -415,6 +415,7 @@ Partial Class salesreturndetails
         Me.Controls.Add(Me.btnAdd)
         Me.Controls.Add(Me.txtInvoiceNo)
         Me.Controls.Add(Me.Label1)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "salesreturndetails"
         Me.Text = "Sales Return"
         CType(Me.dgviewitem, System.ComponentModel.ISupportInitialize).EndInit()

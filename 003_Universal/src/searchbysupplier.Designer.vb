@@ -342,6 +342,7 @@ Partial Class searchbysupplier
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.dtpFrom)
         Me.Controls.Add(Me.Label2)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "searchbysupplier"
         Me.Text = "Purchase Search by Supplier"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()

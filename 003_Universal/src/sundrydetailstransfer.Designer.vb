@@ -185,6 +185,7 @@ Partial Class sundrydetailstransfer
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.cboFromdb)
         Me.Controls.Add(Me.Label1)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "sundrydetailstransfer"
         Me.Text = "Sundry Details Transfer"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()

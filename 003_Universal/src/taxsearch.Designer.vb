@@ -271,6 +271,7 @@ Partial Class taxsearch
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.dtpFrom)
         Me.Controls.Add(Me.Label1)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "taxsearch"
         Me.Text = "Purchase Tax Search"
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).EndInit()
