@@ -42,18 +42,22 @@ namespace DevComponents.DotNetBar
         private void RebuildBar()
         {
             bar.Controls.Clear();
-            foreach (var item in Items.OfType<ButtonItem>())
+            var items = Items.OfType<ButtonItem>().ToList();
+            foreach (var item in items)
             {
                 item.CheckedChanged -= ItemCheckedChanged;
                 item.CheckedChanged += ItemCheckedChanged;
                 var b = new Button { FlatStyle = FlatStyle.Flat, Tag = item, Margin = new Padding(2, 2 + ItemPaddingTop, 2, 2 + ItemPaddingBottom) };
                 b.FlatAppearance.BorderSize = 0;
+                // Each button names its pane, over its image; the buttons share the bar's width.
+                b.Text = item.Text;
+                b.ForeColor = ColorScheme.Get(eColorSchemePart.ItemText);
                 if (item.Image != null)
                 {
                     b.Image = Painter.Scaled(item.Image, ImageSizeSummaryLine);
-                    b.Size = new Size(b.Image.Width + 6, b.Image.Height + 6);
+                    b.Size = new Size(Math.Max(b.Image.Width + 6, bar.ClientSize.Width / items.Count - 4), b.Image.Height + 6);
                 }
-                else { b.Text = item.Text; b.AutoSize = true; b.ForeColor = ColorScheme.Get(eColorSchemePart.ItemText); }
+                else b.AutoSize = true;
                 tips.SetToolTip(b, string.IsNullOrEmpty(item.Tooltip) ? item.Text : item.Tooltip);
                 b.Click += (s, e) => Select((ButtonItem)((Control)s).Tag);
                 bar.Controls.Add(b);
