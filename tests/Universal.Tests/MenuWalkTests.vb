@@ -1,3 +1,4 @@
+Imports System.Drawing
 Imports System.Reflection
 Imports System.Windows.Forms
 Imports Universal
@@ -7,7 +8,8 @@ Imports Universal
 ''' logged in to through the program's own start, its menus refreshed (Settings › Refresh Menus,
 ''' then log out and in again), and every menu item the user sees and every Shortcuts button is
 ''' clicked once. Each opens its form or shows the program's own message; none may end in an
-''' exception. Log out then brings the login back, and Exit the company picker.
+''' exception, and each form lies within the main window as it opens on a 1366×768 screen (issue
+''' 25). Log out then brings the login back, and Exit the company picker.
 ''' </summary>
 Public Class MenuWalkTests
     Private ReadOnly output As Abstractions.ITestOutputHelper
@@ -87,6 +89,12 @@ Public Class MenuWalkTests
                 Faults.Add(name & ": " & Describe(ex))
             End Try
             Dim opened As List(Of Form) = Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible AndAlso Not before.Contains(f) AndAlso Not f.GetType.Name.Contains("MessageBox")).ToList
+            ' Each form lies within the part of the main window that shows the forms (Panel1).
+            Dim area As Rectangle = Main.Panel1.RectangleToScreen(Main.Panel1.ClientRectangle)
+            For Each f As Form In opened.Where(Function(o) o IsNot Main)
+                Dim r As Rectangle = If(f.Parent Is Nothing, f.Bounds, f.Parent.RectangleToScreen(f.Bounds))
+                If Not area.Contains(r) Then Faults.Add(name & ": " & f.GetType.Name & " at " & r.ToString & " reaches outside the main window's " & area.ToString)
+            Next
             Lines.Add(name & " -> " & String.Join(", ", opened.Select(Function(f) f.GetType.Name).Concat(dialogs.Select(Function(d) d & " (dialog)"))) &
                       If(Screen.Messages.Count > 0, " [" & String.Join(" | ", Screen.Messages) & "]", ""))
             For Each f As Form In If(leave, New List(Of Form), opened)
@@ -128,6 +136,9 @@ Public Class MenuWalkTests
                              TheLogin.btnlogin.PerformClick()
                          End Sub, True)
         Assert.True(Main.Visible, String.Join(vbLf, w.Lines.Concat(w.Faults)))
+        ' The main window as it opens maximized on a 1366×768 screen, whatever screen the test has.
+        Main.WindowState = FormWindowState.Normal
+        Main.Bounds = New Rectangle(0, 0, 1366, 768)
     End Sub
 
     Private Shared Function Company(ByVal type As String) As String
