@@ -218,7 +218,7 @@ Partial Class invoicereturnnew
         '
         'btnRemove
         '
-        Me.btnRemove.Location = New System.Drawing.Point(340, 8)
+        Me.btnRemove.Location = New System.Drawing.Point(12, 500)
         Me.btnRemove.Name = "btnRemove"
         Me.btnRemove.Size = New System.Drawing.Size(120, 28)
         Me.btnRemove.TabIndex = 12
@@ -227,7 +227,7 @@ Partial Class invoicereturnnew
         '
         'btnClear
         '
-        Me.btnClear.Location = New System.Drawing.Point(470, 8)
+        Me.btnClear.Location = New System.Drawing.Point(142, 500)
         Me.btnClear.Name = "btnClear"
         Me.btnClear.Size = New System.Drawing.Size(90, 28)
         Me.btnClear.TabIndex = 13
