@@ -68,9 +68,17 @@ Public Class SelectCompany
         End If
     End Sub
 
+    ''' <summary>
+    ''' Inside the main window the registration goes into its Panel1, as the main window's menus
+    ''' open their forms; Panel1 covers the rest of the window.
+    ''' </summary>
     Private Sub linkCreateNew_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkCreateNew.LinkClicked
         If Me.MdiParent IsNot Nothing Then
             companyregistration.MdiParent = Me.MdiParent
+            companyregistration.Show()
+            UniversalMaster.Panel1.Controls.Add(companyregistration)
+            Shortcuts.SendToBack()
+            companyregistration.Location = New Point(0, 25)
         End If
         companyregistration.Show()
         companyregistration.BringToFront()
