@@ -7,6 +7,15 @@ Namespace My
         End Sub
 
         ''' <summary>
+        ''' An exception that escapes an event handler shows Windows Forms' exception dialog, and
+        ''' the program goes on unless the user quits there, as on Windows. Without a handler Mono
+        ''' writes it to the console and ends the program, since it counts no session as interactive.
+        ''' </summary>
+        Private Sub MyApplication_UnhandledException(ByVal sender As Object, ByVal e As Global.Microsoft.VisualBasic.ApplicationServices.UnhandledExceptionEventArgs) Handles Me.UnhandledException
+            e.ExitApplication = New ThreadExceptionDialog(e.Exception).ShowDialog() = DialogResult.Abort
+        End Sub
+
+        ''' <summary>
         ''' A dialog that ends by hiding itself (Trial does) leaves the other windows disabled under
         ''' Mono, where .NET enables them again as ShowDialog returns. So each dialog is watched from
         ''' the first idle moment of its loop, and when it hides and no other dialog is showing, the
