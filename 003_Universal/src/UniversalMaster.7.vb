@@ -68,6 +68,10 @@ Partial Public Class UniversalMaster
     End Sub
 
     Private Sub RefreshMenusToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RefreshMenusToolStripMenuItem.Click
+        ' The main window and Activation1 outlive a change of company (Settings > SelectCompany), so
+        ' the connections and the package are taken anew from the company in use.
+        con = New connection
+        con1 = New SqlConnection(con.dupconstr())
         ' Only the USER_MENUS rebuild depends on this answer. The USER_ROLES rebuild below also
         ' runs on No, and on Yes it runs a second time after RefreshMenuItems.
         Dim prompt As Boolean = MsgBox("Do you want to refresh menu items ?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes
@@ -78,7 +82,7 @@ Partial Public Class UniversalMaster
         Dim dt As New DataTable
         Dim arlist As New ArrayList
 
-        arlist = Activation1.IsAddAnySubPackageSystem
+        arlist = New Activation1().IsAddAnySubPackageSystem
         ' Item(0) has no fallback, so an empty list throws here.
         Dim Package As String = arlist.Item(0)
         Dim SubPackage As String
@@ -205,7 +209,7 @@ Partial Public Class UniversalMaster
             Dim arlist As New ArrayList
             Dim prod As String
             Dim subprod As String
-            arlist = Activation1.IsAddAnySubPackageSystem
+            arlist = New Activation1().IsAddAnySubPackageSystem
             prod = arlist.Item(0)
             Try
                 subprod = arlist.Item(1)
