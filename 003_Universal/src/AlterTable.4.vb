@@ -17,7 +17,8 @@ Partial Public Class AlterTable
     End Sub
 
     ''' <summary>
-    ''' Enter moves on through the field entry: table, field, type, size, then add.
+    ''' Enter moves on through the field entry: table, field, type, size (where the type takes one),
+    ''' then add.
     ''' </summary>
     Private Sub entrykeys(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txttable.KeyDown, txtfname.KeyDown, cmdtype.KeyDown, txtsize.KeyDown, cmbauto.KeyDown, txtdefault.KeyDown, btnadd.KeyDown
         If e.KeyCode <> Keys.Enter Then Exit Sub
@@ -25,9 +26,9 @@ Partial Public Class AlterTable
             txtfname.Focus()
         ElseIf sender Is txtfname Then
             cmdtype.Focus()
-        ElseIf sender Is cmdtype Then
+        ElseIf sender Is cmdtype And txtsize.Enabled Then
             txtsize.Focus()
-        ElseIf sender Is txtsize Then
+        ElseIf sender Is txtsize Or sender Is cmdtype Then
             If cmbauto.Visible Then
                 cmbauto.Focus()
             ElseIf txtdefault.Visible Then
@@ -193,6 +194,7 @@ Partial Public Class AlterTable
         con.dupcon.Close()
         Dim codecol As String = IIf(dt.Columns.Contains("itemcode"), "itemcode", "clientid")
         pb.Maximum = Math.Max(dt.Rows.Count, 1)
+        pb.Value = 0
         Dim n As Integer = 0
         con.dupcon.Open()
         For Each r As DataRow In dt.Rows
@@ -201,7 +203,7 @@ Partial Public Class AlterTable
             cmd.Parameters.Add("@itemcode", SqlDbType.VarChar, 50).Value = r(codecol) & ""
             cmd.Parameters.Add("@batch", SqlDbType.VarChar, 300).Value = r(batchcol) & ""
             n += cmd.ExecuteNonQuery
-            BackgroundWorker1.ReportProgress(Math.Min(pb.Maximum, n))
+            pb.PerformStep()
         Next
         con.dupcon.Close()
         MsgBox(n & " stock rows updated", MsgBoxStyle.Information)
@@ -333,10 +335,12 @@ Partial Public Class AlterTable
 
     ''' <summary>
     ''' Synchronize-S copies the accounts and stock to the web database (OnlineSales) on the first
-    ''' worker, Sales the bills that the web database lacks yet on the second, whose bar shows them
-    ''' going; the end is told.
+    ''' worker, table by table, Sales the bills that the web database lacks yet on the second; each
+    ''' worker's bar shows its work going, and the end is told.
     ''' </summary>
     Private Sub Btnsynsql_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btnsynsql.Click
+        pb.Maximum = 100
+        pb.Value = 0
         If Not BackgroundWorker1.IsBusy Then BackgroundWorker1.RunWorkerAsync()
     End Sub
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
@@ -344,7 +348,12 @@ Partial Public Class AlterTable
         If Not BackgroundWorker2.IsBusy Then BackgroundWorker2.RunWorkerAsync()
     End Sub
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
-        Call New OnlineSales().copyFromDesktopToWeb()
+        Dim online As New OnlineSales, tables() As String = online.tbl
+        For i As Integer = 0 To tables.Length - 1
+            online.tbl = {tables(i)}
+            online.copyFromDesktopToWeb()
+            BackgroundWorker1.ReportProgress((i + 1) * 100 \ tables.Length)
+        Next
     End Sub
     Private Sub BackgroundWorker2_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker2.DoWork
         Dim web As New DataTable, bills As New DataTable
