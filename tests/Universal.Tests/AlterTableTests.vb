@@ -91,4 +91,44 @@ Public Class AlterTableTests
         Assert.Contains("Synchronized with the web database", Run("Btnsynsql", "Synchronized"))
         Assert.Equal(1, FormsCompany.QueryIn("web", "select * from stockreport where itemcode=@p0", code).Rows.Count)
     End Sub
+
+    <Fact>
+    Public Sub UpdateStockPurAfterSynchronizeSUpdatesEveryRow()
+        Dim a As String = Unique("I"), b As String = Unique("I")
+        For Each code As String In {a, b}
+            FormsCompany.ExecIn(Shop, "insert into stockreport(itemcode,item,qty,batchcode,status) values(@p0,'SOAP',1,'',0)", code)
+            FormsCompany.ExecIn(Shop, "insert into purchasedetails(purchaseno,clientid,item,quantity,bcode,status) values(@p0,@p0,'SOAP',3,'',0)", code)
+        Next
+        Using s As New Answers
+            Dim f As New AlterTable
+            f.Show()
+            Click(f, "Btnsynsql")
+            Dim until As Date = Now.AddSeconds(60)
+            Do While Not s.Messages.Contains("Synchronized with the web database") AndAlso Now < until
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            Loop
+            Assert.Equal(100, Find(Of ProgressBar)(f, "pb").Value)
+            Click(f, "Button9")
+            f.Close()
+            Assert.Contains(s.Messages, Function(m) m.EndsWith(" stock rows updated"))
+        End Using
+        Dim sql As String = "select qty from stockreport where itemcode=@p0"
+        Assert.Equal({4.0, 4.0}, {CDbl(FormsCompany.QueryIn(Shop, sql, a).Rows(0)(0)), CDbl(FormsCompany.QueryIn(Shop, sql, b).Rows(0)(0))})
+    End Sub
+
+    <Fact>
+    Public Sub EnterOnTheTypeGoesPastTheSizeThatBitAndIntDisable()
+        Dim f As New AlterTable
+        f.Show()
+        Dim type As ComboBox = Find(Of ComboBox)(f, "cmdtype"), enter As New KeyEventArgs(Keys.Enter)
+        Dim keydown As Reflection.MethodInfo = GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        type.Text = "Bit"
+        keydown.Invoke(type, {enter})
+        Assert.True(Find(Of TextBox)(f, "txtdefault").Focused)
+        type.Text = "Int"
+        keydown.Invoke(type, {enter})
+        Assert.True(Find(Of Button)(f, "btnadd").Focused)
+        f.Close()
+    End Sub
 End Class
