@@ -43,7 +43,8 @@ Public Class chequedetailsNew
         ShowSide()
         Dim qry As String
         If status = 1 Then
-            qry = "SELECT chdate, cno, Bankname, branch, DOP, pno, Dealer, camt FROM PURCHASEACCOUNTS WHERE status = 0 AND camt > 0 AND ISNULL(cno, '') <> '' AND chdate >= @sdate AND chdate < @edate"
+            ' A purchase's account row has no cheque date: the purchase entry keeps it with the bill.
+            qry = "SELECT * FROM (SELECT ISNULL(a.chdate, m.chdate) AS chdate, a.cno, a.Bankname, a.branch, a.DOP, a.pno, a.Dealer, a.camt, a.Slno FROM PURCHASEACCOUNTS a LEFT JOIN PurchaseMaster m ON 'Pu' + m.PurchaseNo = a.pno AND m.fina_year = a.fina_year AND m.status = 0 WHERE a.status = 0 AND a.camt > 0 AND ISNULL(a.cno, '') <> '') c WHERE chdate >= @sdate AND chdate < @edate"
             If cboDistributer.SelectedIndex > 0 Then qry = qry & " AND Dealer = @party"
         Else
             ' A bill's account row has no cheque date: the sales entry keeps it with the bill.

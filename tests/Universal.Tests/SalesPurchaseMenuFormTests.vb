@@ -303,6 +303,27 @@ Public Class SalesPurchaseMenuFormTests
         f.Close()
     End Sub
 
+    ''' <summary>
+    ''' A purchase entry's cheque, whose date the purchase entry keeps with the bill, is listed with
+    ''' that date beside a Purchase Account payment's cheque.
+    ''' </summary>
+    <Fact>
+    Public Sub ChequeDetailsListsAPurchaseChequeWithTheDateOfItsBill()
+        Dim day As New Date(2021, 1, 25)
+        Call New operations().insertpurchaseaccount1duplicate("PuP9025", day.AddDays(-3), "DIST Z", "", 2765, 0, 0, "TOWN", 2765, "INV-P9025", 2765, "PURCHQ601", "SBI", "Cheque", "KOCHI", "111", 0, 0, "2020-2021")
+        FormsCompany.Exec("INSERT INTO PURCHASEMASTER (PurchaseNo, InvoiceNo, DOP, Dealer, mode, cno, camt, chdate, ActualAmt, PaidAmt, BalAmt, fina_year, status) VALUES ('P9025', 'INV-P9025', @p0, 'DIST Z', 'Cheque', 'PURCHQ601', 2765, @p1, 2765, 0, 0, '2020-2021', 0)", day.AddDays(-3), day)
+        FormsCompany.Exec("INSERT INTO PURCHASEACCOUNTS (pno, DOP, Dealer, camt, cno, Bankname, chdate, pstate, status) VALUES ('PA9025', @p0, 'DIST Z', 500, 'PAYCHQ602', 'SBI', @p0, 1, 0)", day)
+        Dim f As New chequedetailsNew
+        f.status = 1
+        f.Show()
+        Range(f.dtpFrom, f.dtpTo, day)
+        f.btnSearch.PerformClick()
+        Assert.Equal({"PURCHQ601", "PAYCHQ602"}, f.dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("colchno").Value)).ToArray)
+        Assert.Equal({day, day}, f.dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) CDate(r.Cells("colchdate").Value)).ToArray)
+        Assert.Equal("3265.00", f.txttotal.Text)
+        f.Close()
+    End Sub
+
     <Fact>
     Public Sub PreSaleBillIsSavedWithItsLinesAndExpenses()
         Dim f As New PreMangoSales
