@@ -224,14 +224,14 @@ Partial Public Class Form8SalesEntry
             End If
             If cmbstate.Text.Trim = companystate Then
 
-                dgviewitem.Columns("colsgst").HeaderText = "SGST"
+                dgviewitem.Columns("colSGST").HeaderText = "SGST"
                 dgviewitem.Columns("colsgstamt").HeaderText = "SGST Amt"
-                dgviewitem.Columns("colcgst").Visible = True
+                dgviewitem.Columns("colCGST").Visible = True
                 dgviewitem.Columns("colcgstamt").Visible = True
             Else
-                dgviewitem.Columns("colcgst").Visible = False
+                dgviewitem.Columns("colCGST").Visible = False
                 dgviewitem.Columns("colcgstamt").Visible = False
-                dgviewitem.Columns("colsgst").HeaderText = "IGST"
+                dgviewitem.Columns("colSGST").HeaderText = "IGST"
                 dgviewitem.Columns("colsgstamt").HeaderText = "IGST Amt"
             End If
 

@@ -176,6 +176,28 @@ Public Class SalesEntryTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Picking another state refills the item in the entry boxes with IGST, the whole rate; its line
+    ''' carries that tax and the bill keeps the state's code.
+    ''' </summary>
+    <Fact>
+    Public Sub StatePickedAfterTheItemRefillsItsIgstAndTheBillKeepsTheStateCode()
+        Dim soap As String = NewItem("SOAP", 30, 25, 18)
+        Using boxes As New MessageBoxes, f = Entry("R")
+            Find(Of ComboBox)(f, "cbocompany").SelectedItem = "ACME"
+            Find(Of ComboBox)(f, "cboitem").SelectedItem = soap
+            Find(Of ComboBox)(f, "cmbstate").SelectedItem = "TAMIL NADU"
+            Assert.Equal("18", Find(Of TextBox)(f, "txtsgst").Text)
+            Find(Of TextBox)(f, "txtQty").Text = "1"
+            Click(f, "btnAdd")
+            Find(Of TextBox)(f, "txtPAmt").Text = Find(Of TextBox)(f, "txtGrandTotal").Text
+            Click(f, "btnSave")
+            Dim bill As String = Find(Of TextBox)(f, "txtInvoiceNo").Text
+            Assert.Equal({"TAMIL NADU", "33"}, Read("select cu_state, cu_st_code from SALESMASTER where invoiceNo=@b", "@b", bill).Rows(0).ItemArray)
+            Assert.Equal(5.4, CDbl(Read("select taxamt from SALESDETAILS where invoiceNo=@b", "@b", bill).Rows(0)(0)))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub BillWithoutCustomerIsNotSaved()
         Dim soap As String = NewItem("SOAP", 30, 25, 18)
