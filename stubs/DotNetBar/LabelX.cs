@@ -1,5 +1,5 @@
 // Stand-in for DevComponents.DotNetBar.LabelX: a Windows Forms Label with the suite's text
-// alignment (vertically centred).
+// alignment (vertically centred) and its transparent background, which shows its parent's.
 using System.Drawing;
 using System.Windows.Forms;
 
@@ -9,7 +9,7 @@ namespace DevComponents.DotNetBar
     {
         private StringAlignment textAlignment;
 
-        public LabelX() { TextAlign = ContentAlignment.MiddleLeft; }
+        public LabelX() { TextAlign = ContentAlignment.MiddleLeft; BackColor = Color.Transparent; }
 
         public eDotNetBarStyle Style { get; set; }
 
