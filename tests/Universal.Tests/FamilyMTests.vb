@@ -166,6 +166,22 @@ Public Class FamilyMTests
     End Sub
 
     <Fact>
+    Public Sub TrialMessageShowsOnThePanelsColour()
+        Dim t As New Trial
+        t.Show()
+        Dim l As Control = t.lblMsg
+        ' A point of the message's box where no letter falls, in the label's and in the panel's terms.
+        Dim x As Integer = l.Width - 3, y As Integer = l.Height - 3
+        Using label As New Drawing.Bitmap(l.Width, l.Height), panel As New Drawing.Bitmap(t.PanelEx1.Width, t.PanelEx1.Height)
+            l.DrawToBitmap(label, l.ClientRectangle)
+            t.PanelEx1.DrawToBitmap(panel, t.PanelEx1.ClientRectangle)
+            Assert.StartsWith("Remaining", l.Text)
+            Assert.Equal(panel.GetPixel(l.Left + x, l.Top + y).ToArgb, label.GetPixel(x, y).ToArgb)
+        End Using
+        t.Close()
+    End Sub
+
+    <Fact>
     Public Sub PackageStaysAsRegisteredWhenTheOnlineRecordCannotBeHad()
         Using s As New Answers
             Dim a As New Activation1
