@@ -16,6 +16,7 @@ Public Class AccountCompany
     Public Shared Function make() As String
         connection.writesetting("ConnectionIdentifier.txt", "127.0.0.1")
         Dim n As String = "ACC" & Guid.NewGuid.ToString("N").Substring(0, 10).ToUpper
+        TestCompanies.Made.Add(n)
         Call New companyregistration().createcompany(n, "MAIN ROAD", "0471 2222222", "9999999999", "a@b.in", "", "", "", "KERALA", "32", "", "/tmp", "GOLD", "secret")
         FormsCompany.ExecIn(n, "insert into financialyearsettings(fyear,tyear,state)values(@p0,@p1,1)", New Date(Date.Today.Year - 1, 1, 1), New Date(Date.Today.Year + 1, 12, 31))
         Call New SelectCompany().setcompany(n)

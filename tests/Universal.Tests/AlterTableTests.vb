@@ -6,6 +6,7 @@ Imports Universal
 ''' a sale: the database backed up and compressed, the stock transfers' state, the rows' shop, the
 ''' trial's end that stays, and the copies to the web database on the workers.
 ''' </summary>
+<Collection("Database")>
 Public Class AlterTableTests
     Shared ReadOnly Shop As String = FormsCompany.Create("A")
 

@@ -7,6 +7,7 @@ Imports Universal
 ''' bill-wise tax report, the SMS settings of the Shortcuts, the database without tables of the
 ''' Settings menu, and the company details form, which nothing opens.
 ''' </summary>
+<Collection("Database")>
 Public Class CallerFormTests
     Public Sub New()
         FormsCompany.Use()
@@ -91,6 +92,7 @@ Public Class CallerFormTests
     Public Sub DatabaseWithoutTablesIsCreatedAndOfferedByThePicker()
         Dim name As String = "E" & Guid.NewGuid.ToString("N").Substring(0, 10).ToUpper
         Using s As New Answers
+            TestCompanies.Made.UnionWith({name, "master"})
             Dim f As New DbcreationwithoutTable
             f.Show()
             f.txtcompany.Text = name

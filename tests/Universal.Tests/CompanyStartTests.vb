@@ -5,6 +5,7 @@ Imports Universal
 ''' The program's start against the database stand-in: a new company is created, picked and
 ''' logged in to as its first user.
 ''' </summary>
+<Collection("Database")>
 Public Class CompanyStartTests
     ' The program reads its settings next to the exe, here the test host's folder.
     Shared Sub New()
@@ -14,6 +15,7 @@ Public Class CompanyStartTests
     Private Shared Function newcompany(ByVal password As String) As String
         Dim name As String = "T" & Guid.NewGuid.ToString("N").Substring(0, 10).ToUpper
         Dim reg As New companyregistration
+        TestCompanies.Made.Add(name)
         reg.createcompany(name, "MAIN ROAD", "0471 2222222", "+919999999999", "a@b.in", "", "", "", "KERALA", "32", "", "/tmp", "GOLD", password)
         Return name
     End Function

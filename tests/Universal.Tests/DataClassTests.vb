@@ -6,11 +6,13 @@ Imports Universal
 ''' (operations, itemmasterclass, CommonFunctions), in a company made and picked by the program's
 ''' own start (companyregistration, SelectCompany) on the database stand-in.
 ''' </summary>
+<Collection("Database")>
 Public Class DataClassTests
     Shared ReadOnly company As String = "T" & Guid.NewGuid.ToString("N").Substring(0, 10).ToUpper
 
     Shared Sub New()
         connection.writesetting("ConnectionIdentifier.txt", "127.0.0.1")
+        TestCompanies.Made.Add(company)
         Call New companyregistration().createcompany(company, "MAIN ROAD", "0471 2222222", "+919999999999", "a@b.in", "", "", "", "KERALA", "32", "", "/tmp", "GOLD", "secret")
         Call New SelectCompany().setcompany(company)
         Run("insert into FINANCIALYEARSETTINGS(fyear,tyear,status,state) values('2024','2025',0,1)",

@@ -14,6 +14,7 @@ Public Class DatabaseTests
     Shared Sub New()
         File.WriteAllText(Path.Combine(Application.StartupPath, "ConnectionIdentifier.txt"), "127.0.0.1")
         File.WriteAllText(Path.Combine(Application.StartupPath, "connectionduplicate.txt"), connection.serverstr(Company))
+        TestCompanies.Made.Add(Company)
         Run(Company, "DROP TABLE IF EXISTS [dbo].[BANK_DETAILS]",
             "CREATE TABLE [dbo].[BANK_DETAILS]([slno] [bigint] IDENTITY(1,1) NOT FOR REPLICATION NOT NULL, [pdate] [datetime] NULL, " &
             "[id] [varchar](50) NULL, [purpose] [varchar](1000) NULL, [amount] [money] NULL, [amounttype] [varchar](50) NULL, " &

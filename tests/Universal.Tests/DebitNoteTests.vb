@@ -4,6 +4,7 @@ Imports System.Windows.Forms
 ''' The debit note (a purchase returned to its supplier), the computer shop's opening stock entry
 ''' and the cash of the sales accounts, each worked through its form on a company of its own.
 ''' </summary>
+<Collection("Database")>
 Public Class DebitNoteTests
     Shared ReadOnly company As String = make()
 

@@ -44,6 +44,7 @@ End Class
 ''' through their forms' own buttons in the shared test company, and the rules they rest on: the
 ''' trial, the package and the user's rights.
 ''' </summary>
+<Collection("Database")>
 Public Class FamilyMTests
     Public Sub New()
         FormsCompany.Use()
@@ -401,6 +402,7 @@ Public Class FamilyMTests
     Private Shared Function NewCompany() As String
         connection.writesetting("ConnectionIdentifier.txt", "127.0.0.1")
         Dim name As String = Unique("M")
+        TestCompanies.Made.Add(name)
         Call New companyregistration().createcompany(name, "MAIN ROAD", "", "", "", "", "", "", "KERALA", "32", "", "/tmp", "GOLD", "secret")
         Return name
     End Function

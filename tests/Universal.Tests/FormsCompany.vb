@@ -17,6 +17,7 @@ Public Class FormsCompany
     Public Shared Function Create(Optional ByVal prefix As String = "F") As String
         connection.writesetting("ConnectionIdentifier.txt", "127.0.0.1")
         Dim company As String = prefix & Guid.NewGuid.ToString("N").Substring(0, 10).ToUpper
+        TestCompanies.Made.Add(company)
         Dim reg As New companyregistration
         reg.createcompany(company, "MAIN ROAD", "0471 2222222", "+919999999999", "a@b.in", "", "", "", "KERALA", "32", "", "/tmp", "GOLD", "secret")
         Return company
@@ -92,4 +93,27 @@ Public Class FormsCompany
     Public Shared Function Stock(ByVal itemcode As String) As Double
         Return Val(Query("SELECT SUM(qty) FROM STOCKREPORT WHERE ItemCode = @p0 AND status = 0", itemcode).Rows(0)(0).ToString)
     End Function
+End Class
+
+''' <summary>
+''' The tests' one collection, so that they run one after another; once all are done, whatever their
+''' outcome, each company they made is taken away: its row in sdb's dbpath and its catalog.
+''' </summary>
+<CollectionDefinition("Database")>
+Public Class TestCompanies
+    Implements ICollectionFixture(Of TestCompanies), IDisposable
+    ''' <summary>The companies and catalogs that the tests make, each added before it is made.</summary>
+    Public Shared ReadOnly Made As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Made.Count = 0 Then Return
+        Using cn As SqlConnection = New selectcom_name().opensdb()
+            For Each company As String In Made
+                Dim cmd As New SqlCommand("delete from dbpath where company=@p0", cn)
+                cmd.Parameters.AddWithValue("@p0", company)
+                cmd.ExecuteNonQuery()
+                Call New SqlCommand("DROP DATABASE IF EXISTS [" & company & "]", cn).ExecuteNonQuery()
+            Next
+        End Using
+    End Sub
 End Class

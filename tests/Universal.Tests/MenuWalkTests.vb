@@ -11,6 +11,7 @@ Imports Universal
 ''' exception, and each form lies within the main window as it opens on a 1366×768 screen (issue
 ''' 25). Log out then brings the login back, and Exit the company picker.
 ''' </summary>
+<Collection("Database")>
 Public Class MenuWalkTests
     Private ReadOnly output As Abstractions.ITestOutputHelper
 

@@ -7,6 +7,7 @@ Imports Universal
 ''' The start as a new user meets it inside the main window: a second company from the company
 ''' picker, an error that escapes a form's handler, Refresh Menus after a change of company.
 ''' </summary>
+<Collection("Database")>
 Public Class NewUserStartTests
     Public Sub New()
         FormsCompany.Use()

@@ -7,12 +7,14 @@ Imports Universal
 ''' The purchase, stock and manufacturing forms of issue 9, worked through their own buttons against
 ''' a company made for these tests; their message boxes are answered and their texts kept.
 ''' </summary>
+<Collection("Database")>
 Public Class PurchaseStockTests
     Shared ReadOnly company As String = newcompany()
 
     Private Shared Function newcompany() As String
         connection.writesetting("ConnectionIdentifier.txt", "127.0.0.1")
         Dim name As String = "P" & Guid.NewGuid.ToString("N").Substring(0, 10).ToUpper
+        TestCompanies.Made.Add(name)
         Call New companyregistration().createcompany(name, "MAIN ROAD", "0471 2222222", "+919999999999", "a@b.in", "", "", "", "KERALA", "32", "", "/tmp", "GOLD", "secret")
         Call New SelectCompany().setcompany(name)
         Exec("insert into FINANCIALYEARSETTINGS(fyear,tyear,status,state) values('2024-04-01','2025-03-31',0,1)")

@@ -7,6 +7,7 @@ Imports Universal
 ''' The sales bill entry (Form8SalesEntry) used as a user uses it, in a company made by the
 ''' program's own start, with its states, a salesman, cash in hand and stocked items.
 ''' </summary>
+<Collection("Database")>
 Public Class SalesEntryTests
     Shared ReadOnly company As String = "E" & Guid.NewGuid.ToString("N").Substring(0, 10).ToUpper
 
@@ -16,6 +17,7 @@ Public Class SalesEntryTests
     ''' </summary>
     Shared Sub New()
         connection.writesetting("ConnectionIdentifier.txt", "127.0.0.1")
+        TestCompanies.Made.Add(company)
         Using boxes As New MessageBoxes With {.Answer = "secret"}, reg As New companyregistration
             reg.Show()
             Find(Of TextBox)(reg, "txtcompany").Text = company

@@ -8,11 +8,13 @@ Imports Universal
 ''' The previews the sales entry opens when it does not print at once (Form H, Form 8E and the
 ''' estimate), over the bills it stages, in a company made for these tests.
 ''' </summary>
+<Collection("Database")>
 Public Class SalesPreviewTests
     Shared ReadOnly company As String = "V" & Guid.NewGuid.ToString("N").Substring(0, 10).ToUpper
 
     Shared Sub New()
         connection.writesetting("ConnectionIdentifier.txt", "127.0.0.1")
+        TestCompanies.Made.Add(company)
         Call New companyregistration().createcompany(company, "MAIN ROAD", "0471 2222222", "+919999999999", "a@b.in", "", "", "", "KERALA", "32", "", "/tmp", "GOLD", "secret")
     End Sub
 

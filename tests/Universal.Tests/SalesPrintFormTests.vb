@@ -6,6 +6,7 @@ Imports Universal
 ''' The bill previews that the sales entry opens, against the bills it stages in All_Bill_Master
 ''' and All_Bill_Master1 of a company made for these tests.
 ''' </summary>
+<Collection("Database")>
 Public Class SalesPrintFormTests
     Shared ReadOnly company As String = newcompany()
 
@@ -13,6 +14,7 @@ Public Class SalesPrintFormTests
         connection.writesetting("ConnectionIdentifier.txt", "127.0.0.1")
         Dim name As String = "P" & Guid.NewGuid.ToString("N").Substring(0, 10).ToUpper
         Dim reg As New companyregistration
+        TestCompanies.Made.Add(name)
         reg.createcompany(name, "MAIN ROAD", "0471 2222222", "+919999999999", "a@b.in", "", "", "", "KERALA", "32", "", "/tmp", "GOLD", "secret")
         Return name
     End Function

@@ -11,6 +11,7 @@ Imports Universal
 ''' The print, dialog and report forms that the sales and purchase forms open, each through its own
 ''' code against the database of a company made for these tests.
 ''' </summary>
+<Collection("Database")>
 Public Class SalesPurchaseFormTests
     Shared ReadOnly company As String = newcompany()
 
@@ -18,6 +19,7 @@ Public Class SalesPurchaseFormTests
         connection.writesetting("ConnectionIdentifier.txt", "127.0.0.1")
         Dim name As String = "F" & Guid.NewGuid.ToString("N").Substring(0, 10).ToUpper
         Dim reg As New companyregistration
+        TestCompanies.Made.Add(name)
         reg.createcompany(name, "MAIN ROAD", "0471 2222222", "+919999999999", "a@b.in", "", "", "", "KERALA", "32", "", "/tmp", "GOLD", "secret")
         Return name
     End Function

@@ -5,6 +5,7 @@ Imports System.Windows.Forms
 ''' The sales and purchase forms of issue 10 against the database stand-in, shown and worked through
 ''' their own buttons and members. Each test keeps to its own days and numbers in the shared company.
 ''' </summary>
+<Collection("Database")>
 Public Class SalesPurchaseMenuFormTests
     Public Sub New()
         FormsCompany.Use()

@@ -6,6 +6,7 @@ Imports Universal
 ''' Sales Remove, the removed bill's View Bill and the sales modification's Select button, on bills
 ''' saved through the sales entry in the sales entry tests' company.
 ''' </summary>
+<Collection("Database")>
 Public Class SalesRemoveTests
     Public Sub New()
         ' The sales entry tests' company, with its salesman and cash in hand, signed in.

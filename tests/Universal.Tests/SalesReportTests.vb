@@ -8,11 +8,13 @@ Imports Universal
 ''' bills saved as the sales entry saves them, in a company of KERALA made by the program's own start: a bill to
 ''' a local customer of two rates, one to a registered customer of TAMIL NADU, and a cancelled one.
 ''' </summary>
+<Collection("Database")>
 Public Class SalesReportTests
     Shared ReadOnly company As String = "G" & Guid.NewGuid.ToString("N").Substring(0, 10).ToUpper
 
     Shared Sub New()
         connection.writesetting("ConnectionIdentifier.txt", "127.0.0.1")
+        TestCompanies.Made.Add(company)
         Call New companyregistration().createcompany(company, "MAIN ROAD", "0471 2222222", "+919999999999", "a@b.in", "", "", "", "KERALA", "32", "", "/tmp", "GOLD", "secret")
         Call New SelectCompany().setcompany(company)
         Call New AddState().Insert("KERALA", "32", "")

@@ -8,12 +8,14 @@ Imports Universal
 ''' completion of a complaint's work, each driven through its form as a user would, against a
 ''' company made for these tests. Message boxes are answered Yes and their texts kept.
 ''' </summary>
+<Collection("Database")>
 Public Class SalesReturnAccountsServiceTests
     Shared ReadOnly company As String = newcompany()
 
     Private Shared Function newcompany() As String
         connection.writesetting("ConnectionIdentifier.txt", "127.0.0.1")
         Dim name As String = "R" & Guid.NewGuid.ToString("N").Substring(0, 10).ToUpper
+        TestCompanies.Made.Add(name)
         Call New companyregistration().createcompany(name, "MAIN ROAD", "0471 2222222", "+919999999999", "a@b.in", "", "", "", "KERALA", "32", "", "/tmp", "GOLD", "secret")
         Call New SelectCompany().setcompany(name)
         Exec("insert into FINANCIALYEARSETTINGS(fyear,tyear,status,state) values('2024','2025',0,1)")

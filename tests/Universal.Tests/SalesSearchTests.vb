@@ -6,11 +6,13 @@ Imports Universal
 ''' The sales search (salessearch1) run as a user runs it, in a company made and picked by the
 ''' program's own start, on bills saved in its SALESMASTER.
 ''' </summary>
+<Collection("Database")>
 Public Class SalesSearchTests
     Shared ReadOnly company As String = "S" & Guid.NewGuid.ToString("N").Substring(0, 10).ToUpper
 
     Shared Sub New()
         connection.writesetting("ConnectionIdentifier.txt", "127.0.0.1")
+        TestCompanies.Made.Add(company)
         Call New companyregistration().createcompany(company, "MAIN ROAD", "0471 2222222", "+919999999999", "a@b.in", "", "", "", "KERALA", "32", "", "/tmp", "GOLD", "secret")
         Call New SelectCompany().setcompany(company)
         Using con As New SqlConnection(connection.serverstr(company))

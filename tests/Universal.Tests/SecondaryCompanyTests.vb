@@ -7,6 +7,7 @@ Imports Universal
 ''' The transfer of sales bills to a secondary company (SecAccountSales), between two companies
 ''' made by the program's own start.
 ''' </summary>
+<Collection("Database")>
 Public Class SecondaryCompanyTests
     Shared ReadOnly source As String = NewCompany("M")
     Shared ReadOnly target As String = NewCompany("N")
@@ -14,6 +15,7 @@ Public Class SecondaryCompanyTests
     Shared Function NewCompany(ByVal prefix As String) As String
         connection.writesetting("ConnectionIdentifier.txt", "127.0.0.1")
         Dim name As String = prefix & Guid.NewGuid.ToString("N").Substring(0, 10).ToUpper
+        TestCompanies.Made.Add(name)
         Call New companyregistration().createcompany(name, "MAIN ROAD", "0471 2222222", "+919999999999", "a@b.in", "", "", "", "KERALA", "32", "", "/tmp", "GOLD", "secret")
         Return name
     End Function

@@ -6,6 +6,7 @@ Imports Universal
 ''' The staff, service, bonus card and settings forms (issue 12) against a company made through
 ''' the program's own company registration, one job a test, through each form's own functions.
 ''' </summary>
+<Collection("Database")>
 Public Class StaffServiceSettingsTests
     Shared ReadOnly company As String
 
@@ -17,6 +18,7 @@ Public Class StaffServiceSettingsTests
     Private Shared Function newcompany() As String
         Dim name As String = "T" & Guid.NewGuid.ToString("N").Substring(0, 10).ToUpper
         Dim reg As New companyregistration
+        TestCompanies.Made.Add(name)
         reg.createcompany(name, "MAIN ROAD", "", "", "", "", "", "", "KERALA", "32", "", "/tmp", "GOLD", "secret")
         Return name
     End Function
@@ -279,6 +281,7 @@ Public Class StaffServiceSettingsTests
     <Fact>
     Public Sub DatabaseWithoutTablesIsListed()
         Dim name As String = "T" & Guid.NewGuid.ToString("N").Substring(0, 10).ToUpper
+        TestCompanies.Made.UnionWith({name, "master"})
         Dim f As New DbcreationwithoutTable
         Assert.Equal(1, f.createdatabase(name, "/tmp"))
         Assert.Equal(0, f.createdatabase(name, "/tmp"))

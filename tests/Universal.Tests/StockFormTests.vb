@@ -5,6 +5,7 @@ Imports System.Windows.Forms
 ''' The stock and manufacturing forms of issue 10 against the database stand-in, shown and worked
 ''' through their own buttons.
 ''' </summary>
+<Collection("Database")>
 Public Class StockFormTests
     Public Sub New()
         FormsCompany.Use()
