@@ -48,9 +48,12 @@ namespace CrystalDecisions.CrystalReports.Engine
                     lines.AddRange(rows.Select(x => string.Join("\t", x)));
                     continue;
                 }
-                var widths = Enumerable.Range(0, rows[0].Length).Select(i => Math.Min(30, rows.Max(x => x[i].Length))).ToArray();
-                lines.AddRange(rows.Select(x => string.Join("  ", x.Select((v, i) =>
-                    (v.Length > widths[i] ? v.Substring(0, widths[i]) : v).PadRight(widths[i]))).TrimEnd()));
+                // A value of several lines (an address) takes as many lines of the listing, its row's
+                // other values on the first.
+                var cells = rows.Select(x => x.Select(v => v.Split(new[] { "\r\n", "\n" }, StringSplitOptions.None)).ToArray()).ToList();
+                var widths = Enumerable.Range(0, rows[0].Length).Select(i => Math.Min(30, cells.Max(x => x[i].Max(v => v.Length)))).ToArray();
+                lines.AddRange(cells.SelectMany(x => Enumerable.Range(0, x.Select(c => c.Length).DefaultIfEmpty(1).Max()).Select(k => string.Join("  ", x.Select((c, i) =>
+                    k < c.Length ? c[k] : "").Select((v, i) => (v.Length > widths[i] ? v.Substring(0, widths[i]) : v).PadRight(widths[i]))).TrimEnd())));
             }
             return lines;
         }
