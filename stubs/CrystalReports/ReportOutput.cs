@@ -52,8 +52,10 @@ namespace CrystalDecisions.CrystalReports.Engine
                 // other values on the first.
                 var cells = rows.Select(x => x.Select(v => v.Split(new[] { "\r\n", "\n" }, StringSplitOptions.None)).ToArray()).ToList();
                 var widths = Enumerable.Range(0, rows[0].Length).Select(i => Math.Min(30, cells.Max(x => x[i].Max(v => v.Length)))).ToArray();
-                lines.AddRange(cells.SelectMany(x => Enumerable.Range(0, x.Select(c => c.Length).DefaultIfEmpty(1).Max()).Select(k => string.Join("  ", x.Select((c, i) =>
-                    k < c.Length ? c[k] : "").Select((v, i) => (v.Length > widths[i] ? v.Substring(0, widths[i]) : v).PadRight(widths[i]))).TrimEnd())));
+                foreach (var row in cells)
+                    for (int k = 0, height = row.Select(c => c.Length).DefaultIfEmpty(1).Max(); k < height; k++)
+                        lines.Add(string.Join("  ", row.Select(c => k < c.Length ? c[k] : "").Select((v, i) =>
+                            (v.Length > widths[i] ? v.Substring(0, widths[i]) : v).PadRight(widths[i]))).TrimEnd());
             }
             return lines;
         }
