@@ -1,5 +1,4 @@
 Imports System.Data.SqlClient
-Imports System.Reflection
 Imports System.Windows.Forms
 
 ''' <summary>
@@ -251,13 +250,6 @@ Public Class AccountFormsTests
         f.status = 1
         f.loadgrid()
         Assert.Contains("303", cells(f.dgv, "colchno"))
-    End Sub
-
-    ''' <summary>
-    ''' Enter pressed in the box, as a user confirms what is typed there.
-    ''' </summary>
-    Shared Sub enter(ByVal box As Control)
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {New KeyEventArgs(Keys.Enter)})
     End Sub
 
     <Fact>

@@ -24,15 +24,20 @@ Public Class AlterTableTests
             Dim f As New AlterTable
             f.Show()
             Click(f, button)
-            Dim until As Date = Now.AddSeconds(60)
-            Do While ends IsNot Nothing AndAlso Not s.Messages.Exists(Function(m) m.Contains(ends)) AndAlso Now < until
-                Application.DoEvents()
-                Threading.Thread.Sleep(20)
-            Loop
+            If ends IsNot Nothing Then WaitFor(s, ends)
             f.Close()
             Return s.Messages
         End Using
     End Function
+
+    ''' <summary>Lets the form's workers run until a message holding ends is shown, a minute at most.</summary>
+    Private Shared Sub WaitFor(ByVal s As Answers, ByVal ends As String)
+        Dim until As Date = Now.AddSeconds(60)
+        Do While Not s.Messages.Exists(Function(m) m.Contains(ends)) AndAlso Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
 
     <Fact>
     Public Sub BackupWritesTheDatabaseIntoTheCompanysFolder()
@@ -104,11 +109,7 @@ Public Class AlterTableTests
             Dim f As New AlterTable
             f.Show()
             Click(f, "Btnsynsql")
-            Dim until As Date = Now.AddSeconds(60)
-            Do While Not s.Messages.Contains("Synchronized with the web database") AndAlso Now < until
-                Application.DoEvents()
-                Threading.Thread.Sleep(20)
-            Loop
+            WaitFor(s, "Synchronized with the web database")
             Assert.Equal(100, Find(Of ProgressBar)(f, "pb").Value)
             Click(f, "Button9")
             f.Close()
@@ -122,13 +123,12 @@ Public Class AlterTableTests
     Public Sub EnterOnTheTypeGoesPastTheSizeThatBitAndIntDisable()
         Dim f As New AlterTable
         f.Show()
-        Dim type As ComboBox = Find(Of ComboBox)(f, "cmdtype"), enter As New KeyEventArgs(Keys.Enter)
-        Dim keydown As Reflection.MethodInfo = GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim type As ComboBox = Find(Of ComboBox)(f, "cmdtype")
         type.Text = "Bit"
-        keydown.Invoke(type, {enter})
+        Enter(type)
         Assert.True(Find(Of TextBox)(f, "txtdefault").Focused)
         type.Text = "Int"
-        keydown.Invoke(type, {enter})
+        Enter(type)
         Assert.True(Find(Of Button)(f, "btnadd").Focused)
         f.Close()
     End Sub

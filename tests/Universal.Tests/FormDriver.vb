@@ -26,6 +26,13 @@ Friend Module FormDriver
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>
+    ''' Enter pressed in the box, as a user confirms what is typed there.
+    ''' </summary>
+    Sub Enter(ByVal box As Control)
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {New KeyEventArgs(Keys.Enter)})
+    End Sub
+
     ''' <summary>The user the main window shows once logged in (UniversalMaster's UserName, lblUser).</summary>
     Sub SignIn(ByVal user As String)
         Dim um As Form = DefaultForm("UniversalMaster")
