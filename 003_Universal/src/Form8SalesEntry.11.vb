@@ -83,6 +83,15 @@ Partial Public Class Form8SalesEntry
         End If
     End Sub
 
+    ''' <summary>
+    ''' Re Print lets the invoice number box take a bill's number; Enter in it loads that bill.
+    ''' </summary>
+    Private Sub btnReprint_Click(sender As Object, e As EventArgs) Handles btnReprint.Click
+        txtInvoiceNo.ReadOnly = False
+        txtInvoiceNo.Clear()
+        txtInvoiceNo.Focus()
+    End Sub
+
     Public Sub txtInvoiceNo_KeyDown(sender As Object, e As KeyEventArgs) Handles txtInvoiceNo.KeyDown
         ' The grid is cleared on every key, not just Enter. Typing the number empties the grid
         ' until Enter reloads it.

@@ -113,6 +113,8 @@ Partial Public Class Form8SalesEntry
                     Else
                         MsgBox("Invoice returned", MsgBoxStyle.Information, "Returned")
                         btnPrintNew.Enabled = False
+                        read.Close()
+                        con.sqlcon.Close()
                         Exit Sub
                     End If
                 Loop
@@ -120,6 +122,8 @@ Partial Public Class Form8SalesEntry
             Else
                 MsgBox("There is no such record", MsgBoxStyle.Information, "No record")
                 btnPrintNew.Enabled = False
+                read.Close()
+                con.sqlcon.Close()
                 Exit Sub
             End If
             ' The reader is closed before the next command runs on the same connection, because

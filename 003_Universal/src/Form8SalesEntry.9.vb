@@ -44,6 +44,8 @@ Partial Public Class Form8SalesEntry
                             btndPrint.Enabled = False
                             btneprint.Enabled = False
                             lblRefNo.Text = ""
+                            dr.Close()
+                            dupcon.Close()
                             Exit Sub
                         Else
 
@@ -182,6 +184,8 @@ Partial Public Class Form8SalesEntry
                         btndPrint.Enabled = False
                         btneprint.Enabled = False
                         lblRefNo.Text = ""
+                        dr.Close()
+                        dupcon.Close()
                         Exit Sub
                     End If
                 End While
@@ -190,7 +194,8 @@ Partial Public Class Form8SalesEntry
                 MsgBox("There is no such record", MsgBoxStyle.Information, "No record")
                 btnPrintNew.Enabled = False
                 btneprint.Enabled = False
-
+                dr.Close()
+                dupcon.Close()
                 Exit Sub
             End If
 

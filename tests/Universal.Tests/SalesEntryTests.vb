@@ -237,6 +237,47 @@ Public Class SalesEntryTests
     End Sub
 
     ''' <summary>
+    ''' Re Print opens the invoice box to a saved bill's number; Enter loads that bill, and its print
+    ''' prints it again with no new bill and no change of stock. An unknown or returned bill is not
+    ''' loaded, and Clear still opens the next bill.
+    ''' </summary>
+    <Fact>
+    Public Sub SavedBillIsReprintedThroughReprint()
+        Dim soap As String = NewItem("SOAP", 30, 25, 18)
+        Using boxes As New MessageBoxes, f = Entry("R")
+            Find(Of ComboBox)(f, "cmbstate").SelectedItem = "TAMIL NADU"
+            AddItem(f, soap, "2")
+            Find(Of TextBox)(f, "txtPAmt").Text = Find(Of TextBox)(f, "txtGrandTotal").Text
+            Click(f, "btnSave")
+            Dim box As TextBox = Find(Of TextBox)(f, "txtInvoiceNo")
+            Dim bill As String = box.Text
+            Click(f, "btnClear")
+            Click(f, "btnReprint")
+            Assert.False(box.ReadOnly)
+            box.Text = bill
+            Enter(box)
+            Dim row As DataGridViewRow = Find(Of DataGridView)(f, "dgviewitem").Rows(0)
+            Assert.Equal({"RAVI", "TAMIL NADU", soap, "2", "70.8"}, {Find(Of TextBox)(f, "txtTo").Text, Find(Of ComboBox)(f, "cmbstate").Text, CStr(row.Cells("colItem").Value), CStr(CDbl(row.Cells("colQty").Value)), Find(Of TextBox)(f, "txtGrandTotal").Text})
+            Click(f, "BtnPrint1")
+            Assert.Equal({soap & " RAVI"}, Read("select subcategory, Cus_name from All_Bill_Master").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0)).Split(" "c)(0) & " " & r(1)).ToArray)
+            Assert.Equal({1, 8}, {CInt(Read("select count(*) from SALESDETAILS where Item=@s", "@s", soap).Rows(0)(0)), CInt(Read("select qty from STOCKREPORT where Item=@s", "@s", soap).Rows(0)(0))})
+            Click(f, "btnReprint")
+            box.Text = "A999999"
+            Enter(box)
+            Assert.Equal("There is no such record", boxes.Texts.Last)
+            Click(f, "btnClear")
+            Assert.True(box.ReadOnly)
+            Read("update SALESMASTER set RETURN_STATUS=1 where invoiceNo=@b", "@b", bill)
+            Click(f, "btnReprint")
+            box.Text = bill
+            Enter(box)
+            Assert.Equal("Invoice returned", boxes.Texts.Last)
+            Click(f, "btnClear")
+            Assert.NotEqual(bill, box.Text)
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' A computer shop scans each serial number into a line of its own; the saved bill takes those
     ''' serials out of stock.
     ''' </summary>
