@@ -87,6 +87,7 @@ Partial Public Class Form8SalesEntry
     ''' Re Print lets the invoice number box take a bill's number; Enter in it loads that bill.
     ''' </summary>
     Private Sub btnReprint_Click(sender As Object, e As EventArgs) Handles btnReprint.Click
+        btnSave.Enabled = False
         txtInvoiceNo.ReadOnly = False
         txtInvoiceNo.Clear()
         txtInvoiceNo.Focus()

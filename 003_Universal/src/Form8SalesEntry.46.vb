@@ -79,9 +79,10 @@ Partial Public Class Form8SalesEntry
     Function fetchphone(ByVal name As String) As String
         Dim cmd As New SqlCommand("select PHONE from CUSTOMERRECORDS where custname=@name and status=0 order by slno desc", con.dupcon)
         cmd.Parameters.Add("@name", SqlDbType.VarChar, 500).Value = name.Trim.ToUpper
-        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
+        Dim closed As Boolean = con.dupcon.State = ConnectionState.Closed
+        If closed Then con.dupcon.Open()
         Dim o As Object = cmd.ExecuteScalar
-        con.dupcon.Close()
+        If closed Then con.dupcon.Close()
         Return IIf(o Is Nothing OrElse IsDBNull(o), "", o & "")
     End Function
 

@@ -237,9 +237,9 @@ Public Class SalesEntryTests
     End Sub
 
     ''' <summary>
-    ''' Re Print opens the invoice box to a saved bill's number; Enter loads that bill, and its print
-    ''' prints it again with no new bill and no change of stock. An unknown or returned bill is not
-    ''' loaded, and Clear still opens the next bill.
+    ''' Re Print opens the invoice box to a saved bill's number; Enter loads that bill with its
+    ''' Executive and Save off, and its print prints it again with no new bill and no change of
+    ''' stock. An unknown or returned bill is not loaded, and Clear still opens the next bill.
     ''' </summary>
     <Fact>
     Public Sub SavedBillIsReprintedThroughReprint()
@@ -251,11 +251,13 @@ Public Class SalesEntryTests
             Click(f, "btnSave")
             Dim box As TextBox = Find(Of TextBox)(f, "txtInvoiceNo")
             Dim bill As String = box.Text
+            Dim engg As String = Find(Of ComboBox)(f, "cmbEngg").Text
             Click(f, "btnClear")
             Click(f, "btnReprint")
             Assert.False(box.ReadOnly)
             box.Text = bill
             Enter(box)
+            Assert.Equal({"False", engg}, {CStr(Find(Of Control)(f, "btnSave").Enabled), Find(Of ComboBox)(f, "cmbEngg").Text})
             Dim row As DataGridViewRow = Find(Of DataGridView)(f, "dgviewitem").Rows(0)
             Assert.Equal({"RAVI", "TAMIL NADU", soap, "2", "70.8"}, {Find(Of TextBox)(f, "txtTo").Text, Find(Of ComboBox)(f, "cmbstate").Text, CStr(row.Cells("colItem").Value), CStr(CDbl(row.Cells("colQty").Value)), Find(Of TextBox)(f, "txtGrandTotal").Text})
             Click(f, "BtnPrint1")

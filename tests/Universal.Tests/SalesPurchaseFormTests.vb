@@ -205,6 +205,7 @@ Public Class SalesPurchaseFormTests
     Private Shared Function Printed(ByVal marker As String) As String
         Dim folder As New DirectoryInfo(Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF"))
         For i As Integer = 1 To 40
+            folder.Refresh()
             If folder.Exists Then
                 For Each f As FileInfo In folder.GetFiles("*.pdf").OrderByDescending(Function(x) x.LastWriteTime).Take(5)
                     Dim p As Process = Process.Start(New ProcessStartInfo("pdftotext", "-bbox """ & f.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
