@@ -524,11 +524,9 @@ Public Class FamilyMTests
     Public Sub SynchronizeMCopiesTheTablesToMySql()
         Dim code As String = Unique("SY")
         FormsCompany.StockItem(code, "SYNC" & code, 7, "B1", "R1")
-        ' The MySQL database named by the connectionmysql.txt that the build ships beside the program
-        ' (its assembly may run from a shadow copy, so the folder is the one it was copied from); the
-        ' copy goes through the file d:\data_collection.txt, kept in a folder d: here.
-        Dim shipped As String = IO.Path.GetDirectoryName(New Uri(GetType(connection).Assembly.CodeBase).LocalPath)
-        connection.writesetting("connectionmysql.txt", IO.File.ReadAllText(IO.Path.Combine(shipped, "connectionmysql.txt")))
+        ' The MySQL database named by the connectionmysql.txt that the build ships beside the program;
+        ' the copy goes through the file d:\data_collection.txt, kept in a folder d: here.
+        connection.writesetting("connectionmysql.txt", IO.File.ReadAllText(IO.Path.Combine(ProgramFolder(), "connectionmysql.txt")))
         IO.Directory.CreateDirectory("d:")
         Using s As New Answers
             Dim f As New AlterTable

@@ -33,6 +33,14 @@ Friend Module FormDriver
         GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {New KeyEventArgs(Keys.Enter)})
     End Sub
 
+    ''' <summary>
+    ''' The folder the build puts the program and its shipped files in (its assembly may run from a
+    ''' shadow copy, so the folder is the one it was copied from).
+    ''' </summary>
+    Function ProgramFolder() As String
+        Return IO.Path.GetDirectoryName(New Uri(GetType(connection).Assembly.CodeBase).LocalPath)
+    End Function
+
     ''' <summary>The user the main window shows once logged in (UniversalMaster's UserName, lblUser).</summary>
     Sub SignIn(ByVal user As String)
         Dim um As Form = DefaultForm("UniversalMaster")

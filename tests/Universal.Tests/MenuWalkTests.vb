@@ -164,10 +164,9 @@ Public Class MenuWalkTests
         Universal.My.MyProject.Forms.SelectCompany = Nothing
         Universal.My.MyProject.Forms.login = Nothing
         Universal.My.MyProject.Forms.UniversalMaster = Nothing
-        ' The program runs from its own folder, as the README's start command has it (its assembly
-        ' may run from a shadow copy, so the folder is the one it was copied from).
+        ' The program runs from its own folder, as the README's start command has it.
         Dim folder As String = Environment.CurrentDirectory
-        Environment.CurrentDirectory = IO.Path.GetDirectoryName(New Uri(GetType(connection).Assembly.CodeBase).LocalPath)
+        Environment.CurrentDirectory = ProgramFolder()
         ' The program watches its dialogs from its start (My.Application's Startup).
         Universal.My.MyApplication.watchdialogs()
         Try
