@@ -283,10 +283,14 @@ namespace ObtaNex.Barcodes.Reader.Obfuscated {
                 if (known.Equals(text)) {
                     return true;
                 }
+                num = 0;
                 for (int i = 0; i < messageLength; i++) {
                     if (text[i] != '\uffff' && known[i] != '\uffff' && (int) text[i] == (int) known[i]) {
                         num++;
                     }
+                }
+                if (num >= messageLength / 2) {
+                    return true;
                 }
             }
             return num >= messageLength / 2;
