@@ -69,9 +69,9 @@ namespace ObtaNex.Barcodes.Reader
         }
         private ScanResult[] Read(Bitmap bitmap , int type , bool isPreProcessNeed , int maxResultNumber)
         {
-            Obfuscated.Imaging.BitmapDecoder processBitmap = new Obfuscated.Imaging.BitmapDecoder(bitmap);
-            Obfuscated.m.ReadOptions pdfObject = new Obfuscated.m.ReadOptions();
-            Obfuscated.BarcodeCandidate[] pdfResult;
+            Obfuscated.Imaging.BitmapDecoder bitmapDecoder = new Obfuscated.Imaging.BitmapDecoder(bitmap);
+            Obfuscated.m.ReadOptions options = new Obfuscated.m.ReadOptions();
+            Obfuscated.BarcodeCandidate[] candidates;
             ScanResult[]     result;
 
             // Each supported type value turns on exactly one option. Type 128 and any value not
@@ -79,69 +79,69 @@ namespace ObtaNex.Barcodes.Reader
             switch (type)
             {
                 case 1:
-                    pdfObject.OptionFlag = true;
+                    options.OptionFlag = true;
                     break;
                 case 2:
-                    pdfObject.AllowMultiple = true;
+                    options.AllowMultiple = true;
                     break;
                 case 4:
-                    pdfObject.CheckChecksum = true;
+                    options.CheckChecksum = true;
                     break;
                 case 8:
-                    pdfObject.AllowPartialCodes = true;
+                    options.AllowPartialCodes = true;
                     break;
                 case 16:
-                    pdfObject.UseColorFilter = true;
+                    options.UseColorFilter = true;
                     break;
                 case 32:
-                    pdfObject.TryHarder = true;
+                    options.TryHarder = true;
                     break;
                 case 64:
-                    pdfObject.IgnoreQuietZone = true;
+                    options.IgnoreQuietZone = true;
                     break;
                 case 128:
                     return null;
                 case 256:
-                    pdfObject.ExtendedMode = true;
+                    options.ExtendedMode = true;
                     break;
                 case 512:
-                    pdfObject.AllowRotated = true;
+                    options.AllowRotated = true;
                     break;
                 case 1024:
-                    pdfObject.ScanLinesOnly = true;
+                    options.ScanLinesOnly = true;
                     break;
                 case 2048:
-                    pdfObject.UseAdaptiveThreshold = true;
+                    options.UseAdaptiveThreshold = true;
                     break;
                 case 4096:
-                    pdfObject.InvertImage = true;
+                    options.InvertImage = true;
                     break;
                 case 8192:
-                    pdfObject.TrimMargins = true;
+                    options.TrimMargins = true;
                     break;
                 case 16384:
-                    pdfObject.ScanAllAngles = true;
+                    options.ScanAllAngles = true;
                     break;
                 case 32768:
-                    pdfObject.SkipPreprocessing = true;
+                    options.SkipPreprocessing = true;
                     break;
                 case 65536:
-                    pdfObject.SmoothEdges = true;
+                    options.SmoothEdges = true;
                     break;
                 case 131072:
-                    pdfObject.UseFallback = true;
+                    options.UseFallback = true;
                     break;
                 case 262144:
-                    pdfObject.ForceDigits = true;
+                    options.ForceDigits = true;
                     break;
                 case 1048576:
-                    pdfObject.UseCache = true;
+                    options.UseCache = true;
                     break;
                 case 2097152:
-                    pdfObject.NormalizeImage = true;
+                    options.NormalizeImage = true;
                     break;
                 case 4194304:
-                    pdfObject.UseHistogram = true;
+                    options.UseHistogram = true;
                     break;
                 default:
                     return null;
@@ -150,45 +150,45 @@ namespace ObtaNex.Barcodes.Reader
 
             // First pass. It runs with the defaults, mirrored reading and auto-rotation, but not
             // inverse reading.
-            pdfObject.UseDefaults = true;
-            pdfObject.ReadMirrored = true;
-            pdfObject.AutoRotate = true;
-            pdfObject.ReadInverse = false;
+            options.UseDefaults = true;
+            options.ReadMirrored = true;
+            options.AutoRotate = true;
+            options.ReadInverse = false;
 
-            pdfResult = processBitmap.Macrobject(pdfObject);
+            candidates = bitmapDecoder.Decode(options);
 
             // Fallback passes run only while nothing has been found. Each one clears the option
             // the previous pass added, so at most one extra option is on at a time.
-            if (pdfResult.Length == 0)
+            if (candidates.Length == 0)
             {
-                pdfObject.UseDefaults = false;
-                pdfObject.ValidateOutput = true;
+                options.UseDefaults = false;
+                options.ValidateOutput = true;
 
-                pdfResult = processBitmap.Macrobject(pdfObject);
+                candidates = bitmapDecoder.Decode(options);
             }
 
-            if (pdfResult.Length == 0)
+            if (candidates.Length == 0)
             {
-                pdfObject.ValidateOutput = false;
-                pdfObject.KeepRawData = true;
+                options.ValidateOutput = false;
+                options.KeepRawData = true;
 
-                pdfResult = processBitmap.Macrobject(pdfObject);
+                candidates = bitmapDecoder.Decode(options);
             }
 
-            if (pdfResult.Length == 0)
+            if (candidates.Length == 0)
             {
-                pdfObject.KeepRawData = false;
-                pdfObject.UseCustomData = true;
+                options.KeepRawData = false;
+                options.UseCustomData = true;
 
-                pdfResult = processBitmap.Macrobject(pdfObject);
+                candidates = bitmapDecoder.Decode(options);
             }
 
             /**** convert to result ***/
-            result = new ScanResult[pdfResult.Length];
+            result = new ScanResult[candidates.Length];
 
             // When no pass finds anything, the method returns null, not an empty array. Callers
             // must handle that.
-            if (pdfResult.Length > 0)
+            if (candidates.Length > 0)
             {
                 for (int i = 0; i < result.Length; i++)
                 {
@@ -196,13 +196,13 @@ namespace ObtaNex.Barcodes.Reader
                     result[i].SetCodeType(type);
                     // A candidate with a parent gets the parent's message appended after its own,
                     // for example "AB" + "CD" gives "ABCD".
-                    if (!pdfResult[i].HasParent())
+                    if (!candidates[i].HasParent())
                     {
-                        result[i].SetText(pdfResult[i].GetMessage());
+                        result[i].SetText(candidates[i].GetMessage());
                     }
                     else
                     {
-                        result[i].SetText(pdfResult[i].GetMessage() + pdfResult[i].GetParent().GetMessage());
+                        result[i].SetText(candidates[i].GetMessage() + candidates[i].GetParent().GetMessage());
                     }
                 }
             }

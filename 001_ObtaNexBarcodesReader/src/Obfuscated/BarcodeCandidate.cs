@@ -105,7 +105,7 @@ namespace ObtaNex.Barcodes.Reader.Obfuscated {
             scanCount = 1;
             parent = null;
             // Scan direction comes from the start bar, so startBar must not be null here.
-            scanDirection = startBar.jh();
+            scanDirection = startBar.GetScanDirection();
             image = g;
             messageCounts = new Hashtable();
             messageCounts.Add(barcodeMsg, 1);
@@ -119,7 +119,7 @@ namespace ObtaNex.Barcodes.Reader.Obfuscated {
         public BarcodeCandidate(string barcodeMsg, int errCorrectionLvl, Boundary barcodeBoundary, int startPt, int typeID, int colorVal, int[] paras, MyImageObject inputImage) {
             message = barcodeMsg;
             errorCorrectionLevel = errCorrectionLvl;
-            boundingBox = ((BoundsCalculator) barcodeBoundary).Macrobject();
+            boundingBox = barcodeBoundary.GetBounds();
             typeId = typeID;
             image = inputImage;
             boundary = barcodeBoundary;
@@ -128,8 +128,8 @@ namespace ObtaNex.Barcodes.Reader.Obfuscated {
             // Corners are taken cyclically from startPt, so startPt must be 0 to 3. For startPt 3
             // the start bar runs from corner 3 to corner 0 and the end bar from corner 1 to corner
             // 2.
-            startBar = new IPatternTemplate(new az(barcodeBoundary.abv[startPt], barcodeBoundary.abw[startPt], barcodeBoundary.abv[(startPt + 1) % 4], barcodeBoundary.abw[(startPt + 1) % 4]), colorVal);
-            endBar = new IPatternTemplate(new az(barcodeBoundary.abv[(startPt + 2) % 4], barcodeBoundary.abw[(startPt + 2) % 4], barcodeBoundary.abv[(startPt + 3) % 4], barcodeBoundary.abw[(startPt + 3) % 4]), colorVal);
+            startBar = new IPatternTemplate(new Segment(barcodeBoundary.xpoints[startPt], barcodeBoundary.ypoints[startPt], barcodeBoundary.xpoints[(startPt + 1) % 4], barcodeBoundary.ypoints[(startPt + 1) % 4]), colorVal);
+            endBar = new IPatternTemplate(new Segment(barcodeBoundary.xpoints[(startPt + 2) % 4], barcodeBoundary.ypoints[(startPt + 2) % 4], barcodeBoundary.xpoints[(startPt + 3) % 4], barcodeBoundary.ypoints[(startPt + 3) % 4]), colorVal);
             // paras, when given, must hold at least three values: rows, columns, then error
             // correction.
             if (paras != null) {
@@ -139,20 +139,20 @@ namespace ObtaNex.Barcodes.Reader.Obfuscated {
 
         internal IntPoint[] GetEndPoints() {
             IntPoint[] array = new IntPoint[2];
-            az line = endBar.anz();
-            Point point = line.Macrobject();
+            Segment line = endBar.GetLine();
+            Point point = line.GetStart();
             array[0] = new IntPoint((int) point.X, (int) point.Y);
-            point = line.aeg();
+            point = line.GetEnd();
             array[1] = new IntPoint((int) point.X, (int) point.Y);
             return array;
         }
 
         internal IntPoint[] GetStartPoints() {
             IntPoint[] array = new IntPoint[2];
-            az line = startBar.anz();
-            Point point = line.Macrobject();
+            Segment line = startBar.GetLine();
+            Point point = line.GetStart();
             array[0] = new IntPoint((int) point.X, (int) point.Y);
-            point = line.aeg();
+            point = line.GetEnd();
             array[1] = new IntPoint((int) point.X, (int) point.Y);
             return array;
         }
@@ -277,23 +277,22 @@ namespace ObtaNex.Barcodes.Reader.Obfuscated {
             if (text.Length != messageLength) {
                 return false;
             }
-            int num = 0;
-            foreach (object obj in messageCounts.Keys) {
-                string known = (string) obj;
+            int matches = 0;
+            foreach (string known in messageCounts.Keys) {
                 if (known.Equals(text)) {
                     return true;
                 }
-                num = 0;
+                matches = 0;
                 for (int i = 0; i < messageLength; i++) {
-                    if (text[i] != '\uffff' && known[i] != '\uffff' && (int) text[i] == (int) known[i]) {
-                        num++;
+                    if (text[i] != '\uffff' && known[i] != '\uffff' && text[i] == known[i]) {
+                        matches++;
                     }
                 }
-                if (num >= messageLength / 2) {
+                if (matches >= messageLength / 2) {
                     return true;
                 }
             }
-            return num >= messageLength / 2;
+            return matches >= messageLength / 2;
         }
 
         /// <summary>
@@ -301,64 +300,61 @@ namespace ObtaNex.Barcodes.Reader.Obfuscated {
         /// the tally is gone, so AddMessage and MatchesMessage must not be used again.
         /// </summary>
         internal bool ResolveMessage(IDecoder decoder) {
-            ObtaNex.Barcodes.Reader.Obfuscated.n.CharAccumulator[] array = new ObtaNex.Barcodes.Reader.Obfuscated.n.CharAccumulator[messageLength];
+            n.CharAccumulator[] votes = new n.CharAccumulator[messageLength];
             for (int i = 0; i < messageLength; i++) {
-                array[i] = new ObtaNex.Barcodes.Reader.Obfuscated.n.CharAccumulator();
+                votes[i] = new n.CharAccumulator();
             }
-            foreach (object obj in messageCounts.Keys) {
-                string text = (string) obj;
-                int num = (int) messageCounts[text];
+            foreach (string reading in messageCounts.Keys) {
+                int seen = (int) messageCounts[reading];
                 for (int j = 0; j < messageLength; j++) {
-                    char c = text[j];
+                    char c = reading[j];
                     if (c != '\uffff') {
                         // Each reading is fed to the accumulator once per time it was seen.
-                        for (int k = 0; k < num; k++) {
-                            array[j].Macrobject(Convert.ToInt32(c));
+                        for (int k = 0; k < seen; k++) {
+                            votes[j].Add(Convert.ToInt32(c));
                         }
                     }
                 }
             }
-            bool flag = false;
-            bool flag2 = true;
-            string str = "";
+            bool found = false;
+            bool allRead = true;
+            string voted = "";
             for (int l = 0; l < messageLength; l++) {
                 // If any position yields no usable character, the combined string is discarded and
                 // only the fallback below can set the message.
                 try {
-                    str += Convert.ToChar(array[l].Macrobject());
+                    voted += Convert.ToChar(votes[l].GetMostFrequent());
                 } catch (Exception) {
-                    flag2 = false;
+                    allRead = false;
                 }
             }
-            if (flag2) {
-                message = decoder.Macrobject(str);
+            if (allRead) {
+                message = decoder.Decode(voted);
                 if (message != null) {
-                    flag = true;
+                    found = true;
                 }
             }
             // Fallback: drop readings that hold unread characters or fail to decode, then take the
             // most frequent survivor seen more than 10 times. If none is seen that often, the
             // result stays false.
-            if (!flag && decoder.Macrobject()) {
-                ArrayList arrayList = new ArrayList();
-                foreach (object obj3 in messageCounts.Keys) {
-                    string text2 = (string) obj3;
-                    if (text2.IndexOf('\uffff') != -1 || decoder.Macrobject(text2) == null) {
-                        arrayList.Add(text2);
+            if (!found && decoder.AcceptsFrequentReading()) {
+                ArrayList unusable = new ArrayList();
+                foreach (string reading in messageCounts.Keys) {
+                    if (reading.IndexOf('\uffff') != -1 || decoder.Decode(reading) == null) {
+                        unusable.Add(reading);
                     }
                 }
-                foreach (object obj4 in arrayList) {
-                    messageCounts.Remove(obj4);
+                foreach (string reading in unusable) {
+                    messageCounts.Remove(reading);
                 }
                 if (messageCounts.Count > 0) {
-                    int num2 = 0;
-                    foreach (object obj5 in messageCounts.Keys) {
-                        string text3 = (string) obj5;
-                        int num3 = (int) messageCounts[text3];
-                        if (num3 > 10 && num3 > num2) {
-                            num2 = num3;
-                            message = decoder.Macrobject(text3);
-                            flag = true;
+                    int mostSeen = 0;
+                    foreach (string reading in messageCounts.Keys) {
+                        int seen = (int) messageCounts[reading];
+                        if (seen > 10 && seen > mostSeen) {
+                            mostSeen = seen;
+                            message = decoder.Decode(reading);
+                            found = true;
                         }
                     }
                 }
@@ -368,7 +364,7 @@ namespace ObtaNex.Barcodes.Reader.Obfuscated {
             messageCounts = null;
             // The type is replaced by the decoder's own type id.
             typeId = decoder.GetTypeId();
-            return flag;
+            return found;
         }
 
         /// <summary>
@@ -376,17 +372,17 @@ namespace ObtaNex.Barcodes.Reader.Obfuscated {
         /// quadrilateral rather than a crossed one.
         /// </summary>
         internal void ComputeBoundary() {
-            boundingBox = startBar.any().jo(endBar.any());
+            boundingBox = startBar.GetBounds().Union(endBar.GetBounds());
             int[] xpoints = new int[4];
             int[] ypoints = new int[4];
-            xpoints[0] = (int) startBar.aoa().X;
-            ypoints[0] = (int) startBar.aoa().Y;
-            xpoints[1] = (int) endBar.aoa().X;
-            ypoints[1] = (int) endBar.aoa().Y;
-            xpoints[2] = (int) endBar.aog().X;
-            ypoints[2] = (int) endBar.aog().Y;
-            xpoints[3] = (int) startBar.aog().X;
-            ypoints[3] = (int) startBar.aog().Y;
+            xpoints[0] = (int) startBar.GetStart().X;
+            ypoints[0] = (int) startBar.GetStart().Y;
+            xpoints[1] = (int) endBar.GetStart().X;
+            ypoints[1] = (int) endBar.GetStart().Y;
+            xpoints[2] = (int) endBar.GetEnd().X;
+            ypoints[2] = (int) endBar.GetEnd().Y;
+            xpoints[3] = (int) startBar.GetEnd().X;
+            ypoints[3] = (int) startBar.GetEnd().Y;
             boundary = new Boundary(xpoints, ypoints, 4);
         }
 
@@ -403,15 +399,13 @@ namespace ObtaNex.Barcodes.Reader.Obfuscated {
                 BoundingBox box = GetBoundingBox();
                 BoundingBox box2 = other.GetBoundingBox();
                 IntPoint center = new IntPoint(box.X + box.Width / 2, box.Y + box.Height / 2);
-                BoundingBox box3 = box2;
-                IntPoint center2 = center;
-                if (box3.Macrobject(center2)) {
+                if (box2.Contains(center)) {
                     return true;
                 }
             }
             // Bars are compared both straight and swapped, so the same code read in the opposite
             // direction still counts as an overlap.
-            return (startBar.aol(other.startBar) && endBar.aol(other.endBar)) || (startBar.aol(other.endBar) && endBar.aol(other.startBar));
+            return (startBar.LiesNear(other.startBar) && endBar.LiesNear(other.endBar)) || (startBar.LiesNear(other.endBar) && endBar.LiesNear(other.startBar));
         }
 
         internal class Pdf417Layout {

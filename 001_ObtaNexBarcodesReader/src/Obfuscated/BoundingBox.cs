@@ -18,14 +18,14 @@ namespace ObtaNex.Barcodes.Reader.Obfuscated {
         /// <summary>
         /// True when the point lies inside; the right and bottom edges are outside.
         /// </summary>
-        internal bool Macrobject(IntPoint point) {
+        internal bool Contains(IntPoint point) {
             return point.X >= X && point.X < X + Width && point.Y >= Y && point.Y < Y + Height;
         }
 
         /// <summary>
         /// The smallest box that holds both boxes.
         /// </summary>
-        internal BoundingBox jo(BoundingBox other) {
+        internal BoundingBox Union(BoundingBox other) {
             int left = System.Math.Min(X, other.X);
             int top = System.Math.Min(Y, other.Y);
             int right = System.Math.Max(X + Width, other.X + other.Width);

@@ -14,24 +14,24 @@ namespace ObtaNex.Barcodes.Reader.Obfuscated
 		private q.FinderCandidate candidate;
 		private bool marked;
 		
-		public FinderPattern(IPatternTemplate startBarObj, IPatternTemplate endBarObj, MyImageObject inputImage)
+		public FinderPattern(IPatternTemplate startEdge, IPatternTemplate endEdge, MyImageObject inputImage)
 		{
-            BoundingBox startBounds = startBarObj.any();
-			BoundingBox endBounds = endBarObj.any();
-			BoundingBox bounds = startBounds.jo(endBounds);
+            BoundingBox startBounds = startEdge.GetBounds();
+			BoundingBox endBounds = endEdge.GetBounds();
+			BoundingBox bounds = startBounds.Union(endBounds);
 			
 			center = new Point(bounds.X + bounds.Width / 2.0, bounds.Y + bounds.Height / 2.0);
 			marked = false;
 			
-			startBar = startBarObj;
-			endBar = endBarObj;
+			startBar = startEdge;
+			endBar = endEdge;
 			image = inputImage;
 		}
 
-        public FinderPattern(q.FinderCandidate poiProcess, MyImageObject inputImage)
+        public FinderPattern(q.FinderCandidate finderCandidate, MyImageObject inputImage)
 		{
-			center = poiProcess.aqj();
-			candidate = poiProcess;
+			center = finderCandidate.GetCenter();
+			candidate = finderCandidate;
 			image = inputImage;
 		}
 		
@@ -52,12 +52,12 @@ namespace ObtaNex.Barcodes.Reader.Obfuscated
 		
 		internal int GetWidth()
 		{
-			return candidate.ama();
+			return candidate.GetWidth();
 		}
 		
 		internal int GetHeight()
 		{
-			return candidate.amb();
+			return candidate.GetHeight();
 		}
 		
 		internal IPatternTemplate GetStartBar()
@@ -80,7 +80,7 @@ namespace ObtaNex.Barcodes.Reader.Obfuscated
 			// Tolerance is a quarter of the two bar sizes summed. Bars of 14 and 10 give 6, so
 			// distances may differ by up to 12 pixels, with integer division dropping any
 			// remainder.
-			int tolerance = (startBar.jj() + endBar.jj()) / 4;
+			int tolerance = (startBar.GetLength() + endBar.GetLength()) / 4;
 			double firstDistance = center.DistanceTo(first.center);
 			double secondDistance = center.DistanceTo(second.center);
 			if (System.Math.Abs(firstDistance - secondDistance) < 2.0 * tolerance)
@@ -123,7 +123,7 @@ namespace ObtaNex.Barcodes.Reader.Obfuscated
 		{
 			// Same test as CompareBarOrientation, but sized from the candidate. Call this only on
 			// patterns built from a candidate; the other form keeps candidate null.
-			int tolerance = (candidate.ama() + candidate.amb()) / 4;
+			int tolerance = (candidate.GetWidth() + candidate.GetHeight()) / 4;
 			double firstDistance = center.DistanceTo(first.center);
 			double secondDistance = center.DistanceTo(second.center);
 			if (System.Math.Abs(firstDistance - secondDistance) < 2.0 * tolerance)
@@ -205,14 +205,14 @@ namespace ObtaNex.Barcodes.Reader.Obfuscated
 				FinderPattern pattern = (FinderPattern) patterns[index];
 				// The pair itself is excluded so that its own centres on the region edges are not
 				// counted.
-				if (!pattern.Equals((System.Object) this) && !pattern.Equals((System.Object) other))
+				if (!pattern.Equals(this) && !pattern.Equals(other))
 				{
-					if (foundFirstSide || firstSide.Macrobject(pattern.center))
+					if (foundFirstSide || firstSide.Contains(pattern.center))
 					{
 						foundFirstSide = true;
 					}
 					
-					if (foundSecondSide || secondSide.Macrobject(pattern.center))
+					if (foundSecondSide || secondSide.Contains(pattern.center))
 					{
 						foundSecondSide = true;
 					}
@@ -236,7 +236,7 @@ namespace ObtaNex.Barcodes.Reader.Obfuscated
 			// Only bar-built patterns have bars, so the longer form is used for them alone.
 			if (startBar != null)
 			{
-				return "QrFinderPattern (" + center.X + "," + center.Y + ")   bwBound = " + startBar.aof() + " width = " + startBar.jj() + " height = " + endBar.jj();
+				return "QrFinderPattern (" + center.X + "," + center.Y + ")   bwBound = " + startBar.GetThreshold() + " width = " + startBar.GetLength() + " height = " + endBar.GetLength();
 			}
 			return "QrFinderPattern (" + center.X + "," + center.Y + ")";
 		}

@@ -8,12 +8,12 @@ namespace ObtaNex.Barcodes.Reader.Obfuscated {
         /// The text a raw reading stands for, or null when it does not decode (for example a
         /// wrong check character).
         /// </summary>
-        string Macrobject(string reading);
+        string Decode(string reading);
 
         /// <summary>
         /// Whether a reading seen often enough may stand when the vote per character fails.
         /// </summary>
-        bool Macrobject();
+        bool AcceptsFrequentReading();
 
         /// <summary>
         /// The type id of the symbology.

@@ -2,22 +2,22 @@ using System.Collections;
 
 namespace ObtaNex.Barcodes.Reader.Obfuscated {
     /// <summary>
-    /// A straight segment in the image, from its first point (Macrobject) to its second (aeg).
+    /// A straight segment in the image, from its first point (GetStart) to its second (GetEnd).
     /// </summary>
-    internal class az {
+    internal class Segment {
         private readonly Point first;
         private readonly Point second;
 
-        public az(double x1, double y1, double x2, double y2) {
+        public Segment(double x1, double y1, double x2, double y2) {
             first = new Point(x1, y1);
             second = new Point(x2, y2);
         }
 
-        internal Point Macrobject() {
+        internal Point GetStart() {
             return first;
         }
 
-        internal Point aeg() {
+        internal Point GetEnd() {
             return second;
         }
     }
@@ -27,31 +27,31 @@ namespace ObtaNex.Barcodes.Reader.Obfuscated {
     /// parted dark from light when it was found.
     /// </summary>
     internal class IPatternTemplate {
-        private readonly az line;
+        private readonly Segment line;
         private readonly int colorValue;
 
-        public IPatternTemplate(az line, int colorVal) {
+        public IPatternTemplate(Segment line, int colorVal) {
             this.line = line;
             colorValue = colorVal;
         }
 
-        internal az anz() {
+        internal Segment GetLine() {
             return line;
         }
 
-        internal Point aoa() {
-            return line.Macrobject();
+        internal Point GetStart() {
+            return line.GetStart();
         }
 
-        internal Point aog() {
-            return line.aeg();
+        internal Point GetEnd() {
+            return line.GetEnd();
         }
 
         /// <summary>
         /// The upright box around the edge, at least one pixel wide and high.
         /// </summary>
-        internal BoundingBox any() {
-            Point a = aoa(), b = aog();
+        internal BoundingBox GetBounds() {
+            Point a = GetStart(), b = GetEnd();
             int left = (int) System.Math.Min(a.X, b.X);
             int top = (int) System.Math.Min(a.Y, b.Y);
             int width = System.Math.Max(1, (int) System.Math.Abs(a.X - b.X));
@@ -64,21 +64,21 @@ namespace ObtaNex.Barcodes.Reader.Obfuscated {
         /// </summary>
         internal ArrayList GetBoxes() {
             ArrayList boxes = new ArrayList();
-            boxes.Add(any());
+            boxes.Add(GetBounds());
             return boxes;
         }
 
         /// <summary>
         /// Length of the edge in whole pixels.
         /// </summary>
-        internal int jj() {
-            return (int) System.Math.Round(aoa().DistanceTo(aog()));
+        internal int GetLength() {
+            return (int) System.Math.Round(GetStart().DistanceTo(GetEnd()));
         }
 
         /// <summary>
         /// The grey level (0-255) below which a pixel counted as dark.
         /// </summary>
-        internal int aof() {
+        internal int GetThreshold() {
             return colorValue;
         }
 
@@ -86,9 +86,9 @@ namespace ObtaNex.Barcodes.Reader.Obfuscated {
         /// The direction a scan line crosses this edge, a quarter turn from the edge's own
         /// direction: 90 right, 180 down, 270 left, 360 up.
         /// </summary>
-        internal int jh() {
-            double dx = aog().Y - aoa().Y;
-            double dy = aoa().X - aog().X;
+        internal int GetScanDirection() {
+            double dx = GetEnd().Y - GetStart().Y;
+            double dy = GetStart().X - GetEnd().X;
             if (System.Math.Abs(dx) >= System.Math.Abs(dy)) {
                 return dx > 0 ? 90 : 270;
             }
@@ -99,9 +99,9 @@ namespace ObtaNex.Barcodes.Reader.Obfuscated {
         /// True when the other edge has its ends, in the same order, within an eighth of this
         /// edge's length (at least two pixels) of this one's.
         /// </summary>
-        internal bool aol(IPatternTemplate other) {
-            double tolerance = System.Math.Max(2, jj() / 8);
-            return aoa().DistanceTo(other.aoa()) <= tolerance && aog().DistanceTo(other.aog()) <= tolerance;
+        internal bool LiesNear(IPatternTemplate other) {
+            double tolerance = System.Math.Max(2, GetLength() / 8);
+            return GetStart().DistanceTo(other.GetStart()) <= tolerance && GetEnd().DistanceTo(other.GetEnd()) <= tolerance;
         }
     }
 }

@@ -48,7 +48,7 @@ namespace ObtaNex.Barcodes.Reader.Obfuscated.Imaging {
         /// picture turned and light-on-dark, and ThresholdValue parts dark from light for
         /// AztecDecoder. ZXing reads mirrored symbols by itself.
         /// </summary>
-        internal BarcodeCandidate[] Macrobject(ReadOptions options) {
+        internal BarcodeCandidate[] Decode(ReadOptions options) {
             List<BarcodeCandidate> found = new List<BarcodeCandidate>();
             List<BarcodeFormat> formats = Formats(options);
             if (formats.Count == 0) {

@@ -8,7 +8,7 @@ namespace ObtaNex.Barcodes.Reader.Obfuscated.n {
         private readonly List<int> codes = new List<int>();
         private readonly List<int> counts = new List<int>();
 
-        internal void Macrobject(int code) {
+        internal void Add(int code) {
             int index = codes.IndexOf(code);
             if (index < 0) {
                 codes.Add(code);
@@ -22,7 +22,7 @@ namespace ObtaNex.Barcodes.Reader.Obfuscated.n {
         /// The code counted most often (the first one counted on a tie), or -1 when none was
         /// counted.
         /// </summary>
-        internal int Macrobject() {
+        internal int GetMostFrequent() {
             int best = -1, bestCount = 0;
             for (int i = 0; i < codes.Count; i++) {
                 if (counts[i] > bestCount) {

@@ -1,7 +1,7 @@
 namespace ObtaNex.Barcodes.Reader.Obfuscated.q {
     /// <summary>
-    /// A finder pattern found as a whole rather than from its bars: its centre (aqj) and the width
-    /// (ama) and height (amb) in pixels of the upright box around it.
+    /// A finder pattern found as a whole rather than from its bars: its centre and the width
+    /// and height in pixels of the upright box around it.
     /// </summary>
     internal class FinderCandidate {
         private readonly Point center;
@@ -14,15 +14,15 @@ namespace ObtaNex.Barcodes.Reader.Obfuscated.q {
             this.height = height;
         }
 
-        internal Point aqj() {
+        internal Point GetCenter() {
             return center;
         }
 
-        internal int ama() {
+        internal int GetWidth() {
             return width;
         }
 
-        internal int amb() {
+        internal int GetHeight() {
             return height;
         }
     }
