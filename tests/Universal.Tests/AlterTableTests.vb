@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports Universal
 
 ''' <summary>
-''' The alter-table tool's buttons (issue 23), clicked in a company of their own with a purchase and
+''' The alter-table tool's buttons, clicked in a company of their own with a purchase and
 ''' a sale: the database backed up and compressed, the stock transfers' state, the rows' shop, the
 ''' trial's end that stays, and the copies to the web database on the workers.
 ''' </summary>

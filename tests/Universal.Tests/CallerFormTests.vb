@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports Universal
 
 ''' <summary>
-''' Forms of issues 7 and 12 whose callers were not built when they were written, each run from
+''' Forms whose callers were not built when they were written, each run from
 ''' its caller: the supplier picker of the purchase entry, the composition tax report of the
 ''' bill-wise tax report, the SMS settings of the Shortcuts, the database without tables of the
 ''' Settings menu, and the company details form, which nothing opens.

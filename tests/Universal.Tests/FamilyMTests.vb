@@ -40,7 +40,7 @@ Friend Class Answers
 End Class
 
 ''' <summary>
-''' The jobs of the main window, masters, settings, tools, accounts and vouchers (issue 13), run
+''' The jobs of the main window, masters, settings, tools, accounts and vouchers, run
 ''' through their forms' own buttons in the shared test company, and the rules they rest on: the
 ''' trial, the package and the user's rights.
 ''' </summary>

@@ -4,12 +4,12 @@ Imports System.Windows.Forms
 Imports Universal
 
 ''' <summary>
-''' A new user's first round through the main window (issue 13): a company is made, picked and
+''' A new user's first round through the main window: a company is made, picked and
 ''' logged in to through the program's own start, its menus refreshed (Settings › Refresh Menus,
 ''' then log out and in again), and every menu item the user sees and every Shortcuts button is
 ''' clicked once. Each opens its form or shows the program's own message; none may end in an
-''' exception, and each form lies within the main window as it opens on a 1366×768 screen (issue
-''' 25). Log out then brings the login back, and Exit the company picker.
+''' exception, and each form lies within the main window as it opens on a 1366×768 screen. Log
+''' out then brings the login back, and Exit the company picker.
 ''' </summary>
 <Collection("Database")>
 Public Class MenuWalkTests

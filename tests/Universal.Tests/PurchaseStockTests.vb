@@ -4,7 +4,7 @@ Imports System.Windows.Forms
 Imports Universal
 
 ''' <summary>
-''' The purchase, stock and manufacturing forms of issue 9, worked through their own buttons against
+''' The purchase, stock and manufacturing forms, worked through their own buttons against
 ''' a company made for these tests; their message boxes are answered and their texts kept.
 ''' </summary>
 <Collection("Database")>

@@ -2,7 +2,7 @@ Imports Universal
 Imports System.Windows.Forms
 
 ''' <summary>
-''' The sales and purchase forms of issue 10 against the database stand-in, shown and worked through
+''' The sales and purchase forms against the database stand-in, shown and worked through
 ''' their own buttons and members. Each test keeps to its own days and numbers in the shared company.
 ''' </summary>
 <Collection("Database")>

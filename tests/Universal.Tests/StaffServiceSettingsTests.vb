@@ -3,7 +3,7 @@ Imports System.IO
 Imports Universal
 
 ''' <summary>
-''' The staff, service, bonus card and settings forms (issue 12) against a company made through
+''' The staff, service, bonus card and settings forms against a company made through
 ''' the program's own company registration, one job a test, through each form's own functions.
 ''' </summary>
 <Collection("Database")>

@@ -2,7 +2,7 @@ Imports Universal
 Imports System.Windows.Forms
 
 ''' <summary>
-''' The stock and manufacturing forms of issue 10 against the database stand-in, shown and worked
+''' The stock and manufacturing forms against the database stand-in, shown and worked
 ''' through their own buttons.
 ''' </summary>
 <Collection("Database")>
