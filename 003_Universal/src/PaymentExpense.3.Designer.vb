@@ -1,4 +1,0 @@
-Partial Class PaymentExpense
-    Inherits System.Windows.Forms.Form
-
-End Class
