@@ -218,7 +218,7 @@ namespace ObtaNex.Barcodes.Reader.Obfuscated {
                 text += " checksum)";
             }
             string text2 = null;
-            if (GetTypeId() == 5) {
+            if (GetTypeId() == Code5) {
                 text2 = "";
             } else {
                 text2 = "  scanned: ";
@@ -393,9 +393,9 @@ namespace ObtaNex.Barcodes.Reader.Obfuscated {
             if (startBar == other.startBar || endBar == other.endBar) {
                 return true;
             }
-            // For type 9 it is also enough for the centre of this box to lie inside the other box.
+            // For type Code9 it is also enough for the centre of this box to lie inside the other box.
             // This test is one-way, so a.OverlapsWith(b) can differ from b.OverlapsWith(a).
-            if (GetTypeId() == 9) {
+            if (GetTypeId() == Code9) {
                 BoundingBox box = GetBoundingBox();
                 BoundingBox box2 = other.GetBoundingBox();
                 IntPoint center = new IntPoint(box.X + box.Width / 2, box.Y + box.Height / 2);
