@@ -202,34 +202,34 @@ namespace ObtaNex.Barcodes.Reader.Obfuscated {
         /// string.
         /// </summary>
         internal string BuildDescription() {
-            int num = GetCheckCharPosition();
-            string text;
+            int checkPosition = GetCheckCharPosition();
+            string checkNote;
             // A position of -1 means there is no check character.
-            if (num == -1) {
-                text = "";
-            } else if (num == GetMessage().Length - 1) {
-                text = "  (last char is";
-            } else if (num == GetMessage().Length - 2) {
-                text = "  (last two chars are";
+            if (checkPosition == -1) {
+                checkNote = "";
+            } else if (checkPosition == GetMessage().Length - 1) {
+                checkNote = "  (last char is";
+            } else if (checkPosition == GetMessage().Length - 2) {
+                checkNote = "  (last two chars are";
             } else {
-                text = "  (char MyHashMapTool index " + num + " is";
+                checkNote = "  (char MyHashMapTool index " + checkPosition + " is";
             }
-            if (text.Length > 0) {
-                text += " checksum)";
+            if (checkNote.Length > 0) {
+                checkNote += " checksum)";
             }
-            string text2 = null;
+            string scanNote = null;
             if (GetTypeId() == Code5) {
-                text2 = "";
+                scanNote = "";
             } else {
-                text2 = "  scanned: ";
+                scanNote = "  scanned: ";
                 if (GetScanDirection() == 90) {
-                    text2 += "right";
+                    scanNote += "right";
                 } else if (GetScanDirection() == 180) {
-                    text2 += "down";
+                    scanNote += "down";
                 } else if (GetScanDirection() == 270) {
-                    text2 += "left";
+                    scanNote += "left";
                 } else if (GetScanDirection() == 360) {
-                    text2 += "up";
+                    scanNote += "up";
                 }
             }
             GetLayout();
