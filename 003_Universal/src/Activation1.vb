@@ -371,15 +371,18 @@ Friend Class Activation1
         Dim cmd As New SqlCommand("select * from activation", con.dupcon)
         If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
         Dim dr As SqlDataReader = cmd.ExecuteReader
+        Dim hasRows As Boolean = dr.HasRows
+        dr.Close()
         ' A default Activation row is inserted only when the table is empty, so repeated Next
         ' clicks add no duplicates.
-        If Not dr.HasRows Then
+        If Not hasRows Then
             Dim cmd1 As New SqlCommand("insert into Activation (bankcreation) values('No')", con.dupcon)
             Dim cntr As Integer = 0
             cntr = cmd1.ExecuteNonQuery
             If cntr > 0 Then
             End If
         End If
+        con.dupcon.Close()
     End Sub
 
     Private Sub btnupdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnupdate.Click
@@ -390,6 +393,7 @@ Friend Class Activation1
             con.dupcon.Open()
         End If
         Dim cntr As Integer = cmd.ExecuteNonQuery()
+        con.dupcon.Close()
         ' As with the cess save, success is reported only for exactly one updated row.
         If cntr = 1 Then
             MsgBox("The Tax settings Updated successfully")
@@ -399,7 +403,7 @@ Friend Class Activation1
     Private Sub btn_cess_save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_cess_save.Click
         Dim cmd As New SqlCommand("UPDATE  COMPANYMASTER SET cess0=@cess0,cess5=@cess5,cess12=@cess12,cess18=@cess18,cess28=@cess28 WHERE (Company = @company)", con.dupcon)
         ' The text is converted to float only when the command executes. An empty or non-numeric
-        ' box makes ExecuteNonQuery throw, and nothing here catches it.
+        ' box makes ExecuteNonQuery throw, which is caught below and reported to the user.
         cmd.Parameters.Add("@cess0", SqlDbType.Float, 100).Value = txto.Text.Trim
         cmd.Parameters.Add("@cess5", SqlDbType.Float, 100).Value = txt5.Text.Trim
         cmd.Parameters.Add("@cess12", SqlDbType.Float, 100).Value = txt12.Text.Trim
@@ -409,7 +413,13 @@ Friend Class Activation1
         If con.dupcon.State = ConnectionState.Closed Then
             con.dupcon.Open()
         End If
-        Dim cntr As Integer = cmd.ExecuteNonQuery()
+        Dim cntr As Integer = 0
+        Try
+            cntr = cmd.ExecuteNonQuery()
+        Catch ex As Exception
+            MsgBox("The Cess settings could not be saved. Please enter numeric values.", MsgBoxStyle.Critical)
+        End Try
+        con.dupcon.Close()
         ' The message appears only when exactly one company row changed. Zero or duplicate rows
         ' update silently.
         If cntr = 1 Then
