@@ -249,6 +249,12 @@ Public Class AddGST
             dgv.Rows.Add()
             dgv.Rows(roword).Cells(0).Value = dgv1.Rows(col).Cells("colitemcode").Value
             dgv.Rows(roword).Cells(1).Value = dgv1.Rows(col).Cells("colitem").Value
+            If Me.chkIncluding.Checked = True Then
+                Dim totalgst As Double = Val(dgv1.Rows(col).Cells("colcgst").Value) + Val(dgv1.Rows(col).Cells("colsgst").Value)
+                dgv.Rows(roword).Cells("colpprice").Value = Val(dgv1.Rows(col).Cells("colpnewprice").Value) * (100 + totalgst) / 100
+            Else
+                dgv.Rows(roword).Cells("colpprice").Value = Val(dgv1.Rows(col).Cells("colpnewprice").Value)
+            End If
             Try
                 dgv.Rows(roword).Cells("colbatch").Value = dgv1.Rows(col).Cells("colbatchcode").Value
             Catch ex As NullReferenceException
@@ -432,7 +438,7 @@ Public Class AddGST
         ' res is overwritten on every row. The success message and the grid clear therefore depend
         ' only on the last row's update count.
         For col As Integer = 0 To dgv1.Rows.Count - 2
-            res = updateGST(dgv1.Rows(col).Cells("colitemcode").Value, dgv1.Rows(col).Cells("colcgst").Value, dgv1.Rows(col).Cells("colsgst").Value, cmbstate.Text.Trim().ToUpper(), dgv1.Rows(col).Cells("colbatchcode").Value, Val(dgv1.Rows(col).Cells("colpnewprice").Value))
+            res = updateGST(dgv1.Rows(col).Cells("colitemcode").Value, dgv1.Rows(col).Cells("colcgst").Value, dgv1.Rows(col).Cells("colsgst").Value, CStr(dgv1.Rows(col).Cells("colstate").Value).Trim().ToUpper(), dgv1.Rows(col).Cells("colbatchcode").Value, Val(dgv1.Rows(col).Cells("colpnewprice").Value))
             If dgv1.Rows(col).Cells("colbatchcode").Value = "" Then
                 ' An empty batch is logged as a single space.
                 Dim batch1 As String = " "
