@@ -5,6 +5,8 @@ Public Class AddState
     Private op As New operations()
     Private con As New connection()
     Dim fc As New Finantialclass
+    ' slno of the state picked in the grid or in the Search combo; Delete and Modify act on it.
+    Dim selslno As Integer
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
         Dim result As Integer
         Dim chk As String
@@ -64,10 +66,9 @@ Public Class AddState
 
             If (MsgBox("Do you remove this state", MsgBoxStyle.YesNo) = MsgBoxResult.Yes) Then
 
-                ' Cells(4) is the hidden ID column, which LoadGrid fills with the table's slno.
                 ' Removing a state only sets status to 1, so the row stays in StateMaster and
                 ' drops out of every status=0 query.
-                result = delete(CInt(dgv.CurrentRow.Cells(4).Value))
+                result = delete(selslno)
             End If
 
             ' result stays 0 when the user answers No, so nothing is refreshed.
@@ -173,10 +174,10 @@ Public Class AddState
     Private Sub txtstatecode_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtstatecode.KeyDown
         If (e.KeyCode = Keys.Enter) Then
             ' Enter in the code box moves focus on to the action button for the current mode.
-            If btnAdd.Enabled = True Then
-                btnAdd.Focus()
-            Else
+            If btnmodify.Enabled = True Then
                 btnmodify.Focus()
+            Else
+                btnAdd.Focus()
             End If
 
         End If
@@ -192,10 +193,10 @@ Public Class AddState
     End Sub
 
     Private Sub btnsearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnsearch.Click
-        ' Search switches the form to delete/modify mode and fills the hidden combo with the
-        ' active slno values.
-        btnAdd.Text = "Delete"
-        btnmodify.Enabled = True
+        ' Search fills the hidden combo with the active slno values. Delete/modify mode starts
+        ' once a state that is not in use is picked.
+        btnAdd.Text = "Save"
+        btnmodify.Enabled = False
         cmbcode.Visible = True
 
 
@@ -281,14 +282,14 @@ Public Class AddState
 
         ' The row being edited is left out by its slno. Rows of any status are counted, so a name
         ' held by a removed state also blocks the rename.
-        chk = checkalremo(txtstate.Text.Trim.ToUpper, CInt(dgv.CurrentRow.Cells(4).Value))
+        chk = checkalremo(txtstate.Text.Trim.ToUpper, selslno)
         If chk = "Exist" Then
             MsgBox("Already Exist", MsgBoxStyle.Information, "Code")
             txtstate.Text = ""
             txtstate.Focus()
         Else
 
-            upd = modify(txtstate.Text.Trim.ToUpper, txtstatecode.Text.Trim.ToUpper, CInt(dgv.CurrentRow.Cells(4).Value), statein)
+            upd = modify(txtstate.Text.Trim.ToUpper, txtstatecode.Text.Trim.ToUpper, selslno, statein)
         End If
 
 
@@ -358,6 +359,15 @@ Public Class AddState
         datatab = fetchdata(CInt(cmbcode.Text.Trim))
         If datatab.Rows.Count > 0 Then
             If Not IsDBNull(datatab.Rows(0)(0)) Then
+                If alreadyused(datatab.Rows(0)(0), CInt(cmbcode.Text.Trim)) = "Exist" Then
+                    MsgBox("You can't able to modify,Already Used", MsgBoxStyle.Information, "State")
+                    btnAdd.Text = "Save"
+                    btnmodify.Enabled = False
+                    Exit Sub
+                End If
+                btnAdd.Text = "Delete"
+                btnmodify.Enabled = True
+                selslno = CInt(cmbcode.Text.Trim)
                 txtstate.Text = datatab.Rows(0)(0)
                 txtstatecode.Text = datatab.Rows(0)(1)
             End If
@@ -393,6 +403,7 @@ Public Class AddState
                     txtstate.Text = dgv.CurrentRow.Cells(2).Value
                     txtstatecode.Text = dgv.CurrentRow.Cells(3).Value
                     cmbcode.Text = dgv.CurrentRow.Cells(4).Value
+                    selslno = CInt(dgv.CurrentRow.Cells(4).Value)
                     statein = dgv.CurrentRow.Cells("colstatein").Value
                     If statein = "PURCHASE" Then
                         rb1purc.Checked = True
@@ -405,7 +416,7 @@ Public Class AddState
                 End If
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "State")
         End Try
     End Sub
 
