@@ -30,9 +30,11 @@ Partial Public Class AlterTable
 
     End Sub
     Public Function fetch_table() As DataTable
-        Dim da As New SqlDataAdapter("Select distinct(TABLE_NAME) from INFORMATION_SCHEMA.tables where TABLE_NAME not in('dtproperties','sysconstraints','syssegments') ", sqlcon)
+        Dim cn As SqlConnection = sqlcon()
+        Dim da As New SqlDataAdapter("Select distinct(TABLE_NAME) from INFORMATION_SCHEMA.tables where TABLE_NAME not in('dtproperties','sysconstraints','syssegments') ", cn)
         Dim dt As New DataTable
         da.Fill(dt)
+        cn.Close()
         Return dt
     End Function
 
@@ -91,7 +93,7 @@ Partial Public Class AlterTable
     End Function
 
     Private Sub AlterTable_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        sqlcon()
+        sqlcon().Close()
 
         Dim dt As New DataTable
 
@@ -191,14 +193,15 @@ Partial Public Class AlterTable
             Dim c As Integer
             Dim str As String
             str = "alter  table [" & tname.Replace("]", "]]") & "] add " & fname
-            Dim cmd As New SqlCommand(str, sqlcon)
+            Dim cn As SqlConnection = sqlcon()
+            Dim cmd As New SqlCommand(str, cn)
 
             cmd.Parameters.Add("@tablename", SqlDbType.VarChar, 1000).Value = tname
             cmd.Parameters.Add("@fname", SqlDbType.VarChar, 1000).Value = fname
 
-            If sqlcon.State = ConnectionState.Closed Then sqlcon().Open()
+            If cn.State = ConnectionState.Closed Then cn.Open()
             c = cmd.ExecuteNonQuery
-            sqlcon().Close()
+            cn.Close()
             Return c
         Catch ex As SqlException
 
@@ -209,24 +212,26 @@ Partial Public Class AlterTable
             Dim c As Integer
             Dim str As String
             str = "alter  table [" & tname.Replace("]", "]]") & "] add " & fname
-            Dim cmd As New SqlCommand(str, sqlcon)
+            Dim cn As SqlConnection = sqlcon()
+            Dim cmd As New SqlCommand(str, cn)
 
             cmd.Parameters.Add("@tablename", SqlDbType.VarChar, 1000).Value = tname
             cmd.Parameters.Add("@fname", SqlDbType.VarChar, 1000).Value = fname
 
-            If sqlcon.State = ConnectionState.Closed Then sqlcon().Open()
+            If cn.State = ConnectionState.Closed Then cn.Open()
             c = cmd.ExecuteNonQuery
-            sqlcon().Close()
+            cn.Close()
             Return c
 
     End Function
     Function Createtable() As Integer
         Try
             Dim insert As Integer = 0
-            Dim com As New SqlCommand("CREATE TABLE [dbo].[" & txttable.Text.Trim.ToUpper.Replace("]", "]]") & "]([slno] [bigint] NULL)", sqlcon)
+            Dim cn As SqlConnection = sqlcon()
+            Dim com As New SqlCommand("CREATE TABLE [dbo].[" & txttable.Text.Trim.ToUpper.Replace("]", "]]") & "]([slno] [bigint] NULL)", cn)
 
             insert = com.ExecuteNonQuery
-            sqlcon().Close()
+            cn.Close()
             Return insert
 
         Catch ex As SqlException
@@ -276,7 +281,7 @@ Partial Public Class AlterTable
                     str = colname & " " & dgv.Rows(i).Cells("coltype").Value & " " & "NULL CONSTRAINT " & constraintName & "  DEFAULT (0)"
                 ElseIf dgv.Rows(i).Cells("coldefau").Value = 1 Then
                     str = colname & " " & dgv.Rows(i).Cells("coltype").Value & " " & "NULL CONSTRAINT " & constraintName & "  DEFAULT (1)"
-                ElseIf dgv.Rows(i).Cells("coldefau").Value > 1 Then
+                Else
                     str = colname & " " & dgv.Rows(i).Cells("coltype").Value & " " & "NULL CONSTRAINT " & constraintName & "  DEFAULT (" & CDbl(dgv.Rows(i).Cells("coldefau").Value).ToString(CultureInfo.InvariantCulture) & ")"
                 End If
             End If
