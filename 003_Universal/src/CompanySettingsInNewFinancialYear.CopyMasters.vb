@@ -123,10 +123,9 @@ Partial Public Class CompanySettingsInNewFinancialYear
             Dim bulkCopy As New SqlBulkCopy(cn2)
             bulkCopy.DestinationTableName = "service_header"
             bulkCopy.WriteToServer(dtgrd)
-            ' NotifyAfter is never set here, so it keeps its default of 0. rowcount1 therefore
-            ' becomes 1 only when exactly one row was read. For example, 5 rows compares 0 with 4,
-            ' which is false, and no message appears.
-            If bulkCopy.NotifyAfter = dtgrd.Rows.Count - 1 Then
+            ' WriteToServer throws if the copy fails, so reaching this point means the rows read
+            ' were written and rowcount1 becomes 1.
+            If dtgrd.Rows.Count > 0 Then
                 rowcount1 = 1
             End If
             bulkCopy.Close()
@@ -161,7 +160,7 @@ Partial Public Class CompanySettingsInNewFinancialYear
             Dim bulkCopy As New SqlBulkCopy(cn2)
             bulkCopy.DestinationTableName = "BONUS_MASTER"
             bulkCopy.WriteToServer(dtgrd)
-            If bulkCopy.NotifyAfter = dtgrd.Rows.Count - 1 Then
+            If dtgrd.Rows.Count > 0 Then
                 rowcount1 = 1
             End If
             bulkCopy.Close()
@@ -194,7 +193,7 @@ Partial Public Class CompanySettingsInNewFinancialYear
             Dim bulkCopy As New SqlBulkCopy(cn2)
             bulkCopy.DestinationTableName = "SERVICE_MASTER"
             bulkCopy.WriteToServer(dtgrd)
-            If bulkCopy.NotifyAfter = dtgrd.Rows.Count - 1 Then
+            If dtgrd.Rows.Count > 0 Then
                 rowcount1 = 1
             End If
             bulkCopy.Close()
@@ -228,7 +227,7 @@ Partial Public Class CompanySettingsInNewFinancialYear
             Dim bulkCopy As New SqlBulkCopy(cn2)
             bulkCopy.DestinationTableName = "SERVICE_DETAILS"
             bulkCopy.WriteToServer(dtgrd)
-            If bulkCopy.NotifyAfter = dtgrd.Rows.Count - 1 Then
+            If dtgrd.Rows.Count > 0 Then
                 rowcount1 = 1
             End If
             bulkCopy.Close()
@@ -370,6 +369,7 @@ Partial Public Class CompanySettingsInNewFinancialYear
         Dim i As Integer
         If cn.State = ConnectionState.Closed Then cn.Open()
         seldb.Fill(db)
+        cn.Close()
         cboFromdb.Items.Clear()
         ' Copying needs a source and a different target, so the copy controls are hidden when
         ' fewer than two companies exist.
@@ -410,6 +410,7 @@ Partial Public Class CompanySettingsInNewFinancialYear
         Dim i As Integer
         If cn.State = ConnectionState.Closed Then cn.Open()
         seldb.Fill(db)
+        cn.Close()
         ' The target choices are rebuilt on every call, so a target chosen earlier is cleared when
         ' the source changes.
         cboTodb.Items.Clear()
