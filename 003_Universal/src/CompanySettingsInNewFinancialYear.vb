@@ -68,7 +68,7 @@ Partial Public Class CompanySettingsInNewFinancialYear
         cmd.Parameters.Add("@bottommargin8b", SqlDbType.Float).Value = dtcmpy2.Rows(0).Item(10)
 
         ' This value is read by name, so it doesn't depend on its position in the SELECT.
-        cmd.Parameters.Add("@Print_size8d", SqlDbType.Bit).Value = dtcmpy2.Rows(0).Item("Print_size8d")
+        cmd.Parameters.Add("@Print_size8d", SqlDbType.Float).Value = dtcmpy2.Rows(0).Item("Print_size8d")
         cmd.Parameters.Add("@topmargin8d", SqlDbType.Float).Value = dtcmpy2.Rows(0).Item(12)
         cmd.Parameters.Add("@leftmargin8d", SqlDbType.Float).Value = dtcmpy2.Rows(0).Item(13)
         cmd.Parameters.Add("@rightmargin8d", SqlDbType.Float).Value = dtcmpy2.Rows(0).Item(14)
@@ -146,7 +146,7 @@ Partial Public Class CompanySettingsInNewFinancialYear
         cmd.Parameters.Add("@OneItemEntry", SqlDbType.VarChar, 250).Value = dtcmpy2.Rows(0).Item(79)
         cmd.Parameters.Add("@online_conn_str", SqlDbType.VarChar, 500).Value = dtcmpy2.Rows(0).Item(80)
 
-        cmd.Parameters.Add("@ws_tprint", SqlDbType.VarChar, 500).Value = dtcmpy2.Rows(0).Item(81)
+        cmd.Parameters.Add("@ws_tprint", SqlDbType.VarChar, 500).Value = dtcmpy2.Rows(0).Item("ws_tprint")
         ' From here on, values are read by column name. Appending to the SELECT doesn't disturb
         ' these lines.
         cmd.Parameters.Add("@billing_mode", SqlDbType.VarChar, 200).Value = dtcmpy2.Rows(0).Item("billing_mode")

@@ -471,6 +471,24 @@ Public Class FamilyMTests
     End Sub
 
     <Fact>
+    Public Sub NewFinancialYearTakesTheSettingsEachIntoItsOwnColumn()
+        Dim last As String = NewCompany(), this As String = NewCompany()
+        FormsCompany.ExecIn(last, "update companymaster set ws_tprint='YES', gst_status='NO', Print_size8d=8.5")
+        Using s As New Answers
+            Dim f As New CompanySettingsInNewFinancialYear
+            f.Show()
+            f.cboFromdb.SelectedItem = last
+            f.cboTodb.SelectedItem = this
+            f.btnUpdate.PerformClick()
+            Assert.Contains("Successfully transfered the company settings", s.Messages)
+            Dim copied As DataRow = FormsCompany.QueryIn(this, "select ws_tprint, Print_size8d from companymaster").Rows(0)
+            Assert.Equal("YES", copied("ws_tprint"))
+            Assert.Equal(8.5, CDbl(copied("Print_size8d")))
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PrinterSettingsKeepTheMarginsAndTheLogo()
         UseOwn()
         Using s As New Answers
