@@ -149,8 +149,8 @@ Namespace DailyPaymentReportTableAdapters
                 "], [LABOURADITIONALCASH], [THOTTAMEXPENCE], [SHEDEXPENCE], [VEHICLE_FUEL], [VHICL"& _ 
                 "EEXPENCE], [OTHERVEHICLEFUEL], [PELTEREN_GARDETEC_EXPENCE], [LEASE], [KH_EXPENCE]) VALUE"& _ 
                 "S (@PENO, @EXPDATE, @PARTYADVANCEAMT, @LABOURSALARY, @LABOURADITIONALCASH, @THOT"& _ 
-                "TAMEXPENCE, @SHEDEXPENCE, @VEHICLE_FUEL, @VHICLEEXPENCE, @OTHERVEHICLEFUEL, @SHA"& _ 
-                "JI_GARDETEC_EXPENCE, @LEASE, @KH_EXPENCE)"
+                "TAMEXPENCE, @SHEDEXPENCE, @VEHICLE_FUEL, @VHICLEEXPENCE, @OTHERVEHICLEFUEL, @PEL"& _ 
+                "TEREN_GARDETEC_EXPENCE, @LEASE, @KH_EXPENCE)"
             Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
             Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@PENO", Global.System.Data.SqlDbType.VarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "PENO", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
             Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@EXPDATE", Global.System.Data.SqlDbType.DateTime, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "EXPDATE", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
