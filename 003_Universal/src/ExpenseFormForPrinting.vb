@@ -28,6 +28,7 @@ Public Class ExpenseFormForPrinting
 
         Dim cry1 As New ExpenceMonthlyReport
         Dim file As String = "C:\CSV"
+        Directory.CreateDirectory(file)
         cry1.SetDataSource(PA.LoadExpence(""))
         Me.CrystalReportViewer1.ReportSource = cry1
 
