@@ -34,7 +34,7 @@ Public Class Expired_Stock_Report
     Private Sub dtsearch_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtsearch.ValueChanged
         Dim rowindex As Integer = 0
         Dim i As Integer = 0
-        Dim totsvalue As Integer = 0
+        Dim totsvalue As Decimal = 0
         Dim totqty As Integer = 0
         Dim dt As New DataTable
         dt = LoadDetailsbyDate()

@@ -33,6 +33,23 @@ Public Class StockFormTests
     End Sub
 
     <Fact>
+    Public Sub ExpiredStockReportTotalsTheValueOfTheExpiredBatches()
+        For Each batch As String In {"EX1", "EX2"}
+            FormsCompany.Exec("INSERT INTO STOCKREPORT (ItemCode, company, Item, subcategory, qty, batchcode, p_price, ExpiryDate, status) VALUES ('EXP1', 'ACME', 'EXP ITEM', 'EXP', 1, @p0, 2.5, @p1, 0)", batch, New Date(1989, 6, 1))
+        Next
+        Try
+            Dim f As New Expired_Stock_Report
+            f.Show()
+            f.dtsearch.Value = New Date(1990, 1, 1)
+            Assert.Equal(2, f.dgv.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+            Assert.Equal(5.0, CDbl(f.txtstock.Text))
+            f.Close()
+        Finally
+            FormsCompany.Exec("DELETE FROM STOCKREPORT WHERE ItemCode = 'EXP1'")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub OtherStationEntryIsSavedAndListed()
         Dim f As New otherstationentry
         f.Show()
