@@ -40,7 +40,7 @@ Public Class Form8Printing
             Dim path As String
             path = fpath & "\report8.rpt"
 
-            rptdoc.Load("report8.rpt")
+            rptdoc.Load(path)
 
             rptpath = path
 
@@ -53,9 +53,9 @@ Public Class Form8Printing
             da = New SqlDataAdapter(str, con.sqlcon)
             dt = New DataTable
             da.Fill(dt)
-            rptdoc.Database.Tables(0).SetDataSource(dt)
             rptpath = rptpath
             rptdoc.Load(rptpath)
+            rptdoc.Database.Tables(0).SetDataSource(dt)
             CrystalReportViewer1.ReportSource = rptdoc
             CrystalReportViewer1.RefreshReport()
         Else
@@ -79,6 +79,8 @@ Public Class Form8Printing
 
             ' Replacing rptdoc here makes the Print button send the purchase order instead of the
             ' bill.
+            rptdoc.Close()
+            rptdoc.Dispose()
             rptdoc = New POrderPrint
             ' These names must match the table names defined inside POrderPrint.
             rptdoc.Database.Tables("Porder").SetDataSource(dt)
@@ -98,5 +100,10 @@ Public Class Form8Printing
 
     Private Sub Bt_Exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bt_Exit.Click
         Me.Close()
+    End Sub
+
+    Private Sub Form8Printing_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        rptdoc.Close()
+        rptdoc.Dispose()
     End Sub
 End Class

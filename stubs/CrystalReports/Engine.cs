@@ -52,6 +52,13 @@ namespace CrystalDecisions.CrystalReports.Engine
         {
         }
 
+        /// <summary>Lets go of the layout's name and the data handed over.</summary>
+        public void Close()
+        {
+            FileName = null;
+            database = null;
+        }
+
         /// <summary>The tables hold the data handed over; there is no database to check.</summary>
         public void VerifyDatabase()
         {
