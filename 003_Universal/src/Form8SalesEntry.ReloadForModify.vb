@@ -200,7 +200,7 @@ Partial Public Class Form8SalesEntry
 
             ' Only lines with status 0 are loaded, in saved slno order.
             cmd = New SqlClient.SqlCommand("select itemslno,company,item,qty,rack,up,taxpercent,netvalue,taxamt,total,bcode,ventor,tax_type,mrp1,Discount,barcode,subcategory,nos,pcs,FreeQty,extaxper,extax,taxableval,battery_slno,CGSTper,CGSTamt,SGSTper,SGSTamt,itemcode from salesdetails where invoiceno=@invoiceno and status=0 order by slno", dupcon)
-            cmd.Parameters.Add("@invoiceno", SqlDbType.VarChar, 500).Value = txtInvoiceNo.Text
+            cmd.Parameters.Add("@invoiceno", SqlDbType.VarChar, 500).Value = txtInvoiceNo.Text.Trim.ToUpper
 
             If dupcon.State = ConnectionState.Closed Then dupcon.Open()
             dr = cmd.ExecuteReader
@@ -348,6 +348,8 @@ Partial Public Class Form8SalesEntry
             MsgBox("No such record", MsgBoxStyle.Information)
             txtInvoiceNo.Clear()
             txtInvoiceNo.Focus()
+        Finally
+            If dupcon.State <> ConnectionState.Closed Then dupcon.Close()
         End Try
     End Sub
 
