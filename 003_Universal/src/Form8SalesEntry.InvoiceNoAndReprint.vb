@@ -7,9 +7,9 @@ Partial Public Class Form8SalesEntry
 
     Public Sub selectitemdetailsduplicate_forSalesEntry(ByVal pno As String)
 
+        Dim loadread As SqlDataReader = Nothing
         Try
             Dim loadcmd As SqlCommand
-            Dim loadread As SqlDataReader
             Dim i As Integer
             ' Only rows with status 0 are loaded. A Nothing invoice number is sent as an empty
             ' string, so the parameter always carries a value.
@@ -46,6 +46,11 @@ Partial Public Class Form8SalesEntry
             login.Txt_user.Text = ""
             login.Focus()
             login.Txt_user.Focus()
+        Finally
+            If loadread IsNot Nothing Then
+                loadread.Close()
+            End If
+            con.dupcon.Close()
         End Try
     End Sub
     Public Sub txtInvoiceNo_Click(sender As Object, e As EventArgs) Handles txtInvoiceNo.Click
