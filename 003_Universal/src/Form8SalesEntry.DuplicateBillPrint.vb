@@ -141,7 +141,7 @@ Partial Public Class Form8SalesEntry
         If chk = True Then
             itemlines = ln
         Else
-            y = ln.IndexOf(".")
+            y = ln.IndexOf(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
             amt = ln.Substring(0, y)
             itemlines = CDbl(amt) + 1
 
@@ -161,7 +161,7 @@ Partial Public Class Form8SalesEntry
                 If chk = True Then
                     sublines = st
                 Else
-                    x = st.IndexOf(".")
+                    x = st.IndexOf(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
                     stt = st.Substring(0, x)
                     sublines = CDbl(stt) + 1
                 End If
@@ -201,6 +201,8 @@ Partial Public Class Form8SalesEntry
         ' Prints one copy, uncollated, pages 1 to 2.
         report.PrintToPrinter(1, False, 1, 2)
         report.Refresh()
+        report.Close()
+        report.Dispose()
     End Sub
 
     ''' <summary>
@@ -275,7 +277,7 @@ Partial Public Class Form8SalesEntry
         If chk = True Then
             itemlines = ln
         Else
-            y = ln.IndexOf(".")
+            y = ln.IndexOf(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
             amt = ln.Substring(0, y)
             itemlines = CDbl(amt) + 1
 
@@ -292,7 +294,7 @@ Partial Public Class Form8SalesEntry
                 If chk = True Then
                     sublines = st
                 Else
-                    x = st.IndexOf(".")
+                    x = st.IndexOf(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
                     stt = st.Substring(0, x)
                     sublines = CDbl(stt) + 1
                 End If
@@ -329,10 +331,12 @@ Partial Public Class Form8SalesEntry
         Else
             ' The folder is emptied first so it holds only this bill's PDF, named by the invoice
             ' number text.
-            Kill("C:\PrintFiles\*.*")
+            If Dir("C:\PrintFiles\*.*") <> "" Then Kill("C:\PrintFiles\*.*")
             report.ExportToDisk(ExportFormatType.PortableDocFormat, "C:\PrintFiles\" & "Print" & txtInvoiceNo.Text & ".pdf")
             PrintFunction("C:\PrintFiles\Print" + txtInvoiceNo.Text + ".pdf")
         End If
+        report.Close()
+        report.Dispose()
 
     End Sub
 
