@@ -82,10 +82,7 @@ Partial Public Class Form8SalesEntry
                     End If
                 Next
                 rp.PrintOptions.PaperSize = ps
-                rp.PrintOptions.PageMargins.topMargin.Equals(tm)
-                rp.PrintOptions.PageMargins.leftMargin.Equals(lm)
-                rp.PrintOptions.PageMargins.bottomMargin.Equals(bm)
-                rp.PrintOptions.PageMargins.rightMargin.Equals(rm)
+                rp.PrintOptions.ApplyPageMargins(New PageMargins(CInt(lm), CInt(tm), CInt(rm), CInt(bm)))
                 ' Prints one copy, not collated, of page 1 only. Anything past the first page is
                 ' not printed.
                 rp.PrintToPrinter(1, False, 1, 1)
@@ -100,10 +97,7 @@ Partial Public Class Form8SalesEntry
                     End If
                 Next
                 rp.PrintOptions.PaperSize = ps
-                rp.PrintOptions.PageMargins.topMargin.Equals(tm)
-                rp.PrintOptions.PageMargins.leftMargin.Equals(lm)
-                rp.PrintOptions.PageMargins.bottomMargin.Equals(bm)
-                rp.PrintOptions.PageMargins.rightMargin.Equals(rm)
+                rp.PrintOptions.ApplyPageMargins(New PageMargins(CInt(lm), CInt(tm), CInt(rm), CInt(bm)))
                 rp.PrintToPrinter(1, False, 1, 1)
                 rp.Refresh()
             ElseIf nf > 10 And nf <= 15 Then
@@ -116,10 +110,7 @@ Partial Public Class Form8SalesEntry
                     End If
                 Next
                 rp.PrintOptions.PaperSize = ps
-                rp.PrintOptions.PageMargins.topMargin.Equals(tm)
-                rp.PrintOptions.PageMargins.leftMargin.Equals(lm)
-                rp.PrintOptions.PageMargins.bottomMargin.Equals(bm)
-                rp.PrintOptions.PageMargins.rightMargin.Equals(rm)
+                rp.PrintOptions.ApplyPageMargins(New PageMargins(CInt(lm), CInt(tm), CInt(rm), CInt(bm)))
                 rp.PrintToPrinter(1, False, 1, 1)
                 rp.Refresh()
             ElseIf nf > 15 And nf <= 20 Then
@@ -132,10 +123,7 @@ Partial Public Class Form8SalesEntry
                     End If
                 Next
                 rp.PrintOptions.PaperSize = ps
-                rp.PrintOptions.PageMargins.topMargin.Equals(tm)
-                rp.PrintOptions.PageMargins.leftMargin.Equals(lm)
-                rp.PrintOptions.PageMargins.bottomMargin.Equals(bm)
-                rp.PrintOptions.PageMargins.rightMargin.Equals(rm)
+                rp.PrintOptions.ApplyPageMargins(New PageMargins(CInt(lm), CInt(tm), CInt(rm), CInt(bm)))
                 rp.PrintToPrinter(1, False, 1, 1)
                 rp.Refresh()
             ElseIf nf > 20 And nf <= 25 Then
@@ -148,10 +136,7 @@ Partial Public Class Form8SalesEntry
                     End If
                 Next
                 rp.PrintOptions.PaperSize = ps
-                rp.PrintOptions.PageMargins.topMargin.Equals(tm)
-                rp.PrintOptions.PageMargins.leftMargin.Equals(lm)
-                rp.PrintOptions.PageMargins.bottomMargin.Equals(bm)
-                rp.PrintOptions.PageMargins.rightMargin.Equals(rm)
+                rp.PrintOptions.ApplyPageMargins(New PageMargins(CInt(lm), CInt(tm), CInt(rm), CInt(bm)))
                 rp.PrintToPrinter(1, False, 1, 1)
                 rp.Refresh()
             ElseIf nf > 25 Then
@@ -170,16 +155,15 @@ Partial Public Class Form8SalesEntry
                     End If
                 Next
                 rp.PrintOptions.PaperSize = ps
-                rp.PrintOptions.PageMargins.topMargin.Equals(tm)
-                rp.PrintOptions.PageMargins.leftMargin.Equals(lm)
-                rp.PrintOptions.PageMargins.bottomMargin.Equals(bm)
-                rp.PrintOptions.PageMargins.rightMargin.Equals(rm)
+                rp.PrintOptions.ApplyPageMargins(New PageMargins(CInt(lm), CInt(tm), CInt(rm), CInt(bm)))
                 rp.PrintToPrinter(1, False, 1, 1)
                 rp.Refresh()
             ElseIf nf > 23 Then
                 MsgBox("Print Limit 23 Items", MsgBoxStyle.Exclamation, "Exceeded")
             End If
         End If
+        rp.Close()
+        rp.Dispose()
     End Sub
 
 End Class
