@@ -501,7 +501,7 @@ Partial Public Class Form8SalesEntry
         If isNumericVal = True Then
             pdfRowIndex = stringHeight
         Else
-            heightCalculationDotSymbolLogic = stringHeight.IndexOf(".")
+            heightCalculationDotSymbolLogic = stringHeight.IndexOf(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
             heightStringSplit = stringHeight.Substring(0, heightCalculationDotSymbolLogic)
             pdfRowIndex = CDbl(heightStringSplit) + 1
         End If
@@ -533,7 +533,7 @@ Partial Public Class Form8SalesEntry
 
                     a = height_s
                 Else
-                    heightCalculationDotSymbolLogic_s = height_s.IndexOf(".")
+                    heightCalculationDotSymbolLogic_s = height_s.IndexOf(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
                     heightStringSplit_s = height_s.Substring(0, heightCalculationDotSymbolLogic_s)
                     a = CDbl(heightStringSplit_s) + 1
                 End If
@@ -578,10 +578,7 @@ Partial Public Class Form8SalesEntry
                     rptDoc.PrintOptions.PaperSize = kind
                 Catch ex1 As System.Runtime.InteropServices.COMException
                 End Try
-                rptDoc.PrintOptions.PageMargins.topMargin.Equals(topmargin1)
-                rptDoc.PrintOptions.PageMargins.leftMargin.Equals(leftmargin1)
-                rptDoc.PrintOptions.PageMargins.bottomMargin.Equals(bottommargin1)
-                rptDoc.PrintOptions.PageMargins.rightMargin.Equals(rightmargin1)
+                rptDoc.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftmargin1), CInt(topmargin1), CInt(rightmargin1), CInt(bottommargin1)))
                 If SoftType = "COMPUTER" Then
                     Dim D1 As Integer
                     For D1 = 1 To 2
@@ -612,10 +609,7 @@ Partial Public Class Form8SalesEntry
                             End If
                         Next
                         rptDoc.PrintOptions.PaperSize = kind
-                        rptDoc.PrintOptions.PageMargins.topMargin.Equals(topmargin1)
-                        rptDoc.PrintOptions.PageMargins.leftMargin.Equals(leftmargin1)
-                        rptDoc.PrintOptions.PageMargins.bottomMargin.Equals(bottommargin1)
-                        rptDoc.PrintOptions.PageMargins.rightMargin.Equals(rightmargin1)
+                        rptDoc.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftmargin1), CInt(topmargin1), CInt(rightmargin1), CInt(bottommargin1)))
                         If SoftType = "COMPUTER" Then
                             Dim D1 As Integer
                             For D1 = 1 To 2
@@ -638,10 +632,7 @@ Partial Public Class Form8SalesEntry
                             End If
                         Next
                         rptDoc.PrintOptions.PaperSize = kind
-                        rptDoc.PrintOptions.PageMargins.topMargin.Equals(topmargin1)
-                        rptDoc.PrintOptions.PageMargins.leftMargin.Equals(leftmargin1)
-                        rptDoc.PrintOptions.PageMargins.bottomMargin.Equals(bottommargin1)
-                        rptDoc.PrintOptions.PageMargins.rightMargin.Equals(rightmargin1)
+                        rptDoc.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftmargin1), CInt(topmargin1), CInt(rightmargin1), CInt(bottommargin1)))
                         If SoftType = "COMPUTER" Then
                             Dim D1 As Integer
                             For D1 = 1 To 2
@@ -664,10 +655,7 @@ Partial Public Class Form8SalesEntry
                             End If
                         Next
                         rptDoc.PrintOptions.PaperSize = kind
-                        rptDoc.PrintOptions.PageMargins.topMargin.Equals(topmargin1)
-                        rptDoc.PrintOptions.PageMargins.leftMargin.Equals(leftmargin1)
-                        rptDoc.PrintOptions.PageMargins.bottomMargin.Equals(bottommargin1)
-                        rptDoc.PrintOptions.PageMargins.rightMargin.Equals(rightmargin1)
+                        rptDoc.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftmargin1), CInt(topmargin1), CInt(rightmargin1), CInt(bottommargin1)))
                         If SoftType = "COMPUTER" Then
                             Dim D1 As Integer
                             For D1 = 1 To 2
@@ -691,10 +679,7 @@ Partial Public Class Form8SalesEntry
                             End If
                         Next
                         rptDoc.PrintOptions.PaperSize = kind
-                        rptDoc.PrintOptions.PageMargins.topMargin.Equals(topmargin1)
-                        rptDoc.PrintOptions.PageMargins.leftMargin.Equals(leftmargin1)
-                        rptDoc.PrintOptions.PageMargins.bottomMargin.Equals(bottommargin1)
-                        rptDoc.PrintOptions.PageMargins.rightMargin.Equals(rightmargin1)
+                        rptDoc.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftmargin1), CInt(topmargin1), CInt(rightmargin1), CInt(bottommargin1)))
                         If SoftType = "COMPUTER" Then
                             Dim D1 As Integer
                             For D1 = 1 To 2
@@ -733,7 +718,7 @@ Partial Public Class Form8SalesEntry
 
                             rptDoc.Refresh()
                         End If
-                    ElseIf (noofitems > 26) Then
+                    ElseIf (noofitems > 25) Then
                         Dim ps As New System.Drawing.Printing.PrintDocument
                         Dim kind As Integer
                         For i As Integer = 0 To ps.PrinterSettings.PaperSizes.Count - 1
@@ -744,10 +729,7 @@ Partial Public Class Form8SalesEntry
                             End If
                         Next
                         rptDoc.PrintOptions.PaperSize = kind
-                        rptDoc.PrintOptions.PageMargins.topMargin.Equals(topmargin1)
-                        rptDoc.PrintOptions.PageMargins.leftMargin.Equals(leftmargin1)
-                        rptDoc.PrintOptions.PageMargins.bottomMargin.Equals(bottommargin1)
-                        rptDoc.PrintOptions.PageMargins.rightMargin.Equals(rightmargin1)
+                        rptDoc.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftmargin1), CInt(topmargin1), CInt(rightmargin1), CInt(bottommargin1)))
                         ' Long bills print pages 1 to pdfRowIndex, one page for each 24 items.
                         rptDoc.PrintToPrinter(1, False, 1, pdfRowIndex)
 
@@ -764,10 +746,8 @@ Partial Public Class Form8SalesEntry
                                 Exit For
                             End If
                         Next
-                        rptDoc.PrintOptions.PageMargins.topMargin.Equals(topmargin1)
-                        rptDoc.PrintOptions.PageMargins.leftMargin.Equals(leftmargin1)
-                        rptDoc.PrintOptions.PageMargins.bottomMargin.Equals(bottommargin1)
-                        rptDoc.PrintOptions.PageMargins.rightMargin.Equals(rightmargin1)
+                        rptDoc.PrintOptions.PaperSize = kind
+                        rptDoc.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftmargin1), CInt(topmargin1), CInt(rightmargin1), CInt(bottommargin1)))
                         If SoftType = "COMPUTER" Then
                             Dim D1 As Integer
                             For D1 = 1 To 2
@@ -789,10 +769,7 @@ Partial Public Class Form8SalesEntry
                             End If
                         Next
                         rptDoc.PrintOptions.PaperSize = kind
-                        rptDoc.PrintOptions.PageMargins.topMargin.Equals(topmargin1)
-                        rptDoc.PrintOptions.PageMargins.leftMargin.Equals(leftmargin1)
-                        rptDoc.PrintOptions.PageMargins.bottomMargin.Equals(bottommargin1)
-                        rptDoc.PrintOptions.PageMargins.rightMargin.Equals(rightmargin1)
+                        rptDoc.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftmargin1), CInt(topmargin1), CInt(rightmargin1), CInt(bottommargin1)))
                         rptDoc.PrintToPrinter(1, False, 1, pdfRowIndex)
 
                         rptDoc.Refresh()
@@ -837,6 +814,7 @@ Partial Public Class Form8SalesEntry
                         rptDoc.PrintToPrinter(1, False, 1, rp)
                     Next
                 Else
+                    page = (rptDoc.FormatEngine.GetLastPageNumber(New ReportPageRequestContext()))
                     rptDoc.PrintToPrinter(1, False, 1, page)
                 End If
             Else
@@ -852,6 +830,8 @@ Partial Public Class Form8SalesEntry
             End If
             rptDoc.Refresh()
         End If
+        rptDoc.Close()
+        rptDoc.Dispose()
     End Sub
 
 End Class

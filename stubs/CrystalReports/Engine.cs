@@ -248,6 +248,11 @@ namespace CrystalDecisions.CrystalReports.Engine
 
         /// <summary>Quarter-inch margins (in twips) on every side.</summary>
         public PageMargins PageMargins { get; set; } = new PageMargins(360, 360, 360, 360);
+
+        public void ApplyPageMargins(PageMargins margins)
+        {
+            PageMargins = margins;
+        }
     }
 
     public class FormatEngine
