@@ -24,12 +24,13 @@ Partial Public Class Form8SalesEntry
         ' Waits at most 10 seconds (10000 ms) for the viewer to finish, then closes its main
         ' window whether or not it has exited.
         PrintProc.WaitForExit(10000)
-        ' The viewer may already have exited, so these calls can throw; such errors are ignored.
+        ' The viewer may already have exited, so closing its window can throw; such errors are ignored.
         Try
             PrintProc.CloseMainWindow()
-            PrintProc.Close()
         Catch ex As Exception
 
+        Finally
+            PrintProc.Close()
         End Try
     End Function
 
