@@ -12,7 +12,7 @@ Partial Public Class Form8SalesEntry
 #Region "PrintreportH8Paper"
     Public Sub reportHprint_withsize8()
         Dim obj As New connection
-        Dim rptH As New ReportDocument
+        Dim rptH As ReportDocument
         Dim da As New SqlDataAdapter
         Dim t3 As String
         ' Prints whichever bill has the highest Bill_No, which assumes the bill just saved carries
@@ -87,10 +87,7 @@ Partial Public Class Form8SalesEntry
                     End If
                 Next
                 rptH.PrintOptions.PaperSize = CType(rawKindh5, CrystalDecisions.Shared.PaperSize)
-                rptH.PrintOptions.PageMargins.topMargin.Equals(topmarginV)
-                rptH.PrintOptions.PageMargins.leftMargin.Equals(leftmarginV)
-                rptH.PrintOptions.PageMargins.bottomMargin.Equals(bottommarginV)
-                rptH.PrintOptions.PageMargins.rightMargin.Equals(rightmarginV)
+                rptH.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftmarginV), CInt(topmarginV), CInt(rightmarginV), CInt(bottommarginV)))
                 ' Prints one copy, uncollated, from page 1 to page 1 only.
                 rptH.PrintToPrinter(1, False, 1, 1)
                 rptH.Refresh()
@@ -105,10 +102,7 @@ Partial Public Class Form8SalesEntry
                     End If
                 Next
                 rptH.PrintOptions.PaperSize = CType(rawKindh5, CrystalDecisions.Shared.PaperSize)
-                rptH.PrintOptions.PageMargins.topMargin.Equals(topmarginV)
-                rptH.PrintOptions.PageMargins.leftMargin.Equals(leftmarginV)
-                rptH.PrintOptions.PageMargins.bottomMargin.Equals(bottommarginV)
-                rptH.PrintOptions.PageMargins.rightMargin.Equals(rightmarginV)
+                rptH.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftmarginV), CInt(topmarginV), CInt(rightmarginV), CInt(bottommarginV)))
                 rptH.PrintToPrinter(1, False, 1, 1)
                 rptH.Refresh()
             ElseIf numberofitems > 10 And numberofitems <= 15 Then
@@ -122,10 +116,7 @@ Partial Public Class Form8SalesEntry
                     End If
                 Next
                 rptH.PrintOptions.PaperSize = CType(rawKindh5, CrystalDecisions.Shared.PaperSize)
-                rptH.PrintOptions.PageMargins.topMargin.Equals(topmarginV)
-                rptH.PrintOptions.PageMargins.leftMargin.Equals(leftmarginV)
-                rptH.PrintOptions.PageMargins.bottomMargin.Equals(bottommarginV)
-                rptH.PrintOptions.PageMargins.rightMargin.Equals(rightmarginV)
+                rptH.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftmarginV), CInt(topmarginV), CInt(rightmarginV), CInt(bottommarginV)))
                 rptH.PrintToPrinter(1, False, 1, 1)
                 rptH.Refresh()
             ElseIf numberofitems > 15 And numberofitems <= 20 Then
@@ -139,10 +130,7 @@ Partial Public Class Form8SalesEntry
                     End If
                 Next
                 rptH.PrintOptions.PaperSize = CType(rawKindh5, CrystalDecisions.Shared.PaperSize)
-                rptH.PrintOptions.PageMargins.topMargin.Equals(topmarginV)
-                rptH.PrintOptions.PageMargins.leftMargin.Equals(leftmarginV)
-                rptH.PrintOptions.PageMargins.bottomMargin.Equals(bottommarginV)
-                rptH.PrintOptions.PageMargins.rightMargin.Equals(rightmarginV)
+                rptH.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftmarginV), CInt(topmarginV), CInt(rightmarginV), CInt(bottommarginV)))
                 rptH.PrintToPrinter(1, False, 1, 1)
                 rptH.Refresh()
             ElseIf numberofitems > 20 And numberofitems <= 25 Then
@@ -156,13 +144,10 @@ Partial Public Class Form8SalesEntry
                     End If
                 Next
                 rptH.PrintOptions.PaperSize = CType(rawKindh5, CrystalDecisions.Shared.PaperSize)
-                rptH.PrintOptions.PageMargins.topMargin.Equals(topmarginV)
-                rptH.PrintOptions.PageMargins.leftMargin.Equals(leftmarginV)
-                rptH.PrintOptions.PageMargins.bottomMargin.Equals(bottommarginV)
-                rptH.PrintOptions.PageMargins.rightMargin.Equals(rightmarginV)
+                rptH.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftmarginV), CInt(topmarginV), CInt(rightmarginV), CInt(bottommarginV)))
                 rptH.PrintToPrinter(1, False, 1, 1)
                 rptH.Refresh()
-            ElseIf numberofitems > 26 Then
+            ElseIf numberofitems > 25 Then
                 Dim prt As New System.Drawing.Printing.PrintDocument
                 Dim ps As Integer
                 Dim rawKindh5 As Integer
@@ -173,10 +158,7 @@ Partial Public Class Form8SalesEntry
                     End If
                 Next
                 rptH.PrintOptions.PaperSize = CType(rawKindh5, CrystalDecisions.Shared.PaperSize)
-                rptH.PrintOptions.PageMargins.topMargin.Equals(topmarginV)
-                rptH.PrintOptions.PageMargins.leftMargin.Equals(leftmarginV)
-                rptH.PrintOptions.PageMargins.bottomMargin.Equals(bottommarginV)
-                rptH.PrintOptions.PageMargins.rightMargin.Equals(rightmarginV)
+                rptH.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftmarginV), CInt(topmarginV), CInt(rightmarginV), CInt(bottommarginV)))
                 Dim [rem] As Double
                 Dim ans, rem1 As Double
                 Dim num As Integer
@@ -189,12 +171,12 @@ Partial Public Class Form8SalesEntry
                 str = Convert.ToString(rem1)
 
                 ' A whole quotient such as "2" parses as an integer and is used as is. Otherwise
-                ' the digits before "." are taken and 1 is added.
+                ' the digits before the decimal point are taken and 1 is added.
                 If Int32.TryParse(str, rem1) Then
                     num = CInt(str)
 
                 Else
-                    Dim ineterPosition As Integer = str.IndexOf(".")
+                    Dim ineterPosition As Integer = str.IndexOf(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
                     Dim numeric As String = str.Substring(0, ineterPosition)
                     num = CDbl(numeric) + 1
 
@@ -204,7 +186,7 @@ Partial Public Class Form8SalesEntry
                 rptH.Refresh()
             End If
         Else
-            ' For these layouts, up to 25 items go on a single 8x11 sheet. More than 26 items are
+            ' For these layouts, up to 25 items go on a single 8x11 sheet. More than 25 items are
             ' refused with a message and nothing is printed.
             If numberofitems <= 25 Then
                 Dim prt As New System.Drawing.Printing.PrintDocument
@@ -217,16 +199,15 @@ Partial Public Class Form8SalesEntry
                     End If
                 Next
                 rptH.PrintOptions.PaperSize = CType(rawKindh5, CrystalDecisions.Shared.PaperSize)
-                rptH.PrintOptions.PageMargins.topMargin.Equals(topmarginV)
-                rptH.PrintOptions.PageMargins.leftMargin.Equals(leftmarginV)
-                rptH.PrintOptions.PageMargins.bottomMargin.Equals(bottommarginV)
-                rptH.PrintOptions.PageMargins.rightMargin.Equals(rightmarginV)
+                rptH.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftmarginV), CInt(topmarginV), CInt(rightmarginV), CInt(bottommarginV)))
                 rptH.PrintToPrinter(1, False, 1, 1)
                 rptH.Refresh()
-            ElseIf numberofitems > 26 Then
+            ElseIf numberofitems > 25 Then
                 MsgBox("Print Limit 26 Items", MsgBoxStyle.Exclamation, "Exceded")
             End If
         End If
+        rptH.Close()
+        rptH.Dispose()
     End Sub
 
 #End Region
@@ -244,9 +225,9 @@ Partial Public Class Form8SalesEntry
         If txtDisPer.Enabled = False And btnSave.Enabled = True Then
             ' Percent = discount / (subtotal + tax + freight + excise) × 100. For example, 50 /
             ' (900 + 80 + 20 + 0) × 100 = 5.00. DecNo = 2 gives two decimals, anything else gives
-            ' four. If all four fields sum to zero, the Double division does not throw; it yields
-            ' a non-finite value.
-            txtDisPer.Text = Format(Val(txtdis.Text) / (Val(txtSubTotal.Text) + Val(txtTotaltax.Text) + Val(txtfright.Text) + Val(txtTotExDuty.Text)) * 100, IIf(DecNo = 2, "0.00", "0.0000"))
+            ' four. If all four fields sum to zero, the percentage is shown as zero.
+            Dim disBase As Double = Val(txtSubTotal.Text) + Val(txtTotaltax.Text) + Val(txtfright.Text) + Val(txtTotExDuty.Text)
+            txtDisPer.Text = Format(IIf(disBase = 0, 0, Val(txtdis.Text) / disBase * 100), IIf(DecNo = 2, "0.00", "0.0000"))
             total_changeRoundoff()
         End If
     End Sub
@@ -436,10 +417,13 @@ Partial Public Class Form8SalesEntry
 
                     End If
                 Catch ex As Exception
+                    txtUP.Text = 0
+                    txtTax.Text = 0
+                    MsgBox(ex.Message, MsgBoxStyle.Exclamation)
                 End Try
-                ' This runs after any lookup, including a failed one whose error was swallowed. If
-                ' cbobcode has no entries, this line throws, and the outer Try discards the error.
-                cbobcode.SelectedIndex = 0
+                ' This runs after any lookup, including a failed one. If
+                ' cbobcode has no entries, no entry is selected.
+                If cbobcode.Items.Count > 0 Then cbobcode.SelectedIndex = 0
                 cbosubcat.Focus()
             End If
             If e.KeyCode = Keys.Escape Then
