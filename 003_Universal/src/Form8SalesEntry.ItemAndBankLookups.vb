@@ -85,7 +85,7 @@ Partial Public Class Form8SalesEntry
     Public Function fetchTotItemAUTOCOMPLETE(Optional ByVal item As String = "") As AutoCompleteStringCollection
         Dim arr As New AutoCompleteStringCollection
         Dim cmd As New SqlCommand("select distinct item+','+subcategory+','+company as item from StockReport where  status=0 and cast(qty as money)>0 and item like @item  ORDER BY Item", con.dupcon)
-        cmd.Parameters.Add("@item", SqlDbType.VarChar, 300).Value = " '% item %'"
+        cmd.Parameters.Add("@item", SqlDbType.VarChar, 300).Value = "%" & item & "%"
         Dim scoderdr As SqlDataReader
         If con.dupcon.State = ConnectionState.Closed Then
             con.dupcon.Open()
