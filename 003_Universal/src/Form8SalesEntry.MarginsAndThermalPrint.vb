@@ -96,6 +96,8 @@ Partial Public Class Form8SalesEntry
                 MsgBox("Please set the paper width to print", MsgBoxStyle.Information)
                 ' Exit Function returns the Double default, 0, and skips everything below it in
                 ' the method.
+                drd.Close()
+                con.dupcon().Close()
                 Exit Function
             Else
 
@@ -121,6 +123,8 @@ Partial Public Class Form8SalesEntry
         While drd.Read()
             If drd(0) Is DBNull.Value Then
                 MsgBox("Please set the paper width to print", MsgBoxStyle.Information)
+                drd.Close()
+                con.dupcon().Close()
                 Exit Function
             Else
 
@@ -148,6 +152,8 @@ Partial Public Class Form8SalesEntry
         While drd.Read()
             If drd(0) Is DBNull.Value Then
                 MsgBox("Please set the paper width to print", MsgBoxStyle.Information)
+                drd.Close()
+                con.dupcon().Close()
                 Exit Function
             Else
 
@@ -257,6 +263,8 @@ Partial Public Class Form8SalesEntry
         While drd.Read()
             If drd(0) Is DBNull.Value Then
                 MsgBox("Please set the paper width to print", MsgBoxStyle.Information)
+                drd.Close()
+                con.dupcon().Close()
                 Exit Function
             Else
 
@@ -314,13 +322,15 @@ Partial Public Class Form8SalesEntry
         If Int32.TryParse(getval, readnumber) Then
             na = getval
         Else
-            icnt = getval.IndexOf(".")
+            icnt = getval.IndexOf(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
             sname = getval.Substring(0, icnt)
             na = CDbl(sname) + 1
         End If
 
         ' Prints one copy, uncollated, from page 1 through na.
         rptdoc.PrintToPrinter(1, False, 1, na)
+        rptdoc.Close()
+        rptdoc.Dispose()
     End Sub
     ''' <summary>
     ''' Prints an estimate on thermal paper. The layout depends on trade (textile or not), billing
@@ -478,12 +488,14 @@ Partial Public Class Form8SalesEntry
         If Int32.TryParse(getval, readnumber) Then
             na = getval
         Else
-            icnt = getval.IndexOf(".")
+            icnt = getval.IndexOf(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
             sname = getval.Substring(0, icnt)
             na = CDbl(sname) + 1
         End If
 
         rptdoc.PrintToPrinter(1, False, 1, na)
+        rptdoc.Close()
+        rptdoc.Dispose()
 
     End Sub
 End Class
