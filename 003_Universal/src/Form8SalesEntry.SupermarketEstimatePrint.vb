@@ -227,6 +227,7 @@ Partial Public Class Form8SalesEntry
                     fs = New FileStream(folderPath & "InvoiceNo" & ds.Rows(0)("BillNo").ToString() & ".pdf", FileMode.Create) ' Create a new file
                 Catch ex As IOException
                     MsgBox("Please close the existing report")
+                    Exit Sub
                 End Try
                 Using fs ' Using block ensures resources are disposed of properly
                     PdfWriter.GetInstance(pdfdoc, fs) ' Associate the FileStream with the Document
@@ -315,7 +316,7 @@ Partial Public Class Form8SalesEntry
                     pdftble1.AddCell(infopdfcell1)
                     pdftble1.AddCell(infopdfcell2)
                     Dim pdftble2 As PdfPTable
-                    pdftble2 = New PdfPTable(New Single() {1.0F, 4.0F, 2.0F, 2.0F, 2.0F})
+                    pdftble2 = New PdfPTable(New Single() {1.0F, 4.0F, 2.0F, 2.0F, 2.0F, 2.0F})
                     Dim pdftble3 As New PdfPTable(New Single() {1.0F, 4.0F, 2.0F, 2.0F, 2.0F, 2.0F, 2.0F})
                     pdftble2.HorizontalAlignment = Element.ALIGN_LEFT
                     pdftble2.WidthPercentage = 100
@@ -361,7 +362,7 @@ Partial Public Class Form8SalesEntry
 
                     End If
                     For cell As Integer = 0 To ds.Rows.Count - 1
-                        pdfcell4 = New PdfPCell(New Phrase(cell, font7))
+                        pdfcell4 = New PdfPCell(New Phrase((cell + 1).ToString(), font7))
                         pdfcell5 = New PdfPCell(New Phrase(ds.Rows(cell).Item("item").ToString(), font7))
                         pdfcell7 = New PdfPCell(New Phrase(ds.Rows(cell).Item("Mrp").ToString(), font7))
                         pdfcell8 = New PdfPCell(New Phrase(ds.Rows(cell).Item("Qty").ToString(), font7))
@@ -614,7 +615,7 @@ Partial Public Class Form8SalesEntry
             qtyround = stringvalue
         Else
             'stringvalue.IndexOf() - Gives the exact thecorrect index value
-            indexposition = stringvalue.IndexOf(".")
+            indexposition = stringvalue.IndexOf(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
             'stringvalue.Substring(0,indexposition) - Returns the subString based on lenth given
             calculatestring = stringvalue.Substring(0, indexposition)
             'CInt() - Just type cast the returns string to integer for sum and substractiions
@@ -640,7 +641,7 @@ Partial Public Class Form8SalesEntry
                     singleitemlen = singleitemstring
                 Else
                     'stringvalue.IndexOf() - Gives the exact thecorrect index value
-                    indexposition1 = singleitemstring.IndexOf(".")
+                    indexposition1 = singleitemstring.IndexOf(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
                     'stringvalue.Substring(0,indexposition) - Returns the subString based on lenth given
                     singleitemstring = singleitemstring.Substring(0, indexposition1)
                     'CInt() - Just type cast the returns string to integer for sum and substractiions
@@ -709,11 +710,11 @@ Partial Public Class Form8SalesEntry
                 Kill("C:\PrintFiles\images\*.*")
                 Directory.Delete("C:\PrintFiles\images")
             End If
-            If File.Exists("C:\PrintFiles") Then
+            If Directory.Exists("C:\PrintFiles") AndAlso Directory.GetFiles("C:\PrintFiles").Length > 0 Then
                 Kill("C:\PrintFiles\*.*")
             End If
 
-            Kill("C:\PrintFiles\*.*")
+            Directory.CreateDirectory("C:\PrintFiles")
 
             ' The export file is named Print plus the invoice number from txtInvoiceNo, not the
             ' bill number used by the COMPOUND SHARP PDF.
@@ -721,6 +722,7 @@ Partial Public Class Form8SalesEntry
 
             Dim my_File As StreamReader
             my_File = New StreamReader("C:\PrintFiles\Print" & txtInvoiceNo.Text & ".pdf")
+            my_File.Close()
             If IsDBNull(dt.Rows(0).Item("fina_year")) Then
                 printername = ""
             Else
@@ -730,6 +732,8 @@ Partial Public Class Form8SalesEntry
             rptdocs.PrintOptions.PrinterName = printername
             rptdocs.PrintToPrinter(1, 0, 1, 1)
         End If
+        rptdocs.Close()
+        rptdocs.Dispose()
 
     End Sub
 
