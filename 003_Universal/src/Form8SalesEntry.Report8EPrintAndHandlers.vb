@@ -183,7 +183,7 @@ Partial Public Class Form8SalesEntry
         Dim adp As New SqlDataAdapter
         Dim dtset As New DataTable
         dtset = op.selecttype(com.fetch_company)
-        Dim rpt As New CrystalDecisions.CrystalReports.Engine.ReportDocument
+        Dim rpt As CrystalDecisions.CrystalReports.Engine.ReportDocument
 
         Dim leftmargin As Double
         Dim bottommargin As Double
@@ -231,13 +231,11 @@ Partial Public Class Form8SalesEntry
             rpt.PrintOptions.PaperSize = papercnt
             Dim pagemargin As CrystalDecisions.Shared.PageMargins
             pagemargin = rpt.PrintOptions.PageMargins
-            pagemargin.topMargin.Equals(topmargin)
-            pagemargin = rpt.PrintOptions.PageMargins
-            pagemargin.leftMargin.Equals(leftmargin)
-            pagemargin = rpt.PrintOptions.PageMargins
-            pagemargin.bottomMargin.Equals(bottommargin)
-            pagemargin = rpt.PrintOptions.PageMargins
-            pagemargin.rightMargin.Equals(rightmargin)
+            pagemargin.topMargin = topmargin
+            pagemargin.leftMargin = leftmargin
+            pagemargin.bottomMargin = bottommargin
+            pagemargin.rightMargin = rightmargin
+            rpt.PrintOptions.ApplyPageMargins(pagemargin)
             ' This prints one copy, uncollated, of page 1 only, so lines that spill onto a second
             ' page are not printed.
             rpt.PrintToPrinter(1, False, 1, 1)
@@ -256,13 +254,11 @@ Partial Public Class Form8SalesEntry
             rpt.PrintOptions.PaperSize = papercnt
             Dim pagemargin As CrystalDecisions.Shared.PageMargins
             pagemargin = rpt.PrintOptions.PageMargins
-            pagemargin.topMargin.Equals(topmargin)
-            pagemargin = rpt.PrintOptions.PageMargins
-            pagemargin.leftMargin.Equals(leftmargin)
-            pagemargin = rpt.PrintOptions.PageMargins
-            pagemargin.bottomMargin.Equals(bottommargin)
-            pagemargin = rpt.PrintOptions.PageMargins
-            pagemargin.rightMargin.Equals(rightmargin)
+            pagemargin.topMargin = topmargin
+            pagemargin.leftMargin = leftmargin
+            pagemargin.bottomMargin = bottommargin
+            pagemargin.rightMargin = rightmargin
+            rpt.PrintOptions.ApplyPageMargins(pagemargin)
             rpt.PrintToPrinter(1, False, 1, 1)
             rpt.Refresh()
         ElseIf noofitems > 10 And noofitems <= 15 Then
@@ -278,13 +274,11 @@ Partial Public Class Form8SalesEntry
             rpt.PrintOptions.PaperSize = papercnt
             Dim pagemargin As CrystalDecisions.Shared.PageMargins
             pagemargin = rpt.PrintOptions.PageMargins
-            pagemargin.topMargin.Equals(topmargin)
-            pagemargin = rpt.PrintOptions.PageMargins
-            pagemargin.leftMargin.Equals(leftmargin)
-            pagemargin = rpt.PrintOptions.PageMargins
-            pagemargin.bottomMargin.Equals(bottommargin)
-            pagemargin = rpt.PrintOptions.PageMargins
-            pagemargin.rightMargin.Equals(rightmargin)
+            pagemargin.topMargin = topmargin
+            pagemargin.leftMargin = leftmargin
+            pagemargin.bottomMargin = bottommargin
+            pagemargin.rightMargin = rightmargin
+            rpt.PrintOptions.ApplyPageMargins(pagemargin)
             rpt.PrintToPrinter(1, False, 1, 1)
             rpt.Refresh()
         ElseIf noofitems > 15 And noofitems <= 20 Then
@@ -300,13 +294,11 @@ Partial Public Class Form8SalesEntry
             rpt.PrintOptions.PaperSize = papercnt
             Dim pagemargin As CrystalDecisions.Shared.PageMargins
             pagemargin = rpt.PrintOptions.PageMargins
-            pagemargin.topMargin.Equals(topmargin)
-            pagemargin = rpt.PrintOptions.PageMargins
-            pagemargin.leftMargin.Equals(leftmargin)
-            pagemargin = rpt.PrintOptions.PageMargins
-            pagemargin.bottomMargin.Equals(bottommargin)
-            pagemargin = rpt.PrintOptions.PageMargins
-            pagemargin.rightMargin.Equals(rightmargin)
+            pagemargin.topMargin = topmargin
+            pagemargin.leftMargin = leftmargin
+            pagemargin.bottomMargin = bottommargin
+            pagemargin.rightMargin = rightmargin
+            rpt.PrintOptions.ApplyPageMargins(pagemargin)
             rpt.PrintToPrinter(1, False, 1, 1)
             rpt.Refresh()
         ElseIf noofitems > 20 And noofitems <= 25 Then
@@ -322,18 +314,18 @@ Partial Public Class Form8SalesEntry
             rpt.PrintOptions.PaperSize = papercnt
             Dim pagemargin As CrystalDecisions.Shared.PageMargins
             pagemargin = rpt.PrintOptions.PageMargins
-            pagemargin.topMargin.Equals(topmargin)
-            pagemargin = rpt.PrintOptions.PageMargins
-            pagemargin.leftMargin.Equals(leftmargin)
-            pagemargin = rpt.PrintOptions.PageMargins
-            pagemargin.bottomMargin.Equals(bottommargin)
-            pagemargin = rpt.PrintOptions.PageMargins
-            pagemargin.rightMargin.Equals(rightmargin)
+            pagemargin.topMargin = topmargin
+            pagemargin.leftMargin = leftmargin
+            pagemargin.bottomMargin = bottommargin
+            pagemargin.rightMargin = rightmargin
+            rpt.PrintOptions.ApplyPageMargins(pagemargin)
             rpt.PrintToPrinter(1, False, 1, 1)
             rpt.Refresh()
-        ElseIf noofitems > 26 Then
-            MsgBox("Print Limit 26 Items", MsgBoxStyle.Exclamation, "Exceded")
+        ElseIf noofitems > 25 Then
+            MsgBox("Print Limit 25 Items", MsgBoxStyle.Exclamation, "Exceded")
         End If
+        rpt.Close()
+        rpt.Dispose()
 
     End Sub
 
