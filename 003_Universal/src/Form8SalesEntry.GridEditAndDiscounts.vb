@@ -169,9 +169,9 @@ Partial Public Class Form8SalesEntry
                     End If
 
 
-                    ' The quantity must be non-zero here, because the tax is spread back over it
-                    ' per unit.
-                    dgviewitem.CurrentRow.Cells("colUp").Value = Format(Val(dgviewitem.CurrentRow.Cells("colUp").Value) - (taxamt / Val(dgviewitem.CurrentRow.Cells("colQuantity").Value)), IIf(DecNo = 2, "0.00", "0.0000"))
+                    ' The tax is spread back over the quantity per unit; a zero quantity takes it
+                    ' out of the price by taxrate.
+                    dgviewitem.CurrentRow.Cells("colUp").Value = Format(IIf(Val(dgviewitem.CurrentRow.Cells("colQuantity").Value) = 0, Val(dgviewitem.CurrentRow.Cells("colUp").Value) / taxrate, Val(dgviewitem.CurrentRow.Cells("colUp").Value) - (taxamt / Val(dgviewitem.CurrentRow.Cells("colQuantity").Value))), IIf(DecNo = 2, "0.00", "0.0000"))
                 Else
                     taxamt = Format(Math.Round(pprice * Val(dgviewitem.CurrentRow.Cells("colQuantity").Value) / taxrate * Val(dgviewitem.CurrentRow.Cells("colTaxP").Value) / 100, DecNo), IIf(DecNo = 2, "0.00", "0.0000"))
                     If IsAllowTaxOnFree() Then
@@ -182,7 +182,7 @@ Partial Public Class Form8SalesEntry
                     End If
 
 
-                    dgviewitem.CurrentRow.Cells("colUp").Value = Format(pprice - (taxamt / Val(dgviewitem.CurrentRow.Cells("colQuantity").Value)), IIf(DecNo = 2, "0.00", "0.0000"))
+                    dgviewitem.CurrentRow.Cells("colUp").Value = Format(IIf(Val(dgviewitem.CurrentRow.Cells("colQuantity").Value) = 0, pprice / taxrate, pprice - (taxamt / Val(dgviewitem.CurrentRow.Cells("colQuantity").Value))), IIf(DecNo = 2, "0.00", "0.0000"))
                 End If
                 If Trim(dgviewitem.CurrentRow.Cells("colfreeqty").Value) = "With Cost" Then
                     dgviewitem.CurrentRow.Cells("colTaxable").Value = Format(Math.Round(Val(dgviewitem.CurrentRow.Cells("colUP").Value) * Val(dgviewitem.CurrentRow.Cells("colQuantity").Value), DecNo), IIf(DecNo = 2, "0.00", "0.0000"))
