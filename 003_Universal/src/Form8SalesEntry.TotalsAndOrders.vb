@@ -309,9 +309,11 @@ Partial Public Class Form8SalesEntry
         cmd.Parameters.Add("@morder", SqlDbType.VarChar, 500).Value = txtManOrdNo.Text.Trim
         Dim dr As SqlClient.SqlDataReader = cmd.ExecuteReader()
         If dr.HasRows Then
+            dr.Close()
             IsOrderExist = True
             Exit Function
         End If
+        dr.Close()
         IsOrderExist = False
     End Function
 
@@ -392,6 +394,7 @@ Partial Public Class Form8SalesEntry
                 End If
 
             ElseIf txtBatterySlNo.Visible = True And txtBatterySlNo.Text.Trim = "" Then
+                If itemarraylist1.Count > 3 Then
                 cbocompany.Text = itemarraylist1(0)
                 cboitem.Text = itemarraylist1(1)
                 cbosubcat.Text = itemarraylist1(2)
@@ -399,6 +402,7 @@ Partial Public Class Form8SalesEntry
                     ComboBoxEx1.Text = itemarraylist1(1) & "," & itemarraylist1(2) & "," & itemarraylist1(0)
                 End If
                 cbobcode.Text = itemarraylist1(3)
+                End If
 
             End If
             btnAdd.Focus()
