@@ -2,8 +2,8 @@ Partial Public Class Form8SalesEntry
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' True when the serial is on another active sales invoice for the same item code and no active
-    ''' credit note takes it back.
+    ''' True when the serial is on other active sales invoices for the same item code more often than
+    ''' active credit notes take it back.
     ''' </summary>
     Public Function isSlNoExist(ByVal company As String, ByVal item As String, ByVal subcat As String, ByVal bcode As String, ByVal slno As String, ByVal itemcode As String) As Boolean
 
@@ -22,8 +22,12 @@ Partial Public Class Form8SalesEntry
         If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
         Dim rs As SqlClient.SqlDataReader = sql.ExecuteReader
         Dim bl As Boolean
+        Dim saleCount As Integer = 0
+        While rs.Read()
+            saleCount += 1
+        End While
 
-        bl = rs.HasRows
+        bl = saleCount > 0
         If bl Then
             bl = True
 
@@ -45,8 +49,12 @@ Partial Public Class Form8SalesEntry
             sql1.Parameters.Add("@inv", SqlDbType.VarChar, 500).Value = txtInvoiceNo.Text.Trim
             sql1.Parameters.Add("@itemcode", SqlDbType.VarChar, 100).Value = itemcode
             Dim rs1 As SqlClient.SqlDataReader = sql1.ExecuteReader
-            bl = rs1.HasRows
-            ' Any credit note row for the serial cancels the sale.
+            Dim creditCount As Integer = 0
+            While rs1.Read()
+                creditCount += 1
+            End While
+            bl = creditCount >= saleCount
+            ' Each credit note row for the serial cancels one sale; the serial stays sold while sales outnumber them.
             If bl = False Then
                 bl = True
             Else
