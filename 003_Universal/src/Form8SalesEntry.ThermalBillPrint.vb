@@ -89,11 +89,10 @@ Partial Public Class Form8SalesEntry
                             billdetails.Parameters.Add("@billtotal", SqlDbType.Money, 8).Value = txtGrandTotal.Text.Trim()
                             billdetails.Parameters.Add("@subcategory", SqlDbType.VarChar, 100).Value = dgviewitem.Rows(i).Cells("colItem").Value & "(" & dgviewitem.Rows(i).Cells("colsubcategory").Value & ")"
                             billdetails.Parameters.Add("@taxamt", SqlDbType.Money, 8).Value = txtTotaltax.Text.Trim
-                            ' These boxes are passed as text and converted to Money only when the
-                            ' command runs, so they must hold numbers. Unlike Val, an empty box is
-                            ' not read as zero here.
-                            billdetails.Parameters.Add("@discount", SqlDbType.Money, 8).Value = txtdis.Text.Trim
-                            billdetails.Parameters.Add("@CESS_NEW", SqlDbType.Money, 8).Value = txtCess.Text.Trim
+                            ' These boxes are read with Val, so an empty box is read as zero
+                            ' here.
+                            billdetails.Parameters.Add("@discount", SqlDbType.Money, 8).Value = Val(txtdis.Text.Trim)
+                            billdetails.Parameters.Add("@CESS_NEW", SqlDbType.Money, 8).Value = Val(txtCess.Text.Trim)
                             If con.dupcon().State = ConnectionState.Closed Then
                                 con.dupcon().Open()
                             End If
@@ -219,7 +218,7 @@ Partial Public Class Form8SalesEntry
                                         rate = fetchpprice(dgviewitem.Rows(i).Cells("colcompany").Value, dgviewitem.Rows(i).Cells("colItem").Value, dgviewitem.Rows(i).Cells("colbcode").Value, dgviewitem.Rows(i).Cells("colsubcategory").Value, "S_PRICE", dgviewitem.Rows(i).Cells("colitemcode").Value)
                                         ss1 = rate * (dgviewitem.Rows(i).Cells("colQuantity").Value) * ((dgviewitem.Rows(i).Cells("colsgst").Value) / 100)
                                         cc1 = rate * (dgviewitem.Rows(i).Cells("colQuantity").Value) * ((dgviewitem.Rows(i).Cells("colcgst").Value) / 100)
-                                        rate3 = rate * Val(dgviewitem.Rows(i).Cells("colQuantity").Value) + (rate * Val(dgviewitem.Rows(i).Cells("colQuantity").Value)) * ((dgviewitem.Rows(i).Cells("colTaxP").Value) / 100)
+                                        rate3 = rate * Val(dgviewitem.Rows(i).Cells("colQuantity").Value) + (rate * Val(dgviewitem.Rows(i).Cells("colQuantity").Value)) * (Val(dgviewitem.Rows(i).Cells("colTaxP").Value) / 100)
                                     End If
                                     billdetails.Parameters.Add("@rate", SqlDbType.Money, 8).Value = rate
                                     billdetails.Parameters.Add("@total", SqlDbType.Money, 8).Value = rate3
@@ -260,7 +259,7 @@ Partial Public Class Form8SalesEntry
 
                                             ' Tax-exclusive items add pre-tax value plus tax, so
                                             ' wrate is always a tax-inclusive gross.
-                                            wrate = wrate + rate2 * Val(dgviewitem.Rows(us).Cells("colQuantity").Value) + (rate2 * Val(dgviewitem.Rows(us).Cells("colQuantity").Value)) * (dgviewitem.Rows(us).Cells("colTaxP").Value / 100)
+                                            wrate = wrate + rate2 * Val(dgviewitem.Rows(us).Cells("colQuantity").Value) + (rate2 * Val(dgviewitem.Rows(us).Cells("colQuantity").Value)) * (Val(dgviewitem.Rows(us).Cells("colTaxP").Value) / 100)
 
                                             cgst = cgst + rate2 * Val(dgviewitem.Rows(us).Cells("colQuantity").Value) * (Val(dgviewitem.Rows(us).Cells("colcgst").Value) / 100.0)
                                             sgst = sgst + rate2 * Val(dgviewitem.Rows(us).Cells("colQuantity").Value) * (Val(dgviewitem.Rows(us).Cells("colsgst").Value) / 100.0)
@@ -325,7 +324,7 @@ Partial Public Class Form8SalesEntry
 
                             ' Only the 5, 12, 18 and 28 slabs are accumulated. A row at any other
                             ' rate adds nothing to the printed breakdown.
-                            Dim tx As Double = dgviewitem.Rows(i).Cells("colTaxP").Value
+                            Dim tx As Double = Val(dgviewitem.Rows(i).Cells("colTaxP").Value)
                             If tx = 18 Then
 
                             End If
