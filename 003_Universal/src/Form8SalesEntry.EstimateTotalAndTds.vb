@@ -65,7 +65,7 @@ Partial Public Class Form8SalesEntry
                 pprice = fetchpprice(dgviewitem.Rows(i).Cells("colcompany").Value, dgviewitem.Rows(i).Cells("colItem").Value, dgviewitem.Rows(i).Cells("colbcode").Value, dgviewitem.Rows(i).Cells("colsubcategory").Value, "S_PRICE", dgviewitem.Rows(i).Cells("colitemcode").Value)
                 ' For other tax types, tax is added on top. For example, a price of 100, quantity
                 ' 2 and 18% gives 200 + 36 = 236.
-                total = total + (pprice * Val(dgviewitem.Rows(i).Cells("colQuantity").Value)) + (pprice * Val(dgviewitem.Rows(i).Cells("colQuantity").Value)) * (dgviewitem.Rows(i).Cells("colTaxP").Value / 100)
+                total = total + (pprice * Val(dgviewitem.Rows(i).Cells("colQuantity").Value)) + (pprice * Val(dgviewitem.Rows(i).Cells("colQuantity").Value)) * (Val(dgviewitem.Rows(i).Cells("colTaxP").Value) / 100)
                 If Val(dgviewitem.Rows(i).Cells("colcess").Value) > 0 Then
 
                     cess += pprice * Val(dgviewitem.Rows(i).Cells("colQuantity").Value) * 1 / 100
@@ -74,10 +74,6 @@ Partial Public Class Form8SalesEntry
             End If
 
         Next
-
-        ' This resets the cess gathered in the loop, so the shown estimate never includes cess.
-        ' Removing this line changes the total.
-        cess = 0
 
         ' Freight and round-off are added and the discount is taken off. Val reads an empty or
         ' non-numeric box as 0.
