@@ -27,7 +27,7 @@ Partial Public Class Form8SalesEntry
         If dgviewitem.Rows.Count - 1 = 0 Then
             MsgBox("Try again", MsgBoxStyle.Information)
             txtInvoiceNo.Focus()
-
+            dgviewitem.AllowUserToAddRows = False
             Exit Sub
         End If
         Dim dtretail As New DataTable
@@ -48,10 +48,10 @@ Partial Public Class Form8SalesEntry
             If gststat <> "" Then
 
                 ' Both staging tables are emptied first, so the report reads only this invoice.
-                ' This command runs without opening con.dupcon, so the connection has to be open
-                ' already when this point is reached. Every insert below closes it again after its
-                ' row.
+                ' The connection is opened here when it is closed. Every insert below closes it
+                ' again after its row.
                 Dim cmm As New SqlCommand("truncate table All_Bill_Master;truncate table All_Bill_Master1", con.dupcon)
+                If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
                 cmm.ExecuteNonQuery()
                 Dim slno As String = ""
                 Dim [Rem] As String = ""
@@ -76,10 +76,10 @@ gstbill:
 
                             If dgviewitem.Rows(i).Cells(2).Value = dgviewitem.Rows(j).Cells(2).Value And dgviewitem.Rows(i).Cells(3).Value = dgviewitem.Rows(j).Cells(3).Value _
                                 And dgviewitem.Rows(i).Cells("colsubcategory").Value = dgviewitem.Rows(j).Cells("colsubcategory").Value And dgviewitem.Rows(i).Cells(6).Value = dgviewitem.Rows(j).Cells(6).Value Then
-                                ' The comma is left out only when the match is row 0. Matching
-                                ' rows 0 and 2 with serials S0 and S2 give "S0,S2". Rows 1 and 3
-                                ' give ",S1,S3".
-                                If j = 0 Then
+                                ' The comma is left out for the first match. Matching rows 0
+                                ' and 2 with serials S0 and S2 give "S0,S2". Rows 1 and 3
+                                ' give "S1,S3".
+                                If slno = "" Then
                                     slno = dgviewitem.Rows(j).Cells("colBatterySlNo").Value.ToString
                                 Else
                                     slno = slno & "," & dgviewitem.Rows(j).Cells("colBatterySlNo").Value.ToString
@@ -101,7 +101,7 @@ gstbill:
                         cmd.Parameters.Add("@qty", SqlDbType.Float, 100).Value = dgviewitem.Rows(i).Cells(4).Value
                         cmd.Parameters.Add("@total", SqlDbType.Money, 100).Value = dgviewitem.Rows(i).Cells(8).Value
                         cmd.Parameters.Add("@unit_price", SqlDbType.Money, 100).Value = dgviewitem.Rows(i).Cells(6).Value
-                        cmd.Parameters.Add("@dis", SqlDbType.Money, 100).Value = txtdis.Text.Trim
+                        cmd.Parameters.Add("@dis", SqlDbType.Money, 100).Value = Val(txtdis.Text.Trim)
                         cmd.Parameters.Add("@tax", SqlDbType.Float, 100).Value = dgviewitem.Rows(i).Cells(7).Value
                         cmd.Parameters.Add("@batchcode", SqlDbType.VarChar, 500).Value = dgviewitem.Rows(i).Cells("colsubcategory").Value
                         cmd.Parameters.Add("@slno", SqlDbType.VarChar, 500).Value = dgviewitem.Rows(i).Cells("colBatterySlNo").Value.ToString
@@ -154,7 +154,7 @@ gstbill:
                     cm.Parameters.Add("@Caption", SqlDbType.VarChar, 900).Value = dtcmp.Rows(0).Item(7)
                     cm.Parameters.Add("@gsd_no", SqlDbType.VarChar, 250).Value = dtcmp.Rows(0).Item(8) & "| State-" & state & "| State Code-" & stcode
                     Dim em As String = ""
-                    If dtcmp.Rows(0).Item(4) <> "" And dtcmp.Rows(0).Item(4) <> Nothing Then
+                    If Not IsDBNull(dtcmp.Rows(0).Item(4)) AndAlso dtcmp.Rows(0).Item(4) <> "" AndAlso dtcmp.Rows(0).Item(4) <> Nothing Then
                         em = ", Email:" & dtcmp.Rows(0).Item(4).ToString.ToLower
                     End If
                     Dim ad11, Add As String
@@ -190,7 +190,7 @@ gstbill:
                     cm.Parameters.Add("@cess_amount", SqlDbType.Int, 100).Value = DecNo
                     cm.Parameters.Add("@subtotal", SqlDbType.Money, 100).Value = txtSubTotal.Text.Trim
                     cm.Parameters.Add("@granttotal", SqlDbType.Money, 100).Value = txtGrandTotal.Text.Trim
-                    cm.Parameters.Add("@discount", SqlDbType.Money, 100).Value = txtdis.Text.Trim
+                    cm.Parameters.Add("@discount", SqlDbType.Money, 100).Value = Val(txtdis.Text.Trim)
                     cm.Parameters.Add("@unit_price", SqlDbType.Money, 100).Value = dgviewitem.Rows(i).Cells(6).Value
                     cm.Parameters.Add("@grant_total", SqlDbType.Money, 100).Value = Val(txtGrandTotal.Text.Trim)
                     ' Taxable value is the subtotal less the total tax. For example, 1180 - 180 =
@@ -377,7 +377,7 @@ retail:
                             For j = 0 To dgviewitem.Rows.Count - 2
                                 If dgviewitem.Rows(i).Cells(2).Value = dgviewitem.Rows(j).Cells(2).Value And dgviewitem.Rows(i).Cells(3).Value = dgviewitem.Rows(j).Cells(3).Value _
                                     And dgviewitem.Rows(i).Cells("colsubcategory").Value = dgviewitem.Rows(j).Cells("colsubcategory").Value And dgviewitem.Rows(i).Cells(6).Value = dgviewitem.Rows(j).Cells(6).Value Then
-                                    If j = 0 Then
+                                    If slno = "" Then
                                         slno = dgviewitem.Rows(j).Cells("colBatterySlNo").Value.ToString
                                     Else
                                         slno = slno & "," & dgviewitem.Rows(j).Cells("colBatterySlNo").Value.ToString
@@ -398,7 +398,7 @@ retail:
                             cmd.Parameters.Add("@qty", SqlDbType.Float, 100).Value = dgviewitem.Rows(i).Cells(4).Value
                             cmd.Parameters.Add("@total", SqlDbType.Money, 100).Value = dgviewitem.Rows(i).Cells(8).Value
                             cmd.Parameters.Add("@unit_price", SqlDbType.Money, 100).Value = dgviewitem.Rows(i).Cells(6).Value
-                            cmd.Parameters.Add("@dis", SqlDbType.Money, 100).Value = txtdis.Text.Trim
+                            cmd.Parameters.Add("@dis", SqlDbType.Money, 100).Value = Val(txtdis.Text.Trim)
                             cmd.Parameters.Add("@tax", SqlDbType.Float, 100).Value = dgviewitem.Rows(i).Cells(7).Value
                             cmd.Parameters.Add("@batchcode", SqlDbType.VarChar, 500).Value = dgviewitem.Rows(i).Cells("colsubcategory").Value
                             cmd.Parameters.Add("@slno", SqlDbType.VarChar, 500).Value = dgviewitem.Rows(i).Cells("colBatterySlNo").Value.ToString
@@ -438,7 +438,7 @@ retail:
                         cm.Parameters.Add("@Caption", SqlDbType.VarChar, 900).Value = dtcmp.Rows(0).Item(7)
                         cm.Parameters.Add("@gsd_no", SqlDbType.VarChar, 250).Value = dtcmp.Rows(0).Item(8) & "| State-" & state & "| State Code-" & stcode
                         Dim em As String = ""
-                        If dtcmp.Rows(0).Item(4) <> "" And dtcmp.Rows(0).Item(4) <> Nothing Then
+                        If Not IsDBNull(dtcmp.Rows(0).Item(4)) AndAlso dtcmp.Rows(0).Item(4) <> "" AndAlso dtcmp.Rows(0).Item(4) <> Nothing Then
                             em = ", Email:" & dtcmp.Rows(0).Item(4).ToString.ToLower
                         End If
                         Dim ad11, Add As String
@@ -494,7 +494,7 @@ retail:
                             difff11 = uprice - dis1
                             sgsttot = (difff11 * twithoutp) * (dgviewitem.Rows(i).Cells("colsgst").Value / 100)
                             cgsttot = (difff11 * twithoutp) * (dgviewitem.Rows(i).Cells("colcgst").Value / 100)
-                            ctotal = (difff11 * Val(twithoutp)) + (uprice * Val(twithoutp) * (dgviewitem.Rows(i).Cells("colTaxP").Value / 100))
+                            ctotal = (difff11 * Val(twithoutp)) + (uprice * Val(twithoutp) * (Val(dgviewitem.Rows(i).Cells("colTaxP").Value) / 100))
                             ' ratte is the undiscounted price times the count (200 in the example
                             ' above). It is written as the row total.
                             ratte = Val(uprice) * twithoutp
@@ -517,26 +517,27 @@ retail:
                             cgsttot1 = 0
                             sgsttot1 = 0
                             taxamt1 = 0
+                            Dim twithoutpp As Double = Val(dgviewitem.Rows(p).Cells("colQuantity").Value) * Val(dgviewitem.Rows(p).Cells("colPcs").Value)
                             If dgviewitem.Rows(p).Cells("coltax_type").Value.ToString.ToUpper.Trim = "IN" Then
                                 Dim a1 As Double
                                 a1 = (100 + Val(dgviewitem.Rows(p).Cells("colTaxP").Value)) / 100
 
-                                rate = fetchpprice(dgviewitem.Rows(p).Cells("colcompany").Value, dgviewitem.Rows(p).Cells("colItem").Value, dgviewitem.Rows(p).Cells("colbcode").Value, dgviewitem.Rows(p).Cells("colsubcategory").Value, "S_PRICE", dgviewitem.Rows(i).Cells("colitemcode").Value)
+                                rate = fetchpprice(dgviewitem.Rows(p).Cells("colcompany").Value, dgviewitem.Rows(p).Cells("colItem").Value, dgviewitem.Rows(p).Cells("colbcode").Value, dgviewitem.Rows(p).Cells("colsubcategory").Value, "S_PRICE", dgviewitem.Rows(p).Cells("colitemcode").Value)
 
-                                ratte1 = rate / a1 / twithoutp * twithoutp
-                                taxamt1 = (Val(rate) * twithoutp / a1) * Val(dgviewitem.Rows(p).Cells("colTaxP").Value) / 100
-                                cgsttot1 = (Val(rate) * twithoutp / a1) * Val(dgviewitem.Rows(p).Cells("colCGST").Value) / 100
-                                sgsttot1 = (Val(rate) * twithoutp / a1) * Val(dgviewitem.Rows(p).Cells("colSGST").Value) / 100
-                                amount = amount + (rate * Val(twithoutp))
+                                ratte1 = rate / a1 / twithoutpp * twithoutpp
+                                taxamt1 = (Val(rate) * twithoutpp / a1) * Val(dgviewitem.Rows(p).Cells("colTaxP").Value) / 100
+                                cgsttot1 = (Val(rate) * twithoutpp / a1) * Val(dgviewitem.Rows(p).Cells("colCGST").Value) / 100
+                                sgsttot1 = (Val(rate) * twithoutpp / a1) * Val(dgviewitem.Rows(p).Cells("colSGST").Value) / 100
+                                amount = amount + (rate * Val(twithoutpp))
                                 cgstsum = cgstsum + cgsttot1
                                 sgstsum = sgstsum + sgsttot1
                             Else
 
 
-                                ratte1 = fetchpprice(dgviewitem.Rows(p).Cells("colcompany").Value, dgviewitem.Rows(p).Cells("colItem").Value, dgviewitem.Rows(p).Cells("colbcode").Value, dgviewitem.Rows(p).Cells("colsubcategory").Value, "S_PRICE", dgviewitem.Rows(i).Cells("colitemcode").Value)
-                                amount = amount + (ratte1 * Val(twithoutp)) + (ratte1 * Val(twithoutp) * (dgviewitem.Rows(p).Cells("colTaxP").Value / 100))
-                                cgstsum = cgstsum + ratte1 * Val(twithoutp) * ((Val(dgviewitem.Rows(p).Cells("colcgst").Value)) / 100)
-                                sgstsum = sgstsum + ratte1 * Val(twithoutp) * ((Val(dgviewitem.Rows(p).Cells("colsgst").Value)) / 100)
+                                ratte1 = fetchpprice(dgviewitem.Rows(p).Cells("colcompany").Value, dgviewitem.Rows(p).Cells("colItem").Value, dgviewitem.Rows(p).Cells("colbcode").Value, dgviewitem.Rows(p).Cells("colsubcategory").Value, "S_PRICE", dgviewitem.Rows(p).Cells("colitemcode").Value)
+                                amount = amount + (ratte1 * Val(twithoutpp)) + (ratte1 * Val(twithoutpp) * (Val(dgviewitem.Rows(p).Cells("colTaxP").Value) / 100))
+                                cgstsum = cgstsum + ratte1 * Val(twithoutpp) * ((Val(dgviewitem.Rows(p).Cells("colcgst").Value)) / 100)
+                                sgstsum = sgstsum + ratte1 * Val(twithoutpp) * ((Val(dgviewitem.Rows(p).Cells("colsgst").Value)) / 100)
                             End If
                         Next
 
@@ -565,12 +566,12 @@ retail:
                         cmm.Parameters.Add("@taxamt", SqlDbType.Money, 8).Value = (Val(sgstsum) + Val(cgstsum))
                         cm.Parameters.Add("@qty", SqlDbType.Float, 100).Value = dgviewitem.Rows(i).Cells(4).Value
                         cm.Parameters.Add("@total", SqlDbType.Money, 100).Value = ratte
-                        cm.Parameters.Add("@total1", SqlDbType.Money, 100).Value = ratte + Val(sgstsum) + Val(cgstsum)
+                        cm.Parameters.Add("@total1", SqlDbType.Money, 100).Value = ratte + sgsttot + cgsttot
                         cm.Parameters.Add("@vat_amount", SqlDbType.Money, 100).Value = txtTotaltax.Text.Trim
                         cm.Parameters.Add("@cess_amount", SqlDbType.Int, 100).Value = DecNo
                         cm.Parameters.Add("@subtotal", SqlDbType.Money, 100).Value = (subtotal) - (Val(sgstsum) + Val(cgstsum))
                         cm.Parameters.Add("@granttotal", SqlDbType.Money, 100).Value = (subtotal)
-                        cm.Parameters.Add("@discount", SqlDbType.Money, 100).Value = txtdis.Text.Trim
+                        cm.Parameters.Add("@discount", SqlDbType.Money, 100).Value = Val(txtdis.Text.Trim)
                         cm.Parameters.Add("@unit_price", SqlDbType.Money, 100).Value = uprice
                         cm.Parameters.Add("@grant_total", SqlDbType.Money, 100).Value = (subtotal)
                         cm.Parameters.Add("@taxable", SqlDbType.Money, 100).Value = Val(txtSubTotal.Text.Trim) - Val(txtTotaltax.Text.Trim)
