@@ -425,15 +425,17 @@ Partial Public Class Form8SalesEntry
 
 
         rpt.PrintOptions.PaperSize = paperSize
-        rpt.PrintOptions.PageMargins.topMargin.Equals(marginTop)
-        rpt.PrintOptions.PageMargins.leftMargin.Equals(marginLeft)
-        rpt.PrintOptions.PageMargins.bottomMargin.Equals(marginBottom)
-        rpt.PrintOptions.PageMargins.rightMargin.Equals(marginRight)
+        rpt.PrintOptions.ApplyPageMargins(New PageMargins(CInt(marginLeft), CInt(marginTop), CInt(marginRight), CInt(marginBottom)))
 
         ' Prints one copy, uncollated, from page 1 to page 1 only, so the paper height set above
         ' has to hold every item on that single page.
-        rpt.PrintToPrinter(1, False, 1, 1)
-        rpt.Refresh()
+        Try
+            rpt.PrintToPrinter(1, False, 1, 1)
+            rpt.Refresh()
+        Finally
+            rpt.Close()
+            rpt.Dispose()
+        End Try
 
     End Sub
 #End Region
