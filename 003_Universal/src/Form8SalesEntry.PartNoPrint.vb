@@ -37,7 +37,8 @@ Partial Public Class Form8SalesEntry
         If dgviewitem.Rows.Count - 1 = 0 Then
             MsgBox("Try again", MsgBoxStyle.Information)
             txtInvoiceNo.Focus()
-            ' This exit returns before AllowUserToAddRows is reset to False.
+            ' AllowUserToAddRows is reset to False before this exit.
+            dgviewitem.AllowUserToAddRows = False
             Exit Sub
         End If
 
@@ -51,7 +52,11 @@ Partial Public Class Form8SalesEntry
             ' Both bill tables are emptied before filling, so they hold only this bill. The
             ' summary query and the update after calcTax have no bill filter and rely on this.
             Dim cmddel As New SqlCommand("truncate table All_Bill_Master;truncate table All_Bill_Master1", con.dupcon)
+            If con.dupcon.State = ConnectionState.Closed Then
+                con.dupcon.Open()
+            End If
             cmddel.ExecuteNonQuery()
+            con.dupcon.Close()
             Dim slno As String = ""
             Dim subcategory As String = ""
             Dim rcstring As String
@@ -76,9 +81,9 @@ L11:
                     For j = 0 To dgviewitem.Rows.Count - 2
 
                         If dgviewitem.Rows(i).Cells(2).Value = dgviewitem.Rows(j).Cells(2).Value And dgviewitem.Rows(i).Cells(3).Value = dgviewitem.Rows(j).Cells(3).Value And dgviewitem.Rows(i).Cells("colsubcategory").Value = dgviewitem.Rows(j).Cells("colsubcategory").Value And dgviewitem.Rows(i).Cells(6).Value = dgviewitem.Rows(j).Cells(6).Value Then
-                            ' Row 0 starts the list and any later match is appended after a comma,
+                            ' The first match starts the list and any later match is appended after a comma,
                             ' e.g. "S1" then "S1,S2".
-                            If j = 0 Then
+                            If slno = "" Then
                                 slno = dgviewitem.Rows(j).Cells("colBatterySlNo").Value.ToString
                             Else
                                 slno = slno + "," + dgviewitem.Rows(j).Cells("colBatterySlNo").Value.ToString
@@ -103,7 +108,7 @@ L11:
                     cmd1.Parameters.Add("@qty", SqlDbType.Float, 100).Value = dgviewitem.Rows(i).Cells(4).Value
                     cmd1.Parameters.Add("@total", SqlDbType.Money, 100).Value = dgviewitem.Rows(i).Cells(8).Value
                     cmd1.Parameters.Add("@unit_price", SqlDbType.Money, 100).Value = dgviewitem.Rows(i).Cells(6).Value
-                    cmd1.Parameters.Add("@dis", SqlDbType.Money, 100).Value = txtdis.Text.Trim
+                    cmd1.Parameters.Add("@dis", SqlDbType.Money, 100).Value = Val(txtdis.Text.Trim)
                     cmd1.Parameters.Add("@tax", SqlDbType.Float, 100).Value = dgviewitem.Rows(i).Cells(7).Value
                     cmd1.Parameters.Add("@batchcode", SqlDbType.VarChar, 500).Value = dgviewitem.Rows(i).Cells("colsubcategory").Value
                     cmd1.Parameters.Add("@slno", SqlDbType.VarChar, 500).Value = dgviewitem.Rows(i).Cells("colBatterySlNo").Value.ToString
@@ -156,7 +161,7 @@ L11:
                 cmd.Parameters.Add("@Caption", SqlDbType.VarChar, 900).Value = dgviewitem.Rows(z).Cells("coluom").Value
                 cmd.Parameters.Add("@gsd_no", SqlDbType.VarChar, 250).Value = cdnew.Rows(0).Item(8) & "| State-" & state & "| State Code-" & stcode
                 Dim strEmail As String = ""
-                If cdnew.Rows(0).Item(4) <> "" And cdnew.Rows(0).Item(4) <> Nothing Then
+                If Not IsDBNull(cdnew.Rows(0).Item(4)) AndAlso cdnew.Rows(0).Item(4) <> "" AndAlso cdnew.Rows(0).Item(4) <> Nothing Then
                     strEmail = ", Email:" & cdnew.Rows(0).Item(4).ToString.ToLower
                 End If
                 Dim str12 As String
@@ -166,7 +171,7 @@ L11:
                 ' + "Town" becomes "Main Rd,,Town". The phone line then follows on a new line.
                 str15 = str12.Replace(vbCr, ",").Replace(vbLf, ",")
                 cmd.Parameters.Add("@address1", SqlDbType.VarChar, 5000).Value = str15 & vbNewLine & " Ph:" & cdnew.Rows(0).Item(2) & ", Mob:" & cdnew.Rows(0).Item(3) & strEmail
-                cmd.Parameters.Add("@cess_new", SqlDbType.Money).Value = txtCess.Text.Trim
+                cmd.Parameters.Add("@cess_new", SqlDbType.Money).Value = Val(txtCess.Text.Trim)
                 cmd.Parameters.Add("@freight", SqlDbType.Money).Value = txtfright.Text.Trim
                 cmd.Parameters.Add("@phone1", SqlDbType.VarChar, 100).Value = cdnew.Rows(0).Item(2)
                 cmd.Parameters.Add("@mobile", SqlDbType.VarChar, 100).Value = cdnew.Rows(0).Item(3)
@@ -190,7 +195,7 @@ L11:
                 cmd.Parameters.Add("@cess_amount", SqlDbType.Int, 100).Value = DecNo
                 cmd.Parameters.Add("@subtotal", SqlDbType.Money, 100).Value = txtSubTotal.Text.Trim
                 cmd.Parameters.Add("@granttotal", SqlDbType.Money, 100).Value = txtGrandTotal.Text.Trim
-                cmd.Parameters.Add("@discount", SqlDbType.Money, 100).Value = txtdis.Text.Trim
+                cmd.Parameters.Add("@discount", SqlDbType.Money, 100).Value = Val(txtdis.Text.Trim)
                 cmd.Parameters.Add("@unit_price", SqlDbType.Money, 100).Value = dgviewitem.Rows(z).Cells(6).Value
                 cmd.Parameters.Add("@grant_total", SqlDbType.Money, 100).Value = Val(txtGrandTotal.Text.Trim)
                 ' Every row gets the same bill-level taxable value, subtotal less total tax, e.g.
@@ -405,7 +410,7 @@ outEnter:
                         cmd1.Parameters.Add("@qty", SqlDbType.Float, 100).Value = dgviewitem.Rows(i).Cells(4).Value
                         cmd1.Parameters.Add("@total", SqlDbType.Money, 100).Value = dgviewitem.Rows(i).Cells(8).Value
                         cmd1.Parameters.Add("@unit_price", SqlDbType.Money, 100).Value = dgviewitem.Rows(i).Cells(6).Value
-                        cmd1.Parameters.Add("@dis", SqlDbType.Money, 100).Value = txtdis.Text.Trim
+                        cmd1.Parameters.Add("@dis", SqlDbType.Money, 100).Value = Val(txtdis.Text.Trim)
                         cmd1.Parameters.Add("@tax", SqlDbType.Float, 100).Value = dgviewitem.Rows(i).Cells(7).Value
                         cmd1.Parameters.Add("@batchcode", SqlDbType.VarChar, 500).Value = dgviewitem.Rows(i).Cells("colsubcategory").Value
                         cmd1.Parameters.Add("@slno", SqlDbType.VarChar, 500).Value = dgviewitem.Rows(i).Cells("colBatterySlNo").Value.ToString
@@ -445,7 +450,7 @@ outEnter:
                     cmd.Parameters.Add("@Caption", SqlDbType.VarChar, 900).Value = cdnew.Rows(0).Item(7)
                     cmd.Parameters.Add("@gsd_no", SqlDbType.VarChar, 250).Value = cdnew.Rows(0).Item(8) & "| State-" & state & "| State Code-" & stcode
                     Dim strEmail As String = ""
-                    If cdnew.Rows(0).Item(4) <> "" And cdnew.Rows(0).Item(4) <> Nothing Then
+                    If Not IsDBNull(cdnew.Rows(0).Item(4)) AndAlso cdnew.Rows(0).Item(4) <> "" AndAlso cdnew.Rows(0).Item(4) <> Nothing Then
                         strEmail = ", Email:" & cdnew.Rows(0).Item(4).ToString.ToLower
                     End If
                     Dim str12 As String
@@ -497,7 +502,7 @@ outEnter:
                         Dim purchaserate As Double = srate - crate
                         sgstsum = purchaserate * total4 * (dgviewitem.Rows(it).Cells("colsgst").Value / 100)
                         cgstsum = purchaserate * total4 * (dgviewitem.Rows(it).Cells("colcgst").Value / 100)
-                        taxsumnew = purchaserate * Val(total4) + (srate * Val(total4) * (dgviewitem.Rows(it).Cells("colTaxP").Value / 100))
+                        taxsumnew = purchaserate * Val(total4) + (srate * Val(total4) * (Val(dgviewitem.Rows(it).Cells("colTaxP").Value) / 100))
                         taxsum = Val(srate) * total4
 
                     End If
@@ -517,21 +522,22 @@ outEnter:
                         fright1 = 0
                         fright2 = 0
                         taxper = 0
+                        Dim total5 As Double = Val(dgviewitem.Rows(j).Cells("colQuantity").Value) * Val(dgviewitem.Rows(j).Cells("colPcs").Value)
                         If dgviewitem.Rows(j).Cells("coltax_type").Value.ToString.ToUpper.Trim = "IN" Then
                             pfright = (100 + Val(dgviewitem.Rows(j).Cells("colTaxP").Value)) / 100
-                            pnum = fetchpprice(dgviewitem.Rows(j).Cells("colcompany").Value, dgviewitem.Rows(j).Cells("colItem").Value, dgviewitem.Rows(j).Cells("colbcode").Value, dgviewitem.Rows(j).Cells("colsubcategory").Value, "S_PRICE", dgviewitem.Rows(it).Cells("colitemcode").Value)
+                            pnum = fetchpprice(dgviewitem.Rows(j).Cells("colcompany").Value, dgviewitem.Rows(j).Cells("colItem").Value, dgviewitem.Rows(j).Cells("colbcode").Value, dgviewitem.Rows(j).Cells("colsubcategory").Value, "S_PRICE", dgviewitem.Rows(j).Cells("colitemcode").Value)
                             mulprofit = pnum / pfright / total4 * total4
-                            taxper = Val(pnum) * total4 / pfright * Val(dgviewitem.Rows(j).Cells("colTaxP").Value) / 100
-                            fright1 = Val(pnum) * total4 / pfright * Val(dgviewitem.Rows(j).Cells("colCGST").Value) / 100
-                            fright2 = Val(pnum) * total4 / pfright * Val(dgviewitem.Rows(j).Cells("colSGST").Value) / 100
-                            sumtax = sumtax + pnum * Val(total4)
+                            taxper = Val(pnum) * total5 / pfright * Val(dgviewitem.Rows(j).Cells("colTaxP").Value) / 100
+                            fright1 = Val(pnum) * total5 / pfright * Val(dgviewitem.Rows(j).Cells("colCGST").Value) / 100
+                            fright2 = Val(pnum) * total5 / pfright * Val(dgviewitem.Rows(j).Cells("colSGST").Value) / 100
+                            sumtax = sumtax + pnum * Val(total5)
                             cgsttot = cgsttot + fright1
                             sgsttot = sgsttot + fright2
                         Else
-                            mulprofit = fetchpprice(dgviewitem.Rows(j).Cells("colcompany").Value, dgviewitem.Rows(j).Cells("colItem").Value, dgviewitem.Rows(j).Cells("colbcode").Value, dgviewitem.Rows(j).Cells("colsubcategory").Value, "S_PRICE", dgviewitem.Rows(it).Cells("colitemcode").Value)
-                            sumtax = sumtax + mulprofit * Val(total4) + (mulprofit * Val(total4) * (dgviewitem.Rows(j).Cells("colTaxP").Value / 100))
-                            cgsttot = cgsttot + mulprofit * Val(total4) * (Val(dgviewitem.Rows(j).Cells("colcgst").Value) / 100)
-                            sgsttot = sgsttot + mulprofit * Val(total4) * (Val(dgviewitem.Rows(j).Cells("colsgst").Value) / 100)
+                            mulprofit = fetchpprice(dgviewitem.Rows(j).Cells("colcompany").Value, dgviewitem.Rows(j).Cells("colItem").Value, dgviewitem.Rows(j).Cells("colbcode").Value, dgviewitem.Rows(j).Cells("colsubcategory").Value, "S_PRICE", dgviewitem.Rows(j).Cells("colitemcode").Value)
+                            sumtax = sumtax + mulprofit * Val(total5) + (mulprofit * Val(total5) * (Val(dgviewitem.Rows(j).Cells("colTaxP").Value) / 100))
+                            cgsttot = cgsttot + mulprofit * Val(total5) * (Val(dgviewitem.Rows(j).Cells("colcgst").Value) / 100)
+                            sgsttot = sgsttot + mulprofit * Val(total5) * (Val(dgviewitem.Rows(j).Cells("colsgst").Value) / 100)
                         End If
                     Next
 
@@ -566,14 +572,14 @@ outEnter:
                     cmddel.Parameters.Add("@taxamt", SqlDbType.Money, 8).Value = Val(sgsttot) + Val(cgsttot)
                     cmd.Parameters.Add("@qty", SqlDbType.Float, 100).Value = dgviewitem.Rows(it).Cells(4).Value
                     cmd.Parameters.Add("@total", SqlDbType.Money, 100).Value = taxsum
-                    cmd.Parameters.Add("@total1", SqlDbType.Money, 100).Value = taxsum + Val(sgsttot) + Val(cgsttot)
+                    cmd.Parameters.Add("@total1", SqlDbType.Money, 100).Value = taxsum + sgstsum + cgstsum
                     cmd.Parameters.Add("@vat_amount", SqlDbType.Money, 100).Value = txtTotaltax.Text.Trim
                     cmd.Parameters.Add("@cess_amount", SqlDbType.Int, 100).Value = DecNo
 
                     cmd.Parameters.Add("@subtotal", SqlDbType.Money, 100).Value = nettotal - (Val(sgsttot) + Val(cgsttot))
                     cmd.Parameters.Add("@granttotal", SqlDbType.Money, 100).Value = nettotal
 
-                    cmd.Parameters.Add("@discount", SqlDbType.Money, 100).Value = txtdis.Text.Trim
+                    cmd.Parameters.Add("@discount", SqlDbType.Money, 100).Value = Val(txtdis.Text.Trim)
                     cmd.Parameters.Add("@unit_price", SqlDbType.Money, 100).Value = srate
                     cmd.Parameters.Add("@grant_total", SqlDbType.Money, 100).Value = nettotal
                     cmd.Parameters.Add("@taxable", SqlDbType.Money, 100).Value = Val(txtSubTotal.Text.Trim) - Val(txtTotaltax.Text.Trim)
