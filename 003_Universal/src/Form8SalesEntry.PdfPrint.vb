@@ -243,7 +243,7 @@ Partial Public Class Form8SalesEntry
                     dap.Fill(dtpdf)
                     If dtpdf.Rows.Count > 0 Then
                         ' When the S1 row points to either of these two config files, the S1/S2
-                        ' lookup is added to dtpdf and the routine ends here, so the state and
+                        ' lookup replaces the rows in dtpdf and the routine ends here, so the state and
                         ' billing-mode choice below is never reached.
                         If dtpdf.Rows(0)(0) = Application.StartupPath & "\Configs\S1_RALRIDOR_TAXINVOICE.xml" Or dtpdf.Rows(0)(0) = Application.StartupPath & "\Configs\S1_RALRIDOR_COMPOUND.xml" Then
                             Dim dap1 As New SqlDataAdapter("SELECT  CONFIGPATH FROM PDF_DEFAULT_SETTINGS WHERE (CONFIGNAME =@CONFIGNAME)", con.dupcon)
@@ -255,6 +255,7 @@ Partial Public Class Form8SalesEntry
                             End If
 
 
+                            dtpdf.Rows.Clear()
                             dap1.Fill(dtpdf)
                             Exit Sub
                         End If
