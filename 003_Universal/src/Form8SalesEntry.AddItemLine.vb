@@ -79,7 +79,7 @@ Partial Public Class Form8SalesEntry
                 dd = op.selecttype(com.fetch_company())
                 ' When setting column 7 is NO, a matching line on the bill stops the add.
                 If dd.Rows(0).Item(7).ToString = "NO" Then
-                    If (cbocompany.Text.Trim.ToUpper = dgviewitem.Rows(d).Cells("colcompany").Value And cboitem.Text.Trim.ToUpper = dgviewitem.Rows(d).Cells("colItem").Value And cbosubcat.Text.Trim.ToUpper = dgviewitem.Rows(d).Cells("colsubcategory").Value And txtBatterySlNo.Text.Trim.ToUpper = dgviewitem.Rows(d).Cells("colbcode").Value) Then
+                    If (cbocompany.Text.Trim.ToUpper = dgviewitem.Rows(d).Cells("colcompany").Value And cboitem.Text.Trim.ToUpper = dgviewitem.Rows(d).Cells("colItem").Value And cbosubcat.Text.Trim.ToUpper = dgviewitem.Rows(d).Cells("colsubcategory").Value And cbobcode.Text.Trim.ToUpper = dgviewitem.Rows(d).Cells("colbcode").Value) Then
                         MsgBox("Item Already Entered", MsgBoxStyle.Information)
                         Exit Sub
                     End If
@@ -278,7 +278,11 @@ rackcheck:
                                 txtcode.Clear()
                                 txtcode.Focus()
                             Else
-                                IIf(ComboBoxEx1.Visible = True, ComboBoxEx1.Focus(), cbocompany.Focus())
+                                If ComboBoxEx1.Visible = True Then
+                                    ComboBoxEx1.Focus()
+                                Else
+                                    cbocompany.Focus()
+                                End If
                             End If
                             Exit Sub
 
@@ -353,7 +357,7 @@ rackcheck:
                                     ' and batch is refused, not merged.
                                     If ddtable.Rows(0).Item(7).ToString = "NO" Then
                                         MsgBox("Item Already Entered", MsgBoxStyle.OkOnly)
-                                        IIf(ComboBoxEx1.Visible = True, ComboBoxEx1.Focus(), cbocompany.Focus())
+                                        If ComboBoxEx1.Visible = True Then ComboBoxEx1.Focus() Else cbocompany.Focus()
                                         Exit Sub
                                     End If
                                 End If
@@ -705,7 +709,7 @@ rackcheck:
                             End If
                             grandtotal = Val(txtSubTotal.Text) + Val(txtCess.Text)
                             dgviewitem.Rows(rowno).Cells("coltax_type").Value = cboinex.Text.Trim
-                            dgviewitem.Rows(rowno).Cells("colTaxable").Value = Format(Math.Round((Val(dgviewitem.Rows(rowno).Cells("colUP").Value) * Val(dgviewitem.Rows(rowno).Cells("colQuantity").Value * Val(dgviewitem.Rows(rowno).Cells("colPcs").Value))) - Val(dgviewitem.Rows(rowno).Cells("colTaxAmt").Value), decno), IIf(decno = 2, "0.00", "0.0000"))
+                            dgviewitem.Rows(rowno).Cells("colTaxable").Value = Format(Math.Round(utp, decno), IIf(decno = 2, "0.00", "0.0000"))
 
                             dgviewitem.Rows(rowno).Cells("coltotal1").Value = Math.Round(Val(dgviewitem.Rows(rowno).Cells("colNetVal").Value) - Val(dgviewitem.Rows(rowno).Cells("coldis").Value) + Val(dgviewitem.Rows(rowno).Cells("coltaxamt").Value), 2)
 
@@ -945,7 +949,7 @@ rackcheck:
                     If txtcode.Visible = True Then
                         txtcode.Focus()
                     Else
-                        IIf(ComboBoxEx1.Visible = True, ComboBoxEx1.Focus(), cbocompany.Focus())
+                        If ComboBoxEx1.Visible = True Then ComboBoxEx1.Focus() Else cbocompany.Focus()
                     End If
                     btnReprint.Enabled = False
                     ' The line discounts are summed again from every row and the serial numbers
@@ -1118,7 +1122,7 @@ tt:
                             End If
                             If cboFreeQty.SelectedIndex = 0 Then
                                 ' Cess is added into the line total in this branch.
-                                dgviewitem.Rows(rowno).Cells("colTotal").Value = (((Val(txtUP.Text.Trim) * qty) / div * Val(txtTax.Text.Trim) / 100) + ((Val(txtUP.Text.Trim) * qty) / div)) - Val(txtItemdis.Text.Trim) + cessamt
+                                dgviewitem.Rows(rowno).Cells("colTotal").Value = (((Val(txtUP.Text.Trim) * qty) / div * Val(txtTax.Text.Trim) / 100) + ((Val(txtUP.Text.Trim) * qty) / div)) - dis + cessamt
                             Else
                                 dgviewitem.Rows(rowno).Cells("colTotal").Value = (((Val(txtUP.Text.Trim) * qty) / div * Val(txtTax.Text.Trim) / 100)) + cessamt
                             End If
