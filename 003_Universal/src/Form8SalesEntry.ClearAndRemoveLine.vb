@@ -19,7 +19,7 @@ Partial Public Class Form8SalesEntry
     Public Shared Function check_null(ByVal str As Object) As Object
         If IsDBNull(str) Then
             Return 0
-        ElseIf str = "" Then
+        ElseIf str Is Nothing OrElse (TypeOf str Is String AndAlso CStr(str) = "") Then
             Return 0
         Else
             Return str
@@ -252,8 +252,8 @@ Partial Public Class Form8SalesEntry
                         ' with DecNo 2: 12.5 + 3.456 = 15.956, which shows as "15.96".
                         txtItemDutyTax.Text = Format(Math.Round(Val(txtItemDutyTax.Text) + Val(dgviewitem.Rows(i).Cells("colEx").Value), DecNo), IIf(DecNo = 2, "0.00", "0.0000"))
                         txtTotaltax.Text = Format(Math.Round(Val(txtTotaltax.Text) + Val(dgviewitem.Rows(i).Cells("colTaxAmt").Value), DecNo), IIf(DecNo = 2, "0.00", "0.0000"))
-                        txtcgstt.Text = Format(Math.Round(Val(txtcgstt.Text) + dgviewitem.Rows(i).Cells("colcgstamt").Value, DecNo), IIf(DecNo = 2, "0.00", "0.0000"))
-                        txtsgstt.Text = Format(Math.Round(Val(txtsgstt.Text) + dgviewitem.Rows(i).Cells("colsgstamt").Value, DecNo), IIf(DecNo = 2, "0.00", "0.0000"))
+                        txtcgstt.Text = Format(Math.Round(Val(txtcgstt.Text) + Val(dgviewitem.Rows(i).Cells("colcgstamt").Value), DecNo), IIf(DecNo = 2, "0.00", "0.0000"))
+                        txtsgstt.Text = Format(Math.Round(Val(txtsgstt.Text) + Val(dgviewitem.Rows(i).Cells("colsgstamt").Value), DecNo), IIf(DecNo = 2, "0.00", "0.0000"))
                         txtCess.Text = Format(Math.Round(Val(txtCess.Text) + Val(dgviewitem.Rows(i).Cells("colcess").Value), DecNo), IIf(DecNo = 2, "0.00", "0.0000"))
                         ' When DiscountSal is "NO" the subtotal adds colTaxable; otherwise it adds
                         ' colNetVal. Only rows marked "With Cost" add to the subtotal. Every other
@@ -282,7 +282,7 @@ Partial Public Class Form8SalesEntry
                 End If
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub
