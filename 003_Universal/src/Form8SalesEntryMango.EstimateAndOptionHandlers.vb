@@ -46,7 +46,7 @@ Partial Public Class Form8SalesEntryMango
                 vatavg = fetchpprice(dgviewitem.Rows(i).Cells("colcompany").Value, dgviewitem.Rows(i).Cells("colItem").Value, dgviewitem.Rows(i).Cells("colbcode").Value, dgviewitem.Rows(i).Cells("colsubcategory").Value, "S_PRICE", dgviewitem.Rows(i).Cells("colitemcode").Value)
                 ' Exclusive items add tax on top. For example, price 100, quantity 2 and 18% give
                 ' 200 + 36 = 236.
-                tot = tot + (vatavg * Val(dgviewitem.Rows(i).Cells("colQuantity").Value)) + ((vatavg * Val(dgviewitem.Rows(i).Cells("colQuantity").Value)) * (dgviewitem.Rows(i).Cells("colTaxP").Value / 100))
+                tot = tot + (vatavg * Val(dgviewitem.Rows(i).Cells("colQuantity").Value)) + ((vatavg * Val(dgviewitem.Rows(i).Cells("colQuantity").Value)) * (Val(dgviewitem.Rows(i).Cells("colTaxP").Value) / 100))
 
                 If Val(dgviewitem.Rows(i).Cells("colcess").Value) > 0 Then
                     cess_val = cess_val + (vatavg * Val(dgviewitem.Rows(i).Cells("colQuantity").Value) * 1.0 / 100)
@@ -55,8 +55,6 @@ Partial Public Class Form8SalesEntryMango
 
 
         Next
-        ' Resetting here means cess collected in the loop never reaches the estimate.
-        cess_val = 0.0
         ' Freight and round-off are added and the bill discount is subtracted. Val turns blank
         ' boxes into 0. For example, 236 + 20 freight + 0.5 round-off - 10 discount = 246.5.
         val_bill = (tot) + cess_val + Val(txtfright.Text.Trim) + Val(txtroundoff.Text.Trim) - Val(txtdis.Text.Trim)
