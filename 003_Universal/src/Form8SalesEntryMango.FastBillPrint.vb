@@ -29,6 +29,7 @@ Partial Public Class Form8SalesEntryMango
         If dgviewitem.Rows.Count - 1 = 0 Then
             MsgBox("Try again", MsgBoxStyle.Information)
             txtInvoiceNo.Focus()
+            dgviewitem.AllowUserToAddRows = False
             Exit Sub
         End If
 
@@ -53,6 +54,9 @@ Partial Public Class Form8SalesEntryMango
             ' Both print tables are emptied before they are filled, so the report only sees the
             ' lines of this invoice.
             Dim cmd As New SqlCommand("truncate table All_Bill_Master;truncate table All_Bill_Master1", con.dupcon)
+            If con.dupcon.State = ConnectionState.Closed Then
+                con.dupcon.Open()
+            End If
             cmd.ExecuteNonQuery()
             Dim slno As String = ""
             Dim batterymodel1 As String = ""
@@ -68,7 +72,7 @@ retail_normal:
                     slno = ""
                     For f = 0 To dgviewitem.Rows.Count - 2
                         If dgviewitem.Rows(xx).Cells(2).Value = dgviewitem.Rows(f).Cells(2).Value And dgviewitem.Rows(xx).Cells(3).Value = dgviewitem.Rows(f).Cells(3).Value And dgviewitem.Rows(xx).Cells("colsubcategory").Value = dgviewitem.Rows(f).Cells("colsubcategory").Value And dgviewitem.Rows(xx).Cells(6).Value = dgviewitem.Rows(f).Cells(6).Value Then
-                            If f = 0 Then
+                            If slno = "" Then
                                 slno = dgviewitem.Rows(f).Cells("colBatterySlNo").Value.ToString
                             Else
                                 slno = slno & "," & dgviewitem.Rows(f).Cells("colBatterySlNo").Value.ToString
@@ -141,7 +145,7 @@ retail_normal:
                 Dim E_Add As String
                 E_Add = ""
                 ' The email part is added only when the company email is set.
-                If dttable.Rows(0)(4) <> "" And dttable.Rows(0)(4) <> Nothing Then
+                If dttable.Rows(0)(4).ToString <> "" Then
                     E_Add = ", Email:" & dttable.Rows(0)(4).ToString.ToLower
                 End If
                
@@ -153,7 +157,7 @@ retail_normal:
                 b = a.Replace(vbCr, ",").Replace(vbLf, ",")
 
                 cmd2.Parameters.Add("@address1", SqlDbType.VarChar, 5000).Value = b & vbCrLf & " Ph:" & dttable.Rows(0)(2) & ", Mob:" & dttable.Rows(0)(3) & E_Add
-                cmd2.Parameters.Add("@freight", SqlDbType.Money).Value = txtfright.Text.Trim
+                cmd2.Parameters.Add("@freight", SqlDbType.Money).Value = Val(txtfright.Text.Trim)
                 cmd2.Parameters.Add("@phone1", SqlDbType.VarChar, 100).Value = dttable.Rows(0)(2)
                 cmd2.Parameters.Add("@mobile", SqlDbType.VarChar, 100).Value = dttable.Rows(0)(3)
                 cmd2.Parameters.Add("@email", SqlDbType.VarChar, 500).Value = dttable.Rows(0)(4)
@@ -245,7 +249,7 @@ retail_normal:
                 If SoftType <> "COMPUTER" Then
                     cmd2.Parameters.Add("@dis", SqlDbType.Money, 8).Value = Val(dgviewitem.Rows(i).Cells("coldis").Value)
                 Else
-                    cmd2.Parameters.Add("@dis", SqlDbType.Money, 8).Value = txtfright.Text
+                    cmd2.Parameters.Add("@dis", SqlDbType.Money, 8).Value = Val(txtfright.Text)
                 End If
 
                 cmd2.Parameters.Add("@roundoff", SqlDbType.Money, 20).Value = Val(txtroundoff.Text)
@@ -348,7 +352,7 @@ retail_direct:
                     slno = ""
                     For f = 0 To dgviewitem.Rows.Count - 2
                         If dgviewitem.Rows(xx).Cells(2).Value = dgviewitem.Rows(f).Cells(2).Value And dgviewitem.Rows(xx).Cells(3).Value = dgviewitem.Rows(f).Cells(3).Value And dgviewitem.Rows(xx).Cells("colsubcategory").Value = dgviewitem.Rows(f).Cells("colsubcategory").Value And dgviewitem.Rows(xx).Cells(6).Value = dgviewitem.Rows(f).Cells(6).Value Then
-                            If f = 0 Then
+                            If slno = "" Then
                                 slno = dgviewitem.Rows(f).Cells("colBatterySlNo").Value.ToString
                             Else
                                 slno = slno & "," & dgviewitem.Rows(f).Cells("colBatterySlNo").Value.ToString
@@ -406,7 +410,7 @@ retail_direct:
                 cmd2.Parameters.Add("@gsd_no", SqlDbType.VarChar, 250).Value = dttable.Rows(0)(8) & "| State-" & state & "| State Code-" & stcode
                 Dim E_Add As String
                 E_Add = ""
-                If dttable.Rows(0)(4) <> "" And dttable.Rows(0)(4) <> Nothing Then
+                If dttable.Rows(0)(4).ToString <> "" Then
                     E_Add = ", Email:" & dttable.Rows(0)(4).ToString.ToLower
                 End If
               
@@ -415,7 +419,7 @@ retail_direct:
                 b = a.Replace(vbCr, ",").Replace(vbLf, ",")
 
                 cmd2.Parameters.Add("@address1", SqlDbType.VarChar, 5000).Value = b & vbCrLf & " Ph:" & dttable.Rows(0)(2) & ", Mob:" & dttable.Rows(0)(3) & E_Add
-                cmd2.Parameters.Add("@freight", SqlDbType.Money).Value = txtfright.Text.Trim
+                cmd2.Parameters.Add("@freight", SqlDbType.Money).Value = Val(txtfright.Text.Trim)
                 cmd2.Parameters.Add("@phone1", SqlDbType.VarChar, 100).Value = dttable.Rows(0)(2)
                 cmd2.Parameters.Add("@mobile", SqlDbType.VarChar, 100).Value = dttable.Rows(0)(3)
                 cmd2.Parameters.Add("@email", SqlDbType.VarChar, 500).Value = dttable.Rows(0)(4)
@@ -433,8 +437,8 @@ retail_direct:
                 ' per unit.
                 crate = fetchpprice(dgviewitem.Rows(i).Cells("colcompany").Value, dgviewitem.Rows(i).Cells("colItem").Value, dgviewitem.Rows(i).Cells("colbcode").Value, dgviewitem.Rows(i).Cells("colsubcategory").Value, "S_PRICE", dgviewitem.Rows(i).Cells("colitemcode").Value)
                 rate1 = crate - dis
-                ' balqty is the quantity times the pieces per unit, and every amount below scales
-                ' by it. Example: 3 boxes of 10 pcs gives 30. A zero balqty makes rate a 0/0
+                ' balqty is the quantity times the pieces per unit, and every amount of this row
+                ' scales by it. Example: 3 boxes of 10 pcs gives 30. A zero balqty makes rate a 0/0
                 ' result, which is NaN.
                 balqty = Val(dgviewitem.Rows(i).Cells("colQuantity").Value) * Val(dgviewitem.Rows(i).Cells("colPcs").Value)
                 Dim rate4, taxamt, baserate As Double
@@ -445,13 +449,13 @@ retail_direct:
                 If dgviewitem.Rows(i).Cells("coltax_type").Value.ToString.ToUpper.Trim = "IN" Then
                     Dim taxP, CGS1 As Double
                     CGS1 = (100 + Val(dgviewitem.Rows(i).Cells("colTaxP").Value)) / 100
-                    rate = (crate / CGS1) / balqty * balqty
-                    taxP = System.Math.Round(Val(crate) * balqty / CGS1 * Val(dgviewitem.Rows(i).Cells("colTaxP").Value) / 100, 3)
-                    SgstAmt = System.Math.Round(Val(crate) * balqty / CGS1 * Val(dgviewitem.Rows(i).Cells("colCGST").Value) / 100, 3)
-                    CgstAmt = System.Math.Round(Val(crate) * balqty / CGS1 * Val(dgviewitem.Rows(i).Cells("colSGST").Value) / 100, 3)
-                    taxamt = crate * balqty
+                    rate = (rate1 / CGS1) / balqty * balqty
+                    taxP = System.Math.Round(Val(rate1) * balqty / CGS1 * Val(dgviewitem.Rows(i).Cells("colTaxP").Value) / 100, 3)
+                    SgstAmt = System.Math.Round(Val(rate1) * balqty / CGS1 * Val(dgviewitem.Rows(i).Cells("colCGST").Value) / 100, 3)
+                    CgstAmt = System.Math.Round(Val(rate1) * balqty / CGS1 * Val(dgviewitem.Rows(i).Cells("colSGST").Value) / 100, 3)
+                    taxamt = rate1 * balqty
 
-                    baserate = Val(crate) * (balqty) / (CGS1)
+                    baserate = Val(rate1) * (balqty) / (CGS1)
                 Else
 
                     ' For any other tax type, tax is added on top of S_PRICE. The per-unit
@@ -460,9 +464,9 @@ retail_direct:
                     ' 226, and baserate stays at the undiscounted 200.
                     rate = fetchpprice(dgviewitem.Rows(i).Cells("colcompany").Value, dgviewitem.Rows(i).Cells("colItem").Value, dgviewitem.Rows(i).Cells("colbcode").Value, dgviewitem.Rows(i).Cells("colsubcategory").Value, "S_PRICE", dgviewitem.Rows(i).Cells("colitemcode").Value)
                     rate4 = rate - dis
-                    SgstAmt = (rate4 * balqty) * (dgviewitem.Rows(i).Cells("colsgst").Value / 100)
-                    CgstAmt = (rate4 * balqty) * (dgviewitem.Rows(i).Cells("colcgst").Value / 100)
-                    taxamt = ((rate4 * Val(balqty)) + ((rate * Val(balqty)) * (dgviewitem.Rows(i).Cells("colTaxP").Value / 100)))
+                    SgstAmt = (rate4 * balqty) * (Val(dgviewitem.Rows(i).Cells("colsgst").Value) / 100)
+                    CgstAmt = (rate4 * balqty) * (Val(dgviewitem.Rows(i).Cells("colcgst").Value) / 100)
+                    taxamt = ((rate4 * Val(balqty)) + ((rate * Val(balqty)) * (Val(dgviewitem.Rows(i).Cells("colTaxP").Value) / 100)))
                     baserate = Val(rate) * balqty
                 End If
                 cmd.Parameters.Add("@rate", SqlDbType.Money, 8).Value = rate
@@ -480,22 +484,23 @@ retail_direct:
                     CgstAmt1 = 0
                     SgstAmt1 = 0
                     rate2 = 0
+                    Dim rowqty As Double = Val(dgviewitem.Rows(j).Cells("colQuantity").Value) * Val(dgviewitem.Rows(j).Cells("colPcs").Value)
                     If dgviewitem.Rows(j).Cells("coltax_type").Value.ToString.ToUpper.Trim = "IN" Then
                         Dim CGS2 As Double
                         CGS2 = (100 + Val(dgviewitem.Rows(j).Cells("colTaxP").Value)) / 100
-                        taxableamt = fetchpprice(dgviewitem.Rows(j).Cells("colcompany").Value, dgviewitem.Rows(j).Cells("colItem").Value, dgviewitem.Rows(j).Cells("colbcode").Value, dgviewitem.Rows(j).Cells("colsubcategory").Value, "S_PRICE", dgviewitem.Rows(i).Cells("colitemcode").Value)
-                        rate3 = taxableamt / CGS2 / balqty * balqty
-                        rate2 = Val(taxableamt) * balqty / CGS2 * Val(dgviewitem.Rows(j).Cells("colTaxP").Value) / 100
-                        CgstAmt1 = Val(taxableamt) * balqty / CGS2 * Val(dgviewitem.Rows(j).Cells("colCGST").Value) / 100
-                        SgstAmt1 = Val(taxableamt) * balqty / CGS2 * Val(dgviewitem.Rows(j).Cells("colSGST").Value) / 100
-                        total += taxableamt * Val(balqty)
+                        taxableamt = fetchpprice(dgviewitem.Rows(j).Cells("colcompany").Value, dgviewitem.Rows(j).Cells("colItem").Value, dgviewitem.Rows(j).Cells("colbcode").Value, dgviewitem.Rows(j).Cells("colsubcategory").Value, "S_PRICE", dgviewitem.Rows(j).Cells("colitemcode").Value)
+                        rate3 = taxableamt / CGS2 / rowqty * rowqty
+                        rate2 = Val(taxableamt) * rowqty / CGS2 * Val(dgviewitem.Rows(j).Cells("colTaxP").Value) / 100
+                        CgstAmt1 = Val(taxableamt) * rowqty / CGS2 * Val(dgviewitem.Rows(j).Cells("colCGST").Value) / 100
+                        SgstAmt1 = Val(taxableamt) * rowqty / CGS2 * Val(dgviewitem.Rows(j).Cells("colSGST").Value) / 100
+                        total += taxableamt * Val(rowqty)
                         cgsttot += CgstAmt1
                         sgsttot += SgstAmt1
                     Else
-                        rate3 = fetchpprice(dgviewitem.Rows(j).Cells("colcompany").Value, dgviewitem.Rows(j).Cells("colItem").Value, dgviewitem.Rows(j).Cells("colbcode").Value, dgviewitem.Rows(j).Cells("colsubcategory").Value, "S_PRICE", dgviewitem.Rows(i).Cells("colitemcode").Value)
-                        total = total + (rate3 * Val(balqty)) + ((rate3 * Val(balqty)) * (dgviewitem.Rows(j).Cells("colTaxP").Value / 100))
-                        cgsttot += (rate3 * Val(balqty) * (Val(dgviewitem.Rows(j).Cells("colcgst").Value) / 100))
-                        sgsttot += (rate3 * Val(balqty) * (Val(dgviewitem.Rows(j).Cells("colsgst").Value) / 100))
+                        rate3 = fetchpprice(dgviewitem.Rows(j).Cells("colcompany").Value, dgviewitem.Rows(j).Cells("colItem").Value, dgviewitem.Rows(j).Cells("colbcode").Value, dgviewitem.Rows(j).Cells("colsubcategory").Value, "S_PRICE", dgviewitem.Rows(j).Cells("colitemcode").Value)
+                        total = total + (rate3 * Val(rowqty)) + ((rate3 * Val(rowqty)) * (Val(dgviewitem.Rows(j).Cells("colTaxP").Value) / 100))
+                        cgsttot += (rate3 * Val(rowqty) * (Val(dgviewitem.Rows(j).Cells("colcgst").Value) / 100))
+                        sgsttot += (rate3 * Val(rowqty) * (Val(dgviewitem.Rows(j).Cells("colsgst").Value) / 100))
                     End If
                 Next
 
@@ -524,7 +529,7 @@ retail_direct:
                 cmd.Parameters.Add("@taxamt", SqlDbType.Money, 8).Value = Val(sgsttot) + Val(cgsttot)
                 cmd2.Parameters.Add("@qty", SqlDbType.Float, 100).Value = dgviewitem.Rows(i).Cells(4).Value
                 cmd2.Parameters.Add("@total", SqlDbType.Money, 100).Value = baserate
-                cmd2.Parameters.Add("@total1", SqlDbType.Money, 100).Value = baserate + Val(sgsttot) + Val(cgsttot)
+                cmd2.Parameters.Add("@total1", SqlDbType.Money, 100).Value = baserate + SgstAmt + CgstAmt
                 cmd2.Parameters.Add("@vat_amount", SqlDbType.Money, 100).Value = txtTotaltax.Text.Trim
                 cmd2.Parameters.Add("@cess_amount", SqlDbType.Int, 100).Value = DecNo
                 cmd2.Parameters.Add("@subtotal", SqlDbType.Money, 100).Value = sub_tot - (Val(sgsttot) + Val(cgsttot))
@@ -587,7 +592,7 @@ retail_direct:
                 If SoftType <> "COMPUTER" Then
                     cmd2.Parameters.Add("@dis", SqlDbType.Money, 8).Value = Val(dgviewitem.Rows(i).Cells("coldis").Value)
                 Else
-                    cmd2.Parameters.Add("@dis", SqlDbType.Money, 8).Value = txtfright.Text
+                    cmd2.Parameters.Add("@dis", SqlDbType.Money, 8).Value = Val(txtfright.Text)
                 End If
                 cmd2.Parameters.Add("@roundoff", SqlDbType.Money, 20).Value = Val(txtroundoff.Text)
                 cmd2.Parameters.Add("@DecNo", SqlDbType.Int).Value = DecNo
