@@ -39,6 +39,7 @@ Partial Public Class Form8SalesEntryMango
         If dgviewitem.Rows.Count - 1 = 0 Then
             MsgBox("Try again", MsgBoxStyle.Information)
             txtInvoiceNo.Focus()
+            dgviewitem.AllowUserToAddRows = False
             Exit Sub
         End If
         Dim dtsetretail As DataTable = New DataTable
@@ -55,6 +56,9 @@ Partial Public Class Form8SalesEntryMango
             ' has no bill filter and groups every row in All_Bill_Master, so this truncate must
             ' run before any insert.
             Dim comm1 As New SqlCommand("truncate table All_Bill_Master;truncate table All_Bill_Master1", con.dupcon())
+            If con.dupcon().State = ConnectionState.Closed Then
+                con.dupcon().Open()
+            End If
             comm1.ExecuteNonQuery()
             Dim pp As String = ""
             Dim brNos As String = ""
@@ -73,7 +77,7 @@ Partial Public Class Form8SalesEntryMango
                         ' give "A1,A3".
                         For ii As Integer = 0 To dgviewitem.Rows.Count - 2
                             If dgviewitem.Rows(i).Cells(2).Value = dgviewitem.Rows(ii).Cells(2).Value And dgviewitem.Rows(i).Cells(3).Value = dgviewitem.Rows(ii).Cells(3).Value And dgviewitem.Rows(i).Cells("colsubcategory").Value = dgviewitem.Rows(ii).Cells("colsubcategory").Value And dgviewitem.Rows(i).Cells(6).Value = dgviewitem.Rows(ii).Cells(6).Value Then
-                                If ii = 0 Then
+                                If pp = "" Then
                                     pp = dgviewitem.Rows(ii).Cells("colBatterySlNo").Value.ToString
                                 Else
                                     pp = pp & "," & dgviewitem.Rows(ii).Cells("colBatterySlNo").Value.ToString
@@ -150,7 +154,7 @@ Partial Public Class Form8SalesEntryMango
 
                     Dim email As String
                     email = ""
-                    If dtcmp.Rows(0).Item(4) <> "" And dtcmp.Rows(0).Item(4) <> Nothing Then
+                    If dtcmp.Rows(0).Item(4).ToString <> "" Then
                         email = ", Email:" & dtcmp.Rows(0).Item(4).ToString.ToLower
                     End If
 
@@ -166,7 +170,7 @@ Partial Public Class Form8SalesEntryMango
 
                     comm.Parameters.Add("@cess_new", SqlDbType.Money).Value = txtCess.Text.Trim
 
-                    comm.Parameters.Add("@freight", SqlDbType.Money).Value = txtfright.Text.Trim
+                    comm.Parameters.Add("@freight", SqlDbType.Money).Value = Val(txtfright.Text.Trim)
 
                     comm.Parameters.Add("@phone1", SqlDbType.VarChar, 100).Value = dtcmp.Rows(0).Item(2)
                     comm.Parameters.Add("@mobile", SqlDbType.VarChar, 100).Value = dtcmp.Rows(0).Item(3)
@@ -276,7 +280,7 @@ Partial Public Class Form8SalesEntryMango
                     If SoftType <> "COMPUTER" Then
                         comm.Parameters.Add("@dis", SqlDbType.Money, 8).Value = Val(dgviewitem.Rows(i).Cells("coldis").Value)
                     Else
-                        comm.Parameters.Add("@dis", SqlDbType.Money, 8).Value = txtfright.Text
+                        comm.Parameters.Add("@dis", SqlDbType.Money, 8).Value = Val(txtfright.Text)
                     End If
                     comm.Parameters.Add("@roundoff", SqlDbType.Money, 20).Value = Val(txtroundoff.Text)
                     comm.Parameters.Add("@DecNo", SqlDbType.Int).Value = DecNo
@@ -375,7 +379,7 @@ Partial Public Class Form8SalesEntryMango
                         pp = ""
                         For ii As Integer = 0 To dgviewitem.Rows.Count - 2
                             If dgviewitem.Rows(i).Cells(2).Value = dgviewitem.Rows(ii).Cells(2).Value And dgviewitem.Rows(i).Cells(3).Value = dgviewitem.Rows(ii).Cells(3).Value And dgviewitem.Rows(i).Cells("colsubcategory").Value = dgviewitem.Rows(ii).Cells("colsubcategory").Value And dgviewitem.Rows(i).Cells(6).Value = dgviewitem.Rows(ii).Cells(6).Value Then
-                                If ii = 0 Then
+                                If pp = "" Then
                                     pp = dgviewitem.Rows(ii).Cells("colBatterySlNo").Value.ToString
                                 Else
                                     pp = pp & "," & dgviewitem.Rows(ii).Cells("colBatterySlNo").Value.ToString
@@ -435,7 +439,7 @@ Partial Public Class Form8SalesEntryMango
 
                     Dim email As String
                     email = ""
-                    If dtcmp.Rows(0).Item(4) <> "" And dtcmp.Rows(0).Item(4) <> Nothing Then
+                    If dtcmp.Rows(0).Item(4).ToString <> "" Then
                         email = ", Email:" & dtcmp.Rows(0).Item(4).ToString.ToLower
                     End If
 
@@ -444,7 +448,7 @@ Partial Public Class Form8SalesEntryMango
                     Dim stradd As String = s1.Replace(vbCr, ",").Replace(vbLf, ",")
                     comm.Parameters.Add("@address1", SqlDbType.VarChar, 5000).Value = stradd & vbCrLf & " Ph:" & dtcmp.Rows(0).Item(2) & ", Mob:" & dtcmp.Rows(0).Item(3) & email
 
-                    comm.Parameters.Add("@freight", SqlDbType.Money).Value = txtfright.Text.Trim
+                    comm.Parameters.Add("@freight", SqlDbType.Money).Value = Val(txtfright.Text.Trim)
 
                     comm.Parameters.Add("@phone1", SqlDbType.VarChar, 100).Value = dtcmp.Rows(0).Item(2)
                     comm.Parameters.Add("@mobile", SqlDbType.VarChar, 100).Value = dtcmp.Rows(0).Item(3)
@@ -500,9 +504,9 @@ Partial Public Class Form8SalesEntryMango
                     Else
                         uneitprc = fetchpprice(dgviewitem.Rows(i).Cells("colcompany").Value, dgviewitem.Rows(i).Cells("colItem").Value, dgviewitem.Rows(i).Cells("colbcode").Value, dgviewitem.Rows(i).Cells("colsubcategory").Value, "S_PRICE", dgviewitem.Rows(i).Cells("colitemcode").Value)
                         rate2 = uneitprc - rate1
-                        sgst1 = (rate2 * uneitprc1) * (dgviewitem.Rows(i).Cells("colsgst").Value / 100)
-                        cgst1 = (rate2 * uneitprc1) * (dgviewitem.Rows(i).Cells("colcgst").Value / 100)
-                        total = rate2 * Val(uneitprc1) + (uneitprc * Val(uneitprc1)) * (dgviewitem.Rows(i).Cells("colTaxP").Value / 100)
+                        sgst1 = (rate2 * uneitprc1) * (Val(dgviewitem.Rows(i).Cells("colsgst").Value) / 100)
+                        cgst1 = (rate2 * uneitprc1) * (Val(dgviewitem.Rows(i).Cells("colcgst").Value) / 100)
+                        total = rate2 * Val(uneitprc1) + (uneitprc * Val(uneitprc1)) * (Val(dgviewitem.Rows(i).Cells("colTaxP").Value) / 100)
                         tamtnew = Val(uneitprc) * uneitprc1
                     End If
 
@@ -527,28 +531,29 @@ Partial Public Class Form8SalesEntryMango
                         taxper = 0
                         cgsttot = 0
                         sgsttot = 0
+                        Dim uneitprcij As Double = Val(dgviewitem.Rows(ij).Cells("colQuantity").Value) * Val(dgviewitem.Rows(ij).Cells("colPcs").Value)
 
                         If dgviewitem.Rows(ij).Cells("coltax_type").Value.ToString.ToUpper.Trim = "IN" Then
 
                             taxpr = (100 + Val(dgviewitem.Rows(ij).Cells("colTaxP").Value)) / 100
 
-                            rate3 = fetchpprice(dgviewitem.Rows(ij).Cells("colcompany").Value, dgviewitem.Rows(ij).Cells("colItem").Value, dgviewitem.Rows(ij).Cells("colbcode").Value, dgviewitem.Rows(ij).Cells("colsubcategory").Value, "S_PRICE", dgviewitem.Rows(i).Cells("colitemcode").Value)
+                            rate3 = fetchpprice(dgviewitem.Rows(ij).Cells("colcompany").Value, dgviewitem.Rows(ij).Cells("colItem").Value, dgviewitem.Rows(ij).Cells("colbcode").Value, dgviewitem.Rows(ij).Cells("colsubcategory").Value, "S_PRICE", dgviewitem.Rows(ij).Cells("colitemcode").Value)
 
 
                             uneitprc3 = rate3 / taxpr
                             uneitprc3 = uneitprc3 / uneitprc1 * uneitprc1
-                            taxper = Val(rate3) * uneitprc1 / taxpr * Val(dgviewitem.Rows(ij).Cells("colTaxP").Value) / 100
-                            cgsttot = Val(rate3) * uneitprc1 / taxpr * Val(dgviewitem.Rows(ij).Cells("colCGST").Value) / 100
-                            sgsttot = Val(rate3) * uneitprc1 / taxpr * Val(dgviewitem.Rows(ij).Cells("colSGST").Value) / 100
-                            tamt = tamt + (rate3 * Val(uneitprc1))
+                            taxper = Val(rate3) * uneitprcij / taxpr * Val(dgviewitem.Rows(ij).Cells("colTaxP").Value) / 100
+                            cgsttot = Val(rate3) * uneitprcij / taxpr * Val(dgviewitem.Rows(ij).Cells("colCGST").Value) / 100
+                            sgsttot = Val(rate3) * uneitprcij / taxpr * Val(dgviewitem.Rows(ij).Cells("colSGST").Value) / 100
+                            tamt = tamt + (rate3 * Val(uneitprcij))
                             TotalCGST = TotalCGST + cgsttot
                             TotalSGST = TotalSGST + sgsttot
                         Else
 
-                            rate3 = fetchpprice(dgviewitem.Rows(ij).Cells("colcompany").Value, dgviewitem.Rows(ij).Cells("colItem").Value, dgviewitem.Rows(ij).Cells("colbcode").Value, dgviewitem.Rows(ij).Cells("colsubcategory").Value, "S_PRICE", dgviewitem.Rows(i).Cells("colitemcode").Value)
-                            tamt = tamt + (rate3) * Val(uneitprc1) + ((rate3) * Val(uneitprc1)) * (dgviewitem.Rows(ij).Cells("colTaxP").Value / 100)
-                            TotalCGST = TotalCGST + ((rate3 * Val(uneitprc1)) * (Val(dgviewitem.Rows(ij).Cells("colcgst").Value) / 100))
-                            TotalSGST = TotalSGST + ((rate3 * Val(uneitprc1)) * (Val(dgviewitem.Rows(ij).Cells("colsgst").Value) / 100))
+                            rate3 = fetchpprice(dgviewitem.Rows(ij).Cells("colcompany").Value, dgviewitem.Rows(ij).Cells("colItem").Value, dgviewitem.Rows(ij).Cells("colbcode").Value, dgviewitem.Rows(ij).Cells("colsubcategory").Value, "S_PRICE", dgviewitem.Rows(ij).Cells("colitemcode").Value)
+                            tamt = tamt + (rate3) * Val(uneitprcij) + ((rate3) * Val(uneitprcij)) * (Val(dgviewitem.Rows(ij).Cells("colTaxP").Value) / 100)
+                            TotalCGST = TotalCGST + ((rate3 * Val(uneitprcij)) * (Val(dgviewitem.Rows(ij).Cells("colcgst").Value) / 100))
+                            TotalSGST = TotalSGST + ((rate3 * Val(uneitprcij)) * (Val(dgviewitem.Rows(ij).Cells("colsgst").Value) / 100))
                         End If
                     Next
 
@@ -581,7 +586,7 @@ Partial Public Class Form8SalesEntryMango
                     comm.Parameters.Add("@qty", SqlDbType.Float, 100).Value = dgviewitem.Rows(i).Cells(4).Value
                     comm.Parameters.Add("@total", SqlDbType.Money, 100).Value = tamtnew
 
-                    comm.Parameters.Add("@total1", SqlDbType.Money, 100).Value = tamtnew + Val(TotalSGST) + Val(TotalCGST)
+                    comm.Parameters.Add("@total1", SqlDbType.Money, 100).Value = tamtnew + Val(sgst1) + Val(cgst1)
 
 
                     comm.Parameters.Add("@vat_amount", SqlDbType.Money, 100).Value = txtTotaltax.Text.Trim
@@ -655,7 +660,7 @@ Partial Public Class Form8SalesEntryMango
                     If SoftType <> "COMPUTER" Then
                         comm.Parameters.Add("@dis", SqlDbType.Money, 8).Value = Val(dgviewitem.Rows(i).Cells("coldis").Value)
                     Else
-                        comm.Parameters.Add("@dis", SqlDbType.Money, 8).Value = txtfright.Text
+                        comm.Parameters.Add("@dis", SqlDbType.Money, 8).Value = Val(txtfright.Text)
                     End If
 
                     comm.Parameters.Add("@roundoff", SqlDbType.Money, 20).Value = Val(txtroundoff.Text)
