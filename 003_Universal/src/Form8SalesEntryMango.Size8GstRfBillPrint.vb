@@ -392,13 +392,14 @@ Partial Public Class Form8SalesEntryMango
         crf.PrintOptions.PaperSize = paperSize
 
         Dim topm As Double
-        topm = crf.PrintOptions.PageMargins.topMargin.Equals(top)
+        topm = top
         Dim leftM As Double
-        leftM = crf.PrintOptions.PageMargins.leftMargin.Equals(left)
+        leftM = left
         Dim bottomM As Double
-        bottomM = crf.PrintOptions.PageMargins.bottomMargin.Equals(bottom)
+        bottomM = bottom
         Dim rightM As Double
-        rightM = crf.PrintOptions.PageMargins.rightMargin.Equals(right)
+        rightM = right
+        crf.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftM), CInt(topM), CInt(rightM), CInt(bottomM)))
 
         ' Pages are counted at 24 item lines each and rounded up: 50 items give 2.083, so 3 pages;
         ' 48 items give exactly 2.
@@ -408,9 +409,7 @@ Partial Public Class Form8SalesEntryMango
         If Int32.TryParse(tmpNumString, tmpNumDouble) Then
             pkr = tmpNumString
         Else
-            ' This relies on "." being the current culture's decimal separator; with a comma,
-            ' IndexOf returns -1 and Substring throws.
-            IntVal = tmpNumString.IndexOf(".")
+            IntVal = tmpNumString.IndexOf(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
             Dim strFinal As String = tmpNumString.Substring(0, IntVal)
             pkr = strFinal + 1
         End If
@@ -418,6 +417,8 @@ Partial Public Class Form8SalesEntryMango
         ' Prints one copy, not collated, from page 1 to the computed last page.
         crf.PrintToPrinter(1, False, 1, pkr)
         crf.Refresh()
+        crf.Close()
+        crf.Dispose()
     End Sub
 
 
