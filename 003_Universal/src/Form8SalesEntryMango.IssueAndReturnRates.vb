@@ -18,12 +18,15 @@ Partial Public Class Form8SalesEntryMango
             con.sqlcon.Open()
         End If
         dr = cmd.ExecuteReader
-        While dr.Read
-            flrte = dr(0)
-        End While
-        dr.Close()
-        ' Closes the shared connection even when it was already open before this call.
-        con.sqlcon.Close()
+        Try
+            While dr.Read
+                flrte = dr(0)
+            End While
+        Finally
+            dr.Close()
+            ' Closes the shared connection even when it was already open before this call.
+            con.sqlcon.Close()
+        End Try
         Return flrte
     End Function
 
@@ -38,11 +41,14 @@ Partial Public Class Form8SalesEntryMango
             con.sqlcon.Open()
         End If
         dr = cmd.ExecuteReader
-        While dr.Read
-            flrte = dr(0)
-        End While
-        dr.Close()
-        con.sqlcon.Close()
+        Try
+            While dr.Read
+                flrte = dr(0)
+            End While
+        Finally
+            dr.Close()
+            con.sqlcon.Close()
+        End Try
         Return flrte
     End Function
 
