@@ -88,7 +88,7 @@ Partial Public Class Form8SalesEntryMango
                 ' "NO". The stock loop further down reads the same column to refuse a repeated
                 ' item.
                 If economictablez.Rows(0).Item(7).ToString = "NO" Then
-                    If cbocompany.Text.Trim.ToUpper = dgviewitem.Rows(j).Cells("colcompany").Value And cboitem.Text.Trim.ToUpper = dgviewitem.Rows(j).Cells("colItem").Value And cbosubcat.Text.Trim.ToUpper = dgviewitem.Rows(j).Cells("colsubcategory").Value And txtBatterySlNo.Text.Trim.ToUpper = dgviewitem.Rows(j).Cells("colbcode").Value Then
+                    If cbocompany.Text.Trim.ToUpper = dgviewitem.Rows(j).Cells("colcompany").Value And cboitem.Text.Trim.ToUpper = dgviewitem.Rows(j).Cells("colItem").Value And cbosubcat.Text.Trim.ToUpper = dgviewitem.Rows(j).Cells("colsubcategory").Value And cbobcode.Text.Trim.ToUpper = dgviewitem.Rows(j).Cells("colbcode").Value Then
                         MsgBox("Item Already Entered", MsgBoxStyle.Information)
                         Exit Sub
                     End If
@@ -259,6 +259,7 @@ recounter:
                                                 If txtrf.Text = "from order" Then
                                                     Dim rackk As String
                                                     rackk = InputBox("There is no such item in this rack, Enter rack no:", "")
+                                                    If rackk = "" Then Exit Sub
                                                     txtrack.Text = rackk
                                                     GoTo recounter
                                                 Else
@@ -283,6 +284,7 @@ recounter:
                                                 If maxqty < qtyno Then
                                                     MsgBox("Quantity is more than stock", MsgBoxStyle.Information, "Stock")
                                                     txtQty.Text = maxqty
+                                                    txtPcs.Text = 1
                                                     If maxqty > 0 Then
                                                         btnAdd.Focus()
                                                     Else
@@ -291,7 +293,7 @@ recounter:
                                                             txtcode.Clear()
                                                             txtcode.Focus()
                                                         Else
-                                                            IIf(ComboBoxEx1.Visible = True, ComboBoxEx1.Focus(), cbocompany.Focus())
+                                                            If ComboBoxEx1.Visible = True Then ComboBoxEx1.Focus() Else cbocompany.Focus()
                                                         End If
                                                     End If
                                                     Exit Sub
@@ -356,7 +358,7 @@ recounter:
                                             ' counts. With neg "YES", nothing counts. Under the
                                             ' BATTERY software type no row is counted.
                                             freee = 0
-                                            ' A row whose compared cell is empty raises
+                                            ' A row whose company, item or rack cell is empty raises
                                             ' NullReferenceException when it is turned into text.
                                             ' The Catch then ends the scan silently: freee keeps
                                             ' what was summed so far and the add carries on.
@@ -378,11 +380,11 @@ recounter:
                                                         Else
                                                             ' Columns 2, 3 and 5 hold company, item and rack,
                                                             ' exactly as written when rows are added below.
-                                                            If (cbocompany.Text.Trim = dgviewitem.Rows(i).Cells(2).Value.ToString.Trim And cboitem.Text.Trim = dgviewitem.Rows(i).Cells(3).Value.ToString.Trim And txtrack.Text.Trim = dgviewitem.Rows(i).Cells(5).Value.ToString.Trim And cbobcode.Text.ToUpper.Trim = dgviewitem.Rows(i).Cells("colbcode").Value.ToString.ToUpper.Trim And cbosubcat.Text.Trim.ToUpper = dgviewitem.Rows(i).Cells("colsubcategory").Value) Then
+                                                            If (cbocompany.Text.Trim = dgviewitem.Rows(i).Cells(2).Value.ToString.Trim And cboitem.Text.Trim = dgviewitem.Rows(i).Cells(3).Value.ToString.Trim And txtrack.Text.Trim = dgviewitem.Rows(i).Cells(5).Value.ToString.Trim And cbobcode.Text.ToUpper.Trim = Convert.ToString(dgviewitem.Rows(i).Cells("colbcode").Value).ToUpper.Trim And cbosubcat.Text.Trim.ToUpper = dgviewitem.Rows(i).Cells("colsubcategory").Value) Then
                                                                 freee = freee + dgviewitem.Rows(i).Cells("colQuantity").Value
                                                                 If cesstable.Rows(0).Item(7).ToString = "NO" Then
                                                                     MsgBox("Item Already Entered")
-                                                                    IIf(ComboBoxEx1.Visible = True, ComboBoxEx1.Focus(), cbocompany.Focus())
+                                                                    If ComboBoxEx1.Visible = True Then ComboBoxEx1.Focus() Else cbocompany.Focus()
                                                                     Exit Sub
                                                                 End If
                                                             End If
@@ -577,6 +579,8 @@ recounter:
                                                         ' other, so colUP ends up as the unit price without
                                                         ' tax and cess.
                                                         dgviewitem.Rows(i).Cells("colUP").Value = Val(txtUP.Text.Trim) / tr / qtyno * qtyno
+                                                        cess = Val(dgviewitem.Rows(i).Cells("colUP").Value) * qtyno * cessto / 100
+                                                        dgviewitem.Rows(i).Cells("colcess").Value = Math.Round(cess, 4)
 
                                                         ' Index 0 charges the line. Index 1 makes it free:
                                                         ' net value is zero, and tax is kept only when
@@ -1035,7 +1039,7 @@ recounter:
                                                 If txtcode.Visible = True Then
                                                     txtcode.Focus()
                                                 Else
-                                                    IIf(ComboBoxEx1.Visible = True, ComboBoxEx1.Focus(), cbocompany.Focus())
+                                                    If ComboBoxEx1.Visible = True Then ComboBoxEx1.Focus() Else cbocompany.Focus()
                                                 End If
 
                                                 btnReprint.Enabled = False
@@ -1084,6 +1088,7 @@ recounter2:
                                                             MsgBox("Enter a valid input", MsgBoxStyle.Information)
                                                         Else
                                                             txtQty.Text = Convert.ToDouble(rackk)
+                                                            qtyno = Val(txtQty.Text.Trim) * Val(txtPcs.Text.Trim)
                                                             GoTo recounter2
                                                         End If
                                                     End If
@@ -1210,7 +1215,7 @@ recounter2:
 
                                                         If cboFreeQty.SelectedIndex = 0 Then
                                                             ' On this path the line total includes cess.
-                                                            dgviewitem.Rows(i).Cells("colTotal").Value = ((Val(txtUP.Text.Trim) * qtyno / tr) * Val(txtTax.Text.Trim) / 100 + Val(txtUP.Text.Trim) * qtyno / tr - Val(txtItemdis.Text.Trim) + cess)
+                                                            dgviewitem.Rows(i).Cells("colTotal").Value = ((Val(txtUP.Text.Trim) * qtyno / tr) * Val(txtTax.Text.Trim) / 100 + Val(txtUP.Text.Trim) * qtyno / tr - gg + cess)
                                                         Else
                                                             dgviewitem.Rows(i).Cells("colTotal").Value = ((Val(txtUP.Text.Trim) * qtyno / tr) * Val(txtTax.Text.Trim) / 100 + cess)
                                                         End If
@@ -1611,7 +1616,7 @@ recounter2:
                                     ' to be ticked again for every line that needs it.
                                     CHKBCESS.Checked = False
                                     ' Selects the first cell of the last grid row.
-                                    dgviewitem.CurrentCell = dgviewitem(0, dgviewitem.RowCount - 1)
+                                    If dgviewitem.RowCount > 0 Then dgviewitem.CurrentCell = dgviewitem(0, dgviewitem.RowCount - 1)
 
                                 End If
 
