@@ -13,7 +13,7 @@ Partial Public Class Form8SalesEntryMango
         If IsDBNull(str) Then
             Return 0
         Else
-            If (str = "") Then
+            If (Convert.ToString(str) = "") Then
                 Return 0
             Else
                 Return str
@@ -259,6 +259,7 @@ Partial Public Class Form8SalesEntryMango
                 End If
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
