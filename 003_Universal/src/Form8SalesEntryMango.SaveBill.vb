@@ -228,8 +228,8 @@ Partial Public Class Form8SalesEntryMango
 
         Dim maximumquant As Double
         ' Only NullReferenceException is caught here, and nothing is done with it. If a cell read
-        ' in this block is empty, the stock check stops at that point and the save carries on with
-        ' the steps after End Try.
+        ' in this block, other than batch code or subcategory, is empty, the stock check stops at
+        ' that point and the save carries on with the steps after End Try.
         Try
             ' This runs the state-change handler so that the fields depending on the state are
             ' current before the totals are saved.
@@ -271,7 +271,7 @@ Partial Public Class Form8SalesEntryMango
                     ' example, rows 0 and 2 hold the same item with quantities 3 and 4. Pass 0
                     ' checks 7 against stock and pass 2 checks 4.
                     For j As Integer = i To dgviewitem.Rows.Count - 2
-                        If dgviewitem.Rows(i).Cells(2).Value.ToString.Trim = dgviewitem.Rows(j).Cells(2).Value.ToString.Trim And dgviewitem.Rows(i).Cells(3).Value.ToString.Trim = dgviewitem.Rows(j).Cells(3).Value.ToString.Trim And dgviewitem.Rows(i).Cells(5).Value.ToString.Trim = dgviewitem.Rows(j).Cells(5).Value.ToString.Trim And dgviewitem.Rows(i).Cells("colbcode").Value.ToString.ToUpper.Trim = dgviewitem.Rows(j).Cells("colbcode").Value.ToString.ToUpper.Trim And dgviewitem.Rows(i).Cells("colsubcategory").Value.ToString.ToUpper.Trim = dgviewitem.Rows(j).Cells("colsubcategory").Value.ToString.ToUpper.Trim Then
+                        If dgviewitem.Rows(i).Cells(2).Value.ToString.Trim = dgviewitem.Rows(j).Cells(2).Value.ToString.Trim And dgviewitem.Rows(i).Cells(3).Value.ToString.Trim = dgviewitem.Rows(j).Cells(3).Value.ToString.Trim And dgviewitem.Rows(i).Cells(5).Value.ToString.Trim = dgviewitem.Rows(j).Cells(5).Value.ToString.Trim And Convert.ToString(dgviewitem.Rows(i).Cells("colbcode").Value).ToUpper.Trim = Convert.ToString(dgviewitem.Rows(j).Cells("colbcode").Value).ToUpper.Trim And Convert.ToString(dgviewitem.Rows(i).Cells("colsubcategory").Value).ToUpper.Trim = Convert.ToString(dgviewitem.Rows(j).Cells("colsubcategory").Value).ToUpper.Trim Then
                             qty = qty + dgviewitem.Rows(j).Cells("colQuantity").Value
                         End If
                     Next
@@ -280,7 +280,7 @@ Partial Public Class Form8SalesEntryMango
                     ' up by the same five keys and the item code.
                     If tmr.ToUpper = "NO" Then
 
-                        maximumquant = op.getmaximumqty(dgviewitem.Rows(i).Cells(2).Value.ToString.Trim, dgviewitem.Rows(i).Cells(3).Value.ToString.Trim, dgviewitem.Rows(i).Cells(5).Value.ToString.Trim, dgviewitem.Rows(i).Cells("colbcode").Value.ToString.Trim, dgviewitem.Rows(i).Cells("colsubcategory").Value.ToString.Trim, dgviewitem.Rows(i).Cells("colitemcode").Value)
+                        maximumquant = op.getmaximumqty(dgviewitem.Rows(i).Cells(2).Value.ToString.Trim, dgviewitem.Rows(i).Cells(3).Value.ToString.Trim, dgviewitem.Rows(i).Cells(5).Value.ToString.Trim, Convert.ToString(dgviewitem.Rows(i).Cells("colbcode").Value).Trim, Convert.ToString(dgviewitem.Rows(i).Cells("colsubcategory").Value).Trim, dgviewitem.Rows(i).Cells("colitemcode").Value)
                     Else
 
                         ' In tmr mode the quantity is the sum over every item row, not just the
@@ -293,7 +293,7 @@ Partial Public Class Form8SalesEntryMango
                         If neg.ToUpper = "YES" Then
                             maximumquant = qty
                         Else
-                            maximumquant = op.getmaximumqtyduplicate_tmr(dgviewitem.Rows(i).Cells(2).Value.ToString.Trim, dgviewitem.Rows(i).Cells(3).Value.ToString.Trim, dgviewitem.Rows(i).Cells(5).Value.ToString.Trim, dgviewitem.Rows(i).Cells("colbcode").Value.ToString.Trim, dgviewitem.Rows(i).Cells("colsubcategory").Value.ToString.Trim, dgviewitem.Rows(i).Cells("colitemcode").Value)
+                            maximumquant = op.getmaximumqtyduplicate_tmr(dgviewitem.Rows(i).Cells(2).Value.ToString.Trim, dgviewitem.Rows(i).Cells(3).Value.ToString.Trim, dgviewitem.Rows(i).Cells(5).Value.ToString.Trim, Convert.ToString(dgviewitem.Rows(i).Cells("colbcode").Value).Trim, Convert.ToString(dgviewitem.Rows(i).Cells("colsubcategory").Value).Trim, dgviewitem.Rows(i).Cells("colitemcode").Value)
                         End If
                     End If
 
@@ -451,6 +451,8 @@ Partial Public Class Form8SalesEntryMango
                         MsgBox("Invalid cheque", MsgBoxStyle.Information, "Sales Entry")
                         txtcno.Text = ""
                         txtcno.Focus()
+                        trans.Rollback()
+                        con1.Close()
                         Exit Sub
                     End If
 
@@ -643,9 +645,9 @@ Partial Public Class Form8SalesEntryMango
 
                             opsc.updatePurchaeStatus(txtOrderNo.Text.Trim.ToUpper, con1, trans)
                         End If
-                        MsgBox("Inserted successfully", MsgBoxStyle.Information, "Insertion Success")
                         trans.Commit()
                         con1.Close()
+                        MsgBox("Inserted successfully", MsgBoxStyle.Information, "Insertion Success")
 
                         btnSave.Enabled = False
                         btnReprint.Enabled = False
@@ -663,6 +665,8 @@ Partial Public Class Form8SalesEntryMango
                         dt6 = getcashinhand(com.fetch_company)
                         txtcashbal.Text = Math.Round(dt6.Rows(0)(0))
                     Else
+                        trans.Rollback()
+                        con1.Close()
                         MsgBox("Failed", MsgBoxStyle.Information, "Failed")
                     End If
                 Else
@@ -925,6 +929,8 @@ Partial Public Class Form8SalesEntryMango
                         dgviewitem.ReadOnly = True
                         dgviewitem.AllowUserToAddRows = False
                     Else
+                        trans.Rollback()
+                        con1.Close()
                         MsgBox("Failed", MsgBoxStyle.Information, "Failed")
                     End If
                 End If
