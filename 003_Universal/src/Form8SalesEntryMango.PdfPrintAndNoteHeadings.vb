@@ -35,8 +35,9 @@ Partial Public Class Form8SalesEntryMango
             ' Errors while closing the handler are ignored, so a handler that has already exited
             ' does not fail the call.
             objprocess.CloseMainWindow()
-            objprocess.Close()
         Catch ex As Exception
+        Finally
+            objprocess.Close()
         End Try
     End Function
     ''' <summary>
