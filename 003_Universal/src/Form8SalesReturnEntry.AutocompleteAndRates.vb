@@ -57,13 +57,16 @@ Partial Public Class Form8SalesReturnEntry
         If con.sqlcon.State = ConnectionState.Closed Then
             con.sqlcon.Open()
         End If
-        dr = da.ExecuteReader
-        ' With several rows the last one wins; with none the function returns 0.
-        While dr.Read
-            fetchissuerate = dr(0)
-        End While
-        dr.Close()
-        con.sqlcon.Close()
+        Try
+            dr = da.ExecuteReader
+            ' With several rows the last one wins; with none the function returns 0.
+            While dr.Read
+                fetchissuerate = dr(0)
+            End While
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            con.sqlcon.Close()
+        End Try
 
     End Function
     Function fetchreturnrate() As Double
@@ -72,12 +75,15 @@ Partial Public Class Form8SalesReturnEntry
         If con.sqlcon.State = ConnectionState.Closed Then
             con.sqlcon.Open()
         End If
-        dr = da.ExecuteReader
-        While dr.Read
-            fetchreturnrate = dr(0)
-        End While
-        dr.Close()
-        con.sqlcon.Close()
+        Try
+            dr = da.ExecuteReader
+            While dr.Read
+                fetchreturnrate = dr(0)
+            End While
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            con.sqlcon.Close()
+        End Try
     End Function
 
 End Class
