@@ -9,7 +9,7 @@ Partial Public Class Form8SalesReturnEntry
     ''' </summary>
     Public Shared Function check_null(ByVal str)
         If IsDBNull(str) Then Return 0
-        If str = "" Then Return 0
+        If str Is Nothing OrElse (TypeOf str Is String AndAlso str = "") Then Return 0
         Return str
     End Function
 
@@ -154,6 +154,7 @@ Partial Public Class Form8SalesReturnEntry
                 End If
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
