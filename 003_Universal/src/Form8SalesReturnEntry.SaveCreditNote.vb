@@ -330,7 +330,7 @@ SaveEntry:
                             ' sale. For example, 1200 total, 200 paid and 1000 balance are stored
                             ' as -1200, -200 and -1000. The cheque amount and the second grand
                             ' total go in unsigned.
-                            accountStatus = op.insertsalesaccountduplicate("CR" & txtInvoiceNo.Text.Trim(), dtpdate.Value.ToShortDateString, txtTo.Text.Trim.ToString().ToUpper(), txtTo.Text.Trim.ToString(), -Val(txtGrandTotal.Text), -Val(txtPAmt.Text), -Val(txtBAmt.Text), txtaddress.Text.ToString(), Val(txtcamt.Text.Trim), txtInvoiceNo.Text.Trim, Val(txtGrandTotal.Text.Trim), txtcno.Text.Trim, cbobank.Text.Trim.ToUpper(), ty, Val(txtfright.Text.Trim), cbobranch.Text.Trim.ToUpper(), cboaccno.Text.Trim.ToUpper(), txtfyear.Text.Trim, TrnType, UPI, con1, trans)
+                            accountStatus = op.insertsalesaccountduplicate("CR" & txtCrnNo.Text.Trim(), dtpdate.Value.ToShortDateString, txtTo.Text.Trim.ToString().ToUpper(), txtTo.Text.Trim.ToString(), -Val(txtGrandTotal.Text), -Val(txtPAmt.Text), -Val(txtBAmt.Text), txtaddress.Text.ToString(), Val(txtcamt.Text.Trim), txtInvoiceNo.Text.Trim, Val(txtGrandTotal.Text.Trim), txtcno.Text.Trim, cbobank.Text.Trim.ToUpper(), ty, Val(txtfright.Text.Trim), cbobranch.Text.Trim.ToUpper(), cboaccno.Text.Trim.ToUpper(), txtfyear.Text.Trim, TrnType, UPI, con1, trans)
 
 
                             ' From here each step is gated on the one before: account row, master
@@ -465,6 +465,8 @@ SaveEntry:
                                 btnPrintNew.Enabled = True
                                 btnPrintNew.Focus()
                             Else
+                                trans.Rollback()
+                                con1.Close()
                                 MsgBox("Failed", MsgBoxStyle.Information, "Failed")
                             End If
 
@@ -553,7 +555,7 @@ SaveEntry:
                                     expenseStatus = oe.insertotherexpenseswithidduplicate1("CR" & txtCrnNo.Text.Trim.ToUpper(), dtpdate.Value.ToShortDateString(), Val(txtPAmt.Text.Trim) + Val(txtcamt.Text.Trim), txtTo.Text.Trim.ToUpper() & "-SalesReturn through bank(bankcash & Cash)", "Debit", "SalesReturn", 0, "ca" & generate_otherexp_Id(), txtfyear.Text.Trim(), con1, trans)
                                 End If
 
-                                If rb1.Checked Then
+                                If rb1.Checked Or (rb4.Checked And Not rb6.Checked) Then
                                     expenseStatus = oe.insertotherexpenseswithidduplicate1("CR" & txtCrnNo.Text.Trim.ToUpper(), dtpdate.Value.ToShortDateString(), Val(txtPAmt.Text.Trim) + Val(txtcamt.Text.Trim), txtTo.Text.Trim.ToUpper() & "-SalesReturn by cash", "Debit", "SalesReturn", 0, "ca" & generate_otherexp_Id(), txtfyear.Text.Trim(), con1, trans)
                                 End If
                                 If rb5.Checked Then
@@ -665,6 +667,8 @@ SaveEntry:
 
                                 Exit Sub
                             Else
+                                trans.Rollback()
+                                con1.Close()
                                 MsgBox("Failed", MsgBoxStyle.Information, "Failed")
                             End If
                         End If

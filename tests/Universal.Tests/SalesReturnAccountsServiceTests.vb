@@ -150,6 +150,28 @@ Public Class SalesReturnAccountsServiceTests
     End Sub
 
     <Fact>
+    Public Sub CreditNotePaidBothWaysIsSavedWithItsRefund()
+        Dim soap As String = Unique("S"), oil As String = Unique("O"), inv As String = Unique("A")
+        Item(soap, "SOAP" & soap, 30, 18)
+        Item(oil, "OIL" & oil, 90, 5)
+        Bill(inv, "RAVI", soap, "SOAP" & soap, oil, "OIL" & oil)
+        Using a As New Answering
+            Dim f As New Form8SalesReturnEntry
+            f.Show()
+            f.txtSearch.Text = inv
+            f.btnsearch.PerformClick()
+            Click(f.dgviewitem, 0, 1)
+            f.rb4.Checked = True
+            f.txtPAmt.Text = "70.8"
+            f.btnSave.PerformClick()
+            Assert.DoesNotContain("Failed", a.Texts)
+            Dim h As DataTable = Read("select crnno from creditnote_header where invoiceno=@i", "@i", inv)
+            Assert.Equal(1, h.Rows.Count)
+            Assert.Equal(1, Read("select * from other_expenses where id=@c", "@c", "CR" & h.Rows(0)("crnno")).Rows.Count)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub CreditNoteRefusesARefundAboveWhatWasPaidAndABillReturnedAlready()
         Dim soap As String = Unique("S"), oil As String = Unique("O"), inv As String = Unique("A")
         Item(soap, "SOAP" & soap, 30, 18)
