@@ -3,6 +3,7 @@ Partial Public Class Form8SalesReturnEntry
     Inherits System.Windows.Forms.Form
 
     Sub selectitemdetailsduplicate_forSalesEntry(ByVal pno As String)
+        Dim dr As SqlDataReader = Nothing
         Try
             Dim sql2walk As String = "SELECT  itemslno,company, item,rack,qty,up,netvalue,taxamt,total" &
           " FROM salesDETAILS where status=0 and invoiceno=@invoiceno"
@@ -13,7 +14,6 @@ Partial Public Class Form8SalesReturnEntry
             If con.dupcon.State = ConnectionState.Closed Then
                 con.dupcon.Open()
             End If
-            Dim dr As SqlDataReader
             dr = ad2walk.ExecuteReader
             While dr.Read
 
@@ -45,11 +45,17 @@ Partial Public Class Form8SalesReturnEntry
             login.Txt_user.Text = ""
             login.Focus()
             login.Txt_user.Focus()
+        Finally
+            If dr IsNot Nothing AndAlso Not dr.IsClosed Then
+                dr.Close()
+            End If
+            con.dupcon.Close()
         End Try
     End Sub
     Private Sub txtInvoiceNo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtInvoiceNo.KeyDown
 
         If e.KeyCode = Keys.Enter Then
+            btnSave.Enabled = True
             dgviewitem.AllowUserToAddRows = True
             If txtSearch.Text <> "" Then
                 If cb1.Checked = False Then
@@ -157,18 +163,16 @@ Partial Public Class Form8SalesReturnEntry
 
             btnClear.Enabled = True
 
+            ' The button states below run only when Enter is pressed.
+            BtnModify.Enabled = False
+            btn8ePrint.Enabled = False
+            btndprint.Enabled = False
+            btneprint.Enabled = False
+            cbocompany.Focus()
+
+            BtnPrint.Enabled = False
+            btnPrintNew.Enabled = False
         End If
-        ' This line and the button states below run on every key press, not only on Enter.
-        btnSave.Enabled = True
-
-        BtnModify.Enabled = False
-        btn8ePrint.Enabled = False
-        btndprint.Enabled = False
-        btneprint.Enabled = False
-        cbocompany.Focus()
-
-        BtnPrint.Enabled = False
-        btnPrintNew.Enabled = False
     End Sub
 
 End Class
