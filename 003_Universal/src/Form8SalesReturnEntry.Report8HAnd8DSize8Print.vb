@@ -13,6 +13,7 @@ Partial Public Class Form8SalesReturnEntry
         Dim hr As New connection
         Dim cmd As SqlDataAdapter
         Dim rptdoc_am As New ReportDocument
+        Try
         Dim topMargin_am As Double
         Dim leftMargin_am As Double
         Dim bottomMargin_am As Double
@@ -52,6 +53,7 @@ Partial Public Class Form8SalesReturnEntry
         leftMargin_am = fetchleftmargin8h()
         bottomMargin_am = fetchbottommargin8h()
         rightMargin_am = fetchrightmargin8h()
+        rptdoc_am.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftMargin_am), CInt(topMargin_am), CInt(rightMargin_am), CInt(bottomMargin_am)))
         Dim bil_count As Integer
         ' The item count comes from fetchnoofitems, not from dt.Rows.Count, so the two can differ.
         bil_count = fetchnoofitems()
@@ -195,7 +197,7 @@ Partial Public Class Form8SalesReturnEntry
                 End With
                 rptdoc_am.PrintToPrinter(1, False, 1, 1)
                 rptdoc_am.Refresh()
-            ElseIf (bil_count > 26) Then
+            ElseIf (bil_count > 25) Then
                 MsgBox("Print Limit 26 Items", MsgBoxStyle.Exclamation, "Exceded")
 
             End If
@@ -227,10 +229,14 @@ Partial Public Class Form8SalesReturnEntry
                 rptdoc_am.PrintToPrinter(1, False, 1, 1)
                 rptdoc_am.Refresh()
 
-            ElseIf bil_count > 26 Then
+            ElseIf bil_count > 25 Then
                 MsgBox("Print Limit 26 Items", MsgBoxStyle.Exclamation, "Exceded")
             End If
         End If
+        Finally
+            rptdoc_am.Close()
+            rptdoc_am.Dispose()
+        End Try
     End Sub
     ''' <summary>
     ''' This is the same flow as report8hprint but with the 8-inch-wide layouts and forms. It reads
@@ -240,6 +246,7 @@ Partial Public Class Form8SalesReturnEntry
         Dim hr As New connection
         Dim cmd As SqlDataAdapter
         Dim rptdoc_am As New ReportDocument
+        Try
         Dim topMargin_am As Double
         Dim leftMargin_am As Double
         Dim bottomMargin_am As Double
@@ -276,6 +283,7 @@ Partial Public Class Form8SalesReturnEntry
         leftMargin_am = fetchleftmargin8d()
         bottomMargin_am = fetchbottommargin8d()
         rightMargin_am = fetchrightmargin8d()
+        rptdoc_am.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftMargin_am), CInt(topMargin_am), CInt(rightMargin_am), CInt(bottomMargin_am)))
         Dim bil_count As Integer
         bil_count = fetchnoofitems()
         ' Only "NO" gets the stepped lengths, so "YES" and "A5" both print on 8x11in.
@@ -411,7 +419,7 @@ Partial Public Class Form8SalesReturnEntry
                 End With
                 rptdoc_am.PrintToPrinter(1, False, 1, 1)
                 rptdoc_am.Refresh()
-            ElseIf (bil_count > 26) Then
+            ElseIf (bil_count > 25) Then
                 MsgBox("Print Limit 26 Items", MsgBoxStyle.Exclamation, "Exceded")
 
             End If
@@ -443,9 +451,13 @@ Partial Public Class Form8SalesReturnEntry
                 rptdoc_am.PrintToPrinter(1, False, 1, 1)
                 rptdoc_am.Refresh()
 
-            ElseIf bil_count > 26 Then
+            ElseIf bil_count > 25 Then
                 MsgBox("Print Limit 26 Items", MsgBoxStyle.Exclamation, "Exceded")
             End If
         End If
+        Finally
+            rptdoc_am.Close()
+            rptdoc_am.Dispose()
+        End Try
     End Sub
 End Class
