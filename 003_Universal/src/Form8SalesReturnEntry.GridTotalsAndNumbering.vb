@@ -73,11 +73,11 @@ Partial Public Class Form8SalesReturnEntry
                     ' 12 give 112 / 1.12 * 12 / 100 = 12.00.
                     g = Format(Math.Round(Val(dgviewitem.CurrentRow.Cells("colUP").Value) * Val(dgviewitem.CurrentRow.Cells("colQuantity").Value) / umd * Val(dgviewitem.CurrentRow.Cells("colTaxP").Value) / 100, DecNo), IIf(DecNo = 2, "0.00", "0.0000"))
                     dgviewitem.CurrentRow.Cells("colTaxAmt").Value = g
-                    dgviewitem.CurrentRow.Cells("colUp").Value = Format(Val(dgviewitem.CurrentRow.Cells("colUp").Value) - g / Val(dgviewitem.CurrentRow.Cells("colQuantity").Value), IIf(DecNo = 2, "0.00", "0.0000"))
+                    dgviewitem.CurrentRow.Cells("colUp").Value = Format(IIf(Val(dgviewitem.CurrentRow.Cells("colQuantity").Value) = 0, Val(dgviewitem.CurrentRow.Cells("colUp").Value) / umd, Val(dgviewitem.CurrentRow.Cells("colUp").Value) - g / Val(dgviewitem.CurrentRow.Cells("colQuantity").Value)), IIf(DecNo = 2, "0.00", "0.0000"))
                 Else
                     g = Format(Math.Round(PuP * Val(dgviewitem.CurrentRow.Cells("colQuantity").Value) / umd * Val(dgviewitem.CurrentRow.Cells("colTaxP").Value) / 100, DecNo), IIf(DecNo = 2, "0.00", "0.0000"))
                     dgviewitem.CurrentRow.Cells("colTaxAmt").Value = g
-                    dgviewitem.CurrentRow.Cells("colUp").Value = Format(PuP - g / Val(dgviewitem.CurrentRow.Cells("colQuantity").Value), IIf(DecNo = 2, "0.00", "0.0000"))
+                    dgviewitem.CurrentRow.Cells("colUp").Value = Format(IIf(Val(dgviewitem.CurrentRow.Cells("colQuantity").Value) = 0, PuP / umd, PuP - g / Val(dgviewitem.CurrentRow.Cells("colQuantity").Value)), IIf(DecNo = 2, "0.00", "0.0000"))
                 End If
                 If Trim(dgviewitem.CurrentRow.Cells("colfreeqty").Value) = "With Cost" Then
                     dgviewitem.CurrentRow.Cells("colTaxable").Value = Format(Math.Round(Val(dgviewitem.CurrentRow.Cells("colUP").Value) * Val(dgviewitem.CurrentRow.Cells("colQuantity").Value), DecNo), IIf(DecNo = 2, "0.00", "0.0000"))
@@ -244,14 +244,17 @@ Partial Public Class Form8SalesReturnEntry
         If con.dupcon.State = ConnectionState.Closed Then
             con.dupcon.Open()
         End If
-        Dim rr As Object = ManualCommand.ExecuteScalar
-        ' MAX over an empty table returns DBNull, so numbering starts at 1.
-        If rr Is DBNull.Value Then
-            newSlno = 1
-        Else
-            newSlno = rr + 1
-        End If
-        con.dupcon.Close()
+        Try
+            Dim rr As Object = ManualCommand.ExecuteScalar
+            ' MAX over an empty table returns DBNull, so numbering starts at 1.
+            If rr Is DBNull.Value Then
+                newSlno = 1
+            Else
+                newSlno = rr + 1
+            End If
+        Finally
+            con.dupcon.Close()
+        End Try
         Return newSlno
     End Function
 
@@ -265,13 +268,16 @@ Partial Public Class Form8SalesReturnEntry
         If con.dupcon.State = ConnectionState.Closed Then
             con.dupcon.Open()
         End If
-        Dim rr As Object = ManualCommand.ExecuteScalar
-        If rr Is DBNull.Value Then
-            AUTOGENERATE = 1
-        Else
-            AUTOGENERATE = rr + 1
-        End If
-        con.dupcon.Close()
+        Try
+            Dim rr As Object = ManualCommand.ExecuteScalar
+            If rr Is DBNull.Value Then
+                AUTOGENERATE = 1
+            Else
+                AUTOGENERATE = rr + 1
+            End If
+        Finally
+            con.dupcon.Close()
+        End Try
         Return AUTOGENERATE
     End Function
 
