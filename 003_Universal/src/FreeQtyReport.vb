@@ -38,10 +38,10 @@ Public Class FreeQtyReport
         Dim str As String = ""
 
         ' Index 0 of cmbForm is PURCHASE. The purchase query ignores cmbdis. For sales, cmbdis
-        ' index 0 is the designer's "ALL" entry, which drops the distributor filter.
+        ' index 0 is the designer's "ALL" entry; it, or no choice, drops the distributor filter.
         If cmbForm.SelectedIndex = 0 Then
             str = "SELECT dop, PurchaseNo,ventor, company, item, subcategory, bcode, free_qty FROM PURCHASEDETAILS WHERE (status = 0) AND (free_qty > 0) and dop between @sdate and @edate and company like @company and item like @item and subcategory like @subcategory and ventor like @name "
-        ElseIf cmbdis.SelectedIndex = 0 Then
+        ElseIf cmbdis.SelectedIndex <= 0 Then
             str = "SELECT d.sop, d.invoiceNo,h.custname, d.company, d.item, d.subcategory, d.bcode, d.qty FROM salesDETAILS d inner join salesmaster h on h.invoiceno=d.invoiceno WHERE (d.status = 0) and h.status=0  AND (d.freeqty <> 'With Cost') and d.sop between @sdate and @edate and d.company like @company and d.item like @item and d.subcategory like @subcategory and h.custname like @name "
         Else
             str = "SELECT d.sop, d.invoiceNo,h.custname, d.company, d.item, d.subcategory, d.bcode, d.qty FROM salesDETAILS d inner join salesmaster h on h.invoiceno=d.invoiceno WHERE (d.status = 0) and h.status=0 and d.ventor=@vendor AND (d.freeqty <> 'With Cost') and d.sop between @sdate and @edate and d.company like @company and d.item like @item and d.subcategory like @subcategory and h.custname like @name "
