@@ -102,7 +102,7 @@ Partial Public Class FxBalanceSheet
         da4.Parameters.Add("@from", SqlDbType.DateTime).Value = dtpFromdate.Text.Trim
         ' The upper bound is one day past the chosen To date, so entries stamped during the To
         ' date still fall inside the inclusive BETWEEN range.
-        da4.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.AddDays(1)
+        da4.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.Date.AddDays(1)
         dr4 = da4.ExecuteReader
         While dr4.Read
             If IsDBNull(dr4.Item(0)) = False Then
@@ -117,9 +117,9 @@ Partial Public Class FxBalanceSheet
         Dim da22 As SqlCommand
         da22 = New SqlCommand("SELECT        SUM(amount) AS credit" & _
 " FROM    BANK_DETAILS " & _
-"WHERE        (status = 0) AND (amount <> 0) AND (checkstate = 1) AND (chequestatus = 1) AND (amounttype = 'Credit') AND (acc_type = 1)", con.dupcon)
+"WHERE        (status = 0) AND (amount <> 0) AND (checkstate = 1) AND (chequestatus = 1) AND (amounttype = 'Credit') AND (acc_type = 1) AND (pdate BETWEEN @from AND @to)", con.dupcon)
         da22.Parameters.Add("@from", SqlDbType.DateTime).Value = dtpFromdate.Text.Trim
-        da22.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.AddDays(1)
+        da22.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.Date.AddDays(1)
 
         Dim rcpt As Double
         Dim dr22ss As SqlDataReader
@@ -136,9 +136,9 @@ Partial Public Class FxBalanceSheet
         Dim da27 As SqlCommand
         da27 = New SqlCommand("SELECT        SUM(amount) AS credit" & _
 " FROM    BANK_DETAILS " & _
-"WHERE        (status = 0) AND (amount <> 0) AND  (chequestatus = 0) AND (amounttype = 'Credit') AND (acc_type = 1) and chno='nill'", con.dupcon)
+"WHERE        (status = 0) AND (amount <> 0) AND  (chequestatus = 0) AND (amounttype = 'Credit') AND (acc_type = 1) and chno='nill' AND (pdate BETWEEN @from AND @to)", con.dupcon)
         da27.Parameters.Add("@from", SqlDbType.DateTime).Value = dtpFromdate.Text.Trim
-        da27.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.AddDays(1)
+        da27.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.Date.AddDays(1)
 
         Dim rcptCash As Double
         Dim dr27ss As SqlDataReader
@@ -158,7 +158,7 @@ Partial Public Class FxBalanceSheet
         Dim dr4p As SqlDataReader
         da4p = New SqlCommand("Select sum(paidamt) from fx_purchaseAccounts where  dop between @from and @to and status=0", con.dupcon)
         da4p.Parameters.Add("@from", SqlDbType.DateTime).Value = dtpFromdate.Text.Trim
-        da4p.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.AddDays(1)
+        da4p.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.Date.AddDays(1)
         dr4p = da4p.ExecuteReader
         While dr4p.Read
             If IsDBNull(dr4p.Item(0)) = False Then
@@ -172,9 +172,9 @@ Partial Public Class FxBalanceSheet
         Dim da22P As SqlCommand
         da22P = New SqlCommand("SELECT SUM(amount) AS credit" & _
 " FROM    BANK_DETAILS " & _
-"WHERE        (status = 0) AND (amount <> 0) AND (checkstate = 1) AND (chequestatus = 1) AND (amounttype = 'Debit') AND (acc_type = 1)", con.dupcon)
+"WHERE        (status = 0) AND (amount <> 0) AND (checkstate = 1) AND (chequestatus = 1) AND (amounttype = 'Debit') AND (acc_type = 1) AND (pdate BETWEEN @from AND @to)", con.dupcon)
         da22P.Parameters.Add("@from", SqlDbType.DateTime).Value = dtpFromdate.Text.Trim
-        da22P.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.AddDays(1)
+        da22P.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.Date.AddDays(1)
         Dim rcptP As Double
         Dim dr22ssP As SqlDataReader
         dr22ssP = da22P.ExecuteReader
@@ -190,9 +190,9 @@ Partial Public Class FxBalanceSheet
         Dim da22PC As SqlCommand
         da22PC = New SqlCommand("SELECT        SUM(amount) AS credit" & _
 " FROM    BANK_DETAILS " & _
-"WHERE        (status = 0) AND (amount <> 0) AND  (chequestatus = 0) AND (amounttype = 'Debit') AND (acc_type = 1) and chno='nill'", con.dupcon)
+"WHERE        (status = 0) AND (amount <> 0) AND  (chequestatus = 0) AND (amounttype = 'Debit') AND (acc_type = 1) and chno='nill' AND (pdate BETWEEN @from AND @to)", con.dupcon)
         da22PC.Parameters.Add("@from", SqlDbType.DateTime).Value = dtpFromdate.Text.Trim
-        da22PC.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.AddDays(1)
+        da22PC.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.Date.AddDays(1)
         Dim rcptPC As Double
         Dim dr22ssPC As SqlDataReader
         dr22ssPC = da22PC.ExecuteReader
@@ -230,7 +230,7 @@ Partial Public Class FxBalanceSheet
         ' 300, opstock 300, opstock15 400 less payments 100+0+100 gives 200. The result is 1000 +
         ' 200 + 300 - (300 + 200) = 1000. Sales-side figures add and purchase-side figures
         ' subtract.
-        stockins = capital + debcomm + (debcomm15 - (PaymentTo + rcpt + rcptCash)) - (opstock + (opstock15 - (PaymentToP + rcptP + rcptPC)))
+        stockins = capital + capint + debcomm + (debcomm15 - (PaymentTo + rcpt + rcptCash)) - (opstock + (opstock15 - (PaymentToP + rcptP + rcptPC)))
 
         Return stockins
     End Function
@@ -307,6 +307,7 @@ Partial Public Class FxBalanceSheet
         dr = da.ExecuteReader
         While dr.Read
             If IsDBNull(dr.Item(0)) = False Then
+                fr = dr.Item(0)
             End If
         End While
         dr.Close()
@@ -583,11 +584,11 @@ Partial Public Class FxBalanceSheet
         da = New SqlDataAdapter("SELECT SUM(advance) AS credit FROM Purch_Order_Header where (pdate BETWEEN @sdate AND @edate) ", con.dupcon)
 
         da.SelectCommand.Parameters.Add("@sdate", SqlDbType.DateTime).Value = dtpFromdate.Text.Trim
-        da.SelectCommand.Parameters.Add("@edate", SqlDbType.DateTime).Value = dtpTodate.Value.AddDays(1)
+        da.SelectCommand.Parameters.Add("@edate", SqlDbType.DateTime).Value = dtpTodate.Value.Date.AddDays(1)
         da.Fill(dt)
         If dt.Rows.Count > 0 Then
             If IsDBNull(dt.Rows(0).Item(0)) = False Then
-
+                debit = dt.Rows(0).Item(0)
             End If
         End If
 
