@@ -60,7 +60,7 @@ Partial Public Class Fx_TrialBalance
         da.SelectCommand.Parameters.Add("@sdate", SqlDbType.DateTime).Value = dtpFromdate.Text.Trim
         ' The end bound is the day after the picked date, so orders later on the last day are
         ' counted; BETWEEN is inclusive, so orders at midnight of the next day are also counted.
-        da.SelectCommand.Parameters.Add("@edate", SqlDbType.DateTime).Value = dtpTodate.Value.AddDays(1)
+        da.SelectCommand.Parameters.Add("@edate", SqlDbType.DateTime).Value = dtpTodate.Value.Date.AddDays(1)
         da.Fill(dt)
 
         Dim amount As Double
