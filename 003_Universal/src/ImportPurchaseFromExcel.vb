@@ -16,16 +16,15 @@ Public Class ImportPurchaseFromExcel
     ''' ends the routine without a message.
     ''' </summary>
     Public Sub ExcelImport()
+        Dim objconn As New OleDbConnection
         Try
             Dim connectionstring As String = String.Empty
-            If Path.GetExtension(TextBox1.Text) = ".xlsx" Then
+            If String.Equals(Path.GetExtension(TextBox1.Text), ".xlsx", StringComparison.OrdinalIgnoreCase) OrElse String.Equals(Path.GetExtension(TextBox1.Text), ".xlsm", StringComparison.OrdinalIgnoreCase) Then
                 connectionstring = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & TextBox1.Text & ";Extended Properties=Excel 12.0;"
             Else
                 connectionstring = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & TextBox1.Text & ";Extended Properties=Excel 8.0;"
             End If
             Dim objcmd As New OleDbCommand
-
-            Dim objconn As New OleDbConnection
 
             Dim objadp As New OleDbDataAdapter
 
@@ -47,11 +46,13 @@ Public Class ImportPurchaseFromExcel
             objconn.Close()
 
         Catch ex As Exception
+        Finally
+            objconn.Dispose()
         End Try
     End Sub
 
     Private Sub btnBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrowse.Click
-        Dim dialog As New OpenFileDialog
+        Dim dialog As OpenFileDialog = OpenFileDialog1
         dialog.Title = "Select file"
         dialog.InitialDirectory = "c:\"
         dialog.Filter = "Excel Sheet(*.xlsx)|*.xlsx|All Files(*.*)|*.*"
@@ -114,9 +115,9 @@ Public Class ImportPurchaseFromExcel
         Dim xConStr As [String] = [String].Empty
 
 
-        ' The match is exact and case-sensitive, so ".XLSX", ".xlsm" and every other extension go
-        ' to the Jet Excel 8.0 provider.
-        If extension = ".xlsx" Then
+        ' The match ignores case; ".xlsx" and ".xlsm" use the ACE provider and every other
+        ' extension goes to the Jet Excel 8.0 provider.
+        If String.Equals(extension, ".xlsx", StringComparison.OrdinalIgnoreCase) OrElse String.Equals(extension, ".xlsm", StringComparison.OrdinalIgnoreCase) Then
             xConStr = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & path & ";Extended Properties=Excel 12.0;"
         Else
             xConStr = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & path & ";Extended Properties=Excel 8.0;"
@@ -136,9 +137,19 @@ Public Class ImportPurchaseFromExcel
 
                 Dim schemaTable As DataTable = conn.GetOleDbSchemaTable(OleDbSchemaGuid.Tables, Nothing)
 
-                ' Only the first schema row is used, so the grid shows whichever table the
-                ' provider lists first, and a workbook with no tables makes Rows(0) throw.
-                sheetName = schemaTable.Rows(0).Item("TABLE_NAME").ToString()
+                ' The first worksheet listed by the provider is used; named ranges are skipped.
+                sheetName = String.Empty
+                For Each row As DataRow In schemaTable.Rows
+                    Dim tableName As String = row.Item("TABLE_NAME").ToString()
+                    If tableName.EndsWith("$") OrElse tableName.EndsWith("$'") Then
+                        sheetName = tableName
+                        Exit For
+                    End If
+                Next
+                If sheetName = String.Empty Then
+                    MessageBox.Show("No worksheet found in the selected file.", "Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    Exit Sub
+                End If
 
 
                 conn.Close()
