@@ -81,12 +81,13 @@ Public Class Incentive
 
     End Function
     Private Sub cmbDist_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbDist.SelectedIndexChanged
+        lblempid.Text = ""
         Try
             Dim da As New SqlDataAdapter("select (name),emp_id from staff_master where emp_id<>'E1' and name=@name", con.dupcon)
             da.SelectCommand.Parameters.Add("@NAME", SqlDbType.VarChar, 500).Value = cmbDist.Text.Trim
             Dim dt As New DataTable
             da.Fill(dt)
-            ' If no row is found, the empty Catch keeps the previous staff's id in lblempid.
+            ' If no row is found, lblempid stays empty.
             lblempid.Text = dt.Rows(0).Item("emp_id")
 
         Catch ex As Exception
