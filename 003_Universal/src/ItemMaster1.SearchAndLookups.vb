@@ -98,9 +98,9 @@ Partial Public Class ItemMaster1
                 Dgv.Rows(C).Cells("colnos").Value = dtgrid.Rows(b)(3)
                 Dgv.Rows(C).Cells("colSubCategory").Value = dtgrid.Rows(b)(9)
 
-                Dgv.Rows(C).Cells("colup").Value = dtgrid.Rows(b)(5)
-                Dgv.Rows(C).Cells("colcom").Value = dtgrid.Rows(b)(6)
-                Dgv.Rows(C).Cells("colTaxPercent").Value = dtgrid.Rows(b)(7)
+                Dgv.Rows(C).Cells("colup").Value = dtgrid.Rows(b)(4)
+                Dgv.Rows(C).Cells("colcom").Value = dtgrid.Rows(b)(5)
+                Dgv.Rows(C).Cells("colTaxPercent").Value = dtgrid.Rows(b)(6)
                 Dgv.Rows(C).Cells("colwcomm").Value = dtgrid.Rows(b)(8)
 
                 Dgv.Rows(C).Cells("colPunit").Value = dtgrid.Rows(b)(11)
