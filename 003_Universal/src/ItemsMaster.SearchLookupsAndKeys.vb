@@ -213,6 +213,7 @@ Partial Public Class ItemsMaster
             Dim dt As New DataTable()
             Dim ROW As Integer
 
+            dgv.DataSource = Nothing
             dgv.Rows.Clear()
             ' The item text is passed as typed, with no wildcards, unlike the group, category and
             ' company searches. This fill also leaves the HSN and selling-percentage columns
@@ -242,6 +243,7 @@ Partial Public Class ItemsMaster
             Dim dt As New DataTable()
 
 
+            dgv.DataSource = Nothing
             dgv.Rows.Clear()
             dt = item.loaddgvbyitemduplicate(cboITem.Text)
 
@@ -384,7 +386,7 @@ Partial Public Class ItemsMaster
     End Sub
     Sub autocompleteitem()
         Dim st As New AutoCompleteStringCollection
-        st = op.autocompletecompany
+        st = op.autocompleteitem
         txtitem.AutoCompleteCustomSource = st
         txtitem.AutoCompleteMode = AutoCompleteMode.Suggest
         txtitem.AutoCompleteSource = AutoCompleteSource.CustomSource
