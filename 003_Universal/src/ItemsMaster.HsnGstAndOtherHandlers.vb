@@ -82,12 +82,16 @@ Partial Public Class ItemsMaster
         cmd.Parameters.Add("@hsn", SqlDbType.VarChar, 500).Value = hsn
         cmd.Parameters.Add("@Itemcode", SqlDbType.VarChar, 500).Value = Itemcode
         ' Opens the shared connection only if it is closed, and closes it after the update.
-        If con.dupcon.State = ConnectionState.Closed Then
-            con.dupcon.Open()
-        End If
         Dim ackk As Integer
-        ackk = cmd.ExecuteNonQuery()
-        con.dupcon.Close()
+        Try
+            If con.dupcon.State = ConnectionState.Closed Then
+                con.dupcon.Open()
+            End If
+            ackk = cmd.ExecuteNonQuery()
+        Finally
+            con.dupcon.Close()
+            cmd.Dispose()
+        End Try
         Return ackk
     End Function
 
