@@ -90,6 +90,7 @@ Partial Public Class ItemsMaster
         Try
             Dim dt As New DataTable
             ' Rows are cleared first so each reload does not append to the previous list.
+            dgv.DataSource = Nothing
             dgv.Rows.Clear()
             dt = item.loaddgv
             For j As Integer = 0 To dt.Rows.Count - 1
@@ -248,7 +249,12 @@ Partial Public Class ItemsMaster
             End If
             Exit Sub
         Catch ex As Exception
-            ' When anything above fails, the core fields are still filled from the selected row;
+            If Me.dgv.Columns(e.ColumnIndex).Name = "colbtnCancel" Then
+                con.dupcon.Close()
+                MsgBox(ex.Message)
+                Exit Sub
+            End If
+            ' When the select path fails, the core fields are still filled from the selected row;
             ' quantity, units and HSN are not set on this path.
             txtItemCode.Text = Me.dgv.CurrentRow.Cells(1).Value
             Dim itno As String
