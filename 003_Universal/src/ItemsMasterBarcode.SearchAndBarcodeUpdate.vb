@@ -256,6 +256,7 @@ Partial Public Class ItemsMasterBarcode
     Public Sub loadcategoryduplicate()
         Try
             Dim arl As New ArrayList
+            cbocatagory.DataSource = Nothing
             cbocatagory.Items.Clear()
             arl = op.loadcategoryduplicate()
             cbocatagory.DataSource = arl
@@ -267,6 +268,7 @@ Partial Public Class ItemsMasterBarcode
     Public Sub loadsubcategoryduplicate()
         Try
             Dim arl As New ArrayList
+            cbosubcategory.DataSource = Nothing
             cbosubcategory.Items.Clear()
             arl = op.loadsubcategoryduplicate()
             cbosubcategory.DataSource = arl
@@ -277,7 +279,7 @@ Partial Public Class ItemsMasterBarcode
     End Sub
     Public Sub autocompleteitem()
         Dim coll As New AutoCompleteStringCollection()
-        coll = op.autocompletecompany()
+        coll = op.autocompleteitem()
         txtitem.AutoCompleteCustomSource = coll
         txtitem.AutoCompleteMode = AutoCompleteMode.Suggest
         txtitem.AutoCompleteSource = AutoCompleteSource.CustomSource
@@ -432,8 +434,11 @@ Partial Public Class ItemsMasterBarcode
             con.dupcon.Open()
         End If
         Dim value1 As Integer
-        value1 = cmd.ExecuteNonQuery()
-        con.dupcon.Close()
+        Try
+            value1 = cmd.ExecuteNonQuery()
+        Finally
+            con.dupcon.Close()
+        End Try
         Return value1
     End Function
     Public Function updatestockbarcode(ByVal barcode As String, ByVal company As String, ByVal item As String, ByVal category As String, ByVal icode As String) As Integer
@@ -450,8 +455,11 @@ Partial Public Class ItemsMasterBarcode
             con.dupcon.Open()
         End If
         Dim value2 As Integer
-        value2 = cmd.ExecuteNonQuery()
-        con.dupcon.Close()
+        Try
+            value2 = cmd.ExecuteNonQuery()
+        Finally
+            con.dupcon.Close()
+        End Try
         Return value2
     End Function
     Private Sub txtbarcode_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles txtbarcode.KeyDown
