@@ -184,10 +184,14 @@ Partial Public Class ItemsMasterBarcode
 
         cmdAdd.Parameters.Add("@hsn", SqlDbType.VarChar, 500).Value = hsn
         cmdAdd.Parameters.Add("@Itemcode", SqlDbType.VarChar, 500).Value = Itemcode
-        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
-        Dim i As Integer = cmdAdd.ExecuteNonQuery
-        con.dupcon.Close()
-        Return i
+        Try
+            If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
+            Dim i As Integer = cmdAdd.ExecuteNonQuery
+            Return i
+        Finally
+            con.dupcon.Close()
+            cmdAdd.Dispose()
+        End Try
 
 
     End Function
