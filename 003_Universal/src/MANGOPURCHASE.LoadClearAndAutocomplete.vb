@@ -226,7 +226,7 @@ Partial Public Class MangoPurchase
                 ' args must name a column returned by the query ("Phone" or "party"). The default
                 ' empty string matches neither, and the lookup error it raises is not a
                 ' SqlException, so it is not caught here.
-                autocompleteCustomer.Add(da.Item(args))
+                autocompleteCustomer.Add(da.Item(args).ToString)
             Loop
             da.Close()
         Catch ex As SqlException
