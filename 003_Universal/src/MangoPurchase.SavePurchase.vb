@@ -9,8 +9,8 @@ Partial Public Class MangoPurchase
     ''' <summary>
     ''' Validates the form, then writes the purchase, its lines, the expense, cash entries,
     ''' customer, creditor balance and party supply through the open transaction. It returns the
-    ''' activity-log row count, and btnSubmit_Click commits only when that is above zero, so the
-    ''' earlier insert results do not decide the commit.
+    ''' activity-log row count when the account insert returned 1, otherwise 0, and btnSubmit_Click
+    ''' commits only when that is above zero.
     ''' </summary>
     Public Function savefn() As Integer
         Dim result As Integer
@@ -95,7 +95,8 @@ Partial Public Class MangoPurchase
         End If
 
         ' result_cashtrans is set to 1 right here, so the cash balance and cash transaction are
-        ' written even when the account insert did not return 1.
+        ' written even when the account insert did not return 1; savefn then returns 0, and they
+        ' roll back.
         result_cashtrans = 1
         If result_cashtrans = 1 Then
             ' CDbl throws on a blank or non-numeric cash field, whereas Val elsewhere reads it as
@@ -201,7 +202,7 @@ Partial Public Class MangoPurchase
         iResult = insertactivitydetailsWithTrans(Now.Date, Now.TimeOfDay.ToString, username, "Purchase done from :" & Party.Text.ToUpper & " NetAmt:" & Math.Round(Convert.ToDouble(txtNetamt.Text), 2) & " in " & lblTotalQty.Text, "Purchase Entry", lblPurchaseno.Text, txtTotal.Text, action & " : Cash Paid  is " & txtCashpaid.Text)
 
 
-        result = iResult 'result=1 provided the record has been inserted successfully
+        result = If(chkExpresult = 1, iResult, 0) 'result=1 provided the record has been inserted successfully
         Return result
     End Function
 
@@ -237,7 +238,13 @@ Partial Public Class MangoPurchase
         trans = con1.BeginTransaction
         action = "Purchase Entry - Save"
         Dim iReturn As Integer = 0
-        iReturn = savefn()
+        Try
+            iReturn = savefn()
+        Catch
+            trans.Dispose()
+            con1.Close()
+            Throw
+        End Try
         If iReturn > 0 Then
             trans.Commit()
             con1.Close()
