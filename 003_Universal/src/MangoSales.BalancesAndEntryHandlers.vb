@@ -24,7 +24,7 @@ Partial Public Class MangoSales
         ' Outstanding balance is actual minus (paid plus camt), taken over this customer's active
         ' 'K' invoices whose numeric part is below pno. If no row matches, SUM gives NULL and the
         ' result becomes 0.
-        Dim sqlcmd As New SqlCommand("select (sum(actualamt))-(sum(paidamt)+sum(camt)) as bal  from salesaccounts where  customer=@dealer and status=0  and CAST((SUBSTRING(invoiceno, 2, len(invoiceno))) AS INT) < @pno and invoiceno like 'K%'  ", con.dupcon)
+        Dim sqlcmd As New SqlCommand("select (sum(actualamt))-(sum(paidamt)+sum(camt)) as bal  from salesaccounts where  customer=@dealer and status=0  and CAST(CASE WHEN invoiceno like 'K%' THEN SUBSTRING(invoiceno, 2, len(invoiceno)) END AS INT) < @pno and invoiceno like 'K%'  ", con.dupcon)
         sqlcmd.Parameters.Add("@dealer", SqlDbType.VarChar, 500).Value = dealer
         sqlcmd.Parameters.Add("@pno", SqlDbType.Int, 8).Value = nos
         Dim sqlRd As SqlDataReader = sqlcmd.ExecuteReader
@@ -183,7 +183,7 @@ Partial Public Class MangoSales
             If expence <> "" Then
                 chkExpChecker.Checked = True
                 chkExpChecker.Enabled = False
-                Item_Grade.Text.ToUpper.Trim()
+                Item_Grade.Text = Item_Grade.Text.ToUpper.Trim()
 
             Else
                 chkExpChecker.Checked = False
@@ -204,7 +204,7 @@ Partial Public Class MangoSales
     End Sub
 
     Private Sub Item_Description_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Item_Description.Leave
-        Item_Description.Text.ToUpper()
+        Item_Description.Text = Item_Description.Text.ToUpper()
     End Sub
     Private Sub dgv_CellLeave(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv.CellLeave
         Dim i, rowcount As Integer
@@ -223,7 +223,7 @@ Partial Public Class MangoSales
         Else
 
             ToolStripStatusLabel1.Text = ""
-            crate = dgv.CurrentRow.Cells("Rate").Value
+            If IsNumeric(dgv.CurrentRow.Cells("Rate").Value) Then crate = dgv.CurrentRow.Cells("Rate").Value
         End If
 
         ' With "Add Expence" every row is Qty x rate. Otherwise a "Box" row is priced by unit
@@ -247,7 +247,7 @@ Partial Public Class MangoSales
         ' Val turns empty or non-numeric cells into 0.
         For i = 0 To dgv.Rows.Count - 1
             sum = sum + Val(dgv.Rows(i).Cells("Total").Value)
-            qty = qty + dgv.Rows(i).Cells("Qty").Value
+            qty = qty + Val(dgv.Rows(i).Cells("Qty").Value)
             cunit = Val(cunit) + Val(dgv.Rows(i).Cells("colUnit").Value)
 
         Next
@@ -265,7 +265,7 @@ Partial Public Class MangoSales
     Private Sub dgv_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dgv.KeyDown
         If My.Computer.Keyboard.ShiftKeyDown And e.KeyCode = Keys.Space Then
             Dim i As Integer = dgv.CurrentRow.Index + 1
-            Dim j As Integer = dgv.Rows(i).Cells("Rate").OwningColumn.Index
+            Dim j As Integer = dgv.Columns("Rate").Index
             dgv.CurrentCell.Selected = True
         End If
     End Sub
@@ -276,12 +276,13 @@ Partial Public Class MangoSales
         Try
             ' The args value must name one of the columns selected here, MT1 to MT6.
             Dim sqlcmd As SqlCommand = New SqlCommand("SELECT     MT1, MT2, MT3, MT4, MT5, MT6 FROM         SALESMASTERMANGO where status=0", con.dupcon)
-            Dim read As SqlDataReader = sqlcmd.ExecuteReader
-            While read.Read
+            Using read As SqlDataReader = sqlcmd.ExecuteReader
+                While read.Read
 
-                collection.Add(read(args))
-            End While
-            read.Close()
+                    collection.Add(read(args).ToString)
+                End While
+                read.Close()
+            End Using
         Catch ex As SqlException
 
         End Try
