@@ -37,7 +37,7 @@ Public Class ManuFactRepo
             Next
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
 
 
@@ -87,7 +87,7 @@ Public Class ManuFactRepo
                 Next
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
 
     End Sub
