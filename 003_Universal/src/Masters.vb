@@ -30,6 +30,7 @@ Public Class Masters
         Dim i As Integer = 0
         p.LeaseOrNot = True
         AssignValues(True, "Save")
+        If existing Then Exit Sub
 
         ' AssignValues fills TXTYEARPART only when the year count is positive, so an empty box
         ' means no valid period was chosen.
@@ -55,6 +56,7 @@ Public Class Masters
     ''' any other value sets only the shared fields.
     ''' </summary>
     Sub AssignValues(ByVal b As Boolean, ByVal Savemodify As String)
+        existing = False
         If b = True Then
             Dim nameofp As String
             If Savemodify = "Save" Then
@@ -69,6 +71,7 @@ Public Class Masters
                 If p.CheckDuplicate(nameofp) = False Then
                     MsgBox("Duplicate Party name not Accepted!", MsgBoxStyle.Information)
                     txtPartyname.Text = ""
+                    existing = True
                     Exit Sub
                 End If
                 p.name = nameofp
@@ -85,6 +88,7 @@ Public Class Masters
                 If p.CheckDuplicate(nameofp) = False Then
                     MsgBox("Duplicate Party name not Accepted!", MsgBoxStyle.Information)
                     txtPartyname.Text = ""
+                    existing = True
                     Exit Sub
                 End If
                 p.name = nameofp
@@ -100,6 +104,7 @@ Public Class Masters
             ' Only numeric text is copied to LeaseAmts; other text is reset to 0 on screen.
             If Not IsNumeric(txtAdvanceamt.Text) Then
                 txtAdvanceamt.Text = 0
+                p.LeaseAmts = 0
             Else
                 p.LeaseAmts = CDbl(txtAdvanceamt.Text)
             End If
@@ -120,15 +125,17 @@ Public Class Masters
             If p.CheckDuplicate(txtParty.Text.Trim.ToUpper) = False Then
                 MsgBox("Duplicate Party name not Accepted!", MsgBoxStyle.Information)
                 txtParty.Text = ""
+                existing = True
                 Exit Sub
             End If
             p.name = txtParty.Text.Trim.ToUpper
             p.pid = p.fetchpayNo
         ElseIf Savemodify = "Modify" Then
             p.pid = lblPid.Text
-            If p.CheckDuplicate(txtParty.Text.Trim.ToUpper) = True Then
+            If p.CheckDuplicate(txtParty.Text.Trim.ToUpper) = False And txtParty.Text.Trim.ToUpper <> dgvPartyMaster.CurrentRow.Cells("PARTYNAME").Value.ToString Then
                 MsgBox("Duplicate Party name not Accepted!", MsgBoxStyle.Information)
                 txtParty.Text = ""
+                existing = True
                 Exit Sub
             End If
             p.name = txtParty.Text.Trim.ToUpper
@@ -182,6 +189,7 @@ Public Class Masters
         Dim i As Integer = 0
         p.LeaseOrNot = True
         AssignValues(True, "Modify")
+        If existing Then Exit Sub
         i = p.CreateLeaseParty(True, "Modify")
         If i > 0 Then
             dgvLeaseMaster.DataSource = Nothing
@@ -274,6 +282,7 @@ Public Class Masters
         Dim i As Integer = 0
         p.LeaseOrNot = False
         AssignValues(False, "Save")
+        If existing Then Exit Sub
         i = p.CreateLeaseParty(False, "Save")
         If i > 0 Then
             dgvPartyMaster.DataSource = Nothing
@@ -291,6 +300,7 @@ Public Class Masters
         Dim i As Integer = 0
         p.LeaseOrNot = False
         AssignValues(False, "Modify")
+        If existing Then Exit Sub
         i = p.CreateLeaseParty(False, "Modify")
         If i > 0 Then
             dgvPartyMaster.DataSource = Nothing
