@@ -35,12 +35,11 @@ Public Class NewDayBook
         Dim str2 As String
         If CMBSELECT.SelectedIndex = 0 Then
             ' Opening credit = CASH amount + sum of Bankcreation iamt + credits − debits dated
-            ' before @fromdate. Closing uses the same formula up to and including @todate. SUM
-            ' over no rows gives NULL, so either total comes out NULL when any of its subqueries
-            ' matches nothing. Both rows repeat once for each CASH row with status 0.
-            str2 = "SELECT NULL AS pdate, ' Opening' AS purpose, amount + (SELECT SUM(iamt) AS Expr1 " +
-       " FROM Bankcreation WHERE (status = 0)) + (SELECT  SUM(amount) AS Expr1 FROM OTHER_EXPENSES WHERE (status = 0) AND (amounttype = 'credit') AND (pdate <@fromdate)) " +
-       "-(SELECT SUM(amount) AS Expr1 FROM OTHER_EXPENSES AS OTHER_EXPENSES_1 WHERE (status = 0) AND (amounttype = 'debit') AND (pdate < @fromdate)) AS credit, '' " +
+            ' before @fromdate. Closing uses the same formula up to and including @todate. A
+            ' SUM over no rows counts as 0. Both rows repeat once for each CASH row with status 0.
+            str2 = "SELECT NULL AS pdate, ' Opening' AS purpose, amount + (SELECT COALESCE(SUM(iamt), 0) AS Expr1 " +
+       " FROM Bankcreation WHERE (status = 0)) + (SELECT  COALESCE(SUM(amount), 0) AS Expr1 FROM OTHER_EXPENSES WHERE (status = 0) AND (amounttype = 'credit') AND (pdate <@fromdate)) " +
+       "-(SELECT COALESCE(SUM(amount), 0) AS Expr1 FROM OTHER_EXPENSES AS OTHER_EXPENSES_1 WHERE (status = 0) AND (amounttype = 'debit') AND (pdate < @fromdate)) AS credit, '' " +
        " AS debit FROM CASH WHERE(status = 0)" +
        "UNION ALL " +
        "(SELECT        pdate, purpose, amount, '' " +
@@ -51,10 +50,10 @@ Public Class NewDayBook
        " FROM OTHER_EXPENSES AS OTHER_EXPENSES_2 " +
        " WHERE (amounttype = 'debit') AND pdate between @fromdate and @todate AND (amount > 0) and status=0)" +
        "UNION ALL" +
-       " SELECT NULL AS pdate, ' closing' AS purpose, amount + (SELECT SUM(iamt) AS Expr1" +
+       " SELECT NULL AS pdate, ' closing' AS purpose, amount + (SELECT COALESCE(SUM(iamt), 0) AS Expr1" +
        " FROM   BANKCREATION AS BANKCREATION_1 " +
-       " WHERE (status = 0)) + (SELECT SUM(amount) AS Expr1 FROM OTHER_EXPENSES AS OTHER_EXPENSES_3 WHERE (status = 0) AND (amounttype = 'credit') AND (pdate <= @todate)) " +
-       "-(SELECT SUM(amount) AS Expr1 FROM OTHER_EXPENSES AS OTHER_EXPENSES_1 WHERE (status = 0) AND (amounttype = 'debit') AND (pdate <= @todate)) AS credit, '' AS debit" +
+       " WHERE (status = 0)) + (SELECT COALESCE(SUM(amount), 0) AS Expr1 FROM OTHER_EXPENSES AS OTHER_EXPENSES_3 WHERE (status = 0) AND (amounttype = 'credit') AND (pdate <= @todate)) " +
+       "-(SELECT COALESCE(SUM(amount), 0) AS Expr1 FROM OTHER_EXPENSES AS OTHER_EXPENSES_1 WHERE (status = 0) AND (amounttype = 'debit') AND (pdate <= @todate)) AS credit, '' AS debit" +
        " FROM CASH AS CASH_1 WHERE  " +
        "(status = 0)  "
         End If
@@ -65,13 +64,16 @@ Public Class NewDayBook
         da.SelectCommand.Parameters.Add("@fromdate", SqlDbType.DateTime, 100).Value = DateTimePicker1.Value.AddDays(-1)
         da.SelectCommand.Parameters.Add("@todate", SqlDbType.DateTime, 100).Value = DateTimePicker2.Value
         ' The connection is opened here, so Fill leaves it open and the Close below is needed. An
-        ' exception from Fill skips that Close.
+        ' exception from Fill still reaches that Close.
         If con.dupcon.State = ConnectionState.Closed Then
             con.dupcon.Open()
         End If
 
-        da.Fill(dt)
-        con.dupcon.Close()
+        Try
+            da.Fill(dt)
+        Finally
+            con.dupcon.Close()
+        End Try
         dgv.DataSource = dt
     End Sub
 
