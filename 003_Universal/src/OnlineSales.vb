@@ -37,10 +37,13 @@ Public Class OnlineSales
                     ' Without column mappings SqlBulkCopy matches columns by position, so web and
                     ' source column order must agree.
                     Dim bulk As New SqlClient.SqlBulkCopy(con.sqlconweb)
-                    bulk.DestinationTableName = tbl(i).ToString.Trim.ToUpper
-                    bulk.WriteToServer(dt)
-                    bulk.Close()
-                    con.sqlconweb.Close()
+                    Try
+                        bulk.DestinationTableName = tbl(i).ToString.Trim.ToUpper
+                        bulk.WriteToServer(dt)
+                    Finally
+                        bulk.Close()
+                        con.sqlconweb.Close()
+                    End Try
                 End If
             End If
         Next
@@ -62,10 +65,13 @@ Public Class OnlineSales
                         con.sqlconweb.Open()
                     End If
                     Dim bulk As New SqlClient.SqlBulkCopy(con.sqlconweb)
-                    bulk.DestinationTableName = tblvariants(i).ToString.Trim.ToUpper
-                    bulk.WriteToServer(dt)
-                    bulk.Close()
-                    con.sqlconweb.Close()
+                    Try
+                        bulk.DestinationTableName = tblvariants(i).ToString.Trim.ToUpper
+                        bulk.WriteToServer(dt)
+                    Finally
+                        bulk.Close()
+                        con.sqlconweb.Close()
+                    End Try
                 End If
             End If
         Next
@@ -74,11 +80,15 @@ Public Class OnlineSales
     Function truncateAboveTables(ByVal tablename As String) As Integer
         Dim k As Integer = 0
         Dim cmd As New SqlClient.SqlCommand("truncate table [" + tablename.Replace("]", "]]") + "] ", con.sqlconweb)
-        If con.sqlconweb.State = ConnectionState.Closed Then
-            con.sqlconweb.Open()
-        End If
-        k = cmd.ExecuteNonQuery()
-        con.sqlconweb.Close()
+        Try
+            If con.sqlconweb.State = ConnectionState.Closed Then
+                con.sqlconweb.Open()
+            End If
+            k = cmd.ExecuteNonQuery()
+        Finally
+            con.sqlconweb.Close()
+            cmd.Dispose()
+        End Try
         Return k
     End Function
 End Class
