@@ -65,7 +65,7 @@ Public Class paymentreport
     Sub loadgrid()
         Dim dt As New DataTable
         Dim cwhere As String
-        Dim tot As Integer = 0
+        Dim tot As Decimal = 0
         Dim tax As Double = 0
         ' Each fragment starts with " and " and names only a parameter. The values themselves are
         ' passed to searchpayment separately.
@@ -98,6 +98,7 @@ Public Class paymentreport
             ' shows 0.
             dt = op.searchpayment(CDate(dtpFrom.Value.ToShortDateString), CDate(dtpTo.Value.ToShortDateString), cbxPurpose.Text.Trim, cbxName.Text.Trim, cbxPaymode.Text.Trim, tax, emp, cwhere)
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
         For i = 0 To dt.Rows.Count - 1
             Dim n As Integer = dgv1.NewRowIndex
@@ -122,8 +123,7 @@ Public Class paymentreport
             dgv1.Rows(n).Cells("colTaxable").Value = dt.Rows(i)("Taxable")
             dgv1.Rows(n).Cells("colCGST").Value = dt.Rows(i)("CGST")
             dgv1.Rows(n).Cells("colSGST").Value = dt.Rows(i)("SGST")
-            ' tot is an Integer, so the running total is rounded at each row. For example, 0 +
-            ' 10.40 + 5.30 is stored as 16.
+            ' tot is a Decimal, so the running total keeps the fractional part of each amount.
             tot = tot + dgv1.Rows(n).Cells("colamt").Value + dgv1.Rows(n).Cells("colchequeamt").Value
         Next
         If dt.Rows.Count > 0 Then
@@ -225,7 +225,7 @@ Public Class paymentreport
             dt.Rows(i).Item("Paymode") = dgv1.Rows(i).Cells("colpaymode").Value
             dt.Rows(i).Item("Bankamt") = Math.Round(dgv1.Rows(i).Cells("colchequeamt").Value, 2)
             dt.Rows(i).Item("CashinhandAmt") = Math.Round(dgv1.Rows(i).Cells("colamt").Value, 2)
-            ' TotAmt repeats the integer total from txtTotal on every row.
+            ' TotAmt repeats the total from txtTotal on every row.
             dt.Rows(i).Item("TotAmt") = txtTotal.Text
             dt.Rows(i).Item("cCompany") = cCompany
             dt.Rows(i).Item("cAddress") = caddress
@@ -240,7 +240,7 @@ Public Class paymentreport
 
     Private Sub btneprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btneprint.Click
 
-        SaveFileDialog1.Filter = "(Excel)|.xls|All files (*.*)|*.*"
+        SaveFileDialog1.Filter = "Excel (*.xls)|*.xls|All files (*.*)|*.*"
         Dim sFilePath As String
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
             sFilePath = SaveFileDialog1.FileName.Trim
@@ -252,9 +252,10 @@ Public Class paymentreport
         ' Interop only writes and styles the header row. The data rows are added afterwards
         ' through ODBC, using those header texts as column names.
         Dim xlWorkSheet As New Microsoft.Office.Interop.Excel.Worksheet
-        Dim xlWorkBook As Microsoft.Office.Interop.Excel.Workbook
+        Dim xlWorkBook As Microsoft.Office.Interop.Excel.Workbook = Nothing
         Dim oMissing As Object = System.Reflection.Missing.Value
         Dim xlApp As New Microsoft.Office.Interop.Excel.Application
+        Try
         xlWorkBook = xlApp.Workbooks.Add(oMissing)
         xlWorkSheet = xlWorkBook.Sheets("sheet1")
         Dim st As Excel.Style = xlApp.ActiveWorkbook.Styles.Add("NewStyle")
@@ -273,11 +274,13 @@ Public Class paymentreport
         xlWorkSheet.Range("A1:AP1").EntireColumn.AutoFit()
         ' The workbook must be saved and Excel closed before printxls_odbc opens the same file.
         xlWorkSheet.SaveAs(sFilePath) ' with directory name, filename.
-        xlWorkBook.Close()
-        xlApp.Quit()
-        releaseObject(xlApp)
-        releaseObject(xlWorkBook)
-        releaseObject(xlWorkSheet)
+        Finally
+            If xlWorkBook IsNot Nothing Then xlWorkBook.Close(False)
+            xlApp.Quit()
+            releaseObject(xlApp)
+            releaseObject(xlWorkBook)
+            releaseObject(xlWorkSheet)
+        End Try
         printxls_odbc(sFilePath)
         MsgBox("You can find the file " & sFilePath)
 
@@ -331,9 +334,10 @@ Public Class paymentreport
     ''' </summary>
     Sub printxls()
         Dim xlWorkSheet As New Microsoft.Office.Interop.Excel.Worksheet
-        Dim xlWorkBook As Microsoft.Office.Interop.Excel.Workbook
+        Dim xlWorkBook As Microsoft.Office.Interop.Excel.Workbook = Nothing
         Dim oMissing As Object = System.Reflection.Missing.Value
         Dim xlApp As New Microsoft.Office.Interop.Excel.Application
+        Try
         xlWorkBook = xlApp.Workbooks.Add(oMissing)
         xlWorkSheet = xlWorkBook.Sheets("sheet1")
         Dim st As Excel.Style = xlWorkSheet.Application.ActiveWorkbook.Styles.Add("NewStyle")
@@ -357,11 +361,13 @@ Public Class paymentreport
         xlWorkSheet.Rows.AutoFit()
         xlWorkSheet.Columns.AutoFit()
         xlWorkSheet.SaveAs("D:\PaymentReport.xlsx")
-        xlWorkBook.Close()
-        xlApp.Quit()
-        releaseObject(xlApp)
-        releaseObject(xlWorkBook)
-        releaseObject(xlWorkSheet)
+        Finally
+            If xlWorkBook IsNot Nothing Then xlWorkBook.Close(False)
+            xlApp.Quit()
+            releaseObject(xlApp)
+            releaseObject(xlWorkBook)
+            releaseObject(xlWorkSheet)
+        End Try
         System.Diagnostics.Process.Start("D:\PaymentReport.xlsx")
         MsgBox("You can find the file D:\PaymentReport.xlsx")
     End Sub
