@@ -32,10 +32,19 @@ Public Class PrintHForm
         Me.Close()
     End Sub
 
+    Private Sub PrintHForm_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+        Dim doc As ReportDocument = TryCast(Me.CrystalReportViewer1.ReportSource, ReportDocument)
+        Me.CrystalReportViewer1.ReportSource = Nothing
+        If doc IsNot Nothing Then
+            doc.Close()
+            doc.Dispose()
+        End If
+    End Sub
+
     Private Sub btPrint_Click(sender As Object, e As EventArgs) Handles btPrint.Click
         Dim Frm8H As New Form8SalesEntry
         Dim con As New connection
-        Dim rptdoc As New ReportDocument
+        Dim rptdoc As ReportDocument
         Dim da As New SqlDataAdapter
         dts = op.selecttype(com.fetch_company())
         Dim sql As String
@@ -86,8 +95,13 @@ Public Class PrintHForm
         End If
 
         rptdoc.Database.Tables(0).SetDataSource(dt)
+        Dim oldDoc As ReportDocument = TryCast(Me.CrystalReportViewer1.ReportSource, ReportDocument)
         Me.CrystalReportViewer1.ReportSource = rptdoc
         Me.CrystalReportViewer1.RefreshReport()
+        If oldDoc IsNot Nothing Then
+            oldDoc.Close()
+            oldDoc.Dispose()
+        End If
 
     End Sub
 End Class
