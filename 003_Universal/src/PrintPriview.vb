@@ -177,7 +177,7 @@ Public Class PrintPriview
             da.Fill(dt)
             Dim rpt As New CrystalDecisions.CrystalReports.Engine.ReportDocument
             rpt = New sundrydebtorsprint
-
+            rpt.Database.Tables("sundryprinting").SetDataSource(dt)
             CrystalReportViewer1.ReportSource = rpt
             CrystalReportViewer1.RefreshReport()
 
@@ -386,16 +386,18 @@ Public Class PrintPriview
         rpt = New TaxReportSales
         rpt.Database.Tables(0).SetDataSource(dtSal)
 
-        rpt.ExportToDisk([Shared].ExportFormatType.Excel, "abc")
-
-        rpt.FileName = "a"
-
-
         Dim oDfo As New [Shared].DiskFileDestinationOptions
 
         Dim oEFO As New [Shared].ExcelFormatOptions
 
         oEFO.ExcelUseConstantColumnWidth = False
+
+        oDfo.DiskFileName = "abc"
+        rpt.ExportOptions.ExportDestinationType = [Shared].ExportDestinationType.DiskFile
+        rpt.ExportOptions.ExportFormatType = [Shared].ExportFormatType.Excel
+        rpt.ExportOptions.DestinationOptions = oDfo
+        rpt.ExportOptions.FormatOptions = oEFO
+        rpt.Export()
 
     End Sub
 
@@ -437,7 +439,9 @@ Public Class PrintPriview
         Next
 
         rpt.PrintOptions.PaperSize = a
-        rpt.PrintToPrinter(1, False, 1, 2)
+        rpt.PrintToPrinter(1, False, 0, 0)
         rpt.Refresh()
+        rpt.Close()
+        rpt.Dispose()
     End Sub
 End Class
