@@ -33,7 +33,7 @@ Public Class Printing
         Dim rpath As String = Application.StartupPath
         Dim pathAndName As String = rpath & "\report8b.rpt"
         'SHOW BILL PREVIEW FROM RPT FILES--------------------------------------------------
-        rptdoc.Load("report8b.rpt")
+        rptdoc.Load(pathAndName)
         rptpath = pathAndName
         ' The subquery picks the highest Bill_No; current_billno is only displayed, so this always
         ' shows the latest bill.
@@ -45,9 +45,9 @@ Public Class Printing
         '-----------------------------------------------------------------------------------
 
         rptpath = rptpath
-        ' Loads the same file again, by full path under the application folder instead of the
-        ' relative name.
+        ' Loads the same file again, so the rows are bound again after it.
         rptdoc.Load(rptpath)
+        rptdoc.Database.Tables(0).SetDataSource(dt)
         CrystalReportViewer1.ReportSource = rptdoc
         CrystalReportViewer1.RefreshReport()
 
@@ -66,7 +66,7 @@ Public Class Printing
         Dim rpath As String = Application.StartupPath
         Dim pathAndName As String = rpath & "\form8.rpt"
         'SHOW BILL PREVIEW FROM RPT FILES--------------------------------------------------
-        rptdoc.Load("form8.rpt")
+        rptdoc.Load(pathAndName)
         ' rptdoc and rptpath are shared with btPrint_Click; whichever handler ran last decides the
         ' report printed.
         rptpath = pathAndName
