@@ -19,9 +19,8 @@ Public Class printstock
         Dim str As String
         str = Application.StartupPath
         Dim reportPath As String = str & "\crpt2.rpt"
-        ' A bare file name is resolved against the current directory. The full path under the
-        ' startup folder is the one kept in rptpath.
-        rptdoc.Load("crpt2.rpt")
+        ' The full path under the startup folder is loaded and kept in rptpath.
+        rptdoc.Load(reportPath)
         rptpath = reportPath
         Dim strsql As String
         strsql = "select * from Stockview1"
@@ -30,10 +29,10 @@ Public Class printstock
         dt = New DataTable
         da.Fill(dt)
 
-        rptdoc.Database.Tables(0).SetDataSource(dt)
         rptpath = rptpath
 
         rptdoc.Load(rptpath)
+        rptdoc.Database.Tables(0).SetDataSource(dt)
         CrystalReportViewer1.ReportSource = rptdoc
         CrystalReportViewer1.RefreshReport()
 
