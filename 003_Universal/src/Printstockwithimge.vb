@@ -38,11 +38,16 @@ Public Class Printstockwithimge
         ad1.Fill(dt1)
 
         db = New ReportStockimage
-        ' The table name must match the one defined inside ReportStockimage, and the data must be
-        ' set before printing.
-        db.Database.Tables("Printstockwithimge").SetDataSource(dt1)
-        ' One copy, uncollated, pages 1 to 1: only the first page goes to the default printer.
-        db.PrintToPrinter(1, False, 1, 1)
+        Try
+            ' The table name must match the one defined inside ReportStockimage, and the data must be
+            ' set before printing.
+            db.Database.Tables("Printstockwithimge").SetDataSource(dt1)
+            ' One copy, uncollated, pages 1 to 1: only the first page goes to the default printer.
+            db.PrintToPrinter(1, False, 1, 1)
+        Finally
+            db.Close()
+            db.Dispose()
+        End Try
     End Sub
 
     ''' <summary>
