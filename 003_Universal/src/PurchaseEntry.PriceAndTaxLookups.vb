@@ -94,6 +94,7 @@ Partial Public Class PurchaseEntry
         Else
             ' Runs before the fields are unlocked, so the latest selling and wholesale prices are
             ' filled in for editing when the batch has no stock row.
+            reader.Close()
             fechalreadyexi()
             txtgross.Enabled = True
             txtup.Enabled = True
