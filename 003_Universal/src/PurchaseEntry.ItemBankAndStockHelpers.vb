@@ -125,7 +125,7 @@ Partial Public Class PurchaseEntry
         Dim a As Integer
         Dim str As String
 
-        str = "insert into bank_details(id,pdate,purpose,amount,amounttype,bankname,Chdate,Chno,Type,state,cashstate,checkstate,checktype,pid,fina_year)values(@id,@pdate,@purpose,@amount,@amounttype,@bankname,@Chdate,@Chno,@Type,@state,@cashstate,@checkstate,@checktype,@pid,@fina_year)"
+        str = "insert into bank_details(id,pdate,purpose,amount,amounttype,bankname,Chdate,Chno,Type,state,cashstate,checkstate,branch,accno,checktype,pid,fina_year)values(@id,@pdate,@purpose,@amount,@amounttype,@bankname,@Chdate,@Chno,@Type,@state,@cashstate,@checkstate,@branch,@accno,@checktype,@pid,@fina_year)"
         Dim cmd As New SqlCommand(str, con1, trans)
 
 
@@ -179,7 +179,7 @@ Partial Public Class PurchaseEntry
             reader.Close()
             con.dupcon.Close()
         Catch ex As InvalidCastException
-
+            con.dupcon.Close()
         End Try
         Return cate
     End Function
@@ -234,7 +234,7 @@ Partial Public Class PurchaseEntry
             reader.Close()
             con.dupcon.Close()
         Catch ex As InvalidCastException
-
+            con.dupcon.Close()
         End Try
         Return cate
     End Function
@@ -303,9 +303,9 @@ Partial Public Class PurchaseEntry
         ' code comes from the last purchase batch, or from the item code if none exists, and the
         ' box is locked.
         If chkneedbatch.Checked = False Then
-            txtbcode.Focus()
             txtbcode.Text = ""
             txtbcode.Enabled = True
+            txtbcode.Focus()
         Else
             txtbcode.Text = fetch_LastBatchcode(cbocompany.Text.Trim.ToUpper, cboitem.Text.Trim.ToUpper, cbosubcat.Text.Trim.ToUpper, txtitemcode.Text.Trim)
             If txtbcode.Text = "" Then
