@@ -435,9 +435,10 @@ Partial Public Class PurchaseEntry
                 con.sqlcon.Open()
             End If
             da.Fill(dt)
-            con.sqlcon.Close()
         Catch ex As SqlException
 
+        Finally
+            con.sqlcon.Close()
         End Try
         Return dt
     End Function
