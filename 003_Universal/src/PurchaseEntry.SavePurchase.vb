@@ -253,6 +253,7 @@ a:
             ' The rollbacks below undo only work done on con1 within trans.
             If con1.State = ConnectionState.Closed Then con1.Open()
             trans = con1.BeginTransaction
+            Try
             ' Bank state is checked for rb3 and rb6, and cash state for rb1 and rb4. A result of 0
             ' calls the change routine before any purchase row is written.
             If rb3.Checked = True Or rb6.Checked = True Then
@@ -525,6 +526,12 @@ a:
                 End If
 
             End If
+            Finally
+                If trans.Connection IsNot Nothing Then
+                    trans.Rollback()
+                    con1.Close()
+                End If
+            End Try
 
         End If
     End Sub
