@@ -57,7 +57,7 @@ Partial Public Class PurchaseEntry
             ' The bankstate column may come back as a Boolean or a number. Matching both "True"
             ' and 1 covers either form. Or does not short-circuit, so both comparisons are always
             ' evaluated.
-            If i(0) = "True" Or i(0) = 1 Then
+            If CStr(i(0)) = "True" Or CStr(i(0)) = "1" Then
 
                 state = 1
 
@@ -87,7 +87,7 @@ Partial Public Class PurchaseEntry
         i = sstate.ExecuteReader
         While i.Read
 
-            If i(0) = "True" Or i(0) = 1 Then
+            If CStr(i(0)) = "True" Or CStr(i(0)) = "1" Then
 
                 state = 1
 
