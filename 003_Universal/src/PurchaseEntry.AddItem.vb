@@ -32,7 +32,7 @@ Partial Public Class PurchaseEntry
         ElseIf cboitem.Text.Trim = "" Then
             MsgBox("Please select an item", MsgBoxStyle.Information, "Company")
             cboitem.Focus()
-        ElseIf txtbcode.Text.Trim = "" And dtDec.Rows(0)(28) = False Then
+        ElseIf txtbcode.Text.Trim = "" AndAlso (IsDBNull(dtDec.Rows(0)(28)) OrElse dtDec.Rows(0)(28) = False) Then
             MsgBox("Please enter the batchcode", MsgBoxStyle.Information, "BatchCode")
             txtbcode.Clear()
             txtbcode.Focus()
@@ -71,16 +71,16 @@ Partial Public Class PurchaseEntry
             txtsp.Focus()
         ElseIf Not IsNumeric(txtlanding.Text.Trim) Then
             MsgBox("Landing cost must be numeric", MsgBoxStyle.Information, "Landing Cost")
-            txtsp.Focus()
+            txtlanding.Focus()
         ElseIf txtwsp.Text = "" Or Not IsNumeric(txtwsp.Text.Trim) Then
             MsgBox("Please enter the whole sale selling price!", MsgBoxStyle.Information, "Rack")
-            txtsp.Focus()
+            txtwsp.Focus()
         ElseIf txtdisper.Text = "" Or Not IsNumeric(txtdisper.Text.Trim) Then
             MsgBox("Please enter Discount Percentage!", MsgBoxStyle.Information, "Rack")
-            txtsp.Focus()
+            txtdisper.Focus()
         ElseIf txtcprice.Text = "" Or Not IsNumeric(txtcprice.Text.Trim) Then
             MsgBox("Please enter the cprice!", MsgBoxStyle.Information, "cprice")
-            txtsp.Focus()
+            txtcprice.Focus()
         Else
 
             ' Fills whichever tax fields were not entered. Hidden total: 9 + 9 gives 18. Visible
@@ -121,9 +121,9 @@ Partial Public Class PurchaseEntry
                         MsgBox("Item already entered !", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Duplicate Entry")
                         txtQty.Clear()
                         If dtDec.Rows(0)(37) = "YES" Then
-                            IIf(dtDec.Rows(0)(37) = "YES", ComboBoxEx1.Focus(), cbocompany.Focus())
+                            ComboBoxEx1.Focus()
                         Else
-                            IIf(dtDec.Rows(0)(37) = "YES", ComboBoxEx1.Focus(), cbocompany.Focus())
+                            cbocompany.Focus()
                         End If
                         Exit Sub
                     End If
@@ -153,9 +153,9 @@ Partial Public Class PurchaseEntry
                     MsgBox(str, MsgBoxStyle.Information, "Purchase Entry")
                     txtQty.Clear()
                     If dtDec.Rows(0)(38) = "YES" Then
-                        IIf(dtDec.Rows(0)(38) = "YES", ComboBoxEx1.Focus(), cbocompany.Focus())
+                        ComboBoxEx1.Focus()
                     Else
-                        IIf(dtDec.Rows(0)(38) = "YES", ComboBoxEx1.Focus(), cbocompany.Focus())
+                        cbocompany.Focus()
                     End If
                     ItemsMaster.MdiParent = UniversalMaster
                     ItemsMaster.Show()
@@ -163,7 +163,7 @@ Partial Public Class PurchaseEntry
                     ItemsMaster.txtitem.Text = cboitem.Text
                     ItemsMaster.cbosubcategory.Text = cbosubcat.Text.Trim.ToUpper
                     ItemsMaster.Location = New System.Drawing.Point(0, 0)
-                    IIf(dtDec.Rows(0)(38) = "YES", ComboBoxEx1.Focus(), cbocompany.Focus())
+                    If dtDec.Rows(0)(38) = "YES" Then ComboBoxEx1.Focus() Else cbocompany.Focus()
                     Exit Sub
                 End If
             Else
@@ -187,9 +187,9 @@ Partial Public Class PurchaseEntry
                         MsgBox(str, MsgBoxStyle.Information, "Purchase Entry")
                         txtQty.Clear()
                         If dtDec.Rows(0)(38) = "YES" Then
-                            IIf(dtDec.Rows(0)(38) = "YES", ComboBoxEx1.Focus(), cbocompany.Focus())
+                            ComboBoxEx1.Focus()
                         Else
-                            IIf(dtDec.Rows(0)(38) = "YES", ComboBoxEx1.Focus(), cbocompany.Focus())
+                            cbocompany.Focus()
                         End If
                         ItemsMaster.MdiParent = UniversalMaster
                         ItemsMaster.Show()
@@ -197,7 +197,7 @@ Partial Public Class PurchaseEntry
                         ItemsMaster.txtitem.Text = cboitem.Text
                         ItemsMaster.cbosubcategory.Text = cbosubcat.Text.Trim.ToUpper
                         ItemsMaster.Location = New System.Drawing.Point(0, 0)
-                        IIf(dtDec.Rows(0)(38) = "YES", ComboBoxEx1.Focus(), cbocompany.Focus())
+                        If dtDec.Rows(0)(38) = "YES" Then ComboBoxEx1.Focus() Else cbocompany.Focus()
                         Exit Sub
                     End If
 
@@ -209,6 +209,7 @@ Partial Public Class PurchaseEntry
                     login.Txt_user.Text = ""
                     login.Focus()
                     login.Txt_user.Focus()
+                    Exit Sub
                 End Try
             End If
             Dim DT As New DataTable
@@ -300,11 +301,11 @@ Partial Public Class PurchaseEntry
                 End If
             End If
             If Val(txtRate.Text) = 0 Then
-                ' Subtracts the whole line discount from a single unit price.
-                lbldis.Text = Val(txtup.Text.Trim) - Val(disamt)
+                ' Subtracts the per-unit share of the line discount from the unit price.
+                lbldis.Text = Val(txtup.Text.Trim) - Val(disamt) / Val(txtQty.Text)
             End If
             If Val(txtRate.Text) > 0 Then
-                lbldis.Text = Val(txtRate.Text.Trim) - Val(disamt)
+                lbldis.Text = Val(txtRate.Text.Trim) - Val(disamt) / Val(txtQty.Text)
             End If
             txtsp.Text = ""
 
@@ -426,12 +427,7 @@ Partial Public Class PurchaseEntry
                 abss = Format(Math.Round(Val(txtoldbalance.Text.Trim) + Val(txtnetvalue.Text.Trim) + Val(txttax.Text.Trim) + Val(txtfright.Text.Trim) + Val(txtcess.Text.Trim), 4), FormatStr)
                 txtBAmt.Text = Format(Math.Round(abss - (Val(txtcamt.Text.Trim) + (Val(txtPAmt.Text.Trim))), 4), FormatStr)
             End If
-            ' IIf evaluates both of its arguments, so ComboBoxEx1.Focus() and then
-            ' cbocompany.Focus() both run on every pass. Focus therefore ends on cbocompany
-            ' whenever that control can take it. The same holds for every IIf focus call in this
-            ' method.
-            IIf(ComboBoxEx1.Visible = True, ComboBoxEx1.Focus(), cbocompany.Focus())
-            IIf(ComboBoxEx1.Visible = True, ComboBoxEx1.Focus(), cbocompany.Focus())
+            If ComboBoxEx1.Visible = True Then ComboBoxEx1.Focus() Else cbocompany.Focus()
 
             ' For WOOD with cb1 checked, the next batch code is prepared. gen must be "B" followed
             ' by digits, or CInt throws. With gen "B100" and two entered lines, the next code is
