@@ -286,14 +286,18 @@ Partial Public Class PurchaseEntry
         If con.sqlcon.State = ConnectionState.Closed Then
             con.sqlcon.Open()
         End If
-        Dim rd As SqlClient.SqlDataReader = comm.ExecuteReader
-        While rd.Read
-            Rack.Add(rd(0))
-        End While
-        rd.Close()
-        ' Closes the shared connection even if it was open on entry, so callers must not expect it
-        ' to stay open.
-        con.sqlcon.Close()
+        Dim rd As SqlClient.SqlDataReader = Nothing
+        Try
+            rd = comm.ExecuteReader
+            While rd.Read
+                Rack.Add(rd(0))
+            End While
+        Finally
+            If rd IsNot Nothing Then rd.Close()
+            ' Closes the shared connection even if it was open on entry, so callers must not expect it
+            ' to stay open.
+            con.sqlcon.Close()
+        End Try
         Return Rack
     End Function
     ''' <summary>
@@ -308,12 +312,16 @@ Partial Public Class PurchaseEntry
         If con.dupcon.State = ConnectionState.Closed Then
             con.dupcon.Open()
         End If
-        Dim rd As SqlClient.SqlDataReader = comm.ExecuteReader
-        While rd.Read
-            Rack.Add(rd(0))
-        End While
-        rd.Close()
-        con.dupcon.Close()
+        Dim rd As SqlClient.SqlDataReader = Nothing
+        Try
+            rd = comm.ExecuteReader
+            While rd.Read
+                Rack.Add(rd(0))
+            End While
+        Finally
+            If rd IsNot Nothing Then rd.Close()
+            con.dupcon.Close()
+        End Try
         Return Rack
     End Function
 
@@ -400,6 +408,7 @@ Partial Public Class PurchaseEntry
             Dim comlist As New ArrayList
             Dim tempitm As Object
             comlist.Clear()
+            Me.cbocompany.DataSource = Nothing
             Me.cbocompany.Items.Clear()
             comlist = op.loadcompany
             Me.cbocompany.DataSource = comlist
@@ -415,6 +424,7 @@ Partial Public Class PurchaseEntry
             Dim comlist As New ArrayList
             Dim tempitm As Object
             comlist.Clear()
+            Me.cbocompany.DataSource = Nothing
             Me.cbocompany.Items.Clear()
             comlist = op.loadcompanyduplicate
             Me.cbocompany.DataSource = comlist
@@ -455,7 +465,7 @@ Partial Public Class PurchaseEntry
                 Dim da As New SqlDataAdapter("select wsper,rsper,sp_mode,equatingunit from ITEMMASTER where itemcode=@itemcode and status=0", con.dupcon)
                 da.SelectCommand.Parameters.Add("@itemcode", SqlDbType.VarChar, 500).Value = txtitemcode.Text.Trim
                 da.Fill(dt)
-                If Not txtup.Text = "" Then
+                If Val(txtup.Text) <> 0 Then
                     If dt.Rows.Count > 0 Then
                         txtwsper.Text = 0
                         txtRsper.Text = 0
