@@ -240,10 +240,7 @@ Partial Public Class PurchaseEntry
                 End If
             Next
             rptdocument.PrintOptions.PaperSize = fetchid
-            rptdocument.PrintOptions.PageMargins.topMargin.Equals(tmar)
-            rptdocument.PrintOptions.PageMargins.leftMargin.Equals(lmar)
-            rptdocument.PrintOptions.PageMargins.bottomMargin.Equals(bmar)
-            rptdocument.PrintOptions.PageMargins.rightMargin.Equals(rmar)
+            rptdocument.PrintOptions.ApplyPageMargins(New PageMargins(CInt(lmar), CInt(tmar), CInt(rmar), CInt(bmar)))
             ' One copy, not collated, pages 1 to 1, so only the first page of the bill is printed.
             rptdocument.PrintToPrinter(1, False, 1, 1)
             rptdocument.Refresh()
@@ -257,10 +254,7 @@ Partial Public Class PurchaseEntry
                 End If
             Next
             rptdocument.PrintOptions.PaperSize = fetchid
-            rptdocument.PrintOptions.PageMargins.topMargin.Equals(tmar)
-            rptdocument.PrintOptions.PageMargins.leftMargin.Equals(lmar)
-            rptdocument.PrintOptions.PageMargins.bottomMargin.Equals(bmar)
-            rptdocument.PrintOptions.PageMargins.rightMargin.Equals(rmar)
+            rptdocument.PrintOptions.ApplyPageMargins(New PageMargins(CInt(lmar), CInt(tmar), CInt(rmar), CInt(bmar)))
             rptdocument.PrintToPrinter(1, False, 1, 1)
             rptdocument.Refresh()
         ElseIf ind > 10 And ind <= 15 Then
@@ -273,10 +267,7 @@ Partial Public Class PurchaseEntry
                 End If
             Next
             rptdocument.PrintOptions.PaperSize = fetchid
-            rptdocument.PrintOptions.PageMargins.topMargin.Equals(tmar)
-            rptdocument.PrintOptions.PageMargins.leftMargin.Equals(lmar)
-            rptdocument.PrintOptions.PageMargins.bottomMargin.Equals(bmar)
-            rptdocument.PrintOptions.PageMargins.rightMargin.Equals(rmar)
+            rptdocument.PrintOptions.ApplyPageMargins(New PageMargins(CInt(lmar), CInt(tmar), CInt(rmar), CInt(bmar)))
             rptdocument.PrintToPrinter(1, False, 1, 1)
             rptdocument.Refresh()
         ElseIf ind > 15 And ind <= 20 Then
@@ -289,10 +280,7 @@ Partial Public Class PurchaseEntry
                 End If
             Next
             rptdocument.PrintOptions.PaperSize = fetchid
-            rptdocument.PrintOptions.PageMargins.topMargin.Equals(tmar)
-            rptdocument.PrintOptions.PageMargins.leftMargin.Equals(lmar)
-            rptdocument.PrintOptions.PageMargins.bottomMargin.Equals(bmar)
-            rptdocument.PrintOptions.PageMargins.rightMargin.Equals(rmar)
+            rptdocument.PrintOptions.ApplyPageMargins(New PageMargins(CInt(lmar), CInt(tmar), CInt(rmar), CInt(bmar)))
             rptdocument.PrintToPrinter(1, False, 1, 1)
             rptdocument.Refresh()
         ElseIf ind > 20 And ind <= 25 Then
@@ -305,15 +293,14 @@ Partial Public Class PurchaseEntry
                 End If
             Next
             rptdocument.PrintOptions.PaperSize = fetchid
-            rptdocument.PrintOptions.PageMargins.topMargin.Equals(tmar)
-            rptdocument.PrintOptions.PageMargins.leftMargin.Equals(lmar)
-            rptdocument.PrintOptions.PageMargins.bottomMargin.Equals(bmar)
-            rptdocument.PrintOptions.PageMargins.rightMargin.Equals(rmar)
+            rptdocument.PrintOptions.ApplyPageMargins(New PageMargins(CInt(lmar), CInt(tmar), CInt(rmar), CInt(bmar)))
             rptdocument.PrintToPrinter(1, False, 1, 1)
             rptdocument.Refresh()
         ElseIf ind > 25 Then
             MsgBox("Print Limit 26 Items", MsgBoxStyle.Exclamation, "Exceded")
         End If
+        rptdocument.Close()
+        rptdocument.Dispose()
 
 
     End Sub
