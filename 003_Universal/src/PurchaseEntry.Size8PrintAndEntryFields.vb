@@ -63,7 +63,7 @@ Partial Public Class PurchaseEntry
         Else
 
             Dim k As Integer
-            k = z.IndexOf(".")
+            k = z.IndexOf(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
             Dim n1 As String
             n1 = z.Substring(0, k)
 
@@ -83,13 +83,12 @@ Partial Public Class PurchaseEntry
         Next
 
         q.PrintOptions.PaperSize = CType(y, CrystalDecisions.Shared.PaperSize)
-        q.PrintOptions.PageMargins.topMargin.Equals(topmargin)
-        q.PrintOptions.PageMargins.leftMargin.Equals(leftmargin)
-        q.PrintOptions.PageMargins.bottomMargin.Equals(bottommargin)
-        q.PrintOptions.PageMargins.rightMargin.Equals(rightmargin)
+        q.PrintOptions.ApplyPageMargins(New CrystalDecisions.Shared.PageMargins(CInt(leftmargin), CInt(topmargin), CInt(rightmargin), CInt(bottommargin)))
         ' Prints one copy, uncollated, from page 1 to the page count worked out above.
         q.PrintToPrinter(1, False, 1, no)
         q.Refresh()
+        q.Close()
+        q.Dispose()
     End Sub
 
 
