@@ -41,7 +41,7 @@ Partial Public Class PurchaseEntry
             txtQty.Focus()
         End If
         If e.KeyCode = Keys.Escape Then
-            IIf(ComboBoxEx1.Visible, ComboBoxEx1.Focus(), cbosubcat.Focus())
+            If ComboBoxEx1.Visible Then ComboBoxEx1.Focus() Else cbosubcat.Focus()
         End If
     End Sub
 
@@ -115,7 +115,7 @@ Partial Public Class PurchaseEntry
 
     Private Sub cboaccno_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cboaccno.KeyDown
         If e.KeyCode = Keys.Enter Then
-            IIf(txtcno.Enabled, txtcno.Focus(), txtcamt.Focus())
+            If txtcno.Enabled Then txtcno.Focus() Else txtcamt.Focus()
         End If
         If e.KeyCode = Keys.Escape Then
             cbobranch.Focus()
@@ -129,7 +129,7 @@ Partial Public Class PurchaseEntry
         QuickAddItem.ShowDialog()
         loadcompanyduplicate()
         ComboBoxEx1.DataSource = op.loadCompanyItemSubCat("")
-        IIf(ComboBoxEx1.Visible, ComboBoxEx1.Focus(), cbocompany.Focus())
+        If ComboBoxEx1.Visible Then ComboBoxEx1.Focus() Else cbocompany.Focus()
     End Sub
 
     ''' <summary>
