@@ -111,7 +111,7 @@ Partial Public Class PurchaseEntryMango
                     If cbocompany.Text.ToUpper() = dgv.Rows(j).Cells("colcompany").Value And cboitem.Text.Trim.ToUpper() = dgv.Rows(j).Cells("colitem").Value And txtbcode.Text.Trim.ToUpper() = dgv.Rows(j).Cells("colbcode").Value And cbosubcat.Text.Trim.ToUpper = dgv.Rows(j).Cells("colSubcategory").Value Then
                         MsgBox("Item already entered !", MsgBoxStyle.Information, "Duplicate Entry")
                         txtQty.Clear()
-                        IIf(dtAddRelax.Rows(0).Item(37) = "YES", ComboBoxEx1.Focus, cbocompany.Focus())
+                        If dtAddRelax.Rows(0).Item(37) = "YES" Then ComboBoxEx1.Focus() Else cbocompany.Focus()
                         Return
                     End If
                 Next
@@ -139,14 +139,14 @@ Partial Public Class PurchaseEntryMango
                 If itemcode = "The item does not exist!,Please try another one" Then
                     MsgBox("The item does not exist!,Please try another one", MsgBoxStyle.Information, "Purchase Entry")
                     txtQty.Clear()
-                    IIf(dtAddRelax.Rows(0).Item(38) = "YES", ComboBoxEx1.Focus, cbocompany.Focus())
+                    If dtAddRelax.Rows(0).Item(38) = "YES" Then ComboBoxEx1.Focus() Else cbocompany.Focus()
                     ItemsMaster.MdiParent = UniversalMaster
                     ItemsMaster.Show()
                     ItemsMaster.txtcompany.Text = cbocompany.Text.Trim().ToUpper()
                     ItemsMaster.txtitem.Text = cboitem.Text
                     ItemsMaster.cbosubcategory.Text = cbosubcat.Text.Trim().ToUpper
                     ItemsMaster.Location = New Point(0, 0)
-                    IIf(dtAddRelax.Rows(0).Item(38) = "YES", ComboBoxEx1.Focus, cbocompany.Focus())
+                    If dtAddRelax.Rows(0).Item(38) = "YES" Then ComboBoxEx1.Focus() Else cbocompany.Focus()
                     Return
                 End If
             Else
@@ -165,14 +165,14 @@ Partial Public Class PurchaseEntryMango
                     If itemcode = "The item does not exist!,Please try another one" Then
                         MsgBox("The item does not exist!,Please try another one", MsgBoxStyle.Information, "Purchase Entry")
                         txtQty.Clear()
-                        IIf(dtAddRelax.Rows(0).Item(38) = "YES", ComboBoxEx1.Focus, cbocompany.Focus())
+                        If dtAddRelax.Rows(0).Item(38) = "YES" Then ComboBoxEx1.Focus() Else cbocompany.Focus()
                         ItemsMaster.MdiParent = UniversalMaster
                         ItemsMaster.Show()
                         ItemsMaster.txtcompany.Text = cbocompany.Text.Trim().ToUpper()
                         ItemsMaster.txtitem.Text = cboitem.Text
                         ItemsMaster.cbosubcategory.Text = cbosubcat.Text.Trim().ToUpper
                         ItemsMaster.Location = New Point(0, 0)
-                        IIf(dtAddRelax.Rows(0).Item(38) = "YES", ComboBoxEx1.Focus, cbocompany.Focus())
+                        If dtAddRelax.Rows(0).Item(38) = "YES" Then ComboBoxEx1.Focus() Else cbocompany.Focus()
                         Return
                     End If
                 Catch ex As SqlException
@@ -394,7 +394,7 @@ Partial Public Class PurchaseEntryMango
                 txtBAmt.Text = Format(Math.Round(ss - (Val(txtcamt.Text.Trim()) + Val(txtPAmt.Text.Trim())), 4), FormatStr)
             End If
 
-            IIf(ComboBoxEx1.Visible = True, ComboBoxEx1.Focus, cbocompany.Focus())
+            If ComboBoxEx1.Visible = True Then ComboBoxEx1.Focus() Else cbocompany.Focus()
             ' In WOOD mode with cb1 checked, the next batch code continues the fetched sequence.
             ' For a fetched "B40" with 3 data rows, the count is 3 + 1 − 2 + 1 = 3, giving "B43".
             ' The part after removing "B" must be all digits.
