@@ -104,7 +104,7 @@ Partial Public Class PurchaseEntryReturn
                     If cbocompany.Text.ToUpper = dgv.Rows(i).Cells("colcompany").Value And cboitem.Text.Trim.ToUpper = dgv.Rows(i).Cells("colitem").Value And txtbcode.Text.Trim.ToUpper = dgv.Rows(i).Cells("colbcode").Value And cbosubcat.Text.Trim.ToUpper = dgv.Rows(i).Cells("colSubcategory").Value Then
                         MsgBox("Item already entered !", MsgBoxStyle.Information, "Duplicate Entry")
                         txtQty.Clear()
-                        IIf(dtDec.Rows(0).Item(37) = "YES", ComboBoxEx1.Focus(), cbocompany.Focus())
+                        If dtDec.Rows(0).Item(37) = "YES" Then ComboBoxEx1.Focus() Else cbocompany.Focus()
                         Exit Sub
                     End If
                 Next
@@ -211,7 +211,7 @@ Partial Public Class PurchaseEntryReturn
                         MsgBox("The item does not exist!,Please try another one", MsgBoxStyle.Information, "Purchase Entry")
                         txtQty.Clear()
 
-                        IIf(dtDec.Rows(0).Item(38) = "YES", ComboBoxEx1.Focus(), cbocompany.Focus())
+                        If dtDec.Rows(0).Item(38) = "YES" Then ComboBoxEx1.Focus() Else cbocompany.Focus()
                         ItemsMaster.MdiParent = UniversalMaster
                         ItemsMaster.Show()
                         ItemsMaster.txtcompany.Text = cbocompany.Text.Trim.ToUpper
@@ -219,7 +219,7 @@ Partial Public Class PurchaseEntryReturn
                         ItemsMaster.cbosubcategory.Text = cbosubcat.Text.Trim.ToUpper
 
                         ItemsMaster.Location = New Point(0, 0)
-                        IIf(dtDec.Rows(0).Item(38) = "YES", ComboBoxEx1.Focus(), cbocompany.Focus())
+                        If dtDec.Rows(0).Item(38) = "YES" Then ComboBoxEx1.Focus() Else cbocompany.Focus()
                         Exit Sub
                     End If
                 Catch ex As SqlException
@@ -443,7 +443,7 @@ Partial Public Class PurchaseEntryReturn
             End If
 
 
-            IIf(ComboBoxEx1.Visible = True, ComboBoxEx1.Focus(), cbocompany.Focus())
+            If ComboBoxEx1.Visible = True Then ComboBoxEx1.Focus() Else cbocompany.Focus()
 
         End If
 
