@@ -129,7 +129,7 @@ Partial Public Class PurchaseEntry_computer
                     If cbocompany.Text.ToUpper = dgv.Rows(dupRow).Cells("colcompany").Value And cboitem.Text.Trim.ToUpper = dgv.Rows(dupRow).Cells("colitem").Value And txtbcode.Text.Trim.ToUpper = dgv.Rows(dupRow).Cells("colbcode").Value And cbosubcat.Text.Trim.ToUpper = dgv.Rows(dupRow).Cells("colSubcategory").Value Then
                         MsgBox("Item already entered !", MsgBoxStyle.Information, "Duplicate Entry")
                         txtQty.Clear()
-                        IIf(dt.Rows(0).Item(37) = "YES", ComboBoxEx1.Focus(), cbocompany.Focus())
+                        If dt.Rows(0).Item(37) = "YES" Then ComboBoxEx1.Focus() Else cbocompany.Focus()
                         Exit Sub
                     End If
                 Next
@@ -156,14 +156,14 @@ Partial Public Class PurchaseEntry_computer
                 If checkVal = "The item does not exist!,Please try another one" Then
                     MsgBox("The item does not exist!,Please try another one", MsgBoxStyle.Information, "Purchase Entry")
                     txtQty.Clear()
-                    IIf(dt.Rows(0).Item(38) = "YES", ComboBoxEx1.Focus(), cbocompany.Focus())
+                    If dt.Rows(0).Item(38) = "YES" Then ComboBoxEx1.Focus() Else cbocompany.Focus()
                     ItemsMaster.MdiParent = UniversalMaster
                     ItemsMaster.Show()
                     ItemsMaster.txtcompany.Text = cbocompany.Text.Trim.ToUpper
                     ItemsMaster.txtitem.Text = cboitem.Text
                     ItemsMaster.cbosubcategory.Text = cbosubcat.Text.Trim.ToUpper
                     ItemsMaster.Location = New Point(0, 0)
-                    IIf(dt.Rows(0).Item(38) = "YES", ComboBoxEx1.Focus(), cbocompany.Focus())
+                    If dt.Rows(0).Item(38) = "YES" Then ComboBoxEx1.Focus() Else cbocompany.Focus()
                     Exit Sub
                 End If
             Else
@@ -183,14 +183,14 @@ Partial Public Class PurchaseEntry_computer
                     If checkVal = "The item does not exist!,Please try another one" Then
                         MsgBox("The item does not exist!,Please try another one", MsgBoxStyle.Information, "Purchase Entry")
                         txtQty.Clear()
-                        IIf(dt.Rows(0).Item(38) = "YES", ComboBoxEx1.Focus(), cbocompany.Focus())
+                        If dt.Rows(0).Item(38) = "YES" Then ComboBoxEx1.Focus() Else cbocompany.Focus()
                         ItemsMaster.MdiParent = UniversalMaster
                         ItemsMaster.Show()
                         ItemsMaster.txtcompany.Text = cbocompany.Text.Trim.ToUpper
                         ItemsMaster.txtitem.Text = cboitem.Text
                         ItemsMaster.cbosubcategory.Text = cbosubcat.Text.Trim.ToUpper
                         ItemsMaster.Location = New Point(0, 0)
-                        IIf(dt.Rows(0).Item(38) = "YES", ComboBoxEx1.Focus(), cbocompany.Focus())
+                        If dt.Rows(0).Item(38) = "YES" Then ComboBoxEx1.Focus() Else cbocompany.Focus()
                         Exit Sub
                     End If
                 Catch ex As SqlException
@@ -448,7 +448,7 @@ Partial Public Class PurchaseEntry_computer
                 l = Format(Math.Round(Val(txtoldbalance.Text.Trim) + Val(txtnetvalue.Text.Trim) + Val(txttax.Text.Trim) + Val(txtfright.Text.Trim), 4), FormatStr)
                 txtBAmt.Text = Format(Math.Round(l - (Val(txtcamt.Text.Trim) + Val(txtPAmt.Text.Trim)), 4), FormatStr)
             End If
-            IIf(Me.ComboBoxEx1.Visible, ComboBoxEx1.Focus(), cbocompany.Focus())
+            If Me.ComboBoxEx1.Visible Then ComboBoxEx1.Focus() Else cbocompany.Focus()
 
 
             ' For WOOD with cb1 checked, the next batch code is the latest stored code's number
