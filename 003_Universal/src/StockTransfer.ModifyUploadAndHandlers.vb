@@ -140,9 +140,7 @@ Partial Public Class StockTransfer
 
     Private Sub dtp1_KeyDown(sender As Object, e As KeyEventArgs) Handles dtp1.KeyDown
         If e.KeyCode = Keys.Enter Then
-            ' IIf is a function, so both Focus calls run, ComboBoxEx1 first and then cbocompany.
-            ' The Visible test only picks the value that is thrown away.
-            IIf(ComboBoxEx1.Visible, ComboBoxEx1.Focus(), cbocompany.Focus())
+            If ComboBoxEx1.Visible Then ComboBoxEx1.Focus() Else cbocompany.Focus()
 
         End If
 
