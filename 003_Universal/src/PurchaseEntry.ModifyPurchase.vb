@@ -617,6 +617,11 @@ l1:
                 trans.Dispose()
                 con1.Close()
                 MsgBox("Failed....!!" + ex.Message)
+            Finally
+                If trans.Connection IsNot Nothing Then
+                    trans.Rollback()
+                    con1.Close()
+                End If
             End Try
         End If
 
