@@ -385,7 +385,7 @@ Public Class bankdetailsclass
     ''' arguments by position must follow this order.
     ''' </summary>
     Public Function insertdetailsordinary(ByVal id As String, ByVal pdate As Date, ByVal purpose As String, ByVal amount As Double, ByVal amounttype As String, ByVal bank As String, ByVal chdate As Date, ByVal chno As String, ByVal type As Integer, ByVal state As String, ByVal cashstate As Integer, ByVal checkstate As Integer, ByVal branch As String, ByVal accno As String) As Integer
-        qry = "insert into bank_details(id,pdate,purpose,amount,amounttype,bankname,Chdate,Chno,Type,state,cashstate,checkstate)values(@id,@pdate,@purpose,@amount,@amounttype,@bankname,@Chdate,@Chno,@Type,@state,@cashstate,@checkstate)"
+        qry = "insert into bank_details(id,pdate,purpose,amount,amounttype,bankname,Chdate,Chno,Type,state,cashstate,checkstate,branch,accno)values(@id,@pdate,@purpose,@amount,@amounttype,@bankname,@Chdate,@Chno,@Type,@state,@cashstate,@checkstate,@branch,@accno)"
         Dim cmd As New SqlCommand(qry, con.sqlcon)
         cmd.Parameters.Add("@pdate", SqlDbType.DateTime, 100).Value = pdate
         cmd.Parameters.Add("@purpose", SqlDbType.VarChar, 100).Value = purpose
@@ -416,7 +416,7 @@ Public Class bankdetailsclass
     ''' </summary>
     Public Function insertdetailsordinary_dup1(ByVal id As String, ByVal pdate As Date, ByVal purpose As String, ByVal amount As Double, ByVal amounttype As String, ByVal bank As String, ByVal chdate As Date, ByVal chno As String, ByVal type As Integer, ByVal state As String, ByVal cashstate As Integer, ByVal checkstate As Integer, ByVal branch As String, ByVal accno As String, ByVal chtype As String, ByVal pid As Integer, ByVal fyear As String, con1 As SqlConnection, trans As SqlTransaction) As Integer
 
-        qry = "insert into bank_details(id,pdate,purpose,amount,amounttype,bankname,Chdate,Chno,Type,state,cashstate,checkstate,checktype,pid,fina_year)values(@id,@pdate,@purpose,@amount,@amounttype,@bankname,@Chdate,@Chno,@Type,@state,@cashstate,@checkstate,@checktype,@pid,@fina_year)"
+        qry = "insert into bank_details(id,pdate,purpose,amount,amounttype,bankname,Chdate,Chno,Type,state,cashstate,checkstate,branch,accno,checktype,pid,fina_year)values(@id,@pdate,@purpose,@amount,@amounttype,@bankname,@Chdate,@Chno,@Type,@state,@cashstate,@checkstate,@branch,@accno,@checktype,@pid,@fina_year)"
         Dim cmd As New SqlCommand(qry, con1, trans)
         cmd.Parameters.Add("@pdate", SqlDbType.DateTime, 100).Value = pdate
         cmd.Parameters.Add("@purpose", SqlDbType.VarChar, 100).Value = purpose
