@@ -114,7 +114,7 @@ Partial Public Class PurchaseEntryMango
     ''' type, cashstate and checkstate go into bit columns, so pass 0 or 1.
     ''' </summary>
     Public Function insertdetailsordinary_dup1(ByVal id As String, ByVal pdate As Date, ByVal purpose As String, ByVal amount As Double, ByVal amounttype As String, ByVal bank As String, ByVal chdate As Date, ByVal chno As String, ByVal type As Integer, ByVal state As String, ByVal cashstate As Integer, ByVal checkstate As Integer, ByVal branch As String, ByVal accno As String, ByVal chtype As String, ByVal pid As Integer, ByVal fyear As String) As Integer
-        Dim v As String = "insert into bank_details(id,pdate,purpose,amount,amounttype,bankname,Chdate,Chno,Type,state,cashstate,checkstate,checktype,pid,fina_year)values(@id,@pdate,@purpose,@amount,@amounttype,@bankname,@Chdate,@Chno,@Type,@state,@cashstate,@checkstate,@checktype,@pid,@fina_year)"
+        Dim v As String = "insert into bank_details(id,pdate,purpose,amount,amounttype,bankname,Chdate,Chno,Type,state,cashstate,checkstate,branch,accno,checktype,pid,fina_year)values(@id,@pdate,@purpose,@amount,@amounttype,@bankname,@Chdate,@Chno,@Type,@state,@cashstate,@checkstate,@branch,@accno,@checktype,@pid,@fina_year)"
         Dim cmd As New SqlClient.SqlCommand(v, con1, trans)
         cmd.Parameters.Add("@pdate", SqlDbType.DateTime, 100).Value = pdate
         cmd.Parameters.Add("@purpose", SqlDbType.VarChar, 100).Value = purpose
