@@ -198,7 +198,7 @@ Partial Public Class operations
         Dim dr As SqlDataReader
         dr = cmd1.ExecuteReader
         While dr.Read
-            col.Add(dr(0))
+            col.Add(dr(0).ToString)
         End While
         dr.Close()
         ' The main connection is closed before the duplicate is opened, so only one of the two is
@@ -212,7 +212,7 @@ Partial Public Class operations
         Dim dr2 As SqlDataReader
         dr2 = cmd2.ExecuteReader
         While dr2.Read
-            col.Add(dr2(0))
+            col.Add(dr2(0).ToString)
         End While
         dr2.Close()
         con.dupcon.Close()
@@ -235,7 +235,7 @@ Partial Public Class operations
         Dim dr As SqlDataReader
         dr = cmd1.ExecuteReader
         While dr.Read
-            col.Add(dr(0))
+            col.Add(dr(0).ToString)
         End While
         dr.Close()
         con.sqlcon.Close()
@@ -248,7 +248,7 @@ Partial Public Class operations
         Dim dr2 As SqlDataReader
         dr2 = cmd2.ExecuteReader
         While dr2.Read
-            col.Add(dr2(0))
+            col.Add(dr2(0).ToString)
         End While
         dr2.Close()
         con.dupcon.Close()
@@ -270,7 +270,7 @@ Partial Public Class operations
             Dim dr As SqlDataReader
             dr = cmd1.ExecuteReader
             While dr.Read
-                col.Add(dr(0))
+                col.Add(dr(0).ToString)
             End While
             dr.Close()
             con.sqlcon.Close()
@@ -281,7 +281,7 @@ Partial Public Class operations
             Dim dr2 As SqlDataReader
             dr2 = cmd2.ExecuteReader
             While dr2.Read
-                col.Add(dr2(0))
+                col.Add(dr2(0).ToString)
             End While
             dr2.Close()
             con.dupcon.Close()
@@ -307,7 +307,7 @@ Partial Public Class operations
             Dim dr As SqlDataReader
             dr = cmd1.ExecuteReader
             While dr.Read
-                col.Add(dr(0))
+                col.Add(dr(0).ToString)
             End While
             dr.Close()
             con.sqlcon.Close()
@@ -318,7 +318,7 @@ Partial Public Class operations
             Dim dr2 As SqlDataReader
             dr2 = cmd2.ExecuteReader
             While dr2.Read
-                col.Add(dr2(0))
+                col.Add(dr2(0).ToString)
             End While
             dr2.Close()
             con.dupcon.Close()
