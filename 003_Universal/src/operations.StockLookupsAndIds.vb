@@ -37,7 +37,7 @@ Partial Public Class operations
             If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
             rd = cmd.ExecuteReader
             While rd.Read
-                col.Add(rd.Item(0))
+                col.Add(rd.Item(0).ToString)
             End While
             rd.Close()
             ' Both queries add to one collection. DISTINCT applies to each query separately, so a
@@ -46,7 +46,7 @@ Partial Public Class operations
 
             rd = com.ExecuteReader
             While rd.Read
-                col.Add(rd.Item(0))
+                col.Add(rd.Item(0).ToString)
             End While
             rd.Close()
         Catch ex As SqlException
@@ -65,7 +65,7 @@ Partial Public Class operations
                 If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
                 rd = cmd.ExecuteReader
                 While rd.Read
-                    col.Add(rd.Item(0))
+                    col.Add(rd.Item(0).ToString)
                 End While
                 rd.Close()
                 con.sqlcon.Close()
@@ -87,7 +87,7 @@ Partial Public Class operations
             Dim rd As SqlDataReader
             rd = cmd.ExecuteReader
             While rd.Read
-                col.Add(rd.Item(0))
+                col.Add(rd.Item(0).ToString)
             End While
             rd.Close()
             con.dupcon.Close()
@@ -107,7 +107,7 @@ Partial Public Class operations
         If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
         rd = cmd.ExecuteReader
         While rd.Read
-            col.Add(rd.Item(0))
+            col.Add(rd.Item(0).ToString)
         End While
         rd.Close()
         Return col
@@ -121,7 +121,7 @@ Partial Public Class operations
         If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
         rd = cmd.ExecuteReader
         While rd.Read
-            col.Add(rd.Item(0))
+            col.Add(rd.Item(0).ToString)
         End While
         rd.Close()
         Return col
