@@ -196,7 +196,7 @@ Public Class Transferclass
             End If
             Dim rd As SqlDataReader = cmd.ExecuteReader
             While rd.Read
-                collection.Add(rd(0))
+                collection.Add(rd(0).ToString)
             End While
             rd.Close()
             con.dupcon.Close()
@@ -220,7 +220,7 @@ Public Class Transferclass
             End If
             Dim rd As SqlDataReader = cmd.ExecuteReader
             While rd.Read
-                collection.Add(rd(0))
+                collection.Add(rd(0).ToString)
             End While
             rd.Close()
             con.dupcon.Close()
