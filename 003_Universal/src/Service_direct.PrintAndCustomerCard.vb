@@ -19,7 +19,7 @@ Partial Public Class Service_direct
         Dim i As Integer
         Dim comquery As String
         Dim topmargin As Double
-        Dim rptdoc As New ReportDocument
+        Dim rptdoc As ReportDocument
 
         adpt = New SqlClient.SqlDataAdapter
 
@@ -56,10 +56,7 @@ Partial Public Class Service_direct
                 End If
             Next
             rptdoc.PrintOptions.PaperSize = Paper8x3_94in
-            rptdoc.PrintOptions.PageMargins.topMargin.Equals(topmargin)
-            rptdoc.PrintOptions.PageMargins.leftMargin.Equals(Leftmargin)
-            rptdoc.PrintOptions.PageMargins.bottomMargin.Equals(Bottommargin)
-            rptdoc.PrintOptions.PageMargins.rightMargin.Equals(Rightmargin)
+            rptdoc.PrintOptions.ApplyPageMargins(New CrystalDecisions.Shared.PageMargins(CInt(Leftmargin), CInt(topmargin), CInt(Rightmargin), CInt(Bottommargin)))
             ' One copy, not collated, page 1 to page 1, so only the first page is printed.
             rptdoc.PrintToPrinter(1, False, 1, 1)
             rptdoc.Refresh()
@@ -75,10 +72,7 @@ Partial Public Class Service_direct
                 End If
             Next
             rptdoc.PrintOptions.PaperSize = Paper8x5_04in
-            rptdoc.PrintOptions.PageMargins.topMargin.Equals(topmargin)
-            rptdoc.PrintOptions.PageMargins.leftMargin.Equals(Leftmargin)
-            rptdoc.PrintOptions.PageMargins.bottomMargin.Equals(Bottommargin)
-            rptdoc.PrintOptions.PageMargins.rightMargin.Equals(Rightmargin)
+            rptdoc.PrintOptions.ApplyPageMargins(New CrystalDecisions.Shared.PageMargins(CInt(Leftmargin), CInt(topmargin), CInt(Rightmargin), CInt(Bottommargin)))
             rptdoc.PrintToPrinter(1, False, 1, 1)
             rptdoc.Refresh()
 
@@ -92,10 +86,7 @@ Partial Public Class Service_direct
                 End If
             Next
             rptdoc.PrintOptions.PaperSize = Paper8x5_83in
-            rptdoc.PrintOptions.PageMargins.topMargin.Equals(topmargin)
-            rptdoc.PrintOptions.PageMargins.leftMargin.Equals(Leftmargin)
-            rptdoc.PrintOptions.PageMargins.bottomMargin.Equals(Bottommargin)
-            rptdoc.PrintOptions.PageMargins.rightMargin.Equals(Rightmargin)
+            rptdoc.PrintOptions.ApplyPageMargins(New CrystalDecisions.Shared.PageMargins(CInt(Leftmargin), CInt(topmargin), CInt(Rightmargin), CInt(Bottommargin)))
             rptdoc.PrintToPrinter(1, False, 1, 1)
             rptdoc.Refresh()
 
@@ -109,10 +100,7 @@ Partial Public Class Service_direct
                 End If
             Next
             rptdoc.PrintOptions.PaperSize = Paper8x7_17in
-            rptdoc.PrintOptions.PageMargins.topMargin.Equals(topmargin)
-            rptdoc.PrintOptions.PageMargins.leftMargin.Equals(Leftmargin)
-            rptdoc.PrintOptions.PageMargins.bottomMargin.Equals(Bottommargin)
-            rptdoc.PrintOptions.PageMargins.rightMargin.Equals(Rightmargin)
+            rptdoc.PrintOptions.ApplyPageMargins(New CrystalDecisions.Shared.PageMargins(CInt(Leftmargin), CInt(topmargin), CInt(Rightmargin), CInt(Bottommargin)))
             rptdoc.PrintToPrinter(1, False, 1, 1)
             rptdoc.Refresh()
 
@@ -127,10 +115,7 @@ Partial Public Class Service_direct
                 End If
             Next
             rptdoc.PrintOptions.PaperSize = Paper8x8_50in
-            rptdoc.PrintOptions.PageMargins.topMargin.Equals(topmargin)
-            rptdoc.PrintOptions.PageMargins.leftMargin.Equals(Leftmargin)
-            rptdoc.PrintOptions.PageMargins.bottomMargin.Equals(Bottommargin)
-            rptdoc.PrintOptions.PageMargins.rightMargin.Equals(Rightmargin)
+            rptdoc.PrintOptions.ApplyPageMargins(New CrystalDecisions.Shared.PageMargins(CInt(Leftmargin), CInt(topmargin), CInt(Rightmargin), CInt(Bottommargin)))
             rptdoc.PrintToPrinter(1, False, 1, 1)
             rptdoc.Refresh()
 
@@ -145,10 +130,7 @@ Partial Public Class Service_direct
                 End If
             Next
             rptdoc.PrintOptions.PaperSize = Paper8x9_25in
-            rptdoc.PrintOptions.PageMargins.topMargin.Equals(topmargin)
-            rptdoc.PrintOptions.PageMargins.leftMargin.Equals(Leftmargin)
-            rptdoc.PrintOptions.PageMargins.bottomMargin.Equals(Bottommargin)
-            rptdoc.PrintOptions.PageMargins.rightMargin.Equals(Rightmargin)
+            rptdoc.PrintOptions.ApplyPageMargins(New CrystalDecisions.Shared.PageMargins(CInt(Leftmargin), CInt(topmargin), CInt(Rightmargin), CInt(Bottommargin)))
             rptdoc.PrintToPrinter(1, False, 1, 1)
             rptdoc.Refresh()
 
@@ -162,10 +144,7 @@ Partial Public Class Service_direct
                 End If
             Next
             rptdoc.PrintOptions.PaperSize = Paper8x9_84in
-            rptdoc.PrintOptions.PageMargins.topMargin.Equals(topmargin)
-            rptdoc.PrintOptions.PageMargins.leftMargin.Equals(Leftmargin)
-            rptdoc.PrintOptions.PageMargins.bottomMargin.Equals(Bottommargin)
-            rptdoc.PrintOptions.PageMargins.rightMargin.Equals(Rightmargin)
+            rptdoc.PrintOptions.ApplyPageMargins(New CrystalDecisions.Shared.PageMargins(CInt(Leftmargin), CInt(topmargin), CInt(Rightmargin), CInt(Bottommargin)))
             rptdoc.PrintToPrinter(1, False, 1, 1)
             rptdoc.Refresh()
 
@@ -179,10 +158,7 @@ Partial Public Class Service_direct
                 End If
             Next
             rptdoc.PrintOptions.PaperSize = Paper8x11_5in
-            rptdoc.PrintOptions.PageMargins.topMargin.Equals(topmargin)
-            rptdoc.PrintOptions.PageMargins.leftMargin.Equals(Leftmargin)
-            rptdoc.PrintOptions.PageMargins.bottomMargin.Equals(Bottommargin)
-            rptdoc.PrintOptions.PageMargins.rightMargin.Equals(Rightmargin)
+            rptdoc.PrintOptions.ApplyPageMargins(New CrystalDecisions.Shared.PageMargins(CInt(Leftmargin), CInt(topmargin), CInt(Rightmargin), CInt(Bottommargin)))
             rptdoc.PrintToPrinter(1, False, 1, 1)
             rptdoc.Refresh()
 
@@ -196,16 +172,15 @@ Partial Public Class Service_direct
                 End If
             Next
             rptdoc.PrintOptions.PaperSize = Paper8x12_00in
-            rptdoc.PrintOptions.PageMargins.topMargin.Equals(topmargin)
-            rptdoc.PrintOptions.PageMargins.leftMargin.Equals(Leftmargin)
-            rptdoc.PrintOptions.PageMargins.bottomMargin.Equals(Bottommargin)
-            rptdoc.PrintOptions.PageMargins.rightMargin.Equals(Rightmargin)
+            rptdoc.PrintOptions.ApplyPageMargins(New CrystalDecisions.Shared.PageMargins(CInt(Leftmargin), CInt(topmargin), CInt(Rightmargin), CInt(Bottommargin)))
             rptdoc.PrintToPrinter(1, False, 1, 1)
             rptdoc.Refresh()
 
         ElseIf nnoofitems > 46 Then
             MsgBox("Print Limit 45 Items", MsgBoxStyle.Exclamation, "Exceded")
         End If
+        rptdoc.Close()
+        rptdoc.Dispose()
 
     End Sub
     ''' <summary>
