@@ -65,7 +65,7 @@ Public Class print8e
         Dim dt As New DataTable
         Dim conn As New connection
 
-        Dim rptdoc As New ReportDocument
+        Dim rptdoc As ReportDocument
         Dim da As New SqlDataAdapter
         ' IN keeps every row sharing the highest Bill_No, so all lines of that bill are loaded.
         Dim query As String = "select * from All_Bill_Master where Bill_No in (select max(Bill_No) from All_Bill_Master)"
@@ -116,6 +116,8 @@ Public Class print8e
             rptdoc.ExportToDisk(ExportFormatType.PortableDocFormat, "C:\PrintFiles\Print" & dt.Rows(0)("bill_no") & ".pdf")
             PrintFunction("C:\PrintFiles\Print" & dt.Rows(0)("bill_no") & ".pdf")
         End If
+        rptdoc.Close()
+        rptdoc.Dispose()
     End Sub
     ''' <summary>
     ''' Prints through the shell "print" verb, so whichever application is registered for PDF files
