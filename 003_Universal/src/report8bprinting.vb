@@ -28,7 +28,7 @@ Public Class report8bprinting
     End Sub
     Private Sub btPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btPrint.Click
         Dim temp = Application.StartupPath & "\" & "report8b.rpt"
-        rptdoc.Load("report8b.rpt")
+        rptdoc.Load(temp)
         rptpath = temp
         ''***********************************************MASTER***********
         Dim qrystring = "select * from All_Bill_Master1 where Bill_No in (select max(Bill_No) from All_Bill_Master1)"
@@ -42,6 +42,7 @@ Public Class report8bprinting
 
         rptpath = rptpath
         rptdoc.Load(rptpath)
+        rptdoc.Database.Tables(0).SetDataSource(dt)
         ' Assign the ReportDocument to the CrystalReportViewer's ReportSource.
         Me.CrystalReportViewer1.ReportSource = rptdoc
         CrystalReportViewer1.RefreshReport()
