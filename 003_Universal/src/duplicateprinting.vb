@@ -32,7 +32,7 @@ Public Class duplicateprinting
         Dim reportFile As String
         Dim appPath As String = Application.StartupPath
         reportFile = appPath + "\duplicatereport.rpt"
-        rptdoc.Load("duplicatereport.rpt")
+        rptdoc.Load(reportFile)
         rptpath = reportFile
 
         Dim str As String
@@ -48,6 +48,7 @@ Public Class duplicateprinting
 
         rptpath = rptpath
         rptdoc.Load(rptpath)
+        rptdoc.Database.Tables(0).SetDataSource(dt)
         CrystalReportViewer1.ReportSource = rptdoc
         CrystalReportViewer1.RefreshReport()
 
