@@ -52,7 +52,7 @@ Public Class salesprice
             Exit Sub
         End If
         Dim rptdoc As New ReportDocument
-        rptdoc.Load("salespricelist.rpt")
+        rptdoc.Load(Application.StartupPath & "\salespricelist.rpt")
         rptdoc.SetDataSource(SavePrinting())
         rptdoc.PrintToPrinter(1, True, 0, 0)
     End Sub
