@@ -73,7 +73,7 @@ Public Class PrintContinues
             Exit Sub
         End If
         Dim rptdoc As New ReportDocument
-        rptdoc.Load("report8.rpt")
+        rptdoc.Load(Application.StartupPath & "\report8.rpt")
         rptdoc.SetDataSource(dt)
         rptdoc.PrintToPrinter(1, True, 0, 0)
         MsgBox("Sent to the printer", MsgBoxStyle.Information)
