@@ -261,7 +261,7 @@ Partial Public Class VoucherLedgerCreation
             Dim da As New SqlDataAdapter
             Dim StrAppPath As String = Application.StartupPath
             Dim StrReportPath As String = StrAppPath & "\sundrydebitors.rpt"
-            rd.Load("sundrydebitors.rpt")
+            rd.Load(StrReportPath)
             rptpath = StrReportPath
 
             Dim qry As String = "select * from purchaseaccounts where status=0"
@@ -273,6 +273,7 @@ Partial Public Class VoucherLedgerCreation
             rptpath = rptpath
 
             rd.Load(rptpath)
+            rd.Database.Tables(0).SetDataSource(dt)
 
             'Creating New Destination Options, Which Will Tell Where the report content will be placed in my case on the disk
 
@@ -323,7 +324,7 @@ Partial Public Class VoucherLedgerCreation
             Dim da As New SqlDataAdapter
             Dim StrAppPath As String = Application.StartupPath
             Dim StrReportPath As String = StrAppPath & "\sundrydebitorsduplicate.rpt"
-            rd.Load("sundrydebitorsduplicate.rpt")
+            rd.Load(StrReportPath)
             rptpath = StrReportPath
 
             Dim qry As String = "select name,amt from sundryprinting"
@@ -335,6 +336,7 @@ Partial Public Class VoucherLedgerCreation
             rptpath = rptpath
 
             rd.Load(rptpath)
+            rd.Database.Tables(0).SetDataSource(dt)
 
             'Creating New Destination Options, Which Will Tell Where the report content will be placed in my case on the disk
 
@@ -399,7 +401,7 @@ Partial Public Class VoucherLedgerCreation
             Dim da As New SqlDataAdapter
             Dim StrAppPath As String = Application.StartupPath
             Dim StrReportPath As String = StrAppPath & "\sundrycreditors.rpt"
-            rd.Load("sundrycreditors.rpt")
+            rd.Load(StrReportPath)
             rptpath = StrReportPath
 
             Dim qry As String = "select * from salesaccounts where status=0"
@@ -411,6 +413,7 @@ Partial Public Class VoucherLedgerCreation
             rptpath = rptpath
 
             rd.Load(rptpath)
+            rd.Database.Tables(0).SetDataSource(dt)
 
             'Creating New Destination Options, Which Will Tell Where the report content will be placed in my case on the disk
 
