@@ -47,9 +47,10 @@ Partial Public Class Form8SalesEntryMango
             If cb1.Checked = True Then
                 Dim GSTStatus As String = fc.load_GST_Status
                 ' Both staging tables are shared by every print, so they are emptied before any
-                ' row is written. dupcon is not opened before this call, so it must already be
-                ' open on entry; every insert below closes it again.
+                ' row is written. dupcon is opened here if closed; every insert below closes it
+                ' again.
                 Dim cmdtr As New SqlCommand("truncate table All_Bill_Master;truncate table All_Bill_Master1", dupcon)
+                If dupcon.State = ConnectionState.Closed Then dupcon.Open()
                 cmdtr.ExecuteNonQuery()
                 Dim sino As String = ""
                 Dim sno As String = ""
@@ -85,7 +86,7 @@ StartMargarineCondition:
                         ' always matches itself, so its own serial is in the list.
                         For k As Integer = 0 To dgviewitem.Rows.Count - 2
                             If dgviewitem.Rows(i).Cells(2).Value = dgviewitem.Rows(k).Cells(2).Value And dgviewitem.Rows(i).Cells(3).Value = dgviewitem.Rows(k).Cells(3).Value And dgviewitem.Rows(i).Cells("colsubcategory").Value = dgviewitem.Rows(k).Cells("colsubcategory").Value And dgviewitem.Rows(i).Cells(6).Value = dgviewitem.Rows(k).Cells(6).Value Then
-                                If k = 0 Then
+                                If sino = "" Then
                                     sino = dgviewitem.Rows(k).Cells("colBatterySlNo").Value.ToString
                                 Else
                                     sino = sino & "," & dgviewitem.Rows(k).Cells("colBatterySlNo").Value.ToString
@@ -212,7 +213,7 @@ StartMargarineCondition:
                         cmd.Parameters.Add("@gsd_no", SqlDbType.VarChar, 250).Value = dt.Rows(0).Item(8) & "| State-" & state & "| State Code-" & stcode & "         " & Gstotno1
                         Dim mail As String = ""
                         ' The email is appended only when column 4 is not empty.
-                        If dt.Rows(0).Item(4) <> "" And dt.Rows(0).Item(4) <> Nothing Then
+                        If Not IsDBNull(dt.Rows(0).Item(4)) AndAlso dt.Rows(0).Item(4) <> "" AndAlso dt.Rows(0).Item(4) <> Nothing Then
                             mail = ", Email:" + dt.Rows(0).Item(4).ToString.ToLower
                         End If
 
@@ -229,7 +230,7 @@ StartMargarineCondition:
                             Dim str1 As String = str.Replace(vbCr, ",").Replace(vbLf, ",")
                             cmd.Parameters.Add("@address1", SqlDbType.VarChar, 5000).Value = str1
                         End If
-                        cmd.Parameters.Add("@freight", SqlDbType.Money).Value = txtfright.Text.Trim
+                        cmd.Parameters.Add("@freight", SqlDbType.Money).Value = Val(txtfright.Text.Trim)
                         cmd.Parameters.Add("@phone1", SqlDbType.VarChar, 100).Value = dt.Rows(0).Item(2)
                         cmd.Parameters.Add("@mobile", SqlDbType.VarChar, 100).Value = dt.Rows(0).Item(3)
                         cmd.Parameters.Add("@email", SqlDbType.VarChar, 500).Value = dt.Rows(0).Item(4)
@@ -281,7 +282,7 @@ StartMargarineCondition:
                         Dim hsn As String = fetchhsn(dgviewitem.Rows(i).Cells("colcompany").Value, dgviewitem.Rows(i).Cells("colItem").Value, dgviewitem.Rows(i).Cells("colsubcategory").Value, dgviewitem.Rows(i).Cells("colbcode").Value, dgviewitem.Rows(i).Cells("colitemcode").Value)
                         cmd.Parameters.Add("@subcategory", SqlDbType.VarChar, 500).Value = dt3.Rows(i).Item("subcategory")
                         cmd.Parameters.Add("@Item_Name", SqlDbType.VarChar, 500).Value = dt3.Rows(i).Item("caption")
-                        cmd.Parameters.Add("@dis", SqlDbType.Money, 8).Value = txtfright.Text
+                        cmd.Parameters.Add("@dis", SqlDbType.Money, 8).Value = Val(txtfright.Text)
                         cmd.Parameters.Add("@roundoff", SqlDbType.Money, 20).Value = Val(txtroundoff.Text)
                         cmd.Parameters.Add("@DecNo", SqlDbType.Int).Value = DecNo
                         cmd.Parameters.Add("@num2words", SqlDbType.VarChar, 500).Value = fetchunit(dgviewitem.Rows(i).Cells("colcompany").Value, dgviewitem.Rows(i).Cells("colItem").Value, dgviewitem.Rows(i).Cells("colsubcategory").Value, dgviewitem.Rows(i).Cells("colitemcode").Value)
@@ -476,7 +477,7 @@ StartMargarineCondition:
                         cmd.Parameters.Add("@Caption", SqlDbType.VarChar, 900).Value = dt.Rows(0).Item(7)
                         cmd.Parameters.Add("@gsd_no", SqlDbType.VarChar, 250).Value = dt.Rows(0).Item(8) & "| State-" & state & "| State Code-" & stcode & "      " & Gstotno1
                         Dim mail As String = ""
-                        If dt.Rows(0).Item(4) <> "" And dt.Rows(0).Item(4) <> Nothing Then
+                        If Not IsDBNull(dt.Rows(0).Item(4)) AndAlso dt.Rows(0).Item(4) <> "" AndAlso dt.Rows(0).Item(4) <> Nothing Then
                             mail = ", Email:" + dt.Rows(0).Item(4).ToString.ToLower
                         End If
                         If StrComp(BillType, "FIXED HALF") <> 0 Then
@@ -488,7 +489,7 @@ StartMargarineCondition:
                             Dim str1 As String = str.Replace(vbCr, ",").Replace(vbLf, ",")
                             cmd.Parameters.Add("@address1", SqlDbType.VarChar, 5000).Value = str1
                         End If
-                        cmd.Parameters.Add("@freight", SqlDbType.Money).Value = txtfright.Text.Trim
+                        cmd.Parameters.Add("@freight", SqlDbType.Money).Value = Val(txtfright.Text.Trim)
                         cmd.Parameters.Add("@phone1", SqlDbType.VarChar, 100).Value = dt.Rows(0).Item(2)
                         cmd.Parameters.Add("@mobile", SqlDbType.VarChar, 100).Value = dt.Rows(0).Item(3)
                         cmd.Parameters.Add("@email", SqlDbType.VarChar, 500).Value = dt.Rows(0).Item(4)
@@ -636,7 +637,7 @@ StartMargarineCondition:
                         If StrComp(SoftType, "COMPUTER") <> 0 Then
                             cmd.Parameters.Add("@dis", SqlDbType.Money, 8).Value = Val(dgviewitem.Rows(i).Cells("coldis").Value)
                         Else
-                            cmd.Parameters.Add("@dis", SqlDbType.Money, 8).Value = txtfright.Text
+                            cmd.Parameters.Add("@dis", SqlDbType.Money, 8).Value = Val(txtfright.Text)
                         End If
                         cmd.Parameters.Add("@roundoff", SqlDbType.Money, 20).Value = Val(txtroundoff.Text)
                         cmd.Parameters.Add("@DecNo", SqlDbType.Int).Value = DecNo
@@ -817,7 +818,7 @@ MargarineCondition:
                             sino = ""
                             For k As Integer = 0 To dgviewitem.Rows.Count - 2
                                 If dgviewitem.Rows(i).Cells(2).Value = dgviewitem.Rows(k).Cells(2).Value And dgviewitem.Rows(i).Cells(3).Value = dgviewitem.Rows(k).Cells(3).Value And dgviewitem.Rows(i).Cells("colsubcategory").Value = dgviewitem.Rows(k).Cells("colsubcategory").Value And dgviewitem.Rows(i).Cells(6).Value = dgviewitem.Rows(k).Cells(6).Value Then
-                                    If k = 0 Then
+                                    If sino = "" Then
                                         sino = dgviewitem.Rows(k).Cells("colBatterySlNo").Value.ToString
                                     Else
                                         sino = sino & "," & dgviewitem.Rows(k).Cells("colBatterySlNo").Value.ToString
@@ -874,7 +875,7 @@ MargarineCondition:
                         cmd.Parameters.Add("@Caption", SqlDbType.VarChar, 900).Value = dt.Rows(0).Item(7)
                         cmd.Parameters.Add("@gsd_no", SqlDbType.VarChar, 250).Value = dt.Rows(0).Item(8) & "| State-" & state & "| State Code-" & stcode & "   " & Gstotno1
                         Dim mail As String = ""
-                        If dt.Rows(0).Item(4) <> "" And dt.Rows(0).Item(4) <> Nothing Then
+                        If Not IsDBNull(dt.Rows(0).Item(4)) AndAlso dt.Rows(0).Item(4) <> "" AndAlso dt.Rows(0).Item(4) <> Nothing Then
                             mail = ", Email:" + dt.Rows(0).Item(4).ToString.ToLower
                         End If
                         Dim str As String = dt.Rows(0).Item(1)
@@ -885,7 +886,7 @@ MargarineCondition:
                             Dim str1 As String = str.Replace(vbCr, ",").Replace(vbLf, ",")
                             cmd.Parameters.Add("@address1", SqlDbType.VarChar, 5000).Value = str1
                         End If
-                        cmd.Parameters.Add("@freight", SqlDbType.Money).Value = txtfright.Text.Trim
+                        cmd.Parameters.Add("@freight", SqlDbType.Money).Value = Val(txtfright.Text.Trim)
                         cmd.Parameters.Add("@phone1", SqlDbType.VarChar, 100).Value = dt.Rows(0).Item(2)
                         cmd.Parameters.Add("@mobile", SqlDbType.VarChar, 100).Value = dt.Rows(0).Item(3)
                         cmd.Parameters.Add("@email", SqlDbType.VarChar, 500).Value = dt.Rows(0).Item(4)
@@ -925,9 +926,9 @@ MargarineCondition:
                             ' discount. calc1 is the undiscounted price times quantity.
                             mrpss = fetchpprice(dgviewitem.Rows(i).Cells("colcompany").Value, dgviewitem.Rows(i).Cells("colItem").Value, dgviewitem.Rows(i).Cells("colbcode").Value, dgviewitem.Rows(i).Cells("colsubcategory").Value, "S_PRICE", dgviewitem.Rows(i).Cells("colitemcode").Value)
                             Dim discid As Double = mrpss - discount
-                            igsts = (discid * quantity) * (dgviewitem.Rows(i).Cells("colsgst").Value / 100)
-                            ssgst = (discid * quantity) * (dgviewitem.Rows(i).Cells("colcgst").Value / 100)
-                            calc = (discid * Val(quantity)) + (mrpss * Val(quantity)) * (dgviewitem.Rows(i).Cells("colTaxP").Value / 100)
+                            igsts = (discid * quantity) * (Val(dgviewitem.Rows(i).Cells("colsgst").Value) / 100)
+                            ssgst = (discid * quantity) * (Val(dgviewitem.Rows(i).Cells("colcgst").Value) / 100)
+                            calc = (discid * Val(quantity)) + (mrpss * Val(quantity)) * (Val(dgviewitem.Rows(i).Cells("colTaxP").Value) / 100)
                             calc1 = Val(mrpss) * quantity
                         End If
                         cmdtr.Parameters.Add("@rate", SqlDbType.Money, 8).Value = mrpss
@@ -1069,7 +1070,7 @@ MargarineCondition:
                         If StrComp(SoftType, "COMPUTER") <> 0 Then
                             cmd.Parameters.Add("@dis", SqlDbType.Money, 8).Value = Val(dgviewitem.Rows(i).Cells("coldis").Value)
                         Else
-                            cmd.Parameters.Add("@dis", SqlDbType.Money, 8).Value = txtfright.Text
+                            cmd.Parameters.Add("@dis", SqlDbType.Money, 8).Value = Val(txtfright.Text)
                         End If
                         cmd.Parameters.Add("@roundoff", SqlDbType.Money, 20).Value = Val(txtroundoff.Text)
                         cmd.Parameters.Add("@DecNo", SqlDbType.Int).Value = DecNo
