@@ -5,8 +5,8 @@ Partial Public Class Form8SalesEntryMango
 
 
     ''' <summary>
-    ''' Returns True only when another invoice with status 0 sold this serial for this item code and
-    ''' no credit note with status 0 took it back.
+    ''' Returns True only when other invoices with status 0 sold this serial for this item code more
+    ''' often than credit notes with status 0 took it back.
     ''' </summary>
     Public Function isSlNoExist(ByVal company As String, ByVal item As String, ByVal subcat As String, ByVal bcode As String, ByVal slno As String, ByVal itemcode As String) As Boolean
 
@@ -22,7 +22,11 @@ Partial Public Class Form8SalesEntryMango
         If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
         Dim rw As SqlDataReader = cmd.ExecuteReader
         Dim found As Boolean
-        If rw.HasRows = True Then
+        Dim saleCount As Integer = 0
+        While rw.Read()
+            saleCount += 1
+        End While
+        If saleCount > 0 Then
             found = True
         Else
             found = False
@@ -31,7 +35,7 @@ Partial Public Class Form8SalesEntryMango
         rw.Close()
 
         If found = True Then
-            ' Any matching credit note frees the serial again.
+            ' Each matching credit note takes back one sale; the serial is free once they are as many.
             Dim cmd1 As New SqlCommand("SELECT   battery_slno FROM creditnote_DETAILS WHERE (status = 0) AND itemcode=@itemcode AND (invoiceNo <> @inv) AND (battery_slno = @slno)", con.dupcon)
             cmd1.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = company
             cmd1.Parameters.Add("@item", SqlDbType.VarChar, 500).Value = item
@@ -40,7 +44,11 @@ Partial Public Class Form8SalesEntryMango
             cmd1.Parameters.Add("@inv", SqlDbType.VarChar, 500).Value = txtInvoiceNo.Text.Trim
             cmd1.Parameters.Add("@itemcode", SqlDbType.VarChar, 100).Value = itemcode
             Dim rw1 As SqlDataReader = cmd1.ExecuteReader
-            If rw1.HasRows = True Then
+            Dim creditCount As Integer = 0
+            While rw1.Read()
+                creditCount += 1
+            End While
+            If creditCount >= saleCount Then
                 found = False
             Else
                 found = True
