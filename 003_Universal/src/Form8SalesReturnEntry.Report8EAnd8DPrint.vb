@@ -12,6 +12,7 @@ Partial Public Class Form8SalesReturnEntry
     Public Sub report8eprint_withsize8()
         Dim Constr As New connection
         Dim report As New ReportDocument
+        Try
 
         Dim qur As String
         Dim adpc8e As New SqlDataAdapter
@@ -42,6 +43,7 @@ Partial Public Class Form8SalesReturnEntry
         leftmargin = fetchleftmargin8e()
         bottommargin = fetchbottommargin8e()
         rightmargin = fetchrightmargin8e()
+        report.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftmargin), CInt(topmargin), CInt(rightmargin), CInt(bottommargin)))
 
         noofitems = fetchnoofitems()
 
@@ -130,7 +132,6 @@ Partial Public Class Form8SalesReturnEntry
                     Exit For
                 End If
             Next
-            ' Unlike the smaller bands, this band sets only the paper size before printing.
             report.PrintOptions.PaperSize = CType(rawKind, PaperSize)
 
             report.PrintToPrinter(1, False, 1, 1)
@@ -138,6 +139,10 @@ Partial Public Class Form8SalesReturnEntry
         ElseIf noofitems > 25 Then
             MsgBox("Print Limit 26 Items", MsgBoxStyle.Exclamation, "Exceded")
         End If
+        Finally
+            report.Close()
+            report.Dispose()
+        End Try
     End Sub
     ''' <summary>
     ''' Prints the latest bill on a layout chosen from company settings. The paper is 6 inches wide,
@@ -146,6 +151,7 @@ Partial Public Class Form8SalesReturnEntry
     Public Sub report8dprint()
         Dim Constr As New connection
         Dim report As New ReportDocument
+        Try
 
         Dim qur As String
         Dim adpc8d As New SqlDataAdapter
@@ -204,6 +210,7 @@ Partial Public Class Form8SalesReturnEntry
         leftmargin = fetchleftmargin8d()
         bottommargin = fetchbottommargin8d()
         rightmargin = fetchrightmargin8d()
+        report.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftmargin), CInt(topmargin), CInt(rightmargin), CInt(bottommargin)))
 
         noofitems = fetchnoofitems()
 
@@ -328,6 +335,10 @@ Partial Public Class Form8SalesReturnEntry
                 MsgBox("Print Limit 26 Items", MsgBoxStyle.Exclamation, "Exceded")
             End If
         End If
+        Finally
+            report.Close()
+            report.Dispose()
+        End Try
 
     End Sub
 
