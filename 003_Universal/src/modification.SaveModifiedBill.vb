@@ -542,7 +542,7 @@ Partial Public Class modification
 
                     If trndetails = 1 Then
                         If rb3.Checked Then
-                            ' For rb1, rb3 and rb6 the posted amount is paid plus cheque amount;
+                            ' For rb1, rb3, rb4 and rb6 the posted amount is paid plus cheque amount;
                             ' rb5 posts the paid amount only. Example: paid 400 and cheque 600
                             ' posts 1000. The "S" prefix matches the key updated before the new
                             ' postings.
@@ -551,7 +551,7 @@ Partial Public Class modification
                         If rb6.Checked Then
                             trnotherexp = oe.insertotherexpenseswithidduplicate1("S" & txtInvoiceNo.Text.Trim.ToUpper, CDate(dtpdate.Value.ToShortDateString), Val(txtPAmt.Text.Trim) + Val(txtcamt.Text.Trim), txtTo.Text.Trim.ToUpper & "-Sales through bank(bankcash & Cash)", "Credit", "Sales", 0, "ca" & generate_otherexp_Id, txtfyear.Text.Trim, con1, trans)
                         End If
-                        If rb1.Checked Then
+                        If rb1.Checked Or (rb4.Checked And Not rb6.Checked) Then
                             trnotherexp = oe.insertotherexpenseswithidduplicate1("S" & txtInvoiceNo.Text.Trim.ToUpper, CDate(dtpdate.Value.ToShortDateString), Val(txtPAmt.Text.Trim) + Val(txtcamt.Text.Trim), txtTo.Text.Trim.ToUpper & "-Sales by cash", "Credit", "Sales", 0, "ca" & generate_otherexp_Id, txtfyear.Text.Trim, con1, trans)
                         End If
                         If rb5.Checked Then
@@ -559,9 +559,8 @@ Partial Public Class modification
                         End If
                     End If
 
-                    ' In this branch the debtor step depends on an other-expense posting. Only
-                    ' rb1, rb3, rb5 and rb6 post one, so any other mode leaves trnotherexp at 0
-                    ' and the save rolls back.
+                    ' In this branch the debtor step depends on an other-expense posting, which
+                    ' rb1, rb3, rb4 and rb6 post.
                     If trnotherexp = 1 Then
                         chclear = pe.checkduplicationsundrydetailsduplicate(txtTo.Text.Trim.ToUpper, "Debtor", con1, trans)
                         If chclear = "The name is already entered !,Please enter another one" Then
