@@ -132,7 +132,7 @@ Partial Public Class modification
         ' the closing steps at the end still run.
         If cbocompany.Text = "" Then
             MsgBox("Please Select a company ", MsgBoxStyle.Information, "Com")
-            IIf(ComboBoxEx1.Visible = True, ComboBoxEx1.Focus(), cbocompany.Focus())
+            If ComboBoxEx1.Visible = True Then ComboBoxEx1.Focus() Else cbocompany.Focus()
 
         ElseIf txtQty.Text = "" Then
             MsgBox("please enter quantity ", MsgBoxStyle.Information, "Quantity")
@@ -144,11 +144,11 @@ Partial Public Class modification
 
         ElseIf txtUP.Text = "" Or txtTax.Text = "" Then
             MsgBox("please choose an item ", MsgBoxStyle.Information, "Choose Item")
-            IIf(ComboBoxEx1.Visible = True, ComboBoxEx1.Focus(), cbocompany.Focus())
+            If ComboBoxEx1.Visible = True Then ComboBoxEx1.Focus() Else cbocompany.Focus()
 
         ElseIf txtQty.Text = 0 Then
             MsgBox("Quantity not entered", MsgBoxStyle.Information, "Invalid")
-            IIf(ComboBoxEx1.Visible = True, ComboBoxEx1.Focus(), cbocompany.Focus())
+            If ComboBoxEx1.Visible = True Then ComboBoxEx1.Focus() Else cbocompany.Focus()
 
         Else
 
@@ -187,7 +187,7 @@ Partial Public Class modification
                     txtcode1.Clear()
                     txtcode1.Focus()
                 Else
-                    IIf(ComboBoxEx1.Visible = True, ComboBoxEx1.Focus(), cbocompany.Focus())
+                    If ComboBoxEx1.Visible = True Then ComboBoxEx1.Focus() Else cbocompany.Focus()
                 End If
                 Dim mr As Double = 0
                 Try
@@ -238,7 +238,7 @@ Partial Public Class modification
                                 btnAdd.Focus()
                             Else
                                 If txtcode1.Visible = False Then
-                                    IIf(ComboBoxEx1.Visible = True, ComboBoxEx1.Focus(), cbocompany.Focus())
+                                    If ComboBoxEx1.Visible = True Then ComboBoxEx1.Focus() Else cbocompany.Focus()
                                 Else
                                     txtcode1.Clear()
                                     txtcode1.Focus()
@@ -278,7 +278,7 @@ Partial Public Class modification
                                 If cbocompany.Text.Trim = dgviewitem.Rows(i).Cells("colcompany").Value.ToString.Trim And cboitem.Text.Trim = dgviewitem.Rows(i).Cells("colItem").Value.ToString.Trim And txtrack.Text.Trim = dgviewitem.Rows(i).Cells("colrack").Value.ToString.Trim And cbobcode.Text.ToUpper.Trim = dgviewitem.Rows(i).Cells("colbcode").Value.ToString.ToUpper.Trim And dt3.Rows(0)(7).ToString = "NO" And cbosubcat.Text.Trim.ToUpper = dgviewitem.Rows(i).Cells("colSubcategory").Value Then
 
                                     MsgBox("Item Already Entered")
-                                    IIf(ComboBoxEx1.Visible = True, ComboBoxEx1.Focus(), cbocompany.Focus())
+                                    If ComboBoxEx1.Visible = True Then ComboBoxEx1.Focus() Else cbocompany.Focus()
                                     Exit Sub
                                 End If
                             Next
@@ -330,7 +330,7 @@ Partial Public Class modification
                                         If txtQty.Text > 0 Then
                                             btnAdd.Focus()
                                         Else
-                                            IIf(ComboBoxEx1.Visible = True, ComboBoxEx1.Focus(), cbocompany.Focus())
+                                            If ComboBoxEx1.Visible = True Then ComboBoxEx1.Focus() Else cbocompany.Focus()
                                         End If
                                         Exit Sub
                                     Else
@@ -845,7 +845,7 @@ Partial Public Class modification
                     txtcode1.Clear()
                     txtcode1.Focus()
                 Else
-                    IIf(ComboBoxEx1.Visible = True, ComboBoxEx1.Focus(), cbocompany.Focus())
+                    If ComboBoxEx1.Visible = True Then ComboBoxEx1.Focus() Else cbocompany.Focus()
                 End If
                 ' Discount, excise and cess totals are rebuilt from every row, and serials
                 ' renumbered 1..n. The grand total lines above read txtCess before this rebuild.
