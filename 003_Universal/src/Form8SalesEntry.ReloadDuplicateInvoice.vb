@@ -209,7 +209,7 @@ Partial Public Class Form8SalesEntry
             ' Only rows with status 0 are loaded, in itemslno order, so grid lines follow the
             ' stored line order. The first ten fields map by position to cells 1 to 10.
             cn = New SqlCommand("select itemslno,company,item,qty,rack,up,taxpercent,netvalue,taxamt,total,bcode,ventor,tax_type,mrp1,Discount,barcode,subcategory,nos,pcs,FreeQty,extaxper,extax,taxableval,battery_slno,CGSTper,CGSTamt,SGSTper,SGSTamt,itemcode,s_qty,s_unit,cess,route,bonus from salesdetails where invoiceno=@invoiceno and status=0 order by itemslno", dupcon)
-            cn.Parameters.Add("@invoiceno", SqlDbType.VarChar, 500).Value = txtInvoiceNo.Text
+            cn.Parameters.Add("@invoiceno", SqlDbType.VarChar, 500).Value = txtInvoiceNo.Text.Trim.ToUpper
             If dupcon.State = ConnectionState.Closed Then
                 dupcon.Open()
             End If
