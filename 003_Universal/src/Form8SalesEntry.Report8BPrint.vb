@@ -99,10 +99,7 @@ Partial Public Class Form8SalesEntry
                     ' match the printer's paper list exactly.
                     cr.PrintOptions.PaperSize = CType(Paper_kindstr, CrystalDecisions.Shared.PaperSize)
 
-                    cr.PrintOptions.PageMargins.topMargin.Equals(ftm)
-                    cr.PrintOptions.PageMargins.leftMargin.Equals(fl)
-                    cr.PrintOptions.PageMargins.bottomMargin.Equals(fbm)
-                    cr.PrintOptions.PageMargins.rightMargin.Equals(flm)
+                    cr.PrintOptions.ApplyPageMargins(New PageMargins(CInt(fl), CInt(ftm), CInt(flm), CInt(fbm)))
 
                     ' Prints one copy, not collated, page 1 to page 1. Only the first page of the
                     ' bill reaches the printer.
@@ -127,10 +124,7 @@ Partial Public Class Form8SalesEntry
 
                     cr.PrintOptions.PaperSize = CType(Paper_kindstr, CrystalDecisions.Shared.PaperSize)
 
-                    cr.PrintOptions.PageMargins.topMargin.Equals(ftm)
-                    cr.PrintOptions.PageMargins.leftMargin.Equals(fl)
-                    cr.PrintOptions.PageMargins.bottomMargin.Equals(fbm)
-                    cr.PrintOptions.PageMargins.rightMargin.Equals(flm)
+                    cr.PrintOptions.ApplyPageMargins(New PageMargins(CInt(fl), CInt(ftm), CInt(flm), CInt(fbm)))
 
                     cr.PrintToPrinter(1, False, 1, 1)
 
@@ -153,10 +147,7 @@ Partial Public Class Form8SalesEntry
 
                     cr.PrintOptions.PaperSize = CType(Paper_kindstr, CrystalDecisions.Shared.PaperSize)
 
-                    cr.PrintOptions.PageMargins.topMargin.Equals(ftm)
-                    cr.PrintOptions.PageMargins.leftMargin.Equals(fl)
-                    cr.PrintOptions.PageMargins.bottomMargin.Equals(fbm)
-                    cr.PrintOptions.PageMargins.rightMargin.Equals(flm)
+                    cr.PrintOptions.ApplyPageMargins(New PageMargins(CInt(fl), CInt(ftm), CInt(flm), CInt(fbm)))
 
                     cr.PrintToPrinter(1, False, 1, 1)
 
@@ -180,10 +171,7 @@ Partial Public Class Form8SalesEntry
 
                     cr.PrintOptions.PaperSize = CType(Paper_kindstr, CrystalDecisions.Shared.PaperSize)
 
-                    cr.PrintOptions.PageMargins.topMargin.Equals(ftm)
-                    cr.PrintOptions.PageMargins.leftMargin.Equals(fl)
-                    cr.PrintOptions.PageMargins.bottomMargin.Equals(fbm)
-                    cr.PrintOptions.PageMargins.rightMargin.Equals(flm)
+                    cr.PrintOptions.ApplyPageMargins(New PageMargins(CInt(fl), CInt(ftm), CInt(flm), CInt(fbm)))
 
                     cr.PrintToPrinter(1, False, 1, 1)
 
@@ -207,18 +195,13 @@ Partial Public Class Form8SalesEntry
 
                     cr.PrintOptions.PaperSize = CType(Paper_kindstr, CrystalDecisions.Shared.PaperSize)
 
-                    cr.PrintOptions.PageMargins.topMargin.Equals(ftm)
-                    cr.PrintOptions.PageMargins.leftMargin.Equals(fl)
-                    cr.PrintOptions.PageMargins.bottomMargin.Equals(fbm)
-                    cr.PrintOptions.PageMargins.rightMargin.Equals(flm)
+                    cr.PrintOptions.ApplyPageMargins(New PageMargins(CInt(fl), CInt(ftm), CInt(flm), CInt(fbm)))
 
                     cr.PrintToPrinter(1, False, 1, 1)
 
                     cr.Refresh()
 
-                ElseIf noofitems > 26 Then
-                    ' This runs only above 26 items. A bill of exactly 26 items matches no branch,
-                    ' so nothing prints and no warning shows.
+                ElseIf noofitems > 25 Then
                     MsgBox("Print Limit 26 Items", MsgBoxStyle.Exclamation, "Exceded")
 
                 End If
@@ -244,22 +227,20 @@ Partial Public Class Form8SalesEntry
 
                     cr.PrintOptions.PaperSize = CType(Paper_kindstr, CrystalDecisions.Shared.PaperSize)
 
-                    cr.PrintOptions.PageMargins.topMargin.Equals(ftm)
-                    cr.PrintOptions.PageMargins.leftMargin.Equals(fl)
-                    cr.PrintOptions.PageMargins.bottomMargin.Equals(fbm)
-                    cr.PrintOptions.PageMargins.rightMargin.Equals(flm)
+                    cr.PrintOptions.ApplyPageMargins(New PageMargins(CInt(fl), CInt(ftm), CInt(flm), CInt(fbm)))
 
                     cr.PrintToPrinter(1, False, 1, 1)
 
                     cr.Refresh()
 
 
-                ElseIf noofitems > 26 Then
-                    ' As above, a bill of exactly 26 items neither prints nor warns.
+                ElseIf noofitems > 25 Then
                     MsgBox("Print Limit 26 Items", MsgBoxStyle.Exclamation, "Exceded")
 
                 End If
             End If
+            cr.Close()
+            cr.Dispose()
 
         Catch ex As Exception
         End Try
