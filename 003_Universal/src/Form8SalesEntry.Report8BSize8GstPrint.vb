@@ -71,10 +71,7 @@ Partial Public Class Form8SalesEntry
                     ''''give papersize
                     cr.PrintOptions.PaperSize = ppp
 
-                    cr.PrintOptions.PageMargins.topMargin.Equals(top8b)
-                    cr.PrintOptions.PageMargins.leftMargin.Equals(left8b)
-                    cr.PrintOptions.PageMargins.bottomMargin.Equals(bottom8b)
-                    cr.PrintOptions.PageMargins.rightMargin.Equals(right8b)
+                    cr.PrintOptions.ApplyPageMargins(New CrystalDecisions.Shared.PageMargins(CInt(left8b), CInt(top8b), CInt(right8b), CInt(bottom8b)))
                     ' This prints one uncollated copy of page 1 only.
                     cr.PrintToPrinter(1, False, 1, 1)
                     cr.Refresh()
@@ -92,10 +89,7 @@ Partial Public Class Form8SalesEntry
                     ''''give papersize
                     cr.PrintOptions.PaperSize = ppp
 
-                    cr.PrintOptions.PageMargins.topMargin.Equals(top8b)
-                    cr.PrintOptions.PageMargins.leftMargin.Equals(left8b)
-                    cr.PrintOptions.PageMargins.bottomMargin.Equals(bottom8b)
-                    cr.PrintOptions.PageMargins.rightMargin.Equals(right8b)
+                    cr.PrintOptions.ApplyPageMargins(New CrystalDecisions.Shared.PageMargins(CInt(left8b), CInt(top8b), CInt(right8b), CInt(bottom8b)))
                     cr.PrintToPrinter(1, False, 1, 1)
                     cr.Refresh()
                 ElseIf items > 10 And items <= 15 Then
@@ -112,10 +106,7 @@ Partial Public Class Form8SalesEntry
                     ''''give papersize
                     cr.PrintOptions.PaperSize = ppp
 
-                    cr.PrintOptions.PageMargins.topMargin.Equals(top8b)
-                    cr.PrintOptions.PageMargins.leftMargin.Equals(left8b)
-                    cr.PrintOptions.PageMargins.bottomMargin.Equals(bottom8b)
-                    cr.PrintOptions.PageMargins.rightMargin.Equals(right8b)
+                    cr.PrintOptions.ApplyPageMargins(New CrystalDecisions.Shared.PageMargins(CInt(left8b), CInt(top8b), CInt(right8b), CInt(bottom8b)))
                     cr.PrintToPrinter(1, False, 1, 1)
                     cr.Refresh()
                 ElseIf items > 15 And items <= 20 Then
@@ -132,10 +123,7 @@ Partial Public Class Form8SalesEntry
                     ''''give papersize
                     cr.PrintOptions.PaperSize = ppp
 
-                    cr.PrintOptions.PageMargins.topMargin.Equals(top8b)
-                    cr.PrintOptions.PageMargins.leftMargin.Equals(left8b)
-                    cr.PrintOptions.PageMargins.bottomMargin.Equals(bottom8b)
-                    cr.PrintOptions.PageMargins.rightMargin.Equals(right8b)
+                    cr.PrintOptions.ApplyPageMargins(New CrystalDecisions.Shared.PageMargins(CInt(left8b), CInt(top8b), CInt(right8b), CInt(bottom8b)))
                     cr.PrintToPrinter(1, False, 1, 1)
                     cr.Refresh()
                 ElseIf items > 20 And items <= 25 Then
@@ -152,10 +140,7 @@ Partial Public Class Form8SalesEntry
                     ''''give papersize
                     cr.PrintOptions.PaperSize = ppp
 
-                    cr.PrintOptions.PageMargins.topMargin.Equals(top8b)
-                    cr.PrintOptions.PageMargins.leftMargin.Equals(left8b)
-                    cr.PrintOptions.PageMargins.bottomMargin.Equals(bottom8b)
-                    cr.PrintOptions.PageMargins.rightMargin.Equals(right8b)
+                    cr.PrintOptions.ApplyPageMargins(New CrystalDecisions.Shared.PageMargins(CInt(left8b), CInt(top8b), CInt(right8b), CInt(bottom8b)))
                     cr.PrintToPrinter(1, False, 1, 1)
                     cr.Refresh()
                 ElseIf items > 25 Then
@@ -172,10 +157,7 @@ Partial Public Class Form8SalesEntry
                     ''''give papersize
                     cr.PrintOptions.PaperSize = ppp
 
-                    cr.PrintOptions.PageMargins.topMargin.Equals(top8b)
-                    cr.PrintOptions.PageMargins.leftMargin.Equals(left8b)
-                    cr.PrintOptions.PageMargins.bottomMargin.Equals(bottom8b)
-                    cr.PrintOptions.PageMargins.rightMargin.Equals(right8b)
+                    cr.PrintOptions.ApplyPageMargins(New CrystalDecisions.Shared.PageMargins(CInt(left8b), CInt(top8b), CInt(right8b), CInt(bottom8b)))
                     Dim noofcopies As Integer
                     ' The number of pages comes from the grid's row count, not from items. Each 20
                     ' rows make one page, rounded up. For example, 47 rows gives 2.35, which
@@ -190,10 +172,7 @@ Partial Public Class Form8SalesEntry
                         noofcopies = chklen
                     Else
                         Dim str As String
-                        ' This relies on "." as the decimal separator in the current culture's
-                        ' number text. With any other separator, IndexOf returns -1, Substring
-                        ' throws, and the Catch reports it.
-                        Dim indexof As Integer = chklen.IndexOf(".")
+                        Dim indexof As Integer = chklen.IndexOf(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
                         str = chklen.Substring(0, indexof)
                         ' Because one operand is numeric, VB converts the string and adds
                         ' numerically. So "2" + 1 gives 3, not "21".
@@ -221,10 +200,7 @@ Partial Public Class Form8SalesEntry
                     ''''give papersize
                     cr.PrintOptions.PaperSize = ppp
 
-                    cr.PrintOptions.PageMargins.topMargin.Equals(top8b)
-                    cr.PrintOptions.PageMargins.leftMargin.Equals(left8b)
-                    cr.PrintOptions.PageMargins.bottomMargin.Equals(bottom8b)
-                    cr.PrintOptions.PageMargins.rightMargin.Equals(right8b)
+                    cr.PrintOptions.ApplyPageMargins(New CrystalDecisions.Shared.PageMargins(CInt(left8b), CInt(top8b), CInt(right8b), CInt(bottom8b)))
                     cr.PrintToPrinter(1, False, 1, 1)
                     cr.Refresh()
                 ElseIf items > 25 Then
@@ -241,10 +217,7 @@ Partial Public Class Form8SalesEntry
                     ''''give papersize
                     cr.PrintOptions.PaperSize = ppp
 
-                    cr.PrintOptions.PageMargins.topMargin.Equals(top8b)
-                    cr.PrintOptions.PageMargins.leftMargin.Equals(left8b)
-                    cr.PrintOptions.PageMargins.bottomMargin.Equals(bottom8b)
-                    cr.PrintOptions.PageMargins.rightMargin.Equals(right8b)
+                    cr.PrintOptions.ApplyPageMargins(New CrystalDecisions.Shared.PageMargins(CInt(left8b), CInt(top8b), CInt(right8b), CInt(bottom8b)))
                     Dim noofcopies As Integer
                     ' This uses the same rounding-up of rows/20 as the NO/COMHALF branch above.
                     ' For example, 21 rows gives 1.05, so 2 pages.
@@ -255,7 +228,7 @@ Partial Public Class Form8SalesEntry
                         noofcopies = chklen
                     Else
                         Dim str As String
-                        Dim indexof As Integer = chklen.IndexOf(".")
+                        Dim indexof As Integer = chklen.IndexOf(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
                         str = chklen.Substring(0, indexof)
                         noofcopies = str + 1
                     End If
@@ -264,9 +237,11 @@ Partial Public Class Form8SalesEntry
                 End If
 
             End If
+            cr.Close()
+            cr.Dispose()
         Catch ex As Exception
             ' Any failure here shows the message and stops the printing: a missing company row, a
-            ' database error, a printer error or the page count parse.
+            ' database error or a printer error.
             MsgBox(ex.Message)
         End Try
     End Sub
