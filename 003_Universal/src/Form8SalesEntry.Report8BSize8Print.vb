@@ -142,12 +142,7 @@ Partial Public Class Form8SalesEntry
                         End If
                     Next k
                     cr.PrintOptions.PaperSize = s
-                    With cr.PrintOptions.PageMargins
-                        .topMargin.Equals(topmar)
-                        .leftMargin.Equals(leftmar)
-                        .bottomMargin.Equals(bottommar)
-                        .rightMargin.Equals(rightmar)
-                    End With
+                    cr.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftmar), CInt(topmar), CInt(rightmar), CInt(bottommar)))
 
                     ' Prints one copy, uncollated, pages 1 to 1. This works because the chosen
                     ' paper length is meant to fit the whole bill on one page.
@@ -163,12 +158,7 @@ Partial Public Class Form8SalesEntry
                         End If
                     Next k
                     cr.PrintOptions.PaperSize = v
-                    With cr.PrintOptions.PageMargins
-                        .topMargin.Equals(topmar)
-                        .leftMargin.Equals(leftmar)
-                        .bottomMargin.Equals(bottommar)
-                        .rightMargin.Equals(rightmar)
-                    End With
+                    cr.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftmar), CInt(topmar), CInt(rightmar), CInt(bottommar)))
 
                     cr.PrintToPrinter(1, False, 1, 1)
                     cr.Refresh()
@@ -181,12 +171,7 @@ Partial Public Class Form8SalesEntry
                         End If
                     Next k
                     cr.PrintOptions.PaperSize = y
-                    With cr.PrintOptions.PageMargins
-                        .topMargin.Equals(topmar)
-                        .leftMargin.Equals(leftmar)
-                        .bottomMargin.Equals(bottommar)
-                        .rightMargin.Equals(rightmar)
-                    End With
+                    cr.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftmar), CInt(topmar), CInt(rightmar), CInt(bottommar)))
 
                     cr.PrintToPrinter(1, False, 1, 1)
                     cr.Refresh()
@@ -199,12 +184,7 @@ Partial Public Class Form8SalesEntry
                         End If
                     Next k
                     cr.PrintOptions.PaperSize = ab
-                    With cr.PrintOptions.PageMargins
-                        .topMargin.Equals(topmar)
-                        .leftMargin.Equals(leftmar)
-                        .bottomMargin.Equals(bottommar)
-                        .rightMargin.Equals(rightmar)
-                    End With
+                    cr.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftmar), CInt(topmar), CInt(rightmar), CInt(bottommar)))
 
                     cr.PrintToPrinter(1, False, 1, 1)
                     cr.Refresh()
@@ -217,12 +197,7 @@ Partial Public Class Form8SalesEntry
                         End If
                     Next k
                     cr.PrintOptions.PaperSize = ae
-                    With cr.PrintOptions.PageMargins
-                        .topMargin.Equals(topmar)
-                        .leftMargin.Equals(leftmar)
-                        .bottomMargin.Equals(bottommar)
-                        .rightMargin.Equals(rightmar)
-                    End With
+                    cr.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftmar), CInt(topmar), CInt(rightmar), CInt(bottommar)))
 
                     cr.PrintToPrinter(1, False, 1, 1)
                     cr.Refresh()
@@ -235,12 +210,7 @@ Partial Public Class Form8SalesEntry
                         End If
                     Next k
                     cr.PrintOptions.PaperSize = ak
-                    With cr.PrintOptions.PageMargins
-                        .topMargin.Equals(topmar)
-                        .leftMargin.Equals(leftmar)
-                        .bottomMargin.Equals(bottommar)
-                        .rightMargin.Equals(rightmar)
-                    End With
+                    cr.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftmar), CInt(topmar), CInt(rightmar), CInt(bottommar)))
 
                     Dim val1 As Double
                     Dim page As Double
@@ -256,12 +226,12 @@ Partial Public Class Form8SalesEntry
                     Dim res As Integer
                     Dim testrun As Boolean
                     ' A whole-number quotient parses, so it is used as the page count directly.
-                    ' Otherwise the digits before "." plus one round the fraction up.
+                    ' Otherwise the digits before the decimal separator, plus one, round it up.
                     testrun = Integer.TryParse(conval2, page)
                     If testrun = True Then
                         i = pg
                     Else
-                        res = pg.IndexOf(".")
+                        res = pg.IndexOf(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
                         Dim testpage As String
                         testpage = pg.Substring(0, res)
                         i = testpage + 1
@@ -282,12 +252,7 @@ Partial Public Class Form8SalesEntry
                         End If
                     Next k
                     cr.PrintOptions.PaperSize = aq
-                    With cr.PrintOptions.PageMargins
-                        .topMargin.Equals(topmar)
-                        .leftMargin.Equals(leftmar)
-                        .bottomMargin.Equals(bottommar)
-                        .rightMargin.Equals(rightmar)
-                    End With
+                    cr.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftmar), CInt(topmar), CInt(rightmar), CInt(bottommar)))
 
                     cr.PrintToPrinter(1, False, 1, 1)
                     cr.Refresh()
@@ -300,12 +265,7 @@ Partial Public Class Form8SalesEntry
                         End If
                     Next k
                     cr.PrintOptions.PaperSize = aw
-                    With cr.PrintOptions.PageMargins
-                        .topMargin.Equals(topmar)
-                        .leftMargin.Equals(leftmar)
-                        .bottomMargin.Equals(bottommar)
-                        .rightMargin.Equals(rightmar)
-                    End With
+                    cr.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftmar), CInt(topmar), CInt(rightmar), CInt(bottommar)))
 
                     Dim val1 As Double
                     Dim page As Double
@@ -323,7 +283,7 @@ Partial Public Class Form8SalesEntry
                     If testrun = True Then
                         i = pg
                     Else
-                        res = pg.IndexOf(".")
+                        res = pg.IndexOf(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
                         Dim testpage As String
                         testpage = pg.Substring(0, res)
                         i = testpage + 1
@@ -332,6 +292,8 @@ Partial Public Class Form8SalesEntry
                     cr.Refresh()
                 End If
             End If
+            cr.Close()
+            cr.Dispose()
         Catch ex As Exception
             ' Reports any exception, including a missing settings row or a query failure. Nothing
             ' is retried, and pages already sent to the printer stay sent.
