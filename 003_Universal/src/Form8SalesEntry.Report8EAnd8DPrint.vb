@@ -58,10 +58,7 @@ Partial Public Class Form8SalesEntry
             ' If the printer has no paper with that exact name, papersize keeps its default of 0,
             ' and 0 is what gets assigned here.
             report8e.PrintOptions.PaperSize = papersize
-            report8e.PrintOptions.PageMargins.topMargin.Equals(topmargin8e)
-            report8e.PrintOptions.PageMargins.leftMargin.Equals(leftmargin8e)
-            report8e.PrintOptions.PageMargins.bottomMargin.Equals(bottommargin8e)
-            report8e.PrintOptions.PageMargins.rightMargin.Equals(rightmargin8e)
+            report8e.PrintOptions.ApplyPageMargins(New CrystalDecisions.Shared.PageMargins(CInt(leftmargin8e), CInt(topmargin8e), CInt(rightmargin8e), CInt(bottommargin8e)))
             ' Arguments are one copy, not collated, pages 1 to 1, so only the first page of the
             ' bill is printed.
             report8e.PrintToPrinter(1, False, 1, 1)
@@ -78,10 +75,7 @@ Partial Public Class Form8SalesEntry
                 End If
             Next
             report8e.PrintOptions.PaperSize = papersize
-            report8e.PrintOptions.PageMargins.topMargin.Equals(topmargin8e)
-            report8e.PrintOptions.PageMargins.leftMargin.Equals(leftmargin8e)
-            report8e.PrintOptions.PageMargins.bottomMargin.Equals(bottommargin8e)
-            report8e.PrintOptions.PageMargins.rightMargin.Equals(rightmargin8e)
+            report8e.PrintOptions.ApplyPageMargins(New CrystalDecisions.Shared.PageMargins(CInt(leftmargin8e), CInt(topmargin8e), CInt(rightmargin8e), CInt(bottommargin8e)))
             report8e.PrintToPrinter(1, False, 1, 1)
             report8e.Refresh()
         ElseIf (noofitemss > 10 And noofitemss <= 15) Then
@@ -96,10 +90,7 @@ Partial Public Class Form8SalesEntry
                 End If
             Next
             report8e.PrintOptions.PaperSize = papersize
-            report8e.PrintOptions.PageMargins.topMargin.Equals(topmargin8e)
-            report8e.PrintOptions.PageMargins.leftMargin.Equals(leftmargin8e)
-            report8e.PrintOptions.PageMargins.bottomMargin.Equals(bottommargin8e)
-            report8e.PrintOptions.PageMargins.rightMargin.Equals(rightmargin8e)
+            report8e.PrintOptions.ApplyPageMargins(New CrystalDecisions.Shared.PageMargins(CInt(leftmargin8e), CInt(topmargin8e), CInt(rightmargin8e), CInt(bottommargin8e)))
             report8e.PrintToPrinter(1, False, 1, 1)
             report8e.Refresh()
 
@@ -116,10 +107,7 @@ Partial Public Class Form8SalesEntry
                 End If
             Next
             report8e.PrintOptions.PaperSize = papersize
-            report8e.PrintOptions.PageMargins.topMargin.Equals(topmargin8e)
-            report8e.PrintOptions.PageMargins.leftMargin.Equals(leftmargin8e)
-            report8e.PrintOptions.PageMargins.bottomMargin.Equals(bottommargin8e)
-            report8e.PrintOptions.PageMargins.rightMargin.Equals(rightmargin8e)
+            report8e.PrintOptions.ApplyPageMargins(New CrystalDecisions.Shared.PageMargins(CInt(leftmargin8e), CInt(topmargin8e), CInt(rightmargin8e), CInt(bottommargin8e)))
             report8e.PrintToPrinter(1, False, 1, 1)
             report8e.Refresh()
         ElseIf (noofitemss > 20 And noofitemss <= 25) Then
@@ -137,10 +125,12 @@ Partial Public Class Form8SalesEntry
             report8e.PrintToPrinter(1, False, 1, 1)
             report8e.Refresh()
 
-        ElseIf noofitemss > 26 Then
+        ElseIf noofitemss > 25 Then
             ' When this message appears, nothing is printed.
             MsgBox("Print Limit 26 Items", MsgBoxStyle.Exclamation, "Exceded")
         End If
+        report8e.Close()
+        report8e.Dispose()
     End Sub
     ''' <summary>
     ''' Prints the most recent bill on the 6-inch-wide layout. The report is chosen from the company
@@ -210,10 +200,7 @@ Partial Public Class Form8SalesEntry
                     End If
                 Next
                 report8e.PrintOptions.PaperSize = papersize
-                report8e.PrintOptions.PageMargins.topMargin.Equals(topmargin8e)
-                report8e.PrintOptions.PageMargins.leftMargin.Equals(leftmargin8e)
-                report8e.PrintOptions.PageMargins.bottomMargin.Equals(bottommargin8e)
-                report8e.PrintOptions.PageMargins.rightMargin.Equals(rightmargin8e)
+                report8e.PrintOptions.ApplyPageMargins(New CrystalDecisions.Shared.PageMargins(CInt(leftmargin8e), CInt(topmargin8e), CInt(rightmargin8e), CInt(bottommargin8e)))
                 report8e.PrintToPrinter(1, False, 1, 1)
                 report8e.Refresh()
             ElseIf (noofitemss > 5 And noofitemss <= 10) Then
@@ -228,10 +215,7 @@ Partial Public Class Form8SalesEntry
                     End If
                 Next
                 report8e.PrintOptions.PaperSize = papersize
-                report8e.PrintOptions.PageMargins.topMargin.Equals(topmargin8e)
-                report8e.PrintOptions.PageMargins.leftMargin.Equals(leftmargin8e)
-                report8e.PrintOptions.PageMargins.bottomMargin.Equals(bottommargin8e)
-                report8e.PrintOptions.PageMargins.rightMargin.Equals(rightmargin8e)
+                report8e.PrintOptions.ApplyPageMargins(New CrystalDecisions.Shared.PageMargins(CInt(leftmargin8e), CInt(topmargin8e), CInt(rightmargin8e), CInt(bottommargin8e)))
                 report8e.PrintToPrinter(1, False, 1, 1)
                 report8e.Refresh()
             ElseIf (noofitemss > 10 And noofitemss <= 15) Then
@@ -246,10 +230,7 @@ Partial Public Class Form8SalesEntry
                     End If
                 Next
                 report8e.PrintOptions.PaperSize = papersize
-                report8e.PrintOptions.PageMargins.topMargin.Equals(topmargin8e)
-                report8e.PrintOptions.PageMargins.leftMargin.Equals(leftmargin8e)
-                report8e.PrintOptions.PageMargins.bottomMargin.Equals(bottommargin8e)
-                report8e.PrintOptions.PageMargins.rightMargin.Equals(rightmargin8e)
+                report8e.PrintOptions.ApplyPageMargins(New CrystalDecisions.Shared.PageMargins(CInt(leftmargin8e), CInt(topmargin8e), CInt(rightmargin8e), CInt(bottommargin8e)))
                 report8e.PrintToPrinter(1, False, 1, 1)
                 report8e.Refresh()
 
@@ -265,10 +246,7 @@ Partial Public Class Form8SalesEntry
                     End If
                 Next
                 report8e.PrintOptions.PaperSize = papersize
-                report8e.PrintOptions.PageMargins.topMargin.Equals(topmargin8e)
-                report8e.PrintOptions.PageMargins.leftMargin.Equals(leftmargin8e)
-                report8e.PrintOptions.PageMargins.bottomMargin.Equals(bottommargin8e)
-                report8e.PrintOptions.PageMargins.rightMargin.Equals(rightmargin8e)
+                report8e.PrintOptions.ApplyPageMargins(New CrystalDecisions.Shared.PageMargins(CInt(leftmargin8e), CInt(topmargin8e), CInt(rightmargin8e), CInt(bottommargin8e)))
                 report8e.PrintToPrinter(1, False, 1, 1)
                 report8e.Refresh()
 
@@ -284,14 +262,11 @@ Partial Public Class Form8SalesEntry
                     End If
                 Next
                 report8e.PrintOptions.PaperSize = papersize
-                report8e.PrintOptions.PageMargins.topMargin.Equals(topmargin8e)
-                report8e.PrintOptions.PageMargins.leftMargin.Equals(leftmargin8e)
-                report8e.PrintOptions.PageMargins.bottomMargin.Equals(bottommargin8e)
-                report8e.PrintOptions.PageMargins.rightMargin.Equals(rightmargin8e)
+                report8e.PrintOptions.ApplyPageMargins(New CrystalDecisions.Shared.PageMargins(CInt(leftmargin8e), CInt(topmargin8e), CInt(rightmargin8e), CInt(bottommargin8e)))
                 report8e.PrintToPrinter(1, False, 1, 1)
                 report8e.Refresh()
 
-            ElseIf noofitemss > 26 Then
+            ElseIf noofitemss > 25 Then
                 MsgBox("Print Limit 26 Items", MsgBoxStyle.Exclamation, "Exceded")
             End If
         Else
@@ -309,18 +284,17 @@ Partial Public Class Form8SalesEntry
                     End If
                 Next
                 report8e.PrintOptions.PaperSize = papersize
-                report8e.PrintOptions.PageMargins.topMargin.Equals(topmargin8e)
-                report8e.PrintOptions.PageMargins.leftMargin.Equals(leftmargin8e)
-                report8e.PrintOptions.PageMargins.bottomMargin.Equals(bottommargin8e)
-                report8e.PrintOptions.PageMargins.rightMargin.Equals(rightmargin8e)
+                report8e.PrintOptions.ApplyPageMargins(New CrystalDecisions.Shared.PageMargins(CInt(leftmargin8e), CInt(topmargin8e), CInt(rightmargin8e), CInt(bottommargin8e)))
                 report8e.PrintToPrinter(1, False, 1, 1)
                 report8e.Refresh()
-            ElseIf noofitemss > 26 Then
+            ElseIf noofitemss > 25 Then
                 ' This matches the limit message in the "NO" branch, and nothing is printed in
                 ' this case.
                 MsgBox("Print Limit 26 Items", MsgBoxStyle.Exclamation, "Exceded")
             End If
         End If
+        report8e.Close()
+        report8e.Dispose()
     End Sub
 
 End Class
