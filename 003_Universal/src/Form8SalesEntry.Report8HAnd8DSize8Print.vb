@@ -80,12 +80,7 @@ Partial Public Class Form8SalesEntry
                 ' The Integer turns into the Crystal PaperSize value through implicit conversion.
                 ' If the printer has no form with the searched name, p keeps its default of 0.
                 rptdoc.PrintOptions.PaperSize = p
-                With rptdoc.PrintOptions.PageMargins
-                    .topMargin.Equals(topmargin8h)
-                    .leftMargin.Equals(leftmargin8h)
-                    .bottomMargin.Equals(bottommargin8h)
-                    .rightMargin.Equals(rightmargin8h)
-                End With
+                rptdoc.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftmargin8h), CInt(topmargin8h), CInt(rightmargin8h), CInt(bottommargin8h)))
 
                 ' The arguments ask for 1 copy, uncollated, pages 1 to 1, so only the first page
                 ' prints; the bill must fit one sheet, which is why the item count picks the paper
@@ -102,12 +97,7 @@ Partial Public Class Form8SalesEntry
                     End If
                 Next
                 rptdoc.PrintOptions.PaperSize = q
-                With rptdoc.PrintOptions.PageMargins
-                    .topMargin.Equals(topmargin8h)
-                    .leftMargin.Equals(leftmargin8h)
-                    .bottomMargin.Equals(bottommargin8h)
-                    .rightMargin.Equals(rightmargin8h)
-                End With
+                rptdoc.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftmargin8h), CInt(topmargin8h), CInt(rightmargin8h), CInt(bottommargin8h)))
 
                 rptdoc.PrintToPrinter(1, False, 1, 1)
                 rptdoc.Refresh()
@@ -120,12 +110,7 @@ Partial Public Class Form8SalesEntry
                     End If
                 Next
                 rptdoc.PrintOptions.PaperSize = r
-                With rptdoc.PrintOptions.PageMargins
-                    .topMargin.Equals(topmargin8h)
-                    .leftMargin.Equals(leftmargin8h)
-                    .bottomMargin.Equals(bottommargin8h)
-                    .rightMargin.Equals(rightmargin8h)
-                End With
+                rptdoc.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftmargin8h), CInt(topmargin8h), CInt(rightmargin8h), CInt(bottommargin8h)))
 
                 rptdoc.PrintToPrinter(1, False, 1, 1)
                 rptdoc.Refresh()
@@ -138,12 +123,7 @@ Partial Public Class Form8SalesEntry
                     End If
                 Next
                 rptdoc.PrintOptions.PaperSize = s
-                With rptdoc.PrintOptions.PageMargins
-                    .topMargin.Equals(topmargin8h)
-                    .leftMargin.Equals(leftmargin8h)
-                    .bottomMargin.Equals(bottommargin8h)
-                    .rightMargin.Equals(rightmargin8h)
-                End With
+                rptdoc.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftmargin8h), CInt(topmargin8h), CInt(rightmargin8h), CInt(bottommargin8h)))
 
                 rptdoc.PrintToPrinter(1, False, 1, 1)
                 rptdoc.Refresh()
@@ -156,18 +136,13 @@ Partial Public Class Form8SalesEntry
                     End If
                 Next
                 rptdoc.PrintOptions.PaperSize = t
-                With rptdoc.PrintOptions.PageMargins
-                    .topMargin.Equals(topmargin8h)
-                    .leftMargin.Equals(leftmargin8h)
-                    .bottomMargin.Equals(bottommargin8h)
-                    .rightMargin.Equals(rightmargin8h)
-                End With
+                rptdoc.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftmargin8h), CInt(topmargin8h), CInt(rightmargin8h), CInt(bottommargin8h)))
 
                 rptdoc.PrintToPrinter(1, False, 1, 1)
                 rptdoc.Refresh()
 
 
-            ElseIf noofitems > 26 Then
+            ElseIf noofitems > 25 Then
                 MsgBox("Print Limit 26 Items", MsgBoxStyle.Exclamation, "Exceded")
             End If
         Else
@@ -180,20 +155,17 @@ Partial Public Class Form8SalesEntry
                     End If
                 Next
                 rptdoc.PrintOptions.PaperSize = u
-                With rptdoc.PrintOptions.PageMargins
-                    .topMargin.Equals(topmargin8h)
-                    .leftMargin.Equals(leftmargin8h)
-                    .bottomMargin.Equals(bottommargin8h)
-                    .rightMargin.Equals(rightmargin8h)
-                End With
+                rptdoc.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftmargin8h), CInt(topmargin8h), CInt(rightmargin8h), CInt(bottommargin8h)))
 
                 rptdoc.PrintToPrinter(1, False, 1, 1)
                 rptdoc.Refresh()
 
-            ElseIf noofitems > 26 Then
+            ElseIf noofitems > 25 Then
                 MsgBox("Print Limit 26 Items", MsgBoxStyle.Exclamation, "Exceded")
             End If
         End If
+        rptdoc.Close()
+        rptdoc.Dispose()
     End Sub
     ''' <summary>
     ''' This is the 8-inch-wide counterpart of report8hprint. It reads the spacing flag from column
@@ -254,12 +226,7 @@ Partial Public Class Form8SalesEntry
                     End If
                 Next
                 rptdoc.PrintOptions.PaperSize = p
-                With rptdoc.PrintOptions.PageMargins
-                    .topMargin.Equals(topmargin8d)
-                    .leftMargin.Equals(leftmargin8d)
-                    .bottomMargin.Equals(bottommargin8d)
-                    .rightMargin.Equals(rightmargin8d)
-                End With
+                rptdoc.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftmargin8d), CInt(topmargin8d), CInt(rightmargin8d), CInt(bottommargin8d)))
 
                 rptdoc.PrintToPrinter(1, False, 1, 1)
                 rptdoc.Refresh()
@@ -272,12 +239,7 @@ Partial Public Class Form8SalesEntry
                     End If
                 Next
                 rptdoc.PrintOptions.PaperSize = q
-                With rptdoc.PrintOptions.PageMargins
-                    .topMargin.Equals(topmargin8d)
-                    .leftMargin.Equals(leftmargin8d)
-                    .bottomMargin.Equals(bottommargin8d)
-                    .rightMargin.Equals(rightmargin8d)
-                End With
+                rptdoc.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftmargin8d), CInt(topmargin8d), CInt(rightmargin8d), CInt(bottommargin8d)))
 
                 rptdoc.PrintToPrinter(1, False, 1, 1)
                 rptdoc.Refresh()
@@ -290,12 +252,7 @@ Partial Public Class Form8SalesEntry
                     End If
                 Next
                 rptdoc.PrintOptions.PaperSize = r
-                With rptdoc.PrintOptions.PageMargins
-                    .topMargin.Equals(topmargin8d)
-                    .leftMargin.Equals(leftmargin8d)
-                    .bottomMargin.Equals(bottommargin8d)
-                    .rightMargin.Equals(rightmargin8d)
-                End With
+                rptdoc.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftmargin8d), CInt(topmargin8d), CInt(rightmargin8d), CInt(bottommargin8d)))
 
                 rptdoc.PrintToPrinter(1, False, 1, 1)
                 rptdoc.Refresh()
@@ -308,12 +265,7 @@ Partial Public Class Form8SalesEntry
                     End If
                 Next
                 rptdoc.PrintOptions.PaperSize = s
-                With rptdoc.PrintOptions.PageMargins
-                    .topMargin.Equals(topmargin8d)
-                    .leftMargin.Equals(leftmargin8d)
-                    .bottomMargin.Equals(bottommargin8d)
-                    .rightMargin.Equals(rightmargin8d)
-                End With
+                rptdoc.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftmargin8d), CInt(topmargin8d), CInt(rightmargin8d), CInt(bottommargin8d)))
 
                 rptdoc.PrintToPrinter(1, False, 1, 1)
                 rptdoc.Refresh()
@@ -326,17 +278,12 @@ Partial Public Class Form8SalesEntry
                     End If
                 Next
                 rptdoc.PrintOptions.PaperSize = t
-                With rptdoc.PrintOptions.PageMargins
-                    .topMargin.Equals(topmargin8d)
-                    .leftMargin.Equals(leftmargin8d)
-                    .bottomMargin.Equals(bottommargin8d)
-                    .rightMargin.Equals(rightmargin8d)
-                End With
+                rptdoc.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftmargin8d), CInt(topmargin8d), CInt(rightmargin8d), CInt(bottommargin8d)))
 
                 rptdoc.PrintToPrinter(1, False, 1, 1)
                 rptdoc.Refresh()
 
-            ElseIf noofitems > 26 Then
+            ElseIf noofitems > 25 Then
                 MsgBox("Print Limit 26 Items", MsgBoxStyle.Exclamation, "Exceded")
             End If
         Else
@@ -350,20 +297,17 @@ Partial Public Class Form8SalesEntry
                 Next
 
                 rptdoc.PrintOptions.PaperSize = u
-                With rptdoc.PrintOptions.PageMargins
-                    .topMargin.Equals(topmargin8d)
-                    .leftMargin.Equals(leftmargin8d)
-                    .bottomMargin.Equals(bottommargin8d)
-                    .rightMargin.Equals(rightmargin8d)
-                End With
+                rptdoc.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftmargin8d), CInt(topmargin8d), CInt(rightmargin8d), CInt(bottommargin8d)))
 
                 rptdoc.PrintToPrinter(1, False, 1, 1)
                 rptdoc.Refresh()
 
 
-            ElseIf noofitems > 26 Then
+            ElseIf noofitems > 25 Then
                 MsgBox("Print Limit 26 Items", MsgBoxStyle.Exclamation, "Exceded")
             End If
         End If
+        rptdoc.Close()
+        rptdoc.Dispose()
     End Sub
 End Class
