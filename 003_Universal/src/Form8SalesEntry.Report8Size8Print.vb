@@ -126,10 +126,7 @@ Partial Public Class Form8SalesEntry
                 ' If the default printer has no paper with this name, kind1 keeps its initial 0
                 ' and that value is assigned.
                 rpt5.PrintOptions.PaperSize = kind1
-                rpt5.PrintOptions.PageMargins.topMargin.Equals(topmargin8)
-                rpt5.PrintOptions.PageMargins.leftMargin.Equals(leftmargin8)
-                rpt5.PrintOptions.PageMargins.bottomMargin.Equals(bottommargin8)
-                rpt5.PrintOptions.PageMargins.rightMargin.Equals(rightmargin8)
+                rpt5.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftmargin8), CInt(topmargin8), CInt(rightmargin8), CInt(bottommargin8)))
                 ' Arguments are one copy, uncollated, from page 1 to page 1.
                 rpt5.PrintToPrinter(1, False, 1, 1)
                 rpt5.Refresh()
@@ -144,10 +141,7 @@ Partial Public Class Form8SalesEntry
                     End If
                 Next
                 rpt5.PrintOptions.PaperSize = kind2
-                rpt5.PrintOptions.PageMargins.topMargin.Equals(topmargin8)
-                rpt5.PrintOptions.PageMargins.leftMargin.Equals(leftmargin8)
-                rpt5.PrintOptions.PageMargins.bottomMargin.Equals(bottommargin8)
-                rpt5.PrintOptions.PageMargins.rightMargin.Equals(rightmargin8)
+                rpt5.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftmargin8), CInt(topmargin8), CInt(rightmargin8), CInt(bottommargin8)))
                 rpt5.PrintToPrinter(1, False, 1, 1)
                 rpt5.Refresh()
 
@@ -161,10 +155,7 @@ Partial Public Class Form8SalesEntry
                     End If
                 Next
                 rpt5.PrintOptions.PaperSize = kind3
-                rpt5.PrintOptions.PageMargins.topMargin.Equals(topmargin8)
-                rpt5.PrintOptions.PageMargins.leftMargin.Equals(leftmargin8)
-                rpt5.PrintOptions.PageMargins.bottomMargin.Equals(bottommargin8)
-                rpt5.PrintOptions.PageMargins.rightMargin.Equals(rightmargin8)
+                rpt5.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftmargin8), CInt(topmargin8), CInt(rightmargin8), CInt(bottommargin8)))
                 rpt5.PrintToPrinter(1, False, 1, 1)
                 rpt5.Refresh()
             ElseIf NoOfItems8 > 15 And NoOfItems8 <= 20 Then
@@ -177,10 +168,7 @@ Partial Public Class Form8SalesEntry
                     End If
                 Next
                 rpt5.PrintOptions.PaperSize = kind4
-                rpt5.PrintOptions.PageMargins.topMargin.Equals(topmargin8)
-                rpt5.PrintOptions.PageMargins.leftMargin.Equals(leftmargin8)
-                rpt5.PrintOptions.PageMargins.bottomMargin.Equals(bottommargin8)
-                rpt5.PrintOptions.PageMargins.rightMargin.Equals(rightmargin8)
+                rpt5.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftmargin8), CInt(topmargin8), CInt(rightmargin8), CInt(bottommargin8)))
                 rpt5.PrintToPrinter(1, False, 1, 1)
                 rpt5.Refresh()
             ElseIf NoOfItems8 > 20 And NoOfItems8 <= 25 Then
@@ -210,10 +198,7 @@ Partial Public Class Form8SalesEntry
                     End If
                 Next
                 rpt5.PrintOptions.PaperSize = kind5
-                rpt5.PrintOptions.PageMargins.topMargin.Equals(topmargin8)
-                rpt5.PrintOptions.PageMargins.leftMargin.Equals(leftmargin8)
-                rpt5.PrintOptions.PageMargins.bottomMargin.Equals(bottommargin8)
-                rpt5.PrintOptions.PageMargins.rightMargin.Equals(rightmargin8)
+                rpt5.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftmargin8), CInt(topmargin8), CInt(rightmargin8), CInt(bottommargin8)))
                 ' Five rows are added before dividing by 24 rows per page, and any fraction rounds
                 ' up to the next page. For example, 30 items gives 35 / 24 = 1.458, so 2 pages; 43
                 ' items gives 48 / 24 = 2 exactly, so 2 pages.
@@ -226,9 +211,7 @@ Partial Public Class Form8SalesEntry
                 If Integer.TryParse(strValue, pageqty) Then
                     copy = strValue
                 Else
-                    ' This step expects "." as the decimal separator in the current culture's
-                    ' number text.
-                    Dim intIndex As Integer = strValue.IndexOf(".")
+                    Dim intIndex As Integer = strValue.IndexOf(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
                     Dim pagenumber As String = strValue.Substring(0, intIndex)
                     copy = CDbl(pagenumber) + 1
                 End If
@@ -247,10 +230,8 @@ Partial Public Class Form8SalesEntry
                         Exit For
                     End If
                 Next
-                rpt5.PrintOptions.PageMargins.topMargin.Equals(topmargin8)
-                rpt5.PrintOptions.PageMargins.leftMargin.Equals(leftmargin8)
-                rpt5.PrintOptions.PageMargins.bottomMargin.Equals(bottommargin8)
-                rpt5.PrintOptions.PageMargins.rightMargin.Equals(rightmargin8)
+                rpt5.PrintOptions.PaperSize = kind4
+                rpt5.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftmargin8), CInt(topmargin8), CInt(rightmargin8), CInt(bottommargin8)))
                 rpt5.PrintToPrinter(1, False, 1, 1)
                 rpt5.Refresh()
             Else
@@ -263,10 +244,7 @@ Partial Public Class Form8SalesEntry
                     End If
                 Next
                 rpt5.PrintOptions.PaperSize = kind5
-                rpt5.PrintOptions.PageMargins.topMargin.Equals(topmargin8)
-                rpt5.PrintOptions.PageMargins.leftMargin.Equals(leftmargin8)
-                rpt5.PrintOptions.PageMargins.bottomMargin.Equals(bottommargin8)
-                rpt5.PrintOptions.PageMargins.rightMargin.Equals(rightmargin8)
+                rpt5.PrintOptions.ApplyPageMargins(New PageMargins(CInt(leftmargin8), CInt(topmargin8), CInt(rightmargin8), CInt(bottommargin8)))
                 ' Here there is no five-row allowance. For example, 30 items gives 30 / 24 = 1.25,
                 ' so 2 pages; 48 items gives exactly 2.
                 Dim pages As Double = Val(NoOfItems8) / 24
@@ -276,7 +254,7 @@ Partial Public Class Form8SalesEntry
                 If Integer.TryParse(strValue, pageqty) Then
                     copy = strValue
                 Else
-                    Dim intIndex As Integer = strValue.IndexOf(".")
+                    Dim intIndex As Integer = strValue.IndexOf(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
                     Dim pagenumber As String = strValue.Substring(0, intIndex)
                     copy = CDbl(pagenumber) + 1
                 End If
@@ -284,6 +262,8 @@ Partial Public Class Form8SalesEntry
                 rpt5.Refresh()
             End If
         End If
+        rpt5.Close()
+        rpt5.Dispose()
     End Sub
 
 End Class
