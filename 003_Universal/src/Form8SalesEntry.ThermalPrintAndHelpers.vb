@@ -146,7 +146,7 @@ Partial Public Class Form8SalesEntry
             breaky = tot
         Else
 
-            ind = tot.IndexOf(".")
+            ind = tot.IndexOf(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
             pc = tot.Substring(0, ind)
             breaky = (CDbl(pc) + 1)
         End If
@@ -265,7 +265,7 @@ Partial Public Class Form8SalesEntry
                 breaky = tot
             Else
 
-                ind = tot.IndexOf(".")
+                ind = tot.IndexOf(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
                 pc = tot.Substring(0, ind)
                 breaky = (CDbl(pc) + 1)
             End If
