@@ -188,7 +188,7 @@ Partial Public Class Fx_TrialBalance
         ' The upper bound is one day past the picker value, so BETWEEN also takes in rows up to
         ' the same time on the following day. An end of the 31st at 10:00 becomes the 1st at
         ' 10:00.
-        cmd4.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.AddDays(1)
+        cmd4.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.Date.AddDays(1)
         Dim dtr2 As SqlClient.SqlDataReader
 
         dtr2 = cmd4.ExecuteReader
@@ -203,7 +203,7 @@ Partial Public Class Fx_TrialBalance
         Dim cmdt5 As New SqlClient.SqlCommand("Select sum(camt) from salesaccounts where sstatus=0 and dop between @from and @to AND (acc_type = 0) and chno='nill' and status=1", con.dupcon)
 
         cmdt5.Parameters.Add("@from", SqlDbType.DateTime).Value = dtpFromdate.Text.Trim
-        cmdt5.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.AddDays(1)
+        cmdt5.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.Date.AddDays(1)
         Dim dtrt5 As SqlClient.SqlDataReader
         dtrt5 = cmdt5.ExecuteReader
         While dtrt5.Read
@@ -215,7 +215,7 @@ Partial Public Class Fx_TrialBalance
 
         Dim cmd5 As New SqlClient.SqlCommand("Select sum(paidamt) from salesaccounts where  dop between @from and @to and status=0", con.dupcon)
         cmd5.Parameters.Add("@from", SqlDbType.DateTime).Value = dtpFromdate.Text.Trim
-        cmd5.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.AddDays(1)
+        cmd5.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.Date.AddDays(1)
         Dim dtr3 As SqlClient.SqlDataReader
         dtr3 = cmd5.ExecuteReader
         While dtr3.Read
@@ -227,9 +227,9 @@ Partial Public Class Fx_TrialBalance
         'sun debtors
 
 
-        Dim cmdaa As New SqlClient.SqlCommand("SELECT  SUM(amount) AS credit FROM    BANK_DETAILS WHERE        (status = 0) AND (amount <> 0) AND (checkstate = 1) AND (chequestatus = 1) AND (amounttype = 'Credit') AND (acc_type = 0)", con.dupcon)
+        Dim cmdaa As New SqlClient.SqlCommand("SELECT  SUM(amount) AS credit FROM    BANK_DETAILS WHERE        (status = 0) AND (amount <> 0) AND (checkstate = 1) AND (chequestatus = 1) AND (amounttype = 'Credit') AND (acc_type = 0) AND (pdate BETWEEN @from AND @to)", con.dupcon)
         cmdaa.Parameters.Add("@from", SqlDbType.DateTime).Value = dtpFromdate.Text.Trim
-        cmdaa.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.AddDays(1)
+        cmdaa.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.Date.AddDays(1)
         Dim dtra As SqlClient.SqlDataReader
         dtra = cmdaa.ExecuteReader
         While dtra.Read
@@ -239,10 +239,10 @@ Partial Public Class Fx_TrialBalance
         End While
         dtra.Close()
         Dim cmdbb As SqlClient.SqlCommand
-        cmdbb = New SqlClient.SqlCommand("SELECT        SUM(amount) AS credit FROM    BANK_DETAILS WHERE        (status = 0) AND (amount <> 0) AND  (chequestatus = 0) AND (amounttype = 'Credit') AND (acc_type = 0) and chno= 'nill' ", con.dupcon)
+        cmdbb = New SqlClient.SqlCommand("SELECT        SUM(amount) AS credit FROM    BANK_DETAILS WHERE        (status = 0) AND (amount <> 0) AND  (chequestatus = 0) AND (amounttype = 'Credit') AND (acc_type = 0) and chno= 'nill' AND (pdate BETWEEN @from AND @to)", con.dupcon)
 
         cmdbb.Parameters.Add("@from", SqlDbType.DateTime).Value = dtpFromdate.Text.Trim
-        cmdbb.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.AddDays(1)
+        cmdbb.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.Date.AddDays(1)
         Dim dtrb As SqlClient.SqlDataReader
         dtrb = cmdbb.ExecuteReader
         While dtrb.Read
@@ -271,7 +271,7 @@ Partial Public Class Fx_TrialBalance
 
         adapter.SelectCommand.Parameters.Add("@from", SqlDbType.DateTime).Value = dtpFromdate.Text.Trim
         ' The same one-day widening of @to as in fetchSunDebtors.
-        adapter.SelectCommand.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.AddDays(1)
+        adapter.SelectCommand.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.Date.AddDays(1)
         adapter.Fill(table)
 
         Return table
@@ -301,7 +301,7 @@ Partial Public Class Fx_TrialBalance
         dtr.Close()
         Dim cmd4 As New SqlClient.SqlCommand("Select sum(Actualamt) from fx_salesaccounts where sstatus=0 and dop between @from and @to and status=0", con.dupcon)
         cmd4.Parameters.Add("@from", SqlDbType.DateTime).Value = dtpFromdate.Text.Trim
-        cmd4.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.AddDays(1)
+        cmd4.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.Date.AddDays(1)
         Dim dtr2 As SqlClient.SqlDataReader
         dtr2 = cmd4.ExecuteReader
         While dtr2.Read
@@ -313,7 +313,7 @@ Partial Public Class Fx_TrialBalance
 
         Dim cmd5 As New SqlClient.SqlCommand("Select sum(paidamt) from fx_salesaccounts where  dop between @from and @to and status=0", con.dupcon)
         cmd5.Parameters.Add("@from", SqlDbType.DateTime).Value = dtpFromdate.Text.Trim
-        cmd5.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.AddDays(1)
+        cmd5.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.Date.AddDays(1)
         Dim dtr3 As SqlClient.SqlDataReader
         dtr3 = cmd5.ExecuteReader
         While dtr3.Read
@@ -323,9 +323,9 @@ Partial Public Class Fx_TrialBalance
         End While
         dtr3.Close()
 
-        Dim cmdaa As New SqlClient.SqlCommand("SELECT  SUM(amount) AS credit FROM    BANK_DETAILS WHERE (status = 0) AND (amount <> 0) AND (checkstate = 1) AND (chequestatus = 1) AND (amounttype = 'Credit') AND (acc_type = 1) and chno<> 'nill'", con.dupcon)
+        Dim cmdaa As New SqlClient.SqlCommand("SELECT  SUM(amount) AS credit FROM    BANK_DETAILS WHERE (status = 0) AND (amount <> 0) AND (checkstate = 1) AND (chequestatus = 1) AND (amounttype = 'Credit') AND (acc_type = 1) and chno<> 'nill' AND (pdate BETWEEN @from AND @to)", con.dupcon)
         cmdaa.Parameters.Add("@from", SqlDbType.DateTime).Value = dtpFromdate.Text.Trim
-        cmdaa.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.AddDays(1)
+        cmdaa.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.Date.AddDays(1)
         Dim dtra As SqlClient.SqlDataReader
         dtra = cmdaa.ExecuteReader
         While dtra.Read
@@ -336,11 +336,11 @@ Partial Public Class Fx_TrialBalance
         dtra.Close()
         Dim cmdbb As SqlClient.SqlCommand
 
-        cmdbb = New SqlClient.SqlCommand("SELECT        SUM(amount) AS credit FROM    BANK_DETAILS WHERE        (status = 0) AND (amount <> 0) AND  (chequestatus = 0) AND (amounttype = 'Credit') AND (acc_type = 1) and chno= 'nill' ", con.dupcon)
+        cmdbb = New SqlClient.SqlCommand("SELECT        SUM(amount) AS credit FROM    BANK_DETAILS WHERE        (status = 0) AND (amount <> 0) AND  (chequestatus = 0) AND (amounttype = 'Credit') AND (acc_type = 1) and chno= 'nill' AND (pdate BETWEEN @from AND @to)", con.dupcon)
 
 
         cmdbb.Parameters.Add("@from", SqlDbType.DateTime).Value = dtpFromdate.Text.Trim
-        cmdbb.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.AddDays(1)
+        cmdbb.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.Date.AddDays(1)
         Dim dtrb As SqlClient.SqlDataReader
         dtrb = cmdbb.ExecuteReader
         While dtrb.Read
