@@ -29,7 +29,7 @@ Partial Public Class FxBalanceSheet
         ' The upper bound is the day after the chosen end date, so BETWEEN also takes rows later
         ' on that last day. For example, an end date of 10 March gives 11 March 00:00, so a
         ' receipt at 10 March 17:30 counts. Any row stamped exactly 11 March 00:00 counts as well.
-        da_byAccount.SelectCommand.Parameters.Add("@edate", SqlDbType.DateTime).Value = dtpTodate.Value.AddDays(1)
+        da_byAccount.SelectCommand.Parameters.Add("@edate", SqlDbType.DateTime).Value = dtpTodate.Value.Date.AddDays(1)
         da_byAccount.Fill(dtb_byAccount)
 
         ' SUM always returns one row, which is NULL when nothing matched. In that case the value
@@ -45,7 +45,7 @@ Partial Public Class FxBalanceSheet
         ' in both groups.
         Dim da As New SqlDataAdapter("Select sum(paidamt) from payment where pdate between @from and @to and status=0 and paidamt>0  and mode<>'Both'  ", con.dupcon())
         da.SelectCommand.Parameters.Add("@from", SqlDbType.DateTime).Value = dtpFromdate.Text.Trim
-        da.SelectCommand.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.AddDays(1)
+        da.SelectCommand.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.Date.AddDays(1)
         da.Fill(dtb)
 
         If dtb.Rows.Count > 0 Then
@@ -58,7 +58,7 @@ Partial Public Class FxBalanceSheet
         ' Cheque part of each payment, counted only once the cheque is marked cleared.
         Dim da4 As New SqlDataAdapter("Select  sum(camt) from payment where pdate between @from and @to and status=0 and checkstate=1 and chequestatus=1 and camt>0 and mode<>'Both' ", con.dupcon())
         da4.SelectCommand.Parameters.Add("@from", SqlDbType.DateTime).Value = dtpFromdate.Text.Trim
-        da4.SelectCommand.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.AddDays(1)
+        da4.SelectCommand.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.Date.AddDays(1)
         da4.Fill(dtb4)
 
         If dtb4.Rows.Count > 0 Then
@@ -71,7 +71,7 @@ Partial Public Class FxBalanceSheet
         ' Cash part of payments whose cash is marked received.
         Dim da1 As New SqlDataAdapter("Select sum(camt) from payment where pdate between @from and @to and status=0 and cashstate=1 and camt>0 and mode<>'Both'   ", con.dupcon())
         da1.SelectCommand.Parameters.Add("@from", SqlDbType.DateTime).Value = dtpFromdate.Text.Trim
-        da1.SelectCommand.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.AddDays(1)
+        da1.SelectCommand.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.Date.AddDays(1)
         da1.Fill(dtb1)
 
         If dtb1.Rows.Count > 0 Then
@@ -84,7 +84,7 @@ Partial Public Class FxBalanceSheet
         ' Payments made partly by cash and partly by cheque.
         Dim da5 As New SqlDataAdapter("Select sum(paidamt) from payment where pdate between @from and @to and status=0 and mode='Both'   ", con.dupcon())
         da5.SelectCommand.Parameters.Add("@from", SqlDbType.DateTime).Value = dtpFromdate.Text.Trim
-        da5.SelectCommand.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.AddDays(1)
+        da5.SelectCommand.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.Date.AddDays(1)
         da5.Fill(dtb5)
 
         If dtb5.Rows.Count > 0 Then
@@ -96,7 +96,7 @@ Partial Public Class FxBalanceSheet
         Dim dtb6 As New DataTable()
         Dim da6 As New SqlDataAdapter("Select sum(camt) from payment where pdate between @from and @to and status=0 and mode='Both' and chequestatus=1   ", con.dupcon())
         da6.SelectCommand.Parameters.Add("@from", SqlDbType.DateTime).Value = dtpFromdate.Text.Trim
-        da6.SelectCommand.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.AddDays(1)
+        da6.SelectCommand.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.Date.AddDays(1)
         da6.Fill(dtb6)
 
         If dtb6.Rows.Count > 0 Then
@@ -108,7 +108,7 @@ Partial Public Class FxBalanceSheet
         Dim dtb7 As New DataTable()
         Dim da7 As New SqlDataAdapter("Select sum(camt) from payment where pdate between @from and @to and status=0 and cashstate=1 and camt>0 and mode='Both'   ", con.dupcon())
         da7.SelectCommand.Parameters.Add("@from", SqlDbType.DateTime).Value = dtpFromdate.Text.Trim
-        da7.SelectCommand.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.AddDays(1)
+        da7.SelectCommand.Parameters.Add("@to", SqlDbType.DateTime).Value = dtpTodate.Value.Date.AddDays(1)
         da7.Fill(dtb7)
 
         If dtb7.Rows.Count > 0 Then
