@@ -417,7 +417,12 @@ Partial Public Class PurchaseEntryMango
     Private Sub cboaccno_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboaccno.SelectedIndexChanged
         txtcbal.Text = ""
         txtcbal.Text = ""
-        getbal_dupe(cbobank.Text, cbobranch.Text, cboaccno.Text)
+        Dim tbl As DataTable = getbal_dupe(cbobank.Text, cbobranch.Text, cboaccno.Text)
+        Try
+            txtcbal.Text = tbl.Rows(0).Item(0)
+        Catch ex As IndexOutOfRangeException
+            txtcbal.Text = 0
+        End Try
     End Sub
 
     Private Sub txtdis_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtdis.TextChanged
