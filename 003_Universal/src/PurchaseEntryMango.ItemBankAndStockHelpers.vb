@@ -48,7 +48,7 @@ Partial Public Class PurchaseEntryMango
                 found = 0
             End If
             If rd(1) = "0" Then
-                Exit Function
+                Exit While
             End If
         End While
         rd.Close()
@@ -156,7 +156,9 @@ Partial Public Class PurchaseEntryMango
             End If
             Dim dr As SqlDataReader = cmd.ExecuteReader
             While dr.Read()
-                n = dr(0)
+                If dr(0) IsNot DBNull.Value Then
+                    n = dr(0)
+                End If
             End While
             dr.Close()
             con.dupcon.Close()
@@ -205,7 +207,9 @@ Partial Public Class PurchaseEntryMango
             End If
             Dim dr As SqlDataReader = cmd.ExecuteReader
             While dr.Read()
-                n = dr(0)
+                If dr(0) IsNot DBNull.Value Then
+                    n = dr(0)
+                End If
             End While
             dr.Close()
             con.dupcon.Close()
@@ -280,9 +284,9 @@ Partial Public Class PurchaseEntryMango
         ' reused, falling back to the item code, and the box is locked so focus moves straight to
         ' the quantity.
         If chkneedbatch.Checked = False Then
+            txtbcode.Enabled = True
             txtbcode.Focus()
             txtbcode.Text = ""
-            txtbcode.Enabled = True
         Else
             txtbcode.Text = fetch_LastBatchcode(cbocompany.Text.Trim.ToUpper, cboitem.Text.Trim.ToUpper, cbosubcat.Text.Trim.ToUpper, txtitemcode.Text.Trim)
             ' An empty result covers both "no earlier batch" and a failed lookup.
