@@ -69,7 +69,7 @@ Partial Public Class PurchaseEntryReturn
                 cmdd.Parameters.Add("@gsd_no", SqlDbType.VarChar, 250).Value = dtname.Rows(0).Item(8) & "| State-" & state & "| State Code-" & stcode
                 Dim t1 As String = ""
                 ' The email part is added only when column 4 is not empty.
-                If dtname.Rows(0)(4) <> "" And dtname.Rows(0)(4) <> Nothing Then
+                If dtname.Rows(0)(4).ToString <> "" Then
                     t1 = ", Email:" & dtname.Rows(0)(4).ToString.ToLower
                 End If
                 Dim address As String = dtname.Rows(0).Item(1)
@@ -291,7 +291,6 @@ Partial Public Class PurchaseEntryReturn
                 Else
                     Print8Form.billno1 = lblPNo.Text.Trim.Remove(0, 1)
                 End If
-                Print8Form.billno1 = txtInvoiceNo.Text.Trim
                 Print8Form.bildate1 = dtppDate.Text.Trim
                 Print8Form.db_cr_type = "debit"
                 Print8Form.Show()
