@@ -57,7 +57,14 @@ Partial Public Class PurchaseEntryReturn
             If txtOrderNo.Text.Trim <> "" Then
                 ' When no row is found, IsPorderExist has already cleared the order number and
                 ' unlocked the distributor box.
-                If IsPorderExist() = False Then
+                Dim exists As Boolean
+                Try
+                    exists = IsPorderExist()
+                Catch ex As Exception
+                    MsgBox(ex.Message, MsgBoxStyle.Critical)
+                    Exit Sub
+                End Try
+                If exists = False Then
                     MsgBox("Order Number does not exist", MsgBoxStyle.Information)
                     Me.txtOrderNo.Clear()
                     Me.txtOrderNo.Focus()
@@ -111,9 +118,10 @@ Partial Public Class PurchaseEntryReturn
                 txtOrderNo.Focus()
             End If
         Catch ex As Exception
-            ' Any lookup error returns False and leaves the distributor box open for typing.
+            ' Any lookup error leaves the distributor box open for typing and is passed to the caller.
             txtDistributer.Text = ""
             txtDistributer.Enabled = True
+            Throw
         End Try
     End Function
 
@@ -271,20 +279,22 @@ Partial Public Class PurchaseEntryReturn
             dcmd.Parameters.Add("@pno", SqlDbType.VarChar, 100).Value = Me.lblPNo.Text.Trim
             dcmd.Parameters.Add("@itemcode", SqlDbType.VarChar, 100).Value = itemcode
             If con.sqlcon.State = ConnectionState.Closed Then con.sqlcon.Open()
+            Dim dr As SqlDataReader = Nothing
             Try
-                Dim dr As SqlDataReader = dcmd.ExecuteReader
+                dr = dcmd.ExecuteReader
                 While dr.Read
                     newqty = dr(0)
                 End While
-                dr.Close()
             Catch ex As InvalidCastException
                 MsgBox("No such item", MsgBoxStyle.Information, "No item")
+            Finally
+                If dr IsNot Nothing Then dr.Close()
+                con.sqlcon.Close()
             End Try
-            con.sqlcon.Close()
 
             Return newqty
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Function
