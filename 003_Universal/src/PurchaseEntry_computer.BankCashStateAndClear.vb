@@ -39,9 +39,9 @@ Partial Public Class PurchaseEntry_computer
         cmd.Parameters.Add("@accno", SqlDbType.VarChar, 500).Value = accno
         Dim dr As SqlDataReader = cmd.ExecuteReader
         While dr.Read
-            ' The flag is accepted whether it comes back as a bit, as text or as a number. Or
-            ' evaluates both comparisons, not just the first.
-            If dr(0) = "True" Or dr(0) = 1 Then
+            ' The flag is accepted whether it comes back as a bit, as text or as a number. OrElse
+            ' skips the number comparison once the text comparison matches.
+            If CStr(dr(0)) = "True" OrElse dr(0) = 1 Then
                 ss = 1
             Else
                 ss = 0
