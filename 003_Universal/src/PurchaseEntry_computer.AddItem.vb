@@ -23,7 +23,7 @@ Partial Public Class PurchaseEntry_computer
         Dim discount As Double
         Dim discountPer As Double
         Dim commission As Double
-        Dim l As Long
+        Dim l As Double
         Dim itemcnt As Integer
 
         ' Freight is reset to zero here, so the balance worked out below never includes freight
@@ -51,7 +51,7 @@ Partial Public Class PurchaseEntry_computer
             MsgBox("Please select an item", MsgBoxStyle.Information, "Company")
             cboitem.Focus()
 
-        ElseIf txtbcode.Text.Trim = "" And dt.Rows(0).Item(28) = False Then
+        ElseIf txtbcode.Text.Trim = "" AndAlso (IsDBNull(dt.Rows(0).Item(28)) OrElse dt.Rows(0).Item(28) = False) Then
             MsgBox("Please enter the batchcode", MsgBoxStyle.Information, "BatchCode")
             txtbcode.Clear()
             txtbcode.Focus()
@@ -201,6 +201,7 @@ Partial Public Class PurchaseEntry_computer
                     login.Txt_user.Text = ""
                     login.Focus()
                     login.Txt_user.Focus()
+                    Exit Sub
                 End Try
             End If
             Dim DtPrice As New DataTable
@@ -214,7 +215,7 @@ Partial Public Class PurchaseEntry_computer
                 txtsp.Text = DtPrice.Rows(0).Item(2)
                 txtwsp.Text = DtPrice.Rows(0).Item(3)
                 txtmrp.Text = DtPrice.Rows(0).Item(4)
-                txttax.Text = DtPrice.Rows(0).Item(1)
+                txttaxvalue.Text = DtPrice.Rows(0).Item(1)
             End If
 
             Dim Qty As Double = txtQty.Text
@@ -280,7 +281,6 @@ Partial Public Class PurchaseEntry_computer
                 Me.dgv.Rows(lastrow).Cells("colcategory").Value = fetch_category(cboitem.Text.Trim.ToUpper, cbocompany.Text.Trim.ToUpper, txtitemcode.Text.Trim)
                 Me.dgv.Rows(lastrow).Cells("colSubcategory").Value = cbosubcat.Text.Trim.ToUpper
                 Me.dgv.Rows(lastrow).Cells("colfree").Value = txtfree.Text.Trim
-                txtnetvalue.Text = Math.Round(Val(txtnetvalue.Text.Trim) + Me.dgv.Rows(lastrow).Cells(14).Value, 2)
                 txtcess.Text = Math.Round(Val(txtcess.Text.Trim) + Me.dgv.Rows(lastrow).Cells(9).Value, 2)
                 Me.dgv.Rows(lastrow).Cells("colsp").Value = txtsp.Text.Trim.ToUpper
                 Me.dgv.Rows(lastrow).Cells("colbcode").Value = BCode + ComputerSlNos(i)
@@ -378,6 +378,7 @@ Partial Public Class PurchaseEntry_computer
 
                 ' Column 14 mirrors the row's tax amount from column 8.
                 Me.dgv.Rows(lastrow).Cells(14).Value = Me.dgv.Rows(lastrow).Cells(8).Value
+                txtnetvalue.Text = Math.Round(Val(txtnetvalue.Text.Trim) + Me.dgv.Rows(lastrow).Cells(14).Value, 2)
                 If txttaxvalue.Visible = False Then
                     txtcgstt.Text = Math.Round(Val(txtcgstt.Text) + Me.dgv.Rows(lastrow).Cells("CGSTamt").Value, 2)
                     txtsgstt.Text = Math.Round(Val(txtsgstt.Text) + Me.dgv.Rows(lastrow).Cells("SGSTamt").Value, 2)
@@ -407,7 +408,7 @@ Partial Public Class PurchaseEntry_computer
                     txtbcode.Clear()
                     txtQty.Text = 1
                     txtSlNo.Text = ""
-                Else
+                ElseIf i = SlNoLen - 1 Then
                     txtSlNo.Text = ""
                     txtBAmt.Text = ""
                     txtPAmt.Text = 0
@@ -435,7 +436,7 @@ Partial Public Class PurchaseEntry_computer
             If dttax.Rows(0).Item(22) = "NO" Then
                 txtTAmt.Text = Val(txtnetvalue.Text.Trim) + Val(txttax.Text.Trim)
 
-                ' Stored in a Long, so the balance is rounded to a whole number. Math.Round rounds
+                ' The balance is rounded to a whole number. Math.Round rounds
                 ' halves to even, e.g. 1234.5 becomes 1234 and 1235.5 becomes 1236.
                 l = Math.Round(Val(txtoldbalance.Text.Trim) + Val(txtnetvalue.Text.Trim) + Val(txttax.Text.Trim) + Val(txtfright.Text.Trim))
                 ' Balance equals old balance plus net, tax and freight, minus cash and paid
