@@ -419,7 +419,12 @@ Partial Public Class PurchaseEntry_computer
     Private Sub cboaccno_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboaccno.SelectedIndexChanged
         txtcbal.Text = ""
         txtcbal.Text = ""
-        getbal_dupe(cbobank.Text, cbobranch.Text, cboaccno.Text)
+        Dim dt As DataTable = getbal_dupe(cbobank.Text, cbobranch.Text, cboaccno.Text)
+        Try
+            txtcbal.Text = dt.Rows(0).Item(0)
+        Catch ex As IndexOutOfRangeException
+            txtcbal.Text = 0
+        End Try
 
     End Sub
     Private Sub txtdis_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtdis.TextChanged
