@@ -62,7 +62,7 @@ Public Class RptCapitalAcc
             MsgBox("Please Select the partner's Name", MsgBoxStyle.Information)
             Exit Sub
         End If
-        ' Any error stops filling and shows no message, leaving the grid as far as it got.
+        ' Any error stops filling and shows its message, leaving the grid as far as it got.
         Try
             ''''Capital
 
@@ -151,7 +151,7 @@ Public Class RptCapitalAcc
             dgv.Rows(dgv.Rows.Count - 1).Cells(5).Value = "================="
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Information)
         End Try
     End Sub
     Public Function fetchInterestOnDrawings() As Double
@@ -187,6 +187,7 @@ Public Class RptCapitalAcc
                 a = rs.Item(0)
             End If
         End While
+        rs.Close()
         Return a
     End Function
     Public Function fetchInterestOnCapital() As Double

@@ -439,6 +439,23 @@ Public Class AccountFormsTests
     End Sub
 
     <Fact>
+    Public Sub CapitalAccountTakesCashAndStockDrawingsAndBalances()
+        exec("insert into fx_capital(business_man,capital_amt,typ,proportion)values('PARTNER C',1000,'OP','50')")
+        exec("insert into fx_drawings(d_date,businesman,d_value,cash_good)values(@p0,'PARTNER C',200,'CASH')", Date.Today)
+        exec("insert into fx_drawings(d_date,businesman,d_value,cash_good)values(@p0,'PARTNER C',50,'GOODS')", Date.Today)
+        Dim f = open(Of RptCapitalAcc)()
+        f.cmbMan.Text = "PARTNER C"
+        Using boxes As New MessageBoxes
+            Click(f, "btnSearch")
+            Assert.Empty(boxes.Texts)
+        End Using
+        Assert.Equal("200.00", f.dgv.Rows(2).Cells(2).Value)
+        Assert.Equal("50.00", f.dgv.Rows(3).Cells(2).Value)
+        Dim balance = f.dgv.Rows.Cast(Of DataGridViewRow).Where(Function(r) CStr(r.Cells(1).Value) = "Balance c/d").Select(Function(r) CStr(r.Cells(2).Value)).ToList
+        Assert.Equal({"750.00"}, balance)
+    End Sub
+
+    <Fact>
     Public Sub InterestOnDrawingsIsARateOnTheDrawings()
         exec("insert into fx_capital(business_man,capital_amt,typ,proportion)values('PARTNER D',1000,'OP','50')")
         Dim d = open(Of FxDrawingsEntry)()
