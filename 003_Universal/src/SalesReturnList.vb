@@ -2,7 +2,7 @@ Public Class SalesReturnList
     Dim con As New connection
     Dim fc As New Finantialclass
     Private Sub SalesReturnList_Activated(sender As Object, e As EventArgs) Handles Me.Activated
-        loadgrid(dtp1.Value.ToShortDateString, dtp2.Value.ToShortDateString)
+        btnsearch_Click(sender, e)
     End Sub
 
     Private Sub SalesReturnList_Load(sender As Object, e As EventArgs) Handles Me.Load
@@ -38,11 +38,14 @@ Public Class SalesReturnList
 
         ' The adapter opens the shared connection only if it is closed, and closes it after Fill.
         ' Later users of con.dupcon find it closed.
-        If con.dupcon.State = ConnectionState.Closed Then
-            con.dupcon.Open()
-        End If
-        da.Fill(dt)
-        con.dupcon.Close()
+        Try
+            If con.dupcon.State = ConnectionState.Closed Then
+                con.dupcon.Open()
+            End If
+            da.Fill(dt)
+        Finally
+            con.dupcon.Close()
+        End Try
 
         Return dt
     End Function
