@@ -53,6 +53,8 @@ Partial Public Class salesaccountsnew
                 con.sqlcon.Close()
 
             Catch ex As Exception
+                dgv1.Rows.Clear()
+                con.sqlcon.Close()
                 ' This fallback reads only date, paid, camt and balance, so the bill, state and
                 ' bank columns stay empty.
                 Dim cmd As SqlClient.SqlCommand = New SqlCommand("SELECT dop,paidamt,camt,BalAmt FROM salesACCOUNTS  WHERE customer = @customer and status=0", con.sqlcon)
@@ -191,6 +193,8 @@ Partial Public Class salesaccountsnew
                 txtPayment.Enabled = False
                 cbodistributer.Enabled = False
                 btnPay.Enabled = False
+                dtr.Close()
+                con.dupcon.Close()
             End If
         End If
     End Sub
