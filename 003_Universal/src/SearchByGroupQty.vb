@@ -60,7 +60,9 @@ Public Class SearchByGroupQty
             ' The line above then becomes "5.50". An empty result shows "0.00".
             txttotal.Text = Format(Val(txttotal.Text), "0.00")
         Catch ex As Exception
-
+            dgv.Rows.Clear()
+            txttotal.Text = ""
+            MsgBox(ex.Message)
         End Try
     End Sub
 
