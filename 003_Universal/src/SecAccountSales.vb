@@ -18,6 +18,7 @@ Public Class SecAccountSales
     Dim FinYear As String
     Dim Prefix As String
     Dim Inno As Integer
+    Dim LoadedRow As DataGridViewRow
     Dim op As New operations
     ''' <summary>
     ''' The whole text of ConnectionIdentifier.txt is the server name. The form cannot be built if
@@ -295,6 +296,7 @@ Public Class SecAccountSales
             End While
             cmdrd.Close()
             con1Dup.Close()
+            LoadedRow = dgv.CurrentRow
         End If
     End Sub
 
@@ -330,6 +332,10 @@ Public Class SecAccountSales
         Next
         If a = 0 Then
             MsgBox("Please select aleast one record", MsgBoxStyle.Information)
+            Exit Sub
+        End If
+        If dgv.CurrentRow IsNot LoadedRow Then
+            MsgBox("Please select the bill again", MsgBoxStyle.Information)
             Exit Sub
         End If
         Dim v As Integer
