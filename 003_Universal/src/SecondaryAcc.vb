@@ -25,8 +25,11 @@ Public Class SecondaryAcc
         If cn.State = ConnectionState.Closed Then cn.Open()
         Dim dtb2 As New DataTable
 
-        da.Fill(dtb2)
-        cn.Close()
+        Try
+            da.Fill(dtb2)
+        Finally
+            cn.Close()
+        End Try
         Return dtb2
     End Function
 
