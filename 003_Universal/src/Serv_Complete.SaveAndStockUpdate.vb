@@ -110,7 +110,7 @@ Partial Public Class Serv_Complete
         Dim cmd As New SqlCommand("update stockreport set qty=(qty-@qty) where item=@item and company=@company and rack=@rack and batchcode=@batchcode and status=0 and subcategory=@subcategory", con1, trans)
         cmd.Parameters.Add("@qty", SqlDbType.Float, 300).Value = qty
         cmd.Parameters.Add("@item", SqlDbType.VarChar, 500).Value = item
-        cmd.Parameters.Add("@rack", SqlDbType.VarChar, 500).Value = 0
+        cmd.Parameters.Add("@rack", SqlDbType.VarChar, 500).Value = rack
         cmd.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = company
         cmd.Parameters.Add("@batchcode", SqlDbType.VarChar, 500).Value = bcode
         cmd.Parameters.Add("@subcategory", SqlDbType.VarChar, 500).Value = subcategory
