@@ -16,9 +16,9 @@ Public Class ServiceReport
         ' position.
         Dim Query As String = "select Service_date, C1.CustomerName,C1.Address,C1.Phone,C1.Complaint,C1.ServiceEngg,S1.ServiceName,S1.Tax,S1.Charge,C1.TotalAmt from COMPLAINT_REGISTER C1 inner join Service_Details S1 on C1.CustID=S1.ComplaintNo where Service_date between @sdate and @edate and s1.status=0  "
         Dim Sda As New SqlDataAdapter(Query, con.dupcon())
-        ' Only the short date text is sent, so the time part of each picker is dropped.
-        Sda.SelectCommand.Parameters.Add("@Sdate", SqlDbType.VarChar, 100).Value = dtfrom.Value.ToShortDateString
-        Sda.SelectCommand.Parameters.Add("@Edate", SqlDbType.VarChar, 100).Value = dtto.Value.ToShortDateString
+        ' Only the date part is sent, so the time part of each picker is dropped.
+        Sda.SelectCommand.Parameters.Add("@Sdate", SqlDbType.DateTime).Value = dtfrom.Value.Date
+        Sda.SelectCommand.Parameters.Add("@Edate", SqlDbType.DateTime).Value = dtto.Value.Date
         If (con.dupcon.State = ConnectionState.Closed) Then
             con.dupcon.Open()
         End If
