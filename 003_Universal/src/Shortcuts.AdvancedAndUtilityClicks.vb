@@ -52,6 +52,7 @@ Partial Public Class Shortcuts
         FxCapitalInterest.lblCap.Text = "Interest On Capital"
         FxCapitalInterest.Location = New Point(0, 25)
         FxCapitalInterest.lblAmtTYpe.Text = "Capital :"
+        FxCapitalInterest.lblAmtTYpe.Location = New Point(275, 80)
         FxCapitalInterest.WindowState = FormWindowState.Normal
     End Sub
 
@@ -66,8 +67,8 @@ Partial Public Class Shortcuts
         FxCapitalInterest.Text = "Interest On Drawings"
         FxCapitalInterest.lblCap.Text = "Interest On Drawings"
         FxCapitalInterest.lblAmtTYpe.Text = "Drawings :"
-        ' Only this path moves the amount label. The capital-interest path sets its text but
-        ' leaves its position unchanged.
+        ' This path moves the amount label; the capital-interest path puts it back at the
+        ' designer's (275, 80).
         FxCapitalInterest.lblAmtTYpe.Location = New Point(268, 80)
         FxCapitalInterest.Location = New Point(0, 25)
         FxCapitalInterest.WindowState = FormWindowState.Normal
