@@ -61,15 +61,14 @@ Partial Public Class Staff_Salary
             Catch ex As Exception
 
             End Try
-            cmd3 = New SqlClient.SqlCommand("SELECT BANK_AMT + CASH AS Expr1 FROM  STAFF_SALARY WHERE (sal_advance = 1) and entry_date between @sdate  and @edate and emp_id=@emp_id", con.dupcon)
+            cmd3 = New SqlClient.SqlCommand("SELECT ISNULL(SUM(BANK_AMT + CASH), 0) AS Expr1 FROM  STAFF_SALARY WHERE (sal_advance = 1) and entry_date between @sdate  and @edate and emp_id=@emp_id", con.dupcon)
             cmd3.Parameters.Add("@emp_id", SqlDbType.VarChar, 500).Value = cmbName.SelectedValue
 
             cmd3.Parameters.Add("@sdate", SqlDbType.DateTime).Value = dtpFrom.Value.ToShortDateString
 
             cmd3.Parameters.Add("@edate", SqlDbType.DateTime).Value = dtpTo.Value.ToShortDateString
             Try
-                ' ExecuteScalar returns only the first row's value, so when several advances fall
-                ' in the range, only one of them is subtracted.
+                ' Every advance in the range is summed and subtracted; with none the sum is 0.
                 txtAdvance.Text = Format(Val(cmd3.ExecuteScalar), "0.00")
             Catch ex As Exception
                 txtAdvance.Text = 0

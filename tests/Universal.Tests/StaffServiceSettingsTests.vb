@@ -118,6 +118,26 @@ Public Class StaffServiceSettingsTests
     End Sub
 
     <Fact>
+    Public Sub EveryAdvanceOfThePeriodIsTakenFromTheSalary()
+        pick(company)
+        SignIn("SuperAdmin")
+        Dim a As String = addstaff("LEENA", True, 9000)
+        scalar("insert into STAFF_SALARY(entry_no,entry_date,emp_id,mode,cash,bank_amt,sal_advance) values('A1','2024-06-05','" & a & "','CASH',1000,0,1)")
+        scalar("insert into STAFF_SALARY(entry_no,entry_date,emp_id,mode,cash,bank_amt,sal_advance) values('A2','2024-06-20','" & a & "','CASH',500,0,1)")
+        Dim f As New Staff_Salary
+        f.Show()
+        Using New MessageBoxes
+            f.cmbName.SelectedValue = a
+            f.dtpFrom.Value = New Date(2024, 6, 1)
+            f.dtpTo.Value = New Date(2024, 6, 30)
+            Click(f, "ButtonX1")
+        End Using
+        Assert.Equal("1500.00", f.txtAdvance.Text)
+        Assert.Equal("7500.00", f.txtNetSal.Text)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub SundryCreditorsEnteredOneAfterAnotherGetIdsOfTheirOwn()
         pick(company)
         SignIn("SuperAdmin")
