@@ -44,10 +44,10 @@ Public Class StockForm
         If dgvs.Columns(e.ColumnIndex).Name = "btnupdate" Then
             Dim cnt As Integer = 0
 
-            Dim cmd As New SqlCommand("update stockreport set qty=@qty where batchcode=@batchcode and itemcode=@itemcode", con.sqlcon)
+            Dim cmd As New SqlCommand("update stockreport set qty=@qty where status=0 and batchcode=@batchcode and itemcode=@itemcode", con.sqlcon)
 
-            ' The grid holds the group's summed quantity. The filter has no status or company, so
-            ' every entry with this batch and item code gets that value.
+            ' The grid holds the group's summed quantity. The filter has status but no company, so
+            ' every open entry with this batch and item code gets that value.
             cmd.Parameters.Add("@qty", SqlDbType.Float, 8).Value = dgvs.CurrentRow.Cells("colqty").Value
             cmd.Parameters.Add("@batchcode", SqlDbType.VarChar, 50).Value = dgvs.CurrentRow.Cells("colbcode").Value
             cmd.Parameters.Add("@itemcode", SqlDbType.VarChar, 50).Value = dgvs.CurrentRow.Cells("colItemCode").Value
@@ -85,7 +85,7 @@ Public Class StockForm
     Public Function loadslno(batchcode As String, itemcode As String) As DataTable
         Try
             Dim dt As New DataTable
-            Dim str As String = "select slno from stockreport where batchcode=@batchcode and itemcode=@itemcode"
+            Dim str As String = "select slno from stockreport where status=0 and batchcode=@batchcode and itemcode=@itemcode"
             Dim da As New SqlDataAdapter(str, con.dupcon)
             da.SelectCommand.Parameters.Add("@batchcode", SqlDbType.VarChar, 100).Value = batchcode
             da.SelectCommand.Parameters.Add("@itemcode", SqlDbType.VarChar, 100).Value = itemcode
