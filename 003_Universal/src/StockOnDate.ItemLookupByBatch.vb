@@ -8,8 +8,7 @@ Partial Class StockOnDate
 
     ''' <summary>
     ''' Looks up company, item and subcategory for one item batch. It returns an empty table when
-    ''' nothing matches. If the query throws, the empty Catch lets the function fall through and
-    ''' return Nothing, so callers must handle both results.
+    ''' nothing matches. If the query throws, the exception is passed on to the caller.
     ''' </summary>
     Private Function fetchcom_item_sub(ByVal itemcode As String, ByVal bcode As String) As System.Data.DataTable
         Try
@@ -31,7 +30,7 @@ Partial Class StockOnDate
             sdad.Fill(dst)
             Return dst
         Catch ex As Exception
-
+            Throw
         End Try
     End Function
 
