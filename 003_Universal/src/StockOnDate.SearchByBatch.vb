@@ -123,10 +123,10 @@ Partial Public Class StockOnDate
                 ' 5) = "OP".
                 If Len(dgv.Rows(i).Cells(4).Value.ToString().Trim()) > 2 Then
                     If Mid(dgv.Rows(i).Cells(4).Value.ToString().Trim(), Len(dgv.Rows(i).Cells(4).Value.ToString().Trim()) - 1, Len(dgv.Rows(i).Cells(4).Value.ToString().Trim())) = "OP" Then
-                        dgv.Rows(i).Cells(11).Value = Val(dtos.Rows(0).Item(8)) + (Val(dtos.Rows(0).Item(4)) - Val(dtos.Rows(0).Item(5))) + Val(dtos.Rows(0).Item(6))
-                        ' Closing = opening + pur + crn - (dbn + Trans + sal), so adj is left out
-                        ' on this path. E.g. 20 + 10 + 1 - (2 + 1 + 5) = 23.
-                        os = dgv.Rows(i).Cells(11).Value + dgv.Rows(i).Cells(5).Value + dgv.Rows(i).Cells(8).Value - (dgv.Rows(i).Cells(6).Value + dgv.Rows(i).Cells(9).Value + dgv.Rows(i).Cells(7).Value)
+                        dgv.Rows(i).Cells(11).Value = Val(dtos.Rows(0).Item(8)) + (Val(dtos.Rows(0).Item(4)) - Val(dtos.Rows(0).Item(5))) + Val(dtos.Rows(0).Item(6)) - Val(dtos.Rows(0).Item(7))
+                        ' Closing = opening + pur + crn + adj - (dbn + Trans + sal), as on the other
+                        ' path. E.g. 20 + 10 + 1 + 3 - (2 + 1 + 5) = 26.
+                        os = dgv.Rows(i).Cells(11).Value + dgv.Rows(i).Cells(5).Value + dgv.Rows(i).Cells(8).Value + dgv.Rows(i).Cells(10).Value - (dgv.Rows(i).Cells(6).Value + dgv.Rows(i).Cells(9).Value + dgv.Rows(i).Cells(7).Value)
                         dgv.Rows(i).Cells(12).Value = os
                     Else
                         GoTo LineZ
@@ -176,10 +176,11 @@ LineZ1:
 LineTax:
             Else
 
-                ' This branch reads the result with a different layout: the batch comes from
-                ' column 3 and the movements from columns 4 to 9.
+                ' This branch reads the result with the same layout as the first: the batch
+                ' comes from column 1 and the movements from columns 2 to 7.
+                dt2 = fetchcom_item_sub(dt.Rows(rowIndex).Item(0), dt.Rows(rowIndex).Item(1))
                 spayd = 0
-                spayd = fetchTaxper1(dt.Rows(rowIndex).Item(0), dt.Rows(rowIndex).Item(3))
+                spayd = fetchTaxper1(dt.Rows(rowIndex).Item(0), dt.Rows(rowIndex).Item(1))
 
                 If cmbtax.Text.Trim = "All" Then
 
@@ -191,26 +192,25 @@ LineTax:
 
                 dgv.Rows.Add(i + 1)
                 dgv.Rows(i).Cells(0).Value = i + 1 '3
-                dgv.Rows(i).Cells(1).Value = dt.Rows(rowIndex).Item(0) '4  comp
-                dgv.Rows(i).Cells(2).Value = dt.Rows(rowIndex).Item(1) '5
-                dgv.Rows(i).Cells(3).Value = dt.Rows(rowIndex).Item(2) '6
-                dgv.Rows(i).Cells(4).Value = dt.Rows(rowIndex).Item(3) '6  batch
-                dgv.Rows(i).Cells(5).Value = dt.Rows(rowIndex).Item(4) '7
-                dgv.Rows(i).Cells(6).Value = dt.Rows(rowIndex).Item(5) '8
-                dgv.Rows(i).Cells(7).Value = dt.Rows(rowIndex).Item(6) '9
-                dgv.Rows(i).Cells(8).Value = dt.Rows(rowIndex).Item(7) '10
-                dgv.Rows(i).Cells(9).Value = dt.Rows(rowIndex).Item(8) '11
-                dgv.Rows(i).Cells(10).Value = dt.Rows(rowIndex).Item(9) '12
+                dgv.Rows(i).Cells(1).Value = dt2.Rows(0).Item(0) '4  comp
+                dgv.Rows(i).Cells(2).Value = dt2.Rows(0).Item(1) '5
+                dgv.Rows(i).Cells(3).Value = dt2.Rows(0).Item(2) '6
+                dgv.Rows(i).Cells(4).Value = dt.Rows(rowIndex).Item(1) '6  batch
+                dgv.Rows(i).Cells(5).Value = dt.Rows(rowIndex).Item(2) '7
+                dgv.Rows(i).Cells(6).Value = dt.Rows(rowIndex).Item(3) '8
+                dgv.Rows(i).Cells(7).Value = dt.Rows(rowIndex).Item(4) '9
+                dgv.Rows(i).Cells(8).Value = dt.Rows(rowIndex).Item(5) '10
+                dgv.Rows(i).Cells(9).Value = dt.Rows(rowIndex).Item(6) '11
+                dgv.Rows(i).Cells(10).Value = dt.Rows(rowIndex).Item(7) '12
                 Dim os As Double = 0
                 Dim dtos As DataTable = New DataTable()
                 dtos.Rows.Clear()
-                ' Column 0 is passed for both of the first two arguments here, where the first
-                ' branch passes two different values.
-                dtos = fetchOS(dt.Rows(rowIndex).Item(0), dt.Rows(rowIndex).Item(0), dt.Rows(rowIndex).Item(2), dt.Rows(rowIndex).Item(3))
+                ' The same arguments are passed here as in the first branch.
+                dtos = fetchOS(dt2.Rows(0).Item(0), dt.Rows(rowIndex).Item(0), dt2.Rows(0).Item(2), dt.Rows(rowIndex).Item(1))
                 If Len(dgv.Rows(i).Cells(4).Value.ToString().Trim()) > 2 Then
                     If Mid(dgv.Rows(i).Cells(4).Value.ToString().Trim(), Len(dgv.Rows(i).Cells(4).Value.ToString().Trim()) - 1, Len(dgv.Rows(i).Cells(4).Value.ToString().Trim())) = "OP" Then
-                        dgv.Rows(i).Cells(11).Value = Val(dtos.Rows(0).Item(8)) + (Val(dtos.Rows(0).Item(4)) - Val(dtos.Rows(0).Item(5))) + Val(dtos.Rows(0).Item(6))
-                        os = dgv.Rows(i).Cells(11).Value + dgv.Rows(i).Cells(5).Value + dgv.Rows(i).Cells(8).Value - (dgv.Rows(i).Cells(6).Value + dgv.Rows(i).Cells(9).Value + dgv.Rows(i).Cells(7).Value)
+                        dgv.Rows(i).Cells(11).Value = Val(dtos.Rows(0).Item(8)) + (Val(dtos.Rows(0).Item(4)) - Val(dtos.Rows(0).Item(5))) + Val(dtos.Rows(0).Item(6)) - Val(dtos.Rows(0).Item(7))
+                        os = dgv.Rows(i).Cells(11).Value + dgv.Rows(i).Cells(5).Value + dgv.Rows(i).Cells(8).Value + dgv.Rows(i).Cells(10).Value - (dgv.Rows(i).Cells(6).Value + dgv.Rows(i).Cells(9).Value + dgv.Rows(i).Cells(7).Value)
                         dgv.Rows(i).Cells(12).Value = os
                     Else
                         GoTo LineNotOS
@@ -226,8 +226,8 @@ LineOS:
                       Val(dt.Rows(rowIndex).Item(6)) = 0 And Val(dt.Rows(rowIndex).Item(7)) = 0 Then
                     dgv.Rows(i).Cells(12).Value = dgv.Rows(i).Cells(11).Value
                 End If
-                dgv.Rows(i).Cells(13).Value = fetchRate1(dt.Rows(rowIndex).Item(0), dt.Rows(rowIndex).Item(0), dt.Rows(rowIndex).Item(2), dt.Rows(rowIndex).Item(3))
-                dgv.Rows(i).Cells("colTax").Value = fetchTaxper1(dt.Rows(rowIndex).Item(0), dt.Rows(rowIndex).Item(3))
+                dgv.Rows(i).Cells(13).Value = fetchRate1(dt2.Rows(0).Item(0), dt.Rows(rowIndex).Item(0), dt2.Rows(0).Item(2), dt.Rows(rowIndex).Item(1))
+                dgv.Rows(i).Cells("colTax").Value = fetchTaxper1(dt.Rows(rowIndex).Item(0), dt.Rows(rowIndex).Item(1))
 
                 dgv.Rows(i).Cells(14).Value = Format(Val(dgv.Rows(i).Cells(12).Value) * Val(dgv.Rows(i).Cells(13).Value), "0.00")
                 dgv.Rows(i).Cells("colTaxAmt").Value = Val(dgv.Rows(i).Cells(14).Value) * (Val(dgv.Rows(i).Cells("colTax").Value) / 100)
