@@ -33,12 +33,11 @@ Partial Public Class StockOnDate
         da.SelectCommand.Parameters.Add("@item", SqlDbType.VarChar, 500).Value = Item
         da.SelectCommand.Parameters.Add("@subcategory", SqlDbType.VarChar, 500).Value = Subcategory
         da.SelectCommand.Parameters.Add("@bcode", SqlDbType.VarChar, 500).Value = Batch
-        ' The movement window runs from one year before the From date to one year after the To
-        ' date. For example, a one-month range becomes that month plus a year on each side.
+        ' The movement window runs from the From date to the To date.
         ' ToShortDateString drops the time part, and the string is converted back to DateTime when
         ' the command runs.
-        da.SelectCommand.Parameters.Add("@Sdate", SqlDbType.DateTime).Value = Dtpfrom.Value.AddYears(-1).ToShortDateString
-        da.SelectCommand.Parameters.Add("@Edate", SqlDbType.DateTime).Value = dtpTo.Value.AddYears(1).ToShortDateString
+        da.SelectCommand.Parameters.Add("@Sdate", SqlDbType.DateTime).Value = Dtpfrom.Value.ToShortDateString
+        da.SelectCommand.Parameters.Add("@Edate", SqlDbType.DateTime).Value = dtpTo.Value.ToShortDateString
         da.Fill(dt)
         Return (dt)
     End Function
@@ -70,15 +69,14 @@ Partial Public Class StockOnDate
         da.SelectCommand.Parameters.Add("@itemcode", SqlDbType.VarChar, 500).Value = Itemcode
         da.SelectCommand.Parameters.Add("@subcategory", SqlDbType.VarChar, 500).Value = Subcategory
         da.SelectCommand.Parameters.Add("@bcode", SqlDbType.VarChar, 500).Value = Batch
-        da.SelectCommand.Parameters.Add("@Sdate", SqlDbType.DateTime).Value = Dtpfrom.Value.AddYears(-1).ToShortDateString
-        da.SelectCommand.Parameters.Add("@Edate", SqlDbType.DateTime).Value = dtpTo.Value.AddYears(1).ToShortDateString
+        da.SelectCommand.Parameters.Add("@Sdate", SqlDbType.DateTime).Value = Dtpfrom.Value.ToShortDateString
+        da.SelectCommand.Parameters.Add("@Edate", SqlDbType.DateTime).Value = dtpTo.Value.ToShortDateString
         da.Fill(dt)
         Return (dt)
     End Function
     ''' <summary>
     ''' Returns the first matching p_price. If there is no row, Nothing converts to 0. Any
-    ''' exception, including DBNull or a closed connection, is swallowed and the function also
-    ''' returns 0, so 0 means either no rate or a failed lookup.
+    ''' exception, including DBNull or a closed connection, is passed on to the caller.
     ''' </summary>
     Private Function fetchRate(ByVal c As String, ByVal i As String, ByVal s As String, ByVal b As String) As Double
         Try
@@ -93,6 +91,7 @@ Partial Public Class StockOnDate
             p = cmd.ExecuteScalar
             Return (p)
         Catch ex As Exception
+            Throw
         End Try
     End Function
     ''' <summary>
@@ -108,6 +107,7 @@ Partial Public Class StockOnDate
             p = cmd.ExecuteScalar
             Return (p)
         Catch ex As Exception
+            Throw
         End Try
     End Function
     ''' <summary>
