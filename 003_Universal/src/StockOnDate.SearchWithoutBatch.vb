@@ -235,10 +235,10 @@ Partial Public Class StockOnDate
 
 loop2:
                     dgvnew.Rows(nrow).Cells(11).Value = 0
-                    dgvnew.Rows(nrow).Cells(12).Value = dtfet.Rows(i).Item(2) - dtfet.Rows(i).Item(3) - (dtfet.Rows(i).Item(4) - dtfet.Rows(i).Item(5)) - dtfet.Rows(i).Item(6) + dtfet.Rows(i).Item(7)
+                    dgvnew.Rows(nrow).Cells(12).Value = dtfet.Rows(i).Item(1) - dtfet.Rows(i).Item(2) - (dtfet.Rows(i).Item(3) - dtfet.Rows(i).Item(4)) - dtfet.Rows(i).Item(5) + dtfet.Rows(i).Item(6)
 
                 End If
-                If Val(dtfet.Rows(i).Item(2)) = 0 And Val(dtfet.Rows(i).Item(3)) = 0 And Val(dtfet.Rows(i).Item(4)) = 0 And Val(dtfet.Rows(i).Item(5)) = 0 And Val(dtfet.Rows(i).Item(6)) = 0 And Val(dtfet.Rows(i).Item(7)) = 0 Then
+                If Val(dtfet.Rows(i).Item(1)) = 0 And Val(dtfet.Rows(i).Item(2)) = 0 And Val(dtfet.Rows(i).Item(3)) = 0 And Val(dtfet.Rows(i).Item(4)) = 0 And Val(dtfet.Rows(i).Item(5)) = 0 And Val(dtfet.Rows(i).Item(6)) = 0 Then
                     dgvnew.Rows(nrow).Cells(12).Value = dgvnew.Rows(nrow).Cells(11).Value
                 End If
 
