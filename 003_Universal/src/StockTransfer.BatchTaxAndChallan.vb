@@ -38,12 +38,15 @@ Partial Public Class StockTransfer
         Dim dt As New DataTable
         ' The WHERE test on the details STATUS drops a master with no detail rows. Otherwise,
         ' master columns repeat on every matching detail line.
-        da = New SqlDataAdapter("SELECT id, purpose, trans_date, TONAME, ADDRESS, VEHICLENO, TRANSPORTER, TOTCGST, TOTSGST, TOTTAXABLE, TOTGST, TOTVAL, company, item, subcategory, qty, LINESLNO, CGST, SGST, CGSTPER, SGSTPER, HSN, TAXABLE, TOTAL, Rate  FROM(STOCKTRANSFERMASTER) full OUTER JOIN STOCKTRANSFERDETAILS ON STOCKTRANSFERMASTER.ID=STOCKTRANSFERDETAILS.ID WHERE STOCKTRANSFERMASTER.STATUS=0 AND STOCKTRANSFERDETAILS.STATUS=0 and STOCKTRANSFERMASTER.Id=@Id", con.dupcon)
+        da = New SqlDataAdapter("SELECT STOCKTRANSFERMASTER.id, purpose, trans_date, TONAME, ADDRESS, VEHICLENO, TRANSPORTER, TOTCGST, TOTSGST, TOTTAXABLE, TOTGST, TOTVAL, company, item, subcategory, qty, LINESLNO, CGST, SGST, CGSTPER, SGSTPER, HSN, TAXABLE, TOTAL, Rate  FROM(STOCKTRANSFERMASTER) full OUTER JOIN STOCKTRANSFERDETAILS ON STOCKTRANSFERMASTER.ID=STOCKTRANSFERDETAILS.ID WHERE STOCKTRANSFERMASTER.STATUS=0 AND STOCKTRANSFERDETAILS.STATUS=0 and STOCKTRANSFERMASTER.Id=@Id", con.dupcon)
 
         da.SelectCommand.Parameters.Add("@Id", SqlDbType.VarChar, 120).Value = id
         If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
-        da.Fill(dt)
-        con.dupcon.Close()
+        Try
+            da.Fill(dt)
+        Finally
+            con.dupcon.Close()
+        End Try
         Return dt
     End Function
 
