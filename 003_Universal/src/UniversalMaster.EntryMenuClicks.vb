@@ -29,6 +29,7 @@ Partial Public Class UniversalMaster
             ' The form is shown first and then added to Panel1. Shortcuts is then sent to the back
             ' so the shortcuts panel does not cover the new screen.
             Panel1.Controls.Add(ItemsMaster)
+            ItemsMaster.BringToFront()
             Shortcuts.SendToBack()
             ' Every screen opens at the same offset (0, 25) inside the panel, so switching screens
             ' keeps the same layout.
@@ -38,6 +39,7 @@ Partial Public Class UniversalMaster
             ItemsMasterBarcode.MdiParent = Me
             ItemsMasterBarcode.Show()
             Panel1.Controls.Add(ItemsMasterBarcode)
+            ItemsMasterBarcode.BringToFront()
             Shortcuts.SendToBack()
             ItemsMasterBarcode.Location = New Point(0, 25)
             ItemsMasterBarcode.WindowState = FormWindowState.Normal
@@ -58,6 +60,7 @@ Partial Public Class UniversalMaster
             PurchaseEntry_computer.MdiParent = Me
             PurchaseEntry_computer.Show()
             Panel1.Controls.Add(PurchaseEntry_computer)
+            PurchaseEntry_computer.BringToFront()
             Shortcuts.SendToBack()
             PurchaseEntry_computer.Location = New Point(0, 25)
             PurchaseEntry_computer.WindowState = FormWindowState.Normal
@@ -68,6 +71,7 @@ Partial Public Class UniversalMaster
                 MangoPurchase.MdiParent = Me
                 MangoPurchase.Show()
                 Panel1.Controls.Add(MangoPurchase)
+                MangoPurchase.BringToFront()
                 Shortcuts.SendToBack()
                 MangoPurchase.Location = New Point(0, 25)
                 MangoPurchase.WindowState = FormWindowState.Normal
@@ -75,6 +79,7 @@ Partial Public Class UniversalMaster
                 PurchaseEntry.MdiParent = Me
                 PurchaseEntry.Show()
                 Panel1.Controls.Add(PurchaseEntry)
+                PurchaseEntry.BringToFront()
                 Shortcuts.SendToBack()
                 PurchaseEntry.Location = New Point(0, 25)
                 PurchaseEntry.WindowState = FormWindowState.Normal
@@ -96,6 +101,7 @@ Partial Public Class UniversalMaster
         PurchaseAccountNew.MdiParent = Me
         PurchaseAccountNew.Show()
         Panel1.Controls.Add(PurchaseAccountNew)
+        PurchaseAccountNew.BringToFront()
         Shortcuts.SendToBack()
         PurchaseAccountNew.Location = New Point(0, 25)
         PurchaseAccountNew.WindowState = FormWindowState.Normal
@@ -108,6 +114,7 @@ Partial Public Class UniversalMaster
         StockReport.MdiParent = Me
         StockReport.Show()
         Panel1.Controls.Add(StockReport)
+        StockReport.BringToFront()
         Shortcuts.SendToBack()
         StockReport.Location = New Point(0, 25)
         StockReport.WindowState = FormWindowState.Normal
@@ -125,11 +132,12 @@ Partial Public Class UniversalMaster
                 MangoSales.MdiParent = Me
                 MangoSales.Show()
                 Panel1.Controls.Add(MangoSales)
+                MangoSales.BringToFront()
                 Shortcuts.SendToBack()
                 MangoSales.Location = New Point(0, 25)
                 MangoSales.WindowState = FormWindowState.Normal
             Catch ex As Exception
-                Me.Hide()
+                MessageBox.Show(ex.Message)
             End Try
         Else
             Try
@@ -146,9 +154,9 @@ Partial Public Class UniversalMaster
                 frm.Location = New Point(0, 25)
                 frm.WindowState = FormWindowState.Normal
             Catch ex As Exception
-                ' As in the mango branch, any failure here hides the main window instead of
-                ' reporting the error.
-                Me.Hide()
+                ' As in the mango branch, any failure here is reported to the user and the main
+                ' window stays visible.
+                MessageBox.Show(ex.Message)
             End Try
         End If
     End Sub
