@@ -15,6 +15,7 @@ Partial Public Class UniversalMaster
         ' Location is set after the form joins Panel1, so (0, 25) is measured from Panel1's client
         ' area.
         Panel1.Controls.Add(StocktransferReport)
+        StocktransferReport.BringToFront()
         ' SendToBack puts Shortcuts at the bottom of its parent's z-order so it does not cover the
         ' form just shown.
         Shortcuts.SendToBack()
@@ -26,6 +27,7 @@ Partial Public Class UniversalMaster
         PurchaseReport.MdiParent = Me
         PurchaseReport.Show()
         Panel1.Controls.Add(PurchaseReport)
+        PurchaseReport.BringToFront()
         Shortcuts.SendToBack()
         PurchaseReport.Location = New Point(0, 25)
         PurchaseReport.WindowState = FormWindowState.Normal
@@ -35,6 +37,7 @@ Partial Public Class UniversalMaster
         paymentreport.MdiParent = Me
         paymentreport.Show()
         Panel1.Controls.Add(paymentreport)
+        paymentreport.BringToFront()
         Shortcuts.SendToBack()
         paymentreport.Location = New Point(0, 25)
         paymentreport.WindowState = FormWindowState.Normal
@@ -44,6 +47,7 @@ Partial Public Class UniversalMaster
         ReceiptEntryreport.MdiParent = Me
         ReceiptEntryreport.Show()
         Panel1.Controls.Add(ReceiptEntryreport)
+        ReceiptEntryreport.BringToFront()
         Shortcuts.SendToBack()
         ReceiptEntryreport.MaximizeBox = False
         ReceiptEntryreport.Location = New Point(0, 25)
@@ -54,6 +58,7 @@ Partial Public Class UniversalMaster
         vendorStock.MdiParent = Me
         vendorStock.Show()
         Panel1.Controls.Add(vendorStock)
+        vendorStock.BringToFront()
         Shortcuts.SendToBack()
         vendorStock.Location = New Point(0, 25)
         vendorStock.WindowState = FormWindowState.Normal
@@ -63,6 +68,7 @@ Partial Public Class UniversalMaster
         FastMovingItem.MdiParent = Me
         FastMovingItem.Show()
         Panel1.Controls.Add(FastMovingItem)
+        FastMovingItem.BringToFront()
         Shortcuts.SendToBack()
         FastMovingItem.Location = New Point(0, 25)
         FastMovingItem.WindowState = FormWindowState.Normal
@@ -107,6 +113,7 @@ Partial Public Class UniversalMaster
                 If d.Rows.Count < 2 Then
                     companyregistration.MdiParent = Me
                     Panel1.Controls.Add(companyregistration)
+                    companyregistration.BringToFront()
                     Shortcuts.SendToBack()
                     companyregistration.Show()
                     companyregistration.Location = New Point(0, 25)
@@ -126,6 +133,7 @@ Partial Public Class UniversalMaster
         SelectCompany.linkCreateNew.Visible = True
         SelectCompany.Show()
         Panel1.Controls.Add(SelectCompany)
+        SelectCompany.BringToFront()
         Shortcuts.SendToBack()
         SelectCompany.Location = New Point(0, 25)
     End Sub
@@ -134,6 +142,7 @@ Partial Public Class UniversalMaster
         AlterTable.MdiParent = Me
         AlterTable.Show()
         Panel1.Controls.Add(AlterTable)
+        AlterTable.BringToFront()
         Shortcuts.SendToBack()
         AlterTable.Location = New Point(0, 25)
     End Sub
@@ -143,6 +152,7 @@ Partial Public Class UniversalMaster
         Financialyear_settings.Show()
         Financialyear_settings.MaximizeBox = False
         Panel1.Controls.Add(Financialyear_settings)
+        Financialyear_settings.BringToFront()
         Shortcuts.SendToBack()
         Financialyear_settings.Location = New Point(0, 25)
         Financialyear_settings.btnnext.Visible = False
@@ -152,6 +162,7 @@ Partial Public Class UniversalMaster
         CompanySettings.MdiParent = Me
         CompanySettings.Show()
         Panel1.Controls.Add(CompanySettings)
+        CompanySettings.BringToFront()
         Shortcuts.SendToBack()
         CompanySettings.Location = New Point(0, 25)
     End Sub
@@ -160,6 +171,7 @@ Partial Public Class UniversalMaster
         Activation1.MdiParent = Me
         Activation1.Show()
         Panel1.Controls.Add(Activation1)
+        Activation1.BringToFront()
         Shortcuts.SendToBack()
         Activation1.Location = New Point(0, 25)
     End Sub
@@ -168,6 +180,7 @@ Partial Public Class UniversalMaster
         PrinterSettingsNew.MdiParent = Me
         PrinterSettingsNew.Show()
         Panel1.Controls.Add(PrinterSettingsNew)
+        PrinterSettingsNew.BringToFront()
         Shortcuts.SendToBack()
         PrinterSettingsNew.Location = New Point(0, 25)
         PrinterSettingsNew.btnNext.Visible = False
@@ -177,6 +190,7 @@ Partial Public Class UniversalMaster
         CompanySettingsInNewFinancialYear.MdiParent = Me
         CompanySettingsInNewFinancialYear.Show()
         Panel1.Controls.Add(CompanySettingsInNewFinancialYear)
+        CompanySettingsInNewFinancialYear.BringToFront()
         Shortcuts.SendToBack()
         CompanySettingsInNewFinancialYear.Location = New Point(0, 25)
     End Sub
@@ -197,6 +211,7 @@ Partial Public Class UniversalMaster
         IncomeAndExpenditureAccount.MdiParent = Me
         IncomeAndExpenditureAccount.Show()
         Panel1.Controls.Add(IncomeAndExpenditureAccount)
+        IncomeAndExpenditureAccount.BringToFront()
         Shortcuts.SendToBack()
         IncomeAndExpenditureAccount.Location = New Point(0, 25)
         IncomeAndExpenditureAccount.WindowState = FormWindowState.Normal
@@ -207,6 +222,7 @@ Partial Public Class UniversalMaster
         ProfitAndLossAccount.MdiParent = Me
         ProfitAndLossAccount.Show()
         Panel1.Controls.Add(ProfitAndLossAccount)
+        ProfitAndLossAccount.BringToFront()
         Shortcuts.SendToBack()
         ProfitAndLossAccount.Location = New Point(0, 25)
         ProfitAndLossAccount.WindowState = FormWindowState.Normal
@@ -216,6 +232,7 @@ Partial Public Class UniversalMaster
         FxBalanceSheet.MdiParent = Me
         FxBalanceSheet.Show()
         Panel1.Controls.Add(FxBalanceSheet)
+        FxBalanceSheet.BringToFront()
         Shortcuts.SendToBack()
         FxBalanceSheet.Location = New Point(0, 25)
         FxBalanceSheet.WindowState = FormWindowState.Normal
@@ -225,6 +242,7 @@ Partial Public Class UniversalMaster
         ReceiptAndPaymentReport.MdiParent = Me
         ReceiptAndPaymentReport.Show()
         Panel1.Controls.Add(ReceiptAndPaymentReport)
+        ReceiptAndPaymentReport.BringToFront()
         Shortcuts.SendToBack()
         ReceiptAndPaymentReport.Location = New Point(0, 25)
         ReceiptAndPaymentReport.WindowState = FormWindowState.Normal
@@ -234,6 +252,7 @@ Partial Public Class UniversalMaster
         Fx_TrialBalance.MdiParent = Me
         Fx_TrialBalance.Show()
         Panel1.Controls.Add(Fx_TrialBalance)
+        Fx_TrialBalance.BringToFront()
         Shortcuts.SendToBack()
         Fx_TrialBalance.Location = New Point(0, 25)
         Fx_TrialBalance.WindowState = FormWindowState.Normal
@@ -251,6 +270,7 @@ Partial Public Class UniversalMaster
             CustomerWithSlNo.MdiParent = Me
             CustomerWithSlNo.Show()
             Panel1.Controls.Add(CustomerWithSlNo)
+            CustomerWithSlNo.BringToFront()
             Shortcuts.SendToBack()
             CustomerWithSlNo.Location = New Point(0, 25)
             CustomerWithSlNo.WindowState = FormWindowState.Normal
@@ -258,6 +278,7 @@ Partial Public Class UniversalMaster
             SearchBachcodeDetails.MdiParent = Me
             SearchBachcodeDetails.Show()
             Panel1.Controls.Add(SearchBachcodeDetails)
+            SearchBachcodeDetails.BringToFront()
             Shortcuts.SendToBack()
             SearchBachcodeDetails.Location = New Point(0, 25)
             SearchBachcodeDetails.WindowState = FormWindowState.Normal
@@ -269,6 +290,7 @@ Partial Public Class UniversalMaster
         CustomerReport.MdiParent = Me
         CustomerReport.Show()
         Panel1.Controls.Add(CustomerReport)
+        CustomerReport.BringToFront()
         Shortcuts.SendToBack()
         CustomerReport.Location = New Point(0, 25)
         CustomerReport.WindowState = FormWindowState.Normal
@@ -278,6 +300,7 @@ Partial Public Class UniversalMaster
         MonthlyReport.MdiParent = Me
         MonthlyReport.Show()
         Panel1.Controls.Add(MonthlyReport)
+        MonthlyReport.BringToFront()
         Shortcuts.SendToBack()
         MonthlyReport.Location = New Point(0, 25)
         MonthlyReport.WindowState = FormWindowState.Normal
@@ -287,6 +310,7 @@ Partial Public Class UniversalMaster
         VatPaid.MdiParent = Me
         VatPaid.Show()
         Panel1.Controls.Add(VatPaid)
+        VatPaid.BringToFront()
         Shortcuts.SendToBack()
         vatpaid.Location = New Point(0, 25)
     End Sub
@@ -295,6 +319,7 @@ Partial Public Class UniversalMaster
         creditnote.MdiParent = Me
         creditnote.Show()
         Panel1.Controls.Add(creditnote)
+        creditnote.BringToFront()
         Shortcuts.SendToBack()
         creditnote.Location = New Point(0, 25)
         creditnote.WindowState = FormWindowState.Normal
@@ -305,6 +330,7 @@ Partial Public Class UniversalMaster
         StocktransferReport.cbostatus.SelectedIndex = 0
         StocktransferReport.Show()
         Panel1.Controls.Add(StocktransferReport)
+        StocktransferReport.BringToFront()
         Shortcuts.SendToBack()
         StocktransferReport.Location = New Point(0, 25)
     End Sub
@@ -314,6 +340,7 @@ Partial Public Class UniversalMaster
         StocktransferReport.cbostatus.SelectedIndex = 1
         StocktransferReport.Show()
         Panel1.Controls.Add(StocktransferReport)
+        StocktransferReport.BringToFront()
         Shortcuts.SendToBack()
         StocktransferReport.Location = New Point(0, 25)
     End Sub
@@ -322,6 +349,7 @@ Partial Public Class UniversalMaster
         PhoneBook.MdiParent = Me
         PhoneBook.Show()
         Panel1.Controls.Add(PhoneBook)
+        PhoneBook.BringToFront()
         Shortcuts.SendToBack()
         PhoneBook.Location = New Point(0, 25)
     End Sub
@@ -331,6 +359,7 @@ Partial Public Class UniversalMaster
         StocktransferReport.cbostatus.SelectedIndex = 1
         StocktransferReport.Show()
         Panel1.Controls.Add(StocktransferReport)
+        StocktransferReport.BringToFront()
         Shortcuts.SendToBack()
         StocktransferReport.Location = New Point(0, 25)
     End Sub
@@ -339,6 +368,7 @@ Partial Public Class UniversalMaster
         ImportDatabases.MdiParent = Me
         ImportDatabases.Show()
         Panel1.Controls.Add(ImportDatabases)
+        ImportDatabases.BringToFront()
         Shortcuts.SendToBack()
         ImportDatabases.Location = New Point(0, 25)
     End Sub
@@ -378,6 +408,7 @@ Partial Public Class UniversalMaster
         Expired_Stock_Report.MdiParent = Me
         Expired_Stock_Report.Show()
         Panel1.Controls.Add(Expired_Stock_Report)
+        Expired_Stock_Report.BringToFront()
         Shortcuts.SendToBack()
         Expired_Stock_Report.Location = New Point(0, 25)
         Expired_Stock_Report.WindowState = FormWindowState.Normal
@@ -385,10 +416,11 @@ Partial Public Class UniversalMaster
 
     Private Sub WholeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WholeToolStripMenuItem.Click
         modification.MdiParent = Me
-        modification.Label16.Text = modification.Label16.Text & " (W)"
+        If Not modification.Label16.Text.EndsWith(" (W)") Then modification.Label16.Text = modification.Label16.Text & " (W)"
         modification.TrnType = "W"
         modification.Show()
         Panel1.Controls.Add(modification)
+        modification.BringToFront()
         Shortcuts.SendToBack()
         modification.Location = New Point(0, 25)
         modification.WindowState = FormWindowState.Normal
@@ -398,6 +430,7 @@ Partial Public Class UniversalMaster
         otherexpenses.MdiParent = Me
         otherexpenses.Show()
         Panel1.Controls.Add(otherexpenses)
+        otherexpenses.BringToFront()
         Shortcuts.SendToBack()
         otherexpenses.Location = New Point(0, 25)
     End Sub
