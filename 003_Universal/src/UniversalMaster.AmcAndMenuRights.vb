@@ -13,6 +13,7 @@ Partial Public Class UniversalMaster
         TermsAndConditions.MaximizeBox = False
         TermsAndConditions.Show()
         Me.Panel1.Controls.Add(TermsAndConditions)
+        TermsAndConditions.BringToFront()
         Shortcuts.SendToBack()
         TermsAndConditions.Location = New Point(0, 25)
     End Sub
@@ -21,6 +22,7 @@ Partial Public Class UniversalMaster
         Staff_Attendance.MdiParent = Me
         Staff_Attendance.Show()
         Me.Panel1.Controls.Add(Staff_Attendance)
+        Staff_Attendance.BringToFront()
         Shortcuts.SendToBack()
         Staff_Attendance.Location = New Point(0, 25)
     End Sub
@@ -29,6 +31,7 @@ Partial Public Class UniversalMaster
         Staff_AttendanceReport.MdiParent = Me
         Staff_AttendanceReport.Show()
         Me.Panel1.Controls.Add(Staff_AttendanceReport)
+        Staff_AttendanceReport.BringToFront()
         Shortcuts.SendToBack()
         Staff_AttendanceReport.Location = New Point(0, 25)
         Staff_AttendanceReport.WindowState = FormWindowState.Normal
@@ -39,6 +42,7 @@ Partial Public Class UniversalMaster
         Staff_cheque.MdiParent = Me
         Staff_cheque.Show()
         Me.Panel1.Controls.Add(Staff_cheque)
+        Staff_cheque.BringToFront()
         Shortcuts.SendToBack()
         Staff_cheque.Location = New Point(0, 25)
     End Sub
@@ -47,6 +51,7 @@ Partial Public Class UniversalMaster
         Serv_cheque.MdiParent = Me
         Serv_cheque.Show()
         Me.Panel1.Controls.Add(Serv_cheque)
+        Serv_cheque.BringToFront()
         Shortcuts.SendToBack()
         Serv_cheque.Location = New Point(0, 25)
     End Sub
@@ -55,6 +60,7 @@ Partial Public Class UniversalMaster
         Staff_Details.MdiParent = Me
         Staff_Details.Show()
         Me.Panel1.Controls.Add(Staff_Details)
+        Staff_Details.BringToFront()
         Shortcuts.SendToBack()
         Staff_Details.Location = New Point(0, 25)
     End Sub
@@ -63,6 +69,7 @@ Partial Public Class UniversalMaster
         OLD_CUSTOMER_ENTRY.MdiParent = Me
         OLD_CUSTOMER_ENTRY.Show()
         Me.Panel1.Controls.Add(OLD_CUSTOMER_ENTRY)
+        OLD_CUSTOMER_ENTRY.BringToFront()
         Shortcuts.SendToBack()
         OLD_CUSTOMER_ENTRY.Location = New Point(0, 25)
     End Sub
@@ -107,13 +114,14 @@ Partial Public Class UniversalMaster
         End If
         Dim menuTrans As SqlTransaction
         menuTrans = con1.BeginTransaction
-        ' A failure also rolls back the truncate, which leaves USER_ROLES as it was. No message is
-        ' shown.
+        ' A failure also rolls back the truncate, which leaves USER_ROLES as it was, and the error
+        ' message is shown.
         Try
             MenuUpdation.Insert_Superadmin_Menus(dt, con1, menuTrans)
             menuTrans.Commit()
             con1.Close()
         Catch ex As Exception
+            MsgBox(ex.Message)
             menuTrans.Rollback()
             con1.Close()
         End Try
@@ -235,7 +243,9 @@ Partial Public Class UniversalMaster
 
         Catch ex As Exception
             MsgBox(ex.Message)
-            Trans.Rollback()
+            If Trans IsNot Nothing AndAlso Trans.Connection IsNot Nothing Then
+                Trans.Rollback()
+            End If
             con1.Close()
         End Try
 
@@ -318,8 +328,8 @@ Partial Public Class UniversalMaster
 
     ''' <summary>
     ''' Hides every menu down to the fifth level, then shows each one whose Name matches, ignoring
-    ''' case, a menu the current user holds a role for. Any error is swallowed, and the menus stay
-    ''' hidden as far as the first loop got.
+    ''' case, a menu the current user holds a role for. Any error is shown in a message, and the
+    ''' menus stay hidden as far as the first loop got.
     ''' </summary>
     Private Sub ShowMenu()
         Try
@@ -374,13 +384,19 @@ Partial Public Class UniversalMaster
                                 subitem1.Visible = True
                             End If
 
-                            ' Matching stops at the fourth level, so fifth-level items hidden
-                            ' above stay hidden.
+                            ' Matching continues down to the fifth level, the same depth
+                            ' hidden above.
                             For Each subitem2 As ToolStripMenuItem In subitem1.DropDown.Items
 
                                 If subitem2.Name.ToUpper = UCase(rw.Item(0)) Then
                                     subitem2.Visible = True
                                 End If
+
+                                For Each subitem3 As ToolStripMenuItem In subitem2.DropDown.Items
+                                    If subitem3.Name.ToUpper = UCase(rw.Item(0)) Then
+                                        subitem3.Visible = True
+                                    End If
+                                Next
 
                             Next
                         Next
@@ -391,7 +407,7 @@ Partial Public Class UniversalMaster
             rw.Close()
             con1.Close()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -401,6 +417,7 @@ Partial Public Class UniversalMaster
         UserRights.Show()
         UserRights.MaximizeBox = False
         Me.Panel1.Controls.Add(UserRights)
+        UserRights.BringToFront()
         UserRights.Location = New Point(0, 25)
     End Sub
 
@@ -433,6 +450,7 @@ Partial Public Class UniversalMaster
         DbcreationwithoutTable.MdiParent = Me
         DbcreationwithoutTable.Show()
         Me.Panel1.Controls.Add(DbcreationwithoutTable)
+        DbcreationwithoutTable.BringToFront()
         DbcreationwithoutTable.Location = New Point(0, 25)
     End Sub
 
@@ -442,6 +460,7 @@ Partial Public Class UniversalMaster
         PurchaseSaleOrder.TrnType = "PUR"
         PurchaseSaleOrder.Show()
         Me.Panel1.Controls.Add(PurchaseSaleOrder)
+        PurchaseSaleOrder.BringToFront()
         Shortcuts.SendToBack()
         PurchaseSaleOrder.txtName.WatermarkText = "Distributor Name"
         PurchaseSaleOrder.Location = New Point(0, 25)
