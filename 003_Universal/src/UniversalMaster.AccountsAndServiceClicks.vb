@@ -18,6 +18,7 @@ Partial Public Class UniversalMaster
         ' Panel1_ControlAdded brings the new screen to the front. Shortcuts is then sent back so
         ' it never covers the screen.
         Panel1.Controls.Add(FxDrawingsEntry)
+        FxDrawingsEntry.BringToFront()
         Shortcuts.SendToBack()
         ' Location is set after the Add so it is measured from Panel1's top-left corner, not from
         ' the main window.
@@ -32,6 +33,7 @@ Partial Public Class UniversalMaster
         FxDepreciation.MdiParent = Me
         FxDepreciation.Show()
         Panel1.Controls.Add(FxDepreciation)
+        FxDepreciation.BringToFront()
         Shortcuts.SendToBack()
         FxDepreciation.Location = New Point(0, 25)
         FxDepreciation.WindowState = FormWindowState.Normal
@@ -41,6 +43,7 @@ Partial Public Class UniversalMaster
         FxSales.MdiParent = Me
         FxSales.Show()
         Panel1.Controls.Add(FxSales)
+        FxSales.BringToFront()
         Shortcuts.SendToBack()
         FxSales.Location = New Point(0, 25)
         FxSales.WindowState = FormWindowState.Normal
@@ -50,6 +53,7 @@ Partial Public Class UniversalMaster
         FxPurchase.MdiParent = Me
         FxPurchase.Show()
         Panel1.Controls.Add(FxPurchase)
+        FxPurchase.BringToFront()
         Shortcuts.SendToBack()
         FxPurchase.Location = New Point(0, 25)
         FxPurchase.WindowState = FormWindowState.Normal
@@ -64,6 +68,7 @@ Partial Public Class UniversalMaster
         VoucherLedgerCreation.MdiParent = Me
         VoucherLedgerCreation.Show()
         Panel1.Controls.Add(VoucherLedgerCreation)
+        VoucherLedgerCreation.BringToFront()
         Shortcuts.SendToBack()
         ' The account type comes from the menu choice, and the combo is locked so it cannot be
         ' switched on the screen.
@@ -92,6 +97,7 @@ Partial Public Class UniversalMaster
         VoucherLedgerCreation.MdiParent = Me
         VoucherLedgerCreation.Show()
         Panel1.Controls.Add(VoucherLedgerCreation)
+        VoucherLedgerCreation.BringToFront()
         Shortcuts.SendToBack()
         VoucherLedgerCreation.cboCD.Text = "Expense"
         VoucherLedgerCreation.cboCD.Enabled = False
@@ -111,6 +117,7 @@ Partial Public Class UniversalMaster
         VoucherReceipt.MdiParent = Me
         VoucherReceipt.Show()
         Panel1.Controls.Add(VoucherReceipt)
+        VoucherReceipt.BringToFront()
         Shortcuts.SendToBack()
         VoucherReceipt.Location = New Point(0, 25)
         VoucherReceipt.WindowState = FormWindowState.Normal
@@ -121,6 +128,7 @@ Partial Public Class UniversalMaster
         VoucherPayment.MdiParent = Me
         VoucherPayment.Show()
         Panel1.Controls.Add(VoucherPayment)
+        VoucherPayment.BringToFront()
         Shortcuts.SendToBack()
         VoucherPayment.Location = New Point(0, 25)
         VoucherPayment.WindowState = FormWindowState.Normal
@@ -136,6 +144,7 @@ Partial Public Class UniversalMaster
         VoucherCheque.MdiParent = Me
         VoucherCheque.Show()
         Panel1.Controls.Add(VoucherCheque)
+        VoucherCheque.BringToFront()
         Shortcuts.SendToBack()
         VoucherCheque.Location = New Point(0, 25)
         VoucherCheque.WindowState = FormWindowState.Normal
@@ -153,6 +162,7 @@ Partial Public Class UniversalMaster
         FxBalanceSheet.MdiParent = Me
         FxBalanceSheet.Show()
         Panel1.Controls.Add(FxBalanceSheet)
+        FxBalanceSheet.BringToFront()
         Shortcuts.SendToBack()
         FxBalanceSheet.Location = New Point(0, 25)
         FxBalanceSheet.WindowState = FormWindowState.Normal
@@ -162,6 +172,7 @@ Partial Public Class UniversalMaster
         FxDpnAcc.MdiParent = Me
         FxDpnAcc.Show()
         Panel1.Controls.Add(FxDpnAcc)
+        FxDpnAcc.BringToFront()
         Shortcuts.SendToBack()
         FxDpnAcc.Location = New Point(0, 25)
         FxDpnAcc.WindowState = FormWindowState.Normal
@@ -171,6 +182,7 @@ Partial Public Class UniversalMaster
         RptCapitalAcc.MdiParent = Me
         RptCapitalAcc.Show()
         Panel1.Controls.Add(RptCapitalAcc)
+        RptCapitalAcc.BringToFront()
         Shortcuts.SendToBack()
         ' MaximizeBox is turned off so this screen cannot be maximized over the panel.
         RptCapitalAcc.MaximizeBox = False
@@ -183,6 +195,7 @@ Partial Public Class UniversalMaster
         FxMachineAcc.MdiParent = Me
         FxMachineAcc.Show()
         Panel1.Controls.Add(FxMachineAcc)
+        FxMachineAcc.BringToFront()
         Shortcuts.SendToBack()
         FxMachineAcc.Location = New Point(0, 25)
         FxMachineAcc.WindowState = FormWindowState.Normal
@@ -195,6 +208,7 @@ Partial Public Class UniversalMaster
         FxCapitalInterest.Trn_Type = "LESS"
         FxCapitalInterest.Show()
         Panel1.Controls.Add(FxCapitalInterest)
+        FxCapitalInterest.BringToFront()
         Shortcuts.SendToBack()
         ' The same FxCapitalInterest object serves interest on drawings here. The window title,
         ' caption and amount label are overwritten to match, and "LESS" is its transaction type.
@@ -211,6 +225,7 @@ Partial Public Class UniversalMaster
         TradingAcc.MdiParent = Me
         TradingAcc.Show()
         Panel1.Controls.Add(TradingAcc)
+        TradingAcc.BringToFront()
         Shortcuts.SendToBack()
         TradingAcc.Location = New Point(0, 25)
         TradingAcc.WindowState = FormWindowState.Normal
@@ -220,6 +235,7 @@ Partial Public Class UniversalMaster
         Fx_ProfitLoss.MdiParent = Me
         Fx_ProfitLoss.Show()
         Panel1.Controls.Add(Fx_ProfitLoss)
+        Fx_ProfitLoss.BringToFront()
         Shortcuts.SendToBack()
         Fx_ProfitLoss.Location = New Point(0, 25)
         Fx_ProfitLoss.WindowState = FormWindowState.Normal
@@ -230,6 +246,7 @@ Partial Public Class UniversalMaster
         Fx_DayBookAdvanced.MdiParent = Me
         Fx_DayBookAdvanced.Show()
         Panel1.Controls.Add(Fx_DayBookAdvanced)
+        Fx_DayBookAdvanced.BringToFront()
         Shortcuts.SendToBack()
         Fx_DayBookAdvanced.Location = New Point(0, 25)
         Fx_DayBookAdvanced.WindowState = FormWindowState.Normal
@@ -240,6 +257,7 @@ Partial Public Class UniversalMaster
         FxDpnProfit.MdiParent = Me
         FxDpnProfit.Show()
         Panel1.Controls.Add(FxDpnProfit)
+        FxDpnProfit.BringToFront()
         Shortcuts.SendToBack()
         FxDpnProfit.Location = New Point(0, 25)
         FxDpnProfit.WindowState = FormWindowState.Normal
@@ -249,6 +267,7 @@ Partial Public Class UniversalMaster
         FxPartnersPayment.MdiParent = Me
         FxPartnersPayment.Show()
         Panel1.Controls.Add(FxPartnersPayment)
+        FxPartnersPayment.BringToFront()
         Shortcuts.SendToBack()
         FxPartnersPayment.Location = New Point(0, 25)
         FxPartnersPayment.WindowState = FormWindowState.Normal
@@ -259,6 +278,7 @@ Partial Public Class UniversalMaster
         FxBadDebts.MdiParent = Me
         FxBadDebts.Show()
         Panel1.Controls.Add(FxBadDebts)
+        FxBadDebts.BringToFront()
         Shortcuts.SendToBack()
         FxBadDebts.Location = New Point(0, 25)
         FxBadDebts.WindowState = FormWindowState.Normal
@@ -297,6 +317,7 @@ Partial Public Class UniversalMaster
         fxLedger.MdiParent = Me
         fxLedger.Show()
         Panel1.Controls.Add(fxLedger)
+        fxLedger.BringToFront()
         Shortcuts.SendToBack()
         ' MaximizeBox is turned off so the ledger screen cannot be maximized over the panel.
         fxLedger.MaximizeBox = False
@@ -308,6 +329,7 @@ Partial Public Class UniversalMaster
         QuotationEntry.MdiParent = Me
         QuotationEntry.Show()
         Panel1.Controls.Add(QuotationEntry)
+        QuotationEntry.BringToFront()
         Shortcuts.SendToBack()
         QuotationEntry.Location = New Point(0, 25)
         QuotationEntry.WindowState = FormWindowState.Normal
@@ -319,6 +341,7 @@ Partial Public Class UniversalMaster
         OrderReport.TrnType = "MAN"
         OrderReport.Show()
         Panel1.Controls.Add(OrderReport)
+        OrderReport.BringToFront()
         Shortcuts.SendToBack()
         OrderReport.Location = New Point(0, 25)
         OrderReport.WindowState = FormWindowState.Normal
@@ -340,6 +363,7 @@ Partial Public Class UniversalMaster
         Staff_Details.MdiParent = Me
         Staff_Details.Show()
         Panel1.Controls.Add(Staff_Details)
+        Staff_Details.BringToFront()
         Shortcuts.SendToBack()
         Staff_Details.Location = New Point(0, 25)
     End Sub
@@ -348,6 +372,7 @@ Partial Public Class UniversalMaster
         Service_direct.MdiParent = Me
         Service_direct.Show()
         Panel1.Controls.Add(Service_direct)
+        Service_direct.BringToFront()
         Shortcuts.SendToBack()
         Service_direct.Location = New Point(0, 25)
     End Sub
@@ -356,6 +381,7 @@ Partial Public Class UniversalMaster
         Serv_Cmp_Register.MdiParent = Me
         Serv_Cmp_Register.Show()
         Panel1.Controls.Add(Serv_Cmp_Register)
+        Serv_Cmp_Register.BringToFront()
         Shortcuts.SendToBack()
         ' This screen and the next one use their own offsets instead of (0, 25).
         Serv_Cmp_Register.Location = New Point(280, 100)
@@ -365,6 +391,7 @@ Partial Public Class UniversalMaster
         Serv_Cmp_Diagnostics.MdiParent = Me
         Serv_Cmp_Diagnostics.Show()
         Panel1.Controls.Add(Serv_Cmp_Diagnostics)
+        Serv_Cmp_Diagnostics.BringToFront()
         Shortcuts.SendToBack()
         Serv_Cmp_Diagnostics.Location = New Point(280, 120)
     End Sub
@@ -373,6 +400,7 @@ Partial Public Class UniversalMaster
         Serv_Complete.MdiParent = Me
         Serv_Complete.Show()
         Panel1.Controls.Add(Serv_Complete)
+        Serv_Complete.BringToFront()
         Shortcuts.SendToBack()
         Serv_Complete.Location = New Point(0, 25)
     End Sub
@@ -381,6 +409,7 @@ Partial Public Class UniversalMaster
         service_report.MdiParent = Me
         service_report.Show()
         Panel1.Controls.Add(service_report)
+        service_report.BringToFront()
         Shortcuts.SendToBack()
         service_report.Location = New Point(0, 25)
     End Sub
@@ -389,6 +418,7 @@ Partial Public Class UniversalMaster
         Serv_cheque.MdiParent = Me
         Serv_cheque.Show()
         Panel1.Controls.Add(Serv_cheque)
+        Serv_cheque.BringToFront()
         Shortcuts.SendToBack()
         Serv_cheque.Location = New Point(0, 25)
     End Sub
@@ -397,6 +427,7 @@ Partial Public Class UniversalMaster
         Staff_OverTime.MdiParent = Me
         Staff_OverTime.Show()
         Panel1.Controls.Add(Staff_OverTime)
+        Staff_OverTime.BringToFront()
         Shortcuts.SendToBack()
         Staff_OverTime.Location = New Point(0, 25)
     End Sub
@@ -405,6 +436,7 @@ Partial Public Class UniversalMaster
         Serv_Work_Changeing.MdiParent = Me
         Serv_Work_Changeing.Show()
         Panel1.Controls.Add(Serv_Work_Changeing)
+        Serv_Work_Changeing.BringToFront()
         Shortcuts.SendToBack()
         Serv_Work_Changeing.Location = New Point(0, 25)
     End Sub
@@ -413,6 +445,7 @@ Partial Public Class UniversalMaster
         service_tax_bill.MdiParent = Me
         service_tax_bill.Show()
         Panel1.Controls.Add(service_tax_bill)
+        service_tax_bill.BringToFront()
         Shortcuts.SendToBack()
         service_tax_bill.Location = New Point(0, 25)
     End Sub
