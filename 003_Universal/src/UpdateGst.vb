@@ -34,6 +34,7 @@ Public Class UpdateGst
         Dim dta As New SqlClient.SqlDataAdapter("SELECT DISTINCT(category) FROM ITEMMASTER WHERE (status = 0)", con.dupcon)
         Dim data As New DataTable
         dta.Fill(data)
+        cmbcate.Items.Clear()
         If data.Rows.Count > 0 Then
             ' "-All-" is offered only when at least one active category exists.
             cmbcate.Items.Add("-All-")
@@ -109,7 +110,6 @@ Public Class UpdateGst
             Return
 
         End If
-        dgv1.Rows.Clear()
         ' The last row is the new-row placeholder, so it is not copied.
         For iComplier As Integer = 0 To dgv.Rows.Count - 2
             Dim n As Integer = dgv1.NewRowIndex
