@@ -78,7 +78,7 @@ Public Class UserRights
             AddRoleToUser.Visible = True
             txtRole.Visible = True
             RemoveRoleFromUser.Visible = True
-        Else
+        ElseIf Not txtRole.ContainsFocus Then
             AddRoleToUser.Visible = False
             txtRole.Visible = False
             RemoveRoleFromUser.Visible = False
@@ -251,12 +251,15 @@ Public Class UserRights
             End While
             drBOM.Close()
             con1.Close()
+            RemoveHandler chkAdmin.CheckedChanged, AddressOf chkAdmin_CheckedChanged
             chkAdmin.Checked = admin
+            AddHandler chkAdmin.CheckedChanged, AddressOf chkAdmin_CheckedChanged
 
             LoadGrid(True)
             ShowGrid(Val(lblUserID.Text))
 
         Catch ex As Exception
+            con1.Close()
             MsgBox(ex.Message & "  ShowEntry")
         End Try
 
@@ -389,7 +392,7 @@ Public Class UserRights
             MsgBox("Saved", MsgBoxStyle.Information)
             ClearCntls()
         Catch ex As Exception
-            trans.Rollback()
+            If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then trans.Rollback()
             MsgBox(ex.Message & " BtnSave_Click")
         End Try
 
@@ -417,7 +420,7 @@ Public Class UserRights
             ClearCntls()
             MsgBox("Deleted", MsgBoxStyle.Information)
         Catch ex As Exception
-            trans.Rollback()
+            If trans IsNot Nothing AndAlso trans.Connection IsNot Nothing Then trans.Rollback()
             MsgBox(ex.Message & "btnDelete_Click")
         End Try
 

@@ -221,6 +221,33 @@ Public Class FamilyMTests
             f.Close()
         End Using
     End Sub
+
+    <Fact>
+    Public Sub UserLoadedAfterAnAdminKeepsHisOwnRightsWhenSaved()
+        Dim admin As String = Unique("BOSS"), clerk As String = Unique("CLERK")
+        Using s As New Answers
+            Dim u As New UserRights
+            u.Show()
+            For Each name As String In {admin, clerk}
+                u.txtUser.Text = name
+                u.txtPass.Text = "pw"
+                u.txtConfirm.Text = "pw"
+                u.chkAdmin.Checked = (name = admin)
+                u.chkMod_Master.Checked = True
+                u.BtnSave.PerformClick()
+            Next
+            For Each name As String In {admin, clerk}
+                Raise(u, "UserRights_KeyDown", New KeyEventArgs(Keys.Control Or Keys.F))
+                u.cmbSearch.SelectedItem = name
+            Next
+            u.txtConfirm.Text = "pw"
+            u.BtnSave.PerformClick()
+            Assert.Equal(3, s.Messages.FindAll(Function(m) m = "Saved").Count)
+            Dim row As DataRow = FormsCompany.Query("select RIGHT_MST_ADD,RIGHT_MST_MOD,ADMIN from users where username=@p0", clerk).Rows(0)
+            Assert.Equal({False, True, False}, {CBool(row(0)), CBool(row(1)), CBool(row(2))})
+            u.Close()
+        End Using
+    End Sub
 #End Region
 #Region "Masters"
     <Fact>
