@@ -99,7 +99,7 @@ Public Class VendorDetails
         Dim i As Integer
         ' Stops one short of the last grid row, so that final row is never written.
         For i = 0 To Dgv1.Rows.Count - 2
-            If IsDBNull(Dgv1.Rows(i).Cells("colreqty").Value) Or Dgv1.Rows(i).Cells("colreqty").Value = "" Then
+            If IsDBNull(Dgv1.Rows(i).Cells("colreqty").Value) Or Not IsNumeric(Dgv1.Rows(i).Cells("colreqty").Value) Then
                 qty = 0
             Else
                 qty = Dgv1.Rows(i).Cells("colreqty").Value
