@@ -4,8 +4,8 @@ Partial Public Class VoucherLedgerCreation
 
 
     Public Sub LoadGridbyitemcreditors()
-        ' Any error, such as a DBNull balance in the sum, ends the load silently. Rows already
-        ' added stay and txttotaldebtors keeps its previous text.
+        ' Any error, such as a DBNull balance in the sum, ends the load and its message is shown.
+        ' Rows already added stay and txttotaldebtors keeps its previous text.
         Try
             Dim dtbl As New DataTable
             ' The appended "%" makes this a prefix match, so an empty search box lists every row.
@@ -31,7 +31,7 @@ Partial Public Class VoucherLedgerCreation
             ' applies.
             txttotaldebtors.Text = sum
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -57,7 +57,7 @@ Partial Public Class VoucherLedgerCreation
             Next
             txttotaldebtors.Text = sum
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -85,13 +85,12 @@ Partial Public Class VoucherLedgerCreation
     ''' </summary>
     Public Function fetchnoofitems_debtors() As Integer
         Dim z As Integer = 0
-        ' The body also increments z, so each pass advances it by two. Grids of 2 or 3 rows give
-        ' 1, 4 or 5 give 3, and 6 or 7 give 5. With only the new-row placeholder the loop never
-        ' runs and -1 is returned.
-        For z = 0 To dgvcreditor.Rows.Count - 2
+        ' The body increments z once for each row before the new-row placeholder. With only the
+        ' new-row placeholder the loop never runs and 0 is returned.
+        For i = 0 To dgvcreditor.Rows.Count - 2
             z = z + 1
         Next
-        Return z - 1
+        Return z
     End Function
     ''' <summary>
     ''' This counts dgvdebitor rows, the grid staged by org_sundryPrint_creditors and
@@ -99,10 +98,10 @@ Partial Public Class VoucherLedgerCreation
     ''' </summary>
     Public Function fetchnoofitems_creditors() As Integer
         Dim z As Integer = 0
-        For z = 0 To dgvdebitor.Rows.Count - 2
+        For i = 0 To dgvdebitor.Rows.Count - 2
             z = z + 1
         Next
-        Return z - 1
+        Return z
     End Function
     Public Sub org_sundryPrint_creditors()
         ' The staging table is truncated first so the report reads only this grid's rows. Nothing
@@ -211,7 +210,7 @@ Partial Public Class VoucherLedgerCreation
             rptdoc = New sundaryprintoriginnew
             ' The report's table must be named "sundryprinting1" for this data source to bind.
             rptdoc.Database.Tables("sundryprinting1").SetDataSource(dt)
-            ' Bands of five entries pick the paper, and the last band covers 41 to 46. A k of -1
+            ' Bands of five entries pick the paper, and the last band covers 41 to 46. A k of 0
             ' from an empty grid falls into the first band. Above 46 no paper size is set.
             k = fetchnoofitems_creditors()
 
@@ -346,9 +345,11 @@ Partial Public Class VoucherLedgerCreation
                 rptdoc.Refresh()
 
             End If
+            rptdoc.Close()
+            rptdoc.Dispose()
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
 
