@@ -24,7 +24,9 @@ Partial Public Class VoucherLedgerCreation
         dt = New DataTable
         ' Fill opens the connection itself when it is closed and closes it again afterwards.
         dataAdapter.Fill(dt)
+        cryRpt.Dispose()
         cryRpt = New sundaryorigindeptornew
+        Try
 
         ' The name must match the table defined in this report template, so it differs from the
         ' "sundryprinting" name used by the creditor template.
@@ -164,6 +166,10 @@ Partial Public Class VoucherLedgerCreation
             cryRpt.Refresh()
 
         End If
+        Finally
+            cryRpt.Close()
+            cryRpt.Dispose()
+        End Try
     End Sub
 
     ''' <summary>
@@ -186,7 +192,9 @@ Partial Public Class VoucherLedgerCreation
             dataAdapter = New System.Data.SqlClient.SqlDataAdapter(sqlquery, connect.dupcon)
             dt = New DataTable
             dataAdapter.Fill(dt)
+            cryRpt.Dispose()
             cryRpt = New sundarycreditordupprint
+            Try
 
             ' Table name as defined in the duplicate creditor template; a mismatch makes
             ' SetDataSource fail and, with the Catch below, nothing prints.
@@ -311,6 +319,10 @@ Partial Public Class VoucherLedgerCreation
                 cryRpt.Refresh()
 
             End If
+            Finally
+                cryRpt.Close()
+                cryRpt.Dispose()
+            End Try
         Catch ex As Exception
         End Try
     End Sub
