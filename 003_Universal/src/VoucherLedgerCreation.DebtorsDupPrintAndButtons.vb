@@ -10,7 +10,7 @@ Partial Public Class VoucherLedgerCreation
         Dim da As SqlClient.SqlDataAdapter
         Dim no As Integer
         Dim st As String
-        Dim cryRpt As New ReportDocument
+        Dim cryRpt As ReportDocument
         da = New SqlClient.SqlDataAdapter
         st = "select * from sundryprinting"
         da = New SqlClient.SqlDataAdapter(st, co.dupcon())
@@ -159,6 +159,8 @@ Partial Public Class VoucherLedgerCreation
             cryRpt.PrintToPrinter(1, False, 1, cryRpt.Rows.Count)
             cryRpt.Refresh()
         End If
+        cryRpt.Close()
+        cryRpt.Dispose()
 
     End Sub
 
