@@ -22,7 +22,7 @@ Partial Class VoucherPayment
         Dim SQLstr As String
         ' Only rows with status 0 that match both pid and oeid are changed; returns the affected
         ' row count, 0 when none match.
-        SQLstr = "update other_expenses set pdate=@pdate,amount=@amount,purpose=@purpose,amounttype=@amounttype where status=0 and pid=@pid and oeid=@oeid"
+        SQLstr = "update other_expenses set pdate=@pdate,amount=@amount,purpose=@purpose,amounttype=@amounttype,type=@type where status=0 and pid=@pid and oeid=@oeid"
         Dim cmd As New SqlClient.SqlCommand(SQLstr, con1, trans)
         cmd.Parameters.Add("@pdate", SqlDbType.DateTime, 100).Value = paydate
         cmd.Parameters.Add("@amount", SqlDbType.Money, 100).Value = amount
