@@ -87,6 +87,8 @@ Partial Public Class VoucherReceipt
                 rb2.Enabled = False
                 rb3.Enabled = False
                 rb4.Enabled = False
+                reader.Close()
+                con.sqlcon().Close()
 
             End If
 
@@ -153,6 +155,8 @@ Partial Public Class VoucherReceipt
                 txtPayment.Enabled = False
                 cbodistributer.Enabled = False
                 btnPay.Enabled = False
+                reader.Close()
+                con.dupcon().Close()
 
             End If
 
