@@ -53,7 +53,7 @@ Public Class activityclass
             End If
             con.sqlcon.Close()
         Catch ex As IndexOutOfRangeException
-
+            con.sqlcon.Close()
         End Try
         Return dt
     End Function
@@ -76,7 +76,7 @@ Public Class activityclass
             End If
             con.sqlcon.Close()
         Catch ex As IndexOutOfRangeException
-
+            con.sqlcon.Close()
         End Try
         Return dt
     End Function
