@@ -68,6 +68,7 @@ Public Class bankcreationclass
             i = cmd.ExecuteNonQuery
             Return i
         Catch ex As Exception
+            Throw
         End Try
     End Function
     Public Function loaddetails() As DataTable
@@ -76,11 +77,14 @@ Public Class bankcreationclass
         ' This runs outside any transaction. The connection is opened only if closed and is always
         ' closed afterwards, so it is not left open for later calls that share it.
         da = New SqlDataAdapter("select bid,bname,accno,accdate,pdate,iamt,type,place,acHolder from bankcreation where status=0", con.dupcon)
-        If con.dupcon.State = ConnectionState.Closed Then
-            con.dupcon.Open()
-        End If
-        da.Fill(dt)
-        con.dupcon.Close()
+        Try
+            If con.dupcon.State = ConnectionState.Closed Then
+                con.dupcon.Open()
+            End If
+            da.Fill(dt)
+        Finally
+            con.dupcon.Close()
+        End Try
         Return dt
 
     End Function
