@@ -75,7 +75,7 @@ Public Class bankdetailsclassordinary
     Function insertotherexpenses(ByVal id As String, ByVal pdate As DateTime, ByVal purpose As String, ByVal amount As Double, ByVal amounttype As String) As Integer
         qry = "insert into other_expenses(id,pdate,purpose,amount,amounttype)values(@id,@pdate,@purpose,@amount,@amounttype)"
         Dim cmd As New SqlClient.SqlCommand(qry, con.sqlcon)
-        cmd.Parameters.Add("@pdate", SqlDbType.VarChar, 100).Value = pdate
+        cmd.Parameters.Add("@pdate", SqlDbType.DateTime, 100).Value = pdate
         cmd.Parameters.Add("@purpose", SqlDbType.VarChar, 100).Value = purpose
         cmd.Parameters.Add("@id", SqlDbType.VarChar, 100).Value = id
         cmd.Parameters.Add("@amount", SqlDbType.Money, 100).Value = amount
@@ -93,7 +93,7 @@ Public Class bankdetailsclassordinary
         ' No id is supplied, so that column gets whatever the table provides.
         qry = "insert into bank_details(pdate,purpose,amount,amounttype)values(@pdate,@purpose,@amount,@amounttype)"
         Dim cmd As New SqlClient.SqlCommand(qry, con.sqlcon)
-        cmd.Parameters.Add("@pdate", SqlDbType.VarChar, 100).Value = pdate
+        cmd.Parameters.Add("@pdate", SqlDbType.DateTime, 100).Value = pdate
         cmd.Parameters.Add("@purpose", SqlDbType.VarChar, 100).Value = purpose
 
         cmd.Parameters.Add("@amount", SqlDbType.Money, 100).Value = amount
@@ -111,7 +111,7 @@ Public Class bankdetailsclassordinary
         qry = "insert into bank_details(pdate,purpose,amount,amounttype,otherstatus)values(@pdate,@purpose,@amount,@amounttype,1)"
 
         Dim cmd As New SqlClient.SqlCommand(qry, con.sqlcon)
-        cmd.Parameters.Add("@pdate", SqlDbType.VarChar, 100).Value = pdate
+        cmd.Parameters.Add("@pdate", SqlDbType.DateTime, 100).Value = pdate
         cmd.Parameters.Add("@purpose", SqlDbType.VarChar, 100).Value = purpose
 
         cmd.Parameters.Add("@amount", SqlDbType.Money, 100).Value = amount
@@ -283,7 +283,7 @@ Public Class bankdetailsclassordinary
         End If
 
         da.Fill(dt)
-        If dt.Rows(0)(0) Is DBNull.Value Then
+        If dt.Rows.Count > 0 AndAlso dt.Rows(0)(0) Is DBNull.Value Then
         Else
             con.sqlcon.Close()
             Return dt
@@ -307,7 +307,7 @@ Public Class bankdetailsclassordinary
         End If
 
         da.Fill(dt)
-        If dt.Rows(0)(0) Is DBNull.Value Then
+        If dt.Rows.Count > 0 AndAlso dt.Rows(0)(0) Is DBNull.Value Then
         Else
             con.sqlcon.Close()
             Return dt
@@ -423,7 +423,7 @@ Public Class bankdetailsclassordinary
         End If
         dtr = cmd.ExecuteReader
         While dtr.Read
-            i = dtr.Item(0)
+            If Not dtr.IsDBNull(0) Then i = dtr.Item(0)
         End While
         dtr.Close()
         con.sqlcon.Close()
@@ -432,8 +432,8 @@ Public Class bankdetailsclassordinary
     Function fetchdebitamountduplicate() As Double
         Dim cmd As SqlClient.SqlCommand
         Dim i As Double = 0
-        ' SUM over no matching rows returns NULL, so the Double assignment below fails and the
-        ' Catch returns 0; a failed open or query also ends as 0.
+        ' SUM over no matching rows returns NULL, which is skipped below so the result stays
+        ' 0; a failed open or query also ends as 0.
         qry = "select sum(amount) from bank_details  where status=0 and amounttype=@type"
         cmd = New SqlClient.SqlCommand(qry, con.sqlcon)
         cmd.Parameters.Add("@type", SqlDbType.VarChar, 100).Value = "Expense"
@@ -445,7 +445,7 @@ Public Class bankdetailsclassordinary
             dtr = cmd.ExecuteReader
             While dtr.Read
                 ' The query returns a single row, so this loop runs at most once.
-                i = dtr.Item(0)
+                If Not dtr.IsDBNull(0) Then i = dtr.Item(0)
             End While
             dtr.Close()
             con.sqlcon.Close()
@@ -486,8 +486,8 @@ Public Class bankdetailsclassordinary
     Function fetchcreditamountduplicate() As Double
         Dim cmd As SqlClient.SqlCommand
         Dim i As Double = 0
-        ' SUM over no matching rows returns NULL, so the Double assignment below fails and the
-        ' Catch returns 0; a failed open or query also ends as 0.
+        ' SUM over no matching rows returns NULL, which is skipped below so the result stays
+        ' 0; a failed open or query also ends as 0.
         qry = "select sum(amount) from bank_details  where status=0 and amounttype=@type"
         cmd = New SqlClient.SqlCommand(qry, con.sqlcon)
         cmd.Parameters.Add("@type", SqlDbType.VarChar, 100).Value = "Income"
@@ -499,7 +499,7 @@ Public Class bankdetailsclassordinary
 
             dtr = cmd.ExecuteReader
             While dtr.Read
-                i = dtr.Item(0)
+                If Not dtr.IsDBNull(0) Then i = dtr.Item(0)
             End While
             dtr.Close()
             con.sqlcon.Close()
