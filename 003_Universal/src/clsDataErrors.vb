@@ -124,14 +124,18 @@ Public Class clsDataErrors
     ''' </summary>
     Public Function RightToChangeOpening(ByVal acc_id As String) As Boolean
         Dim res As Boolean = False
-        If con1.State = ConnectionState.Closed Then con1.Open()
-        Dim cmd As SqlCommand = New SqlCommand("select readonly from acc_ledger where acc_id=@acc_id", con1)
-        cmd.Parameters.Add("@acc_id", SqlDbType.VarChar, 550).Value = acc_id
-        Dim rs As SqlDataReader = cmd.ExecuteReader
-        Do While rs.Read
-            res = rs(0)
-        Loop
-        con1.Close()
+        Try
+            If con1.State = ConnectionState.Closed Then con1.Open()
+            Dim cmd As SqlCommand = New SqlCommand("select readonly from acc_ledger where acc_id=@acc_id", con1)
+            cmd.Parameters.Add("@acc_id", SqlDbType.VarChar, 550).Value = acc_id
+            Using rs As SqlDataReader = cmd.ExecuteReader
+                Do While rs.Read
+                    res = rs(0)
+                Loop
+            End Using
+        Finally
+            con1.Close()
+        End Try
         Return res
     End Function
     ''' <summary>
