@@ -14,6 +14,7 @@ Class commissionclass
         ' Only rows with STATUS=0 are listed.
         qry = "select ITEM from stockreport where STATUS=0"
         Dim cmd As New SqlCommand(qry, con.sqlcon)
+        If con.sqlcon.State = ConnectionState.Closed Then con.sqlcon.Open()
         dr = cmd.ExecuteReader
         While (dr.Read())
 
@@ -36,9 +37,10 @@ Class commissionclass
         qry = "select qty from stockreport where item=@item"
         Dim cmd As New SqlCommand(qry, con.sqlcon)
         cmd.Parameters.Add("@item", SqlDbType.VarChar, 300).Value = item
+        If con.sqlcon.State = ConnectionState.Closed Then con.sqlcon.Open()
         dr = cmd.ExecuteReader
         While (dr.Read())
-            If dr Is DBNull.Value Then
+            If dr.IsDBNull(0) Then
                 MsgBox("There is no such item", MsgBoxStyle.Information, "Invalid")
             Else
                 fetchqty = dr.Item(0)
@@ -58,6 +60,7 @@ Class commissionclass
         Dim cmd As New SqlCommand(qry, con.sqlcon)
         cmd.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = company
         cmd.Parameters.Add("@item", SqlDbType.VarChar, 500).Value = item
+        If con.sqlcon.State = ConnectionState.Closed Then con.sqlcon.Open()
         dr = cmd.ExecuteReader
         While (dr.Read())
             If dr Is DBNull.Value Then
