@@ -10,7 +10,7 @@ Public Class companyregisteration
 
     ''' <summary>
     ''' Gives 1 when the last row read has a non-null first column and 0 when it is null. With no
-    ''' rows, i keeps its value from an earlier call on this object, which is 0 on first use.
+    ''' rows it gives 0.
     ''' </summary>
     Public Function checknulldbcompany() As Integer
         qry = "select * from companymaster"
@@ -19,6 +19,7 @@ Public Class companyregisteration
             con.dupcon.Open()
         End If
         dr = cmd.ExecuteReader
+        i = 0
         While (dr.Read())
             If dr(0) Is DBNull.Value Then
                 i = 0
@@ -55,6 +56,7 @@ Public Class companyregisteration
     ''' There is no As clause, so the rows-affected count comes back as Object.
     ''' </summary>
     Public Function insertcompanyregisteration(ByVal company As String, ByVal address As String, ByVal phone As String, ByVal mobile As String, ByVal email As String, ByVal tin As String, ByVal cst As String)
+        i = 0
         Try
             qry = "insert into companymaster(company,address,phone,mobile,email,tin,cst)values(@company,@address,@phone,@mobile,@email,@tin,@cst)"
             Dim cmd As New SqlCommand(qry, con.dupcon)
@@ -71,9 +73,9 @@ Public Class companyregisteration
             i = cmd.ExecuteNonQuery
             con.dupcon.Close()
         Catch ex As SqlException
-
+            con.dupcon.Close()
         End Try
-        ' This runs after a caught SqlException too, returning whatever i last held.
+        ' This runs after a caught SqlException too, returning 0 in that case.
         Return i
     End Function
     Public Function updatecompanyregisteration(ByVal company As String, ByVal address As String, ByVal phone As String, ByVal mobile As String, ByVal email As String, ByVal tin As String, ByVal cst As String)
@@ -154,9 +156,8 @@ Public Class companyregisteration
     End Function
     Public Function fetch_phone(ByVal company As String) As String
         Dim cmd As New SqlCommand("select phone from companymaster where status=0 and company=@company ", con.dupcon)
-        ' Size 50 here, against 500 when saving, so a longer name is cut to 50 characters before
-        ' it is compared.
-        cmd.Parameters.Add("@company", SqlDbType.VarChar, 50).Value = company
+        ' Size 500 here, the same as when saving, so the whole name is compared.
+        cmd.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = company
         Dim phone As String = ""
         If con.dupcon.State = ConnectionState.Closed Then
             con.dupcon.Open()
