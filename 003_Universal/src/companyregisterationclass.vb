@@ -16,6 +16,7 @@ Public Class companyregisterationclass
             con.sqlcon.Open()
         End If
         dr = cmd.ExecuteReader
+        i = 0
         While (dr.Read())
             If dr(0) Is DBNull.Value Then
                 i = 0
@@ -63,16 +64,18 @@ Public Class companyregisterationclass
             cmd.Parameters.Add("@email", SqlDbType.VarChar, 100).Value = email
             cmd.Parameters.Add("@tin", SqlDbType.VarChar, 100).Value = tin
             cmd.Parameters.Add("@cst", SqlDbType.VarChar, 100).Value = cst
-            ' The connection is not closed here, so it stays open for the next call.
+            ' The connection is closed in Finally once the insert has run or failed.
             Dim i As Integer = cmd.ExecuteNonQuery
             Return i
         Catch ex As SqlException
 
+        Finally
+            con.sqlcon.Close()
         End Try
     End Function
     ''' <summary>
     ''' There is no WHERE clause, so every companymaster row gets these values. The count returns as
-    ''' Object and the connection stays open.
+    ''' Object and the connection is closed after the update.
     ''' </summary>
     Public Function updatecompanyregisteration(ByVal company As String, ByVal address As String, ByVal phone As String, ByVal mobile As String, ByVal email As String, ByVal tin As String, ByVal cst As String)
         qry = "update companymaster set  company=@company,address=@address,phone=@phone,mobile=@mobile,email=@email,tin=@tin,cst=@cst"
@@ -88,6 +91,7 @@ Public Class companyregisterationclass
             con.sqlcon.Open()
         End If
         i = cmd.ExecuteNonQuery
+        con.sqlcon.Close()
         Return i
     End Function
     Public Function fetchcompanydetails() As DataTable
