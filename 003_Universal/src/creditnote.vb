@@ -309,6 +309,7 @@ Partial Public Class creditnote
         sqlcom.SelectCommand.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = company
         If dbconstr.State = ConnectionState.Closed Then dbconstr.Open()
         sqlcom.Fill(dt)
+        dbconstr.Close()
         Return dt
     End Function
     Private Sub txtcategory1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles txtcategory1.SelectedIndexChanged
@@ -367,7 +368,7 @@ Partial Public Class creditnote
                     ' A line counts as a duplicate only if it matches on company, batch code,
                     ' subcategory and item number all together. The same item with a different
                     ' batch is allowed.
-                    If txtcompany1.Text = dgv.Rows(row).Cells("colitem").Value And txtbcode.Text.Trim.ToUpper = dgv.Rows(row).Cells("colbatchcode").Value And cbosubcat1.Text.Trim.ToUpper = dgv.Rows(row).Cells("colsubcategory").Value And txtitem1.Text.Trim.ToUpper = dgv.Rows(row).Cells("colnos").Value Then
+                    If txtcompany1.Text = dgv.Rows(row).Cells("colitem").Value And txtbcode.Text.Trim.ToUpper = dgv.Rows(row).Cells("colbatchcode").Value And cbosubcat1.Text.Trim = dgv.Rows(row).Cells("colsubcategory").Value And txtitem1.Text.Trim = dgv.Rows(row).Cells("colnos").Value Then
                         MsgBox("Item already entered !", MsgBoxStyle.Information, "Duplicate Entry")
                         txtup.Clear()
                         txtcategory1.Focus()
@@ -405,10 +406,10 @@ Partial Public Class creditnote
             ' only if the price boxes were left after the last edit.
             dgv.Rows(x).Cells("colcomm").Value = lblcomm.Text.Trim
             dgv.Rows(x).Cells("colwcomm").Value = lblwcomm.Text.Trim
-        End If
 
-        clear()
-        txtcategory1.Focus()
+            clear()
+            txtcategory1.Focus()
+        End If
         Exit Sub
     End Sub
     ''' <summary>
