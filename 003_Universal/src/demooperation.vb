@@ -41,6 +41,7 @@ Public Class demooperation
             con.sqlcon.Close()
             Return rowaffected
         Catch ex As Exception
+            con.sqlcon.Close()
 
         End Try
 
