@@ -114,6 +114,7 @@ Partial Public Class gstBilltaxrepo
 
             For x = 0 To dt.Rows.Count - 1
                 x = dgv.NewRowIndex
+                repType = ""
                 If Not IsDBNull(dt.Rows(x)(17)) Then
                     If dt.Rows(x)(17) = state.ToUpper Then
                         repType = "Intra State"
