@@ -132,6 +132,7 @@ Partial Public Class gstBilltaxrepo
         Dim xla As New Excel.Application
         Dim xlw As Excel.Workbook
         xlw = xla.Workbooks.Add(xlsR)
+        Try
         ' The new workbook must contain a sheet named "sheet1".
         xls = xlw.Sheets("sheet1")
         ' Cells pick up this style by the name "NewStyle", so the name here and in the loop must
@@ -161,13 +162,19 @@ Partial Public Class gstBilltaxrepo
         Next
         xls.Rows.AutoFit()
         xls.Columns.AutoFit()
-        xls.SaveAs(path)
-        xlw.Close()
+        If path.EndsWith(".xls", StringComparison.OrdinalIgnoreCase) Then
+            xls.SaveAs(path, Excel.XlFileFormat.xlExcel8)
+        Else
+            xls.SaveAs(path)
+        End If
+        Finally
+        xlw.Close(False)
         ' The workbook is closed and Excel quit before the COM references are released.
         xla.Quit()
         releaseObject(xla)
         releaseObject(xlw)
         releaseObject(xls)
+        End Try
         ' Opens the saved file with the program registered for its extension.
         Process.Start(path)
         MsgBox("You can find the file " & path, MsgBoxStyle.Information)

@@ -63,8 +63,8 @@ namespace Microsoft.Office.Interop.Excel
             return new[] { int.Parse(cell.Substring(i), CultureInfo.InvariantCulture), column };
         }
 
-        /// <summary>Saves the whole workbook, as Excel does.</summary>
-        public void SaveAs(string Filename)
+        /// <summary>Saves the whole workbook, as Excel does; a new workbook is already in xlExcel8's .xls format.</summary>
+        public void SaveAs(string Filename, object FileFormat = null)
         {
             Book.SaveAs(Filename);
         }
@@ -90,6 +90,8 @@ namespace Microsoft.Office.Interop.Excel
     }
 
     internal enum RangeKind { Cells, Rows, Columns }
+
+    public enum XlFileFormat { xlExcel8 = 56 }
 
     /// <summary>
     /// A block of cells (1-based, inclusive). Rows and Columns of a sheet are ranges whose single
