@@ -68,6 +68,7 @@ Partial Public Class gstBilltaxrepo
         Dim misValue As Object = System.Reflection.Missing.Value
         XcelApp = New Microsoft.Office.Interop.Excel.Application
         xlWorkBook = XcelApp.Workbooks.Add(misValue)
+        Try
         xlWorkSheet = CType(xlWorkBook.Sheets("sheet1"), Microsoft.Office.Interop.Excel.Worksheet)
         Dim header As Microsoft.Office.Interop.Excel.Style
         header = CType(xlWorkSheet.Application.ActiveWorkbook.Styles.Add("NewStyle", _
@@ -89,12 +90,14 @@ Partial Public Class gstBilltaxrepo
         Next
         xlWorkSheet.Rows.AutoFit()
         xlWorkSheet.Columns.AutoFit()
-        xlWorkSheet.SaveAs(path)
-        xlWorkBook.Close()
+        xlWorkSheet.SaveAs(path, If(path.EndsWith(".xls", StringComparison.OrdinalIgnoreCase), Microsoft.Office.Interop.Excel.XlFileFormat.xlExcel8, misValue))
+        Finally
+        xlWorkBook.Close(False)
         XcelApp.Quit()
         releaseObject(XcelApp)
         releaseObject(xlWorkBook)
         releaseObject(xlWorkSheet)
+        End Try
         System.Diagnostics.Process.Start(path)
         MsgBox("You can find the file" & " " & path, MsgBoxStyle.Information)
     End Sub
@@ -171,7 +174,7 @@ Partial Public Class gstBilltaxrepo
 
     Private Sub btnpri1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnpri1.Click
 
-        SaveFileDialog1.Filter = "(Excel)|.xls|All files (*.*)|*.*"
+        SaveFileDialog1.Filter = "(Excel)|*.xls|All files (*.*)|*.*"
         Dim path As String
         ' On cancel the method leaves before the grid is checked, so nothing is written.
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
@@ -257,7 +260,7 @@ Partial Public Class gstBilltaxrepo
     End Sub
 
     Private Sub btnExprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExprint.Click
-        SaveFileDialog1.Filter = "(Excel)|.xls|All files (*.*)|*.*"
+        SaveFileDialog1.Filter = "(Excel)|*.xls|All files (*.*)|*.*"
         Dim path As String
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
             path = SaveFileDialog1.FileName.Trim()
@@ -268,6 +271,7 @@ Partial Public Class gstBilltaxrepo
         Dim misValue As Object = System.Reflection.Missing.Value
         Dim XcelApp As New Microsoft.Office.Interop.Excel.Application
         Dim xlWorkBook As Microsoft.Office.Interop.Excel.Workbook = XcelApp.Workbooks.Add(misValue)
+        Try
         xlWorkSheet = CType(xlWorkBook.Sheets("sheet1"), Microsoft.Office.Interop.Excel.Worksheet)
         Dim header As Microsoft.Office.Interop.Excel.Style
         header = CType(xlWorkSheet.Application.ActiveWorkbook.Styles.Add("NewStyle", _
@@ -303,12 +307,14 @@ Partial Public Class gstBilltaxrepo
         Else
             xlWorkSheet.Range("A1:I1").EntireColumn.AutoFit()
         End If
-        xlWorkSheet.SaveAs(path)
-        xlWorkBook.Close()
+        xlWorkSheet.SaveAs(path, If(path.EndsWith(".xls", StringComparison.OrdinalIgnoreCase), Microsoft.Office.Interop.Excel.XlFileFormat.xlExcel8, misValue))
+        Finally
+        xlWorkBook.Close(False)
         XcelApp.Quit()
         releaseObject(XcelApp)
         releaseObject(xlWorkBook)
         releaseObject(xlWorkSheet)
+        End Try
         ' Only headers are saved here. The saved file is closed and Excel is released before the
         ' path is passed to printxls_odbc.
         printxls_odbc(path)
