@@ -7,7 +7,7 @@ Partial Public Class gstUtemwiseRep
 
         Dim strFile As String
         Dim missing As Object = System.Reflection.Missing.Value
-        Dim oExcel As New Microsoft.Office.Interop.Excel.Application
+        Dim oExcel As Microsoft.Office.Interop.Excel.Application
 
         'Open Template
         strFile = path
@@ -111,13 +111,14 @@ Partial Public Class gstUtemwiseRep
             ' No caching, so the Date header comes from a fresh server reply rather than a stored
             ' copy.
             request.CachePolicy = New System.Net.Cache.RequestCachePolicy(System.Net.Cache.RequestCacheLevel.NoCacheNoStore)
-            Dim response As System.Net.HttpWebResponse = request.GetResponse()
+            Using response As System.Net.HttpWebResponse = request.GetResponse()
             If response.StatusCode = System.Net.HttpStatusCode.OK Then
                 Dim todaysDates As String = response.Headers("date")
                 ' The HTTP Date header is in GMT. AssumeUniversal makes the result come back
                 ' converted to local time.
                 Date_Time = DateTime.ParseExact(todaysDates, "ddd, dd MMM yyyy HH:mm:ss 'GMT'", System.Globalization.CultureInfo.InvariantCulture.DateTimeFormat, Globalization.DateTimeStyles.AssumeUniversal)
             End If
+            End Using
             Return Date_Time
         Catch ex As Exception
             MsgBox("No Internet Connection")
