@@ -34,6 +34,7 @@ Partial Public Class gstUtemwiseRep
         End If
         xlWorkSheet = New excel.Worksheet
         xlApp = New excel.Application
+        Try
         xlWorkBook = xlApp.Workbooks.Add(misValue)
         xlWorkSheet = xlWorkBook.Sheets("sheet1")
         ' Every header cell refers to this one workbook style by name, so changing its font or
@@ -256,15 +257,18 @@ Partial Public Class gstUtemwiseRep
             xlWorkSheet.Cells(1, j).Style = "NewStyle"
         End If
 
-        xlWorkSheet.Range("A1:L1").EntireColumn.AutoFit()
-        xlWorkSheet.SaveAs(strFilename)
+        xlWorkSheet.Range("A1:M1").EntireColumn.AutoFit()
+        xlWorkSheet.SaveAs(strFilename, If(strFilename.EndsWith(".xls", StringComparison.OrdinalIgnoreCase), excel.XlFileFormat.xlExcel8, misValue))
         ' The workbook is closed and Excel quit so the later ODBC connection works on the saved
         ' file rather than on one Excel still holds open.
         xlWorkBook.Close()
+        Finally
+        xlApp.DisplayAlerts = False
         xlApp.Quit()
         releaseObject(xlApp)
         releaseObject(xlWorkBook)
         releaseObject(xlWorkSheet)
+        End Try
         printSaletaxxls_odbc(strFilename)
 
         title(strFilename)
@@ -306,22 +310,23 @@ Partial Public Class gstUtemwiseRep
         Dim dscount As Integer = 0
         Dim totalbank As Double = 0
         con.Open()
+        Try
         ' Appends one sheet row per grouped row. An empty result leaves only the header row.
         For i As Integer = 0 To dt.Rows.Count - 1
 
-            ' Reverse_Charge, Invoice_Type, ECommerce_GSTIN and app_per are written as fixed
-            ' literals. The fetched REVERSECHARGE, INVIOICETYPE and ECOMM values are never used.
+            ' app_per is written as a fixed literal. Reverse_Charge, Invoice_Type and
+            ' ECommerce_GSTIN come from the fetched REVERSECHARGE, INVIOICETYPE and ECOMM values.
             If cmbinvty.Text = "B2B" Then
-                row2 = "INSERT INTO [Sheet1$] (GSTIN_UIN_of_Receipient,Receiver_Name,Invoice_Number,Invoice_Date,Invoice_Value,Place_of_supply,Reverse_Charge,Invoice_Type,ECommerce_GSTIN,Rate,Taxable_Value,Cess_Amount,app_per) VALUES (?,?,?,?,?,?,'N','Regular',' ',?,?,?,'')"
+                row2 = "INSERT INTO [Sheet1$] (GSTIN_UIN_of_Receipient,Receiver_Name,Invoice_Number,Invoice_Date,Invoice_Value,Place_of_supply,Reverse_Charge,Invoice_Type,ECommerce_GSTIN,Rate,Taxable_Value,Cess_Amount,app_per) VALUES (?,?,?,?,?,?,?,?,?,?,?,?,'')"
 
             Else
-                row2 = "INSERT INTO [Sheet1$] (Invoice_Number,Invoice_Date,Invoice_Value,Place_of_supply,Reverse_Charge,Invoice_Type,ECommerce_GSTIN,Rate,Taxable_Value,Cess_Amount,app_per) VALUES (?,?,?,?,'N','Regular',' ',?,?,?,'')"
+                row2 = "INSERT INTO [Sheet1$] (Invoice_Number,Invoice_Date,Invoice_Value,Place_of_supply,Reverse_Charge,Invoice_Type,ECommerce_GSTIN,Rate,Taxable_Value,Cess_Amount,app_per) VALUES (?,?,?,?,?,?,?,?,?,?,'')"
 
             End If
 
             cmd = New Odbc.OdbcCommand(row2, con)
             ' ODBC parameters are positional, so the names given here are ignored. The order of
-            ' the calls must match the order of the ? marks: 9 for B2B and 7 otherwise.
+            ' the calls must match the order of the ? marks: 12 for B2B and 10 otherwise.
             If cmbinvty.Text = "B2B" Then
                 cmd.Parameters.AddWithValue("GSTIN", dt.Rows(i)("GSTIN") & "")
                 cmd.Parameters.AddWithValue("custname", dt.Rows(i)("custname") & "")
@@ -332,16 +337,22 @@ Partial Public Class gstUtemwiseRep
             cmd.Parameters.AddWithValue("INVDATE", dt.Rows(i)("INVDATE") & "")
             cmd.Parameters.AddWithValue("invvalue", dt.Rows(i)("invvalue") & "")
             cmd.Parameters.AddWithValue("PLOFSPLY", dt.Rows(i)("PLOFSPLY") & "")
+            cmd.Parameters.AddWithValue("REVERSECHARGE", dt.Rows(i)("REVERSECHARGE") & "")
+            cmd.Parameters.AddWithValue("INVIOICETYPE", dt.Rows(i)("INVIOICETYPE") & "")
+            cmd.Parameters.AddWithValue("ECOMM", dt.Rows(i)("ECOMM") & "")
             cmd.Parameters.AddWithValue("Rate", dt.Rows(i)("Rate") & "")
             cmd.Parameters.AddWithValue("taxable", dt.Rows(i)("taxable") & "")
-            ' Cess gets a trailing space, so a null cess is written as a single space.
-            cmd.Parameters.AddWithValue("cess_new", dt.Rows(i)("cess_new") & " ")
+            ' A null cess is written as an empty string.
+            cmd.Parameters.AddWithValue("cess_new", dt.Rows(i)("cess_new") & "")
             repos = cmd.ExecuteNonQuery()
             cmd.Dispose()
         Next
 
+        Finally
+        If cmd IsNot Nothing Then cmd.Dispose()
         con.Close()
         con.Dispose()
+        End Try
     End Sub
 
     Sub head()

@@ -23,6 +23,9 @@ namespace Microsoft.Office.Interop.Excel
         /// <summary>Kept for the callers; there is no window to show.</summary>
         public bool Visible { get; set; }
 
+        /// <summary>Kept for the callers; there are no alerts to show.</summary>
+        public bool DisplayAlerts { get; set; }
+
         /// <summary>Closes every open workbook without saving, as Excel does with alerts off.</summary>
         public void Quit()
         {
