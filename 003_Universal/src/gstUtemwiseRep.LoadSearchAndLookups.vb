@@ -83,7 +83,7 @@ Partial Public Class gstUtemwiseRep
             Control.CheckForIllegalCrossThreadCalls = False
 
         Catch ex As IndexOutOfRangeException
-
+            MsgBox("Financial year is not set", MsgBoxStyle.Information)
         End Try
     End Sub
 
@@ -129,6 +129,8 @@ Partial Public Class gstUtemwiseRep
         While dr.Read
             If dr(0) Is DBNull.Value Then
                 MsgBox("Company GST No is not inserted", MsgBoxStyle.Information)
+                dr.Close()
+                con.dupcon().Close()
                 Exit Function
             End If
             ' When there are several rows, the last one read wins. With no rows, or when a null
@@ -213,9 +215,7 @@ Partial Public Class gstUtemwiseRep
 
     Private Sub btnprint_Click(sender As Object, e As EventArgs) Handles btnprint.Click
 
-        ' The Excel filter pattern ".xls" has no wildcard. It only affects which files the dialog
-        ' lists.
-        SaveFileDialog1.Filter = "(Excel)|.xls|All files (*.*)|*.*"
+        SaveFileDialog1.Filter = "(Excel)|*.xls|All files (*.*)|*.*"
         Dim filePath As String
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
             filePath = SaveFileDialog1.FileName.Trim()
@@ -236,9 +236,10 @@ Partial Public Class gstUtemwiseRep
 
         Dim outputFile As New StreamWriter(File.Create(filePath))
         Dim textRecord As String = String.Empty
+        Try
 
-        For i As Integer = 0 To dgv.ColumnCount - 1
-            textRecord += dgv1.Columns(i).HeaderText
+        For i As Integer = 0 To dgv1.ColumnCount - 1
+            textRecord += dgv1.Columns(i).HeaderText & " | "
         Next
         textRecord += vbNewLine
         outputFile.Write(textRecord)
@@ -247,12 +248,10 @@ Partial Public Class gstUtemwiseRep
         ' Stops one row short of RowCount, so the grid's last row is never written.
         For i As Integer = 0 To dgv1.RowCount - 2
             textRecord = ""
-            MsgBox(dgv1.ColumnCount)
             For J As Integer = 0 To dgv1.ColumnCount - 1
                 Dim word As String = ""
                 Dim c As Char = " "
                 Dim val As Char() = " "
-                MsgBox(dgv1.Item(J, i).Value)
                 Dim values As String() = dgv1.Item(J, i).Value.ToString().Split(val)
 
                 For k As Integer = 0 To values.Length - 1
@@ -269,7 +268,9 @@ Partial Public Class gstUtemwiseRep
             outputFile.Write(textRecord)
             outputFile.Flush()
         Next
-        outputFile.Close()
+        Finally
+            outputFile.Close()
+        End Try
         MsgBox("Data Exported Successfully.")
     End Sub
 
