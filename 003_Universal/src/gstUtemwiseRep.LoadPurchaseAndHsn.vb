@@ -111,8 +111,9 @@ Partial Public Class gstUtemwiseRep
                 ' first fill.
                 dtnew.Rows.Clear()
                 i = dgv.NewRowIndex
-                ' When cu_state is null, inv_state keeps the previous row's value. On the first
-                ' row it stays Nothing, which takes the CGST/SGST branch below.
+                ' When cu_state is null, inv_state is Nothing, which takes the CGST/SGST
+                ' branch below.
+                inv_state = Nothing
                 If Not IsDBNull(dt.Rows(i)(32)) Then
 
                     If dt.Rows(i)(32) = state Then
@@ -166,7 +167,7 @@ Partial Public Class gstUtemwiseRep
                     If dtnew.Rows.Count > 0 Then
                         dgv.Rows(i).Cells("Column18").Value = dt.Rows(i)(19) - dtnew.Rows(0)(5)
                         dgv.Rows(i).Cells("Column19").Value = dt.Rows(i)(20) - dtnew.Rows(0)(6)
-                        dgv.Rows(i).Cells("Column20").Value = dt.Rows(i)(21) - dtnew.Rows(0)(7)
+                        dgv.Rows(i).Cells("Column20").Value = dt.Rows(i)(21)
                         dgv.Rows(i).Cells("Column23").Value = dt.Rows(i)(24) - dtnew.Rows(0)(8)
                         dgv.Rows(i).Cells("Column27").Value = dt.Rows(i)(25) - dtnew.Rows(0)(9)
                         dgv.Rows(i).Cells("Column24").Value = dt.Rows(i)(26) - dtnew.Rows(0)(10)
@@ -180,7 +181,7 @@ Partial Public Class gstUtemwiseRep
                         dgv.Rows(i).Cells("Column24").Value = dt.Rows(i)(26)
                         dgv.Rows(i).Cells("Column25").Value = dt.Rows(i)(27)
                     End If
-                    dgv.Rows(i).Cells("Column21").Value = dt.Rows(i)(22)
+                    dgv.Rows(i).Cells("Column21").Value = If(dtnew.Rows.Count > 0, dt.Rows(i)(22) - dtnew.Rows(0)(7), dt.Rows(i)(22))
                     dgv.Rows(i).Cells("Column22").Value = dt.Rows(i)(23)
 
 
@@ -195,6 +196,11 @@ Partial Public Class gstUtemwiseRep
                 itax = fetchhsn(dt.Rows(i)(7), dt.Rows(i)(8), dt.Rows(i)(9), dt.Rows(i)(6))
 
                 dgv.Rows(i).Cells("colhsn").Value = itax
+                ' punit exists only in the after-tax result, so it is read only in that
+                ' mode.
+                If aftertax = True Then
+                    dgv.Rows(i).Cells("colpunit").Value = dt.Rows(i)("punit")
+                End If
                 If dtnew.Rows.Count > 0 Then
                     dgv.Rows(i).Cells("Column10").Value = dt.Rows(i)(11) - dtnew.Rows(0)(0)
                     dgv.Rows(i).Cells("Column11").Value = dt.Rows(i)(13) - dtnew.Rows(0)(1)
@@ -240,11 +246,6 @@ Partial Public Class gstUtemwiseRep
                         dgv.Rows(i).Cells("colcgstamt").Value = If(IsDBNull(dt.Rows(i)(29)), 0, dt.Rows(i)(29))
                         dgv.Rows(i).Cells("colSGST").Value = If(IsDBNull(dt.Rows(i)(30)), 0, dt.Rows(i)(30))
                         dgv.Rows(i).Cells("colsgstamt").Value = If(IsDBNull(dt.Rows(i)(31)), 0, dt.Rows(i)(31))
-                        ' punit exists only in the after-tax result, so it is read only in that
-                        ' mode.
-                        If aftertax = True Then
-                            dgv.Rows(i).Cells("colpunit").Value = dt.Rows(i)("punit")
-                        End If
                         dgv.Rows(i).Cells("Column13").Value = 0
                         dgv.Rows(i).Cells("Column14").Value = 0
                     End If
