@@ -8,9 +8,9 @@ Partial Public Class gstUtemwiseRep
     Public Function headers(ByVal fromdate As Date, ByVal todate As Date, ByVal taxper As Double) As ArrayList
 
         Dim arr As New ArrayList
-        ' COUNT(m.invoiceNo) counts joined detail rows, so an invoice with several lines at this
-        ' rate counts once per line. COUNT(DISTINCT m.cu_gst) skips null GST numbers.
-        Dim taxvalcmd As New SqlCommand("SELECT  COUNT(DISTINCT m.cu_gst) AS Expr1, COUNT(m.invoiceNo) AS Expr2 FROM SALESMASTER AS m INNER JOIN  SALESDETAILS AS d ON m.invoiceNo = d.invoiceNo AND m.status = d.status WHERE        (m.BillDate BETWEEN @fromd AND @tod) AND (d.taxPercent = @taxper)", con.dupcon)
+        ' COUNT(DISTINCT m.invoiceNo) counts each invoice once, however many lines it has at this
+        ' rate. COUNT(DISTINCT m.cu_gst) skips null GST numbers.
+        Dim taxvalcmd As New SqlCommand("SELECT  COUNT(DISTINCT m.cu_gst) AS Expr1, COUNT(DISTINCT m.invoiceNo) AS Expr2 FROM SALESMASTER AS m INNER JOIN  SALESDETAILS AS d ON m.invoiceNo = d.invoiceNo AND m.status = d.status WHERE        (m.BillDate BETWEEN @fromd AND @tod) AND (d.taxPercent = @taxper)", con.dupcon)
         taxvalcmd.Parameters.Add("@fromd", SqlDbType.DateTime, 8).Value = fromdate
         taxvalcmd.Parameters.Add("@tod", SqlDbType.DateTime, 8).Value = todate
         taxvalcmd.Parameters.Add("@taxper", SqlDbType.Float, 8).Value = taxper
