@@ -45,7 +45,7 @@ Partial Public Class gstUtemwiseRep
     End Sub
 
     Private Sub btnpri1_Click(sender As Object, e As EventArgs) Handles btnpri1.Click
-        SaveFileDialog1.Filter = "(Excel)|.xls|All files (*.*)|*.*"
+        SaveFileDialog1.Filter = "(Excel)|*.xls|All files (*.*)|*.*"
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
             Dim file As String = SaveFileDialog1.FileName.Trim()
         Else
@@ -57,9 +57,12 @@ Partial Public Class gstUtemwiseRep
             MsgBox("There is no record to print", MsgBoxStyle.Information)
             Exit Sub
         End If
+        printxls1()
     End Sub
 
     Sub printxls1()
+        Dim fileName As String = SaveFileDialog1.FileName.Trim()
+        If fileName = "" Then fileName = "D:\GSTsalesTaxt_ItemwiseRp.xls"
         Dim xlApp As Microsoft.Office.Interop.Excel.Application
         Dim xlWorkBook As Microsoft.Office.Interop.Excel.Workbook
         Dim xlWorkSheet As Microsoft.Office.Interop.Excel.Worksheet
@@ -96,7 +99,7 @@ Partial Public Class gstUtemwiseRep
         Next
         xlWorkSheet.Rows.AutoFit()
         xlWorkSheet.Columns.AutoFit()
-        xlWorkSheet.SaveAs("D:\GSTsalesTaxt_ItemwiseRp.xls")
+        xlWorkSheet.SaveAs(fileName, If(fileName.EndsWith(".xls", StringComparison.OrdinalIgnoreCase), Microsoft.Office.Interop.Excel.XlFileFormat.xlExcel8, misValue))
         xlWorkBook.Close()
         xlApp.Quit()
         ' Close and Quit run before the COM references are released.
@@ -105,8 +108,8 @@ Partial Public Class gstUtemwiseRep
         releaseObject(xlWorkSheet)
         ' The saved file is reopened with its associated program after this Excel instance has
         ' quit.
-        Process.Start("D:\GSTsalesTaxt_ItemwiseRp.xls")
-        MsgBox("You can find the file D:\GSTsalesTaxt_ItemwiseRp.xls")
+        Process.Start(fileName)
+        MsgBox("You can find the file " & fileName)
     End Sub
     Private Sub cmbinvty_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbinvty.SelectedIndexChanged
         btnSearch_Click(sender, e)
