@@ -115,7 +115,7 @@ Partial Public Class gstUtemwiseRep
                         dt.Rows(i).Item("Company") = dgv.Rows(i).Cells(9).Value
                         ' Item is three cell values joined by hyphens, so "A", "B" and "C" give
                         ' "A-B-C".
-                        dt.Rows(i).Item("Item") = dgv.Rows(i).Cells(9).Value & "-" & dgv.Rows(i).Cells(11).Value & "-" & dgv.Rows(i).Cells(11).Value
+                        dt.Rows(i).Item("Item") = dgv.Rows(i).Cells(9).Value & "-" & dgv.Rows(i).Cells(10).Value & "-" & dgv.Rows(i).Cells(11).Value
                         dt.Rows(i).Item("Subcategory") = dgv.Rows(i).Cells(11).Value
                         dt.Rows(i).Item("Batch") = dgv.Rows(i).Cells("Column12").Value
                         ' A quantity that reads as zero, including an empty or non-numeric cell,

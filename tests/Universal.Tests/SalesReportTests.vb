@@ -115,6 +115,36 @@ Public Class SalesReportTests
     End Sub
 
     ''' <summary>
+    ''' Item-wise, purchase side: a purchase line less its debit note (the note's cess off the cess
+    ''' amount, the rate kept), and its print names the item as company-item-subcategory.
+    ''' </summary>
+    <Fact>
+    Public Sub ItemWisePurchaseReportNetsTheDebitNoteAndPrintsTheItem()
+        Using con As New SqlConnection(connection.serverstr(company))
+            con.Open()
+            For Each s In {"insert into PURCHASEMASTER(purchaseno,invoiceno,dop,dealer,place,tin,netvalue,taxamt,actualamt,fright,discount,roundoff,ed_cessper,ed_cess,hed_cessper,hed_cess,cu_state,cu_gst,return_status,status) values('P71','SUP9','2024-12-12','ACME AGENCIES','KOCHI','',200,36,246,0,0,0,5,10,0,0,'KERALA','32AAACA1111A1Z5',1,0)",
+                           "insert into PURCHASEDETAILS(PurchaseNo,ItemSlno,company,item,subcategory,category,bcode,Quantity,up,tax,taxamt,DISCOUNTAMT,dutytaxper,netdutytax,CGSTper,CGSTamt,SGSTper,SGSTamt,clientid,DOP,ventor,status) values('P71',1,'ACME','SOAP','SMALL','FMCG','B1',10,20,18,36,0,0,0,9,18,9,18,'1','2024-12-12','ACME AGENCIES',0)",
+                           "insert into DEBITNOTE_HEADER(dbnno,purchaseno,dop,dealer,netvalue,taxamt,actualamt,fright,discount,roundoff,ed_cess,hed_cess,status) values('1','P71','2024-12-13','ACME AGENCIES',20,3.6,25.6,0,0,0,2,0,0)",
+                           "insert into DEBITNOTE_DETAILS(purchaseno,itemslno,company,item,subcategory,bcode,quantity,up,taxamt,discountamt,dutytaxamt,cgstper,cgstamt,sgstper,sgstamt,status) values('P71','1','ACME','SOAP','SMALL','B1',1,20,3.6,0,0,9,1.8,9,1.8,0)"}
+                Call New SqlCommand(s, con).ExecuteNonQuery()
+            Next
+        End Using
+        Using boxes As New MessageBoxes, f As New gstUtemwiseRep
+            f.Trn_Type = "PUR"
+            f.Show()
+            Dates(f)
+            Click(f, "btnSearch")
+            Dim g = Find(Of DataGridView)(f, "dgv")
+            Assert.Equal("P71", g.Rows(0).Cells("Column2").Value)
+            Assert.Equal({9.0, 180.0, 5.0, 8.0}, {"Column10", "Column11", "Column20", "Column21"}.Select(Function(c) Val(g.Rows(0).Cells(c).Value & "")))
+            Assert.Equal(8.0, Val(g.Rows(g.Rows.Count - 1).Cells("Column21").Value))
+            Click(f, "Button1")
+            Assert.Equal("ACME-SOAP-SMALL", Preview().Item2.Rows(0)("Item"))
+            Assert.Empty(boxes.Texts)
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' GSTR1: one row for each live bill and tax rate, B2B with the recipient's GSTIN, B2C without.
     ''' </summary>
     <Fact>
