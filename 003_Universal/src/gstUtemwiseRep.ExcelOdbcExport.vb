@@ -31,7 +31,7 @@ Partial Public Class gstUtemwiseRep
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Dim path As String
 
-        SaveFileDialog1.Filter = "(Excel)|.xls|All files (*.*)|*.*"
+        SaveFileDialog1.Filter = "(Excel)|*.xls|All files (*.*)|*.*"
         ' Cancelling the dialog leaves without starting Excel.
         If SaveFileDialog1.ShowDialog = DialogResult.OK Then path = SaveFileDialog1.FileName.Trim _
         Else Exit Sub
@@ -87,12 +87,15 @@ Partial Public Class gstUtemwiseRep
 
         ' Save, close and quit come before printxls_odbc because the driver writes to the same
         ' file. Process.Start opens it in its associated program only after all rows are in.
-        myExcelWorksheet.SaveAs(path)
-        myExcelWorkbook.Close()
-        myExcelApplication.Quit()
-        releaseObject(myExcelApplication)
-        releaseObject(myExcelWorkbook)
-        releaseObject(myExcelWorksheet)
+        Try
+            myExcelWorksheet.SaveAs(path, If(path.EndsWith(".xls", StringComparison.OrdinalIgnoreCase), Microsoft.Office.Interop.Excel.XlFileFormat.xlExcel8, misValue))
+        Finally
+            myExcelWorkbook.Close(False)
+            myExcelApplication.Quit()
+            releaseObject(myExcelApplication)
+            releaseObject(myExcelWorkbook)
+            releaseObject(myExcelWorksheet)
+        End Try
 
         printxls_odbc(path)
         Process.Start(path)
@@ -144,6 +147,7 @@ Partial Public Class gstUtemwiseRep
 
 
         MyCon.Open()
+        Try
 
 
         If Trn_Type = "PUR" Then
@@ -325,9 +329,11 @@ Partial Public Class gstUtemwiseRep
             Next
         End If
 
-        ' The connection is closed only after the last row, so the file stays open to the driver
-        ' until every insert is done.
-        MyCon.Close()
-        MyCon.Dispose()
+        Finally
+            ' The connection is closed after the last row, or when an insert fails, so the file
+            ' stays open to the driver until the inserts are done.
+            MyCon.Close()
+            MyCon.Dispose()
+        End Try
     End Sub
 End Class
