@@ -13,7 +13,7 @@ Public Class itemmasterwithbarcode
     End Sub
 
     ''' <summary>
-    ''' Any load failure leaves the grid empty, since loadreport swallows exceptions.
+    ''' Any load failure leaves the grid empty; loadreport reports the error in a message box.
     ''' </summary>
     Private Sub itemmasterwithbarcode_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Try
@@ -28,6 +28,7 @@ Public Class itemmasterwithbarcode
         Try
             Dim dt As New DataTable
             dt = it.loadreport()
+            dgv.Rows.Clear()
             For i = 0 To dt.Rows.Count - 1
                 ' k is the grid's new-row index, so the grid row and the table row share an index
                 ' only while the grid began empty.
@@ -38,6 +39,7 @@ Public Class itemmasterwithbarcode
                 dgv.Rows(k).Cells(3).Value = dt.Rows(k).Item(2)
             Next
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Bar code Generator")
 
         End Try
     End Sub
@@ -113,7 +115,7 @@ Public Class itemmasterwithbarcode
         Next
         Dim res As Integer
         For i = 0 To dgv.Rows.Count - 2
-            res = updateitemmaster(dgv.Rows(i).Cells(1).Value & " " & dgv.Rows(i).Cells(2).Value, filepath(i))
+            res = updateitemmaster(dgv.Rows(i).Cells(1).Value & " " & dgv.Rows(i).Cells(2).Value, Application.StartupPath + "/Barcode/code128" & i & ".GIF")
         Next
 
         If (res >= 1) Then
@@ -151,7 +153,9 @@ Public Class itemmasterwithbarcode
         Dim a As Integer = cmd.ExecuteNonQuery()
         Dim res As Integer
         For i = 0 To dgv.Rows.Count - 2
-            res = updateitemmaster(dgv.Rows(i).Cells(1).Value & " " & dgv.Rows(i).Cells(2).Value, filepath(i))
+            If CBool(dgv.Rows(i).Cells(0).Value) Then
+                res = updateitemmaster(dgv.Rows(i).Cells(1).Value & " " & dgv.Rows(i).Cells(2).Value, Application.StartupPath + "/Barcode/code128" & i & ".GIF")
+            End If
         Next
 
         If (res >= 1) Then
@@ -196,8 +200,8 @@ Public Class itemmasterwithbarcodeclass
             con.dupcon.Open()
         End If
         cmd.Fill(dt)
-        ' Rows(0) throws when this query returns no rows, and sqlcon is then never read.
-        If (dt.Rows(0).Item(0) Is DBNull.Value) Then
+        ' The first row is read only when this query returned rows.
+        If (dt.Rows.Count > 0 AndAlso dt.Rows(0).Item(0) Is DBNull.Value) Then
 
         End If
         con.dupcon.Close()
@@ -206,7 +210,7 @@ Public Class itemmasterwithbarcodeclass
             con.sqlcon.Open()
         End If
         cmd1.Fill(dt)
-        If (dt.Rows(0).Item(0) Is DBNull.Value) Then
+        If (dt.Rows.Count > 0 AndAlso dt.Rows(0).Item(0) Is DBNull.Value) Then
 
         End If
         con.sqlcon.Close()
