@@ -78,7 +78,7 @@ Public Class loginclass
         Dim status As Integer = 0
         qry = "select name,bal from sundry_details where status=0 and type=@type"
         Dim cmd As New SqlCommand(qry, con.sqlcon)
-        cmd.Parameters.Add("@type", SqlDbType.VarChar, 100).Value = "Creditor"
+        cmd.Parameters.Add("@type", SqlDbType.VarChar, 100).Value = type
         If con.sqlcon.State = ConnectionState.Closed Then
             con.sqlcon.Open()
         End If
@@ -97,7 +97,7 @@ Public Class loginclass
         Dim status As Integer = 0
         qry = "select name,bal from sundry_details where status=0 and type=@type"
         Dim cmd As New SqlCommand(qry, con.dupcon)
-        cmd.Parameters.Add("@type", SqlDbType.VarChar, 100).Value = "Creditor"
+        cmd.Parameters.Add("@type", SqlDbType.VarChar, 100).Value = type
         If con.dupcon.State = ConnectionState.Closed Then
             con.dupcon.Open()
         End If
@@ -130,6 +130,7 @@ Public Class loginclass
             Return i
         Catch ex As IndexOutOfRangeException
             i = 0
+            con.sqlcon.Close()
         End Try
     End Function
     Public Function fetchroles(ByVal company As String) As ArrayList
@@ -157,6 +158,7 @@ Public Class loginclass
             con.dupcon.Open()
         End If
         sda.Fill(dt)
+        con.dupcon.Close()
         Return dt
     End Function
     Public Function Checkstaff(ByVal staff As String) As Integer
