@@ -12,18 +12,20 @@ Partial Public Class modification
         cmd.Parameters.Add("@Item", SqlDbType.VarChar, 100).Value = item
 
         With cmd
-            Dim dr As SqlDataReader
+            Dim dr As SqlDataReader = Nothing
 
-            If con.sqlcon.State = ConnectionState.Closed Then con.sqlcon.Open()
-            dr = cmd.ExecuteReader()
+            Try
+                If con.sqlcon.State = ConnectionState.Closed Then con.sqlcon.Open()
+                dr = cmd.ExecuteReader()
 
-            ' If no row matches, MRP stays 0; with several rows, the last one wins.
-            While dr.Read()
-                mrp = CType(dr.Item(0), Double)
-            End While
-
-            dr.Close()
-            con.sqlcon.Close()
+                ' If no row matches, MRP stays 0; with several rows, the last one wins.
+                While dr.Read()
+                    mrp = CType(dr.Item(0), Double)
+                End While
+            Finally
+                If dr IsNot Nothing Then dr.Close()
+                con.sqlcon.Close()
+            End Try
             Return mrp
         End With
     End Function
@@ -34,7 +36,7 @@ Partial Public Class modification
     Sub total_change()
         Try
 
-            ' Any exception below is swallowed, so a failed step leaves these at zero.
+            ' Any exception below is reported to the user, and a failed step may leave these at zero.
             txtChange.Text = 0
             txtGrandTotal.Text = 0
             txtBAmt.Text = 0
@@ -64,7 +66,9 @@ Partial Public Class modification
             End If
         Catch ex As StackOverflowException
         Catch ex As ArithmeticException
+            MsgBox(ex.Message)
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 End Class
