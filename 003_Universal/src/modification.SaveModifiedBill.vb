@@ -254,6 +254,8 @@ Partial Public Class modification
                         MsgBox("Invalid cheque", MsgBoxStyle.Information, "Sales Entry")
                         txtcno.Text = ""
                         txtcno.Focus()
+                        trans.Rollback()
+                        con1.Close()
                         Exit Sub
                     End If
                     ' Each step below runs only if the step before it returned its success value:
@@ -427,9 +429,9 @@ Partial Public Class modification
                             op.modifycustomerrecords(txtTo.Text.Trim.ToUpper, txtAddress.Text.Trim.ToUpper, txtphone.Text.Trim(), txtgst.Text.ToUpper, con1, trans)
 
                         End If
-                        MsgBox("Saved successfully", MsgBoxStyle.Information, "Insertion Success")
                         trans.Commit()
                         con1.Close()
+                        MsgBox("Saved successfully", MsgBoxStyle.Information, "Insertion Success")
                         btnSaveRet.Enabled = False
                         btnPrint.Enabled = True
                         btnPrint.Focus()
@@ -585,6 +587,8 @@ Partial Public Class modification
                                 Dim cashcheck As Integer = cashstatuscheck(fetch_company)
                                 If cashcheck = 0 Then
                                     MsgBox("please do the cashinhand entry", MsgBoxStyle.Information, "cash in hand entry")
+                                    trans.Rollback()
+                                    con1.Close()
                                     Exit Sub
                                 End If
                                 ' The cash balance and cash transaction use the paid amount; the
