@@ -286,7 +286,7 @@ Partial Public Class operations
         cmd.Parameters.Add("@Disc_Per", SqlDbType.Float).Value = Disc_Per
         cmd.Parameters.Add("@Emp_ID", SqlDbType.VarChar, 100).Value = Emp_ID
         cmd.Parameters.Add("@cu_state", SqlDbType.VarChar, 100).Value = cu_state
-        cmd.Parameters.Add("@billdate", SqlDbType.VarChar, 100).Value = BillDate
+        cmd.Parameters.Add("@billdate", SqlDbType.DateTime, 100).Value = BillDate
 
         ' This is the count of active header rows updated, so 0 means no row with status 0 was
         ' found.
@@ -381,7 +381,7 @@ Partial Public Class operations
     Public Function updatesalesaccountsduplicate(ByVal pno As String, ByVal dealer As String, ByVal actualamt As Double, ByVal paidamt As Double, ByVal balamt As Double, ByVal camt As Double, ByVal cno As String, ByVal bank As String, ByVal mode As String, ByVal fright As Double, ByVal accno As String, ByVal branch As String, ByVal fyear As String, ByVal con1 As SqlConnection, ByVal trans As SqlTransaction) As Integer
         ' The WHERE clause needs both customer and invoice number to match, so an invoice number
         ' paired with a different customer updates nothing and returns 0.
-        Dim cmd As New SqlCommand("update salesaccounts set actualamt=@actualamt,paidamt=@paidamt,balamt=@balamt,camt=@camt,chno=@chno,bankname=@bankname,mode=@mode,fright=@fright,accno=@accno,branch=@branch,fina_year=@fina_year where customer=@dealer and invoiceno=@pno and status=0", con.dupcon)
+        Dim cmd As New SqlCommand("update salesaccounts set actualamt=@actualamt,paidamt=@paidamt,balamt=@balamt,camt=@camt,chno=@chno,bankname=@bankname,mode=@mode,fright=@fright,accno=@accno,branch=@branch,fina_year=@fina_year where customer=@dealer and invoiceno=@pno and status=0", con1, trans)
         Dim i As Integer
         Dim pnos As SqlParameter = cmd.Parameters.Add("@pno", SqlDbType.VarChar, 300)
         pnos.Value = pno
