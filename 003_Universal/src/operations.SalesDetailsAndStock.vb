@@ -141,6 +141,7 @@ Partial Public Class operations
             i = cmd0.ExecuteNonQuery()
 
         Catch ex As Exception
+            Throw
         End Try
         Return i
     End Function
@@ -156,14 +157,17 @@ Partial Public Class operations
         End If
         Dim dr As SqlDataReader
         dr = cmd3.ExecuteReader()
-        While (dr.Read())
-            ' If several rows match, the last one read wins. If none match, the result stays 0. A
-            ' NULL bal makes CDbl throw.
-            ob = CDbl(dr.Item(0))
-        End While
-        dr.Close()
-        ' Closes the connection even if it was already open before the call.
-        con.sqlcon.Close()
+        Try
+            While (dr.Read())
+                ' If several rows match, the last one read wins. If none match, the result stays 0. A
+                ' NULL bal makes CDbl throw.
+                ob = CDbl(dr.Item(0))
+            End While
+        Finally
+            dr.Close()
+            ' Closes the connection even if it was already open before the call.
+            con.sqlcon.Close()
+        End Try
         Return ob
     End Function
     Public Function fetcholdbalanceduplicate(ByVal dealer As String) As Double
@@ -179,11 +183,14 @@ Partial Public Class operations
         End If
         Dim dr As SqlDataReader
         dr = cmd3.ExecuteReader()
-        While (dr.Read())
-            ob = CDbl(dr.Item(0))
-        End While
-        dr.Close()
-        con.dupcon.Close()
+        Try
+            While (dr.Read())
+                ob = CDbl(dr.Item(0))
+            End While
+        Finally
+            dr.Close()
+            con.dupcon.Close()
+        End Try
         Return ob
     End Function
     ''' <summary>
@@ -239,13 +246,16 @@ Partial Public Class operations
         End If
         Dim dr As SqlDataReader
         dr = cmd3.ExecuteReader()
-        While (dr.Read())
-            ' CInt uses banker's rounding, so a stored 7.5 comes back as 8 and 6.5 as 6. A NULL
-            ' qty makes CInt throw.
-            qty = CInt(dr.Item(0))
-        End While
-        dr.Close()
-        con.sqlcon.Close()
+        Try
+            While (dr.Read())
+                ' CInt uses banker's rounding, so a stored 7.5 comes back as 8 and 6.5 as 6. A NULL
+                ' qty makes CInt throw.
+                qty = CInt(dr.Item(0))
+            End While
+        Finally
+            dr.Close()
+            con.sqlcon.Close()
+        End Try
         Return qty
     End Function
     ''' <summary>
