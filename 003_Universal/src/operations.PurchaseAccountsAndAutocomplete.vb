@@ -429,18 +429,7 @@ Partial Public Class operations
         Dim AutoCompleteString As New AutoCompleteStringCollection
         AutoCompleteString.Clear()
         Dim cmd As New SqlCommand("select distinct(address) from  SalesMaster where status=0", con.dupcon)
-        Dim cmd1 As SqlCommand
         Dim re As SqlDataReader = cmd.ExecuteReader
-
-        While (re.Read())
-
-            AutoCompleteString.Add(re(0))
-        End While
-        re.Close()
-
-        cmd1 = New SqlCommand("select distinct(address) from  SalesMaster where status=0", con.dupcon)
-
-        re = cmd1.ExecuteReader
 
         While (re.Read())
 
@@ -577,18 +566,6 @@ Partial Public Class operations
 
             End If
             Dim r As SqlDataReader = cmd.ExecuteReader
-            While (r.Read())
-
-                AutoCompleteString.Add(r(0))
-
-            End While
-            r.Close()
-            con.sqlcon.Close()
-            Dim cmd_ As New SqlCommand("select distinct(address) from  SalesMaster where status=0", con.sqlcon)
-            If con.sqlcon.State = ConnectionState.Closed Then
-                con.sqlcon.Open()
-            End If
-            r = cmd_.ExecuteReader
             While (r.Read())
 
                 AutoCompleteString.Add(r(0))
