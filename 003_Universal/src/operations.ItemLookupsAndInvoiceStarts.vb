@@ -310,15 +310,15 @@ Partial Public Class operations
 
     End Function
     ''' <summary>
-    ''' Any exception, including a closed connection, is swallowed, so the result may be empty or
-    ''' partly filled. This also relies on con.dupcon being open already.
+    ''' Any exception, including a closed connection, is passed on to the caller after the reader
+    ''' is closed. This also relies on con.dupcon being open already.
     ''' </summary>
     Function loadsubcategoryduplicate() As ArrayList
         Dim j As New ArrayList
+        Dim dr As SqlDataReader = Nothing
         Try
             j.Clear()
             Dim cmd As New SqlCommand("select distinct(subcategory) from  itemmaster where status=0", con.dupcon)
-            Dim dr As SqlDataReader
             dr = cmd.ExecuteReader
             While dr.Read
                 j.Add(dr(0))
@@ -326,7 +326,9 @@ Partial Public Class operations
             dr.Close()
 
         Catch ex As Exception
-
+            Throw
+        Finally
+            If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
         End Try
         Return j
     End Function
