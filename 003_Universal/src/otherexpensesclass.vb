@@ -16,11 +16,10 @@ Public Class otherexpensesclass
     Dim i As Integer
     Public Function insertdetails(ByVal pdate As Date, ByVal purpose As String, ByVal amount As Double, ByVal amounttype As String, ByVal fyear As String) As Integer
         ' otherstatus is fixed at 1 for rows written here; selectidfromoe and selectidfromoriginal
-        ' read that column back. @pdate is declared VarChar, whereas the update methods send it as
-        ' DateTime.
+        ' read that column back. @pdate is sent as DateTime, as in the update methods.
         qry = "insert into other_expenses(pdate,purpose,amount,amounttype,otherstatus,fina_year)values(@pdate,@purpose,@amount,@amounttype,1,@fina_year)"
         Dim cmd As New SqlCommand(qry, con.dupcon)
-        cmd.Parameters.Add("@pdate", SqlDbType.VarChar, 100).Value = pdate
+        cmd.Parameters.Add("@pdate", SqlDbType.DateTime, 100).Value = pdate
         cmd.Parameters.Add("@purpose", SqlDbType.VarChar, 100).Value = purpose
         cmd.Parameters.Add("@amount", SqlDbType.Money, 100).Value = amount
         cmd.Parameters.Add("@amounttype", SqlDbType.VarChar, 100).Value = amounttype
@@ -39,7 +38,7 @@ Public Class otherexpensesclass
     Public Function insertdetails1(ByVal pdate As Date, ByVal purpose As String, ByVal amount As Double, ByVal amounttype As String, ByVal fyear As String) As Integer
         qry = "insert into other_expenses(pdate,purpose,amount,amounttype,otherstatus,fina_year)values(@pdate,@purpose,@amount,@amounttype,1,@fina_year)"
         Dim cmd As New SqlCommand(qry, con.dupcon)
-        cmd.Parameters.Add("@pdate", SqlDbType.VarChar, 300).Value = pdate
+        cmd.Parameters.Add("@pdate", SqlDbType.DateTime, 300).Value = pdate
         cmd.Parameters.Add("@purpose", SqlDbType.VarChar, 300).Value = purpose
         cmd.Parameters.Add("@amount", SqlDbType.Money, 100).Value = amount
         cmd.Parameters.Add("@amounttype", SqlDbType.VarChar, 300).Value = amounttype
@@ -55,7 +54,7 @@ Public Class otherexpensesclass
     Public Function insertdetails1ordinary(ByVal pdate As Date, ByVal purpose As String, ByVal amount As Double, ByVal amounttype As String) As Integer
         qry = "insert into other_expenses(pdate,purpose,amount,amounttype,otherstatus)values(@pdate,@purpose,@amount,@amounttype,1)"
         Dim cmd As New SqlCommand(qry, con.sqlcon)
-        cmd.Parameters.Add("@pdate", SqlDbType.VarChar, 100).Value = pdate
+        cmd.Parameters.Add("@pdate", SqlDbType.DateTime, 100).Value = pdate
         cmd.Parameters.Add("@purpose", SqlDbType.VarChar, 100).Value = purpose
         cmd.Parameters.Add("@amount", SqlDbType.Money, 100).Value = amount
         cmd.Parameters.Add("@amounttype", SqlDbType.VarChar, 100).Value = amounttype
@@ -181,9 +180,8 @@ Public Class otherexpensesclass
         da.SelectCommand.Parameters.Add("@fina_year", SqlDbType.VarChar, 500).Value = fyear
         If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
         da.Fill(dt)
-        ' When the year has no matching rows, Rows(0) raises IndexOutOfRangeException. Nothing
-        ' here catches it, so it reaches the caller and the Close below is skipped.
-        If dt.Rows(0)(0) Is DBNull.Value Then
+        ' When the year has no matching rows, the empty table is returned after the Close below.
+        If dt.Rows.Count > 0 AndAlso dt.Rows(0)(0) Is DBNull.Value Then
         End If
         con.dupcon.Close()
         Return dt
@@ -197,9 +195,9 @@ Public Class otherexpensesclass
         Dim da As New SqlDataAdapter(qry, con.sqlcon)
         If con.sqlcon.State = ConnectionState.Closed Then con.sqlcon.Open()
         da.Fill(dt)
-        ' The table is returned only when the first slno is not null. With no rows, Rows(0) throws
-        ' to the caller. With a null first slno the function runs to its end and returns Nothing.
-        If dt.Rows(0)(0) Is DBNull.Value Then
+        ' The table is returned when it is empty or its first slno is not null. With a null first
+        ' slno the function runs to its end and returns Nothing.
+        If dt.Rows.Count > 0 AndAlso dt.Rows(0)(0) Is DBNull.Value Then
         Else
             con.sqlcon.Close()
             Return dt
@@ -220,9 +218,8 @@ Public Class otherexpensesclass
 
         If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
         da.Fill(dt)
-        ' An empty result throws IndexOutOfRangeException at Rows(0), and no handler here catches
-        ' it.
-        If dt.Rows(0)(0) Is DBNull.Value Then
+        ' An empty result is returned as an empty table.
+        If dt.Rows.Count > 0 AndAlso dt.Rows(0)(0) Is DBNull.Value Then
         Else
             con.dupcon.Close()
             Return dt
@@ -239,7 +236,7 @@ Public Class otherexpensesclass
         da.SelectCommand.Parameters.Add("@todate", SqlDbType.DateTime, 100).Value = todate
         If con.sqlcon.State = ConnectionState.Closed Then con.sqlcon.Open()
         da.Fill(dt)
-        If dt.Rows(0)(0) Is DBNull.Value Then
+        If dt.Rows.Count > 0 AndAlso dt.Rows(0)(0) Is DBNull.Value Then
         Else
             con.sqlcon.Close()
             Return dt
@@ -716,6 +713,7 @@ Public Class otherexpensesclass
             cmd.Parameters.Add("@amounttype", SqlDbType.VarChar, 100).Value = amounttype
             cmd.Parameters.Add("@sid", SqlDbType.VarChar, 100).Value = sid
             cmd.Parameters.Add("@fina_year", SqlDbType.VarChar, 500).Value = fyear
+            cmd.Parameters.Add("@id", SqlDbType.VarChar, 50).Value = DBNull.Value
             i = cmd.ExecuteNonQuery()
 
             Return i
@@ -1100,7 +1098,7 @@ Public Class otherexpensesclass
         cmd.Parameters.Add("@mode", SqlDbType.VarChar, 100).Value = mode
         cmd.Parameters.Add("@branch", SqlDbType.VarChar, 100).Value = branch
         cmd.Parameters.Add("@accno", SqlDbType.VarChar, 100).Value = accno
-        cmd.Parameters.Add("@chdate", SqlDbType.VarChar, 100).Value = chdate
+        cmd.Parameters.Add("@chdate", SqlDbType.DateTime, 100).Value = chdate
         cmd.Parameters.Add("@fina_year", SqlDbType.VarChar, 500).Value = fyear
         cmd.Parameters.Add("@refno", SqlDbType.VarChar, 500).Value = refno
         Dim j As Integer

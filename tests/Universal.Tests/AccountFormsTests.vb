@@ -171,6 +171,23 @@ Public Class AccountFormsTests
     End Sub
 
     <Fact>
+    Public Sub DebitKeepsItsDateOnADayFirstMachine()
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        Try
+            Dim f = open(Of otherexpenses)()
+            f.dtpdate.Value = New Date(Date.Today.Year, 12, 5)
+            f.cbotype.Text = "Debit"
+            f.txtpurpose.Text = "COURIER"
+            f.txtamount.Text = "30"
+            Assert.Equal(1, f.saveentry())
+            Assert.Equal(New Date(Date.Today.Year, 12, 5), CDate(scalar("select pdate from other_expenses where purpose='COURIER'")))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub CreditOfTheOrdinaryCreditDebitEntryCanBeDeleted()
         Dim f = open(Of otherexpensesordinary)()
         f.cbotype.Text = "Credit"
