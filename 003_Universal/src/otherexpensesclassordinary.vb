@@ -20,7 +20,7 @@ Public Class otherexpensesclassordinary
         qry = "insert into other_expenses(pdate,purpose,amount,amounttype,otherstatus)values(@pdate,@purpose,@amount,@amounttype,1)"
         Dim cmd As New SqlClient.SqlCommand(qry, con.sqlcon)
 
-        cmd.Parameters.Add("@pdate", SqlDbType.VarChar, 100).Value = pdate
+        cmd.Parameters.Add("@pdate", SqlDbType.DateTime, 100).Value = pdate
         cmd.Parameters.Add("@purpose", SqlDbType.VarChar, 100).Value = purpose
         ' Money keeps four decimal places, so the Double is rounded on the way in. For example,
         ' 12.345678 is stored as 12.3457.
@@ -41,7 +41,7 @@ Public Class otherexpensesclassordinary
         qry = "insert into other_expenses(pdate,purpose,amount,amounttype,otherstatus)values(@pdate,@purpose,@amount,@amounttype,1)"
         Dim cmd As New SqlClient.SqlCommand(qry, con.sqlcon)
 
-        cmd.Parameters.Add("@pdate", SqlDbType.VarChar, 100).Value = pdate
+        cmd.Parameters.Add("@pdate", SqlDbType.DateTime, 100).Value = pdate
         cmd.Parameters.Add("@purpose", SqlDbType.VarChar, 100).Value = purpose
         cmd.Parameters.Add("@amount", SqlDbType.Money, 100).Value = amount
         cmd.Parameters.Add("@amounttype", SqlDbType.VarChar, 100).Value = amounttype
@@ -56,7 +56,7 @@ Public Class otherexpensesclassordinary
         qry = "insert into other_expenses(pdate,purpose,amount,amounttype,otherstatus)values(@pdate,@purpose,@amount,@amounttype,1)"
         Dim cmd As New SqlClient.SqlCommand(qry, con.sqlcon)
 
-        cmd.Parameters.Add("@pdate", SqlDbType.VarChar, 100).Value = pdate
+        cmd.Parameters.Add("@pdate", SqlDbType.DateTime, 100).Value = pdate
         cmd.Parameters.Add("@purpose", SqlDbType.VarChar, 100).Value = purpose
         cmd.Parameters.Add("@amount", SqlDbType.Money, 100).Value = amount
         cmd.Parameters.Add("@amounttype", SqlDbType.VarChar, 100).Value = amounttype
@@ -127,7 +127,7 @@ Public Class otherexpensesclassordinary
             con.sqlcon.Open()
         End If
         da.Fill(dt)
-        If dt.Rows(0).Item(0) Is DBNull.Value Then
+        If dt.Rows.Count > 0 AndAlso dt.Rows(0).Item(0) Is DBNull.Value Then
         Else
             con.sqlcon.Close()
             Return dt
@@ -147,7 +147,7 @@ Public Class otherexpensesclassordinary
             con.sqlcon.Open()
         End If
         da.Fill(dt)
-        If dt.Rows(0).Item(0) Is DBNull.Value Then
+        If dt.Rows.Count > 0 AndAlso dt.Rows(0).Item(0) Is DBNull.Value Then
         Else
             con.sqlcon.Close()
             Return dt
@@ -234,12 +234,13 @@ Public Class otherexpensesclassordinary
             ' Only the last row read is kept. If nothing matches, s1 stays Nothing and that is
             ' what is returned.
             While dr.Read
-                s1 = dr.Item(0)
+                s1 = If(dr.IsDBNull(0), Nothing, dr.Item(0))
             End While
             dr.Close()
             con.sqlcon.Close()
             Return s1
         Catch ex As Exception
+            con.sqlcon.Close()
 
         End Try
 
