@@ -23,7 +23,7 @@ Public Class printEstimate
     Private Sub btPrint_Click(sender As System.Object, e As System.EventArgs) Handles btPrint.Click
         Dim frm As New Form8SalesEntry
         Dim newcon As New connection
-        Dim rpt As New ReportDocument
+        Dim rpt As ReportDocument
         Dim da As New SqlClient.SqlDataAdapter
         Dim query As String
         ' Always loads the highest bill number, so only the latest duplicate estimate is
@@ -79,8 +79,13 @@ Public Class printEstimate
 
         End If
         rpt.Database.Tables(0).SetDataSource(dt)
+        Dim oldRpt As ReportDocument = TryCast(CrystalReportViewer1.ReportSource, ReportDocument)
         CrystalReportViewer1.ReportSource = rpt
         CrystalReportViewer1.RefreshReport()
+        If oldRpt IsNot Nothing Then
+            oldRpt.Close()
+            oldRpt.Dispose()
+        End If
     End Sub
 
     ''' <summary>
@@ -100,5 +105,14 @@ Public Class printEstimate
 
     Private Sub Bt_Exit_Click(sender As System.Object, e As System.EventArgs) Handles Bt_Exit.Click
         Me.Close()
+    End Sub
+
+    Private Sub printEstimate_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+        Dim shownRpt As ReportDocument = TryCast(CrystalReportViewer1.ReportSource, ReportDocument)
+        CrystalReportViewer1.ReportSource = Nothing
+        If shownRpt IsNot Nothing Then
+            shownRpt.Close()
+            shownRpt.Dispose()
+        End If
     End Sub
 End Class
