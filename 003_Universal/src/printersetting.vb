@@ -4,15 +4,19 @@ Public Class Printersetting
     Dim con1 As New connection
     Private Sub bntset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bntset.Click
         Dim result1, result As Integer
+        If Not (IsNumeric(cbowidth.Text.Trim()) And IsNumeric(txttop.Text.Trim()) And IsNumeric(txtleft.Text.Trim()) And IsNumeric(txtright.Text.Trim()) And IsNumeric(txtbottom.Text.Trim())) Then
+            MsgBox("Please enter numeric values for width and margins", MsgBoxStyle.Information)
+            Exit Sub
+        End If
         ' The strings compared here must match the designer's cbotype items exactly. The list is
         ' DropDownList, so Text is always one of them or empty.
         If cbotype.Text = "Form8" Then
             ' The trimmed text is converted to Double at the call. Text that is not a number
-            ' throws here, before any SQL runs.
+            ' is stopped by the check above, before any SQL runs.
             result1 = updatecompanymaster8(cbowidth.Text.Trim())
             ' Arguments go top, left, right, bottom to match the parameter order, not the
-            ' on-screen order of top, left, bottom, right. The width update has already run by
-            ' now, so if a margin fails to convert, the new width stays saved.
+            ' on-screen order of top, left, bottom, right. All values were checked above, so no
+            ' margin fails to convert after the width update has run.
             result = updatecompanymastermargin8(txttop.Text.Trim(), txtleft.Text.Trim(), txtright.Text.Trim(), txtbottom.Text.Trim(), cbotype.Text.Trim)
         ElseIf cbotype.Text = "Form8b" Then
             result1 = updatecompanymaster8b(cbowidth.Text.Trim())
