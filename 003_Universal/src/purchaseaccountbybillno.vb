@@ -56,6 +56,8 @@ Public Class purchaseaccountbybillno
                 End If
             End While
         Else
+            drd.Close()
+            con.sqlcon.Close()
             Exit Sub
         End If
         drd.Close()
@@ -81,6 +83,8 @@ Public Class purchaseaccountbybillno
                     End If
                 End While
             Else
+                drd.Close()
+                con.dupcon.Close()
                 Exit Sub
             End If
             drd.Close()
@@ -122,9 +126,10 @@ Public Class purchaseaccountbybillno
         While drd.Read
             cboinvoice.Items.Add(drd(0))
         End While
+        drd.Close()
         ' With no bills, SelectedIndex = 0 throws and the error is swallowed, so the invoice list
         ' stays empty. With bills, it raises SelectedIndexChanged, which means loaddetails runs
-        ' here, before this reader is closed.
+        ' here, after this reader is closed.
         Try
             cboinvoice.SelectedIndex = 0
         Catch ex As Exception
@@ -145,6 +150,7 @@ Public Class purchaseaccountbybillno
         While drd.Read
             cboinvoice.Items.Add(drd(0))
         End While
+        drd.Close()
         Try
             cboinvoice.SelectedIndex = 0
         Catch ex As Exception
@@ -198,6 +204,8 @@ Public Class purchaseaccountbybillno
                 Else
                     ' When there are no rows, the totals boxes keep whatever values they held
                     ' before.
+                    drd.Close()
+                    con.sqlcon.Close()
                     MsgBox("No such record", MsgBoxStyle.Information, "No Record")
                 End If
             Catch ex As Exception
@@ -244,6 +252,8 @@ Public Class purchaseaccountbybillno
                     txtBalance.Text = (txttotalbal.Text.Trim)
                     txtPayment.Focus()
                 Else
+                    drd.Close()
+                    con.dupcon.Close()
                     MsgBox("No such record", MsgBoxStyle.Information, "No Record")
                 End If
             Catch ex As Exception

@@ -203,6 +203,23 @@ Public Class PurchaseStockTests
     End Sub
 
     <Fact>
+    Public Sub PurchaseAccountByBillShowsWhatWasPaidOnTheBill()
+        Dim dealer As String = Unique("SUPP")
+        Exec("insert into purchaseaccounts(pno,dop,dealer,actualamt,paidamt,balamt,camt,billno,pid,pstate,status,mode,cno) values('PuX2','2024-06-01',@d,866,500,366,0,'INV5',0,0,0,'Cash','nill')", "@d", dealer)
+        Using a As New Answering
+            Dim f As New purchaseaccountbybillno
+            f.Show()
+            f.cbodistributer.Text = dealer
+            Invoke(f, "cbodistributer_KeyDown", f.cbodistributer, New KeyEventArgs(Keys.Enter))
+            Assert.Equal("INV5", f.cboinvoice.Text)
+            Assert.Equal(1, f.dgv1.Rows.Count - 1)
+            Assert.Equal(500.0, Val(f.txttotalpaid.Text))
+            Assert.Equal(366.0, Val(f.txttotalbal.Text))
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ProductionEntryTakesTheRawMaterialAndKeepsItsOrderNumber()
         Dim soap As String = Unique("S"), oil As String = Unique("O"), pack As String = Unique("G")
         Item(soap, "SOAP" & soap, 20, 18)
