@@ -331,6 +331,8 @@ Public Class purchaseentryReturnclass
                 Return (dt)
             End If
         Catch ex As IndexOutOfRangeException
+        Finally
+            con.sqlcon.Close()
         End Try
     End Function
     ''' <summary>
@@ -353,6 +355,8 @@ Public Class purchaseentryReturnclass
                 Return (dt)
             End If
         Catch ex As IndexOutOfRangeException
+        Finally
+            con.sqlcon.Close()
         End Try
     End Function
     ''' <summary>
@@ -375,6 +379,8 @@ Public Class purchaseentryReturnclass
                 Return (dt)
             End If
         Catch ex As IndexOutOfRangeException
+        Finally
+            con.sqlcon.Close()
         End Try
     End Function
     ''' <summary>
@@ -1146,7 +1152,10 @@ Public Class purchaseentryReturnclass
             con.sqlcon.Open()
         End If
         dr = cmd.ExecuteReader
-        If dr.HasRows Then
+        Dim found As Boolean = dr.HasRows
+        dr.Close()
+        con.sqlcon.Close()
+        If found Then
             Return 1
         Else
             Return 0
@@ -1170,7 +1179,10 @@ Public Class purchaseentryReturnclass
             con.sqlcon.Open()
         End If
         dr = cmd.ExecuteReader
-        If dr.HasRows Then
+        Dim found As Boolean = dr.HasRows
+        dr.Close()
+        con.sqlcon.Close()
+        If found Then
             Return 1
         Else
             Return 0
@@ -1193,7 +1205,10 @@ Public Class purchaseentryReturnclass
             con.dupcon.Open()
         End If
         dr = cmd.ExecuteReader
-        If dr.HasRows Then
+        Dim found As Boolean = dr.HasRows
+        dr.Close()
+        con.dupcon.Close()
+        If found Then
             Return 1
         Else
             Return 0
@@ -1490,6 +1505,8 @@ Public Class purchaseentryReturnclass
         reader = cmd.ExecuteReader
         While reader.Read
             If company = reader.Item(0) And item = reader.Item(1) Then
+                reader.Close()
+                con.sqlcon.Close()
                 Return str
             Else
                 str1 = "The item does not exist!,Please try another one"
@@ -1513,6 +1530,8 @@ Public Class purchaseentryReturnclass
         reader = cmd.ExecuteReader
         While reader.Read
             If company = reader.Item(0) And item = reader.Item(1) Then
+                reader.Close()
+                con.dupcon.Close()
                 Return str
             Else
                 str1 = "The item does not exist!,Please try another one"
