@@ -37,8 +37,11 @@ Public Class purchasemodificationclass
         If con.sqlcon.State = ConnectionState.Closed Then
             con.sqlcon.Open()
         End If
-        stockreduction = cmd.ExecuteNonQuery()
-        con.sqlcon.Close()
+        Try
+            stockreduction = cmd.ExecuteNonQuery()
+        Finally
+            con.sqlcon.Close()
+        End Try
         Return stockreduction
     End Function
     ''' <summary>
