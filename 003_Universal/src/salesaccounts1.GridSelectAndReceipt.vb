@@ -248,8 +248,9 @@ Partial Public Class salesaccounts1
                     Dim dt, dt1 As New DataTable
                     dt = co.fetchcompanydetails()
 
-                    Dim crs As New ReportDocument
+                    Dim crs As ReportDocument
                     crs = New receipt_for_all
+                    Try
                     Dim ispaper As Integer
                     Dim PS As Integer
                     ' On Windows NT the custom receipt size is added to the default printer.
@@ -322,6 +323,10 @@ Partial Public Class salesaccounts1
                     ' One copy, not collated, of page 1 only.
                     crs.PrintToPrinter(1, False, 1, 1)
                     crs.Refresh()
+                    Finally
+                        crs.Close()
+                        crs.Dispose()
+                    End Try
                 End If
             End If
         Catch ex As InvalidCastException
