@@ -22,7 +22,7 @@ Partial Public Class salesaccounts1
         Dim txtname As CrystalDecisions.CrystalReports.Engine.TextObject
         Dim txthead As CrystalDecisions.CrystalReports.Engine.TextObject
         Dim txtdue As CrystalDecisions.CrystalReports.Engine.TextObject
-        Dim report As CrystalDecisions.CrystalReports.Engine.ReportDocument = New CrystalDecisions.CrystalReports.Engine.ReportDocument
+        Dim report As CrystalDecisions.CrystalReports.Engine.ReportDocument
         report = New receipt_for_all
         ' The else branch looks up a different paper name on platforms other than Win32NT.
         Dim isRunningOnWindows = (PlatformID.Win32NT = Environment.OSVersion.Platform)
@@ -85,6 +85,8 @@ Partial Public Class salesaccounts1
         ' printed.
         report.PrintToPrinter(1, False, 1, 1)
         report.Refresh()
+        report.Close()
+        report.Dispose()
     End Sub
 
     ''' <summary>
