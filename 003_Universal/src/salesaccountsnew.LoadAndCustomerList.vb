@@ -91,6 +91,8 @@ Partial Public Class salesaccountsnew
                 End If
             Loop
         Else
+            rdr.Close()
+            con.sqlcon.Close()
             Exit Sub
         End If
         rdr.Close()
@@ -114,6 +116,8 @@ Partial Public Class salesaccountsnew
                     End If
                 Loop
             Else
+                rdr.Close()
+                con.dupcon.Close()
                 Exit Sub
             End If
             rdr.Close()
