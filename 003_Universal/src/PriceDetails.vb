@@ -10,8 +10,8 @@ Public Class PriceDetails
     End Sub
 
     ''' <summary>
-    ''' Shows the rows of a price query. The price list functions give Nothing when no row
-    ''' matches, which shows as an empty list.
+    ''' Shows the rows of a price query. The price list functions give Nothing when their query
+    ''' fails, which shows as an empty list.
     ''' </summary>
     Sub loadgrid(ByVal dt As DataTable)
         dgv.Rows.Clear()

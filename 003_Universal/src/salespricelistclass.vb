@@ -13,11 +13,11 @@ Public Class salespricelistclass
                 con.sqlcon.Open()
             End If
             da.Fill(dt)
-            If dt.Rows(0)(0) Is DBNull.Value Then
+            If dt.Rows.Count > 0 AndAlso dt.Rows(0)(0) Is DBNull.Value Then
             Else
-                con.sqlcon.Close()
-                Return dt
             End If
+            con.sqlcon.Close()
+            Return dt
         Catch ex As Exception
 
         End Try
@@ -56,7 +56,7 @@ Public Class salespricelistclass
                 con.sqlcon.Open()
             End If
             da.Fill(dt)
-            If dt.Rows(0)(0) Is DBNull.Value Then
+            If dt.Rows.Count > 0 AndAlso dt.Rows(0)(0) Is DBNull.Value Then
             Else
             End If
             con.sqlcon.Close()
@@ -72,7 +72,7 @@ Public Class salespricelistclass
 
         Try
             Dim dt As New DataTable
-            qry = "select company,item,s_price,category,batchcode,w_s_price,subcategory, p_price * tax / 100 + p_price AS p_price,itemcode,mrp,tax,landing_cost from stockreport where status=0 and qty>0 and company like @company or barcode like @company " & args
+            qry = "select company,item,s_price,category,batchcode,w_s_price,subcategory, p_price * tax / 100 + p_price AS p_price,itemcode,mrp,tax,landing_cost from stockreport where status=0 and qty>0 and (company like @company or barcode like @company) " & args
             Dim da As New SqlDataAdapter(qry, con.dupcon)
             da.SelectCommand.Parameters.Add("@company", SqlDbType.VarChar, 100).Value = company
             If con.dupcon.State = ConnectionState.Closed Then
@@ -100,7 +100,7 @@ Public Class salespricelistclass
             End If
             da.SelectCommand.Parameters.Add("@item", SqlDbType.VarChar, 100).Value = item
             da.Fill(dt)
-            If dt.Rows(0)(0) Is DBNull.Value Then
+            If dt.Rows.Count > 0 AndAlso dt.Rows(0)(0) Is DBNull.Value Then
             Else
             End If
             con.sqlcon.Close()
@@ -123,7 +123,7 @@ Public Class salespricelistclass
             End If
             da.SelectCommand.Parameters.Add("@item", SqlDbType.VarChar, 100).Value = item
             da.Fill(dt)
-            If dt.Rows(0)(0) Is DBNull.Value Then
+            If dt.Rows.Count > 0 AndAlso dt.Rows(0)(0) Is DBNull.Value Then
             Else
             End If
             con.dupcon.Close()
@@ -146,7 +146,7 @@ Public Class salespricelistclass
             End If
             da.SelectCommand.Parameters.Add("@item", SqlDbType.VarChar, 100).Value = item
             da.Fill(dt)
-            If dt.Rows(0)(0) Is DBNull.Value Then
+            If dt.Rows.Count > 0 AndAlso dt.Rows(0)(0) Is DBNull.Value Then
             Else
             End If
             con.dupcon.Close()
@@ -169,7 +169,7 @@ Public Class salespricelistclass
             End If
             da.SelectCommand.Parameters.Add("@category", SqlDbType.VarChar, 100).Value = category
             da.Fill(dt)
-            If dt.Rows(0)(0) Is DBNull.Value Then
+            If dt.Rows.Count > 0 AndAlso dt.Rows(0)(0) Is DBNull.Value Then
             Else
             End If
             con.dupcon.Close()
@@ -192,7 +192,7 @@ Public Class salespricelistclass
             End If
             da.SelectCommand.Parameters.Add("@category", SqlDbType.VarChar, 100).Value = category
             da.Fill(dt)
-            If dt.Rows(0)(0) Is DBNull.Value Then
+            If dt.Rows.Count > 0 AndAlso dt.Rows(0)(0) Is DBNull.Value Then
             Else
             End If
             con.sqlcon.Close()
