@@ -94,6 +94,7 @@ Public Class salessearchclass
             con.dupcon.Open()
         End If
         x = command.ExecuteNonQuery
+        con.dupcon.Close()
         Return x
     End Function
 
