@@ -26,7 +26,7 @@ Public Class service_report
         ' status 0 are listed.
         Dim qu = " select h.CMP_NO, h.ENTRY_DATE, h.NAME, h.MODE, h.REMARKS, h.CUST_ADDRESS, h.CUST_ID, h.SERVICE_NAME, h.SRV_CHARGE, h.SRV_TAX, h.TOT_TAX,h.QUANTITY, h.CGSTPER, h.CGSTAMT, h.SGSTPER, h.SGSTAMT, h.DISCOUNT, h.TAXABLE, h.STATE, h.NET_AMT, h.QUANTITY AS qty, c.PHONE AS phone FROM SERVICE_HEADER as h  INNER JOIN  CUSTOMERRECORDS AS c ON h.CUST_ID = c.CustomerID WHERE (h.status = 0) and  h.entry_date between @sdATE and @edate "
         ' Every selected column is grouped, so exact duplicate lines collapse into one row.
-        Dim qu1 = " GROUP BY h.CMP_NO, h.ENTRY_DATE, h.NAME, h.CUST_ADDRESS, h.CUST_ID, h.MODE, h.REMARKS, h.SRV_CHARGE, h.SERVICE_NAME, h.SRV_TAX, h.TOT_TAX,   h.QUANTITY, h.CGSTPER, h.CGSTAMT, h.SGSTPER, h.SGSTAMT, h.DISCOUNT, h.TAXABLE, h.STATE, h.NET_AMT, c.PHONE"
+        Dim qu1 = " GROUP BY h.CMP_NO, h.ENTRY_DATE, h.NAME, h.CUST_ADDRESS, h.CUST_ID, h.MODE, h.REMARKS, h.SRV_CHARGE, h.SERVICE_NAME, h.SRV_TAX, h.TOT_TAX,   h.QUANTITY, h.CGSTPER, h.CGSTAMT, h.SGSTPER, h.SGSTAMT, h.DISCOUNT, h.TAXABLE, h.STATE, h.NET_AMT, c.PHONE ORDER BY h.CMP_NO"
         If cboCustomer.SelectedIndex <> 0 Then
             comi = " and h.NAME=@NAME"
         End If
@@ -45,7 +45,9 @@ Public Class service_report
         If cmbTin.Text = "Intra State" Then
             cmbstate.Enabled = False
             comi = comi & " and h.STATE=@com_state"
+            RemoveHandler cmbstate.SelectedIndexChanged, AddressOf cmbstate_SelectedIndexChanged
             cmbstate.Text = state.ToUpper
+            AddHandler cmbstate.SelectedIndexChanged, AddressOf cmbstate_SelectedIndexChanged
         ElseIf cmbTin.Text = "Inter State" Then
             comi = comi & " and h.STATE<>@com_state"
             cmbstate.Enabled = True
@@ -217,7 +219,7 @@ Public Class service_report
     Public Function fetchcompanystate() As String
         Dim com As New SqlCommand("select state from companymaster where status=0", con.dupcon)
         Dim r As SqlDataReader
-        Dim companystate As String
+        Dim companystate As String = ""
         If con.dupcon.State = ConnectionState.Closed Then
             con.dupcon.Open()
         End If
@@ -226,7 +228,7 @@ Public Class service_report
         While r.Read
             If r.Item(0) Is DBNull.Value Then
                 MsgBox("Company GST No is not inserted", MsgBoxStyle.Information)
-                Exit Function
+                Exit While
             Else
                 companystate = r.Item(0)
             End If
@@ -267,7 +269,7 @@ Public Class service_report
     End Sub
 
     Private Sub btnPrintNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrintNew.Click
-        SaveFileDialog1.Filter = "(Excel)|.xls|All files (*.*)|*.*"
+        SaveFileDialog1.Filter = "(Excel)|*.xls|All files (*.*)|*.*"
         Dim path As String
         If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             path = SaveFileDialog1.FileName.Trim
@@ -288,6 +290,7 @@ Public Class service_report
         Dim xlWorkSheet As New Microsoft.Office.Interop.Excel.Worksheet
         Dim style As Microsoft.Office.Interop.Excel.Style
         xlApp = New Microsoft.Office.Interop.Excel.ApplicationClass
+        Try
         xlWorkBook = xlApp.Workbooks.Add(misValue)
         xlWorkSheet = CType(xlWorkBook.Sheets("sheet1"), Microsoft.Office.Interop.Excel.Worksheet)
         style = xlWorkSheet.Application.ActiveWorkbook.Styles.Add("NewStyle")
@@ -310,14 +313,16 @@ Public Class service_report
         Next
         xlWorkSheet.Rows.AutoFit()
         xlWorkSheet.Columns.AutoFit()
-        xlWorkSheet.SaveAs(path)
-        xlWorkBook.Close()
-        xlApp.Quit()
-        ' Called after Quit, so Excel has already closed the workbook before its references are
-        ' dropped.
-        releaseObject(xlApp)
-        releaseObject(xlWorkBook)
-        releaseObject(xlWorkSheet)
+        xlWorkSheet.SaveAs(path, If(path.EndsWith(".xls", StringComparison.OrdinalIgnoreCase), Microsoft.Office.Interop.Excel.XlFileFormat.xlExcel8, misValue))
+        Finally
+            If xlWorkBook IsNot Nothing Then xlWorkBook.Close(False)
+            xlApp.Quit()
+            ' Called after Quit, so Excel has already closed the workbook before its references are
+            ' dropped.
+            releaseObject(xlApp)
+            releaseObject(xlWorkBook)
+            releaseObject(xlWorkSheet)
+        End Try
 
         System.Diagnostics.Process.Start(path)
         MsgBox("You can find the file " & path, MsgBoxStyle.Information)
@@ -339,7 +344,7 @@ Public Class service_report
     End Sub
 
     Private Sub btnexprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnexprint.Click
-        SaveFileDialog1.Filter = "(Excel)|.xls|All files (*.*)|*.*"
+        SaveFileDialog1.Filter = "(Excel)|*.xls|All files (*.*)|*.*"
         Dim path As String
 
 
@@ -357,6 +362,7 @@ Public Class service_report
         Dim style As Microsoft.Office.Interop.Excel.Style
         xlWorkSheet = New Microsoft.Office.Interop.Excel.WorksheetClass
         xlApp = New Microsoft.Office.Interop.Excel.ApplicationClass
+        Try
         xlWorkBook = xlApp.Workbooks.Add(misValue)
         xlWorkSheet = CType(xlWorkBook.Sheets("sheet1"), Microsoft.Office.Interop.Excel.Worksheet)
         style = xlWorkSheet.Application.ActiveWorkbook.Styles.Add("NewStyle")
@@ -376,12 +382,14 @@ Public Class service_report
         ' A to AP spans 42 columns, which is more than the headers written, so every header column
         ' is fitted.
         xlWorkSheet.Range("A1:AP1").EntireColumn.AutoFit()
-        xlWorkSheet.SaveAs(path)
-        xlWorkBook.Close()
-        xlApp.Quit()
-        releaseObject(xlApp)
-        releaseObject(xlWorkBook)
-        releaseObject(xlWorkSheet)
+        xlWorkSheet.SaveAs(path, If(path.EndsWith(".xls", StringComparison.OrdinalIgnoreCase), Microsoft.Office.Interop.Excel.XlFileFormat.xlExcel8, misValue))
+        Finally
+            If xlWorkBook IsNot Nothing Then xlWorkBook.Close(False)
+            xlApp.Quit()
+            releaseObject(xlApp)
+            releaseObject(xlWorkBook)
+            releaseObject(xlWorkSheet)
+        End Try
         ' Runs only after the workbook is saved and Excel has quit. The header-only file must
         ' exist on disk before ODBC can append the data rows under it.
         printxls_odbc(path)
@@ -398,6 +406,7 @@ Public Class service_report
 
 
         conn.Open()
+        Try
         For i As Integer = 0 To dgvH.Rows.Count - 1
             ' Apostrophes are removed from the name, state, service and remarks text.
             Dim g As String = dgvH.Rows(i).Cells("Column6").Value
@@ -458,8 +467,10 @@ Public Class service_report
             a = insertcmd.ExecuteNonQuery()
             insertcmd.Dispose()
         Next
-        conn.Close()
-        conn.Dispose()
+        Finally
+            conn.Close()
+            conn.Dispose()
+        End Try
     End Sub
 
 End Class
