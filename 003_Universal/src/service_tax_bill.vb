@@ -268,13 +268,13 @@ Public Class service_tax_bill
 
     ''' <summary>
     ''' Returns the state of the last active companymaster row. If a null is met, it shows a message
-    ''' and returns Nothing, and state.ToUpper in the search then raises.
+    ''' and stops reading; with no state read, the result is empty.
     ''' </summary>
     Function fetchcompanystate() As String
         Dim reader As SqlDataReader
         Dim reader1 As SqlDataReader
         Dim command As SqlCommand
-        Dim staten As String
+        Dim staten As String = ""
         command = New SqlCommand("select state from companymaster where status=0", con.dupcon)
 
         If con.dupcon.State = ConnectionState.Closed Then
@@ -284,7 +284,7 @@ Public Class service_tax_bill
         While reader.Read
             If reader(0) Is DBNull.Value Then
                 MsgBox("Company GST No is not inserted", MsgBoxStyle.Information)
-                Exit Function
+                Exit While
             Else
                 staten = reader(0)
             End If
@@ -320,7 +320,7 @@ Public Class service_tax_bill
 
     Private Sub btnPrintNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrintNew.Click
         Dim path As String
-        SaveFileDialog1.Filter = "(Excel)|.xls|All files (*.*)|*.*"
+        SaveFileDialog1.Filter = "(Excel)|*.xls|All files (*.*)|*.*"
         If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             path = SaveFileDialog1.FileName.Trim
         Else
@@ -344,6 +344,7 @@ Public Class service_tax_bill
         oSheet = New Microsoft.Office.Interop.Excel.Worksheet
         misValue = System.Reflection.Missing.Value
         oExcel = New Microsoft.Office.Interop.Excel.Application
+        Try
         oBook = oExcel.Workbooks.Add(misValue)
 
         'Add table headers going cell by cell
@@ -379,15 +380,14 @@ Public Class service_tax_bill
         oSheet.Rows.AutoFit()
         oSheet.Columns.AutoFit()
 
-        oSheet.SaveAs(path)
-
-
-        oBook.Close()
-
-        oExcel.Quit()
-        releaseObject(oExcel)
-        releaseObject(oBook)
-        releaseObject(oSheet)
+        oSheet.SaveAs(path, If(path.EndsWith(".xls", StringComparison.OrdinalIgnoreCase), Microsoft.Office.Interop.Excel.XlFileFormat.xlExcel8, misValue))
+        Finally
+            If oBook IsNot Nothing Then oBook.Close(False)
+            oExcel.Quit()
+            releaseObject(oExcel)
+            releaseObject(oBook)
+            releaseObject(oSheet)
+        End Try
 
         Process.Start(path)
         MsgBox("You can find the file " & path, MsgBoxStyle.Information)
@@ -534,6 +534,8 @@ Public Class service_tax_bill
         While reader.Read
             If reader(0) Is DBNull.Value Then
                 MsgBox("Please set the paper width to print", MsgBoxStyle.Information)
+                reader.Close()
+                con.dupcon.Close()
                 Exit Function
             Else
                 width = reader(0)
@@ -658,7 +660,7 @@ Public Class service_tax_bill
         Dim path As String
         Dim rowoption As DialogResult
         Dim saveName As String
-        SaveFileDialog1.Filter = "(Excel)|.xls|All files (*.*)|*.*"
+        SaveFileDialog1.Filter = "(Excel)|*.xls|All files (*.*)|*.*"
 
         If (SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK) Then
             path = SaveFileDialog1.FileName.Trim()
@@ -673,6 +675,7 @@ Public Class service_tax_bill
         oSheet = New Microsoft.Office.Interop.Excel.Worksheet
         misValue = System.Reflection.Missing.Value
         oExcel = New Microsoft.Office.Interop.Excel.Application
+        Try
         oBook = oExcel.Workbooks.Add(misValue)
 
         'Add table headers going cell by cell
@@ -696,14 +699,14 @@ Public Class service_tax_bill
         ' Autofits columns A through AO, which covers more columns than the grid has.
         oSheet.Range("A1:AO1").EntireColumn.AutoFit()
 
-        oSheet.SaveAs(path)
-
-        oBook.Close()
-
-        oExcel.Quit()
-        releaseObject(oExcel)
-        releaseObject(oBook)
-        releaseObject(oSheet)
+        oSheet.SaveAs(path, If(path.EndsWith(".xls", StringComparison.OrdinalIgnoreCase), Microsoft.Office.Interop.Excel.XlFileFormat.xlExcel8, misValue))
+        Finally
+            If oBook IsNot Nothing Then oBook.Close(False)
+            oExcel.Quit()
+            releaseObject(oExcel)
+            releaseObject(oBook)
+            releaseObject(oSheet)
+        End Try
         printxls_odbc(path)
         System.Diagnostics.Process.Start(path)
 
@@ -736,6 +739,7 @@ Public Class service_tax_bill
         Dim desc_1 As String
         Dim rem_1 As String
         con.Open()
+        Try
 
         ' The loop covers every grid row, including the separator, totals and blank rows that the
         ' search appends.
@@ -787,10 +791,10 @@ Public Class service_tax_bill
             cmd.Dispose()
 
         Next
-
-        con.Close()
-
-        con.Dispose()
+        Finally
+            con.Close()
+            con.Dispose()
+        End Try
 
     End Sub
 End Class
