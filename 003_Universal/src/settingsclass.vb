@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 
 ''' <summary>
-''' Every read assumes settings_details holds at least one row.
+''' Reads of settings_details may return an empty table.
 ''' </summary>
 Public Class settingsclass
     Dim con As New connection
@@ -11,14 +11,22 @@ Public Class settingsclass
         qry = "select setting1,setting2 from settings_details"
         Dim da As New SqlDataAdapter(qry, con.sqlcon)
 
+        Dim openedHere As Boolean = False
         If con.sqlcon.State = ConnectionState.Closed Then
             con.sqlcon.Open()
+            openedHere = True
         End If
 
-        da.Fill(dt)
-        ' Rows(0) throws when settings_details is empty, so an empty table fails here instead of
-        ' returning an empty result.
-        If dt.Rows(0).Item(0) Is DBNull.Value Then
+        Try
+            da.Fill(dt)
+        Finally
+            If openedHere Then
+                con.sqlcon.Close()
+            End If
+        End Try
+        ' Rows(0) is only read when settings_details has rows, so an empty table returns an
+        ' empty result.
+        If dt.Rows.Count > 0 AndAlso dt.Rows(0).Item(0) Is DBNull.Value Then
 
         Else
 
