@@ -94,6 +94,7 @@ Public Class shoprentclass
             con.sqlcon.Open()
         End If
         cmd.Fill(dt)
+        con.sqlcon.Close()
         ' An empty result comes back as Nothing, not as an empty table, so callers must test for
         ' Nothing before using the rows.
         If dt.Rows.Count = 0 OrElse dt.Rows(0).Item(0) Is DBNull.Value Then
@@ -145,6 +146,9 @@ Public Class shoprentclass
         Dim cmd As New SqlCommand(qry, con.sqlcon)
         Dim result As Int32 = 0
         cmd.Parameters.Add("@shopid", SqlDbType.VarChar, 100).Value = shopid
+        If con.sqlcon.State = ConnectionState.Closed Then
+            con.sqlcon.Open()
+        End If
         Dim dr As SqlDataReader
         dr = cmd.ExecuteReader
         While dr.Read
@@ -220,6 +224,9 @@ Public Class shoprentclass
         qry = "select * from shop_details where shopid=@shopid and status=0"
         Dim cmd As New SqlCommand(qry, con.sqlcon)
         cmd.Parameters.Add("@shopid", SqlDbType.VarChar, 100).Value = shopid
+        If con.sqlcon.State = ConnectionState.Closed Then
+            con.sqlcon.Open()
+        End If
         Dim dr As SqlDataReader
         dr = cmd.ExecuteReader
         While dr.Read
@@ -292,6 +299,7 @@ Public Class shoprentclass
             con.sqlcon.Open()
         End If
         cmd.Fill(dt)
+        con.sqlcon.Close()
         ' As in fetchbydate, no rows or a null first pdate gives Nothing.
         If dt.Rows.Count = 0 OrElse dt.Rows(0).Item(0) Is DBNull.Value Then
             Return Nothing
