@@ -340,6 +340,7 @@ Public Class stockvaluenewINV
 
             dt = op.loadstockvalue()
             txttotalsv.Text = 0
+            txttot_beforetax.Text = 0
             Dim i, j As Integer
 
             For i = 0 To dt.Rows.Count - 1
@@ -393,7 +394,7 @@ Public Class stockvaluenewINV
 
     ''' <summary>
     ''' This handler and the three TextChanged handlers below rerun the query on every change,
-    ''' including every keystroke.
+    ''' including every keystroke, except while the quantity update is running.
     ''' </summary>
     Sub cbcategory_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbcategory.SelectedIndexChanged
         btnsearch_Click(sender, e)
@@ -431,6 +432,7 @@ Public Class stockvaluenewINV
             Dim total As Double
             total = 0
             Me.dgv.Rows.Clear()
+            txttot_beforetax.Text = 0
             ' This is a contains match, unlike the prefix match in loadgrid_new.
             dt = op.loaddgvbycompany("%" & txtcompany.Text.Substring(0) & "%")
 
@@ -454,7 +456,7 @@ Public Class stockvaluenewINV
                 dgv.Rows(j).Cells("colaftertax").Value = dt.Rows(i)(10)
                 dgv.Rows(j).Cells("coltax").Value = dt.Rows(i)(11)
 
-                txttotalsv.Text = Val(txttotalsv.Text) + Val(dt.Rows(i)(10))
+                total = total + Val(dt.Rows(i)(10))
                 txttot_beforetax.Text = Format(Val(txttot_beforetax.Text) + Val(dt.Rows(i)(6)), "0.00")
 
             Next
@@ -480,6 +482,7 @@ Public Class stockvaluenewINV
 
         dgv.Rows.Clear()
         txttotalsv.Text = 0
+        txttot_beforetax.Text = 0
 
         dt = op.loaddgvbycompanyduplicate("%" & txtcompany.Text.Trim & "%")
         search(dt)
@@ -539,6 +542,7 @@ Public Class stockvaluenewINV
         total = 0
 
         Me.dgv.Rows.Clear()
+        txttot_beforetax.Text = 0
 
         dt = op.loaddgvbygroupduplicate("%" & txtitem.Text.Substring(0).Trim & "%")
 
@@ -557,6 +561,7 @@ Public Class stockvaluenewINV
         total = 0
 
         Me.dgv.Rows.Clear()
+        txttot_beforetax.Text = 0
 
         ' The item text is passed without wildcards, while the subcategory gets them on both
         ' sides.
@@ -708,6 +713,7 @@ Public Class stockvaluenewINV
     End Sub
 
     Private Sub btnsearch_Click(sender As Object, e As EventArgs) Handles btnsearch.Click
+        If BackgroundWorker1.IsBusy Then Exit Sub
         loadgrid_new()
     End Sub
 
@@ -724,13 +730,16 @@ Public Class stockvaluenewINV
         Dim regno As String
         Dim qty As Integer
         qty = 0
+        ' The edit column, when present, sits at index 0 ahead of the data columns.
+        Dim colOffset As Integer = If(dgvnew.Columns.Contains("colEditQty"), 1, 0)
         ExcelCon.Open()
+        Try
 
         For i As Integer = 0 To dgvnew.Rows.Count - 1
 
             ' Apostrophes in the company column are removed rather than doubled. A Nothing value
             ' compares equal to "" in Visual Basic and takes the else branch.
-            regno = dgvnew.Rows(i).Cells(2).Value
+            regno = dgvnew.Rows(i).Cells(2 + colOffset).Value
             If regno <> "" Then
                 regno = regno.Replace("'", "")
             Else
@@ -738,16 +747,18 @@ Public Class stockvaluenewINV
             End If
             ' The column names here must equal the header texts that btnexprint_Click writes in
             ' row 1, because the Excel driver treats that row as the field names. Indexes 0 to 10
-            ' assume the edit column is absent.
-            Dim SQL As String = "INSERT INTO [Sheet1$] (ItemCode,category,company,Item,subcategory,batchcode,taxper,qty,p_price,sv_before_tax,sv_after_tax) VALUES ('" & xlsText(dgvnew.Rows(i).Cells(0).Value) & "','" & xlsText(dgvnew.Rows(i).Cells(1).Value) & "','" & regno & "','" & xlsText(dgvnew.Rows(i).Cells(3).Value) & "','" & xlsText(dgvnew.Rows(i).Cells(4).Value) & "','" & xlsText(dgvnew.Rows(i).Cells(5).Value) & "','" & xlsText(dgvnew.Rows(i).Cells(6).Value) & "','" & xlsText(dgvnew.Rows(i).Cells(7).Value) & "','" & xlsText(dgvnew.Rows(i).Cells(8).Value) & "','" & xlsText(dgvnew.Rows(i).Cells(9).Value) & "','" & xlsText(dgvnew.Rows(i).Cells(10).Value) & "')"
+            ' are shifted by colOffset when the edit column is present.
+            Dim SQL As String = "INSERT INTO [Sheet1$] (ItemCode,category,company,Item,subcategory,batchcode,taxper,qty,p_price,sv_before_tax,sv_after_tax) VALUES ('" & xlsText(dgvnew.Rows(i).Cells(0 + colOffset).Value) & "','" & xlsText(dgvnew.Rows(i).Cells(1 + colOffset).Value) & "','" & regno & "','" & xlsText(dgvnew.Rows(i).Cells(3 + colOffset).Value) & "','" & xlsText(dgvnew.Rows(i).Cells(4 + colOffset).Value) & "','" & xlsText(dgvnew.Rows(i).Cells(5 + colOffset).Value) & "','" & xlsText(dgvnew.Rows(i).Cells(6 + colOffset).Value) & "','" & xlsText(dgvnew.Rows(i).Cells(7 + colOffset).Value) & "','" & xlsText(dgvnew.Rows(i).Cells(8 + colOffset).Value) & "','" & xlsText(dgvnew.Rows(i).Cells(9 + colOffset).Value) & "','" & xlsText(dgvnew.Rows(i).Cells(10 + colOffset).Value) & "')"
             Dim cmd As New Odbc.OdbcCommand(SQL, ExcelCon)
             qty = cmd.ExecuteNonQuery()
             cmd.Dispose()
 
         Next
 
+        Finally
         ExcelCon.Close()
         ExcelCon.Dispose()
+        End Try
 
     End Sub
 
@@ -762,7 +773,7 @@ Public Class stockvaluenewINV
 
     Private Sub btnexprint_Click(sender As Object, e As EventArgs) Handles btnexprint.Click
 
-        Me.SaveFileDialog1.Filter = "(Excel)|.xls|All files (*.*)|*.*"
+        Me.SaveFileDialog1.Filter = "(Excel)|*.xls|All files (*.*)|*.*"
         Dim path As String
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
             path = SaveFileDialog1.FileName.Trim
@@ -779,6 +790,7 @@ Public Class stockvaluenewINV
         misValue2 = System.Reflection.Missing.Value
         oExcel2 = New Excel.Application
         xlWorkBook2 = oExcel2.Workbooks.Add(misValue2)
+        Try
 
         xlWorkSheet2 = xlWorkBook2.Sheets("sheet1")
 
@@ -798,13 +810,15 @@ Public Class stockvaluenewINV
 
         ' The workbook is saved, closed and Excel quit before printxls_odbc opens the same file,
         ' so the header row already exists when rows are inserted.
-        xlWorkSheet2.SaveAs(path)
-        xlWorkBook2.Close()
+        xlWorkSheet2.SaveAs(path, If(path.EndsWith(".xls", StringComparison.OrdinalIgnoreCase), Excel.XlFileFormat.xlExcel8, misValue2))
+        Finally
+        xlWorkBook2.Close(False)
 
         oExcel2.Quit()
         releaseObject(oExcel2)
         releaseObject(xlWorkBook2)
         releaseObject(xlWorkSheet2)
+        End Try
 
         printxls_odbc(path)
 
@@ -856,7 +870,7 @@ Public Class stockvaluenewINV
             ' hides the bar.
             Threading.Thread.Sleep(1000)
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Sub
@@ -871,8 +885,13 @@ Public Class stockvaluenewINV
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         ProgressBar1.Hide()
 
-        Me.Label11.Text = "Updates Completed !"
-        MsgBox("Updates Completed")
+        If e.Error IsNot Nothing Then
+            Me.Label11.Text = "Update stopped"
+            MsgBox("Update stopped: " & e.Error.Message)
+        Else
+            Me.Label11.Text = "Updates Completed !"
+            MsgBox("Updates Completed")
+        End If
 
         ' The edit column is removed before the reload, so the export column indexes again start
         ' at the data columns.
@@ -883,10 +902,14 @@ Public Class stockvaluenewINV
         btnEditQty.Visible = False
         ProgressBar1.Visible = False
 
-        ' This handler runs on the UI thread, so the form waits here for five seconds before the
-        ' label returns to ".".
-        Threading.Thread.Sleep(5000)
-        Me.Label11.Text = "."
+        ' A timer returns the label to "." after five seconds, so the UI thread is not held.
+        Dim resetTimer As New System.Windows.Forms.Timer With {.Interval = 5000}
+        AddHandler resetTimer.Tick, Sub(s As Object, a As EventArgs)
+                                        resetTimer.Stop()
+                                        resetTimer.Dispose()
+                                        Me.Label11.Text = "."
+                                    End Sub
+        resetTimer.Start()
     End Sub
 
 #End Region
