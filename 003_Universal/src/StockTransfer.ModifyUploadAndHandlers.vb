@@ -79,6 +79,9 @@ Partial Public Class StockTransfer
                     '------enter insert details -----------
                     id = stockreductionduplicate(dgviewitem.Rows(i).Cells("colcompany").Value, dgviewitem.Rows(i).Cells("colItem").Value, dgviewitem.Rows(i).Cells("colqty").Value, dgviewitem.Rows(i).Cells("colrack").Value, dgviewitem.Rows(i).Cells("colbcode").Value, dgviewitem.Rows(i).Cells("colSubcategory").Value, dgviewitem.Rows(i).Cells("colitemcode").Value, con1, trans)
                 Next
+                If id = 0 Then
+                    Throw New Exception("No stock found for the selected rack and batch code")
+                End If
             End If
             '------------------update details ----------------
 
@@ -92,11 +95,11 @@ Partial Public Class StockTransfer
                 Next
             End If
 
+            trans.Commit()
             If k > 0 Then
 
                 MsgBox("Successfully modified", MsgBoxStyle.Information, "Stock Transfer modification")
             End If
-            trans.Commit()
             con1.Close()
 
             ' The online modify path sets onlineflag to 1. It then reads lblid after this returns
@@ -113,16 +116,17 @@ Partial Public Class StockTransfer
 
         Catch ex As Exception
             MsgBox(ex.Message)
-            trans.Rollback()
+            If trans IsNot Nothing Then trans.Rollback()
             con1.Close()
+            Exit Sub
         End Try
 
         '-------------------------Activity log -----------------------
         For i = 0 To dgviewitem.Rows.Count - 2
 
 
-            ' The logging sits outside the Try, so it runs whether the changes were committed or
-            ' rolled back. The quantity is joined to the unit label, e.g. 5 and "(unit)" give
+            ' The logging sits outside the Try and runs only when no exception was caught, since
+            ' the Catch exits. The quantity is joined to the unit label, e.g. 5 and "(unit)" give
             ' "5(unit)".
             act.insertactivitydetails(Now.Date, Now.TimeOfDay.ToString(), username, dgviewitem.Rows(i).Cells("colItem").Value & "  " & dgviewitem.Rows(i).Cells("colSubcategory").Value, dgviewitem.Rows(i).Cells("colqty").Value & lblQty.Text & "  Item(s) Transfferd using Stock Transfer Modified ", dgviewitem.Rows(i).Cells("colitemcode").Value, 0, "Purpose:" & txtTo.Text & " " & ":" & ":" & " " & "With Transfer Id:" & lblid.Text)
 
@@ -498,17 +502,24 @@ Partial Public Class StockTransfer
                     sqlconweb.Open()
                 End If
                 Dim bulkcopy As New SqlBulkCopy(sqlconweb)
-                bulkcopy.DestinationTableName = tablename
-                bulkcopy.WriteToServer(dtab)
-                bulkcopy.Close()
-                sqlconweb.Close()
+                Try
+                    bulkcopy.DestinationTableName = tablename
+                    bulkcopy.WriteToServer(dtab)
+                Catch ex As Exception
+                    MsgBox(ex.Message)
+                    onlineflag = 0
+                    Exit Sub
+                Finally
+                    bulkcopy.Close()
+                    sqlconweb.Close()
+                End Try
 
             End If
         End If
 
         dupcon.Close()
         ' This counts the online rows carrying this transfer id. Only an exact match with the rows
-        ' read locally clears onlineflag and refreshes the form. Otherwise the flag stays 1.
+        ' read locally refreshes the form. The flag is cleared in either case.
         If transid = getRowCount(lblid.Text) Then
             Label9.ForeColor = Color.Green
             Label9.Text = transid & " Records Uploaded to the Online Server"
@@ -516,6 +527,7 @@ Partial Public Class StockTransfer
             btnrefresh_Click(sender, e)
             StockTransfer_Load(sender, e)
         End If
+        onlineflag = 0
 
     End Sub
 
@@ -556,7 +568,11 @@ Partial Public Class StockTransfer
         ' The old online rows for this id are removed first, so the count check below sees only
         ' the freshly copied rows.
         cmd.Parameters.Add("@tid", SqlDbType.VarChar, 100).Value = id
+        If sqlconweb.State = ConnectionState.Closed Then
+            sqlconweb.Open()
+        End If
         cmd.ExecuteNonQuery()
+        sqlconweb.Close()
         '--------------------------------------------------
 
         '------------------- Transfer Data to  from updated values to StockReport and StockreporDetails -----------  
@@ -584,10 +600,17 @@ Partial Public Class StockTransfer
                     sqlconweb.Open()
                 End If
                 Dim bulkcopy As New SqlBulkCopy(sqlconweb)
-                bulkcopy.DestinationTableName = tablename
-                bulkcopy.WriteToServer(dtab)
-                bulkcopy.Close()
-                sqlconweb.Close()
+                Try
+                    bulkcopy.DestinationTableName = tablename
+                    bulkcopy.WriteToServer(dtab)
+                Catch ex As Exception
+                    MsgBox(ex.Message)
+                    onlineflag = 0
+                    Exit Sub
+                Finally
+                    bulkcopy.Close()
+                    sqlconweb.Close()
+                End Try
 
             End If
 
@@ -605,6 +628,7 @@ Partial Public Class StockTransfer
             btnonlinesave.Enabled = True
             StockTransfer_Load(sender, e)
         End If
+        onlineflag = 0
 
     End Sub
 
