@@ -116,6 +116,7 @@ Partial Public Class StockTransfer
         End If
         totals()
         lblid.Text = st.fetch_idforsr("T")
+        trans = Nothing
         Try
             If con1.State = ConnectionState.Closed Then con1.Open()
             trans = con1.BeginTransaction
@@ -150,7 +151,7 @@ Partial Public Class StockTransfer
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
-            trans.Rollback()
+            If trans IsNot Nothing Then trans.Rollback()
             con1.Close()
         End Try
     End Sub
