@@ -64,6 +64,11 @@ Public Class duplicateprinting
         Me.Close()
     End Sub
 
+    Private Sub duplicateprinting_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        rptdoc.Close()
+        rptdoc.Dispose()
+    End Sub
+
     Private Sub CrystalReportViewer1_Load(sender As System.Object, e As System.EventArgs) Handles CrystalReportViewer1.Load
 
     End Sub
