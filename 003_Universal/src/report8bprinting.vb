@@ -60,4 +60,9 @@ Public Class report8bprinting
         Me.Close()
     End Sub
 
+    Private Sub report8bprinting_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        rptdoc.Close()
+        rptdoc.Dispose()
+    End Sub
+
 End Class
