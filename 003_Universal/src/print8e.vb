@@ -17,7 +17,7 @@ Public Class print8e
     Private Sub print8e_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim conn As New connection
         dts = op.selecttype(com.fetch_company)
-        Dim rptdoc As New ReportDocument
+        Dim rptdoc As ReportDocument
         Dim da As New SqlDataAdapter
         Dim query As String = "select * from All_Bill_Master where Bill_No in (select max(Bill_No) from All_Bill_Master)"
         da = New SqlDataAdapter(query, conn.dupcon)
@@ -51,6 +51,8 @@ Public Class print8e
         While dr.Read
             If dr(0) Is DBNull.Value Then
                 MsgBox("Please set the paper width to print", MsgBoxStyle.Information)
+                dr.Close()
+                con.dupcon.Close()
                 Exit Function
             Else
                 size = dr(0)
@@ -112,7 +114,10 @@ Public Class print8e
             rptdoc.PrintToPrinter(1, False, 1, 1)
         Else
             ' Clears the folder so it holds only this bill's PDF.
-            Kill("C:\PrintFiles\*.*")
+            IO.Directory.CreateDirectory("C:\PrintFiles")
+            If Dir("C:\PrintFiles\*.*") <> "" Then
+                Kill("C:\PrintFiles\*.*")
+            End If
             rptdoc.ExportToDisk(ExportFormatType.PortableDocFormat, "C:\PrintFiles\Print" & dt.Rows(0)("bill_no") & ".pdf")
             PrintFunction("C:\PrintFiles\Print" & dt.Rows(0)("bill_no") & ".pdf")
         End If
@@ -140,4 +145,13 @@ Public Class print8e
         Catch ex As Exception
         End Try
     End Function
+
+    Private Sub print8e_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+        Dim shownRpt As ReportDocument = TryCast(CrystalReportViewer1.ReportSource, ReportDocument)
+        CrystalReportViewer1.ReportSource = Nothing
+        If shownRpt IsNot Nothing Then
+            shownRpt.Close()
+            shownRpt.Dispose()
+        End If
+    End Sub
 End Class
