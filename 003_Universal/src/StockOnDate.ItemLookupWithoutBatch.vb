@@ -3,7 +3,7 @@ Partial Public Class StockOnDate
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Returns Nothing if the query throws, so callers must check for Nothing before reading rows.
+    ''' If the query throws, the exception is passed on to the caller.
     ''' </summary>
     Private Function fetchcom_item_sub_WITHOUTBATCH(ByVal itemcode As String, ByVal bcode As String) As DataTable
         Try
@@ -16,7 +16,7 @@ Partial Public Class StockOnDate
             da.Fill(dt)
             Return dt
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Function
