@@ -72,7 +72,9 @@ Public Class SearchByQty
             dr.Close()
             con.dupcon.Close()
         Catch ex As Exception
-
+            dgv.Rows.Clear()
+            txttotal.Text = "" : txttotamt.Text = ""
+            MsgBox(ex.Message)
         End Try
     End Sub
 
