@@ -36,7 +36,8 @@ Public Class Transferclass
     End Function
     ''' <summary>
     ''' The number is the state prefix plus one more than the count of that state's headers. For
-    ''' example, state "K" with 5 headers gives "K6".
+    ''' example, state "K" with 5 headers gives "K6". A number whose id is already used by a
+    ''' header or a line is skipped, moving on to the next free number.
     ''' </summary>
     Public Function fetch_idforsr(ByVal state As String) As String
         Dim slno As String = ""
@@ -56,6 +57,14 @@ Public Class Transferclass
             End If
         End While
         rd.Close()
+        Dim cmdid As New SqlCommand("Select (select count(*) from StockTransferMaster where id=@id) + (select count(*) from Stocktransferdetails where id=@id)", con.dupcon)
+        cmdid.Parameters.Add("@id", SqlDbType.VarChar, 500).Value = slno
+        Dim n As Integer = CInt(slno.Substring(state.Length))
+        While CInt(cmdid.ExecuteScalar()) > 0
+            n += 1
+            slno = state & n
+            cmdid.Parameters("@id").Value = slno
+        End While
         con.dupcon.Close()
         Return slno
     End Function
@@ -201,6 +210,7 @@ Public Class Transferclass
             rd.Close()
             con.dupcon.Close()
         Catch ex As SqlException
+            con.dupcon.Close()
 
         End Try
         Return collection
@@ -225,6 +235,7 @@ Public Class Transferclass
             rd.Close()
             con.dupcon.Close()
         Catch ex As SqlException
+            con.dupcon.Close()
 
         End Try
         Return collection

@@ -174,6 +174,46 @@ Public Class PurchaseStockTests
     End Sub
 
     <Fact>
+    Public Sub RemovedStockReturnLeavesTheNextReturnANumberNotInUse()
+        Dim soap As String = Unique("S")
+        Item(soap, "SOAP" & soap, 20, 18)
+        Using a As New Answering
+            Dim f As New creditnote
+            f.Show()
+            Dim ids As New List(Of String)
+            For n As Integer = 1 To 2
+                f.txtpurpose.Text = "RETURN"
+                f.txtItemCode.Text = soap
+                f.txtcategory1.Text = "FMCG"
+                f.txtcompany1.Text = "ACME"
+                f.cbosubcat1.Text = "STD"
+                f.txtitem1.Text = "SOAP" & soap
+                f.txtbcode.Text = "B1"
+                f.txtup.Text = "1"
+                f.txtpprice.Text = "20"
+                f.txttax.Text = "18"
+                f.txtwsp.Text = "22"
+                f.txtsprice.Text = "25"
+                f.txtrack.Text = "0"
+                f.txtmrp.Text = "30"
+                f.btnadd.PerformClick()
+                ids.Add(f.lblid.Text)
+                f.btnEnter.PerformClick()
+            Next
+            Assert.Equal(2, Read("select * from stocktransfermaster where id in (@a, @b)", "@a", ids(0), "@b", ids(1)).Rows.Count)
+            ' The first return is taken out again.
+            f.txtsearchpno.Text = ids(0)
+            f.btnsearch.PerformClick()
+            f.btnmodify.PerformClick()
+            Assert.Equal(0, Read("select * from stocktransfermaster where id=@i", "@i", ids(0)).Rows.Count)
+            ' The number offered next is not the second return's, which is still in use.
+            Assert.NotEqual(ids(1), f.lblid.Text)
+            Assert.Equal(0, Read("select * from stocktransfermaster where id=@i", "@i", f.lblid.Text).Rows.Count)
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PurchaseAccountPaysTheSupplierAndLowersHisBalance()
         Dim dealer As String = Unique("SUPP")
         Exec("insert into purchaseaccounts(pno,dop,dealer,actualamt,paidamt,balamt,camt,pid,pstate,status,mode,cno) values('PuX1','2024-06-01',@d,866,500,366,0,0,0,0,'Cash','nill')", "@d", dealer)
