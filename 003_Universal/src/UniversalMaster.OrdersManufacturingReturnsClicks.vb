@@ -16,6 +16,7 @@ Partial Public Class UniversalMaster
                 PreMangoSales.MdiParent = Me
                 PreMangoSales.Show()
                 Panel1.Controls.Add(PreMangoSales)
+                PreMangoSales.BringToFront()
                 ' Shortcuts goes to the back of the z-order so the screen just added to Panel1 is
                 ' drawn above it.
                 Shortcuts.SendToBack()
@@ -34,6 +35,7 @@ Partial Public Class UniversalMaster
             PurchaseSaleOrder.Show()
 
             Panel1.Controls.Add(PurchaseSaleOrder)
+            PurchaseSaleOrder.BringToFront()
             Shortcuts.SendToBack()
 
             PurchaseSaleOrder.Location = New Point(0, 25)
@@ -48,6 +50,7 @@ Partial Public Class UniversalMaster
         OrderReport.Show()
 
         Panel1.Controls.Add(OrderReport)
+        OrderReport.BringToFront()
         Shortcuts.SendToBack()
 
         OrderReport.Location = New Point(0, 25)
@@ -63,6 +66,7 @@ Partial Public Class UniversalMaster
         OrderReport.Show()
 
         Panel1.Controls.Add(OrderReport)
+        OrderReport.BringToFront()
         Shortcuts.SendToBack()
 
         OrderReport.Location = New Point(0, 25)
@@ -75,6 +79,7 @@ Partial Public Class UniversalMaster
         Staff_Salary.Show()
 
         Panel1.Controls.Add(Staff_Salary)
+        Staff_Salary.BringToFront()
         Shortcuts.SendToBack()
 
         Staff_Salary.Location = New Point(0, 25)
@@ -105,6 +110,7 @@ Partial Public Class UniversalMaster
         productmaster.Show()
 
         Panel1.Controls.Add(productmaster)
+        productmaster.BringToFront()
         Shortcuts.SendToBack()
 
         productmaster.Location = New Point(0, 25)
@@ -120,6 +126,7 @@ Partial Public Class UniversalMaster
         ManufactOrder.Show()
 
         Panel1.Controls.Add(ManufactOrder)
+        ManufactOrder.BringToFront()
         Shortcuts.SendToBack()
 
         ManufactOrder.Location = New Point(0, 25)
@@ -137,6 +144,7 @@ Partial Public Class UniversalMaster
         ManufacturingItems.Show()
 
         Panel1.Controls.Add(ManufacturingItems)
+        ManufacturingItems.BringToFront()
         Shortcuts.SendToBack()
 
         ManufacturingItems.Location = New Point(0, 25)
@@ -149,6 +157,7 @@ Partial Public Class UniversalMaster
         ManufacturingStock.Show()
 
         Panel1.Controls.Add(ManufacturingStock)
+        ManufacturingStock.BringToFront()
         Shortcuts.SendToBack()
 
         ManufacturingStock.Location = New Point(0, 25)
@@ -160,6 +169,7 @@ Partial Public Class UniversalMaster
         MOrderReport.Show()
 
         Panel1.Controls.Add(MOrderReport)
+        MOrderReport.BringToFront()
         Shortcuts.SendToBack()
 
         MOrderReport.Location = New Point(0, 25)
@@ -171,6 +181,7 @@ Partial Public Class UniversalMaster
         ManuFactRepo.Show()
 
         Panel1.Controls.Add(ManuFactRepo)
+        ManuFactRepo.BringToFront()
         Shortcuts.SendToBack()
 
         ManuFactRepo.Location = New Point(0, 25)
@@ -182,6 +193,7 @@ Partial Public Class UniversalMaster
         SearchByQty.Show()
 
         Panel1.Controls.Add(SearchByQty)
+        SearchByQty.BringToFront()
         Shortcuts.SendToBack()
 
         SearchByQty.Location = New Point(0, 25)
@@ -193,6 +205,7 @@ Partial Public Class UniversalMaster
         ManufacturedStockReport.Show()
 
         Panel1.Controls.Add(ManufacturedStockReport)
+        ManufacturedStockReport.BringToFront()
         Shortcuts.SendToBack()
 
         ManufacturedStockReport.Location = New Point(0, 25)
@@ -205,6 +218,7 @@ Partial Public Class UniversalMaster
         Manufacturing_Unit_Stock.Show()
 
         Panel1.Controls.Add(Manufacturing_Unit_Stock)
+        Manufacturing_Unit_Stock.BringToFront()
         Shortcuts.SendToBack()
 
         Manufacturing_Unit_Stock.Location = New Point(0, 25)
@@ -216,6 +230,7 @@ Partial Public Class UniversalMaster
         ShortPriceInPurchase.Show()
 
         Panel1.Controls.Add(ShortPriceInPurchase)
+        ShortPriceInPurchase.BringToFront()
         Shortcuts.SendToBack()
 
         ShortPriceInPurchase.Location = New Point(0, 25)
@@ -227,6 +242,7 @@ Partial Public Class UniversalMaster
         PurchaseEntryReturn.Show()
 
         Panel1.Controls.Add(PurchaseEntryReturn)
+        PurchaseEntryReturn.BringToFront()
         Shortcuts.SendToBack()
 
         PurchaseEntryReturn.Location = New Point(0, 25)
@@ -252,6 +268,7 @@ Partial Public Class UniversalMaster
         PurchaseReturnSearch1.Show()
 
         Panel1.Controls.Add(PurchaseReturnSearch1)
+        PurchaseReturnSearch1.BringToFront()
         Shortcuts.SendToBack()
 
         PurchaseReturnSearch1.Location = New Point(0, 25)
@@ -263,6 +280,7 @@ Partial Public Class UniversalMaster
         SalesReturnSearchNew.Show()
 
         Panel1.Controls.Add(SalesReturnSearchNew)
+        SalesReturnSearchNew.BringToFront()
         Shortcuts.SendToBack()
 
         SalesReturnSearchNew.Location = New Point(0, 25)
@@ -281,6 +299,7 @@ Partial Public Class UniversalMaster
         taxsearch.Show()
 
         Panel1.Controls.Add(taxsearch)
+        taxsearch.BringToFront()
         Shortcuts.SendToBack()
         taxsearch.Location = New Point(0, 25)
         taxsearch.WindowState = FormWindowState.Normal
@@ -303,6 +322,7 @@ Partial Public Class UniversalMaster
                 gstUtemwiseRep.Show()
 
                 Panel1.Controls.Add(gstUtemwiseRep)
+                gstUtemwiseRep.BringToFront()
                 Shortcuts.SendToBack()
                 gstUtemwiseRep.Location = New Point(0, 25)
                 gstUtemwiseRep.WindowState = FormWindowState.Normal
@@ -318,6 +338,7 @@ Partial Public Class UniversalMaster
             TaxReportItemwise.Show()
 
             Panel1.Controls.Add(TaxReportItemwise)
+            TaxReportItemwise.BringToFront()
             Shortcuts.SendToBack()
             TaxReportItemwise.Location = New Point(0, 25)
             TaxReportItemwise.WindowState = FormWindowState.Normal
@@ -339,6 +360,7 @@ Partial Public Class UniversalMaster
                 purchasebyitemsearch.trans_type = "SAL"
                 purchasebyitemsearch.Show()
                 Panel1.Controls.Add(purchasebyitemsearch)
+                purchasebyitemsearch.BringToFront()
                 Shortcuts.SendToBack()
                 purchasebyitemsearch.Location = New Point(0, 25)
                 purchasebyitemsearch.WindowState = FormWindowState.Normal
@@ -348,6 +370,7 @@ Partial Public Class UniversalMaster
                 gstUtemwiseRep.Show()
 
                 Panel1.Controls.Add(gstUtemwiseRep)
+                gstUtemwiseRep.BringToFront()
                 Shortcuts.SendToBack()
                 gstUtemwiseRep.Location = New Point(0, 25)
                 gstUtemwiseRep.WindowState = FormWindowState.Normal
@@ -359,6 +382,7 @@ Partial Public Class UniversalMaster
             TaxReportItemwise.Show()
 
             Panel1.Controls.Add(TaxReportItemwise)
+            TaxReportItemwise.BringToFront()
             Shortcuts.SendToBack()
             TaxReportItemwise.Location = New Point(0, 25)
             TaxReportItemwise.WindowState = FormWindowState.Normal
@@ -371,6 +395,7 @@ Partial Public Class UniversalMaster
         SalesTaxSearch.Show()
 
         Panel1.Controls.Add(SalesTaxSearch)
+        SalesTaxSearch.BringToFront()
         Shortcuts.SendToBack()
         SalesTaxSearch.Location = New Point(0, 25)
         SalesTaxSearch.WindowState = FormWindowState.Normal
@@ -382,6 +407,7 @@ Partial Public Class UniversalMaster
         FxStockValue.Show()
 
         Panel1.Controls.Add(FxStockValue)
+        FxStockValue.BringToFront()
         Shortcuts.SendToBack()
         ' Turning off MaximizeBox keeps the user from maximizing the stock value screen, so it
         ' stays at the fixed position inside Panel1.
@@ -395,6 +421,7 @@ Partial Public Class UniversalMaster
         Fx_TrialBalance.Show()
 
         Panel1.Controls.Add(Fx_TrialBalance)
+        Fx_TrialBalance.BringToFront()
         Shortcuts.SendToBack()
 
         Fx_TrialBalance.Location = New Point(0, 25)
@@ -406,6 +433,7 @@ Partial Public Class UniversalMaster
         FxCapitalAccount.Show()
 
         Panel1.Controls.Add(FxCapitalAccount)
+        FxCapitalAccount.BringToFront()
         Shortcuts.SendToBack()
 
         FxCapitalAccount.Location = New Point(0, 25)
@@ -417,6 +445,7 @@ Partial Public Class UniversalMaster
         FxOpeningStock.Show()
 
         Panel1.Controls.Add(FxOpeningStock)
+        FxOpeningStock.BringToFront()
         Shortcuts.SendToBack()
 
         FxOpeningStock.Location = New Point(0, 25)
@@ -431,11 +460,13 @@ Partial Public Class UniversalMaster
         FxCapitalInterest.Show()
 
         Panel1.Controls.Add(FxCapitalInterest)
+        FxCapitalInterest.BringToFront()
         Shortcuts.SendToBack()
         FxCapitalInterest.Text = "Interest On Capital"
         FxCapitalInterest.lblCap.Text = "Interest On Capital"
         FxCapitalInterest.Location = New Point(0, 25)
         FxCapitalInterest.lblAmtTYpe.Text = "Capital :"
+        FxCapitalInterest.lblAmtTYpe.Location = New Point(275, 80)
         FxCapitalInterest.WindowState = FormWindowState.Normal
     End Sub
 
