@@ -273,7 +273,7 @@ Public Class paymentreport
         Next
         xlWorkSheet.Range("A1:AP1").EntireColumn.AutoFit()
         ' The workbook must be saved and Excel closed before printxls_odbc opens the same file.
-        xlWorkSheet.SaveAs(sFilePath) ' with directory name, filename.
+        xlWorkSheet.SaveAs(sFilePath, If(sFilePath.EndsWith(".xls", StringComparison.OrdinalIgnoreCase), Excel.XlFileFormat.xlExcel8, oMissing)) ' with directory name, filename.
         Finally
             If xlWorkBook IsNot Nothing Then xlWorkBook.Close(False)
             xlApp.Quit()
@@ -295,6 +295,7 @@ Public Class paymentreport
         Dim dr As Integer = 0
 
         excelcon.Open()
+        Try
 
         'DataColumn:
         Dim sqlColumns As String = ""
@@ -324,8 +325,10 @@ Public Class paymentreport
             dr = cmd.ExecuteNonQuery
             cmd.Dispose()
         Next
+        Finally
         excelcon.Close()
         excelcon.Dispose()
+        End Try
 
     End Sub
     ''' <summary>
