@@ -148,6 +148,7 @@ Public Module ReportGrid
         Dim misValue As Object = System.Reflection.Missing.Value
         Dim xlApp As New Excel.Application
         Dim xlWorkBook As Excel.Workbook = xlApp.Workbooks.Add(misValue)
+        Try
         Dim xlWorkSheet As Excel.Worksheet = xlWorkBook.Sheets("sheet1")
         Dim k As Integer = 0
         For Each c As DataGridViewColumn In grid.Columns
@@ -165,9 +166,11 @@ Public Module ReportGrid
             End If
         Next
         xlWorkSheet.Columns.AutoFit()
-        xlWorkSheet.SaveAs(path)
-        xlWorkBook.Close()
+        xlWorkSheet.SaveAs(path, If(path.EndsWith(".xls", StringComparison.OrdinalIgnoreCase), Excel.XlFileFormat.xlExcel8, misValue))
+        Finally
+        xlWorkBook.Close(False)
         xlApp.Quit()
+        End Try
     End Sub
 
     ''' <summary>
