@@ -83,6 +83,7 @@ Public Class gridprintclass
         Dim style As Microsoft.Office.Interop.Excel.Style
         xlApp = New Microsoft.Office.Interop.Excel.ApplicationClass
         xlWorkBook = xlApp.Workbooks.Add(misValue)
+        Try
         xlWorkSheet = CType(xlWorkBook.Sheets("sheet1"), Microsoft.Office.Interop.Excel.Worksheet)
         style = xlWorkSheet.Application.ActiveWorkbook.Styles.Add("NewStyle")
         style.Font.Bold = True
@@ -99,8 +100,10 @@ Public Class gridprintclass
             End If
         Next
         xlWorkSheet.Columns.AutoFit()
-        xlWorkSheet.SaveAs(path)
-        xlWorkBook.Close()
+        xlWorkSheet.SaveAs(path, If(path.EndsWith(".xls", StringComparison.OrdinalIgnoreCase), Microsoft.Office.Interop.Excel.XlFileFormat.xlExcel8, misValue))
+        Finally
+        xlWorkBook.Close(False)
         xlApp.Quit()
+        End Try
     End Sub
 End Class
