@@ -167,6 +167,7 @@ Partial Public Class gstBilltaxrepo
         Dim cols = g.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible Or Trn_Type <> "PUR").ToList
         Dim excelcon As New OdbcConnection("Dsn=Excel Files;dbq=" & path & ";defaultdir=" & path.Substring(0, path.LastIndexOf("\")) & ";driverid=1046;maxbuffersize=2048;pagetimeout=5")
         excelcon.Open()
+        Try
         Dim ins As String = "INSERT INTO [Sheet1$] (" & String.Join(",", cols.Select(Function(c) "[" & c.HeaderText & "]")) & ") values (" & String.Join(",", cols.Select(Function(c) "?")) & ")"
         For Each r As DataGridViewRow In g.Rows
             If r.IsNewRow Then Continue For
@@ -177,7 +178,9 @@ Partial Public Class gstBilltaxrepo
             cmd.ExecuteNonQuery()
             cmd.Dispose()
         Next
+        Finally
         excelcon.Close()
         excelcon.Dispose()
+        End Try
     End Sub
 End Class
