@@ -13,6 +13,7 @@ Partial Public Class gstUtemwiseRep
         Dim xlApp As New Microsoft.Office.Interop.Excel.Application
         Dim xlWorkBook As Microsoft.Office.Interop.Excel.Workbook
         xlWorkBook = xlApp.Workbooks.Add(misValue)
+        Try
         xlWorkSheet1 = xlWorkBook.Sheets("sheet1")
         Dim xlStyle As Microsoft.Office.Interop.Excel.Style
         xlStyle = xlWorkSheet1.Application.ActiveWorkbook.Styles.Add("NewStyle")
@@ -44,12 +45,14 @@ Partial Public Class gstUtemwiseRep
         xlWorkSheet1.Columns.AutoFit()
 
         ' The file is saved and Excel is closed before the file is opened again.
-        xlWorkSheet1.SaveAs(path)
-        xlWorkBook.Close()
+        xlWorkSheet1.SaveAs(path, If(path.EndsWith(".xls", StringComparison.OrdinalIgnoreCase), Microsoft.Office.Interop.Excel.XlFileFormat.xlExcel8, misValue))
+        Finally
+        xlWorkBook.Close(False)
         xlApp.Quit()
         releaseObject(xlApp)
         releaseObject(xlWorkBook)
         releaseObject(xlWorkSheet1)
+        End Try
         System.Diagnostics.Process.Start(path)
         MsgBox("You can find the file " & path, MsgBoxStyle.Information)
     End Sub
