@@ -275,6 +275,8 @@ Partial Public Class Form8SalesEntry
         While dr.Read
             If dr.Item(0) Is DBNull.Value Then
                 MsgBox("Please set the paper width to print", MsgBoxStyle.Information)
+                dr.Close()
+                con.dupcon.Close()
                 Exit Function
             Else
                 width = dr.Item(0)
@@ -297,6 +299,8 @@ Partial Public Class Form8SalesEntry
         While dr.Read
             If dr.Item(0) Is DBNull.Value Then
                 MsgBox("Please set the paper width to print", MsgBoxStyle.Information)
+                dr.Close()
+                con.dupcon.Close()
                 Exit Function
             Else
                 width = dr.Item(0)
