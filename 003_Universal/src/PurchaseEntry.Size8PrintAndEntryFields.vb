@@ -104,7 +104,7 @@ Partial Public Class PurchaseEntry
         While (dr.Read)
             If dr.Item(0) Is System.DBNull.Value Then
                 ' A null width shows the message and returns 0.
-                MsgBox("Please set the paper width to print", MsgBoxStyle.Information) : Exit Function
+                MsgBox("Please set the paper width to print", MsgBoxStyle.Information) : dr.Close() : con.dupcon.Close() : Exit Function
             Else
                 cno = CDbl(dr.Item(0))
 
@@ -239,7 +239,14 @@ Partial Public Class PurchaseEntry
         End If
 
         If txtOrderNo.Text.Trim <> "" Then
-            If IsPorderExist() = False Then
+            Dim exists As Boolean
+            Try
+                exists = IsPorderExist()
+            Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Critical)
+                Exit Sub
+            End Try
+            If exists = False Then
                 MsgBox("Purchase Order does not exist for this customer", MsgBoxStyle.Information)
                 txtOrderNo.Clear()
                 txtOrderNo.Focus()
@@ -448,7 +455,14 @@ Partial Public Class PurchaseEntry
     Private Sub txtOrderNo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtOrderNo.KeyDown
         If e.KeyCode = Keys.Enter Then
             If txtOrderNo.Text.Trim <> "" Then
-                If IsPorderExist() = False Then
+                Dim exists As Boolean
+                Try
+                    exists = IsPorderExist()
+                Catch ex As Exception
+                    MsgBox(ex.Message, MsgBoxStyle.Critical)
+                    Exit Sub
+                End Try
+                If exists = False Then
                     MsgBox("Order Number does not exist", MsgBoxStyle.Information)
                     txtOrderNo.Clear()
                     txtOrderNo.Focus()
@@ -500,6 +514,7 @@ Partial Public Class PurchaseEntry
         Catch ex As Exception
             txtDistributer.Text = ""
             txtDistributer.Enabled = True
+            Throw
         End Try
     End Function
 
