@@ -109,6 +109,7 @@ Public Class HSNInvoiceTaxReprt
         End If
         Dim xla As New Microsoft.Office.Interop.Excel.Application
         Dim xlw As Microsoft.Office.Interop.Excel.Workbook = xla.Workbooks.Add(System.Reflection.Missing.Value)
+        Try
         Dim xls As Microsoft.Office.Interop.Excel.Worksheet = xlw.Sheets("sheet1")
         For c As Integer = 0 To dt.Columns.Count - 1
             xls.Cells(1, c + 1) = dt.Columns(c).ColumnName
@@ -117,9 +118,11 @@ Public Class HSNInvoiceTaxReprt
             Next
         Next
         xls.Columns.AutoFit()
-        xls.SaveAs(path)
-        xlw.Close()
+        xls.SaveAs(path, If(path.EndsWith(".xls", StringComparison.OrdinalIgnoreCase), Microsoft.Office.Interop.Excel.XlFileFormat.xlExcel8, System.Reflection.Missing.Value))
+        Finally
+        xlw.Close(False)
         xla.Quit()
+        End Try
         MsgBox("You can find the file " & path, MsgBoxStyle.Information)
     End Sub
 End Class
