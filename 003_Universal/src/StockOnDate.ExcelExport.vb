@@ -12,6 +12,7 @@ Partial Public Class StockOnDate
         If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         Dim oExcel As New Excel.Application
         Dim book As Excel.Workbook = oExcel.Workbooks.Add(System.Reflection.Missing.Value)
+        Try
         Dim sheet As Excel.Worksheet = book.Sheets("sheet1")
         Dim style As Excel.Style = book.Styles.Add("NewStyle")
         style.Font.Bold = True
@@ -29,8 +30,10 @@ Partial Public Class StockOnDate
             End If
         Next
         sheet.Range("A2:K2").EntireColumn.AutoFit()
-        sheet.SaveAs(SaveFileDialog1.FileName.Trim)
-        book.Close()
+        sheet.SaveAs(SaveFileDialog1.FileName.Trim, If(SaveFileDialog1.FileName.Trim.EndsWith(".xls", StringComparison.OrdinalIgnoreCase), Excel.XlFileFormat.xlExcel8, System.Reflection.Missing.Value))
+        Finally
+        book.Close(False)
         oExcel.Quit()
+        End Try
     End Sub
 End Class
