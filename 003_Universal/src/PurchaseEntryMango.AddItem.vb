@@ -34,7 +34,7 @@ Partial Public Class PurchaseEntryMango
         ElseIf cboitem.Text.Trim() = "" Then
             MsgBox("Please select an item", MsgBoxStyle.Information, "Company")
             cboitem.Focus()
-        ElseIf txtbcode.Text.Trim() = "" And dtAddRelax.Rows(0).Item(28) = False Then
+        ElseIf txtbcode.Text.Trim() = "" AndAlso (IsDBNull(dtAddRelax.Rows(0).Item(28)) OrElse dtAddRelax.Rows(0).Item(28) = False) Then
             MsgBox("Please enter the batchcode", MsgBoxStyle.Information, "BatchCode")
             txtbcode.Clear()
             txtbcode.Focus()
@@ -69,16 +69,16 @@ Partial Public Class PurchaseEntryMango
             txtsp.Focus()
         ElseIf Not IsNumeric(txtlanding.Text.Trim()) Then
             MsgBox("Landing cost must be numeric", MsgBoxStyle.Information, "Landing Cost")
-            txtsp.Focus()
+            txtlanding.Focus()
         ElseIf txtwsp.Text = "" Or Not IsNumeric(txtwsp.Text.Trim()) Then
             MsgBox("Please enter the whole sale selling price!", MsgBoxStyle.Information, "Rack")
-            txtsp.Focus()
+            txtwsp.Focus()
         ElseIf txtdisper.Text = "" Or Not IsNumeric(txtdisper.Text.Trim()) Then
             MsgBox("Please enter Discount Percentage!", MsgBoxStyle.Information, "Rack")
-            txtsp.Focus()
+            txtdisper.Focus()
         ElseIf txtcprice.Text = "" Or Not IsNumeric(txtcprice.Text.Trim()) Then
             MsgBox("Please enter the cprice!", MsgBoxStyle.Information, "cprice")
-            txtsp.Focus()
+            txtcprice.Focus()
         Else
             ' With the single rate box hidden, the total rate is CGST + SGST, for example 9 + 9 =
             ' 18. With it shown under GST, a matching state splits the rate evenly (18 gives 9 and
@@ -183,6 +183,7 @@ Partial Public Class PurchaseEntryMango
                     login.Txt_user.Text = ""
                     login.Focus()
                     login.Txt_user.Focus()
+                    Return
                 End Try
             End If
 
@@ -197,7 +198,7 @@ Partial Public Class PurchaseEntryMango
                     txtup.Text = dtprice.Rows(0)(0)
                     txtwsper.Text = dtprice.Rows(0)(6)
                     txtRsper.Text = dtprice.Rows(0)(5)
-                    txttax.Text = dtprice.Rows(0)(1)
+                    txttaxvalue.Text = dtprice.Rows(0)(1)
 
                 End If
             End If
@@ -230,7 +231,6 @@ Partial Public Class PurchaseEntryMango
             Me.dgv.Rows(k).Cells("colcategory").Value = fetch_category(cboitem.Text.Trim().ToUpper(), cbocompany.Text.Trim().ToUpper(), txtitemcode.Text.Trim())
             Me.dgv.Rows(k).Cells("colSubcategory").Value = cbosubcat.Text.Trim().ToUpper()
             Me.dgv.Rows(k).Cells("colfree").Value = txtfree.Text.Trim()
-            txtnetvalue.Text = Math.Round(Val(txtnetvalue.Text.Trim()) + Me.dgv.Rows(k).Cells(14).Value, 2)
             txtcess.Text = Math.Round(Val(txtcess.Text.Trim) + Me.dgv.Rows(k).Cells(9).Value, 2)
 
             Me.dgv.Rows(k).Cells("colsp").Value = txtsp.Text.Trim().ToUpper()
@@ -329,6 +329,7 @@ Partial Public Class PurchaseEntryMango
                 End If
             End If
             Me.dgv.Rows(k).Cells(14).Value = Me.dgv.Rows(k).Cells(8).Value
+            txtnetvalue.Text = Math.Round(Val(txtnetvalue.Text.Trim()) + Me.dgv.Rows(k).Cells(14).Value, 2)
             If txttaxvalue.Visible = False Then
                 txtcgstt.Text = Math.Round(Val(txtcgstt.Text) + Me.dgv.Rows(k).Cells("CGSTamt").Value, 2)
                 txtsgstt.Text = Math.Round(Val(txtsgstt.Text) + Me.dgv.Rows(k).Cells("SGSTamt").Value, 2)
@@ -390,7 +391,7 @@ Partial Public Class PurchaseEntryMango
                 txtBAmt.Text = Format(ss - (Val(txtcamt.Text.Trim()) + Val(txtPAmt.Text.Trim())), FormatStr)
             Else
                 txtTAmt.Text = Format(Math.Round(Val(txtnetvalue.Text.Trim) + Val(txttax.Text.Trim()), 4), FormatStr)
-                Dim ss As Long = Format(Math.Round(Val(txtoldbalance.Text.Trim()) + Val(txtnetvalue.Text.Trim) + Val(txttax.Text.Trim()) + Val(txtfright.Text.Trim()) + Val(txtcess.Text.Trim()), 4), FormatStr)
+                Dim ss As Double = Format(Math.Round(Val(txtoldbalance.Text.Trim()) + Val(txtnetvalue.Text.Trim) + Val(txttax.Text.Trim()) + Val(txtfright.Text.Trim()) + Val(txtcess.Text.Trim()), 4), FormatStr)
                 txtBAmt.Text = Format(Math.Round(ss - (Val(txtcamt.Text.Trim()) + Val(txtPAmt.Text.Trim())), 4), FormatStr)
             End If
 
