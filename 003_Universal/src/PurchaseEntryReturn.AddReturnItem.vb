@@ -25,7 +25,7 @@ Partial Public Class PurchaseEntryReturn
         txtfright.Text = 0
 
         Dim olds As Integer
-        Dim currentdt As Long
+        Dim currentdt As Double
         Dim disamt As Double
         Dim disper As Double
         Dim cescb As Double
@@ -54,7 +54,7 @@ Partial Public Class PurchaseEntryReturn
         ElseIf cboitem.Text.Trim = "" Then
             MsgBox("Please select an item", MsgBoxStyle.Information, "Company")
             cboitem.Focus()
-        ElseIf txtbcode.Text.Trim = "" And dtDec.Rows(0).Item(28) = False Then
+        ElseIf txtbcode.Text.Trim = "" AndAlso (IsDBNull(dtDec.Rows(0).Item(28)) OrElse dtDec.Rows(0).Item(28) = False) Then
             MsgBox("Please enter the batchcode", MsgBoxStyle.Information, "BatchCode")
             txtbcode.Clear()
             txtbcode.Focus()
@@ -81,7 +81,7 @@ Partial Public Class PurchaseEntryReturn
             txtup.Focus()
         ElseIf txtdisper.Text = "" Or IsNumeric(txtdisper.Text.Trim) = False Then
             MsgBox("Please enter Discount Percentage!", MsgBoxStyle.Information, "Rack")
-            txtsp.Focus()
+            txtdisper.Focus()
         ElseIf ItemExistInPurchase(pur.fetchcategory(Me.cbocompany.Text.Trim.ToUpper, Me.cboitem.Text.Trim.ToUpper, txtitemcode.Text.Trim), (Trim(cbocompany.Text.ToUpper)), (Trim(cboitem.Text.ToUpper)), (Trim(cbosubcat.Text.ToUpper)), (Trim(txtbcode.Text.ToUpper)), txtitemcode.Text.Trim) = False Then
             MsgBox("(" & Trim(pur.fetchcategory(Me.cbocompany.Text.Trim.ToUpper, Me.cboitem.Text.Trim.ToUpper, txtitemcode.Text.Trim)) & " - " & (Trim(cbocompany.Text.ToUpper)) & "-" & (Trim(cboitem.Text.ToUpper)) & "-" & (Trim(cbosubcat.Text.ToUpper)) & "-" & (txtbcode.Text.ToUpper).Trim & ") Does Not Exist in Purachse bill", MsgBoxStyle.Information)
             Exit Sub
@@ -230,6 +230,7 @@ Partial Public Class PurchaseEntryReturn
                     login.Txt_user.Text = ""
                     login.Focus()
                     login.Txt_user.Focus()
+                    Exit Sub
                 End Try
 
             End If
