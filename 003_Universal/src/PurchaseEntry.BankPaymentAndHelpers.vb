@@ -469,7 +469,12 @@ Handles cboaccno.Leave
 Handles cboaccno.SelectedIndexChanged
         txtcbal.Text = ""
         txtcbal.Text = ""
-        getbal_dupe(cbobank.Text, cbobranch.Text, cboaccno.Text)
+        Dim dt1 As DataTable = getbal_dupe(cbobank.Text, cbobranch.Text, cboaccno.Text)
+        Try
+            txtcbal.Text = dt1.Rows(0)(0)
+        Catch ex As IndexOutOfRangeException
+            txtcbal.Text = 0
+        End Try
 
 
     End Sub
