@@ -58,7 +58,7 @@ Partial Public Class PurchaseEntry
                 res = 0
             End If
             If reader(1) = "0" Then
-                Return temp
+                Exit While
             End If
         End While
         reader.Close()
