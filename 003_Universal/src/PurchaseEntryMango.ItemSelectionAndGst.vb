@@ -445,9 +445,9 @@ Partial Public Class PurchaseEntryMango
     End Sub
     Private Sub chkneedbatch_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkneedbatch.CheckedChanged
         If chkneedbatch.Checked = False Then
+            txtbcode.Enabled = True
             txtbcode.Focus()
             txtbcode.Text = ""
-            txtbcode.Enabled = True
         Else
             ' Here the batch code becomes the item code itself, not the last stored batch as when
             ' an item is picked.
