@@ -536,9 +536,9 @@ Partial Public Class PurchaseEntry
     Private Sub chkneedbatch_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkneedbatch.CheckedChanged
         If chkneedbatch.Checked = False Then
 
+            txtbcode.Enabled = True
             txtbcode.Focus()
             txtbcode.Text = ""
-            txtbcode.Enabled = True
         Else
             ' Checked means the batch code is the item code and cannot be edited. txtbcode_Leave
             ' then runs as though the user had left the box.
