@@ -229,7 +229,7 @@ yy1:
                         cmd.Parameters.Add("@gsd_no", SqlDbType.VarChar, 250).Value = dt.Rows(0)(8) & "| State-" & state & "| State Code-" & stcode & "         " & namepan
 
                         Dim email As String = ""
-                        If dt.Rows(0)(4) <> "" And dt.Rows(0)(4) <> Nothing Then
+                        If dt.Rows(0)(4).ToString <> "" Then
                             email = ", Email:" & dt.Rows(0)(4).ToString.ToLower
                         End If
                         ' FIXED HALF prints only the address; other layouts add phone, mobile and
@@ -542,7 +542,7 @@ yy1:
                         cmd.Parameters.Add("@gsd_no", SqlDbType.VarChar, 250).Value = dt.Rows(0)(8) & "| State-" & state & "| State Code-" & stcode & "      " & namepan
 
                         Dim email As String = ""
-                        If dt.Rows(0)(4) <> "" And dt.Rows(0)(4) <> Nothing Then
+                        If dt.Rows(0)(4).ToString <> "" Then
                             email = ", Email:" & dt.Rows(0)(4).ToString.ToLower
                         End If
                         If BillType <> "FIXED HALF" Then
@@ -999,7 +999,7 @@ xx1:
                         cmd.Parameters.Add("@gsd_no", SqlDbType.VarChar, 250).Value = dt.Rows(0)(8) & "| State-" & state & "| State Code-" & stcode & "   " & namepan
 
                         Dim email As String = ""
-                        If dt.Rows(0)(4) <> "" And dt.Rows(0)(4) <> Nothing Then
+                        If dt.Rows(0)(4).ToString <> "" Then
                             email = ", Email:" & dt.Rows(0)(4).ToString.ToLower
                         End If
                         Dim dd As String = dt.Rows(0)(1)
