@@ -402,7 +402,7 @@ Partial Public Class Service_direct
                 cmd.Parameters.Add("@company", SqlDbType.VarChar, 100).Value = dt.Rows(0)(0)
                 Dim addemail As String = ""
                 ' The email part is added only when the company has one.
-                If dt.Rows(0)(4) <> "" And dt.Rows(0)(4) <> Nothing Then
+                If dt.Rows(0)(4).ToString <> "" Then
                     addemail = ", Email:" + dt.Rows(0)(4).ToString().ToLower()
                 End If
                 Dim add As String = dt.Rows(0)(1)
