@@ -221,7 +221,7 @@ Partial Public Class PurchaseEntry
                     txtup.Text = DT.Rows(0)(0)
                     txtwsper.Text = DT.Rows(0)(6)
                     txtRsper.Text = DT.Rows(0)(5)
-                    txttax.Text = DT.Rows(0)(1)
+                    txttaxvalue.Text = DT.Rows(0)(1)
                 End If
             End If
 
@@ -255,7 +255,6 @@ Partial Public Class PurchaseEntry
             dgv.Rows(n1).Cells("colcategory").Value = fetch_category(cboitem.Text.Trim.ToUpper, cbocompany.Text.Trim.ToUpper, txtitemcode.Text.Trim)
             dgv.Rows(n1).Cells("colSubcategory").Value = cbosubcat.Text.Trim.ToUpper
             dgv.Rows(n1).Cells("colfree").Value = txtfree.Text.Trim
-            txtnetvalue.Text = Math.Round(Val(txtnetvalue.Text.Trim) + dgv.Rows(n1).Cells(14).Value, 2)
             txtcess.Text = Math.Round(Val(txtcess.Text.Trim) + dgv.Rows(n1).Cells(9).Value, 2)
             dgv.Rows(n1).Cells("colsp").Value = txtsp.Text.Trim.ToUpper
             dgv.Rows(n1).Cells("colbcode").Value = txtbcode.Text.Trim.ToUpper
@@ -359,6 +358,7 @@ Partial Public Class PurchaseEntry
 
             ' Cell 14 mirrors the line's tax amount.
             dgv.Rows(n1).Cells(14).Value = dgv.Rows(n1).Cells(8).Value
+            txtnetvalue.Text = Math.Round(Val(txtnetvalue.Text.Trim) + dgv.Rows(n1).Cells(14).Value, 2)
             If txttaxvalue.Visible = False Then
                 txtcgstt.Text = Math.Round(Val(txtcgstt.Text) + dgv.Rows(n1).Cells("CGSTamt").Value, 2)
                 txtsgstt.Text = Math.Round(Val(txtsgstt.Text) + dgv.Rows(n1).Cells("SGSTamt").Value, 2)
@@ -413,8 +413,8 @@ Partial Public Class PurchaseEntry
 
             Dim dtfetch As New DataTable
             dtfetch = op.selecttype(com.fetch_company)
-            ' abss is a Long, so old balance + net + tax + freight + cess is cut to whole units in
-            ' both branches; only the cash and paid amounts keep decimals. For example, 1234.56
+            ' With column 22 "NO", abss is a Long, so old balance + net + tax + freight + cess is cut
+            ' to whole units; only the cash and paid amounts keep decimals. For example, 1234.56
             ' rounds to 1235, and with cash 100 the balance is 1135.
             If dtfetch.Rows(0)(22) = "NO" Then
                 txtTAmt.Text = (Val(txtnetvalue.Text.Trim) + Val(txttax.Text.Trim))
@@ -423,7 +423,7 @@ Partial Public Class PurchaseEntry
                 txtBAmt.Text = Format(abss - (Val(txtcamt.Text.Trim) + (Val(txtPAmt.Text.Trim))), FormatStr)
             Else
                 txtTAmt.Text = Format(Math.Round(Val(txtnetvalue.Text.Trim) + Val(txttax.Text.Trim), 4), FormatStr)
-                Dim abss As Long
+                Dim abss As Double
                 abss = Format(Math.Round(Val(txtoldbalance.Text.Trim) + Val(txtnetvalue.Text.Trim) + Val(txttax.Text.Trim) + Val(txtfright.Text.Trim) + Val(txtcess.Text.Trim), 4), FormatStr)
                 txtBAmt.Text = Format(Math.Round(abss - (Val(txtcamt.Text.Trim) + (Val(txtPAmt.Text.Trim))), 4), FormatStr)
             End If
