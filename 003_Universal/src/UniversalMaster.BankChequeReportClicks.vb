@@ -38,6 +38,7 @@ Partial Public Class UniversalMaster
             ' Controls.Add throws for a top-level form. Adding the form to Panel1 moves it out of
             ' the MDI client area and into the panel.
             Panel1.Controls.Add(purchasesearchmango)
+            purchasesearchmango.BringToFront()
             ' SendToBack moves Shortcuts to the back of the z-order in its parent, so the screen
             ' just added is not hidden beneath it.
             Shortcuts.SendToBack()
@@ -51,6 +52,7 @@ Partial Public Class UniversalMaster
             PurchaseSearchNew.MdiParent = Me
             PurchaseSearchNew.Show()
             Panel1.Controls.Add(PurchaseSearchNew)
+            PurchaseSearchNew.BringToFront()
             Shortcuts.SendToBack()
             PurchaseSearchNew.Location = New Point(0, 25)
             PurchaseSearchNew.WindowState = FormWindowState.Normal
@@ -69,6 +71,7 @@ Partial Public Class UniversalMaster
             salessearchmango.MdiParent = Me
             salessearchmango.Show()
             Panel1.Controls.Add(salessearchmango)
+            salessearchmango.BringToFront()
             Shortcuts.SendToBack()
             salessearchmango.Location = New Point(0, 25)
             salessearchmango.WindowState = FormWindowState.Normal
@@ -76,6 +79,7 @@ Partial Public Class UniversalMaster
             salessearch1.MdiParent = Me
             salessearch1.Show()
             Panel1.Controls.Add(salessearch1)
+            salessearch1.BringToFront()
             Shortcuts.SendToBack()
             salessearch1.Location = New Point(0, 25)
             salessearch1.WindowState = FormWindowState.Normal
@@ -130,6 +134,7 @@ Partial Public Class UniversalMaster
         chequedetailsNew.Show()
         chequedetailsNew.MdiParent = Me
         Panel1.Controls.Add(chequedetailsNew)
+        chequedetailsNew.BringToFront()
         Shortcuts.SendToBack()
         chequedetailsNew.Location = New Point(0, 25)
         chequedetailsNew.WindowState = FormWindowState.Normal
@@ -143,6 +148,7 @@ Partial Public Class UniversalMaster
         chequedetailsNew.Show()
         chequedetailsNew.MdiParent = Me
         Panel1.Controls.Add(chequedetailsNew)
+        chequedetailsNew.BringToFront()
         Shortcuts.SendToBack()
         chequedetailsNew.Location = New Point(0, 25)
         chequedetailsNew.WindowState = FormWindowState.Normal
@@ -155,6 +161,7 @@ Partial Public Class UniversalMaster
         stockvaluenewINV.MdiParent = Me
         stockvaluenewINV.Show()
         Panel1.Controls.Add(stockvaluenewINV)
+        stockvaluenewINV.BringToFront()
         Shortcuts.SendToBack()
         stockvaluenewINV.Location = New Point(0, 25)
         stockvaluenewINV.WindowState = FormWindowState.Normal
@@ -171,6 +178,7 @@ Partial Public Class UniversalMaster
         CancelledCheque.MdiParent = Me
         CancelledCheque.Show()
         Panel1.Controls.Add(CancelledCheque)
+        CancelledCheque.BringToFront()
         Shortcuts.SendToBack()
         CancelledCheque.Location = New Point(0, 25)
         CancelledCheque.WindowState = FormWindowState.Normal
@@ -180,6 +188,7 @@ Partial Public Class UniversalMaster
         SalesReturnList.MdiParent = Me
         SalesReturnList.Show()
         Panel1.Controls.Add(SalesReturnList)
+        SalesReturnList.BringToFront()
         Shortcuts.SendToBack()
         SalesReturnList.Location = New Point(0, 25)
         SalesReturnList.WindowState = FormWindowState.Normal
@@ -189,6 +198,7 @@ Partial Public Class UniversalMaster
         PassedCheckReport.MdiParent = Me
         PassedCheckReport.Show()
         Panel1.Controls.Add(PassedCheckReport)
+        PassedCheckReport.BringToFront()
         Shortcuts.SendToBack()
         PassedCheckReport.Location = New Point(0, 25)
         PassedCheckReport.WindowState = FormWindowState.Normal
@@ -211,6 +221,7 @@ Partial Public Class UniversalMaster
         otherstationreport.MdiParent = Me
         otherstationreport.Show()
         Panel1.Controls.Add(otherstationreport)
+        otherstationreport.BringToFront()
         Shortcuts.SendToBack()
         otherstationreport.Location = New Point(0, 25)
     End Sub
@@ -219,6 +230,7 @@ Partial Public Class UniversalMaster
         Bankcreation.MdiParent = Me
         Bankcreation.Show()
         Panel1.Controls.Add(Bankcreation)
+        Bankcreation.BringToFront()
         Shortcuts.SendToBack()
         Bankcreation.Location = New Point(0, 25)
         Bankcreation.WindowState = FormWindowState.Normal
@@ -228,6 +240,7 @@ Partial Public Class UniversalMaster
         payment.MdiParent = Me
         payment.Show()
         Panel1.Controls.Add(payment)
+        payment.BringToFront()
         Shortcuts.SendToBack()
         payment.Location = New Point(0, 25)
         payment.WindowState = FormWindowState.Normal
@@ -245,6 +258,7 @@ Partial Public Class UniversalMaster
             PaymentExpense.MdiParent = Me
             PaymentExpense.Show()
             Panel1.Controls.Add(PaymentExpense)
+            PaymentExpense.BringToFront()
             Shortcuts.SendToBack()
             PaymentExpense.Location = New Point(0, 25)
             PaymentExpense.WindowState = FormWindowState.Normal
@@ -255,6 +269,7 @@ Partial Public Class UniversalMaster
             Paymentwithdraw.MdiParent = Me
             Paymentwithdraw.Show()
             Panel1.Controls.Add(Paymentwithdraw)
+            Paymentwithdraw.BringToFront()
             Shortcuts.SendToBack()
             Paymentwithdraw.Location = New Point(0, 25)
             Paymentwithdraw.WindowState = FormWindowState.Normal
@@ -266,6 +281,7 @@ Partial Public Class UniversalMaster
         bankbalreport.MdiParent = Me
         bankbalreport.Show()
         Panel1.Controls.Add(bankbalreport)
+        bankbalreport.BringToFront()
         Shortcuts.SendToBack()
         bankbalreport.Location = New Point(0, 25)
         bankbalreport.WindowState = FormWindowState.Normal
@@ -282,6 +298,7 @@ Partial Public Class UniversalMaster
         BankchequedetailsNew.MdiParent = Me
         BankchequedetailsNew.Show()
         Panel1.Controls.Add(BankchequedetailsNew)
+        BankchequedetailsNew.BringToFront()
         Shortcuts.SendToBack()
         BankchequedetailsNew.Location = New Point(0, 25)
         BankchequedetailsNew.WindowState = FormWindowState.Normal
@@ -291,6 +308,7 @@ Partial Public Class UniversalMaster
         cashinhandreport.MdiParent = Me
         cashinhandreport.Show()
         Panel1.Controls.Add(cashinhandreport)
+        cashinhandreport.BringToFront()
         Shortcuts.SendToBack()
         cashinhandreport.Location = New Point(0, 25)
     End Sub
@@ -299,6 +317,7 @@ Partial Public Class UniversalMaster
         bankpassedcheque.MdiParent = Me
         bankpassedcheque.Show()
         Panel1.Controls.Add(bankpassedcheque)
+        bankpassedcheque.BringToFront()
         Shortcuts.SendToBack()
         ' Only this screen loses its maximise button. Its WindowState is never reset, so a
         ' minimised window stays minimised when reopened.
@@ -310,6 +329,7 @@ Partial Public Class UniversalMaster
         bankcancelledcheque.MdiParent = Me
         bankcancelledcheque.Show()
         Panel1.Controls.Add(bankcancelledcheque)
+        bankcancelledcheque.BringToFront()
         Shortcuts.SendToBack()
         bankcancelledcheque.Location = New Point(0, 25)
     End Sub
@@ -339,12 +359,14 @@ Partial Public Class UniversalMaster
             LeaseStatusReport.MdiParent = Me
             LeaseStatusReport.Show()
             Panel1.Controls.Add(LeaseStatusReport)
+            LeaseStatusReport.BringToFront()
             Shortcuts.SendToBack()
             LeaseStatusReport.Location = New Point(0, 25)
         Else
             StatusReport.MdiParent = Me
             StatusReport.Show()
             Panel1.Controls.Add(StatusReport)
+            StatusReport.BringToFront()
             Shortcuts.SendToBack()
             StatusReport.Location = New Point(0, 25)
         End If
@@ -355,6 +377,7 @@ Partial Public Class UniversalMaster
         SalesReport.MdiParent = Me
         SalesReport.Show()
         Panel1.Controls.Add(SalesReport)
+        SalesReport.BringToFront()
         Shortcuts.SendToBack()
         SalesReport.Location = New Point(0, 25)
     End Sub
@@ -367,6 +390,7 @@ Partial Public Class UniversalMaster
         Bankcreation.MdiParent = Me
         Bankcreation.Show()
         Panel1.Controls.Add(Bankcreation)
+        Bankcreation.BringToFront()
         Shortcuts.SendToBack()
         Bankcreation.Location = New Point(0, 25)
     End Sub
@@ -379,6 +403,7 @@ Partial Public Class UniversalMaster
         Cashinhand.MdiParent = Me
         Cashinhand.Show()
         Panel1.Controls.Add(Cashinhand)
+        Cashinhand.BringToFront()
         Shortcuts.SendToBack()
         Cashinhand.Location = New Point(0, 25)
     End Sub
@@ -387,6 +412,7 @@ Partial Public Class UniversalMaster
         StockReport_By_Item.MdiParent = Me
         StockReport_By_Item.Show()
         Panel1.Controls.Add(StockReport_By_Item)
+        StockReport_By_Item.BringToFront()
         Shortcuts.SendToBack()
         StockReport_By_Item.Location = New Point(0, 25)
         StockReport_By_Item.WindowState = FormWindowState.Normal
@@ -396,6 +422,7 @@ Partial Public Class UniversalMaster
         StockTransfer.MdiParent = Me
         StockTransfer.Show()
         Panel1.Controls.Add(StockTransfer)
+        StockTransfer.BringToFront()
         Shortcuts.SendToBack()
         StockTransfer.Location = New Point(0, 25)
         StockTransfer.WindowState = FormWindowState.Normal
@@ -405,6 +432,7 @@ Partial Public Class UniversalMaster
         salessearch_formtype.MdiParent = Me
         salessearch_formtype.Show()
         Panel1.Controls.Add(salessearch_formtype)
+        salessearch_formtype.BringToFront()
         Shortcuts.SendToBack()
         salessearch_formtype.Location = New Point(0, 25)
     End Sub
@@ -418,6 +446,7 @@ Partial Public Class UniversalMaster
         Depositform.MdiParent = Me
         Depositform.Show()
         Panel1.Controls.Add(Depositform)
+        Depositform.BringToFront()
         Shortcuts.SendToBack()
         Depositform.Location = New Point(0, 25)
         Depositform.WindowState = FormWindowState.Normal
@@ -428,6 +457,7 @@ Partial Public Class UniversalMaster
         DepositReport.MdiParent = Me
         DepositReport.Show()
         Panel1.Controls.Add(DepositReport)
+        DepositReport.BringToFront()
         Shortcuts.SendToBack()
         DepositReport.Location = New Point(0, 25)
         DepositReport.WindowState = FormWindowState.Normal
