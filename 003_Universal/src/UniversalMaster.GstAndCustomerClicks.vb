@@ -8,6 +8,7 @@ Partial Public Class UniversalMaster
         CustomerList.MdiParent = Me
         CustomerList.Show()
         Panel1.Controls.Add(CustomerList)
+        CustomerList.BringToFront()
         ' Sends Shortcuts behind its siblings so it does not cover the form just opened.
         Shortcuts.SendToBack()
         ' Set after the Add, so the point is inside Panel1.
@@ -18,6 +19,7 @@ Partial Public Class UniversalMaster
         PrintContinues.MdiParent = Me
         PrintContinues.Show()
         Panel1.Controls.Add(PrintContinues)
+        PrintContinues.BringToFront()
         Shortcuts.SendToBack()
         PrintContinues.Location = New Point(0, 25)
     End Sub
@@ -33,6 +35,7 @@ Partial Public Class UniversalMaster
             gstBilltaxrepo.Trn_Type = "PUR"
             gstBilltaxrepo.Show()
             Panel1.Controls.Add(gstBilltaxrepo)
+            gstBilltaxrepo.BringToFront()
             Shortcuts.SendToBack()
             gstBilltaxrepo.Location = New Point(0, 25)
             ' Location has no visible effect while the form is maximized, so the state is reset to
@@ -44,6 +47,7 @@ Partial Public Class UniversalMaster
             TaxReport.Trn_Type = "PUR"
             TaxReport.Show()
             Panel1.Controls.Add(TaxReport)
+            TaxReport.BringToFront()
             Shortcuts.SendToBack()
             TaxReport.Location = New Point(0, 25)
             TaxReport.WindowState = FormWindowState.Normal
@@ -59,6 +63,7 @@ Partial Public Class UniversalMaster
             gstBilltaxrepo.Trn_Type = "SAL"
             gstBilltaxrepo.Show()
             Panel1.Controls.Add(gstBilltaxrepo)
+            gstBilltaxrepo.BringToFront()
             Shortcuts.SendToBack()
             gstBilltaxrepo.Location = New Point(0, 25)
             gstBilltaxrepo.WindowState = FormWindowState.Normal
@@ -68,6 +73,7 @@ Partial Public Class UniversalMaster
             TaxReport.Trn_Type = "SAL"
             TaxReport.Show()
             Panel1.Controls.Add(TaxReport)
+            TaxReport.BringToFront()
             Shortcuts.SendToBack()
             TaxReport.Location = New Point(0, 25)
             TaxReport.WindowState = FormWindowState.Normal
@@ -78,6 +84,7 @@ Partial Public Class UniversalMaster
         FreeQtyReport.MdiParent = Me
         FreeQtyReport.Show()
         Panel1.Controls.Add(FreeQtyReport)
+        FreeQtyReport.BringToFront()
         Shortcuts.SendToBack()
         FreeQtyReport.Location = New Point(0, 25)
     End Sub
@@ -86,6 +93,7 @@ Partial Public Class UniversalMaster
         AddGST.MdiParent = Me
         AddGST.Show()
         Panel1.Controls.Add(AddGST)
+        AddGST.BringToFront()
         Shortcuts.SendToBack()
         AddGST.Location = New Point(0, 25)
     End Sub
@@ -94,6 +102,7 @@ Partial Public Class UniversalMaster
         UpdateGst.MdiParent = Me
         UpdateGst.Show()
         Panel1.Controls.Add(UpdateGst)
+        UpdateGst.BringToFront()
         Shortcuts.SendToBack()
         UpdateGst.Location = New Point(0, 25)
     End Sub
@@ -103,6 +112,7 @@ Partial Public Class UniversalMaster
         gstBilltaxrepo.Trn_Type = "SAL"
         gstBilltaxrepo.Show()
         Panel1.Controls.Add(gstBilltaxrepo)
+        gstBilltaxrepo.BringToFront()
         Shortcuts.SendToBack()
         gstBilltaxrepo.Location = New Point(0, 25)
         gstBilltaxrepo.WindowState = FormWindowState.Normal
@@ -112,6 +122,7 @@ Partial Public Class UniversalMaster
         GSTtaxpurchasere.MdiParent = Me
         GSTtaxpurchasere.Show()
         Panel1.Controls.Add(GSTtaxpurchasere)
+        GSTtaxpurchasere.BringToFront()
         Shortcuts.SendToBack()
         GSTtaxpurchasere.Location = New Point(0, 25)
         GSTtaxpurchasere.WindowState = FormWindowState.Normal
@@ -121,6 +132,7 @@ Partial Public Class UniversalMaster
         gstUtemwiseRep.Trn_Type = "PUR"
         gstUtemwiseRep.Show()
         Panel1.Controls.Add(gstUtemwiseRep)
+        gstUtemwiseRep.BringToFront()
         Shortcuts.SendToBack()
         gstUtemwiseRep.Location = New Point(0, 25)
         gstUtemwiseRep.WindowState = FormWindowState.Normal
@@ -132,6 +144,7 @@ Partial Public Class UniversalMaster
         gstBilltaxrepo.Trn_Type = "PUR"
         gstBilltaxrepo.Show()
         Panel1.Controls.Add(gstBilltaxrepo)
+        gstBilltaxrepo.BringToFront()
         Shortcuts.SendToBack()
         gstBilltaxrepo.Location = New Point(0, 25)
         gstBilltaxrepo.WindowState = FormWindowState.Normal
@@ -142,6 +155,7 @@ Partial Public Class UniversalMaster
         gstUtemwiseRep.Trn_Type = "SAL"
         gstUtemwiseRep.Show()
         Panel1.Controls.Add(gstUtemwiseRep)
+        gstUtemwiseRep.BringToFront()
         Shortcuts.SendToBack()
         gstUtemwiseRep.Location = New Point(0, 25)
         gstUtemwiseRep.WindowState = FormWindowState.Normal
@@ -150,6 +164,7 @@ Partial Public Class UniversalMaster
         BonusCard.MdiParent = Me
         BonusCard.Show()
         Panel1.Controls.Add(BonusCard)
+        BonusCard.BringToFront()
         Shortcuts.SendToBack()
         BonusCard.Location = New Point(0, 25)
     End Sub
@@ -158,6 +173,7 @@ Partial Public Class UniversalMaster
         frmCustSelect.MdiParent = Me
         frmCustSelect.Show()
         Panel1.Controls.Add(frmCustSelect)
+        frmCustSelect.BringToFront()
         Shortcuts.SendToBack()
         frmCustSelect.Location = New Point(0, 25)
     End Sub
