@@ -76,6 +76,7 @@ Partial Public Class UniversalMaster
         ' Adding the screen to Panel1 and sending Shortcuts back keeps the shortcut panel behind
         ' the newly opened screen. The same pattern follows in the other handlers.
         Panel1.Controls.Add(modification)
+        modification.BringToFront()
         Shortcuts.SendToBack()
 
         modification.Location = New Point(0, 25)
@@ -121,6 +122,7 @@ Partial Public Class UniversalMaster
         salesaccounts1.MdiParent = Me
         salesaccounts1.Location = New Point(0, 25)
         Panel1.Controls.Add(salesaccounts1)
+        salesaccounts1.BringToFront()
         Shortcuts.SendToBack()
         salesaccounts1.WindowState = FormWindowState.Normal
 
@@ -131,6 +133,7 @@ Partial Public Class UniversalMaster
         sundrydetailsNew.MdiParent = Me
         sundrydetailsNew.Show()
         Panel1.Controls.Add(sundrydetailsNew)
+        sundrydetailsNew.BringToFront()
         Shortcuts.SendToBack()
         ' The type combo is filled and then disabled, so this screen stays in debtor mode.
         sundrydetailsNew.cboCD.Text = "Debtor"
@@ -176,6 +179,7 @@ Partial Public Class UniversalMaster
         sundrydetailsNew.txtCreditLimit.Text = 0
         sundrydetailsNew.Show()
         Panel1.Controls.Add(sundrydetailsNew)
+        sundrydetailsNew.BringToFront()
         Shortcuts.SendToBack()
 
         sundrydetailsNew.Location = New Point(0, 25)
@@ -212,6 +216,7 @@ Partial Public Class UniversalMaster
         salesprice.MdiParent = Me
         salesprice.Show()
         Panel1.Controls.Add(salesprice)
+        salesprice.BringToFront()
         Shortcuts.SendToBack()
         salesprice.Location = New Point(0, 25)
         salesprice.WindowState = FormWindowState.Normal
@@ -227,6 +232,7 @@ Partial Public Class UniversalMaster
             OpeningStockEntry_compu.MdiParent = Me
             OpeningStockEntry_compu.Show()
             Panel1.Controls.Add(OpeningStockEntry_compu)
+            OpeningStockEntry_compu.BringToFront()
             Shortcuts.SendToBack()
             OpeningStockEntry_compu.Location = New Point(0, 25)
             OpeningStockEntry_compu.WindowState = FormWindowState.Normal
@@ -234,6 +240,7 @@ Partial Public Class UniversalMaster
             openingstockINv.MdiParent = Me
             openingstockINv.Show()
             Panel1.Controls.Add(openingstockINv)
+            openingstockINv.BringToFront()
             Shortcuts.SendToBack()
             openingstockINv.Location = New Point(0, 25)
             openingstockINv.WindowState = FormWindowState.Normal
@@ -259,6 +266,7 @@ Partial Public Class UniversalMaster
                 MenuMaster.MdiParent = Me
                 MenuMaster.Show()
                 Panel1.Controls.Add(MenuMaster)
+                MenuMaster.BringToFront()
                 Shortcuts.SendToBack()
                 MenuMaster.Location = New Point(0, 25)
             End If
@@ -268,18 +276,21 @@ Partial Public Class UniversalMaster
             SecAccountSales.MdiParent = Me
             SecAccountSales.Show()
             Panel1.Controls.Add(SecAccountSales)
+            SecAccountSales.BringToFront()
             Shortcuts.SendToBack()
             SecAccountSales.Location = New Point(0, 25)
         ElseIf (UserName = "ADMINISTRATOR" And e.KeyCode = Keys.P And e.Modifiers = Keys.Control) Then
             SecAccountPurchase.MdiParent = Me
             SecAccountPurchase.Show()
             Panel1.Controls.Add(SecAccountPurchase)
+            SecAccountPurchase.BringToFront()
             Shortcuts.SendToBack()
             SecAccountPurchase.Location = New Point(0, 25)
         ElseIf (UserName = "ADMINISTRATOR" And e.KeyCode = Keys.O And e.Modifiers = Keys.Control) Then
             SecAccountStock.MdiParent = Me
             SecAccountStock.Show()
             Panel1.Controls.Add(SecAccountStock)
+            SecAccountStock.BringToFront()
             Shortcuts.SendToBack()
             SecAccountStock.Location = New Point(0, 25)
         End If
@@ -455,6 +466,7 @@ Partial Public Class UniversalMaster
         invoicereturnnew.MdiParent = Me
         invoicereturnnew.Show()
         Panel1.Controls.Add(invoicereturnnew)
+        invoicereturnnew.BringToFront()
         Shortcuts.SendToBack()
         invoicereturnnew.Location = New Point(0, 25)
         invoicereturnnew.WindowState = FormWindowState.Normal
