@@ -344,13 +344,13 @@ Public Class bankdetailsclass
             End If
             ' As in duplication_check_origin11, a bank of "0" returns 0 at the first row.
             If dr(1) = "0" Then
+                dr.Close()
+                con.dupcon.Close()
                 Exit Function
             End If
         End While
         dr.Close()
         con.dupcon.Close()
-        ' Shows the result in a modal box, so the call waits until the user dismisses it.
-        MsgBox("msg:" & retval)
         Return retval
     End Function
     ''' <summary>
@@ -760,13 +760,12 @@ Public Class bankdetailsclass
         Return i
     End Function
     ''' <summary>
-    ''' Writes to other_expenses. pdate is sent as VarChar, so the Date becomes text in the current
-    ''' culture's format and the server parses it under its own language settings.
+    ''' Writes to other_expenses. pdate is sent as DateTime, so no culture format is involved.
     ''' </summary>
     Public Function insertotherexpenses(ByVal id As String, ByVal pdate As Date, ByVal purpose As String, ByVal amount As Double, ByVal amounttype As String) As Integer
         qry = "insert into other_expenses(id,pdate,purpose,amount,amounttype)values(@id,@pdate,@purpose,@amount,@amounttype)"
         Dim cmd As New SqlCommand(qry, con.dupcon)
-        cmd.Parameters.Add("@pdate", SqlDbType.VarChar, 100).Value = pdate
+        cmd.Parameters.Add("@pdate", SqlDbType.DateTime, 100).Value = pdate
         cmd.Parameters.Add("@purpose", SqlDbType.VarChar, 100).Value = purpose
         cmd.Parameters.Add("@id", SqlDbType.VarChar, 100).Value = id
         cmd.Parameters.Add("@amount", SqlDbType.Money, 100).Value = amount
@@ -780,13 +779,12 @@ Public Class bankdetailsclass
         Return i
     End Function
     ''' <summary>
-    ''' Minimal insert with no id and no otherstatus. pdate again travels as text in the current
-    ''' culture's format.
+    ''' Minimal insert with no id and no otherstatus.
     ''' </summary>
     Public Function insertdetailsduplicate(ByVal pdate As Date, ByVal purpose As String, ByVal amount As Double, ByVal amounttype As String, ByVal fyear As String) As Integer
         qry = "insert into bank_details(pdate,purpose,amount,amounttype,fina_year)values(@pdate,@purpose,@amount,@amounttype,@fina_year)"
         Dim cmd As New SqlCommand(qry, con.dupcon)
-        cmd.Parameters.Add("@pdate", SqlDbType.VarChar, 100).Value = pdate
+        cmd.Parameters.Add("@pdate", SqlDbType.DateTime, 100).Value = pdate
         cmd.Parameters.Add("@purpose", SqlDbType.VarChar, 100).Value = purpose
         cmd.Parameters.Add("@amount", SqlDbType.Money, 100).Value = amount
         cmd.Parameters.Add("@amounttype", SqlDbType.VarChar, 100).Value = amounttype
@@ -805,7 +803,7 @@ Public Class bankdetailsclass
     Public Function insertdetails1(ByVal pdate As Date, ByVal purpose As String, ByVal amount As Double, ByVal amounttype As String, ByVal fyear As String) As Integer
         qry = "insert into bank_details(pdate,purpose,amount,amounttype,otherstatus,fina_year)values(@pdate,@purpose,@amount,@amounttype,1,@fina_year)"
         Dim cmd As New SqlCommand(qry, con.dupcon)
-        cmd.Parameters.Add("@pdate", SqlDbType.VarChar, 100).Value = pdate
+        cmd.Parameters.Add("@pdate", SqlDbType.DateTime, 100).Value = pdate
         cmd.Parameters.Add("@purpose", SqlDbType.VarChar, 100).Value = purpose
         cmd.Parameters.Add("@amount", SqlDbType.Money, 100).Value = amount
         cmd.Parameters.Add("@amounttype", SqlDbType.VarChar, 100).Value = amounttype
@@ -823,7 +821,7 @@ Public Class bankdetailsclass
     Public Function insertdetails1ordinary(ByVal pdate As Date, ByVal purpose As String, ByVal amount As Double, ByVal amounttype As String) As Integer
         qry = "insert into bank_details(pdate,purpose,amount,amounttype,otherstatus)values(@pdate,@purpose,@amount,@amounttype,1)"
         Dim cmd As New SqlCommand(qry, con.sqlcon)
-        cmd.Parameters.Add("@pdate", SqlDbType.VarChar, 100).Value = pdate
+        cmd.Parameters.Add("@pdate", SqlDbType.DateTime, 100).Value = pdate
         cmd.Parameters.Add("@purpose", SqlDbType.VarChar, 100).Value = purpose
         cmd.Parameters.Add("@amount", SqlDbType.Money, 100).Value = amount
         cmd.Parameters.Add("@amounttype", SqlDbType.VarChar, 100).Value = amounttype
@@ -1070,9 +1068,8 @@ Public Class bankdetailsclass
             con.dupcon.Open()
         End If
         da.Fill(dt)
-        ' With no rows, Rows(0) throws IndexOutOfRangeException. This method does not catch it, so
-        ' it reaches the caller.
-        If dt.Rows(0)(0) Is DBNull.Value Then
+        ' Rows(0) is read only when there are rows, so an empty result returns an empty table.
+        If dt.Rows.Count > 0 AndAlso dt.Rows(0)(0) Is DBNull.Value Then
         End If
         con.dupcon.Close()
         Return dt
@@ -1089,8 +1086,8 @@ Public Class bankdetailsclass
             con.sqlcon.Open()
         End If
         da.Fill(dt)
-        ' An empty result makes this line throw IndexOutOfRangeException to the caller.
-        If dt.Rows(0)(0) Is DBNull.Value Then
+        ' Rows(0) is read only when there are rows, so an empty result returns an empty table.
+        If dt.Rows.Count > 0 AndAlso dt.Rows(0)(0) Is DBNull.Value Then
         End If
         con.sqlcon.Close()
         Return dt
@@ -1118,6 +1115,8 @@ Public Class bankdetailsclass
             ' The "0" test runs before the compare here. A bank of "0" returns 0 at the first row
             ' without setting retval.
             If dr(1) = "0" Then
+                dr.Close()
+                con.sqlcon.Close()
                 Exit Function
             End If
             If chno = dr(0) And bank = dr(1) Then
@@ -1198,6 +1197,7 @@ Public Class bankdetailsclass
 
         While dr.Read
             If dr(1) = "0" Then
+                dr.Close()
                 Exit Function
             End If
             If chno = dr(0) And bank = dr(1) Then
@@ -1406,8 +1406,8 @@ Public Class bankdetailsclass
             con.dupcon.Open()
         End If
         da.Fill(dt)
-        ' An empty result makes this line throw IndexOutOfRangeException to the caller.
-        If dt.Rows(0)(0) Is DBNull.Value Then
+        ' Rows(0) is read only when there are rows, so an empty result returns an empty table.
+        If dt.Rows.Count > 0 AndAlso dt.Rows(0)(0) Is DBNull.Value Then
 
         End If
         con.dupcon.Close()
@@ -1427,8 +1427,8 @@ Public Class bankdetailsclass
             con.sqlcon.Open()
         End If
         da.Fill(dt)
-        ' An empty result makes this line throw IndexOutOfRangeException to the caller.
-        If dt.Rows(0)(0) Is DBNull.Value Then
+        ' Rows(0) is read only when there are rows, so an empty result returns an empty table.
+        If dt.Rows.Count > 0 AndAlso dt.Rows(0)(0) Is DBNull.Value Then
 
         End If
         con.sqlcon.Close()
@@ -1646,8 +1646,7 @@ Public Class bankdetailsclass
     End Function
     ''' <summary>
     ''' Sums live "Expense" amounts while leaving out one slno, such as the entry being edited. When
-    ''' nothing matches, SUM still returns one row holding NULL, and CDbl on DBNull throws
-    ''' InvalidCastException. There is no Catch here, so the exception reaches the caller.
+    ''' nothing matches, SUM still returns one row holding NULL, and the total stays 0.
     ''' </summary>
     Public Function fetchdebitamountduplicatewithoutslno(ByVal slno As Integer) As Double
         Dim cmd As SqlCommand
@@ -1665,7 +1664,7 @@ Public Class bankdetailsclass
         While dr.Read()
             ' An aggregate query without GROUP BY always yields exactly one row, so this loop runs
             ' once.
-            total = CDbl(dr(0))
+            If dr(0) IsNot DBNull.Value Then total = CDbl(dr(0))
         End While
         dr.Close()
         con.dupcon.Close()
