@@ -65,7 +65,7 @@ Partial Public Class modification
         cess = 0
         ' Cess comes from the company row for the exact slab: 0, 5, 12, 18 or 28. Any other rate
         ' gets no cess.
-        If txtTax.Text = 0 Then
+        If Val(txtTax.Text) = 0 Then
             cess = dt.Rows(0)("cess0")
         ElseIf txtTax.Text = 5 Then
             cess = dt.Rows(0)("cess5")
@@ -150,6 +150,10 @@ Partial Public Class modification
             MsgBox("Quantity not entered", MsgBoxStyle.Information, "Invalid")
             If ComboBoxEx1.Visible = True Then ComboBoxEx1.Focus() Else cbocompany.Focus()
 
+        ElseIf Val(txtPcs.Text) = 0 Then
+            MsgBox("Pieces not entered", MsgBoxStyle.Information, "Invalid")
+            txtPcs.Focus()
+
         Else
 
             ' CGST and SGST must be non-negative numbers. When txtTax is shown they were already
@@ -228,11 +232,12 @@ Partial Public Class modification
                         Dim maxqty As Double = op.getmaximumqty(cbocompany.Text.Trim.ToUpper, cboitem.Text.Trim.ToUpper, txtrack.Text.Trim, cbobcode.Text.Trim, cbosubcat.Text.Trim.ToUpper, txtitemcode.Text.Trim)
                         If IsDBNull(maxqty) Then Exit Sub
                         ' Stock here is maxqty plus eqty, the latter read with the current invoice
-                        ' number. Example: maxqty 8, eqty 2, qty 3, pcs 4 needs 12 units against
-                        ' 10. Quantity becomes 10 and pcs 1, and the user must press Add again.
-                        If maxqty + eqty < Val(txtQty.Text) * Val(txtPcs.Text.Trim) Then
+                        ' number, less mr already on the grid. Example: maxqty 8, eqty 2, mr 0, qty 3,
+                        ' pcs 4 needs 12 units against 10. Quantity becomes 10 and pcs 1, and the
+                        ' user must press Add again.
+                        If maxqty + eqty - mr < Val(txtQty.Text) * Val(txtPcs.Text.Trim) Then
                             MsgBox("Quantity is more than stock", MsgBoxStyle.Information, "Stock")
-                            txtQty.Text = maxqty + eqty
+                            txtQty.Text = maxqty + eqty - mr
                             txtPcs.Text = 1
                             If txtQty.Text > 0 Then
                                 btnAdd.Focus()
@@ -321,11 +326,11 @@ Partial Public Class modification
                                 ' Free stock is maxqty + eqty - mr, where mr is the quantity
                                 ' already on the grid. Example: maxqty 10, eqty 2, mr 4 gives 8,
                                 ' so a request of 3 × 4 = 12 units is refused and txtQty is set to
-                                ' 12 (maxqty + eqty, without mr).
+                                ' 8 (maxqty + eqty - mr).
                                 If maxqty + eqty - mr < Me.txtQty.Text * Val(txtPcs.Text.Trim) Then
                                     If abc = False Then
                                         MsgBox("Quantity is more than stock", MsgBoxStyle.Information, "Stock")
-                                        txtQty.Text = maxqty + eqty
+                                        txtQty.Text = maxqty + eqty - mr
                                         txtPcs.Text = 1
                                         If txtQty.Text > 0 Then
                                             btnAdd.Focus()
@@ -360,8 +365,10 @@ Partial Public Class modification
 
                             End If
                         Catch ex As Exception
+                            Exit Sub
                         End Try
                     Catch ex As Exception
+                        Exit Sub
                     End Try
                 End If
 
@@ -394,8 +401,8 @@ Partial Public Class modification
                 dgviewitem.Rows(n).Cells("colSubcategory").Value = cbosubcat.Text.Trim.ToUpper
                 dgviewitem.Rows(n).Cells("colfreeqty").Value = cboFreeQty.Text.Trim
                 dgviewitem.Rows(n).Cells("colExper").Value = Val(txtItemDutyTax.Text)
-                ' Excise is UP × duty% × qty, without pcs. Example: UP 200, 5%, qty 3 gives 30.00.
-                dgviewitem.Rows(n).Cells("colEx").Value = Format(Val(txtUP.Text) * Val(txtItemDutyTax.Text) / 100 * Val(txtQty.Text), IIf(DecNo = 2, "0.00", "0.0000"))
+                ' Excise is UP × duty% × qty × pcs. Example: UP 200, 5%, qty 3, pcs 1 gives 30.00.
+                dgviewitem.Rows(n).Cells("colEx").Value = Format(Val(txtUP.Text) * Val(txtItemDutyTax.Text) / 100 * Val(txtQty.Text) * Val(txtPcs.Text), IIf(DecNo = 2, "0.00", "0.0000"))
                 dgviewitem.Rows(n).Cells("colBatterySlNo").Value = txtBatterySlNo.Text.Trim.ToUpper
                 dgviewitem.Rows(n).Cells("colitemcode").Value = txtitemcode.Text.Trim
                 dgviewitem.Rows(n).Cells("colbonus").Value = 0
@@ -428,8 +435,7 @@ Partial Public Class modification
                     If cboinex.SelectedIndex = 0 Then
                         Dim taxtotal As Double
                         taxtotal = (100 + Val(txtTax.Text.Trim + cess)) / 100
-                        ' Dividing and multiplying by batchqty leaves UP / taxtotal unchanged,
-                        ' except that a batchqty of 0 (pcs 0) gives NaN.
+                        ' Dividing and multiplying by batchqty leaves UP / taxtotal unchanged.
                         dgviewitem.Rows(n).Cells("colUP").Value = Val(txtUP.Text.Trim) / taxtotal / batchqty * batchqty
                         If cboFreeQty.SelectedIndex = 0 Then
                             dgviewitem.Rows(n).Cells("colNetVal").Value = Val(txtUP.Text.Trim) * batchqty / taxtotal
@@ -473,9 +479,8 @@ Partial Public Class modification
                         End If
 
                         If cboFreeQty.SelectedIndex = 0 Then
-                            ' The tax part uses batchqty (qty × pcs), but the net part uses txtQty
-                            ' alone. The two agree only when pcs is 1.
-                            dgviewitem.Rows(n).Cells("colTotal").Value = Val(txtUP.Text.Trim) * batchqty / taxtotal * Val(txtTax.Text.Trim) / 100 + Val(txtUP.Text.Trim) * Val(txtQty.Text.Trim) / taxtotal + NCess
+                            ' The tax part and the net part both use batchqty (qty × pcs).
+                            dgviewitem.Rows(n).Cells("colTotal").Value = Val(txtUP.Text.Trim) * batchqty / taxtotal * Val(txtTax.Text.Trim) / 100 + Val(txtUP.Text.Trim) * batchqty / taxtotal + NCess
                         Else
                             dgviewitem.Rows(n).Cells("colTotal").Value = Val(txtUP.Text.Trim) * batchqty / taxtotal * Val(txtTax.Text.Trim) / 100 + NCess
                         End If

@@ -227,6 +227,34 @@ Public Class SalesReturnAccountsServiceTests
     End Sub
 
     <Fact>
+    Public Sub ModificationLineOfSeveralPiecesIsTotalledOnAllItsPieces()
+        Dim soap As String = Unique("S"), oil As String = Unique("O"), inv As String = Unique("A")
+        Item(soap, "SOAP" & soap, 30, 18)
+        Item(oil, "OIL" & oil, 90, 5)
+        Bill(inv, "RAVI", soap, "SOAP" & soap, oil, "OIL" & oil)
+        Using a As New Answering
+            Dim f As New modification
+            f.Show()
+            f.txtInvoiceNo.Text = inv
+            Enter(f, "txtInvoiceNo_KeyDown", f.txtInvoiceNo)
+            f.bntmodify.PerformClick()
+            ' The oil line goes and comes back as 1 of 2 pieces at 90, tax included.
+            Click(f.dgviewitem, 0, 1)
+            f.cbocompany.SelectedItem = "ACME"
+            f.cboitem.SelectedItem = "OIL" & oil
+            f.txtQty.Text = "1"
+            f.txtPcs.Text = "2"
+            f.btnAdd.PerformClick()
+            f.txtPAmt.Text = f.txtGrandTotal.Text
+            f.btnSave.PerformClick()
+            Assert.Contains("Saved successfully", a.Texts)
+            Dim d As DataTable = Read("select qty, total from salesdetails where invoiceno=@i and itemcode=@c", "@i", inv, "@c", oil)
+            Assert.Equal(2.0, CDbl(d.Rows(0)("qty")))
+            Assert.Equal(180.0, CDbl(d.Rows(0)("total")), 2)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ModificationOfABillThatDoesNotExistOffersNoEdit()
         Using a As New Answering
             Dim f As New modification
