@@ -15,6 +15,7 @@ Partial Public Class AlterTable
 
 
         da.Fill(dt)
+        con.Close()
         Return dt
     End Function
     Public Function sqlcon() As SqlConnection
