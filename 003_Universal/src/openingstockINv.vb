@@ -1060,6 +1060,7 @@ Public Class openingstockINv
             sqlcon.Open()
         End If
         sda1.Fill(dt)
+        sqlcon.Close()
         Return dt
     End Function
 
