@@ -293,6 +293,8 @@ Partial Public Class Form8SalesEntry
                     MsgBox("Invalid cheque", MsgBoxStyle.Information, "Sales Entry")
                     txtcno.Text = ""
                     txtcno.Focus()
+                    trans.Rollback()
+                    con1.Close()
                     Exit Sub
                 End If
 
@@ -476,10 +478,10 @@ Partial Public Class Form8SalesEntry
                     If txtOrderNo.Text.Trim() <> "" Then
                         opsc.updatePurchaeStatus(txtOrderNo.Text.Trim.ToUpper, con1, trans)
                     End If
-                    MsgBox("Inserted successfully", MsgBoxStyle.Information, "Insertion Success")
 
                     trans.Commit()
                     con1.Close()
+                    MsgBox("Inserted successfully", MsgBoxStyle.Information, "Insertion Success")
 
 
                     btnSave.Enabled = False
