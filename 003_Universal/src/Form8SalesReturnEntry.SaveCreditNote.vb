@@ -448,10 +448,10 @@ SaveEntry:
                                 Dim cmdnew As New SqlCommand("update salesmaster set return_status=1 where invoiceno=@invoiceno", con1, trans)
                                 cmdnew.Parameters.AddWithValue("@invoiceno", txtSearch.Text.Trim.ToUpper)
                                 cmdnew.ExecuteNonQuery()
-                                MsgBox("Inserted successfully", MsgBoxStyle.Information, "Insertion Success")
 
                                 trans.Commit()
                                 con1.Close()
+                                MsgBox("Inserted successfully", MsgBoxStyle.Information, "Insertion Success")
                                 activityStatus = act.insertactivitydetails(Now.Date, Now.TimeOfDay.ToString, login.user, "Sales Entry", "Entry", txtInvoiceNo.Text.Trim.ToUpper, 0.0, " ")
 
                                 ' Disabling Save and locking the grid stops a second save of the
