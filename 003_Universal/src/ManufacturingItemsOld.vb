@@ -466,13 +466,13 @@ Partial Public Class ManufacturingItems
                 Next
                 SaveOrderNo(lblid.Text.Trim, txtOrderNo.Text.Trim, con1, trans)
             End If
-            ' r1 and r3 come from the last detail row only. The commit below runs whether or not
+            trans.Commit()
+            con1.Close()
+            ' r1 and r3 come from the last detail row only. The commit above runs whether or not
             ' this message shows.
             If r1 > 0 And r3 > 0 Then
                 MsgBox("Submitted successfully")
             End If
-            trans.Commit()
-            con1.Close()
             clear()
 
             ' clear() blanked lblid, so a fresh ID is shown for the next run.
