@@ -69,9 +69,9 @@ namespace ObtaNex.Barcodes.Reader
         }
         private ScanResult[] Read(Bitmap bitmap , int type , bool isPreProcessNeed , int maxResultNumber)
         {
-            Obfuscated.Imaging.BitmapDecoder bitmapDecoder = new Obfuscated.Imaging.BitmapDecoder(bitmap);
-            Obfuscated.m.ReadOptions options = new Obfuscated.m.ReadOptions();
-            Obfuscated.BarcodeCandidate[] candidates;
+            Recognition.Imaging.BitmapDecoder bitmapDecoder = new Recognition.Imaging.BitmapDecoder(bitmap);
+            ReadOptions options = new ReadOptions();
+            Recognition.BarcodeCandidate[] candidates;
             ScanResult[]     result;
 
             // Each supported type value turns on exactly one option. Type 128 and any value not

@@ -1,6 +1,6 @@
-using ObtaNex.Barcodes.Reader.Obfuscated.Imaging;
+using ObtaNex.Barcodes.Reader.Recognition.Imaging;
 
-namespace ObtaNex.Barcodes.Reader.Obfuscated.Decoding {
+namespace ObtaNex.Barcodes.Reader.Recognition.Decoding {
     /// <summary>
     /// Maps the modules of a QR symbol of one version to image pixels. The three finder centres
     /// (finder1 top left, finder2 top right, finder3 bottom left) sit 3.5 modules in from their

@@ -1,6 +1,6 @@
 using ZXing.Common.ReedSolomon;
 
-namespace ObtaNex.Barcodes.Reader.Obfuscated.ErrorCorrection {
+namespace ObtaNex.Barcodes.Reader.Recognition.ErrorCorrection {
     /// <summary>
     /// Reed-Solomon correction of one block of codewords, handed on to ZXing. Type 17 (QR Code),
     /// the only caller, uses the QR field GF(256).

@@ -1,4 +1,4 @@
-namespace ObtaNex.Barcodes.Reader.Obfuscated {
+namespace ObtaNex.Barcodes.Reader.Recognition {
     /// <summary>
     /// A shape that can give the upright box around it.
     /// </summary>

@@ -1,4 +1,4 @@
-namespace ObtaNex.Barcodes.Reader.Obfuscated.Decoding {
+namespace ObtaNex.Barcodes.Reader.Recognition.Decoding {
     /// <summary>
     /// What a QR format word says: the error-correction level and the mask pattern.
     /// </summary>

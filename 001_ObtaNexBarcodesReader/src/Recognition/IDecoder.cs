@@ -1,4 +1,4 @@
-namespace ObtaNex.Barcodes.Reader.Obfuscated {
+namespace ObtaNex.Barcodes.Reader.Recognition {
     /// <summary>
     /// The rules of one symbology for settling repeated scan-line readings (see
     /// BarcodeCandidate.ResolveMessage).

@@ -1,9 +1,9 @@
 using System;
 using System.Collections;
-using ObtaNex.Barcodes.Reader.Obfuscated.Decoding;
-using ObtaNex.Barcodes.Reader.Obfuscated.ErrorCorrection;
-using ObtaNex.Barcodes.Reader.Obfuscated.Imaging;
-namespace ObtaNex.Barcodes.Reader.Obfuscated
+using ObtaNex.Barcodes.Reader.Recognition.Decoding;
+using ObtaNex.Barcodes.Reader.Recognition.ErrorCorrection;
+using ObtaNex.Barcodes.Reader.Recognition.Imaging;
+namespace ObtaNex.Barcodes.Reader.Recognition
 {
 	/// <summary>
 	/// Decodes one symbol from three located corner markers. Everything runs in the constructor,

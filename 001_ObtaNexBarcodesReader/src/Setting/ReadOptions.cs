@@ -1,4 +1,4 @@
-namespace ObtaNex.Barcodes.Reader.Obfuscated.m {
+namespace ObtaNex.Barcodes.Reader.Setting {
     /// <summary>
     /// Option flags for one read. The copy constructor carries over only part of these fields; the
     /// rest keep the values set by the parameterless constructor.

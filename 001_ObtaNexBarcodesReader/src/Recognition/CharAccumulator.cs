@@ -1,6 +1,6 @@
 using System.Collections.Generic;
 
-namespace ObtaNex.Barcodes.Reader.Obfuscated.n {
+namespace ObtaNex.Barcodes.Reader.Recognition {
     /// <summary>
     /// Counts the character codes read at one position of a message.
     /// </summary>

@@ -1,6 +1,6 @@
 using System.Collections;
 
-namespace ObtaNex.Barcodes.Reader.Obfuscated {
+namespace ObtaNex.Barcodes.Reader.Recognition {
     /// <summary>
     /// A straight segment in the image, from its first point (GetStart) to its second (GetEnd).
     /// </summary>

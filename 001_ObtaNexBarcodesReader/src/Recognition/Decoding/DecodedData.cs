@@ -1,4 +1,4 @@
-namespace ObtaNex.Barcodes.Reader.Obfuscated.Decoding {
+namespace ObtaNex.Barcodes.Reader.Recognition.Decoding {
     /// <summary>
     /// The text of a symbol and, when it is one of several, its structured-append header
     /// (sequence, symbol count, parity).

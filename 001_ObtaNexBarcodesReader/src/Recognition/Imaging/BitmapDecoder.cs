@@ -1,11 +1,11 @@
 using System;
 using System.Collections.Generic;
 using System.Drawing;
-using ObtaNex.Barcodes.Reader.Obfuscated.m;
+using ObtaNex.Barcodes.Reader.Setting;
 using ZXing;
 using ZXing.Common;
 
-namespace ObtaNex.Barcodes.Reader.Obfuscated.Imaging {
+namespace ObtaNex.Barcodes.Reader.Recognition.Imaging {
     /// <summary>
     /// Reads the barcodes of one picture (the current page of a multi-page one). Finding and
     /// reading the symbols is handed on to ZXing; a QR Code is read by the library's own
@@ -187,7 +187,7 @@ namespace ObtaNex.Barcodes.Reader.Obfuscated.Imaging {
         private FinderPattern Finder(ResultPoint center, double angle) {
             float module = ((ZXing.QrCode.Internal.FinderPattern) center).EstimatedModuleSize;
             int size = (int) Math.Round(7 * module * (Math.Abs(Math.Cos(angle)) + Math.Abs(Math.Sin(angle))));
-            return new FinderPattern(new q.FinderCandidate(new Point(center.X, center.Y), size, size), image);
+            return new FinderPattern(new FinderCandidate(new Point(center.X, center.Y), size, size), image);
         }
     }
 }

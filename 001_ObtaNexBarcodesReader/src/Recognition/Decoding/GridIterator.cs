@@ -1,6 +1,6 @@
 using System.Collections.Generic;
 
-namespace ObtaNex.Barcodes.Reader.Obfuscated.Decoding {
+namespace ObtaNex.Barcodes.Reader.Recognition.Decoding {
     /// <summary>
     /// Walks the data modules of a QR symbol in the order the codeword bits are placed: column
     /// pairs from the right, up and down in turn, right column first, skipping the vertical timing

@@ -1,7 +1,7 @@
 using System;
 using System.Collections;
 
-namespace ObtaNex.Barcodes.Reader.Obfuscated
+namespace ObtaNex.Barcodes.Reader.Recognition
 {
     internal class FinderPattern
 	{
@@ -11,7 +11,7 @@ namespace ObtaNex.Barcodes.Reader.Obfuscated
 		private IPatternTemplate startBar;
 		private IPatternTemplate endBar;
 		private Point center;
-		private q.FinderCandidate candidate;
+		private FinderCandidate candidate;
 		private bool marked;
 		
 		public FinderPattern(IPatternTemplate startEdge, IPatternTemplate endEdge, MyImageObject inputImage)
@@ -28,7 +28,7 @@ namespace ObtaNex.Barcodes.Reader.Obfuscated
 			image = inputImage;
 		}
 
-        public FinderPattern(q.FinderCandidate finderCandidate, MyImageObject inputImage)
+        public FinderPattern(FinderCandidate finderCandidate, MyImageObject inputImage)
 		{
 			center = finderCandidate.GetCenter();
 			candidate = finderCandidate;
@@ -70,7 +70,7 @@ namespace ObtaNex.Barcodes.Reader.Obfuscated
 			return endBar;
 		}
 		
-		internal q.FinderCandidate GetCandidate()
+		internal FinderCandidate GetCandidate()
 		{
 			return candidate;
 		}

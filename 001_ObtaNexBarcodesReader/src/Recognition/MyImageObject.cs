@@ -1,6 +1,6 @@
 using System.Drawing;
 
-namespace ObtaNex.Barcodes.Reader.Obfuscated {
+namespace ObtaNex.Barcodes.Reader.Recognition {
     internal class MyImageObject {
         private Bitmap image;
         /// <summary>

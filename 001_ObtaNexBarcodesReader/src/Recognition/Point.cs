@@ -1,4 +1,4 @@
-namespace ObtaNex.Barcodes.Reader.Obfuscated {
+namespace ObtaNex.Barcodes.Reader.Recognition {
     /// <summary>
     /// A position in the image in pixels, with fractions.
     /// </summary>

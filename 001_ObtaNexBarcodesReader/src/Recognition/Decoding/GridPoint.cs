@@ -1,4 +1,4 @@
-namespace ObtaNex.Barcodes.Reader.Obfuscated.Decoding {
+namespace ObtaNex.Barcodes.Reader.Recognition.Decoding {
     /// <summary>
     /// A whole-number position: a module of a symbol (X column, Y row) or a pixel of the image.
     /// </summary>

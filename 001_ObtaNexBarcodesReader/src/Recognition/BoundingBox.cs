@@ -1,4 +1,4 @@
-namespace ObtaNex.Barcodes.Reader.Obfuscated {
+namespace ObtaNex.Barcodes.Reader.Recognition {
     /// <summary>
     /// An upright rectangle in pixels: left X, top Y, Width and Height.
     /// </summary>

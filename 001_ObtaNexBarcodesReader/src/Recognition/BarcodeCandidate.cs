@@ -1,8 +1,7 @@
 using System;
 using System.Collections;
-using ObtaNex.Barcodes.Reader.Obfuscated.m;
 
-namespace ObtaNex.Barcodes.Reader.Obfuscated {
+namespace ObtaNex.Barcodes.Reader.Recognition {
     /// <summary>
     /// One found barcode. Repeated readings of the same code are tallied in messageCounts until
     /// ResolveMessage settles on a single message and drops the tally.
@@ -300,9 +299,9 @@ namespace ObtaNex.Barcodes.Reader.Obfuscated {
         /// the tally is gone, so AddMessage and MatchesMessage must not be used again.
         /// </summary>
         internal bool ResolveMessage(IDecoder decoder) {
-            n.CharAccumulator[] votes = new n.CharAccumulator[messageLength];
+            CharAccumulator[] votes = new CharAccumulator[messageLength];
             for (int i = 0; i < messageLength; i++) {
-                votes[i] = new n.CharAccumulator();
+                votes[i] = new CharAccumulator();
             }
             foreach (string reading in messageCounts.Keys) {
                 int seen = (int) messageCounts[reading];

@@ -1,4 +1,4 @@
-namespace ObtaNex.Barcodes.Reader.Obfuscated.q {
+namespace ObtaNex.Barcodes.Reader.Recognition {
     /// <summary>
     /// A finder pattern found as a whole rather than from its bars: its centre and the width
     /// and height in pixels of the upright box around it.
