@@ -4,7 +4,7 @@ namespace ObtaNex.Barcodes.Reader.Recognition.Decoding {
     /// </summary>
     internal class FormatInformation {
         /// <summary>
-        /// 0 L, 1 M, 2 Q, 3 H: the order of AztecDecoder's block tables. The format word codes the
+        /// 0 L, 1 M, 2 Q, 3 H: the order of QrCodeDecoder's block tables. The format word codes the
         /// levels otherwise (01 L, 00 M, 11 Q, 10 H).
         /// </summary>
         internal readonly int ErrorCorrectionLevel;

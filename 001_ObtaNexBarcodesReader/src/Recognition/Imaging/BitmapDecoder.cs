@@ -9,7 +9,7 @@ namespace ObtaNex.Barcodes.Reader.Recognition.Imaging {
     /// <summary>
     /// Reads the barcodes of one picture (the current page of a multi-page one). Finding and
     /// reading the symbols is handed on to ZXing; a QR Code is read by the library's own
-    /// AztecDecoder from the finder patterns ZXing locates, and by ZXing where that fails.
+    /// QrCodeDecoder from the finder patterns ZXing locates, and by ZXing where that fails.
     /// </summary>
     internal class BitmapDecoder {
         private readonly LuminanceSource source;
@@ -46,7 +46,7 @@ namespace ObtaNex.Barcodes.Reader.Recognition.Imaging {
         /// light by one level for the whole picture instead of by region, UseCustomData takes the
         /// picture as holding nothing but the symbol, AutoRotate and ReadInverse also try the
         /// picture turned and light-on-dark, and ThresholdValue parts dark from light for
-        /// AztecDecoder. ZXing reads mirrored symbols by itself.
+        /// QrCodeDecoder. ZXing reads mirrored symbols by itself.
         /// </summary>
         internal BarcodeCandidate[] Decode(ReadOptions options) {
             List<BarcodeCandidate> found = new List<BarcodeCandidate>();
@@ -73,7 +73,7 @@ namespace ObtaNex.Barcodes.Reader.Recognition.Imaging {
             reader.Options.UseCode39ExtendedMode = options.ForceDigits;
             Result[] results = reader.DecodeMultiple(source) ?? new Result[0];
             foreach (Result result in results) {
-                // The QR symbol AztecDecoder has read already is not counted twice.
+                // The QR symbol QrCodeDecoder has read already is not counted twice.
                 if (own != null && result.BarcodeFormat == BarcodeFormat.QR_CODE && result.Text == own.GetMessage()) {
                     continue;
                 }
@@ -104,7 +104,7 @@ namespace ObtaNex.Barcodes.Reader.Recognition.Imaging {
 
         /// <summary>
         /// Type ids of this library, numbered in the order of BarCodeReader's flags; 17 is QR Code,
-        /// as AztecDecoder gives it.
+        /// as QrCodeDecoder gives it.
         /// </summary>
         private static int TypeId(BarcodeFormat format) {
             switch (format) {
@@ -158,7 +158,7 @@ namespace ObtaNex.Barcodes.Reader.Recognition.Imaging {
 
         /// <summary>
         /// Locates the finder patterns of a QR symbol with ZXing and reads the symbol with
-        /// AztecDecoder; null when none is located or it does not decode.
+        /// QrCodeDecoder; null when none is located or it does not decode.
         /// </summary>
         private BarcodeCandidate ReadQrCode(ReadOptions options, Func<LuminanceSource, Binarizer> binarizer) {
             BitMatrix matrix = binarizer(source).BlackMatrix;
@@ -176,7 +176,7 @@ namespace ObtaNex.Barcodes.Reader.Recognition.Imaging {
             // ZXing gives the finder centres as bottom left, top left, top right.
             ResultPoint[] points = located.Points;
             double angle = Math.Atan2(points[2].Y - points[1].Y, points[2].X - points[1].X);
-            AztecDecoder decoder = new AztecDecoder(this, options.ThresholdValue, Finder(points[1], angle), Finder(points[2], angle), Finder(points[0], angle), image);
+            QrCodeDecoder decoder = new QrCodeDecoder(this, options.ThresholdValue, Finder(points[1], angle), Finder(points[2], angle), Finder(points[0], angle), image);
             return decoder.GetResult();
         }
 

@@ -10,7 +10,7 @@ namespace ObtaNex.Barcodes.Reader.Recognition
 	/// and GetResult stays null unless some version, format and mask combination passes error
 	/// correction and data decoding.
 	/// </summary>
-	internal class AztecDecoder
+	internal class QrCodeDecoder
 	{
 		/// <summary>
 		/// Indexed as [version][level]. Each entry is a list of groups of {block count, codewords
@@ -58,7 +58,7 @@ namespace ObtaNex.Barcodes.Reader.Recognition
 
 		private ReedSolomonDecoder rsDecoder;
 
-		public AztecDecoder(BitmapDecoder barreader, int colorVal, FinderPattern finder1, FinderPattern finder2, FinderPattern finder3, MyImageObject inputImage)
+		public QrCodeDecoder(BitmapDecoder barreader, int colorVal, FinderPattern finder1, FinderPattern finder2, FinderPattern finder3, MyImageObject inputImage)
 		{
 			this.reader = barreader;
 			this.threshold = colorVal;
@@ -95,7 +95,7 @@ namespace ObtaNex.Barcodes.Reader.Recognition
 							this.rsDecoder = new ReedSolomonDecoder(17);
 						}
 						int level = formats[i].ErrorCorrectionLevel;
-						int[][] blockInfo = AztecDecoder.codewordBlocks[version][level];
+						int[][] blockInfo = QrCodeDecoder.codewordBlocks[version][level];
 						int shortBlocks = blockInfo[0][0];
 						// Tables with a single group have no long blocks. Long blocks hold one
 						// more data codeword than short ones.
@@ -233,7 +233,7 @@ namespace ObtaNex.Barcodes.Reader.Recognition
 											// Version 1 has a single block of 26 codewords at
 											// every level, so correction runs on the whole array
 											// without de-interleaving.
-											int retryDataCount = AztecDecoder.codewordBlocks[1][retryLevel][0][2];
+											int retryDataCount = QrCodeDecoder.codewordBlocks[1][retryLevel][0][2];
 											int retryCorrected = this.rsDecoder.Correct(codewords[r], retryDataCount, 26 - retryDataCount);
 											if (retryCorrected >= 0)
 											{
@@ -1175,7 +1175,7 @@ namespace ObtaNex.Barcodes.Reader.Recognition
 			return value;
 		}
 
-		static AztecDecoder()
+		static QrCodeDecoder()
 		{
 			// Per version, the four entries follow level indices 0-3 as read from the format word.
 			codewordBlocks = new int[][][][]
