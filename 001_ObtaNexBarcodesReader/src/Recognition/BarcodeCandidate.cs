@@ -71,9 +71,9 @@ namespace ObtaNex.Barcodes.Reader.Recognition {
 
         private int typeId;
 
-        private IPatternTemplate startBar;
+        private SymbolEdge startBar;
 
-        private IPatternTemplate endBar;
+        private SymbolEdge endBar;
 
         private int scanCount;
 
@@ -95,7 +95,7 @@ namespace ObtaNex.Barcodes.Reader.Recognition {
         /// Constructor for a scan-line find: the message is not set yet, only tallied once, and its
         /// length fixes the length every later reading must match.
         /// </summary>
-        public BarcodeCandidate(string barcodeMsg, int checkCharPos, int errCorrectionLvl, IPatternTemplate startBar, IPatternTemplate endBar, int typeID, MyImageObject g) {
+        public BarcodeCandidate(string barcodeMsg, int checkCharPos, int errCorrectionLvl, SymbolEdge startBar, SymbolEdge endBar, int typeID, MyImageObject g) {
             checkCharPosition = checkCharPos;
             errorCorrectionLevel = errCorrectionLvl;
             this.startBar = startBar;
@@ -127,8 +127,8 @@ namespace ObtaNex.Barcodes.Reader.Recognition {
             // Corners are taken cyclically from startPt, so startPt must be 0 to 3. For startPt 3
             // the start bar runs from corner 3 to corner 0 and the end bar from corner 1 to corner
             // 2.
-            startBar = new IPatternTemplate(new Segment(barcodeBoundary.xpoints[startPt], barcodeBoundary.ypoints[startPt], barcodeBoundary.xpoints[(startPt + 1) % 4], barcodeBoundary.ypoints[(startPt + 1) % 4]), colorVal);
-            endBar = new IPatternTemplate(new Segment(barcodeBoundary.xpoints[(startPt + 2) % 4], barcodeBoundary.ypoints[(startPt + 2) % 4], barcodeBoundary.xpoints[(startPt + 3) % 4], barcodeBoundary.ypoints[(startPt + 3) % 4]), colorVal);
+            startBar = new SymbolEdge(new Segment(barcodeBoundary.xpoints[startPt], barcodeBoundary.ypoints[startPt], barcodeBoundary.xpoints[(startPt + 1) % 4], barcodeBoundary.ypoints[(startPt + 1) % 4]), colorVal);
+            endBar = new SymbolEdge(new Segment(barcodeBoundary.xpoints[(startPt + 2) % 4], barcodeBoundary.ypoints[(startPt + 2) % 4], barcodeBoundary.xpoints[(startPt + 3) % 4], barcodeBoundary.ypoints[(startPt + 3) % 4]), colorVal);
             // paras, when given, must hold at least three values: rows, columns, then error
             // correction.
             if (paras != null) {
@@ -235,11 +235,11 @@ namespace ObtaNex.Barcodes.Reader.Recognition {
             return "";
         }
 
-        internal IPatternTemplate GetStartEdge() {
+        internal SymbolEdge GetStartEdge() {
             return startBar;
         }
 
-        internal IPatternTemplate GetEndEdge() {
+        internal SymbolEdge GetEndEdge() {
             return endBar;
         }
 

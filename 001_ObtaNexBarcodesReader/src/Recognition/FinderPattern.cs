@@ -8,13 +8,13 @@ namespace ObtaNex.Barcodes.Reader.Recognition
 		private const bool Debug = false;
 		
 		private MyImageObject image;
-		private IPatternTemplate startBar;
-		private IPatternTemplate endBar;
+		private SymbolEdge startBar;
+		private SymbolEdge endBar;
 		private Point center;
 		private FinderCandidate candidate;
 		private bool marked;
 		
-		public FinderPattern(IPatternTemplate startEdge, IPatternTemplate endEdge, MyImageObject inputImage)
+		public FinderPattern(SymbolEdge startEdge, SymbolEdge endEdge, MyImageObject inputImage)
 		{
             BoundingBox startBounds = startEdge.GetBounds();
 			BoundingBox endBounds = endEdge.GetBounds();
@@ -60,12 +60,12 @@ namespace ObtaNex.Barcodes.Reader.Recognition
 			return candidate.GetHeight();
 		}
 		
-		internal IPatternTemplate GetStartBar()
+		internal SymbolEdge GetStartBar()
 		{
 			return startBar;
 		}
 		
-		internal IPatternTemplate GetEndBar()
+		internal SymbolEdge GetEndBar()
 		{
 			return endBar;
 		}

@@ -26,11 +26,11 @@ namespace ObtaNex.Barcodes.Reader.Recognition {
     /// One edge (start or end bar) of a found symbol: the line along it and the grey level that
     /// parted dark from light when it was found.
     /// </summary>
-    internal class IPatternTemplate {
+    internal class SymbolEdge {
         private readonly Segment line;
         private readonly int colorValue;
 
-        public IPatternTemplate(Segment line, int colorVal) {
+        public SymbolEdge(Segment line, int colorVal) {
             this.line = line;
             colorValue = colorVal;
         }
@@ -99,7 +99,7 @@ namespace ObtaNex.Barcodes.Reader.Recognition {
         /// True when the other edge has its ends, in the same order, within an eighth of this
         /// edge's length (at least two pixels) of this one's.
         /// </summary>
-        internal bool LiesNear(IPatternTemplate other) {
+        internal bool LiesNear(SymbolEdge other) {
             double tolerance = System.Math.Max(2, GetLength() / 8);
             return GetStart().DistanceTo(other.GetStart()) <= tolerance && GetEnd().DistanceTo(other.GetEnd()) <= tolerance;
         }
