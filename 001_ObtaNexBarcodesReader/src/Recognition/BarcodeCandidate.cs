@@ -65,7 +65,7 @@ namespace ObtaNex.Barcodes.Reader.Recognition {
 
         private int errorCorrectionLevel;
 
-        private MyImageObject image;
+        private InputImage image;
 
         private string message;
 
@@ -95,7 +95,7 @@ namespace ObtaNex.Barcodes.Reader.Recognition {
         /// Constructor for a scan-line find: the message is not set yet, only tallied once, and its
         /// length fixes the length every later reading must match.
         /// </summary>
-        public BarcodeCandidate(string barcodeMsg, int checkCharPos, int errCorrectionLvl, SymbolEdge startBar, SymbolEdge endBar, int typeID, MyImageObject g) {
+        public BarcodeCandidate(string barcodeMsg, int checkCharPos, int errCorrectionLvl, SymbolEdge startBar, SymbolEdge endBar, int typeID, InputImage g) {
             checkCharPosition = checkCharPos;
             errorCorrectionLevel = errCorrectionLvl;
             this.startBar = startBar;
@@ -115,7 +115,7 @@ namespace ObtaNex.Barcodes.Reader.Recognition {
         /// Constructor for an area find: the message is known, there is no tally and no check
         /// character, and scanDirection is -1.
         /// </summary>
-        public BarcodeCandidate(string barcodeMsg, int errCorrectionLvl, Boundary barcodeBoundary, int startPt, int typeID, int colorVal, int[] paras, MyImageObject inputImage) {
+        public BarcodeCandidate(string barcodeMsg, int errCorrectionLvl, Boundary barcodeBoundary, int startPt, int typeID, int colorVal, int[] paras, InputImage inputImage) {
             message = barcodeMsg;
             errorCorrectionLevel = errCorrectionLvl;
             boundingBox = barcodeBoundary.GetBounds();

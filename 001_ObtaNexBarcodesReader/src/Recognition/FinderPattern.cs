@@ -7,14 +7,14 @@ namespace ObtaNex.Barcodes.Reader.Recognition
 	{
 		private const bool Debug = false;
 		
-		private MyImageObject image;
+		private InputImage image;
 		private SymbolEdge startBar;
 		private SymbolEdge endBar;
 		private Point center;
 		private FinderCandidate candidate;
 		private bool marked;
 		
-		public FinderPattern(SymbolEdge startEdge, SymbolEdge endEdge, MyImageObject inputImage)
+		public FinderPattern(SymbolEdge startEdge, SymbolEdge endEdge, InputImage inputImage)
 		{
             BoundingBox startBounds = startEdge.GetBounds();
 			BoundingBox endBounds = endEdge.GetBounds();
@@ -28,7 +28,7 @@ namespace ObtaNex.Barcodes.Reader.Recognition
 			image = inputImage;
 		}
 
-        public FinderPattern(FinderCandidate finderCandidate, MyImageObject inputImage)
+        public FinderPattern(FinderCandidate finderCandidate, InputImage inputImage)
 		{
 			center = finderCandidate.GetCenter();
 			candidate = finderCandidate;

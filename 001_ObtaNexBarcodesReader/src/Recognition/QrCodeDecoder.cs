@@ -54,11 +54,11 @@ namespace ObtaNex.Barcodes.Reader.Recognition
 
 		private FinderPattern finder3;
 
-		private MyImageObject image;
+		private InputImage image;
 
 		private ReedSolomonDecoder rsDecoder;
 
-		public QrCodeDecoder(BitmapDecoder barreader, int colorVal, FinderPattern finder1, FinderPattern finder2, FinderPattern finder3, MyImageObject inputImage)
+		public QrCodeDecoder(BitmapDecoder barreader, int colorVal, FinderPattern finder1, FinderPattern finder2, FinderPattern finder3, InputImage inputImage)
 		{
 			this.reader = barreader;
 			this.threshold = colorVal;

@@ -10,7 +10,7 @@ namespace ObtaNex.Barcodes.Reader.Recognition.Decoding {
         private readonly Point origin;
         private readonly double columnX, columnY, rowX, rowY;
 
-        public GridSampler(int version, BitmapDecoder reader, int colorVal, FinderPattern finder1, FinderPattern finder2, FinderPattern finder3, MyImageObject image) {
+        public GridSampler(int version, BitmapDecoder reader, int colorVal, FinderPattern finder1, FinderPattern finder2, FinderPattern finder3, InputImage image) {
             // Finder centres are size - 7 modules apart.
             double span = 17 + 4 * version - 7;
             origin = finder1.GetCenter();

@@ -14,12 +14,12 @@ namespace ObtaNex.Barcodes.Reader.Recognition.Imaging {
     internal class BitmapDecoder {
         private readonly LuminanceSource source;
         private readonly byte[] luminance;
-        private readonly MyImageObject image;
+        private readonly InputImage image;
 
         public BitmapDecoder(Bitmap bitmap) {
             source = new BitmapLuminanceSource(bitmap);
             luminance = source.Matrix;
-            image = new MyImageObject(bitmap);
+            image = new InputImage(bitmap);
         }
 
         /// <summary>

@@ -1,12 +1,12 @@
 using System.Drawing;
 
 namespace ObtaNex.Barcodes.Reader.Recognition {
-    internal class MyImageObject {
+    internal class InputImage {
         private Bitmap image;
         /// <summary>
         /// The bitmap passed in is not kept; the field is always null.
         /// </summary>
-        public MyImageObject(Bitmap image) {
+        public InputImage(Bitmap image) {
             this.image = null;
         }
     }
