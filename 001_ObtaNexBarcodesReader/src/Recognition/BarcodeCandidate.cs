@@ -95,7 +95,7 @@ namespace ObtaNex.Barcodes.Reader.Recognition {
         /// Constructor for a scan-line find: the message is not set yet, only tallied once, and its
         /// length fixes the length every later reading must match.
         /// </summary>
-        public BarcodeCandidate(string barcodeMsg, int checkCharPos, int errCorrectionLvl, SymbolEdge startBar, SymbolEdge endBar, int typeID, InputImage g) {
+        public BarcodeCandidate(string barcodeMsg, int checkCharPos, int errCorrectionLvl, SymbolEdge startBar, SymbolEdge endBar, int typeID, InputImage inputImage) {
             checkCharPosition = checkCharPos;
             errorCorrectionLevel = errCorrectionLvl;
             this.startBar = startBar;
@@ -105,7 +105,7 @@ namespace ObtaNex.Barcodes.Reader.Recognition {
             parent = null;
             // Scan direction comes from the start bar, so startBar must not be null here.
             scanDirection = startBar.GetScanDirection();
-            image = g;
+            image = inputImage;
             messageCounts = new Hashtable();
             messageCounts.Add(barcodeMsg, 1);
             messageLength = barcodeMsg.Length;
@@ -418,10 +418,10 @@ namespace ObtaNex.Barcodes.Reader.Recognition {
             /// Arguments are taken in the order rows, columns, error correction, which differs from
             /// the field order.
             /// </summary>
-            public Pdf417Layout(int i, int j, int k) {
-                ErrorCorrection = k;
-                RowCount = i;
-                ColumnCount = j;
+            public Pdf417Layout(int rows, int columns, int errorCorrection) {
+                ErrorCorrection = errorCorrection;
+                RowCount = rows;
+                ColumnCount = columns;
             }
         }
     }
