@@ -92,7 +92,7 @@ namespace ObtaNex.Barcodes.Reader.Recognition
 						if (this.rsDecoder == null)
 						{
 							// Created lazily and reused for every later block and retry.
-							this.rsDecoder = new ReedSolomonDecoder(17);
+							this.rsDecoder = new ReedSolomonDecoder(BarcodeCandidate.Code17);
 						}
 						int level = formats[i].ErrorCorrectionLevel;
 						int[][] blockInfo = QrCodeDecoder.codewordBlocks[version][level];
@@ -199,7 +199,7 @@ namespace ObtaNex.Barcodes.Reader.Recognition
 									levelLetter = -1;
 									break;
 								}
-								this.result = new BarcodeCandidate(text, levelLetter, boundary, 0, 17, colorVal, decoded.StructuredAppend, inputImage);
+								this.result = new BarcodeCandidate(text, levelLetter, boundary, 0, BarcodeCandidate.Code17, colorVal, decoded.StructuredAppend, inputImage);
 								return;
 							}
 						}
@@ -227,7 +227,7 @@ namespace ObtaNex.Barcodes.Reader.Recognition
 										{
 											if (this.rsDecoder == null)
 											{
-												this.rsDecoder = new ReedSolomonDecoder(17);
+												this.rsDecoder = new ReedSolomonDecoder(BarcodeCandidate.Code17);
 											}
 											int retryLevel = formats[r].ErrorCorrectionLevel;
 											// Version 1 has a single block of 26 codewords at
@@ -267,7 +267,7 @@ namespace ObtaNex.Barcodes.Reader.Recognition
 														levelLetter = -1;
 														break;
 													}
-													this.result = new BarcodeCandidate(retryText, levelLetter, retryBoundary, 0, 17, colorVal, retryDecoded.StructuredAppend, inputImage);
+													this.result = new BarcodeCandidate(retryText, levelLetter, retryBoundary, 0, BarcodeCandidate.Code17, colorVal, retryDecoded.StructuredAppend, inputImage);
 													return;
 												}
 											}
