@@ -609,7 +609,7 @@ namespace ObtaNex.Barcodes.Reader.Recognition
 					return k + 7;
 				}
 			}
-			int bestErrors = 2147483647;
+			int bestErrors = int.MaxValue;
 			int bestIndex = -1;
 			for (int l = 0; l < this.versionInfoCodes.Length; l++)
 			{
@@ -815,7 +815,7 @@ namespace ObtaNex.Barcodes.Reader.Recognition
 					return new FormatInformation(level, mask, type, 0);
 				}
 			}
-			int bestErrors = 2147483647;
+			int bestErrors = int.MaxValue;
 			int bestIndex = -1;
 			for (int j = 0; j < this.formatInfoCodes.Length; j++)
 			{
