@@ -177,11 +177,10 @@ namespace ObtaNex.Barcodes.Reader.Recognition
 							{
 								string text = decoded.Text;
 								Boundary boundary = this.GetCorners(version, sampler);
-								int levelIndex = level;
 								int levelLetter;
 								// Maps level index 0-3 to the ASCII letters L, M, Q, H. Any other
 								// value is -1.
-								switch (levelIndex)
+								switch (level)
 								{
 								case 0:
 									levelLetter = 76;
@@ -247,9 +246,8 @@ namespace ObtaNex.Barcodes.Reader.Recognition
 												{
 													string retryText = retryDecoded.Text;
 													Boundary retryBoundary = this.GetCorners(version, sampler);
-													int retryLevelIndex = retryLevel;
 													int levelLetter;
-													switch (retryLevelIndex)
+													switch (retryLevel)
 													{
 													case 0:
 														levelLetter = 76;
@@ -402,8 +400,7 @@ namespace ObtaNex.Barcodes.Reader.Recognition
 		private bool IsMasked(GridPoint module, int mask)
 		{
 			bool masked = false;
-			int pattern = mask;
-			switch (pattern)
+			switch (mask)
 			{
 			case 0:
 				masked = ((module.X + module.Y) % 2 == 0);
@@ -643,8 +640,7 @@ namespace ObtaNex.Barcodes.Reader.Recognition
 			else
 			{
 				int bestVersion = bestIndex + 7;
-				int encoded = bestVersion + 256 * bestErrors;
-				return encoded;
+				return bestVersion + 256 * bestErrors;
 			}
 		}
 
