@@ -60,8 +60,7 @@ namespace ObtaNex.Barcodes.Reader
         /// </summary>
         static private ScanResult[] Read(Bitmap bitmap , int type)
         {
-            BarCodeReader securebitmap = new BarCodeReader();
-            return securebitmap.Read(bitmap , type , true);
+            return new BarCodeReader().Read(bitmap , type , true);
         }
         private ScanResult[] Read(Bitmap bitmap , int type , bool isPreProcessNeed)
         {
