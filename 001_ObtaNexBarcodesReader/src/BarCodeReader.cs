@@ -78,25 +78,25 @@ namespace ObtaNex.Barcodes.Reader
             switch (type)
             {
                 case 1:
-                    options.OptionFlag = true;
+                    options.ReadCode128 = true;
                     break;
                 case 2:
-                    options.AllowMultiple = true;
+                    options.ReadEan8 = true;
                     break;
                 case 4:
-                    options.CheckChecksum = true;
+                    options.ReadEan13 = true;
                     break;
                 case 8:
-                    options.AllowPartialCodes = true;
+                    options.ReadUpca = true;
                     break;
                 case 16:
-                    options.UseColorFilter = true;
+                    options.ReadUpce = true;
                     break;
                 case 32:
-                    options.TryHarder = true;
+                    options.ReadCode39 = true;
                     break;
                 case 64:
-                    options.IgnoreQuietZone = true;
+                    options.ReadInterleaved2Of5 = true;
                     break;
                 case 128:
                     return null;
@@ -107,7 +107,7 @@ namespace ObtaNex.Barcodes.Reader
                     options.AllowRotated = true;
                     break;
                 case 1024:
-                    options.ScanLinesOnly = true;
+                    options.ReadCodabar = true;
                     break;
                 case 2048:
                     options.UseAdaptiveThreshold = true;
@@ -131,16 +131,16 @@ namespace ObtaNex.Barcodes.Reader
                     options.UseFallback = true;
                     break;
                 case 262144:
-                    options.ForceDigits = true;
+                    options.ReadCode39Extended = true;
                     break;
                 case 1048576:
-                    options.UseCache = true;
+                    options.ReadDataMatrix = true;
                     break;
                 case 2097152:
-                    options.NormalizeImage = true;
+                    options.ReadPdf417 = true;
                     break;
                 case 4194304:
-                    options.UseHistogram = true;
+                    options.ReadQrCode = true;
                     break;
                 default:
                     return null;

@@ -4,32 +4,32 @@ namespace ObtaNex.Barcodes.Reader.Setting {
     /// rest keep the values set by the parameterless constructor.
     /// </summary>
     internal class ReadOptions {
-        internal bool OptionFlag;
+        internal bool ReadCode128;
         internal bool AllowInverted;
-        internal bool TryHarder;
-        internal bool ForceDigits;
+        internal bool ReadCode39;
+        internal bool ReadCode39Extended;
         internal bool AllowRotated;
         internal bool StrictMode;
-        internal bool ScanLinesOnly;
-        internal bool UseCache;
-        internal bool CheckChecksum;
-        internal bool AllowMultiple;
-        internal bool IgnoreQuietZone;
+        internal bool ReadCodabar;
+        internal bool ReadDataMatrix;
+        internal bool ReadEan13;
+        internal bool ReadEan8;
+        internal bool ReadInterleaved2Of5;
         internal bool SkipPreprocessing;
         internal bool UseAdaptiveThreshold;
         internal bool DebugOutput;
         internal bool ReturnPartial;
-        internal bool NormalizeImage;
+        internal bool ReadPdf417;
         internal bool InvertImage;
         internal bool TrimMargins;
-        internal bool UseHistogram;
+        internal bool ReadQrCode;
         internal bool ScanAllAngles;
         internal bool SmoothEdges;
         internal bool UseFallback;
         internal bool LogProgress;
         internal bool ExtendedMode;
-        internal bool AllowPartialCodes;
-        internal bool UseColorFilter;
+        internal bool ReadUpca;
+        internal bool ReadUpce;
         internal bool ReadInverse;
         internal bool ReadMirrored;
         internal bool AutoRotate;
@@ -57,19 +57,19 @@ namespace ObtaNex.Barcodes.Reader.Setting {
         /// </summary>
         public ReadOptions(ReadOptions readoptions) : this() {
             ExtendedMode = readoptions.ExtendedMode;
-            this.OptionFlag = readoptions.OptionFlag;
-            TryHarder = readoptions.TryHarder;
+            this.ReadCode128 = readoptions.ReadCode128;
+            ReadCode39 = readoptions.ReadCode39;
             AllowRotated = readoptions.AllowRotated;
-            ScanLinesOnly = readoptions.ScanLinesOnly;
-            CheckChecksum = readoptions.CheckChecksum;
-            AllowMultiple = readoptions.AllowMultiple;
-            IgnoreQuietZone = readoptions.IgnoreQuietZone;
+            ReadCodabar = readoptions.ReadCodabar;
+            ReadEan13 = readoptions.ReadEan13;
+            ReadEan8 = readoptions.ReadEan8;
+            ReadInterleaved2Of5 = readoptions.ReadInterleaved2Of5;
             UseAdaptiveThreshold = readoptions.UseAdaptiveThreshold;
             InvertImage = readoptions.InvertImage;
             TrimMargins = readoptions.TrimMargins;
             ScanAllAngles = readoptions.ScanAllAngles;
-            AllowPartialCodes = readoptions.AllowPartialCodes;
-            UseColorFilter = readoptions.UseColorFilter;
+            ReadUpca = readoptions.ReadUpca;
+            ReadUpce = readoptions.ReadUpce;
             ReadInverse = readoptions.ReadInverse;
             ReadMirrored = readoptions.ReadMirrored;
             AutoRotate = readoptions.AutoRotate;

@@ -70,7 +70,7 @@ namespace ObtaNex.Barcodes.Reader.Recognition.Imaging {
             reader.Options.PossibleFormats = formats;
             reader.Options.TryHarder = !options.UseDefaults;
             reader.Options.PureBarcode = options.UseCustomData;
-            reader.Options.UseCode39ExtendedMode = options.ForceDigits;
+            reader.Options.UseCode39ExtendedMode = options.ReadCode39Extended;
             Result[] results = reader.DecodeMultiple(source) ?? new Result[0];
             foreach (Result result in results) {
                 // The QR symbol QrCodeDecoder has read already is not counted twice.
@@ -88,17 +88,17 @@ namespace ObtaNex.Barcodes.Reader.Recognition.Imaging {
         /// </summary>
         private static List<BarcodeFormat> Formats(ReadOptions options) {
             List<BarcodeFormat> formats = new List<BarcodeFormat>();
-            if (options.OptionFlag) formats.Add(BarcodeFormat.CODE_128);
-            if (options.AllowMultiple) formats.Add(BarcodeFormat.EAN_8);
-            if (options.CheckChecksum) formats.Add(BarcodeFormat.EAN_13);
-            if (options.AllowPartialCodes) formats.Add(BarcodeFormat.UPC_A);
-            if (options.UseColorFilter) formats.Add(BarcodeFormat.UPC_E);
-            if (options.TryHarder || options.ForceDigits) formats.Add(BarcodeFormat.CODE_39);
-            if (options.IgnoreQuietZone) formats.Add(BarcodeFormat.ITF);
-            if (options.ScanLinesOnly) formats.Add(BarcodeFormat.CODABAR);
-            if (options.UseCache) formats.Add(BarcodeFormat.DATA_MATRIX);
-            if (options.NormalizeImage) formats.Add(BarcodeFormat.PDF_417);
-            if (options.UseHistogram) formats.Add(BarcodeFormat.QR_CODE);
+            if (options.ReadCode128) formats.Add(BarcodeFormat.CODE_128);
+            if (options.ReadEan8) formats.Add(BarcodeFormat.EAN_8);
+            if (options.ReadEan13) formats.Add(BarcodeFormat.EAN_13);
+            if (options.ReadUpca) formats.Add(BarcodeFormat.UPC_A);
+            if (options.ReadUpce) formats.Add(BarcodeFormat.UPC_E);
+            if (options.ReadCode39 || options.ReadCode39Extended) formats.Add(BarcodeFormat.CODE_39);
+            if (options.ReadInterleaved2Of5) formats.Add(BarcodeFormat.ITF);
+            if (options.ReadCodabar) formats.Add(BarcodeFormat.CODABAR);
+            if (options.ReadDataMatrix) formats.Add(BarcodeFormat.DATA_MATRIX);
+            if (options.ReadPdf417) formats.Add(BarcodeFormat.PDF_417);
+            if (options.ReadQrCode) formats.Add(BarcodeFormat.QR_CODE);
             return formats;
         }
 
