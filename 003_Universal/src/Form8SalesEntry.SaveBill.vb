@@ -299,7 +299,7 @@ Partial Public Class Form8SalesEntry
                 End If
 
                 Dim status1 As Integer
-                status1 = op.insertsalesaccountduplicate(txtInvoiceNo.Text, dtpdate.Value.ToShortDateString, txtTo.Text.Trim.ToString.ToUpper, txtTo.Text.Trim.ToString, Val(txtGrandTotal.Text), Val(txtPAmt.Text), Val(txtBAmt.Text), txtaddress.Text.ToString, _
+                status1 = op.insertsalesaccountduplicate(txtInvoiceNo.Text, dtpdate.Value.ToShortDateString, txtTo.Text.Trim.ToUpper, txtTo.Text.Trim, Val(txtGrandTotal.Text), Val(txtPAmt.Text), Val(txtBAmt.Text), txtaddress.Text, _
                                         Val(txtcamt.Text.Trim()), txtInvoiceNo.Text.Trim, Val(txtGrandTotal.Text.Trim()), txtcno.Text.Trim(), cbobank.Text.Trim.ToUpper, cashtype, Val(txtfright.Text.Trim()), cbobranch.Text.Trim().ToUpper(), cboaccno.Text.Trim().ToUpper(), txtfyear.Text.Trim(), TrnType, UPI, con1, trans)
 
                 Dim invoice As Integer
@@ -511,7 +511,7 @@ Partial Public Class Form8SalesEntry
                 ' trans here.
                 If bonusper > 0 Then add_bonusmasternew()
                 Dim status1 As Integer
-                status1 = op.insertsalesaccountduplicate(txtInvoiceNo.Text, dtpdate.Value.ToShortDateString, txtTo.Text.Trim.ToString.ToUpper, txtTo.Text.Trim.ToString.ToUpper, Val(txtGrandTotal.Text), Val(txtPAmt.Text), Val(txtBAmt.Text), txtaddress.Text.ToString, _
+                status1 = op.insertsalesaccountduplicate(txtInvoiceNo.Text, dtpdate.Value.ToShortDateString, txtTo.Text.Trim.ToUpper, txtTo.Text.Trim.ToUpper, Val(txtGrandTotal.Text), Val(txtPAmt.Text), Val(txtBAmt.Text), txtaddress.Text, _
                                         Val(txtcamt.Text.Trim()), txtInvoiceNo.Text.Trim, Val(txtGrandTotal.Text.Trim()), txtcno.Text.Trim(), cbobank.Text.Trim.ToUpper, cashtype, Val(txtfright.Text.Trim()), cbobranch.Text.Trim().ToUpper(), cboaccno.Text.Trim().ToUpper(), txtfyear.Text.Trim(), TrnType, UPI, con1, trans)
 
                 Dim invoice As Integer

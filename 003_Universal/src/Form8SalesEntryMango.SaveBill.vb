@@ -463,7 +463,7 @@ Partial Public Class Form8SalesEntryMango
                     ' order: account, customer invoice, sales master, BillMaster, stock, details,
                     ' bank or cash details, debtor ledger. If a step fails, every later step is
                     ' skipped, "Failed" is shown and nothing is committed.
-                    a = op.insertsalesaccountduplicate(txtInvoiceNo.Text, dtpdate.Value.ToShortDateString, txtTo.Text.Trim.ToString.ToUpper, txtTo.Text.Trim.ToString, Val(txtGrandTotal.Text), Val(txtPAmt.Text), Val(txtBAmt.Text), txtaddress.Text.ToString, Val(txtcamt.Text.Trim), txtInvoiceNo.Text.Trim, Val(txtGrandTotal.Text.Trim), txtcno.Text.Trim, cbobank.Text.Trim.ToUpper, mode, Val(txtfright.Text.Trim), cbobranch.Text.Trim.ToUpper, cboaccno.Text.Trim.ToUpper, txtfyear.Text.Trim, TrnType, "", con1, trans)
+                    a = op.insertsalesaccountduplicate(txtInvoiceNo.Text, dtpdate.Value.ToShortDateString, txtTo.Text.Trim.ToUpper, txtTo.Text.Trim, Val(txtGrandTotal.Text), Val(txtPAmt.Text), Val(txtBAmt.Text), txtaddress.Text, Val(txtcamt.Text.Trim), txtInvoiceNo.Text.Trim, Val(txtGrandTotal.Text.Trim), txtcno.Text.Trim, cbobank.Text.Trim.ToUpper, mode, Val(txtfright.Text.Trim), cbobranch.Text.Trim.ToUpper, cboaccno.Text.Trim.ToUpper, txtfyear.Text.Trim, TrnType, "", con1, trans)
 
                     If a = 1 Then
                         jj4 = op.insertcustomerinvoice(txtInvoiceNo.Text, txtTo.Text.Trim.ToUpper, con1, trans)
@@ -679,7 +679,7 @@ Partial Public Class Form8SalesEntryMango
                     Dim a As Integer
                     ' This is the same chain as in the cheque path: each step runs only when the
                     ' previous step returned 1, or a value above zero.
-                    a = op.insertsalesaccountduplicate(txtInvoiceNo.Text, dtpdate.Value.ToShortDateString, txtTo.Text.Trim.ToString.ToUpper, txtTo.Text.Trim.ToString.ToUpper, Val(txtGrandTotal.Text), Val(txtPAmt.Text), Val(txtBAmt.Text), txtaddress.Text.ToString, Val(txtcamt.Text.Trim), txtInvoiceNo.Text.Trim, Val(txtGrandTotal.Text.Trim), txtcno.Text.Trim, cbobank.Text.Trim.ToUpper, mode, Val(txtfright.Text.Trim), cbobranch.Text.Trim.ToUpper, cboaccno.Text.Trim.ToUpper, txtfyear.Text.Trim, TrnType, "", con1, trans)
+                    a = op.insertsalesaccountduplicate(txtInvoiceNo.Text, dtpdate.Value.ToShortDateString, txtTo.Text.Trim.ToUpper, txtTo.Text.Trim.ToUpper, Val(txtGrandTotal.Text), Val(txtPAmt.Text), Val(txtBAmt.Text), txtaddress.Text, Val(txtcamt.Text.Trim), txtInvoiceNo.Text.Trim, Val(txtGrandTotal.Text.Trim), txtcno.Text.Trim, cbobank.Text.Trim.ToUpper, mode, Val(txtfright.Text.Trim), cbobranch.Text.Trim.ToUpper, cboaccno.Text.Trim.ToUpper, txtfyear.Text.Trim, TrnType, "", con1, trans)
 
                     If a = 1 Then
                         jj4 = op.insertcustomerinvoice(txtInvoiceNo.Text, txtTo.Text.Trim.ToUpper, con1, trans)

@@ -330,7 +330,7 @@ SaveEntry:
                             ' sale. For example, 1200 total, 200 paid and 1000 balance are stored
                             ' as -1200, -200 and -1000. The cheque amount and the second grand
                             ' total go in unsigned.
-                            accountStatus = op.insertsalesaccountduplicate("CR" & txtCrnNo.Text.Trim(), dtpdate.Value.ToShortDateString, txtTo.Text.Trim.ToString().ToUpper(), txtTo.Text.Trim.ToString(), -Val(txtGrandTotal.Text), -Val(txtPAmt.Text), -Val(txtBAmt.Text), txtaddress.Text.ToString(), Val(txtcamt.Text.Trim), txtInvoiceNo.Text.Trim, Val(txtGrandTotal.Text.Trim), txtcno.Text.Trim, cbobank.Text.Trim.ToUpper(), ty, Val(txtfright.Text.Trim), cbobranch.Text.Trim.ToUpper(), cboaccno.Text.Trim.ToUpper(), txtfyear.Text.Trim, TrnType, UPI, con1, trans)
+                            accountStatus = op.insertsalesaccountduplicate("CR" & txtCrnNo.Text.Trim(), dtpdate.Value.ToShortDateString, txtTo.Text.Trim.ToUpper(), txtTo.Text.Trim, -Val(txtGrandTotal.Text), -Val(txtPAmt.Text), -Val(txtBAmt.Text), txtaddress.Text, Val(txtcamt.Text.Trim), txtInvoiceNo.Text.Trim, Val(txtGrandTotal.Text.Trim), txtcno.Text.Trim, cbobank.Text.Trim.ToUpper(), ty, Val(txtfright.Text.Trim), cbobranch.Text.Trim.ToUpper(), cboaccno.Text.Trim.ToUpper(), txtfyear.Text.Trim, TrnType, UPI, con1, trans)
 
 
                             ' From here each step is gated on the one before: account row, master
@@ -476,7 +476,7 @@ SaveEntry:
 
                             ' In this branch the account row is keyed on "CR" plus the credit note
                             ' number.
-                            accountStatus = op.insertsalesaccountduplicate("CR" & txtCrnNo.Text, dtpdate.Value.ToShortDateString, txtTo.Text.Trim.ToString().ToUpper(), txtTo.Text.Trim.ToString().ToUpper(), -Val(txtGrandTotal.Text), -Val(txtPAmt.Text), -Val(txtBAmt.Text), txtaddress.Text.ToString(), Val(txtcamt.Text.Trim), txtInvoiceNo.Text.Trim, Val(txtGrandTotal.Text.Trim), txtcno.Text.Trim, cbobank.Text.Trim.ToUpper(), ty, Val(txtfright.Text.Trim), cbobranch.Text.Trim.ToUpper(), cboaccno.Text.Trim.ToUpper(), txtfyear.Text.Trim, TrnType, UPI, con1, trans)
+                            accountStatus = op.insertsalesaccountduplicate("CR" & txtCrnNo.Text, dtpdate.Value.ToShortDateString, txtTo.Text.Trim.ToUpper(), txtTo.Text.Trim.ToUpper(), -Val(txtGrandTotal.Text), -Val(txtPAmt.Text), -Val(txtBAmt.Text), txtaddress.Text, Val(txtcamt.Text.Trim), txtInvoiceNo.Text.Trim, Val(txtGrandTotal.Text.Trim), txtcno.Text.Trim, cbobank.Text.Trim.ToUpper(), ty, Val(txtfright.Text.Trim), cbobranch.Text.Trim.ToUpper(), cboaccno.Text.Trim.ToUpper(), txtfyear.Text.Trim, TrnType, UPI, con1, trans)
 
 
                             If (accountStatus = 1) Then
