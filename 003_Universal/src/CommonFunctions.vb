@@ -76,9 +76,8 @@ Public Module CommonFunctions
             ' "42". Only rows of type 'Purchase Account' are counted.
             ID = CStr(max + 1)
         End If
-        Dim id1 As String = ID.ToString
         con.dupcon.Close()
-        Return id1
+        Return ID
     End Function
     Public Function generate_cashTrasaction_Id() As String
         Dim command As New SqlCommand("select max(slno) from cashtransactionhistory", con.dupcon)
@@ -96,9 +95,8 @@ Public Module CommonFunctions
             ' slno of 41 gives "cash42".
             ID = "cash" + CStr(max + 1)
         End If
-        Dim id1 As String = ID.ToString
         con.dupcon.Close()
-        Return id1
+        Return ID
     End Function
     Public Function updatecashstatus(ByVal company As String, ByVal cashinhand As Double) As Integer
         ' Adds a signed delta to the running cash balance instead of setting it; a negative amount
@@ -150,9 +148,8 @@ Public Module CommonFunctions
             ' an empty table gives "Trans1".
             ID = "Trans" + CStr(max + 1)
         End If
-        Dim id1 As String = ID.ToString
         con.dupcon.Close()
-        Return id1
+        Return ID
     End Function
     Public Function updatebalance(ByVal bname As String, ByVal place As String, ByVal accno As String, ByVal camt As Double) As Integer
         ' Subtracts camt from the active balance row for this bank, place and account; a return of

@@ -12,9 +12,7 @@ Partial Public Class Form8SalesEntry
     ''' count.
     ''' </summary>
     Public Function fetchnoofitems() As Integer
-        Dim noofitem As Integer = 0
-        noofitem = dgviewitem.RowCount - 1
-        Return noofitem
+        Return dgviewitem.RowCount - 1
     End Function
     ''' <summary>
     ''' Reprints the latest duplicate bill on receipt paper 150 wide, with its length sized to the

@@ -258,8 +258,7 @@ Partial Public Class Form8SalesEntry
         cmd.Parameters.Add("@ex_dutytax", SqlDbType.Money).Value = ex_dutytax
 
 
-        Dim count As Integer = cmd.ExecuteNonQuery()
-        Return count
+        Return cmd.ExecuteNonQuery()
     End Function
     Private Sub txtoldbalance_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtoldbalance.TextChanged
 

@@ -110,8 +110,7 @@ Public Class bankcreationclass
             ' The next code is one past the highest slno. For example, a max of 7 gives B8.
             str = "B" & (CDbl(s) + 1)
         End If
-        s = str.ToString
-        Return s
+        Return str
     End Function
     Public Function insertintobalance(ByVal bid As String, ByVal bname As String, ByVal accno As String, ByVal place As String, ByVal mode As String, ByVal camt As Double, ByVal paidamt As Double, ByVal bankstatus As String, ByVal acHolder As String, ByVal fyear As String) As Integer
         Dim i As Integer
