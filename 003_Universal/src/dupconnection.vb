@@ -1,6 +1,6 @@
 Imports System.Data.SqlClient
 Imports System.IO
-Public Class class1
+Public Class dupconnection
     ''' <summary>
     ''' The whole file is the connection string. Returns an already opened connection, or Nothing
     ''' after a SqlException.
