@@ -139,8 +139,8 @@ Partial Public Class Form8SalesEntry
     Public Sub report8dprint()
         Dim conn As New connection
         Dim da As SqlClient.SqlDataAdapter
-        Dim str8e As String
-        Dim report8e As New ReportDocument
+        Dim str8d As String
+        Dim report8d As New ReportDocument
         da = New SqlClient.SqlDataAdapter
         Dim dt8c As DataTable
         dt8c = New DataTable
@@ -157,30 +157,30 @@ Partial Public Class Form8SalesEntry
 
         ' Same latest-bill query as in the 8-inch print, so both layouts always print the same
         ' bill.
-        str8e = "select * from All_Bill_Master where Bill_No in (select max(Bill_No) from All_Bill_Master)"
-        da = New SqlClient.SqlDataAdapter(str8e, conn.dupcon)
+        str8d = "select * from All_Bill_Master where Bill_No in (select max(Bill_No) from All_Bill_Master)"
+        da = New SqlClient.SqlDataAdapter(str8d, conn.dupcon)
         dt = New DataTable
         da.Fill(dt)
         ' Layout depends on column 12 and the textile flag. YES with textile, A5 without textile,
         ' and any other value in column 12 all fall through to form8dwithspaceTextile.
         If dt8c.Rows(0)(12) = "NO" And istextile = 0 Then
-            report8e = New form8d 'Blank Report Name
+            report8d = New form8d 'Blank Report Name
         ElseIf dt8c.Rows(0)(12) = "NO" And istextile = 1 Then
-            report8e = New Form8dTextile
+            report8d = New Form8dTextile
         ElseIf dt8c.Rows(0)(12) = "YES" And istextile = 0 Then
-            report8e = New form8dwithspace
+            report8d = New form8dwithspace
         ElseIf dt8c.Rows(0)(12) = "A5" And istextile = 1 Then
-            report8e = New A5form8dwithSpaceTextile
+            report8d = New A5form8dwithSpaceTextile
         Else
-            report8e = New form8dwithspaceTextile
+            report8d = New form8dwithspaceTextile
         End If
         ' The data source is set only after the layout is chosen, because each branch above
         ' creates a different report object.
-        report8e.Database.Tables(0).SetDataSource(dt)
-        Dim topmargin8e As Double = fetchtopmargin8d()
-        Dim leftmargin8e As Double = fetchleftmargin8d()
-        Dim bottommargin8e As Double = fetchbottommargin8d()
-        Dim rightmargin8e As Double = fetchrightmargin8d()
+        report8d.Database.Tables(0).SetDataSource(dt)
+        Dim topmargin8d As Double = fetchtopmargin8d()
+        Dim leftmargin8d As Double = fetchleftmargin8d()
+        Dim bottommargin8d As Double = fetchbottommargin8d()
+        Dim rightmargin8d As Double = fetchrightmargin8d()
         Dim noofitemss As Integer = fetchnoofitems()
 
         ' Only the "NO" setting sizes the paper by item count. Every other setting uses 6x11in for
@@ -199,10 +199,10 @@ Partial Public Class Form8SalesEntry
                         Exit For
                     End If
                 Next
-                report8e.PrintOptions.PaperSize = papersize
-                report8e.PrintOptions.ApplyPageMargins(New CrystalDecisions.Shared.PageMargins(CInt(leftmargin8e), CInt(topmargin8e), CInt(rightmargin8e), CInt(bottommargin8e)))
-                report8e.PrintToPrinter(1, False, 1, 1)
-                report8e.Refresh()
+                report8d.PrintOptions.PaperSize = papersize
+                report8d.PrintOptions.ApplyPageMargins(New CrystalDecisions.Shared.PageMargins(CInt(leftmargin8d), CInt(topmargin8d), CInt(rightmargin8d), CInt(bottommargin8d)))
+                report8d.PrintToPrinter(1, False, 1, 1)
+                report8d.Refresh()
             ElseIf (noofitemss > 5 And noofitemss <= 10) Then
                 Dim pd As New PrintDocument
                 Dim papersize As Integer
@@ -214,10 +214,10 @@ Partial Public Class Form8SalesEntry
                         Exit For
                     End If
                 Next
-                report8e.PrintOptions.PaperSize = papersize
-                report8e.PrintOptions.ApplyPageMargins(New CrystalDecisions.Shared.PageMargins(CInt(leftmargin8e), CInt(topmargin8e), CInt(rightmargin8e), CInt(bottommargin8e)))
-                report8e.PrintToPrinter(1, False, 1, 1)
-                report8e.Refresh()
+                report8d.PrintOptions.PaperSize = papersize
+                report8d.PrintOptions.ApplyPageMargins(New CrystalDecisions.Shared.PageMargins(CInt(leftmargin8d), CInt(topmargin8d), CInt(rightmargin8d), CInt(bottommargin8d)))
+                report8d.PrintToPrinter(1, False, 1, 1)
+                report8d.Refresh()
             ElseIf (noofitemss > 10 And noofitemss <= 15) Then
                 Dim pd As New PrintDocument
                 Dim papersize As Integer
@@ -229,10 +229,10 @@ Partial Public Class Form8SalesEntry
                         Exit For
                     End If
                 Next
-                report8e.PrintOptions.PaperSize = papersize
-                report8e.PrintOptions.ApplyPageMargins(New CrystalDecisions.Shared.PageMargins(CInt(leftmargin8e), CInt(topmargin8e), CInt(rightmargin8e), CInt(bottommargin8e)))
-                report8e.PrintToPrinter(1, False, 1, 1)
-                report8e.Refresh()
+                report8d.PrintOptions.PaperSize = papersize
+                report8d.PrintOptions.ApplyPageMargins(New CrystalDecisions.Shared.PageMargins(CInt(leftmargin8d), CInt(topmargin8d), CInt(rightmargin8d), CInt(bottommargin8d)))
+                report8d.PrintToPrinter(1, False, 1, 1)
+                report8d.Refresh()
 
             ElseIf (noofitemss > 15 And noofitemss <= 20) Then
                 Dim pd As New PrintDocument
@@ -245,10 +245,10 @@ Partial Public Class Form8SalesEntry
                         Exit For
                     End If
                 Next
-                report8e.PrintOptions.PaperSize = papersize
-                report8e.PrintOptions.ApplyPageMargins(New CrystalDecisions.Shared.PageMargins(CInt(leftmargin8e), CInt(topmargin8e), CInt(rightmargin8e), CInt(bottommargin8e)))
-                report8e.PrintToPrinter(1, False, 1, 1)
-                report8e.Refresh()
+                report8d.PrintOptions.PaperSize = papersize
+                report8d.PrintOptions.ApplyPageMargins(New CrystalDecisions.Shared.PageMargins(CInt(leftmargin8d), CInt(topmargin8d), CInt(rightmargin8d), CInt(bottommargin8d)))
+                report8d.PrintToPrinter(1, False, 1, 1)
+                report8d.Refresh()
 
             ElseIf (noofitemss > 20 And noofitemss <= 25) Then
                 Dim pd As New PrintDocument
@@ -261,10 +261,10 @@ Partial Public Class Form8SalesEntry
                         Exit For
                     End If
                 Next
-                report8e.PrintOptions.PaperSize = papersize
-                report8e.PrintOptions.ApplyPageMargins(New CrystalDecisions.Shared.PageMargins(CInt(leftmargin8e), CInt(topmargin8e), CInt(rightmargin8e), CInt(bottommargin8e)))
-                report8e.PrintToPrinter(1, False, 1, 1)
-                report8e.Refresh()
+                report8d.PrintOptions.PaperSize = papersize
+                report8d.PrintOptions.ApplyPageMargins(New CrystalDecisions.Shared.PageMargins(CInt(leftmargin8d), CInt(topmargin8d), CInt(rightmargin8d), CInt(bottommargin8d)))
+                report8d.PrintToPrinter(1, False, 1, 1)
+                report8d.Refresh()
 
             ElseIf noofitemss > 25 Then
                 MsgBox("Print Limit 26 Items", MsgBoxStyle.Exclamation, "Exceded")
@@ -283,18 +283,18 @@ Partial Public Class Form8SalesEntry
                         Exit For
                     End If
                 Next
-                report8e.PrintOptions.PaperSize = papersize
-                report8e.PrintOptions.ApplyPageMargins(New CrystalDecisions.Shared.PageMargins(CInt(leftmargin8e), CInt(topmargin8e), CInt(rightmargin8e), CInt(bottommargin8e)))
-                report8e.PrintToPrinter(1, False, 1, 1)
-                report8e.Refresh()
+                report8d.PrintOptions.PaperSize = papersize
+                report8d.PrintOptions.ApplyPageMargins(New CrystalDecisions.Shared.PageMargins(CInt(leftmargin8d), CInt(topmargin8d), CInt(rightmargin8d), CInt(bottommargin8d)))
+                report8d.PrintToPrinter(1, False, 1, 1)
+                report8d.Refresh()
             ElseIf noofitemss > 25 Then
                 ' This matches the limit message in the "NO" branch, and nothing is printed in
                 ' this case.
                 MsgBox("Print Limit 26 Items", MsgBoxStyle.Exclamation, "Exceded")
             End If
         End If
-        report8e.Close()
-        report8e.Dispose()
+        report8d.Close()
+        report8d.Dispose()
     End Sub
 
 End Class
