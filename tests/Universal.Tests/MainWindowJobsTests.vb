@@ -45,7 +45,7 @@ End Class
 ''' trial, the package and the user's rights.
 ''' </summary>
 <Collection("Database")>
-Public Class FamilyMTests
+Public Class MainWindowJobsTests
     Public Sub New()
         FormsCompany.Use()
         ' The program watches its dialogs from its start (My.Application's Startup).
