@@ -2,8 +2,8 @@ Imports System.Windows.Forms
 Imports Universal
 
 ''' <summary>
-''' Forms whose callers were not built when they were written, each run from
-''' its caller: the supplier picker of the purchase entry, the composition tax report of the
+''' Forms, each run from its caller (the form or menu that opens it):
+''' the supplier picker of the purchase entry, the composition tax report of the
 ''' bill-wise tax report, the SMS settings of the Shortcuts, the database without tables of the
 ''' Settings menu, and the company details form, which nothing opens.
 ''' </summary>
