@@ -242,8 +242,7 @@ namespace SqlServerStandIn
                         var bytes = r.Bytes(len - 1);
                         var mag = new byte[16];
                         Buffer.BlockCopy(bytes, 0, mag, 0, Math.Min(16, bytes.Length));
-                        var v = new decimal(BitConverter.ToInt32(mag, 0), BitConverter.ToInt32(mag, 4), BitConverter.ToInt32(mag, 8), !positive, Scale);
-                        return v;
+                        return new decimal(BitConverter.ToInt32(mag, 0), BitConverter.ToInt32(mag, 4), BitConverter.ToInt32(mag, 8), !positive, Scale);
                     }
                 case Tds.Date:
                     {
