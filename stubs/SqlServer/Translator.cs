@@ -216,7 +216,7 @@ namespace SqlServerStandIn
         static readonly HashSet<string> StringFunctions = new HashSet<string>(StringComparer.OrdinalIgnoreCase)
             { "SUBSTRING", "LEFT", "RIGHT", "UPPER", "LOWER", "LTRIM", "RTRIM", "REPLACE", "CHAR", "NCHAR", "SPACE", "REPLICATE", "STR", "CONCAT", "REVERSE" };
 
-        static Node W(string text, bool space = true) => new Node { Kind = Kind.Word, Text = text, Space = space };
+        static Node Word(string text, bool space = true) => new Node { Kind = Kind.Word, Text = text, Space = space };
         /// <summary>A MariaDB keyword put in by a rule; written as it stands, never quoted.</summary>
         static Node Keyword(string text) => new Node { Kind = Kind.Op, Text = text, Space = true };
 
@@ -261,7 +261,7 @@ namespace SqlServerStandIn
             {
                 var copy = new List<Node>(body);
                 copy[full] = new Node { Kind = Kind.Word, Text = side, Space = body[full].Space };
-                if (!copy[full + 1].IsWord("OUTER")) copy.Insert(full + 1, W("OUTER"));
+                if (!copy[full + 1].IsWord("OUTER")) copy.Insert(full + 1, Word("OUTER"));
                 return "(" + Emit(copy).Trim() + ")";
             }
             string text = Side("LEFT") + " UNION " + Side("RIGHT");
@@ -282,7 +282,7 @@ namespace SqlServerStandIn
             var target = s.GetRange(1, set - 1);
             var list = new List<Node> { s[0] };
             list.AddRange(s.GetRange(from + 1, where - from - 1));
-            list.Add(W("SET"));
+            list.Add(Word("SET"));
             var assignments = s.GetRange(set + 1, from - set - 1);
             for (int i = 0; i < assignments.Count; i++)
             {
