@@ -315,7 +315,7 @@ Partial Public Class PurchaseEntryMango
                 ' The account, bank, expense and bank transaction rows use "Pu" plus the purchase
                 ' number as their reference, so purchase 125 becomes "Pu125". The detail, master
                 ' and cash transaction rows use the bare number.
-                n = op.insertpurchaseaccount1duplicate("Pu" + lblPNo.Text, dtppDate.Value.ToShortDateString, txtDistributer.Text.Trim.ToString.ToUpper, op.getdealercode(txtDistributer.Text.Trim.ToString), Val(txtTAmt.Text), Val(txtPAmt.Text), Val(txtBAmt.Text), txtPlace.Text.ToString(), Val(txtcamt.Text.Trim), txtInvoiceNo.Text.Trim, Val(txtTAmt.Text.Trim), txtcno.Text.Trim, cbobank.Text.Trim.ToUpper, h1, cbobranch.Text.Trim.ToUpper, cboaccno.Text, Val(txtfright.Text.Trim), Val(txtdis.Text.Trim), txtfyear.Text.Trim)
+                n = op.insertpurchaseaccount1duplicate("Pu" + lblPNo.Text, dtppDate.Value.ToShortDateString, txtDistributer.Text.Trim.ToUpper, op.getdealercode(txtDistributer.Text.Trim), Val(txtTAmt.Text), Val(txtPAmt.Text), Val(txtBAmt.Text), txtPlace.Text, Val(txtcamt.Text.Trim), txtInvoiceNo.Text.Trim, Val(txtTAmt.Text.Trim), txtcno.Text.Trim, cbobank.Text.Trim.ToUpper, h1, cbobranch.Text.Trim.ToUpper, cboaccno.Text, Val(txtfright.Text.Trim), Val(txtdis.Text.Trim), txtfyear.Text.Trim)
 
                 If n = 1 Then
                     ' Every loop over dgv here stops at Rows.Count - 2, so the last grid row is
@@ -442,7 +442,7 @@ Partial Public Class PurchaseEntryMango
                     PurchaseEntry_Load(sender, e)
                 End If
             Else '-----------------------from here rb4 cash bank check------------------------------->
-                n = op.insertpurchaseaccount1duplicate("Pu" + lblPNo.Text, dtppDate.Value.ToShortDateString, txtDistributer.Text.Trim.ToString.ToUpper, op.getdealercode(txtDistributer.Text.Trim.ToString), Val(txtTAmt.Text), Val(txtPAmt.Text), Val(txtBAmt.Text), txtPlace.Text.ToString(), Val(txtcamt.Text.Trim), txtInvoiceNo.Text.Trim, Val(txtTAmt.Text.Trim), txtcno.Text.Trim, cbobank.Text.Trim.ToUpper, h1, cbobranch.Text, cboaccno.Text, Val(txtfright.Text.Trim), Val(txtdis.Text.Trim), txtfyear.Text.Trim)
+                n = op.insertpurchaseaccount1duplicate("Pu" + lblPNo.Text, dtppDate.Value.ToShortDateString, txtDistributer.Text.Trim.ToUpper, op.getdealercode(txtDistributer.Text.Trim), Val(txtTAmt.Text), Val(txtPAmt.Text), Val(txtBAmt.Text), txtPlace.Text, Val(txtcamt.Text.Trim), txtInvoiceNo.Text.Trim, Val(txtTAmt.Text.Trim), txtcno.Text.Trim, cbobank.Text.Trim.ToUpper, h1, cbobranch.Text, cboaccno.Text, Val(txtfright.Text.Trim), Val(txtdis.Text.Trim), txtfyear.Text.Trim)
 
                 If n = 1 Then 'inserting into the purchase details dup table
                     For f = 0 To dgv.Rows.Count - 2

@@ -434,7 +434,7 @@ Partial Public Class PurchaseEntryReturn
             ' places first.
             If dtDec1.Rows(0).Item(22) = "NO" Then
                 txtTAmt.Text = Val(txtnetvalue.Text.Trim) + Val(txttax.Text.Trim)
-                currentdt = CDbl(Val(txtoldbalance.Text.Trim) + Val(txtnetvalue.Text.Trim) + Val(txttax.Text.Trim) + Val(txtfright.Text.Trim))
+                currentdt = Val(txtoldbalance.Text.Trim) + Val(txtnetvalue.Text.Trim) + Val(txttax.Text.Trim) + Val(txtfright.Text.Trim)
 
                 txtBAmt.Text = Format((currentdt - (Val(txtcamt.Text.Trim) + Val(txtPAmt.Text.Trim))), FormatStr)
             Else

@@ -39,7 +39,7 @@ Partial Public Class PurchaseEntryReturn
                 Dim strr As String
                 ' Intra-state only when the trimmed, upper-cased customer state equals the form's
                 ' state exactly. Any other text is treated as inter-state.
-                If Me.cmbstate.Text.Trim.ToUpper.ToString = Me.state Then
+                If Me.cmbstate.Text.Trim.ToUpper = Me.state Then
                     strr = "Intra State"
                 Else
                     strr = "Inter State"

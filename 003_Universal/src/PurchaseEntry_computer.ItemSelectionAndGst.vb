@@ -71,7 +71,7 @@ Partial Public Class PurchaseEntry_computer
         Try
             ' The combo text is "item,subcategory,brand". Fewer than three parts throws here, and
             ' the catch leaves every field unchanged.
-            Dim myStringArray() As String = CType(ComboBoxEx1.Text, String).Split(","c)
+            Dim myStringArray() As String = ComboBoxEx1.Text.Split(","c)
             Dim compa As String = myStringArray(2)
             Dim itm As String = myStringArray(0)
             Dim subcat As String = myStringArray(1)

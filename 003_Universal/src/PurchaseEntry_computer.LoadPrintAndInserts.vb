@@ -98,8 +98,8 @@ Partial Public Class PurchaseEntry_computer
     ''' </summary>
     Sub changesforRounding()
         Try
-            txtTAmt.Text = Format(CDbl(Val(txtnetvalue.Text) + Val(txttax.Text) + Val(txtfright.Text) + Val(txtroundoff.Text) + Val(txtcess.Text) + Val(txtEcess.Text) + Val(txtHcess.Text) - Val(txtdis.Text)), FormatStr)
-            txtBAmt.Text = Format(CDbl(Val(txtoldbalance.Text) + Val(txtTAmt.Text) - Val(txtPAmt.Text) - Val(txtcamt.Text)), FormatStr)
+            txtTAmt.Text = Format(Val(txtnetvalue.Text) + Val(txttax.Text) + Val(txtfright.Text) + Val(txtroundoff.Text) + Val(txtcess.Text) + Val(txtEcess.Text) + Val(txtHcess.Text) - Val(txtdis.Text), FormatStr)
+            txtBAmt.Text = Format(Val(txtoldbalance.Text) + Val(txtTAmt.Text) - Val(txtPAmt.Text) - Val(txtcamt.Text), FormatStr)
             If txtPAmt.Text.Trim = "" Then txtPAmt.Text = 0
         Catch ex As Exception
         End Try
