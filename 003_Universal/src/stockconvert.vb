@@ -115,10 +115,10 @@ Public Class stockconvert
             End Try
             ' A count of 1 is just the blank new row, so there is nothing to remove.
             If dgviewitem.Rows.Count = 1 Then
-                MsgBox("There are no records to remove", 64, "No records")
+                MsgBox("There are no records to remove", MsgBoxStyle.Information, "No records")
                 Exit Sub
             End If
-            If MsgBox("Do you want to remove this item", MsgBoxStyle.YesNo) = 6 Then
+            If MsgBox("Do you want to remove this item", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 dgviewitem.Rows.Remove(dgviewitem.CurrentRow)
                 ' Renumbers the data rows from 1 and skips the blank new row.
                 For i As Integer = 0 To dgviewitem.Rows.Count - 2
