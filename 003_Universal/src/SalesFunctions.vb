@@ -510,9 +510,9 @@ Public Module SalesFunctions
                     ' partial and ends the scan.
                     For k = 0 To dtp.Rows.Count - 1
                         If IsDBNull(dtp.Rows(k).Item(7)) = False Then
-                            Dim moss As Boolean = (dtp.Rows(k).Item(7) = "Completed")
+                            Dim lineCompleted As Boolean = (dtp.Rows(k).Item(7) = "Completed")
 
-                            If moss Then
+                            If lineCompleted Then
                                 pmode = "Completed"
                             Else
                                 pmode = "partial"

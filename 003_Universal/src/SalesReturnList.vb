@@ -107,16 +107,16 @@ Public Class SalesReturnList
             modification.txtInvoiceNo.Text = Trim(dgv.CurrentRow.Cells("colpno").Value)
             modification.btnSave.Visible = False
             modification.chkpricemode.Visible = True
-            Dim skal As String
+            Dim saleMode As String
             ' A DBNull or blank sale_mode is treated as "R". "R" clears chkpricemode and shows
             ' UP(R); any other mode checks it and shows UP(W).
             If IsDBNull(dgv.CurrentRow.Cells("colsale_mode").Value) = False Then
-                skal = dgv.CurrentRow.Cells("colsale_mode").Value
+                saleMode = dgv.CurrentRow.Cells("colsale_mode").Value
             Else
-                skal = ""
+                saleMode = ""
             End If
-            If skal <> "" Then
-                modification.TrnType = skal
+            If saleMode <> "" Then
+                modification.TrnType = saleMode
             Else
                 modification.TrnType = "R"
             End If
@@ -190,14 +190,14 @@ Public Class SalesReturnList
             modification.txtInvoiceNo.Text = Trim(dgv.CurrentRow.Cells("colpno").Value)
             modification.btnSave.Visible = False
             modification.chkpricemode.Visible = True
-            Dim skal As String
+            Dim saleMode As String
             If IsDBNull(dgv.CurrentRow.Cells("colsale_mode").Value) = False Then
-                skal = dgv.CurrentRow.Cells("colsale_mode").Value
+                saleMode = dgv.CurrentRow.Cells("colsale_mode").Value
             Else
-                skal = ""
+                saleMode = ""
             End If
-            If skal <> "" Then
-                modification.TrnType = skal
+            If saleMode <> "" Then
+                modification.TrnType = saleMode
             Else
                 modification.TrnType = "R"
             End If
