@@ -10,10 +10,9 @@ Partial Public Class VoucherLedgerCreation
     Public WithEvents Button1 As System.Windows.Forms.Button
 
     ''' <summary>
-    ''' The Handles clause ties this handler to txtname; the method name plays no part in wiring it.
     ''' Enter moves to the balance field, and any other key falls through untouched.
     ''' </summary>
-    Private Sub cbodistributer_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles txtname.KeyDown
+    Private Sub txtname_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles txtname.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtBalance.Focus()
         End If

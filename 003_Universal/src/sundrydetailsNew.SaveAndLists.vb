@@ -5,7 +5,7 @@ Partial Public Class sundrydetailsNew
     Public WithEvents rdoPartyAdvance As System.Windows.Forms.RadioButton
     Public WithEvents rdoLease As System.Windows.Forms.RadioButton
 
-    Private Sub cbodistributer_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtname.KeyDown
+    Private Sub txtname_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtname.KeyDown
         If e.KeyCode = Keys.Enter Then
             txtBalance.Focus()
         Else
