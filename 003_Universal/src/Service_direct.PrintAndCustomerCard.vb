@@ -273,7 +273,7 @@ Partial Public Class Service_direct
         con.dupcon.Close()
         Return rightmargin
     End Function
-    Private Sub ButtonX1_Click(sender As Object, e As EventArgs) Handles btnCust.Click
+    Private Sub btnCust_Click(sender As Object, e As EventArgs) Handles btnCust.Click
         ' A customer can only be chosen while the grid is empty, so the discount cannot change
         ' once services are added.
         If (dgviewitem.RowCount = 0) Then
@@ -290,7 +290,7 @@ Partial Public Class Service_direct
 
     End Sub
 
-    Private Sub ButtonX1_Leave(sender As Object, e As System.EventArgs) Handles btnCust.Leave
+    Private Sub btnCust_Leave(sender As Object, e As System.EventArgs) Handles btnCust.Leave
         ' This runs only when a customer id is set. With no match in bonus_master, the name and
         ' address are cleared and the discount drops to 0.
         If CustomerId <> "" Then
