@@ -4,11 +4,11 @@ Partial Public Class StockTransfer
     Inherits System.Windows.Forms.Form
 
     Private Sub cbobcode_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cbobcode.SelectedIndexChanged
-        Dim bb As String
-        bb = ComboBoxEx1.Text
+        Dim itemText As String
+        itemText = ComboBoxEx1.Text
         Dim yy() As String
         Dim ss() As Char = {","c}
-        yy = bb.Split(ss)
+        yy = itemText.Split(ss)
         ' The combined entry must hold at least three comma-separated parts, ordered item,
         ' subcategory, company; fewer parts throw here.
         com33 = yy(2)

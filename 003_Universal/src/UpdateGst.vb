@@ -5,12 +5,12 @@ Public Class UpdateGst
 
 
     Private Sub UpdateGst_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
-        Dim aa As New DataTable
-        aa = fc.fetch_fina_year
+        Dim dtYear As New DataTable
+        dtYear = fc.fetch_fina_year
         Try
             ' With no financial year row, Rows(0) throws. The message is shown and loading still
             ' goes on.
-            Dim year As String = aa.Rows(0).Item(0) & "/" & aa.Rows(0).Item(1)
+            Dim year As String = dtYear.Rows(0).Item(0) & "/" & dtYear.Rows(0).Item(1)
         Catch ex1 As System.IndexOutOfRangeException
             MsgBox("Please set the financial year", MsgBoxStyle.Information)
         End Try

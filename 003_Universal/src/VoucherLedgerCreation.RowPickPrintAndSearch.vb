@@ -531,7 +531,7 @@ Partial Public Class VoucherLedgerCreation
     End Sub
     Sub LoadGridbyitemdebtors()
         Dim m As Integer
-        Dim gg As Double = 0
+        Dim balanceTotal As Double = 0
         Try
 
             Dim dat1 As New DataTable
@@ -551,9 +551,9 @@ Partial Public Class VoucherLedgerCreation
             Next
             ' This loop also visits the empty new row. Its blank balance adds 0 to the total.
             For k = 0 To dgvdebitor.Rows.Count - 1
-                gg = gg + dgvdebitor.Rows(k).Cells(2).Value
+                balanceTotal = balanceTotal + dgvdebitor.Rows(k).Cells(2).Value
             Next
-            txttotalcreditors.Text = gg
+            txttotalcreditors.Text = balanceTotal
 
         Catch ex As Exception
 
@@ -561,7 +561,7 @@ Partial Public Class VoucherLedgerCreation
     End Sub
     Sub LoadGridbyitemdebtorsduplicate()
         Dim m As Integer
-        Dim gg As Double = 0
+        Dim balanceTotal As Double = 0
         Try
 
             Dim dat1 As New DataTable
@@ -577,9 +577,9 @@ Partial Public Class VoucherLedgerCreation
                 dgvdebitor.Rows(m).Cells("colCreditLimit").Value = dat1.Rows(k).Item(3)
             Next
             For k = 0 To dgvdebitor.Rows.Count - 1
-                gg = gg + dgvdebitor.Rows(k).Cells(2).Value
+                balanceTotal = balanceTotal + dgvdebitor.Rows(k).Cells(2).Value
             Next
-            txttotalcreditors.Text = gg
+            txttotalcreditors.Text = balanceTotal
 
         Catch ex As Exception
 
