@@ -69,10 +69,10 @@ Partial Public Class MangoPurchase
         'insertpurchaseaccount method is the combined one for Y and N condition
         If chkExpChecker.Checked = True Then
             'Insert into account masters(purchases a/c- Yes condn)
-            chkExpresult = pur.insertpurchaseaccount1duplicate("Pu" & lblPurchaseno.Text, dtp.Value.ToShortDateString, Party.Text.Trim.ToString.ToUpper, op.getdealercode(Party.Text.Trim.ToString), Val(txtNetamt.Text) + Val(txtExpense.Text) + Val(previousbalance) - Val(txtDis.Text), Val(txtCashpaid.Text), Val(txtTotalBal.Text), PartyAddress.Text.ToString, 0, lblPurchaseno.Text.Trim, Val(txtNetamt.Text.Trim), 0, 0, "", 0, 0, Val(txtExpense.Text.Trim), Val(txtDis.Text.Trim), FINA, lblVendorType.Text, txtremarks.Text.ToUpper, "Bill", con1, trans)
+            chkExpresult = pur.insertpurchaseaccount1duplicate("Pu" & lblPurchaseno.Text, dtp.Value.ToShortDateString, Party.Text.Trim.ToUpper, op.getdealercode(Party.Text.Trim), Val(txtNetamt.Text) + Val(txtExpense.Text) + Val(previousbalance) - Val(txtDis.Text), Val(txtCashpaid.Text), Val(txtTotalBal.Text), PartyAddress.Text, 0, lblPurchaseno.Text.Trim, Val(txtNetamt.Text.Trim), 0, 0, "", 0, 0, Val(txtExpense.Text.Trim), Val(txtDis.Text.Trim), FINA, lblVendorType.Text, txtremarks.Text.ToUpper, "Bill", con1, trans)
         Else
             'Insert into account masters(purchases a/c- No condn)
-            chkExpresult = pur.insertpurchaseaccount1duplicate("Pu" & lblPurchaseno.Text, dtp.Value.ToShortDateString, Party.Text.Trim.ToString.ToUpper, op.getdealercode(Party.Text.Trim.ToString), Val(txtNetamt.Text) + Val(previousbalance) - Val(txtExpense.Text) - Val(txtDis.Text), Val(txtCashpaid.Text), Val(txtTotalBal.Text), PartyAddress.Text.ToString, 0, lblPurchaseno.Text.Trim, Val(txtNetamt.Text.Trim), 0, 0, "", 0, 0, Val(txtExpense.Text.Trim), Val(txtDis.Text.Trim), FINA, lblVendorType.Text, txtremarks.Text.ToUpper, "Bill", con1, trans)
+            chkExpresult = pur.insertpurchaseaccount1duplicate("Pu" & lblPurchaseno.Text, dtp.Value.ToShortDateString, Party.Text.Trim.ToUpper, op.getdealercode(Party.Text.Trim), Val(txtNetamt.Text) + Val(previousbalance) - Val(txtExpense.Text) - Val(txtDis.Text), Val(txtCashpaid.Text), Val(txtTotalBal.Text), PartyAddress.Text, 0, lblPurchaseno.Text.Trim, Val(txtNetamt.Text.Trim), 0, 0, "", 0, 0, Val(txtExpense.Text.Trim), Val(txtDis.Text.Trim), FINA, lblVendorType.Text, txtremarks.Text.ToUpper, "Bill", con1, trans)
         End If
         'Insert into itempurchasedetails
         If chkExpresult = 1 Then

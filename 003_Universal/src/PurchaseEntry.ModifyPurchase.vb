@@ -406,7 +406,7 @@ l1:
 
                 End If
                 If billcount > 0 Then
-                    billcount1 = op.updatepurchaseaccount1duplicate("Pu" + txtsearchpno.Text, dtppDate.Value.ToShortDateString, txtDistributer.Text.Trim.ToString, Val(txtTAmt.Text), Val(txtPAmt.Text), Val(txtBAmt.Text.Trim), txtPlace.Text.ToString, Val(txtcamt.Text.Trim), modtype, cbobank.Text.Trim.ToUpper, txtcno.Text.Trim, 0, Val(txtfright.Text.Trim), Val(txtdis.Text.Trim), cbobranch.Text.Trim, cboaccno.Text.Trim, txtfyear.Text.Trim, con1, trans)
+                    billcount1 = op.updatepurchaseaccount1duplicate("Pu" + txtsearchpno.Text, dtppDate.Value.ToShortDateString, txtDistributer.Text.Trim, Val(txtTAmt.Text), Val(txtPAmt.Text), Val(txtBAmt.Text.Trim), txtPlace.Text, Val(txtcamt.Text.Trim), modtype, cbobank.Text.Trim.ToUpper, txtcno.Text.Trim, 0, Val(txtfright.Text.Trim), Val(txtdis.Text.Trim), cbobranch.Text.Trim, cboaccno.Text.Trim, txtfyear.Text.Trim, con1, trans)
 
                 End If
                 If billcount1 > 0 Then

@@ -263,7 +263,7 @@ Partial Public Class modification
                     ' detail entry, debtor ledger. A zero at any point carries through to the
                     ' "Failed" branch and the rollback. A new step has to set and test its own
                     ' flag in the same way, or it will run on a broken chain.
-                    trnsaleAcc = op.insertsalesaccountduplicate(txtInvoiceNo.Text, CDate(dtpdate.Value.ToShortDateString), txtTo.Text.Trim.ToString.ToUpper, txtTo.Text.Trim.ToString, Val(txtGrandTotal.Text), Val(txtPAmt.Text), Val(txtBAmt.Text), txtAddress.Text.ToString, Val(txtcamt.Text.Trim), txtInvoiceNo.Text.Trim, Val(txtGrandTotal.Text.Trim), txtcno.Text.Trim, cbobank.Text.Trim.ToUpper, receipt, Val(txtfright.Text.Trim), cbobranch.Text.Trim.ToUpper, cboaccno.Text.Trim.ToUpper, txtfyear.Text.Trim, TrnType, UPI, con1, trans)
+                    trnsaleAcc = op.insertsalesaccountduplicate(txtInvoiceNo.Text, CDate(dtpdate.Value.ToShortDateString), txtTo.Text.Trim.ToUpper, txtTo.Text.Trim, Val(txtGrandTotal.Text), Val(txtPAmt.Text), Val(txtBAmt.Text), txtAddress.Text, Val(txtcamt.Text.Trim), txtInvoiceNo.Text.Trim, Val(txtGrandTotal.Text.Trim), txtcno.Text.Trim, cbobank.Text.Trim.ToUpper, receipt, Val(txtfright.Text.Trim), cbobranch.Text.Trim.ToUpper, cboaccno.Text.Trim.ToUpper, txtfyear.Text.Trim, TrnType, UPI, con1, trans)
 
                     If trnsaleAcc = 1 Then
                         tronsaleth = op.insertcustomerinvoice(txtInvoiceNo.Text, txtTo.Text.Trim.ToUpper, con1, trans)
@@ -444,7 +444,7 @@ Partial Public Class modification
 
                 Else
 
-                    trnsaleAcc = op.insertsalesaccountduplicate(txtInvoiceNo.Text, CDate(dtpdate.Value.ToShortDateString), txtTo.Text.Trim.ToString.ToUpper, txtTo.Text.Trim.ToString.ToUpper, Val(txtGrandTotal.Text), Val(txtPAmt.Text), Val(txtBAmt.Text), txtAddress.Text.ToString, Val(txtcamt.Text.Trim), txtInvoiceNo.Text.Trim, Val(txtGrandTotal.Text.Trim), txtcno.Text.Trim, cbobank.Text.Trim.ToUpper, receipt, Val(txtfright.Text.Trim), cbobranch.Text.Trim.ToUpper, cboaccno.Text.Trim.ToUpper, txtfyear.Text.Trim, TrnType, UPI, con1, trans)
+                    trnsaleAcc = op.insertsalesaccountduplicate(txtInvoiceNo.Text, CDate(dtpdate.Value.ToShortDateString), txtTo.Text.Trim.ToUpper, txtTo.Text.Trim.ToUpper, Val(txtGrandTotal.Text), Val(txtPAmt.Text), Val(txtBAmt.Text), txtAddress.Text, Val(txtcamt.Text.Trim), txtInvoiceNo.Text.Trim, Val(txtGrandTotal.Text.Trim), txtcno.Text.Trim, cbobank.Text.Trim.ToUpper, receipt, Val(txtfright.Text.Trim), cbobranch.Text.Trim.ToUpper, cboaccno.Text.Trim.ToUpper, txtfyear.Text.Trim, TrnType, UPI, con1, trans)
 
                     If trnsaleAcc = 1 Then
                         tronsaleth = op.insertcustomerinvoice(txtInvoiceNo.Text, txtTo.Text.Trim.ToUpper, con1, trans)
