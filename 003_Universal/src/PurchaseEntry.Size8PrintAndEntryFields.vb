@@ -314,10 +314,10 @@ Partial Public Class PurchaseEntry
             txtTAmt.Text = FormatStr
             ' Total = net + tax + freight + round-off + the three cesses - discount. For example,
             ' 100 + 5 + 10 - 0.25 - 4 = 110.75.
-            txtTAmt.Text = Format(CDbl(Val(txtnetvalue.Text) + Val(txttax.Text) + Val(txtfright.Text) + Val(txtroundoff.Text) + Val(txtcess.Text) + Val(txtEcess.Text) + Val(txtHcess.Text) - Val(txtdis.Text)), FormatStr)
+            txtTAmt.Text = Format(Val(txtnetvalue.Text) + Val(txttax.Text) + Val(txtfright.Text) + Val(txtroundoff.Text) + Val(txtcess.Text) + Val(txtEcess.Text) + Val(txtHcess.Text) - Val(txtdis.Text), FormatStr)
             ' Balance = old balance + total - paid - camt. For example, 50 + 110.75 - 100 - 0 =
             ' 60.75.
-            txtBAmt.Text = Format(CDbl(Val(txtoldbalance.Text) + Val(txtTAmt.Text) - Val(txtPAmt.Text) - Val(txtcamt.Text)), FormatStr)
+            txtBAmt.Text = Format(Val(txtoldbalance.Text) + Val(txtTAmt.Text) - Val(txtPAmt.Text) - Val(txtcamt.Text), FormatStr)
             ' Val treats an empty paid amount as 0, so putting in "0" afterwards does not change
             ' the sums above.
             If txtPAmt.Text.Trim = "" Then txtPAmt.Text = 0

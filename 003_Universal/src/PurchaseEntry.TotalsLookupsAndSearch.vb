@@ -116,7 +116,7 @@ Partial Public Class PurchaseEntry
 
                 net1 = Format(Math.Round(Val(tax1) + Val(txtfright.Text), 2), FormatStr)
 
-                net = net1 - (CDbl(Val(txtPAmt.Text)) + CDbl(Val(txtcamt.Text)))
+                net = net1 - (Val(txtPAmt.Text) + Val(txtcamt.Text))
 
                 txtBAmt.Text = Format(net + Val(txtoldbalance.Text), FormatStr)
             Else
@@ -125,7 +125,7 @@ Partial Public Class PurchaseEntry
                 ' After 200 cash and 1000 cheque, 30.4 is left, and with an old balance of 100 the
                 ' balance is 130.4.
                 net1 = Format(Math.Round(Val(tax1) + Val(txtfright.Text) + Val(txtroundoff.Text.Trim), 3), FormatStr)
-                net = net1 - (CDbl(Val(txtPAmt.Text)) + CDbl(Val(txtcamt.Text)))
+                net = net1 - (Val(txtPAmt.Text) + Val(txtcamt.Text))
                 txtBAmt.Text = Format(Math.Round(net + Val(txtoldbalance.Text), 3), FormatStr)
             End If
             Dim m As Integer
@@ -154,13 +154,13 @@ Partial Public Class PurchaseEntry
 
                 net1 = Format(Math.Round(Val(tax1) + Val(txtfright.Text), 2), FormatStr)
 
-                net = Format(net1 - (CDbl(Val(txtPAmt.Text)) + CDbl(Val(txtcamt.Text))), FormatStr)
+                net = Format(net1 - (Val(txtPAmt.Text) + Val(txtcamt.Text)), FormatStr)
 
                 txtBAmt.Text = Format(net + Val(txtoldbalance.Text), FormatStr)
             Else
                 tax1 = Format(Val(txtnetvalue.Text.Trim) + Val(txttax.Text.Trim), FormatStr)
                 net1 = Format(Math.Round(Val(tax1) + Val(txtfright.Text) + Val(txtroundoff.Text.Trim), 3), FormatStr)
-                net = Format(net1 - (CDbl(Val(txtPAmt.Text)) + CDbl(Val(txtcamt.Text))), FormatStr)
+                net = Format(net1 - (Val(txtPAmt.Text) + Val(txtcamt.Text)), FormatStr)
                 txtBAmt.Text = Format(Math.Round(net + Val(txtoldbalance.Text), 3), FormatStr)
             End If
             Dim m As Integer
