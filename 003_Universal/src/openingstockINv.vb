@@ -1065,7 +1065,7 @@ Public Class openingstockINv
     End Function
 
     Private Sub cboType_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cboType.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             If cboType.SelectedIndex = 1 Then
                 txtwsper.Focus()
             Else
