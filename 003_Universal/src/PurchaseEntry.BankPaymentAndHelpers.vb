@@ -718,10 +718,8 @@ Handles txtsp.KeyDown
             ' Only rows of type 'Purchase' count toward the maximum.
             pid = str + 1
         End If
-        Dim id As String
-        id = pid.ToString
 
-        Return id
+        Return pid
 
     End Function
 

@@ -38,7 +38,6 @@ Partial Public Class PurchaseEntry
         Return a
     End Function
     Public Function duplication_check_origin11(ByVal chno As String, ByVal bank As String, ByVal id As String) As Integer
-        Dim temp As Integer
         Dim res As Integer
         Dim str As String
         ' This reads through con.dupcon without the transaction and does not open it, so dupcon
@@ -62,8 +61,7 @@ Partial Public Class PurchaseEntry
             End If
         End While
         reader.Close()
-        temp = res
-        Return temp
+        Return res
     End Function
     Public Function duplication_dup_in_bank(ByVal id As String, ByVal chstate As Integer) As String
         Dim dep As String = ""

@@ -619,8 +619,7 @@ Partial Public Class PurchaseEntryMango
             Dim s As String = CStr(id)
             num = CStr(CDbl(s) + 1)
         End If
-        Dim b As String = num.ToString
-        Return b
+        Return num
     End Function
     Function deleteotherexpreport(ByVal id As String) As Integer
         ' Every row with this id is removed whatever its status. The return value is the number of
