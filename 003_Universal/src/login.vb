@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 ''' <summary>
 ''' Log in to the company picked in SelectCompany, as one of its USERS. The form stays hidden while
-''' the main window runs: the other forms read the user from it (user, usertype, a), and Log out
+''' the main window runs: the other forms read the user from it (user, usertype), and Log out
 ''' shows it again with both fields blank. It also keeps the trial's limit and end date, which
 ''' Trial reads and renews.
 ''' </summary>
@@ -15,10 +15,6 @@ Public Class login
     ''' being changed or removed), "Staff" for the users made in UserRights.
     ''' </summary>
     Public usertype As String = ""
-    ''' <summary>
-    ''' The same user type, under the name some forms read.
-    ''' </summary>
-    Public a As String = ""
 
     ''' <summary>
     ''' The USERS row of this name and password: userid and username, or no row.
@@ -52,7 +48,6 @@ Public Class login
         Else
             usertype = "Staff"
         End If
-        a = usertype
         ' The main window takes over. Until the software is activated (Textile_Table status False)
         ' the trial shows over it; a trial that has run out offers no Continue, so unless it was
         ' activated meanwhile the main window closes again and the login comes back, as it does

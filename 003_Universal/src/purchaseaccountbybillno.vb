@@ -20,7 +20,7 @@ Public Class purchaseaccountbybillno
         rb1.Checked = True
         ' A "Super Administrator" gets cb1 checked and locked, so that user always works on the
         ' con.dupcon path. Everyone else gets it hidden and unchecked, so they stay on con.sqlcon.
-        If login.a = "Super Administrator" Then
+        If login.usertype = "Super Administrator" Then
             cb1.Visible = True
             ' Checking cb1 here raises cb1_CheckedChanged, which clears the dealer box and
             ' replaces the autocomplete list loaded just above with one read through con.dupcon.
