@@ -21,12 +21,12 @@ Public Class FxPurchase
     End Sub
 
     Sub calctotal()
-        Dim sub1 As Double = 0
+        Dim subtotal As Double = 0
         For Each r As DataGridViewRow In dgvitems.Rows
-            sub1 = sub1 + Val(r.Cells("coltotal").Value & "")
+            subtotal = subtotal + Val(r.Cells("coltotal").Value & "")
         Next
-        txtsubtotal.Text = Format(sub1, "0.00")
-        txtnet.Text = Format(sub1 + Val(txtextra.Text) - Val(txtdiscount.Text), "0.00")
+        txtsubtotal.Text = Format(subtotal, "0.00")
+        txtnet.Text = Format(subtotal + Val(txtextra.Text) - Val(txtdiscount.Text), "0.00")
     End Sub
 
     Private Sub txtextra_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtextra.TextChanged, txtdiscount.TextChanged
