@@ -380,13 +380,13 @@ Partial Public Class ItemsMasterBarcode
     ''' </summary>
     Private Sub ItemsMasterBarcode_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.B AndAlso e.Modifiers = Keys.Control Then
-            Dim abc As New activitydetails()
-            abc.ShowDialog()
+            Dim activity As New activitydetails()
+            activity.ShowDialog()
         End If
     End Sub
 
     Private Sub Label20_Click(sender As System.Object, e As System.EventArgs) Handles Label20.Click
-        Dim abc As New activitydetails()
-        abc.ShowDialog()
+        Dim activity As New activitydetails()
+        activity.ShowDialog()
     End Sub
 End Class
