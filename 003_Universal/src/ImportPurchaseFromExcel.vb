@@ -165,7 +165,7 @@ Public Class ImportPurchaseFromExcel
 
                     ' The brackets keep sheet names with spaces or a trailing "$" valid as a table
                     ' reference.
-                    Command.CommandText = Convert.ToString("SELECT * From [") & sheetName & "]"
+                    Command.CommandText = "SELECT * From [" & sheetName & "]"
                     Command.Connection = connO
 
 
