@@ -10,7 +10,7 @@ Partial Public Class MangoPurchase
                 If TypeOf con Is TextBox Then
                     Dim status As Boolean = DirectCast(con, TextBox).Text.Equals(String.Empty) Or DirectCast(con, TextBox).Text = ""
                     If status Then
-                        MessageBox.Show("Please enter value in " & con.Name.ToString)
+                        MessageBox.Show("Please enter value in " & con.Name)
                     End If
                 End If
             Next

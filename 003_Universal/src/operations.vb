@@ -420,11 +420,9 @@ Partial Public Class operations
             ' before "S" is prefixed.
             inv = "S" & al + 1
         End If
-        Dim str As String
-        str = inv.ToString
 
         con.sqlcon.Close()
-        Return str
+        Return inv
     End Function
     ''' <summary>
     ''' COUNT always returns exactly one non-NULL row, so the loop assigns exactly once and an empty
