@@ -263,7 +263,7 @@ Partial Public Class MangoPurchase
                     ' Only direct children of Panel1 are checked. Each empty box gets its own
                     ' message, and the save is not stopped.
                     If DirectCast(field, TextBox).Text.Equals(String.Empty) Or (DirectCast(field, TextBox).Text = "") Then
-                        MessageBox.Show("Please enter value in " + field.Name.ToString())
+                        MessageBox.Show("Please enter value in " + field.Name)
                     End If
                 End If
             Next
