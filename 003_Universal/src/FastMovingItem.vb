@@ -98,7 +98,7 @@ Public Class FastMovingItem
                         Dim tstrcompany As String = dgviewdetails.Rows(j).Cells("colcompany").Value
                         Dim tstrcategory As String = dgviewdetails.Rows(j).Cells("colCategory").Value
                         Dim tstrsubcategory As String = dgviewdetails.Rows(j).Cells("colSubcategory").Value
-                        Dim tintQty As Integer = dgviewdetails.Rows(j).Cells("colqty").Value
+                        Dim tintQty As Double = dgviewdetails.Rows(j).Cells("colqty").Value
 
                         dgviewdetails.Rows(j).Cells("colitem").Value = dgviewdetails.Rows(j + 1).Cells("colitem").Value
                         dgviewdetails.Rows(j).Cells("colcompany").Value = dgviewdetails.Rows(j + 1).Cells("colcompany").Value

@@ -42,8 +42,7 @@ Partial Public Class Form8SalesEntry
                     ' and keep running totals.
                     If rbopt1.Checked = True Then
                         ' TRUNCATE empties the whole staging table, so it holds one bill at a
-                        ' time. This command runs on con.dupcon before the loop opens it, so the
-                        ' connection must already be open here.
+                        ' time. It opens con.dupcon when the last print left it closed.
                         Dim cmdclearbil As New SqlClient.SqlCommand("truncate table All_Bill_Master", con.dupcon)
                         If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
                         cmdclearbil.ExecuteNonQuery()

@@ -145,7 +145,7 @@ Partial Public Class Form8SalesEntry
                         dgviewitem.Rows(j).Cells(5).Value.ToString.Trim = dgviewitem.Rows(k).Cells(5).Value.ToString.Trim And _
                         dgviewitem.Rows(j).Cells("colbcode").Value.ToString.ToUpper.Trim = dgviewitem.Rows(k).Cells("colbcode").Value.ToString.ToUpper.Trim And _
                         dgviewitem.Rows(j).Cells("colsubcategory").Value.ToString.ToUpper.Trim = dgviewitem.Rows(k).Cells("colsubcategory").Value.ToString.ToUpper.Trim Then
-                            qty = qty + dgviewitem.Rows(j).Cells("colQuantity").Value
+                            qty = qty + dgviewitem.Rows(k).Cells("colQuantity").Value
                         End If
 
                     Next

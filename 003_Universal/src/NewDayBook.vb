@@ -33,7 +33,8 @@ Public Class NewDayBook
         " WHERE  " +
         "(status = 0)"
         Dim str2 As String
-        If CMBSELECT.SelectedIndex = 0 Then
+        ' Nothing picked yet reads as the first entry, ALL; CASH and BANK have no query of their own.
+        If CMBSELECT.SelectedIndex <= 0 Then
             ' Opening credit = CASH amount + sum of Bankcreation iamt + credits − debits dated
             ' before @fromdate. Closing uses the same formula up to and including @todate. A
             ' SUM over no rows counts as 0. Both rows repeat once for each CASH row with status 0.

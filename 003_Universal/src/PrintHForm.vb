@@ -21,10 +21,11 @@ Public Class PrintHForm
         Dim a As Integer = frm8h.fetchwidth8h()
         If a = 6 Then
             frm8h.report8hprint()
-        Else
-            ' Any width other than 6 prints with the size-8 routine, while the preview has a
-            ' separate layout for widths other than 6 and 8.
+        ElseIf a = 8 Then
             frm8h.reportHprint_withsize8()
+        Else
+            ' Other widths print the thermal layout that the preview shows for them.
+            frm8h.printthermalbyformtype("Form8h")
         End If
 
     End Sub

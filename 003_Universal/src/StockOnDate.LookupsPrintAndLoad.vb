@@ -17,7 +17,7 @@ Partial Public Class StockOnDate
                                 "SUM(Quantity) AS pur, 0 AS dbn, 0 AS sal, 0 AS crn, 0 AS Trans, 0 AS adj, 0 AS cur_stock FROM PURCHASEDETAILS WHERE (status = 0) " & _
                                 "AND (DOP BETWEEN @sdate AND @edate) GROUP BY company, item, subcategory HAVING (SUM(Quantity) > 0) UNION ALL SELECT company, " & _
                                 "item, subcategory, 0 AS pur, SUM(Quantity) AS dbn, 0 AS sal, 0 AS crn, 0 AS Trans, 0 AS adj, 0 AS cur_stock FROM debitnote_details " & _
-                                "WHERE (status = 0) AND (DOP BETWEEN @sdate AND @edate) GROUP BY company, item, subcategory HAVING (SUM(Quantity) > 0) UNION ALL " & _
+                                "WHERE (status = 0) AND (purchaseno IN (SELECT purchaseno FROM debitnote_header WHERE DOP BETWEEN @sdate AND @edate)) GROUP BY company, item, subcategory HAVING (SUM(Quantity) > 0) UNION ALL " & _
                                 " SELECT company, Item, subcategory, 0 AS pur, 0 AS dbn, SUM(Qty) AS sal, 0 AS crn, 0 AS Trans, 0 AS adj, 0 AS cur_stock " & _
                                 "FROM SALESDETAILS  WHERE (status = 0) AND (SOP BETWEEN @sdate AND @edate) GROUP BY company, Item, subcategory HAVING (SUM(Qty) > 0) " & _
                                 "UNION ALL SELECT company, Item, subcategory, 0 AS pur, 0 AS dbn, 0 AS sal, SUM(Qty) AS crn, 0 AS Trans, 0 AS adj, 0 AS cur_stock " & _
@@ -53,7 +53,7 @@ Partial Public Class StockOnDate
                                 "SUM(Quantity) AS pur, 0 AS dbn, 0 AS sal, 0 AS crn, 0 AS Trans, 0 AS adj, 0 AS cur_stock FROM PURCHASEDETAILS WHERE (status = 0) " & _
                                 "AND (DOP BETWEEN @sdate AND @edate) GROUP BY clientid, bcode HAVING (SUM(Quantity) > 0) UNION ALL SELECT clientid as itemcode, " & _
                                 " bcode, 0 AS pur, SUM(Quantity) AS dbn, 0 AS sal, 0 AS crn, 0 AS Trans, 0 AS adj, 0 AS cur_stock FROM debitnote_details " & _
-                                "WHERE (status = 0) AND (DOP BETWEEN @sdate AND @edate) GROUP BY clientid, bcode HAVING (SUM(Quantity) > 0) UNION ALL " & _
+                                "WHERE (status = 0) AND (purchaseno IN (SELECT purchaseno FROM debitnote_header WHERE DOP BETWEEN @sdate AND @edate)) GROUP BY clientid, bcode HAVING (SUM(Quantity) > 0) UNION ALL " & _
                                 " SELECT Itemcode, bcode, 0 AS pur, 0 AS dbn, SUM(Qty) AS sal, 0 AS crn, 0 AS Trans, 0 AS adj, 0 AS cur_stock " & _
                                 "FROM SALESDETAILS  WHERE (status = 0) AND (SOP BETWEEN @sdate AND @edate) GROUP BY Itemcode, bcode HAVING (SUM(Qty) > 0) " & _
                                 "UNION ALL SELECT  Itemcode ,bcode, 0 AS pur, 0 AS dbn, 0 AS sal, SUM(Qty) AS crn, 0 AS Trans, 0 AS adj, 0 AS cur_stock " & _
@@ -104,6 +104,7 @@ Partial Public Class StockOnDate
             cmd = New SqlCommand("select p_price from stockreport where status=0 and Itemcode=@itemcode and batchcode=@batchcode", con.dupcon)
             cmd.Parameters.Add("@itemcode", SqlDbType.VarChar, 500).Value = itemcode
             cmd.Parameters.Add("@batchcode", SqlDbType.VarChar, 500).Value = b
+            If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
             p = cmd.ExecuteScalar
             Return (p)
         Catch ex As Exception
@@ -218,6 +219,7 @@ Partial Public Class StockOnDate
         cmd = New SqlCommand("select tax from stockreport where status=0 and  Itemcode=@itemcode and batchcode=@batchcode", con.dupcon)
         cmd.Parameters.Add("@itemcode", SqlDbType.VarChar, 500).Value = itemcode
         cmd.Parameters.Add("@batchcode", SqlDbType.VarChar, 500).Value = b
+        If con.dupcon.State = ConnectionState.Closed Then con.dupcon.Open()
         tax = cmd.ExecuteScalar
         Return (tax)
     End Function

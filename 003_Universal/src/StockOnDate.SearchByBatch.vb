@@ -40,7 +40,7 @@ Partial Public Class StockOnDate
             tquery = "SELECT itemcode, bcode, sum(pur), sum(dbn), sum(sal), sum(crn), sum(Trans), sum(adj), sum(cur_stock) " & _
  " FROM (SELECT itemcode, bcode, pur, dbn, sal, crn, Trans, adj, cur_stock " & _
  " FROM (SELECT clientid as itemcode, bcode, SUM(Quantity) AS pur, 0 AS dbn, 0 AS sal, 0 AS crn, 0 AS Trans, 0 AS adj, 0 AS cur_stock FROM PURCHASEDETAILS WHERE (status = 0) AND (DOP BETWEEN @sdate AND @edate) GROUP BY clientid, bcode HAVING (SUM(Quantity) > 0) " & _
- "UNION ALL SELECT clientid as itemcode, bcode, 0 AS pur, SUM(Quantity) AS dbn, 0 AS sal, 0 AS crn, 0 AS Trans, 0 AS adj, 0 AS cur_stock FROM debitnote_details WHERE (status = 0) AND (DOP BETWEEN @sdate AND @edate) GROUP BY clientid, bcode HAVING (SUM(Quantity) > 0) " & _
+ "UNION ALL SELECT clientid as itemcode, bcode, 0 AS pur, SUM(Quantity) AS dbn, 0 AS sal, 0 AS crn, 0 AS Trans, 0 AS adj, 0 AS cur_stock FROM debitnote_details WHERE (status = 0) AND (purchaseno IN (SELECT purchaseno FROM debitnote_header WHERE DOP BETWEEN @sdate AND @edate)) GROUP BY clientid, bcode HAVING (SUM(Quantity) > 0) " & _
  "UNION ALL  SELECT itemcode, bcode, 0 AS pur, 0 AS dbn, SUM(Qty) AS sal, 0 AS crn, 0 AS Trans, 0 AS adj, 0 AS cur_stock FROM SALESDETAILS  WHERE (status = 0) AND (SOP BETWEEN @sdate AND @edate) GROUP BY itemcode, bcode HAVING (SUM(Qty) > 0) " & _
  "UNION ALL SELECT itemcode, bcode, 0 AS pur, 0 AS dbn, 0 AS sal, SUM(Qty) AS crn, 0 AS Trans, 0 AS adj, 0 AS cur_stock FROM creditnote_details WHERE (status = 0) AND (SOP BETWEEN @sdate AND @edate)  GROUP BY itemcode, bcode HAVING (SUM(Qty) > 0) " & _
  "UNION ALL SELECT itemcode, bcode, 0 AS pur, 0 AS dbn, 0 AS sal, 0 AS crn, SUM(qty) AS Trans, 0 AS adj, 0 AS cur_stock FROM STOCKTRANSFERDETAILS WHERE (status = 0) AND (tdate BETWEEN @sdate AND @edate) AND (SUBSTRING(id, 1, 1) = 'T') GROUP BY itemcode, bcode HAVING (SUM(qty) > 0) " & _
@@ -51,13 +51,13 @@ Partial Public Class StockOnDate
             tquery = "select itemcode, bcode, sum(pur), sum(dbn), sum(sal), sum(crn), sum(Trans), sum(adj), sum(cur_stock) " & _
  " FROM (SELECT itemcode, bcode, pur, dbn, sal, crn, Trans, adj, cur_stock " & _
  " FROM (SELECT clientid as itemcode, bcode, SUM(Quantity) AS pur, 0 AS dbn, 0 AS sal, 0 AS crn, 0 AS Trans, 0 AS adj, 0 AS cur_stock FROM PURCHASEDETAILS WHERE (status = 0) AND (DOP BETWEEN @sdate AND @edate) GROUP BY clientid, bcode HAVING (SUM(Quantity) > 0) " & _
- "UNION ALL SELECT clientid as itemcode, bcode, 0 AS pur, SUM(Quantity) AS dbn, 0 AS sal, 0 AS crn, 0 AS Trans, 0 AS adj, 0 AS cur_stock FROM debitnote_details WHERE (status = 0) AND (DOP BETWEEN @sdate AND @edate) GROUP BY clientid, bcode HAVING (SUM(Quantity) > 0) " & _
+ "UNION ALL SELECT clientid as itemcode, bcode, 0 AS pur, SUM(Quantity) AS dbn, 0 AS sal, 0 AS crn, 0 AS Trans, 0 AS adj, 0 AS cur_stock FROM debitnote_details WHERE (status = 0) AND (purchaseno IN (SELECT purchaseno FROM debitnote_header WHERE DOP BETWEEN @sdate AND @edate)) GROUP BY clientid, bcode HAVING (SUM(Quantity) > 0) " & _
  "UNION ALL  SELECT  Itemcode, bcode, 0 AS pur, 0 AS dbn, SUM(Qty) AS sal, 0 AS crn, 0 AS Trans, 0 AS adj, 0 AS cur_stock FROM SALESDETAILS  WHERE (status = 0) AND (SOP BETWEEN @sdate AND @edate) GROUP BY  Itemcode, bcode HAVING (SUM(Qty) > 0) " & _
  "UNION ALL SELECT  Itemcode, bcode, 0 AS pur, 0 AS dbn, 0 AS sal, SUM(Qty) AS crn, 0 AS Trans, 0 AS adj, 0 AS cur_stock FROM creditnote_details WHERE (status = 0) AND (SOP BETWEEN @sdate AND @edate)  GROUP BY  Itemcode, bcode HAVING (SUM(Qty) > 0) " & _
  "UNION ALL SELECT itemcode, bcode, 0 AS pur, 0 AS dbn, 0 AS sal, 0 AS crn, SUM(qty) AS Trans, 0 AS adj, 0 AS cur_stock FROM STOCKTRANSFERDETAILS WHERE (status = 0) AND (tdate BETWEEN @sdate AND @edate) AND (SUBSTRING(id, 1, 1) = 'T') GROUP BY  itemcode, bcode HAVING (SUM(qty) > 0) " & _
  "UNION ALL SELECT   itemcode, bcode, 0 AS pur, 0 AS dbn, 0 AS sal, 0 AS crn, 0 AS Trans, SUM(qty) AS adj, 0 AS cur_stock FROM STOCKTRANSFERDETAILS AS STOCKTRANSFERDETAILS_1 WHERE (status = 0) AND (tdate BETWEEN @sdate AND @edate) AND (SUBSTRING(id, 1, 1) = 'S')  GROUP BY  itemcode, bcode HAVING  (SUM(qty) > 0)) AS tt " & _
  "UNION ALL SELECT  Itemcode, batchcode, 0 AS pur, 0 AS dbn, 0 AS sal, 0 AS crn, 0 AS trans, 0 AS adj, SUM(qty) AS cur_stock FROM STOCKREPORT AS s1 WHERE  (status = 0) GROUP BY  Itemcode, batchcode HAVING (SUM(qty) > 0)) as t1 " & _
- "WHERE (s1.company LIKE @company) and s1.item like @item and s1.subcategory like @subcategory and s1.bcode like @bcode" & _
+ "WHERE EXISTS (SELECT * FROM STOCKREPORT AS s1 WHERE s1.status = 0 and s1.Itemcode = t1.itemcode and s1.batchcode = t1.bcode and (s1.company LIKE @company) and s1.item like @item and s1.subcategory like @subcategory) and t1.bcode like @bcode" & _
  " GROUP BY  itemcode, bcode"
         End If
 

@@ -44,7 +44,7 @@ Partial Public Class StockOnDate
                                 & "SELECT clientid as itemcode, 0 AS pur, SUM(Quantity) AS dbn, " _
                                 & "0 AS sal, 0 AS crn, 0 AS Trans, 0 AS adj, 0 AS cur_stock " _
                                 & "FROM debitnote_details " _
-                                & "WHERE (status = 0) AND (DOP BETWEEN @sdate AND @edate) " _
+                                & "WHERE (status = 0) AND (purchaseno IN (SELECT purchaseno FROM debitnote_header WHERE DOP BETWEEN @sdate AND @edate)) " _
                                 & "GROUP BY clientid " _
                                 & "HAVING (SUM(Quantity) > 0) " _
                                 & "UNION ALL " _
@@ -104,7 +104,7 @@ Partial Public Class StockOnDate
                                 & "SELECT company, item, subcategory, bcode, 0 AS pur, SUM(Quantity) AS dbn, " _
                                 & "0 AS sal, 0 AS crn, 0 AS Trans, 0 AS adj, 0 AS cur_stock " _
                                 & "FROM debitnote_details " _
-                                & "WHERE (status = 0) AND (DOP BETWEEN @sdate AND @edate) " _
+                                & "WHERE (status = 0) AND (purchaseno IN (SELECT purchaseno FROM debitnote_header WHERE DOP BETWEEN @sdate AND @edate)) " _
                                 & "GROUP BY company, item, subcategory, bcode " _
                                 & "HAVING (SUM(Quantity) > 0) " _
                                 & "UNION ALL " _

@@ -361,6 +361,14 @@ Public Class AccountFormsTests
     End Sub
 
     <Fact>
+    Public Sub DayBookListsTheDaysEntriesBeforeAKindIsPicked()
+        exec("insert into other_expenses(pdate,purpose,amount,amounttype,status)values(@p0,'DAYBOOK RENT',75,'credit',0)", Date.Today)
+        Dim f = open(Of NewDayBook)()
+        f.Button1.PerformClick()
+        Assert.Contains("DAYBOOK RENT", cells(f.dgv, "purpose"))
+    End Sub
+
+    <Fact>
     Public Sub ReceiptEntriesAreListedWithTheirPrintTable()
         exec("insert into payment(id,pdate,incharge,stationname,mode,paidamt,camt)values('RC1',@p0,'SUNIL','DONATION','Cash',120,0)", Date.Today)
         Dim f = open(Of ReceiptEntryreport)()

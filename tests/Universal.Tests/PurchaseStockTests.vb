@@ -347,15 +347,18 @@ Public Class PurchaseStockTests
     <Fact>
     Public Sub FastMovingItemsAddUpWhatEachItemSold()
         Dim item As String = Unique("FM")
+        Dim half As String = Unique("FM")
         Dim fyear As String = Read("select fyear, tyear from financialyearsettings").Rows.Cast(Of DataRow).Select(Function(r) r(0) & "/" & r(1)).First
-        For Each q In {3, 2}
-            Exec("insert into salesdetails(invoiceno,itemslno,company,item,subcategory,itemcode,qty,sop,status,fina_year,s_qty) values(@i,1,'ACME',@n,'STD',@n,@q,@d,0,@f,@q)", "@i", Unique("I"), "@n", item, "@q", q, "@d", Today, "@f", fyear)
+        ' Half a unit of one item is sold first, so the sort moves it below the item sold more.
+        For Each sale As Object() In {New Object() {half, 0.5}, New Object() {item, 3}, New Object() {item, 2}}
+            Exec("insert into salesdetails(invoiceno,itemslno,company,item,subcategory,itemcode,qty,sop,status,fina_year,s_qty) values(@i,1,'ACME',@n,'STD',@n,@q,@d,0,@f,@q)", "@i", Unique("I"), "@n", sale(0), "@q", sale(1), "@d", Today, "@f", fyear)
         Next
         Dim f As New FastMovingItem
         f.Show()
         f.bntSearch.PerformClick()
-        Dim row As DataGridViewRow = f.dgviewdetails.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("colitem").Value & "" = item)
-        Assert.Equal(5.0, CDbl(row.Cells("colqty").Value))
+        Dim qty = Function(name As String) CDbl(f.dgviewdetails.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("colitem").Value & "" = name).Cells("colqty").Value)
+        Assert.Equal(5.0, qty(item))
+        Assert.Equal(0.5, qty(half))
         f.Close()
     End Sub
 

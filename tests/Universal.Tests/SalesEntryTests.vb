@@ -223,6 +223,25 @@ Public Class SalesEntryTests
     End Sub
 
     <Fact>
+    Public Sub TwoLinesOfOneItemAreCheckedTogetherAgainstItsStock()
+        Dim soap As String = NewItem("SOAP", 30, 25, 18)
+        ' The company lets one item take two lines of a bill.
+        Run("update companymaster set salesentrydup='YES'")
+        Try
+            Using boxes As New MessageBoxes, f = Entry("R")
+                AddItem(f, soap, "6")
+                AddItem(f, soap, "3")
+                Find(Of TextBox)(f, "txtPAmt").Text = Find(Of TextBox)(f, "txtGrandTotal").Text
+                Click(f, "btnSave")
+                Assert.Equal({"Inserted successfully"}, boxes.Texts)
+                Assert.Equal(1.0, CDbl(Read("select qty from STOCKREPORT where Item=@s", "@s", soap).Rows(0)(0)))
+            End Using
+        Finally
+            Run("update companymaster set salesentrydup='NO'")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ClearAfterASaveOpensTheNextBill()
         Dim soap As String = NewItem("SOAP", 30, 25, 18)
         Using boxes As New MessageBoxes, f = Entry("R")

@@ -55,6 +55,19 @@ Public Class SalesPreviewTests
     End Sub
 
     <Fact>
+    Public Sub FormHOnTheThermalWidthPrintsTheLayoutPreviewed()
+        Dim item As String = "TH" & Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
+        Exec("update companymaster set Print_sizeH=3", "delete from All_Bill_Master",
+             "insert into All_Bill_Master(Bill_No, company, Item_Name, qty, total) values(5, 'Intra State', '" & item & "', 1, 10)")
+        Using f As New PrintHForm
+            f.Show()
+            Assert.IsType(Of Tprint8h)(Shown(f))
+            f.Bt_Print.PerformClick()
+            Assert.Contains(">Tprint8h<", SalesPurchaseFormTests.Printed(item))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Form8EPreviewShowsTheLatestBillOnItsWidth()
         Exec("update companymaster set Print_size8e=8, tmr='NO'")
         StageBills("All_Bill_Master", "Bill_No")

@@ -202,7 +202,7 @@ Public Class SalesPurchaseFormTests
     ''' What the printer put on paper for the job that printed marker, as pdftotext -bbox reads it:
     ''' CUPS' PDF printer writes each job to ~/PDF.
     ''' </summary>
-    Private Shared Function Printed(ByVal marker As String) As String
+    Friend Shared Function Printed(ByVal marker As String) As String
         Dim folder As New DirectoryInfo(Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF"))
         For i As Integer = 1 To 40
             folder.Refresh()

@@ -33,6 +33,21 @@ Public Class StockFormTests
     End Sub
 
     <Fact>
+    Public Sub StockOnDateListsOnlyTheItemTyped()
+        FormsCompany.StockItem("SD1", "SOD ITEM", 4, "B1", "R1")
+        FormsCompany.StockItem("SD2", "SOD OTHER", 2, "B1", "R1")
+        Dim f As New StockOnDate
+        f.Show()
+        Dim items = Function() f.dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(2).Value & "").Where(Function(v) v.StartsWith("SOD")).ToList
+        f.txtItem.Text = "SOD I"
+        Assert.Equal({"SOD ITEM"}, items())
+        ' A cleared box lists every item again.
+        f.txtItem.Text = ""
+        Assert.Equal(2, items().Count)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub ExpiredStockReportTotalsTheValueOfTheExpiredBatches()
         For Each batch As String In {"EX1", "EX2"}
             FormsCompany.Exec("INSERT INTO STOCKREPORT (ItemCode, company, Item, subcategory, qty, batchcode, p_price, ExpiryDate, status) VALUES ('EXP1', 'ACME', 'EXP ITEM', 'EXP', 1, @p0, 2.5, @p1, 0)", batch, New Date(1989, 6, 1))
