@@ -101,7 +101,7 @@ yy1:
                         For j = 0 To dgviewitem.Rows.Count - 2
 
                             If dgviewitem.Rows(i).Cells(2).Value = dgviewitem.Rows(j).Cells(2).Value And dgviewitem.Rows(i).Cells(3).Value = dgviewitem.Rows(j).Cells(3).Value And dgviewitem.Rows(i).Cells("colsubcategory").Value = dgviewitem.Rows(j).Cells("colsubcategory").Value And dgviewitem.Rows(i).Cells(6).Value = dgviewitem.Rows(j).Cells(6).Value Then
-                                If j = 0 Then
+                                If slno = "" Then
                                     slno = dgviewitem.Rows(j).Cells("colBatterySlNo").Value.ToString
                                 Else
                                     slno = slno + "," + dgviewitem.Rows(j).Cells("colBatterySlNo").Value.ToString
@@ -122,7 +122,7 @@ yy1:
                         cmd.Parameters.Add("@item_name", SqlDbType.VarChar, 500).Value = dgviewitem.Rows(i).Cells(3).Value
                         cmd.Parameters.Add("@qty", SqlDbType.Float, 100).Value = dgviewitem.Rows(i).Cells(4).Value
                         cmd.Parameters.Add("@unit_price", SqlDbType.Money, 100).Value = dgviewitem.Rows(i).Cells(6).Value
-                        cmd.Parameters.Add("@dis", SqlDbType.Money, 100).Value = txtdis.Text.Trim
+                        cmd.Parameters.Add("@dis", SqlDbType.Money, 100).Value = Val(txtdis.Text.Trim)
                         cmd.Parameters.Add("@tax", SqlDbType.Float, 100).Value = dgviewitem.Rows(i).Cells(7).Value
                         cmd.Parameters.Add("@batchcode", SqlDbType.VarChar, 500).Value = dgviewitem.Rows(i).Cells("colsubcategory").Value
                         cmd.Parameters.Add("@slno", SqlDbType.VarChar, 500).Value = dgviewitem.Rows(i).Cells("colBatterySlNo").Value.ToString
@@ -246,7 +246,7 @@ yy1:
                         End If
 
 
-                        cmd.Parameters.Add("@freight", SqlDbType.Money).Value = txtfright.Text.Trim
+                        cmd.Parameters.Add("@freight", SqlDbType.Money).Value = Val(txtfright.Text.Trim)
                         cmd.Parameters.Add("@phone1", SqlDbType.VarChar, 100).Value = dt.Rows(0)(2)
                         cmd.Parameters.Add("@mobile", SqlDbType.VarChar, 100).Value = dt.Rows(0)(3)
                         cmd.Parameters.Add("@email", SqlDbType.VarChar, 500).Value = dt.Rows(0)(4)
@@ -267,7 +267,7 @@ yy1:
 
                         cmd.Parameters.Add("@subtotal", SqlDbType.Money, 100).Value = txtSubTotal.Text.Trim
 
-                        cmd.Parameters.Add("@discount", SqlDbType.Money, 100).Value = txtdis.Text.Trim
+                        cmd.Parameters.Add("@discount", SqlDbType.Money, 100).Value = Val(txtdis.Text.Trim)
                         cmd.Parameters.Add("@unit_price", SqlDbType.Money, 100).Value = dt11.Rows(i).Item("Unit_Price")
                         ' Math.Round with no mode rounds halves to even, so 1180.5 becomes 1180
                         ' and 1181.5 becomes 1182.
@@ -309,7 +309,7 @@ yy1:
                         ' and Item_Name is the group's HSN, not values from the grid.
                         cmd.Parameters.Add("@subcategory", SqlDbType.VarChar, 500).Value = dt11.Rows(i)("subcategory")
                         cmd.Parameters.Add("@Item_Name", SqlDbType.VarChar, 500).Value = dt11.Rows(i)("caption")
-                        cmd.Parameters.Add("@dis", SqlDbType.Money, 8).Value = txtfright.Text
+                        cmd.Parameters.Add("@dis", SqlDbType.Money, 8).Value = Val(txtfright.Text)
                         cmd.Parameters.Add("@roundoff", SqlDbType.Money, 20).Value = Val(txtroundoff.Text)
                         cmd.Parameters.Add("@DecNo", SqlDbType.Int).Value = DecNo
                         cmd.Parameters.Add("@num2words", SqlDbType.VarChar, 500).Value = fetchunit(dgviewitem.Rows(i).Cells("colcompany").Value, dgviewitem.Rows(i).Cells("colItem").Value, dgviewitem.Rows(i).Cells("colsubcategory").Value, dgviewitem.Rows(i).Cells("colitemcode").Value)
@@ -554,7 +554,7 @@ yy1:
                             Dim d As String = dd.Replace(vbCr, ",").Replace(vbLf, ",")
                             cmd.Parameters.Add("@address1", SqlDbType.VarChar, 5000).Value = d
                         End If
-                        cmd.Parameters.Add("@freight", SqlDbType.Money).Value = txtfright.Text.Trim
+                        cmd.Parameters.Add("@freight", SqlDbType.Money).Value = Val(txtfright.Text.Trim)
                         cmd.Parameters.Add("@phone1", SqlDbType.VarChar, 100).Value = dt.Rows(0)(2)
                         cmd.Parameters.Add("@mobile", SqlDbType.VarChar, 100).Value = dt.Rows(0)(3)
                         cmd.Parameters.Add("@email", SqlDbType.VarChar, 500).Value = dt.Rows(0)(4)
@@ -570,7 +570,7 @@ yy1:
                         cmd.Parameters.Add("@vat_amount", SqlDbType.Money, 100).Value = txtprint_round.Text
                         cmd.Parameters.Add("@cess_amount", SqlDbType.Int, 100).Value = DecNo
                         cmd.Parameters.Add("@subtotal", SqlDbType.Money, 100).Value = txtSubTotal.Text.Trim
-                        cmd.Parameters.Add("@discount", SqlDbType.Money, 100).Value = txtdis.Text.Trim
+                        cmd.Parameters.Add("@discount", SqlDbType.Money, 100).Value = Val(txtdis.Text.Trim)
 
 
                         ' After-tax sales on a tax-inclusive line add the per-unit discount back
@@ -721,7 +721,7 @@ yy1:
                         If SoftType <> "COMPUTER" Then
                             cmd.Parameters.Add("@dis", SqlDbType.Money, 8).Value = Val(dgviewitem.Rows(i).Cells("coldis").Value)
                         Else
-                            cmd.Parameters.Add("@dis", SqlDbType.Money, 8).Value = txtfright.Text
+                            cmd.Parameters.Add("@dis", SqlDbType.Money, 8).Value = Val(txtfright.Text)
                         End If
 
                         cmd.Parameters.Add("@roundoff", SqlDbType.Money, 20).Value = Val(txtroundoff.Text)
@@ -943,7 +943,7 @@ xx1:
                             slno = ""
                             For j = 0 To dgviewitem.Rows.Count - 2
                                 If dgviewitem.Rows(i).Cells(2).Value = dgviewitem.Rows(j).Cells(2).Value And dgviewitem.Rows(i).Cells(3).Value = dgviewitem.Rows(j).Cells(3).Value And dgviewitem.Rows(i).Cells("colsubcategory").Value = dgviewitem.Rows(j).Cells("colsubcategory").Value And dgviewitem.Rows(i).Cells(6).Value = dgviewitem.Rows(j).Cells(6).Value Then
-                                    If j = 0 Then
+                                    If slno = "" Then
                                         slno = dgviewitem.Rows(j).Cells("colBatterySlNo").Value.ToString
                                     Else
                                         slno = slno + "," + dgviewitem.Rows(j).Cells("colBatterySlNo").Value.ToString
@@ -962,7 +962,7 @@ xx1:
                             cmd.Parameters.Add("@qty", SqlDbType.Float, 100).Value = dgviewitem.Rows(i).Cells(4).Value
                             cmd.Parameters.Add("@total", SqlDbType.Money, 100).Value = dgviewitem.Rows(i).Cells(8).Value
                             cmd.Parameters.Add("@unit_price", SqlDbType.Money, 100).Value = dgviewitem.Rows(i).Cells(6).Value
-                            cmd.Parameters.Add("@dis", SqlDbType.Money, 100).Value = txtdis.Text.Trim
+                            cmd.Parameters.Add("@dis", SqlDbType.Money, 100).Value = Val(txtdis.Text.Trim)
                             cmd.Parameters.Add("@tax", SqlDbType.Float, 100).Value = dgviewitem.Rows(i).Cells(7).Value
                             cmd.Parameters.Add("@batchcode", SqlDbType.VarChar, 500).Value = dgviewitem.Rows(i).Cells("colsubcategory").Value
                             cmd.Parameters.Add("@slno", SqlDbType.VarChar, 500).Value = dgviewitem.Rows(i).Cells("colBatterySlNo").Value.ToString
@@ -986,7 +986,7 @@ xx1:
                         Else
                             cmpp = "Inter State"
                         End If
-                        Dim Turn_Over As String = IIf(IsDBNull(dt.Rows(0)(8)), "Less than INR 1.5 Cr", dt.Rows(0)(8))
+                        Dim Turn_Over As String = IIf(IsDBNull(dt.Rows(0)("Turnover")), "Less than INR 1.5 Cr", dt.Rows(0)("Turnover"))
                         Dim cmd As New SqlClient.SqlCommand("INSERT INTO All_Bill_Master(company1,Caption,address1,phone1,mobile,email,tin,cst,Bill_No, Sl_No, Cus_name, Cus_Tin, Cus_Cst, Bill_Date,company, Item_Name, Tax, Qty, Unit_Price,total, Vat_Amount, Cess_Amount,SubTotal, Grant_Total,Discount,taxable,tax_amt,total1,dis,address,mrp,nos,pcs,batchcode,subcategory,roundoff,decno,num2words,BillTypeInPrint,CashCredit,forcom,roundto_one,remarks,rate,gsd_no,CGSTper,CGSTamt,SGSTper,SGSTamt,IGSTper,IGSTamt,formtype,cess_new,fina_year) VALUES (@company1,@Caption,@address1,@phone1,@mobile,@email,@tin,@cst,@Bill_No, @Sl_No, @Cus_name, @Cus_Tin, @Cus_Cst, @Bill_Date,@company, @Item_Name, @Tax, @Qty, @Unit_Price,@total, @Vat_Amount, @Cess_Amount,@SubTotal, @Grant_Total,@Discount,@taxable,@tax_amt,@total1,@dis,@address,@mrp,@nos,@pcs,@batchcode,@subcategory,@roundoff,@decno,@num2words,@BillTypeInPrint,@CashCredit,@forcom,@roundto_one,@remarks,@rate,@gsd_no,@CGSTper,@CGSTamt,@SGSTper,@SGSTamt,@IGSTper,@IGSTamt,@formtype,@cess_new,@uom)", dupcon)
                         cmd.Parameters.Add("@uom", SqlDbType.VarChar, 100).Value = fetch_uom(dgviewitem.Rows(i).Cells("colitemcode").Value, "sunit")
                         If dt1.Rows(0)(31) = True Then
@@ -1010,7 +1010,7 @@ xx1:
                             Dim d As String = dd.Replace(vbCr, ",").Replace(vbLf, ",")
                             cmd.Parameters.Add("@address1", SqlDbType.VarChar, 5000).Value = d
                         End If
-                        cmd.Parameters.Add("@freight", SqlDbType.Money).Value = txtfright.Text.Trim
+                        cmd.Parameters.Add("@freight", SqlDbType.Money).Value = Val(txtfright.Text.Trim)
                         cmd.Parameters.Add("@phone1", SqlDbType.VarChar, 100).Value = dt.Rows(0)(2)
                         cmd.Parameters.Add("@mobile", SqlDbType.VarChar, 100).Value = dt.Rows(0)(3)
                         cmd.Parameters.Add("@email", SqlDbType.VarChar, 500).Value = dt.Rows(0)(4)
@@ -1137,7 +1137,7 @@ xx1:
                         cmd.Parameters.Add("@cess_amount", SqlDbType.Int, 100).Value = DecNo
                         cmd.Parameters.Add("@subtotal", SqlDbType.Money, 100).Value = grand_tot - (Val(tot_sgst) + Val(tot_cgst))
                         cmd.Parameters.Add("@granttotal", SqlDbType.Money, 100).Value = grand_tot
-                        cmd.Parameters.Add("@discount", SqlDbType.Money, 100).Value = txtdis.Text.Trim
+                        cmd.Parameters.Add("@discount", SqlDbType.Money, 100).Value = Val(txtdis.Text.Trim)
                         cmd.Parameters.Add("@unit_price", SqlDbType.Money, 100).Value = rate_ex
                         ' Grant_Total here includes tax and cess, unlike grand_tot. Example: 1000
                         ' + 90 + 90 + 10 = 1190.
@@ -1200,7 +1200,7 @@ xx1:
                         If SoftType <> "COMPUTER" Then
                             cmd.Parameters.Add("@dis", SqlDbType.Money, 8).Value = Val(dgviewitem.Rows(i).Cells("coldis").Value)
                         Else
-                            cmd.Parameters.Add("@dis", SqlDbType.Money, 8).Value = txtfright.Text
+                            cmd.Parameters.Add("@dis", SqlDbType.Money, 8).Value = Val(txtfright.Text)
                         End If
 
                         cmd.Parameters.Add("@roundoff", SqlDbType.Money, 20).Value = Val(txtroundoff.Text)

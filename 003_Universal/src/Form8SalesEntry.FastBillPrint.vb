@@ -136,10 +136,10 @@ gstbill:
                         taxtype = "Inter State"
                     End If
                     Dim gsd As String
-                    ' A missing turnover value in company column 8 counts as "Less than INR 1.5
+                    ' A missing turnover value in the company's Turnover column counts as "Less than INR 1.5
                     ' Cr". That decides below whether the HSN code is appended to the description
                     ' or put in its own column.
-                    gsd = IIf(IsDBNull(dtcmp.Rows(0).Item(8)), "Less than INR 1.5 Cr", dtcmp.Rows(0).Item(8))
+                    gsd = IIf(IsDBNull(dtcmp.Rows(0).Item("Turnover")), "Less than INR 1.5 Cr", dtcmp.Rows(0).Item("Turnover"))
                     ' In All_Bill_Master the company column carries the tax type text, while the
                     ' seller's name goes in company1. The last column, fina_year, is bound to
                     ' @uom, the unit read by fetch_uom.
@@ -165,7 +165,7 @@ gstbill:
                     ' The seller block is the address on one line, then a new line with phone,
                     ' mobile and, when present, the email in lower case.
                     cm.Parameters.Add("@address1", SqlDbType.VarChar, 5000).Value = Add & vbNewLine & " Ph:" & dtcmp.Rows(0).Item(2) & ", Mob:" & dtcmp.Rows(0).Item(3) & em
-                    cm.Parameters.Add("@freight", SqlDbType.Money).Value = txtfright.Text.Trim
+                    cm.Parameters.Add("@freight", SqlDbType.Money).Value = Val(txtfright.Text.Trim)
                     cm.Parameters.Add("@phone1", SqlDbType.VarChar, 100).Value = dtcmp.Rows(0).Item(2)
                     cm.Parameters.Add("@mobile", SqlDbType.VarChar, 100).Value = dtcmp.Rows(0).Item(3)
                     cm.Parameters.Add("@email", SqlDbType.VarChar, 500).Value = dtcmp.Rows(0).Item(4)
@@ -261,7 +261,7 @@ gstbill:
                     If SoftType <> "COMPUTER" Then
                         cm.Parameters.Add("@dis", SqlDbType.Money, 8).Value = Val(dgviewitem.Rows(i).Cells("coldis").Value)
                     Else
-                        cm.Parameters.Add("@dis", SqlDbType.Money, 8).Value = txtfright.Text
+                        cm.Parameters.Add("@dis", SqlDbType.Money, 8).Value = Val(txtfright.Text)
                     End If
                     cm.Parameters.Add("@roundoff", SqlDbType.Money, 20).Value = Val(txtroundoff.Text)
                     cm.Parameters.Add("@DecNo", SqlDbType.Int).Value = DecNo
@@ -425,7 +425,7 @@ retail:
                             taxtype = "Inter State"
                         End If
                         Dim gsd As String
-                        gsd = IIf(IsDBNull(dtcmp.Rows(0).Item(8)), "Less than INR 1.5 Cr", dtcmp.Rows(0).Item(8))
+                        gsd = IIf(IsDBNull(dtcmp.Rows(0).Item("Turnover")), "Less than INR 1.5 Cr", dtcmp.Rows(0).Item("Turnover"))
 
                         Dim cm As New SqlCommand("INSERT INTO All_Bill_Master(company1,Caption,address1,phone1,mobile,email,tin,cst,Bill_No, Sl_No, Cus_name, Cus_Tin, Cus_Cst, Bill_Date,company, Item_Name, Tax, Qty, Unit_Price,total, Vat_Amount, Cess_Amount,SubTotal, Grant_Total,Discount,taxable,tax_amt,total1,dis,address,mrp,nos,pcs,batchcode,subcategory,roundoff,decno,num2words,BillTypeInPrint,CashCredit,forcom,roundto_one,remarks,rate,gsd_no,CGSTper,CGSTamt,SGSTper,SGSTamt,IGSTper,IGSTamt,formtype) VALUES (@company1,@Caption,@address1,@phone1,@mobile,@email,@tin,@cst,@Bill_No, @Sl_No, @Cus_name, @Cus_Tin, @Cus_Cst, @Bill_Date,@company, @Item_Name, @Tax, @Qty, @Unit_Price,@total, @Vat_Amount, @Cess_Amount,@SubTotal, @Grant_Total,@Discount,@taxable,@tax_amt,@total1,@dis,@address,@mrp,@nos,@pcs,@batchcode,@subcategory,@roundoff,@decno,@num2words,@BillTypeInPrint,@CashCredit,@forcom,@roundto_one,@remarks,@rate,@gsd_no,@CGSTper,@CGSTamt,@SGSTper,@SGSTamt,@IGSTper,@IGSTamt,@formtype)", con.dupcon)
                         If dtsettings.Rows(0).Item(31) = True Then
@@ -445,7 +445,7 @@ retail:
                         ad11 = dtcmp.Rows(0).Item(1)
                         Add = ad11.Replace(vbCr, ",").Replace(vbLf, ",")
                         cm.Parameters.Add("@address1", SqlDbType.VarChar, 5000).Value = Add & vbNewLine & " Ph:" & dtcmp.Rows(0).Item(2) & ", Mob:" & dtcmp.Rows(0).Item(3) & em
-                        cm.Parameters.Add("@freight", SqlDbType.Money).Value = txtfright.Text.Trim
+                        cm.Parameters.Add("@freight", SqlDbType.Money).Value = Val(txtfright.Text.Trim)
                         cm.Parameters.Add("@phone1", SqlDbType.VarChar, 100).Value = dtcmp.Rows(0).Item(2)
                         cm.Parameters.Add("@mobile", SqlDbType.VarChar, 100).Value = dtcmp.Rows(0).Item(3)
                         cm.Parameters.Add("@email", SqlDbType.VarChar, 500).Value = dtcmp.Rows(0).Item(4)
@@ -631,7 +631,7 @@ retail:
                         If SoftType <> "COMPUTER" Then
                             cm.Parameters.Add("@dis", SqlDbType.Money, 8).Value = Val(dgviewitem.Rows(i).Cells("coldis").Value)
                         Else
-                            cm.Parameters.Add("@dis", SqlDbType.Money, 8).Value = txtfright.Text
+                            cm.Parameters.Add("@dis", SqlDbType.Money, 8).Value = Val(txtfright.Text)
                         End If
 
                         cm.Parameters.Add("@roundoff", SqlDbType.Money, 20).Value = Val(txtroundoff.Text)

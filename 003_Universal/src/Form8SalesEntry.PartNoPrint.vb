@@ -145,7 +145,7 @@ L11:
                 ' A null in column 8 of the company details counts as "Less than INR 1.5 Cr". Only
                 ' that exact text puts the HSN inside the subcategory text; any other value moves
                 ' the HSN to Item_Name.
-                Dim striscess As String = IIf(IsDBNull(cdnew.Rows(0).Item(8)), "Less than INR 1.5 Cr", cdnew.Rows(0).Item(8))
+                Dim striscess As String = IIf(IsDBNull(cdnew.Rows(0).Item("Turnover")), "Less than INR 1.5 Cr", cdnew.Rows(0).Item("Turnover"))
 
 
                 Dim cmd As SqlCommand = New SqlCommand("INSERT INTO All_Bill_Master(company1,Caption,address1,phone1,mobile,email,tin,cst,Bill_No, Sl_No, Cus_name, Cus_Tin, Cus_Cst, Bill_Date,company, Item_Name, Tax, Qty, Unit_Price,total, Vat_Amount, Cess_Amount,SubTotal, Grant_Total,Discount,taxable,tax_amt,total1,dis,address,mrp,nos,pcs,batchcode,subcategory,roundoff,decno,num2words,BillTypeInPrint,CashCredit,forcom,roundto_one,remarks,rate,gsd_no,CGSTper,CGSTamt,SGSTper,SGSTamt,IGSTper,IGSTamt,formtype,cess_new) VALUES (@company1,@Caption,@address1,@phone1,@mobile,@email,@tin,@cst,@Bill_No, @Sl_No, @Cus_name, @Cus_Tin, @Cus_Cst, @Bill_Date,@company, @Item_Name, @Tax, @Qty, @Unit_Price,@total, @Vat_Amount, @Cess_Amount,@SubTotal, @Grant_Total,@Discount,@taxable,@tax_amt,@total1,@dis,@address,@mrp,@nos,@pcs,@batchcode,@subcategory,@roundoff,@decno,@num2words,@BillTypeInPrint,@CashCredit,@forcom,@roundto_one,@remarks,@rate,@gsd_no,@CGSTper,@CGSTamt,@SGSTper,@SGSTamt,@IGSTper,@IGSTamt,@formtype,@cess_new)", con.dupcon)
@@ -172,7 +172,7 @@ L11:
                 str15 = str12.Replace(vbCr, ",").Replace(vbLf, ",")
                 cmd.Parameters.Add("@address1", SqlDbType.VarChar, 5000).Value = str15 & vbNewLine & " Ph:" & cdnew.Rows(0).Item(2) & ", Mob:" & cdnew.Rows(0).Item(3) & strEmail
                 cmd.Parameters.Add("@cess_new", SqlDbType.Money).Value = Val(txtCess.Text.Trim)
-                cmd.Parameters.Add("@freight", SqlDbType.Money).Value = txtfright.Text.Trim
+                cmd.Parameters.Add("@freight", SqlDbType.Money).Value = Val(txtfright.Text.Trim)
                 cmd.Parameters.Add("@phone1", SqlDbType.VarChar, 100).Value = cdnew.Rows(0).Item(2)
                 cmd.Parameters.Add("@mobile", SqlDbType.VarChar, 100).Value = cdnew.Rows(0).Item(3)
                 cmd.Parameters.Add("@email", SqlDbType.VarChar, 500).Value = cdnew.Rows(0).Item(4)
@@ -270,7 +270,7 @@ L11:
                 If SoftType <> "COMPUTER" Then
                     cmd.Parameters.Add("@dis", SqlDbType.Money, 8).Value = Val(dgviewitem.Rows(z).Cells("coldis").Value)
                 Else
-                    cmd.Parameters.Add("@dis", SqlDbType.Money, 8).Value = txtfright.Text
+                    cmd.Parameters.Add("@dis", SqlDbType.Money, 8).Value = Val(txtfright.Text)
                 End If
 
                 cmd.Parameters.Add("@roundoff", SqlDbType.Money, 20).Value = Val(txtroundoff.Text)
@@ -389,7 +389,7 @@ outEnter:
                         slno = ""
                         For j = 0 To dgviewitem.Rows.Count - 2
                             If dgviewitem.Rows(i).Cells(2).Value = dgviewitem.Rows(j).Cells(2).Value And dgviewitem.Rows(i).Cells(3).Value = dgviewitem.Rows(j).Cells(3).Value And dgviewitem.Rows(i).Cells("colsubcategory").Value = dgviewitem.Rows(j).Cells("colsubcategory").Value And dgviewitem.Rows(i).Cells(6).Value = dgviewitem.Rows(j).Cells(6).Value Then
-                                If j = 0 Then
+                                If slno = "" Then
                                     slno = dgviewitem.Rows(j).Cells("colBatterySlNo").Value.ToString
                                 Else
                                     slno = slno + "," + dgviewitem.Rows(j).Cells("colBatterySlNo").Value.ToString
@@ -437,7 +437,7 @@ outEnter:
                         strstate = "Inter State"
                     End If
 
-                    Dim striscess As String = IIf(IsDBNull(cdnew.Rows(0).Item(8)), "Less than INR 1.5 Cr", cdnew.Rows(0).Item(8))
+                    Dim striscess As String = IIf(IsDBNull(cdnew.Rows(0).Item("Turnover")), "Less than INR 1.5 Cr", cdnew.Rows(0).Item("Turnover"))
 
 
                     Dim cmd As SqlCommand = New SqlCommand("INSERT INTO All_Bill_Master(company1,Caption,address1,phone1,mobile,email,tin,cst,Bill_No, Sl_No, Cus_name, Cus_Tin, Cus_Cst, Bill_Date,company, Item_Name, Tax, Qty, Unit_Price,total, Vat_Amount, Cess_Amount,SubTotal, Grant_Total,Discount,taxable,tax_amt,total1,dis,address,mrp,nos,pcs,batchcode,subcategory,roundoff,decno,num2words,BillTypeInPrint,CashCredit,forcom,roundto_one,remarks,rate,gsd_no,CGSTper,CGSTamt,SGSTper,SGSTamt,IGSTper,IGSTamt,formtype) VALUES (@company1,@Caption,@address1,@phone1,@mobile,@email,@tin,@cst,@Bill_No, @Sl_No, @Cus_name, @Cus_Tin, @Cus_Cst, @Bill_Date,@company, @Item_Name, @Tax, @Qty, @Unit_Price,@total, @Vat_Amount, @Cess_Amount,@SubTotal, @Grant_Total,@Discount,@taxable,@tax_amt,@total1,@dis,@address,@mrp,@nos,@pcs,@batchcode,@subcategory,@roundoff,@decno,@num2words,@BillTypeInPrint,@CashCredit,@forcom,@roundto_one,@remarks,@rate,@gsd_no,@CGSTper,@CGSTamt,@SGSTper,@SGSTamt,@IGSTper,@IGSTamt,@formtype)", con.dupcon)
@@ -458,7 +458,7 @@ outEnter:
                     str12 = cdnew.Rows(0).Item(1)
                     str15 = str12.Replace(vbCr, ",").Replace(vbLf, ",")
                     cmd.Parameters.Add("@address1", SqlDbType.VarChar, 5000).Value = str15 & vbNewLine & " Ph:" & cdnew.Rows(0).Item(2) & ", Mob:" & cdnew.Rows(0).Item(3) & strEmail
-                    cmd.Parameters.Add("@freight", SqlDbType.Money).Value = txtfright.Text.Trim
+                    cmd.Parameters.Add("@freight", SqlDbType.Money).Value = Val(txtfright.Text.Trim)
                     cmd.Parameters.Add("@phone1", SqlDbType.VarChar, 100).Value = cdnew.Rows(0).Item(2)
                     cmd.Parameters.Add("@mobile", SqlDbType.VarChar, 100).Value = cdnew.Rows(0).Item(3)
                     cmd.Parameters.Add("@email", SqlDbType.VarChar, 500).Value = cdnew.Rows(0).Item(4)
@@ -646,7 +646,7 @@ outEnter:
                     If SoftType <> "COMPUTER" Then
                         cmd.Parameters.Add("@dis", SqlDbType.Money, 8).Value = Val(dgviewitem.Rows(it).Cells("coldis").Value)
                     Else
-                        cmd.Parameters.Add("@dis", SqlDbType.Money, 8).Value = txtfright.Text
+                        cmd.Parameters.Add("@dis", SqlDbType.Money, 8).Value = Val(txtfright.Text)
 
                     End If
                     cmd.Parameters.Add("@roundoff", SqlDbType.Money, 20).Value = Val(txtroundoff.Text)

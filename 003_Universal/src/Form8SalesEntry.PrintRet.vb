@@ -109,7 +109,7 @@ Partial Public Class Form8SalesEntry
                             cmdinsert.Parameters.Add("@cess_amount", SqlDbType.Int, 100).Value = DecNo
                             cmdinsert.Parameters.Add("@subtotal", SqlDbType.Money, 100).Value = txtSubTotal.Text.Trim
                             cmdinsert.Parameters.Add("@granttotal", SqlDbType.Money, 100).Value = txtGrandTotal.Text.Trim
-                            cmdinsert.Parameters.Add("@discount", SqlDbType.Money, 100).Value = txtdis.Text.Trim
+                            cmdinsert.Parameters.Add("@discount", SqlDbType.Money, 100).Value = Val(txtdis.Text.Trim)
                             cmdinsert.Parameters.Add("@unit_price", SqlDbType.Money, 100).Value = dgviewitem.Rows(i).Cells(6).Value
                             cmdinsert.Parameters.Add("@grant_total", SqlDbType.Money, 100).Value = Val(txtGrandTotal.Text.Trim)
                             cmdinsert.Parameters.Add("@tax_amt", SqlDbType.Money, 100).Value = dgviewitem.Rows(i).Cells(9).Value
@@ -302,7 +302,7 @@ Partial Public Class Form8SalesEntry
                             cmdinsert.Parameters.Add("@rate", SqlDbType.Money, 100).Value = Val(rate * Val(dgviewitem.Rows(i).Cells(7).Value) / 100 + Val(rate))
                             cmdinsert.Parameters.Add("@grant_total", SqlDbType.Money, 100).Value = grant_total
                             cmdinsert.Parameters.Add("@total1", SqlDbType.Money, 100).Value = dgviewitem.Rows(i).Cells(10).Value
-                            cmdinsert.Parameters.Add("@discount", SqlDbType.Money, 100).Value = txtdis.Text.Trim
+                            cmdinsert.Parameters.Add("@discount", SqlDbType.Money, 100).Value = Val(txtdis.Text.Trim)
                             cmdinsert.Parameters.Add("@address", SqlDbType.VarChar, 5000).Value = txtaddress.Text.Trim
                             ' Here @mrp takes the cell as it is, without Val, so the cell must
                             ' hold a value convertible to money.
@@ -414,7 +414,7 @@ Partial Public Class Form8SalesEntry
                             End If
                             cmdinsert.Parameters.Add("@tax", SqlDbType.Float, 100).Value = dgviewitem.Rows(i).Cells(7).Value
                             cmdinsert.Parameters.Add("@qty", SqlDbType.Float, 100).Value = dgviewitem.Rows(i).Cells(4).Value
-                            cmdinsert.Parameters.Add("@discount", SqlDbType.Money, 100).Value = txtdis.Text.Trim
+                            cmdinsert.Parameters.Add("@discount", SqlDbType.Money, 100).Value = Val(txtdis.Text.Trim)
 
                             Dim rate As Double = fetchpprice(dgviewitem.Rows(i).Cells(2).Value, dgviewitem.Rows(i).Cells(3).Value, dgviewitem.Rows(i).Cells(11).Value, dgviewitem.Rows(i).Cells(18).Value, "s_price", dgviewitem.Rows(i).Cells("colitemcode").Value)
                             cmdinsert.Parameters.Add("@unit_price", SqlDbType.Money, 100).Value = rate
@@ -568,7 +568,7 @@ Partial Public Class Form8SalesEntry
                             cmdinsert.Parameters.Add("@cess_amount", SqlDbType.Int, 100).Value = DecNo
                             cmdinsert.Parameters.Add("@subtotal", SqlDbType.Money, 100).Value = txtSubTotal.Text.Trim
                             cmdinsert.Parameters.Add("@granttotal", SqlDbType.Money, 100).Value = txtGrandTotal.Text.Trim
-                            cmdinsert.Parameters.Add("@discount", SqlDbType.Money, 100).Value = txtdis.Text.Trim
+                            cmdinsert.Parameters.Add("@discount", SqlDbType.Money, 100).Value = Val(txtdis.Text.Trim)
                             cmdinsert.Parameters.Add("@unit_price", SqlDbType.Money, 100).Value = dgviewitem.Rows(i).Cells(6).Value
                             cmdinsert.Parameters.Add("@grant_total", SqlDbType.Money, 100).Value = Val(txtGrandTotal.Text.Trim)
                             cmdinsert.Parameters.Add("@tax_amt", SqlDbType.Money, 100).Value = dgviewitem.Rows(i).Cells(9).Value
@@ -750,7 +750,7 @@ Partial Public Class Form8SalesEntry
                         cmdinsert.Parameters.Add("@rate", SqlDbType.Money, 100).Value = Val(rate * Val(dgviewitem.Rows(i).Cells(7).Value) / 100 + Val(rate))
                         cmdinsert.Parameters.Add("@grant_total", SqlDbType.Money, 100).Value = grant_total
                         cmdinsert.Parameters.Add("@total1", SqlDbType.Money, 100).Value = dgviewitem.Rows(i).Cells(10).Value
-                        cmdinsert.Parameters.Add("@discount", SqlDbType.Money, 100).Value = txtdis.Text.Trim
+                        cmdinsert.Parameters.Add("@discount", SqlDbType.Money, 100).Value = Val(txtdis.Text.Trim)
                         cmdinsert.Parameters.Add("@address", SqlDbType.VarChar, 5000).Value = txtaddress.Text.Trim
                         cmdinsert.Parameters.Add("@mrp", SqlDbType.Money, 200).Value = dgviewitem.Rows(i).Cells("colmrp").Value
                         If IsDBNull(dgviewitem.Rows(i).Cells("colQty").Value) Then

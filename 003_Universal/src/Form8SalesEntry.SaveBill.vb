@@ -499,9 +499,11 @@ Partial Public Class Form8SalesEntry
                     ' number.
                     dt2 = getcashinhand(com.fetch_company)
 
-                    txtcashbal.Text = Math.Round(dt2.Rows(0)(0))
+                    If dt2.Rows.Count > 0 Then txtcashbal.Text = Math.Round(dt2.Rows(0)(0))
 
                 Else
+                    trans.Rollback()
+                    con1.Close()
                     MsgBox("Failed", MsgBoxStyle.Information, "Failed")
 
 
@@ -744,7 +746,7 @@ Partial Public Class Form8SalesEntry
                     Dim dt2 As New DataTable
                     dt2 = getcashinhand(com.fetch_company)
 
-                    txtcashbal.Text = Math.Round(dt2.Rows(0)(0))
+                    If dt2.Rows.Count > 0 Then txtcashbal.Text = Math.Round(dt2.Rows(0)(0))
 
                     btnSave.Enabled = False
                     btnReprint.Enabled = False
@@ -760,6 +762,8 @@ Partial Public Class Form8SalesEntry
                     dgviewitem.AllowUserToAddRows = False
 
                 Else
+                    trans.Rollback()
+                    con1.Close()
                     MsgBox("Failed", MsgBoxStyle.Information, "Failed")
 
 

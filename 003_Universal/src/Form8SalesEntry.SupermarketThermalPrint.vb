@@ -234,7 +234,7 @@ Partial Public Class Form8SalesEntry
                         nooitem = ""
                     End If
 
-                    If dt9.Rows(0).Item("softwaretype") = "TEXTILE" Or dt9.Rows(0).Item("softwaretype") = "TEXTILE BARCODE" Then
+                    If dt9.Rows(0).Item("softwaretype") = "TEXTILE" Or dt9.Rows(0).Item("softwaretype") = "TEXTILE_BARCODE" Then
                         cmd.Parameters.Add("@item", SqlDbType.VarChar, 500).Value = nooitem
                     Else
                         cmd.Parameters.Add("@item", SqlDbType.VarChar, 500).Value = dgviewitem.Rows(i).Cells("colItem").Value

@@ -663,7 +663,7 @@ Partial Public Class Form8SalesEntryMango
                         Dim dt6 As New DataTable
 
                         dt6 = getcashinhand(com.fetch_company)
-                        txtcashbal.Text = Math.Round(dt6.Rows(0)(0))
+                        If dt6.Rows.Count > 0 Then txtcashbal.Text = Math.Round(dt6.Rows(0)(0))
                     Else
                         trans.Rollback()
                         con1.Close()
@@ -911,7 +911,7 @@ Partial Public Class Form8SalesEntryMango
                         Dim dt7 As New DataTable
 
                         dt7 = getcashinhand(com.fetch_company)
-                        txtcashbal.Text = Math.Round(dt7.Rows(0)(0))
+                        If dt7.Rows.Count > 0 Then txtcashbal.Text = Math.Round(dt7.Rows(0)(0))
                         btnSave.Enabled = False
                         btnReprint.Enabled = False
                         btnPrintNew.Enabled = True

@@ -113,7 +113,10 @@ Public Class SalesEntryTests
             Assert.Equal({soap & " 2 60 10.8", oil & " 1 90 4.5"}, lines.Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & CDbl(r(1)) & " " & CDbl(r(2)) & " " & CDbl(r(3))).ToArray)
             Assert.Equal({8.0, 9.0}, Read("select qty from STOCKREPORT where Item in (@s, @o) order by qty", "@s", soap, "@o", oil).Rows.Cast(Of DataRow).Select(Function(r) CDbl(r(0))).ToArray)
 
-            ' Print stages the bill for the Form 8 layout and prints it.
+            ' Print stages the bill for the Form 8 layout and prints it, with the discount and
+            ' freight boxes emptied.
+            Find(Of TextBox)(f, "txtdis").Text = ""
+            Find(Of TextBox)(f, "txtfright").Text = ""
             Click(f, "BtnPrint1")
             Dim staged = Read("select subcategory, Item_Name, Qty, company, Cus_name from All_Bill_Master order by Sl_No")
             Assert.Equal({soap & " HSN 3401 2 Intra State RAVI", oil & " HSN 3401 1 Intra State RAVI"}, staged.Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0)).Split(" "c)(0) & " HSN " & r(1) & " " & CDbl(r(2)) & " " & r(3) & " " & r(4)).ToArray)
@@ -340,15 +343,21 @@ Public Class SalesEntryTests
         Dim bill As String
         Run("insert into BANKCREATION(bid,bname,accno,place,status) values('B1','FEDERAL BANK','111222','KOCHI',0)",
             "insert into BALANCE(bid,bname,accno,place,camt,status) values('B1','FEDERAL BANK','111222','KOCHI',5000,0)")
-        Using boxes As New MessageBoxes, f = Entry("R")
-            AddItem(f, soap, "2")
-            Find(Of RadioButton)(f, "rb2").Checked = True
-            Find(Of TextBox)(f, "txtcno").Text = "456789"
-            Find(Of TextBox)(f, "txtcamt").Text = Find(Of TextBox)(f, "txtGrandTotal").Text
-            Click(f, "btnSave")
-            Assert.Equal({"Inserted successfully"}, boxes.Texts)
-            bill = Find(Of TextBox)(f, "txtInvoiceNo").Text
-        End Using
+        ' The cash in hand was never entered; a cheque sale doesn't need it.
+        Run("update CASHSTATUS set status=1")
+        Try
+            Using boxes As New MessageBoxes, f = Entry("R")
+                AddItem(f, soap, "2")
+                Find(Of RadioButton)(f, "rb2").Checked = True
+                Find(Of TextBox)(f, "txtcno").Text = "456789"
+                Find(Of TextBox)(f, "txtcamt").Text = Find(Of TextBox)(f, "txtGrandTotal").Text
+                Click(f, "btnSave")
+                Assert.Equal({"Inserted successfully"}, boxes.Texts)
+                bill = Find(Of TextBox)(f, "txtInvoiceNo").Text
+            End Using
+        Finally
+            Run("update CASHSTATUS set status=0")
+        End Try
         Assert.Equal({"FEDERAL BANK", "KOCHI", "111222", "456789"}, Read("select bankname, branch, accno, cno from SALESMASTER where invoiceNo=@b", "@b", bill).Rows(0).ItemArray)
         Using boxes As New MessageBoxes, cheques As New chequedetailsNew With {.status = 0}
             cheques.Show()
