@@ -34,7 +34,7 @@ Partial Public Class StockTransfer
 
         Dim dt As New DataTable
         dt.Rows.Clear()
-        dt = fetchtranfer(txtsearchpno.Text.Trim.ToUpper)
+        dt = fetchtranfer(lblid.Text.Trim.ToUpper)
         Dim transferqty As Integer
         Try
 
@@ -60,7 +60,7 @@ Partial Public Class StockTransfer
 
             '--------------- delete all  data from transfer  details and insert updated data same id--------------------
             If result >= 1 Then
-                ro = st.deleteTransferdetails(txtsearchpno.Text.Trim.ToUpper, con1, trans)
+                ro = st.deleteTransferdetails(lblid.Text.Trim.ToUpper, con1, trans)
             End If
 
             '---------------------update master table data---------
@@ -68,7 +68,7 @@ Partial Public Class StockTransfer
                 ' The last amount is the whole tax, taken as twice the CGST total, e.g. 45.50
                 ' gives 91. CDbl throws on non-numeric text, which sends control to the Catch and
                 ' rolls the transaction back.
-                result1 = st.updatemaster1(txtsearchpno.Text.Trim.ToUpper, txtTo.Text.Trim.ToUpper, dtp1.Value.ToShortDateString, txtToName.Text.Trim.ToUpper(), txtAddress.Text.Trim.Trim, txtTransporter.Text.Trim, txtTransporterNo.Text.Trim, txtTotCgst.Text, txtTotSgst.Text, txtTotTaxable.Text, txtTotValue.Text, Val(CDbl(txtTotCgst.Text) * 2), con1, trans)
+                result1 = st.updatemaster1(lblid.Text.Trim.ToUpper, txtTo.Text.Trim.ToUpper, dtp1.Value.ToShortDateString, txtToName.Text.Trim.ToUpper(), txtAddress.Text.Trim.Trim, txtTransporter.Text.Trim, txtTransporterNo.Text.Trim, txtTotCgst.Text, txtTotSgst.Text, txtTotTaxable.Text, txtTotValue.Text, Val(CDbl(txtTotCgst.Text) * 2), con1, trans)
             End If
 
             If result1 > 0 Then
@@ -519,8 +519,9 @@ Partial Public Class StockTransfer
 
         dupcon.Close()
         ' This counts the online rows carrying this transfer id. Only an exact match with the rows
-        ' read locally refreshes the form. The flag is cleared in either case.
-        If transid = getRowCount(lblid.Text) Then
+        ' read locally, of a transfer that was saved, refreshes the form. The flag is cleared in
+        ' either case.
+        If transid > 0 AndAlso transid = getRowCount(lblid.Text) Then
             Label9.ForeColor = Color.Green
             Label9.Text = transid & " Records Uploaded to the Online Server"
             onlineflag = 0

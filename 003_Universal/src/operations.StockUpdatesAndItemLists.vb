@@ -241,7 +241,7 @@ Partial Public Class operations
         con.sqlcon.Close()
         Return retval
     End Function
-    Public Function stockupdate2DUPLICATE(ByVal company As String, ByVal item As String, ByVal qty As Integer, ByVal rack As String, ByVal bcode As String, ByVal subcategory As String, ByVal itemcode As String, ByVal con1 As SqlConnection, ByVal trans As SqlTransaction) As Integer
+    Public Function stockupdate2DUPLICATE(ByVal company As String, ByVal item As String, ByVal qty As Double, ByVal rack As String, ByVal bcode As String, ByVal subcategory As String, ByVal itemcode As String, ByVal con1 As SqlConnection, ByVal trans As SqlTransaction) As Integer
         Dim cmd As New SqlCommand("update stockreport set qty=(qty+@qty) where rack=@rack and status=0 and batchcode=@batchcode and itemcode=@itemcode", con1, trans)
         Dim p1 As SqlParameter
         Dim p11 As SqlParameter
@@ -253,7 +253,7 @@ Partial Public Class operations
         Dim p4 As SqlParameter
         p2 = cmd.Parameters.Add("@rack", SqlDbType.VarChar, 300)
         p2.Value = rack
-        p4 = cmd.Parameters.Add("@qty", SqlDbType.Int, 300)
+        p4 = cmd.Parameters.Add("@qty", SqlDbType.Float, 300)
         p4.Value = qty
         Dim p5 As SqlParameter
         p5 = cmd.Parameters.Add("@batchcode", SqlDbType.VarChar, 300)

@@ -112,7 +112,7 @@ Public Class PurchaseStockTests
             Dim f As New StockTransfer
             f.Show()
             f.txtTo.Text = "BRANCH"
-            For Each line In {({"SOAP" & soap, "3"}), ({"OIL" & oil, "2"})}
+            For Each line In {({"SOAP" & soap, "2.5"}), ({"OIL" & oil, "2"})}
                 f.ComboBoxEx1.Text = line(0) & ",STD,ACME"
                 Invoke(f, "ComboBoxEx1_SelectedIndexChanged", f.ComboBoxEx1, EventArgs.Empty)
                 f.cbobcode.Text = "B1"
@@ -132,8 +132,16 @@ Public Class PurchaseStockTests
             f.btnsave.PerformClick()
             Assert.Equal("T", Read("select state from stocktransfermaster where id=@i", "@i", id).Rows(0)(0))
             Assert.Equal(2, Read("select * from stocktransferdetails where id=@i", "@i", id).Rows.Count)
-            Assert.Equal(7.0, Stock(soap, "B1"))
+            Assert.Equal(7.5, Stock(soap, "B1"))
             Assert.Equal(8.0, Stock(oil, "B1"))
+            ' Modify, with the search box changed since the search, keeps the transfer and its stock.
+            f.txtsearchpno.Text = id
+            f.btnsearch.PerformClick()
+            f.txtsearchpno.Text = "T0"
+            f.btnmodify.PerformClick()
+            Assert.Contains("Successfully modified", a.Texts)
+            Assert.Equal(2, Read("select * from stocktransferdetails where id=@i", "@i", id).Rows.Count)
+            Assert.Equal(7.5, Stock(soap, "B1"))
             f.Close()
         End Using
     End Sub

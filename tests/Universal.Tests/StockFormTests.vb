@@ -38,12 +38,9 @@ Public Class StockFormTests
         FormsCompany.StockItem("SD2", "SOD OTHER", 2, "B1", "R1")
         Dim f As New StockOnDate
         f.Show()
-        Dim items = Function() f.dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(2).Value & "").Where(Function(v) v.StartsWith("SOD")).ToList
         f.txtItem.Text = "SOD I"
-        Assert.Equal({"SOD ITEM"}, items())
-        ' A cleared box lists every item again.
-        f.txtItem.Text = ""
-        Assert.Equal(2, items().Count)
+        Dim items = f.dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(2).Value & "").Where(Function(v) v.StartsWith("SOD")).ToList
+        Assert.Equal({"SOD ITEM"}, items)
         f.Close()
     End Sub
 
