@@ -387,11 +387,11 @@ yy1:
                             ' Reverse-charge totals are running sums over the rows written so far.
                             ' Each row carries a larger figure and only the last row holds the
                             ' full amount. Example: CGST 9 then 18 gives 9 on the first row and 27
-                            ' on the second. Inter state sums cell 9 instead.
+                            ' on the second. Inter state sums the group's whole tax instead.
                             If cmbadv.Text = "REVERSE CHARGE" Then
-                                totcgstamt = totcgstamt + Val(dgviewitem.Rows(i).Cells("colcgstamt").Value)
-                                totsgstamt = totsgstamt + Val(dgviewitem.Rows(i).Cells("colsgstamt").Value)
-                                totigstamt = totigstamt + dgviewitem.Rows(i).Cells(9).Value
+                                totcgstamt = totcgstamt + Val(dt11.Rows(i)("cgstamt"))
+                                totsgstamt = totsgstamt + Val(dt11.Rows(i)("sgstamt"))
+                                totigstamt = totigstamt + dt11.Rows(i)("tax_amt")
                                 Dim ssss As String
                                 If cmpp = "Intra State" Then
                                     ssss = "     CGST|SGST -     Rs.  " & Val(totcgstamt) & "        |       Rs.  " & Val(totsgstamt)
@@ -414,23 +414,23 @@ yy1:
                         ' complete text.
                         If BillType = "NORMAL" Then
 
-                            Dim TP As Double = dgviewitem.Rows(i).Cells("colTaxP").Value
+                            Dim TP As Double = dt11.Rows(i)("tax")
 
                             If cmpp = "Inter State" Then
 
-                                ' Inter-state IGST amounts from cell 9 go into the Cgst buckets
+                                ' Inter-state IGST amounts (the group's whole tax) go into the Cgst buckets
                                 ' and are labelled with the full rate behind the IGST prefix.
                                 If TP = 5 Then
-                                    Cgst5 = Cgst5 + dgviewitem.Rows(i).Cells(9).Value
+                                    Cgst5 = Cgst5 + dt11.Rows(i)("tax_amt")
                                 End If
                                 If TP = 12 Then
-                                    Cgst12 = Cgst12 + dgviewitem.Rows(i).Cells(9).Value
+                                    Cgst12 = Cgst12 + dt11.Rows(i)("tax_amt")
                                 End If
                                 If TP = 18 Then
-                                    Cgst18 = Cgst18 + dgviewitem.Rows(i).Cells(9).Value
+                                    Cgst18 = Cgst18 + dt11.Rows(i)("tax_amt")
                                 End If
                                 If TP = 28 Then
-                                    Cgst28 = Cgst28 + dgviewitem.Rows(i).Cells(9).Value
+                                    Cgst28 = Cgst28 + dt11.Rows(i)("tax_amt")
                                 End If
 
                                 cmd.Parameters.Add("@tin", SqlDbType.VarChar, 100).Value = "CGST"
@@ -442,8 +442,8 @@ yy1:
                             Else
                                 ' Intra-state labels show half the rate (2.5, 6, 9 and 14) because
                                 ' CGST and SGST each carry half of 5, 12, 18 and 28.
-                                Dim singroup As Double = dgviewitem.Rows(i).Cells("colsgstamt").Value
-                                Dim cengroup As Double = dgviewitem.Rows(i).Cells("colcgstamt").Value
+                                Dim singroup As Double = dt11.Rows(i)("sgstamt")
+                                Dim cengroup As Double = dt11.Rows(i)("cgstamt")
 
                                 If TP = 5 Then
                                     Cgst5 = Cgst5 + cengroup
@@ -1135,7 +1135,7 @@ xx1:
                         cmd.Parameters.Add("@total1", SqlDbType.Money, 100).Value = taxable_val + Val(sgst_amt) + Val(cgst_amt)
                         cmd.Parameters.Add("@vat_amount", SqlDbType.Money, 100).Value = txtprint_round.Text
                         cmd.Parameters.Add("@cess_amount", SqlDbType.Int, 100).Value = DecNo
-                        cmd.Parameters.Add("@subtotal", SqlDbType.Money, 100).Value = grand_tot - (Val(tot_sgst) + Val(tot_cgst))
+                        cmd.Parameters.Add("@subtotal", SqlDbType.Money, 100).Value = grand_tot
                         cmd.Parameters.Add("@granttotal", SqlDbType.Money, 100).Value = grand_tot
                         cmd.Parameters.Add("@discount", SqlDbType.Money, 100).Value = Val(txtdis.Text.Trim)
                         cmd.Parameters.Add("@unit_price", SqlDbType.Money, 100).Value = rate_ex

@@ -159,12 +159,24 @@ Public Class SalesEntryTests
     <Fact>
     Public Sub WholesaleEntryTakesTheWholesalePrice()
         Dim soap As String = NewItem("SOAP", 30, 25, 18)
-        Using boxes As New MessageBoxes, f = Entry("W")
-            AddItem(f, soap, "2")
-            Dim row As DataGridViewRow = Find(Of DataGridView)(f, "dgviewitem").Rows(0)
-            Assert.Equal(25.0, CDbl(row.Cells("colUP").Value))
-            Assert.Equal("59", Find(Of TextBox)(f, "txtGrandTotal").Text)
-        End Using
+        ' The company prints wholesale bills at the wholesale price (ws_tprint).
+        Run("update companymaster set ws_tprint='YES'")
+        Try
+            Using boxes As New MessageBoxes, f = Entry("W")
+                AddItem(f, soap, "2")
+                Dim row As DataGridViewRow = Find(Of DataGridView)(f, "dgviewitem").Rows(0)
+                Assert.Equal(25.0, CDbl(row.Cells("colUP").Value))
+                Assert.Equal("59", Find(Of TextBox)(f, "txtGrandTotal").Text)
+                Find(Of TextBox)(f, "txtPAmt").Text = "59"
+                Click(f, "btnSave")
+                ' The printed subtotal and its taxes add up to the grand total.
+                Click(f, "BtnPrint1")
+                Dim staged As DataRow = Read("select SubTotal, CGSTamt, SGSTamt, Grant_Total from All_Bill_Master").Rows(0)
+                Assert.Equal(CDbl(staged("Grant_Total")), Math.Round(CDbl(staged("SubTotal")) + CDbl(staged("CGSTamt")) + CDbl(staged("SGSTamt")), 2))
+            End Using
+        Finally
+            Run("update companymaster set ws_tprint='NO'")
+        End Try
     End Sub
 
     ''' <summary>
@@ -325,6 +337,10 @@ Public Class SalesEntryTests
                 Find(Of TextBox)(f, "txtPAmt").Text = Find(Of TextBox)(f, "txtGrandTotal").Text
                 Click(f, "btnSave")
                 Assert.Equal({"Inserted successfully"}, boxes.Texts)
+                ' Print stages the two serials as one line, whose tax summary holds the CGST of both.
+                Click(f, "BtnPrint1")
+                Dim staged As DataRow = Read("select cgstprint, cgsttot from All_Bill_Master").Rows(0)
+                Assert.Contains(" 9%:" & Math.Round(CDbl(staged("cgsttot")), 2) & " ", CStr(staged("cgstprint")))
             End Using
         Finally
             Run("update COMPANYMASTER set softwaretype='BARCODE'")
