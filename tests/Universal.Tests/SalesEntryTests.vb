@@ -159,7 +159,7 @@ Public Class SalesEntryTests
     <Fact>
     Public Sub WholesaleEntryTakesTheWholesalePrice()
         Dim soap As String = NewItem("SOAP", 30, 25, 18)
-        ' The company prints wholesale bills at the wholesale price (ws_tprint).
+        ' With ws_tprint on, a wholesale bill is printed through the print's own price path.
         Run("update companymaster set ws_tprint='YES'")
         Try
             Using boxes As New MessageBoxes, f = Entry("W")
