@@ -44,7 +44,8 @@ Partial Public Class Form8SalesEntry
                             txtphone.Text = fetchphone(txtTo.Text)
                         End If
                         ' Columns read here without a DBNull check must hold values. A null raises
-                        ' an exception, the Catch ends the load, and the form stays partly filled.
+                        ' an exception, the Catch shows it and ends the load, and the form stays
+                        ' partly filled.
                         dtpdate.Value = read(0)
                         txtaddress.Text = read(3)
                         txtTin.Text = read(5)
@@ -228,7 +229,7 @@ Partial Public Class Form8SalesEntry
                 btnPrintNew.Focus()
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 

@@ -11,7 +11,7 @@ Partial Public Class Form8SalesEntry
     ''' <summary>
     ''' Prints the highest-numbered bill once, choosing a layout from the company's type and print
     ''' setting and a paper size from the bill's item count. Any error, including a missing company
-    ''' row, ends the method without a message.
+    ''' row, ends the method with its message.
     ''' </summary>
     Sub report8bprint()
         Try
@@ -243,6 +243,7 @@ Partial Public Class Form8SalesEntry
             cr.Dispose()
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 

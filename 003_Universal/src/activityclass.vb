@@ -101,11 +101,11 @@ Public Class activityclass
         Return smk
     End Function
 
-    Public Function insertactivitydetailsWithTrans(ByVal adate As Date, ByVal atime As String, ByVal who As String, ByVal purpose As String, ByVal activity As String, ByVal code As String, ByVal amount As Double, ByVal company As String) As Integer
+    Public Function insertactivitydetailsWithTrans(ByVal adate As Date, ByVal atime As String, ByVal who As String, ByVal purpose As String, ByVal activity As String, ByVal code As String, ByVal amount As Double, ByVal company As String, ByVal con1 As SqlConnection, ByVal trans As SqlTransaction) As Integer
         Dim cmd As SqlCommand
         Dim a As Integer = 0
         qry = "INSERT INTO activity_details(adate,atime, who, purpose,activity,code,amount,company)VALUES(@adate,@atime, @who, @purpose, @activity,@code,@amount,@company)"
-        ' This command runs on con1 inside trans and never opens or closes the connection, so the
+        ' This command runs on the caller's con1 inside its trans and never opens or closes the connection, so the
         ' caller must have con1 open and the transaction begun.
         cmd = New SqlCommand(qry, con1, trans)
 

@@ -733,7 +733,7 @@ Partial Public Class duplicatedataset
                     ByVal PrevDisableCertificate As String,  _
                     ByVal cerificateproof As String,  _
                     ByVal CProofName As String,  _
-                    ByVal mobileno As Integer,  _
+                    ByVal mobileno As String,  _
                     ByVal AddressProof As String,  _
                     ByVal ProofID As String,  _
                     ByVal applydate As Date,  _
@@ -863,7 +863,7 @@ Partial Public Class duplicatedataset
             MyBase.Columns.Add(Me.columncerificateproof)
             Me.columnCProofName = New Global.System.Data.DataColumn("CProofName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnCProofName)
-            Me.columnmobileno = New Global.System.Data.DataColumn("mobileno", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnmobileno = New Global.System.Data.DataColumn("mobileno", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnmobileno)
             Me.columnAddressProof = New Global.System.Data.DataColumn("AddressProof", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnAddressProof)
@@ -1458,10 +1458,10 @@ Partial Public Class duplicatedataset
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Property mobileno() As Integer
+        Public Property mobileno() As String
             Get
                 Try 
-                    Return CType(Me(Me.tableDataTable1.mobilenoColumn),Integer)
+                    Return CType(Me(Me.tableDataTable1.mobilenoColumn),String)
                 Catch e As Global.System.InvalidCastException
                     Throw New Global.System.Data.StrongTypingException("The value for column 'mobileno' in table 'DataTable1' is DBNull.", e)
                 End Try

@@ -106,6 +106,7 @@ Partial Public Class gstUtemwiseRep
                 last.Cells(sums(k)).Value = Math.Round(tot(k), 2)
             Next
             last.Cells("colup").Value = "Total =========>"
+            granttot1 = last.Cells("colnet").Value
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try

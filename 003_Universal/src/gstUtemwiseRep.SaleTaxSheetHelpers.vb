@@ -48,8 +48,7 @@ Partial Public Class gstUtemwiseRep
         sheet.Cells(3, 4).value = totinv
 
         sheet.Cells(2, 6).value = "Total Invoice Value"
-        ' granttot1 is never set in this method, so F3 shows whatever value the field holds when
-        ' title runs (0 if never assigned).
+        ' granttot1 is the bills' grand total that the last search put on the totals row.
         sheet.Cells(3, 6).value = granttot1
 
         ' These headings overwrite row 4, where the template's original first row now sits. B2B
@@ -168,7 +167,7 @@ Partial Public Class gstUtemwiseRep
                     Dim INVVALUE As Double
                     Dim PLOFSPLY As String
                     Dim cname As String
-                    If .Rows(o).Cells("colcusto").Value <> "" Then
+                    If .Rows(o).Cells("colinvoice").Value & "" <> "" Then
                         GSTIN = .Rows(o).Cells("colgst1").Value
                         INVNO = .Rows(o).Cells("colinvoice").Value
                         PLOFSPLY = .Rows(o).Cells("colstate1").Value
@@ -192,9 +191,9 @@ Partial Public Class gstUtemwiseRep
                     CLICard1.Parameters.Add("@TAXABLEVAL", SqlDbType.VarChar, 250).Value = .Rows(o).Cells("coltaxable").Value
                     CLICard1.Parameters.Add("@REVERSECHARGE", SqlDbType.VarChar, 250).Value = "N"
                     CLICard1.Parameters.Add("@ECOMM", SqlDbType.VarChar, 250).Value = ""
-                    ' The rate is CGST plus SGST, e.g. 9 + 9 = 18. Val turns an empty or
-                    ' non-numeric cell into 0.
-                    CLICard1.Parameters.Add("@RATE", SqlDbType.VarChar, 250).Value = Val(.Rows(o).Cells("colcgst2").Value) + Val(.Rows(o).Cells("colSGST2").Value)
+                    ' The rate is CGST plus SGST, e.g. 9 + 9 = 18, or the IGST rate of an
+                    ' inter-state line. Val turns an empty or non-numeric cell into 0.
+                    CLICard1.Parameters.Add("@RATE", SqlDbType.VarChar, 250).Value = Val(.Rows(o).Cells("colcgst2").Value) + Val(.Rows(o).Cells("colSGST2").Value) + Val(.Rows(o).Cells("coligst1").Value)
                     CLICard1.Parameters.Add("@cess_new", SqlDbType.Money, 8).Value = .Rows(o).Cells("colitemcess").Value
 
                     If con.dupcon.State = ConnectionState.Closed Then

@@ -110,6 +110,28 @@ Public Class SalesReportTests
             Dim printed = Preview()
             Assert.IsType(Of TaxReportSalesItem)(printed.Item1)
             Assert.Equal("Total===> 250", printed.Item2.Rows(4)("UnitPrice") & " " & printed.Item2.Rows(4)("Taxable"))
+            ' The rows the sale-tax sheet is made from: a bill with no customer after a bill to a
+            ' registered one keeps its own number and no GSTIN, an inter-state line its IGST rate;
+            ' and the sheet's summary, the bills' grand total.
+            Using con As New SqlConnection(connection.serverstr(company))
+                con.Open()
+                For Each s In {"insert into SALESMASTER(invoiceNo,BillDate,inno,custname,address,cu_state,cu_st_code,cu_gst,SubTotal,TaxAmt,CGST,SGST,discount,fright,RoundOff,CessAmt,GrantTotal,status) values('J1','2025-01-10',11,'ANU TRADERS','CHENNAI','TAMIL NADU','33','33AAACA1234A1Z5',100,18,0,18,0,0,0,0,118,0)",
+                               "insert into SALESDETAILS(invoiceNo,ItemSlno,ItemCode,company,Item,subcategory,bcode,Qty,UP,TaxableVal,taxPercent,taxamt,CGSTper,CGSTamt,SGSTper,SGSTamt,total,Discount,cess,s_qty,s_unit,status) values('J1',1,'1','ACME','SOAP','SMALL','B1',4,25,100,18,18,0,0,18,18,118,0,0,4,'NOS',0)",
+                               "insert into SALESMASTER(invoiceNo,BillDate,inno,custname,address,cu_state,cu_st_code,cu_gst,SubTotal,TaxAmt,CGST,SGST,discount,fright,RoundOff,CessAmt,GrantTotal,status) values('J2','2025-01-11',12,'','','KERALA','32','',50,9,4.5,4.5,0,0,0,0,59,0)",
+                               "insert into SALESDETAILS(invoiceNo,ItemSlno,ItemCode,company,Item,subcategory,bcode,Qty,UP,TaxableVal,taxPercent,taxamt,CGSTper,CGSTamt,SGSTper,SGSTamt,total,Discount,cess,s_qty,s_unit,status) values('J2',1,'1','ACME','SOAP','SMALL','B1',2,25,50,18,9,9,4.5,9,4.5,59,0,0,2,'NOS',0)"}
+                    Call New SqlCommand(s, con).ExecuteNonQuery()
+                Next
+            End Using
+            Find(Of DateTimePicker)(f, "dtfrom").Value = New Date(2025, 1, 1)
+            Find(Of DateTimePicker)(f, "dtTo").Value = New Date(2025, 1, 31)
+            Click(f, "btnSearch")
+            f.cyvolinexcel()
+            Assert.Equal({"J1 33AAACA1234A1Z5 118 18", "J2  59 18"}, f.fetchdata().Rows.Cast(Of DataRow).Select(Function(r) r("INVNO") & " " & r("GSTIN") & " " & Val(r("INVVALUE") & "") & " " & r("RATE")).OrderBy(Function(t) t))
+            Dim path As String = IO.Path.Combine(IO.Path.GetTempPath, company & "-b2b.xls")
+            Dim sheet As Microsoft.Office.Interop.Excel.Worksheet = New Microsoft.Office.Interop.Excel.Application().Workbooks.Add().Sheets(1)
+            sheet.SaveAs(path)
+            f.title(path)
+            Assert.Equal(177.0, CDbl(New Microsoft.Office.Interop.Excel.Application().Workbooks.Open(path).Sheets(1).Cells(3, 6).Value))
             Assert.Empty(boxes.Texts)
         End Using
     End Sub
