@@ -343,7 +343,7 @@ SaveEntry:
 
                             If sd = 1 Then
 
-                                masterStatus = insertsalesmasterduplicate(txtInvoiceNo.Text, btype, dtpdate.Value.ToShortDateString, txtTo.Text.Trim.ToUpper(), txtaddress.Text, txtTin.Text, txtCST.Text, Val(txtSubTotal.Text), Val(txtCess.Text), Val(txtTotaltax.Text), Val(txtdis.Text.Trim), Val(txtGrandTotal.Text), Val(txtPAmt.Text.Trim), Val(txtBAmt.Text.Trim), ty, txtcno.Text.Trim, Val(txtcamt.Text.Trim), dtpcdate.Value.ToShortDateString, Val(txtoldbalance.Text.Trim()), cbobank.Text.Trim.ToUpper, cbobranch.Text.Trim.ToUpper, cboaccno.Text.Trim, CInt(lblno.Text.Trim), chequeStatus, Val(txtfright.Text.Trim), txtfyear.Text.Trim, Val(txtCashreceived.Text.Trim()), Val(txtChange.Text.Trim), txtCompanyName.Text.Trim, txtUid.Text.Trim, emp_id, lblestinno.Text.Trim(), Val(txtroundoff.Text.Trim), txtOrderNo.Text.Trim, Val(txtItemDutyTax.Text), txtManOrdNo.Text.Trim.ToUpper, txtgst.Text.Trim.ToUpper(), cmbstate.Text.Trim.ToUpper(), txtst_code.Text.Trim.ToUpper(), con1, trans)
+                                masterStatus = insertsalesmasterduplicate(txtInvoiceNo.Text, btype, dtpdate.Value.ToShortDateString, txtTo.Text.Trim.ToUpper(), txtaddress.Text, txtTin.Text, txtCST.Text, Val(txtSubTotal.Text), Val(txtCess.Text), Val(txtTotaltax.Text), Val(txtdis.Text.Trim), Val(txtGrandTotal.Text), Val(txtPAmt.Text.Trim), Val(txtBAmt.Text.Trim), ty, txtcno.Text.Trim, Val(txtcamt.Text.Trim), dtpcdate.Value.ToShortDateString, Val(txtoldbalance.Text.Trim()), cbobank.Text.Trim.ToUpper, cbobranch.Text.Trim.ToUpper, cboaccno.Text.Trim, CInt(Val(lblno.Text.Trim)), chequeStatus, Val(txtfright.Text.Trim), txtfyear.Text.Trim, Val(txtCashreceived.Text.Trim()), Val(txtChange.Text.Trim), txtCompanyName.Text.Trim, txtUid.Text.Trim, emp_id, lblestinno.Text.Trim(), Val(txtroundoff.Text.Trim), txtOrderNo.Text.Trim, Val(txtItemDutyTax.Text), txtManOrdNo.Text.Trim.ToUpper, txtgst.Text.Trim.ToUpper(), cmbstate.Text.Trim.ToUpper(), txtst_code.Text.Trim.ToUpper(), con1, trans)
 
                             End If
 
@@ -427,7 +427,7 @@ SaveEntry:
                             If sundryStatus = 1 Then
 
                                 If rb4.Checked Then
-                                    updatecashstatus(fetch_company(), CDbl(txtPAmt.Text))
+                                    updatecashstatus(fetch_company(), -CDbl(txtPAmt.Text))
                                     addcashtransaction(generate_cashTrasaction_Id(), dtpdate.Value.ToShortDateString, 0.0, CDbl(txtPAmt.Text.Trim), "CR" & txtCrnNo.Text.Trim(), txtTo.Text.Trim.ToUpper() & "-SalesReturn", txtfyear.Text.Trim())
                                     If rb5.Checked Then
                                         expenseStatus = oe.insertotherexpenseswithidduplicate1("CR" & txtCrnNo.Text.Trim.ToUpper(), dtpdate.Value.ToShortDateString(), Val(txtPAmt.Text.Trim), txtTo.Text.Trim.ToUpper() & "-SalesReturn by cash", "Debit", "SalesReturn", 0, "ca" & generate_otherexp_Id(), txtfyear.Text.Trim(), con1, trans)
@@ -593,7 +593,7 @@ SaveEntry:
                                             con1.Close()
                                             Exit Sub
                                         End If
-                                        updatecashstatus(fetch_company(), CDbl(txtPAmt.Text))
+                                        updatecashstatus(fetch_company(), -CDbl(txtPAmt.Text))
                                         addcashtransaction(generate_cashTrasaction_Id(), dtpdate.Value.ToShortDateString, 0.0, CDbl(txtPAmt.Text.Trim), "CR" & txtCrnNo.Text.Trim(), txtTo.Text.Trim.ToUpper() & "-SalesReturn", txtfyear.Text.Trim())
                                     End If
                                     If rb3.Checked = True Or rb6.Checked = True Then

@@ -47,7 +47,7 @@ Partial Public Class Staff_Salary
             Catch ex As Exception
                 txtExtra.Text = 0
             End Try
-            cmd2 = New SqlClient.SqlCommand("SELECT sum(d.commision) FROM service_header AS h INNER JOIN service_eng_details AS d ON h.cmp_no = d.cmp_no WHERE (h.entry_date between @sDATE and @edate) AND (d.emp_id = @EMP_ID)", con.dupcon)
+            cmd2 = New SqlClient.SqlCommand("SELECT sum(d.commision) FROM service_header AS h INNER JOIN service_eng_details AS d ON h.cmp_no = d.cmp_no WHERE (h.entry_date between @sDATE and @edate) AND (h.status = 0) AND (d.emp_id = @EMP_ID)", con.dupcon)
             cmd2.Parameters.Add("@emp_id", SqlDbType.VarChar, 500).Value = cmbName.SelectedValue
 
             cmd2.Parameters.Add("@sdate", SqlDbType.DateTime).Value = dtpFrom.Value.ToShortDateString

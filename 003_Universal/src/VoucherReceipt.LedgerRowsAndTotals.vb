@@ -57,7 +57,7 @@ Partial Public Class VoucherReceipt
                 reader.Close()
                 con.sqlcon().Close()
                 Try
-                    arrlist = op.loadtotalssalesaccounts(cbodistributer.Text.Trim().ToUpper(), "", "")
+                    arrlist = fxtotals(con.sqlcon())
                     ' Totals are rounded to 2 places, e.g. 1500.456 shows as 1500.46.
                     txttotalamount.Text = Math.Round(arrlist.Item(0), 2)
                     txtBalance.Text = Math.Round(arrlist.Item(1), 2)
@@ -67,7 +67,7 @@ Partial Public Class VoucherReceipt
                 Catch ex As Exception
                     ' On any failure the totals are loaded again and the balance is treated as
                     ' fully unpaid, e.g. total 1500.46 gives paid 0 and balance 1500.46.
-                    arrlist = op.loadtotalssalesaccounts(cbodistributer.Text.Trim().ToUpper(), "", "")
+                    arrlist = fxtotals(con.sqlcon())
                     Try
                         txttotalamount.Text = Math.Round(arrlist.Item(0), 2)
                     Catch ex1 As Exception
@@ -127,13 +127,13 @@ Partial Public Class VoucherReceipt
                 reader.Close()
                 con.dupcon().Close()
                 Try
-                    arrlist = op.loadtotalssalesaccountsduplicate(cbodistributer.Text.Trim().ToUpper())
+                    arrlist = fxtotals(con.dupcon())
                     txttotalamount.Text = Math.Round(arrlist.Item(0), 2)
                     txtBalance.Text = Math.Round(arrlist.Item(1), 2)
                     txttotalbal.Text = Math.Round(arrlist.Item(1), 2)
                     txttotalpaid.Text = Math.Round(Val(txttotalamount.Text) - Val(txttotalbal.Text), 2)
                 Catch ex As Exception
-                    arrlist = op.loadtotalssalesaccountsduplicate(cbodistributer.Text.Trim().ToUpper())
+                    arrlist = fxtotals(con.dupcon())
                     Try
                         txttotalamount.Text = Math.Round(arrlist.Item(0), 2)
                     Catch ex1 As Exception
@@ -163,5 +163,16 @@ Partial Public Class VoucherReceipt
         End If
 
     End Sub
+
+    ''' <summary>
+    ''' [total, balance] of the ledger in FX_SALESACCOUNTS, the table its rows are listed from.
+    ''' </summary>
+    Private Function fxtotals(ByVal cn As SqlConnection) As ArrayList
+        Dim da As New SqlDataAdapter("select isnull(sum(actualamt),0),isnull(sum(actualamt),0)-(isnull(sum(paidamt),0)+isnull(sum(camt),0)) from fx_salesaccounts where customer=@customer and status=0", cn)
+        da.SelectCommand.Parameters.Add("@customer", SqlDbType.VarChar, 500).Value = cbodistributer.Text.Trim().ToUpper()
+        Dim dt As New DataTable
+        da.Fill(dt)
+        Return New ArrayList(dt.Rows(0).ItemArray)
+    End Function
 
 End Class

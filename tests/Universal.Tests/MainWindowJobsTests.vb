@@ -318,13 +318,13 @@ Public Class MainWindowJobsTests
 
 #Region "Vouchers and payments"
     ''' <summary>An income or expense ledger, made in the ledger creation form.</summary>
-    Private Shared Sub Ledger(ByVal type As String, ByVal name As String)
+    Private Shared Sub Ledger(ByVal type As String, ByVal name As String, Optional ByVal balance As String = "0")
         Using s As New Answers
             Dim f As New VoucherLedgerCreation
             f.Show()
             f.cboCD.Text = type
             f.txtname.Text = name
-            f.txtBalance.Text = "0"
+            f.txtBalance.Text = balance
             f.bnEnter.PerformClick()
             Assert.Contains("Account details entered successfully to the database", s.Messages)
             f.Close()
@@ -334,7 +334,7 @@ Public Class MainWindowJobsTests
     <Fact>
     Public Sub VoucherReceiptIsSavedAgainstAnIncomeLedger()
         Dim name As String = Unique("RENT")
-        Ledger("Income", name)
+        Ledger("Income", name, "1000")
         Using s As New Answers
             Dim f As New VoucherReceipt
             f.Show()
@@ -343,9 +343,12 @@ Public Class MainWindowJobsTests
             f.txtPayment.Text = "500"
             f.btnPay.PerformClick()
             Assert.Contains("Receipt saved successfully", s.Messages)
-            Dim row As DataRow = FormsCompany.Query("select paidamt,mode from fx_salesaccounts where customer=@p0 and particulers='Receipt'", name).Rows(0)
+            Dim row As DataRow = FormsCompany.Query("select paidamt,mode,balamt from fx_salesaccounts where customer=@p0 and particulers='Receipt'", name).Rows(0)
             Assert.Equal(500.0, CDbl(row(0)))
             Assert.Equal("Cash", row(1))
+            ' The ledger's opening 1000, less the 500 received.
+            Assert.Equal(500.0, CDbl(row(2)))
+            Assert.Equal({1000.0, 500.0}, {Val(f.txttotalamount.Text), Val(f.txttotalbal.Text)})
             f.Close()
         End Using
     End Sub
@@ -431,6 +434,13 @@ Public Class MainWindowJobsTests
             Next
             Assert.Equal({"Salary details saved", "Salary already paid for this period"}, s.Messages)
             Assert.Equal(1, Count("select * from staff_salary where emp_id=@p0", id))
+            ' A work completed, removed and completed again pays its commission once.
+            Dim work As String = Unique("W")
+            FormsCompany.Exec("insert into service_header(cmp_no,entry_date,status) values(@p0,'2024-05-10',1)", work)
+            FormsCompany.Exec("insert into service_header(cmp_no,entry_date,status) values(@p0,'2024-05-12',0)", work)
+            FormsCompany.Exec("insert into service_eng_details(cmp_no,emp_id,commision) values(@p0,@p1,200)", work, id)
+            f.ButtonX1.PerformClick()
+            Assert.Equal("200", f.txtExtra.Text)
             f.Close()
         End Using
     End Sub

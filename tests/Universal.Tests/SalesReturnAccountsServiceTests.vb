@@ -131,7 +131,10 @@ Public Class SalesReturnAccountsServiceTests
             ' The oil is kept: its line is removed, and the soap's is returned.
             Click(f.dgviewitem, 0, 1)
             f.txtPAmt.Text = "70.8"
+            Dim cash As Double = CDbl(Read("select cashinhand from cashstatus where status=0").Rows(0)(0))
             f.btnSave.PerformClick()
+            ' The refund is paid out of the cash in hand.
+            Assert.Equal(cash - 70.8, CDbl(Read("select cashinhand from cashstatus where status=0").Rows(0)(0)), 2)
             Dim h As DataTable = Read("select crnno, granttotal, paidamt from creditnote_header where invoiceno=@i", "@i", inv)
             Assert.Equal(1, h.Rows.Count)
             Assert.Equal(70.8, CDbl(h.Rows(0)("granttotal")), 2)
@@ -199,6 +202,9 @@ Public Class SalesReturnAccountsServiceTests
         Item(soap, "SOAP" & soap, 30, 18)
         Item(oil, "OIL" & oil, 90, 5)
         Bill(inv, "RAVI", soap, "SOAP" & soap, oil, "OIL" & oil)
+        ' The bill's cash as the sales entry books it.
+        Exec("insert into cashtransactionhistory(cashid,cashdate,cashinc,cashexp,payid,particular,fina_year,status) values(@i,'2024-06-01',165.3,0,@i,'RAVI-Sales','2024/2025',0)", "@i", inv)
+        Dim cash As Double = CDbl(Read("select cashinhand from cashstatus where status=0").Rows(0)(0))
         Using a As New Answering
             Dim f As New modification
             f.Show()
@@ -223,6 +229,8 @@ Public Class SalesReturnAccountsServiceTests
             Dim m As DataTable = Read("select granttotal, paidamt, balamt from salesmaster where invoiceno=@i", "@i", inv)
             Assert.Equal(CDbl(m.Rows(0)("granttotal")), CDbl(m.Rows(0)("paidamt")))
             Assert.Equal(0.0, CDbl(m.Rows(0)("balamt")))
+            ' The cash in hand holds the new bill's cash in place of the old one's.
+            Assert.Equal(cash - 165.3 + CDbl(m.Rows(0)("paidamt")), CDbl(Read("select cashinhand from cashstatus where status=0").Rows(0)(0)), 2)
         End Using
     End Sub
 
@@ -238,8 +246,12 @@ Public Class SalesReturnAccountsServiceTests
             f.txtInvoiceNo.Text = inv
             Enter(f, "txtInvoiceNo_KeyDown", f.txtInvoiceNo)
             f.bntmodify.PerformClick()
-            ' The oil line goes and comes back as 1 of 2 pieces at 90, tax included.
+            ' With both lines removed the bill is not saved; the oil comes back as 1 of 2 pieces
+            ' at 90, tax included.
             Click(f.dgviewitem, 0, 1)
+            Click(f.dgviewitem, 0, 0)
+            f.btnSave.PerformClick()
+            Assert.Contains("please select any item", a.Texts)
             f.cbocompany.SelectedItem = "ACME"
             f.cboitem.SelectedItem = "OIL" & oil
             f.txtQty.Text = "1"
