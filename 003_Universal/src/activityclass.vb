@@ -105,8 +105,8 @@ Public Class activityclass
         Dim cmd As SqlCommand
         Dim a As Integer = 0
         qry = "INSERT INTO activity_details(adate,atime, who, purpose,activity,code,amount,company)VALUES(@adate,@atime, @who, @purpose, @activity,@code,@amount,@company)"
-        ' This command runs on the caller's con1 inside its trans and never opens or closes the connection, so the
-        ' caller must have con1 open and the transaction begun.
+        ' This command runs on the caller's con1 inside its trans and never opens or closes the
+        ' connection, so the caller must have con1 open and the transaction begun.
         cmd = New SqlCommand(qry, con1, trans)
 
         cmd.Parameters.Add("@adate", SqlDbType.DateTime, 100).Value = adate

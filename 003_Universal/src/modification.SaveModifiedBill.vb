@@ -221,15 +221,14 @@ Partial Public Class modification
 
                 ' The old line items are removed first. The sales account rows go only when at
                 ' least one line item was removed. The cash, bank and "S"/"K" other-expense
-                ' entries for this invoice are then updated before new ones are posted, and the cash
-                ' the bill took comes off the cash in hand. All but that runs on the same
-                ' transaction as the inserts that follow.
+                ' entries for this invoice are then updated before new ones are posted. All of it
+                ' runs on the same transaction as the inserts that follow; once it commits, the cash
+                ' the old bill took comes off the cash in hand.
                 Dim s As Integer = op.deletesalesdetailsduplicate(txtInvoiceNo.Text.Trim.ToUpper, con1, trans)
                 If s > 0 Then
                     Dim sl As Integer = op.deletesalesAccountduplicate(txtInvoiceNo.Text.Trim.ToUpper, con1, trans)
                 End If
                 Dim r6 As Integer = op.updatecashtrans(txtInvoiceNo.Text.Trim.ToUpper, con1, trans)
-                If r6 > 0 Then updatecashstatusfordelete_formodify(fetch_company, Val(txtmodpamt.Text))
                 Dim r7 As Integer = op.updatebanktrans(txtInvoiceNo.Text.Trim.ToUpper, con1, trans)
                 Dim a As Integer = op.update_otherexp("S" & txtInvoiceNo.Text.Trim.ToUpper, con1, trans)
                 Dim b As Integer = op.update_otherexp("K" & txtInvoiceNo.Text.Trim.ToUpper, con1, trans)
@@ -433,6 +432,7 @@ Partial Public Class modification
                         End If
                         trans.Commit()
                         con1.Close()
+                        If r6 > 0 Then updatecashstatusfordelete_formodify(fetch_company, Val(txtmodpamt.Text))
                         MsgBox("Saved successfully", MsgBoxStyle.Information, "Insertion Success")
                         btnSaveRet.Enabled = False
                         btnPrint.Enabled = True
@@ -615,6 +615,7 @@ Partial Public Class modification
                         End If
                         trans.Commit()
                         con1.Close()
+                        If r6 > 0 Then updatecashstatusfordelete_formodify(fetch_company, Val(txtmodpamt.Text))
                         MsgBox("Saved successfully", MsgBoxStyle.Information, "Insertion Success")
                         btnSaveRet.Enabled = False
                         btnPrint.Enabled = True
