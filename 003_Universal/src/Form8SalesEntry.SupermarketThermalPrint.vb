@@ -425,11 +425,12 @@ Partial Public Class Form8SalesEntry
 
                         ' The slab sums are running totals, so each inserted row carries the
                         ' totals only up to itself. The UPDATE after the loop replaces them with
-                        ' the full-bill figures.
+                        ' the full-bill figures. The whole tax replaces the CGST and SGST totals
+                        ' that were added above.
                         cmd.Parameters.Add("@cgstamt", SqlDbType.VarChar, 500).Value = totalcgst & IIf(sgst6 = vbNullString Or sgst6 = 0, "", " 5% " & sgst6) & IIf(cgst6 = vbNullString Or cgst6 = 0, "", " 12% " & cgst6) & IIf(sgst9 = vbNullString Or sgst9 = 0, "", " 18% " & sgst9) & IIf(cgst14 = vbNullString Or cgst14 = 0, "", " 28% " & cgst14)
-                        cmd.Parameters.Add("@cgsttot", SqlDbType.Money, 8).Value = txtTotaltax.Text.Trim
+                        cmd.Parameters("@cgsttot").Value = txtTotaltax.Text.Trim
                         cmd.Parameters.Add("@sgstamt", SqlDbType.VarChar, 500).Value = ""
-                        cmd.Parameters.Add("@sgsttot", SqlDbType.Money, 8).Value = 0
+                        cmd.Parameters("@sgsttot").Value = 0
                         'total gst amt calculations
                         cmd.Parameters.Add("@gst0", SqlDbType.VarChar, 500).Value = 0
                         cmd.Parameters.Add("@gst5", SqlDbType.VarChar, 500).Value = sgst6

@@ -98,7 +98,8 @@ Partial Public Class StockReport
     End Sub
 
     ''' <summary>
-    ''' Convert on a row opens the stock conversion on that row's item.
+    ''' Convert on a row opens the stock conversion on that row's item, with the row's item code,
+    ''' batch and quantity as the source it converts from.
     ''' </summary>
     Private Sub dgv1_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgv1.CellContentClick
         If e.RowIndex < 0 OrElse e.ColumnIndex <> dgv1.Columns("colconvert").Index Then Exit Sub
@@ -107,5 +108,8 @@ Partial Public Class StockReport
         stockconvert.Show()
         stockconvert.BringToFront()
         stockconvert.ComboBoxEx1.Text = r.Cells("colitem").Value & "," & r.Cells("colSubcategory").Value & "," & r.Cells("colcompany").Value
+        stockconvert.lblcode.Text = r.Cells("colItemCode").Value
+        stockconvert.lblbatch.Text = r.Cells("colbcode").Value
+        stockconvert.lblqty.Text = r.Cells("colqty").Value
     End Sub
 End Class

@@ -9,8 +9,7 @@ Public Class companyregisterationclass
     Dim dr As SqlDataReader
 
     Public Function checknulldbcompany() As Integer
-        ' This reads company_master, while the insert, update and fetch below use companymaster.
-        qry = "select * from company_master"
+        qry = "select * from companymaster"
         Dim cmd As New SqlCommand(qry, con.sqlcon)
         If con.sqlcon.State = ConnectionState.Closed Then
             con.sqlcon.Open()

@@ -81,6 +81,7 @@ Public Class stockconvert
         ' Shows the first sunit found; an empty list makes index 0 throw
         ' ArgumentOutOfRangeException.
         lblnos.Text = "Qty(" & arruom(0) & ")"
+        cunit = arruom(0) & ""
     End Sub
 
     Function fetch_uom(ByVal company As String, ByVal item As String, ByVal subcategory As String, ByVal itemcode As String) As ArrayList
@@ -217,7 +218,7 @@ Public Class stockconvert
 
     Public Function existsduplicate(ByVal rack As String, ByVal company As String, ByVal item As String, ByVal bcode As String, ByVal subcategory As String, ByVal itemcode As String) As Integer
         Dim existsdup As Integer
-        Dim sqlcmdstock As String = "select itemcode,item,company,batchcode,rack ,landing_cost from stockreport where  batchcode=@batchcode and itemcode=@itemcode"
+        Dim sqlcmdstock As String = "select itemcode,item,company,batchcode,rack ,landing_cost from stockreport where  batchcode=@batchcode and itemcode=@itemcode and status=0"
         Dim sqlstock As New SqlCommand(sqlcmdstock, con.dupcon)
         ' Only @batchcode and @itemcode appear in the query; the other parameters are sent but not
         ' referenced.
@@ -316,7 +317,7 @@ Public Class stockconvert
 
         For i = 0 To dgviewitem.Rows.Count - 2
             totcqty += dgviewitem.Rows(i).Cells("colcqty").Value
-            itemexists = existsduplicate("", "", "", dgviewitem.Rows(j).Cells("colbcode").Value, "", dgviewitem.Rows(j).Cells("colitemcode").Value)
+            itemexists = existsduplicate("", "", "", dgviewitem.Rows(i).Cells("colbcode").Value, "", dgviewitem.Rows(i).Cells("colitemcode").Value)
         Next
 
         If itemexists = 0 Then

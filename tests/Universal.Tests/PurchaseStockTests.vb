@@ -423,4 +423,37 @@ Public Class PurchaseStockTests
         Assert.Equal("4", f.txttotal.Text)
         f.Close()
     End Sub
+
+    ''' <summary>
+    ''' Convert on a stock report row moves quantity from that batch into another batch of the item,
+    ''' counted in the item's unit; a batch taken out of stock (status 1) is refused before anything
+    ''' is deducted.
+    ''' </summary>
+    <Fact>
+    Public Sub StockConvertMovesTheRowsBatchIntoAnotherBatch()
+        Dim soap As String = Unique("C")
+        Item(soap, "SOAP" & soap, 20, 18)
+        Exec("insert into STOCKREPORT(ItemCode,company,Item,qty,batchcode,category,subcategory,status,rack) values(@c,'ACME',@n,0,'B2','FMCG','STD',0,'0'), (@c,'ACME',@n,0,'B3','FMCG','STD',1,'0')", "@c", soap, "@n", "SOAP" & soap)
+        Using boxes As New Answering
+            Dim f As New StockReport
+            f.Show()
+            f.txtitem.Text = "SOAP" & soap
+            Click(f.dgv1, f.dgv1.Columns("colconvert").Index, f.dgv1.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("colbcode").Value = "B1").Index)
+            Dim c As stockconvert = DefaultForm("stockconvert")
+            c.cbobcode.Text = "B3"
+            c.txtcqty.Text = "4"
+            c.txtnos.Text = "4"
+            c.btnAdd.PerformClick()
+            Assert.Equal({"Batch Not Exist"}, boxes.Texts)
+            c.cbobcode.Text = "B2"
+            c.txtcqty.Text = "4"
+            c.txteach.Text = "1"
+            Invoke(c, "txteach_Leave", c.txteach, EventArgs.Empty)
+            c.btnAdd.PerformClick()
+            c.btnsave.PerformClick()
+            Assert.Equal("Converted Successfully", boxes.Texts.Last)
+            Assert.Equal({6.0, 4.0}, {Stock(soap, "B1"), Stock(soap, "B2")})
+            f.Close()
+        End Using
+    End Sub
 End Class
