@@ -185,7 +185,7 @@ L11:
                 cmd.Parameters.Add("@cus_cst", SqlDbType.VarChar, 100).Value = txtgst.Text.Trim.ToUpper
                 ' Only the date part is passed; the time of day is dropped.
                 cmd.Parameters.Add("@bill_date", SqlDbType.DateTime, 100).Value = dtpdate.Value.ToShortDateString
-                cmd.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = dgviewitem.Rows(z).Cells("colcompany").Value
+                cmd.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = strLedger
                 cmd.Parameters.Add("@qty", SqlDbType.Float, 100).Value = dgviewitem.Rows(z).Cells(4).Value
                 cmd.Parameters.Add("@total", SqlDbType.Money, 100).Value = dgviewitem.Rows(z).Cells(8).Value
                 cmd.Parameters.Add("@total1", SqlDbType.Money, 100).Value = dgviewitem.Rows(z).Cells(10).Value
@@ -469,8 +469,8 @@ outEnter:
                     cmd.Parameters.Add("@cus_tin", SqlDbType.VarChar, 100).Value = txtTin.Text.Trim
                     cmd.Parameters.Add("@cus_cst", SqlDbType.VarChar, 100).Value = txtgst.Text.Trim.ToUpper
                     cmd.Parameters.Add("@bill_date", SqlDbType.DateTime, 100).Value = dtpdate.Value.ToShortDateString
-                    ' In this path the company column carries "Intra State" or "Inter State", not
-                    ' the item's company.
+                    ' As in the path above, the company column carries "Intra State" or "Inter
+                    ' State", not the item's company.
                     cmd.Parameters.Add("@company", SqlDbType.VarChar, 500).Value = strstate
 
                     ' Per-unit figures: crate is the line discount and rate1 the S_PRICE from the

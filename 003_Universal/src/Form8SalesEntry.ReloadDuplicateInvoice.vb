@@ -117,6 +117,8 @@ Partial Public Class Form8SalesEntry
                                     rb6.Checked = True
                                 End If
                             End If
+                            ' The payment options' handlers empty the paid amount, so it is read again.
+                            txtPAmt.Text = Math.Round(dr.Item(12), 2)
 
                             txtcno.Text = dr.Item(15)
                             txtcamt.Text = Math.Round(dr.Item(16), 2)

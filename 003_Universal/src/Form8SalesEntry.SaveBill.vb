@@ -695,7 +695,7 @@ Partial Public Class Form8SalesEntry
                             ' The bank balance grows by the cheque amount, and the bank
                             ' transaction reuses GenerateBankID, which was looked up from the bank
                             ' and branch when Save began.
-                            updatebalance(cbobank.Text.Trim, cbobranch.Text.Trim, cboaccno.Text.Trim, txtcamt.Text.Trim)
+                            updatebalance(cbobank.Text.Trim, cbobranch.Text.Trim, cboaccno.Text.Trim, -Val(txtcamt.Text.Trim))
                             Call addTransation(generate_Trasaction_Id(), GenerateBankID, cbobank.Text.Trim.ToUpper, cbobranch.Text.Trim.ToUpper, dtpdate.Value.ToShortDateString, cboaccno.Text.Trim, 0, txtcamt.Text.Trim, 0, txtInvoiceNo.Text.Trim, txtTo.Text.Trim.ToUpper & "-sales by cash through bank", txtfyear.Text.Trim)
                         End If
                     End If

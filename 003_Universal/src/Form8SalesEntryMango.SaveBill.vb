@@ -863,7 +863,7 @@ Partial Public Class Form8SalesEntryMango
                                 ' For cash-through-bank modes the cheque amount is added to the
                                 ' selected account's balance and logged as a bank transaction
                                 ' under GenerateBankID.
-                                updatebalance(cbobank.Text.Trim, cbobranch.Text.Trim, cboaccno.Text.Trim, (txtcamt.Text.Trim))
+                                updatebalance(cbobank.Text.Trim, cbobranch.Text.Trim, cboaccno.Text.Trim, -Val(txtcamt.Text.Trim))
                                 addTransation(generate_Trasaction_Id, GenerateBankID, cbobank.Text.Trim.ToUpper, cbobranch.Text.Trim.ToUpper, dtpdate.Value.ToShortDateString, cboaccno.Text.Trim, 0, (txtcamt.Text.Trim), 0, txtInvoiceNo.Text.Trim, txtTo.Text.Trim.ToUpper + "-sales by cash through bank", txtfyear.Text.Trim)
                             End If
                         End If

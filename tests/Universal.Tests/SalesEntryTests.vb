@@ -190,6 +190,10 @@ Public Class SalesEntryTests
             AddItem(f, soap, "1")
             Dim row As DataGridViewRow = Find(Of DataGridView)(f, "dgviewitem").Rows(0)
             Assert.Equal({0.0, 18.0, 5.4}, {CDbl(row.Cells("colCGST").Value), CDbl(row.Cells("colSGST").Value), CDbl(row.Cells("colsgstamt").Value)})
+
+            ' The part number print stages the bill with its scope, by which it picks its layout.
+            f.ButtonItem3.GetType.GetMethod("RaiseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.ButtonItem3, Nothing)
+            Assert.Equal({"Inter State"}, Read("select distinct company from All_Bill_Master").Rows.Cast(Of DataRow).Select(Function(r) r(0)).ToArray)
         End Using
     End Sub
 
@@ -371,9 +375,35 @@ Public Class SalesEntryTests
                 Assert.Equal({"Inserted successfully"}, boxes.Texts)
                 bill = Find(Of TextBox)(f, "txtInvoiceNo").Text
             End Using
+            ' Paid in cash into the bank, a bill raises the account's balance by what was paid in.
+            Using boxes As New MessageBoxes, f = Entry("R")
+                AddItem(f, soap, "1")
+                Find(Of RadioButton)(f, "rb3").Checked = True
+                Find(Of TextBox)(f, "txtcamt").Text = Find(Of TextBox)(f, "txtGrandTotal").Text
+                Click(f, "btnSave")
+                Assert.Equal({"Inserted successfully"}, boxes.Texts)
+            End Using
+            Assert.Equal(5035.4, CDbl(Read("select camt from BALANCE where bid='B1'").Rows(0)(0)))
         Finally
             Run("update CASHSTATUS set status=0")
         End Try
+        ' Paid partly in cash and partly by cheque, a bill shows its cash part again when reprinted.
+        Using boxes As New MessageBoxes, f = Entry("R")
+            AddItem(f, soap, "1")
+            Find(Of RadioButton)(f, "rb4").Checked = True
+            Find(Of TextBox)(f, "txtcno").Text = "456790"
+            Find(Of TextBox)(f, "txtPAmt").Text = "10"
+            Find(Of TextBox)(f, "txtcamt").Text = "25.4"
+            Click(f, "btnSave")
+            Assert.Equal({"Inserted successfully"}, boxes.Texts)
+            Dim box As TextBox = Find(Of TextBox)(f, "txtInvoiceNo")
+            Dim both As String = box.Text
+            Click(f, "btnClear")
+            Click(f, "btnReprint")
+            box.Text = both
+            Enter(box)
+            Assert.Equal(10.0, Val(Find(Of TextBox)(f, "txtPAmt").Text))
+        End Using
         Assert.Equal({"FEDERAL BANK", "KOCHI", "111222", "456789"}, Read("select bankname, branch, accno, cno from SALESMASTER where invoiceNo=@b", "@b", bill).Rows(0).ItemArray)
         Using boxes As New MessageBoxes, cheques As New chequedetailsNew With {.status = 0}
             cheques.Show()
