@@ -664,6 +664,20 @@ Public Class MainWindowJobsTests
     End Sub
 
     <Fact>
+    Public Sub BalanceSheetCountsInterestOnCapitalOnceAndTakesDepreciationOffTheFixedAssets()
+        UseOwn()
+        Dim f As New FxBalanceSheet
+        f.Show()
+        f.bntSearch.PerformClick()
+        Dim before() As Double = {Cell(f.dgv, "Total", "colLiability", "colLAmt"), Cell(f.dgv, "Fixed Assets", "colAsset", "colAAmt")}
+        FormsCompany.ExecIn(Own, "insert into fx_capital_interest(inc_date,amount,business_man,trn_type) values(@p0,100,'RAVI','ADD')", Date.Today)
+        FormsCompany.ExecIn(Own, "insert into fx_depreciation(d_date,d_amt) values(@p0,40)", Date.Today)
+        f.bntSearch.PerformClick()
+        Assert.Equal({before(0) + 100, before(1) - 40}, {Cell(f.dgv, "Total", "colLiability", "colLAmt"), Cell(f.dgv, "Fixed Assets", "colAsset", "colAAmt")})
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub TrialBalanceCreditsADebtorsOpeningBalance()
         UseOwn()
         Dim f As New Fx_TrialBalance
