@@ -37,8 +37,10 @@ Partial Public Class FxBalanceSheet
         Dim owes As New List(Of KeyValuePair(Of String, Double))
         Dim holds As New List(Of KeyValuePair(Of String, Double))
         owes.Add(New KeyValuePair(Of String, Double)("Opening Balance", Math.Max(opening, 0)))
-        owes.Add(New KeyValuePair(Of String, Double)("Capital", FetchCapitalDebit() - fetchInterestOnCapital("ADD")))
-        owes.Add(New KeyValuePair(Of String, Double)("Interest On Capital", fetchInterestOnCapital("ADD")))
+        ' Capital's own figure already holds the interest on capital, which has a row of its own.
+        Dim interest As Double = fetchInterestOnCapital("ADD")
+        owes.Add(New KeyValuePair(Of String, Double)("Capital", FetchCapitalDebit() - interest))
+        owes.Add(New KeyValuePair(Of String, Double)("Interest On Capital", interest))
         owes.Add(New KeyValuePair(Of String, Double)("Tax Collected", fetchsalestax()))
         owes.Add(New KeyValuePair(Of String, Double)("Cess", fetch_cess()))
         owes.Add(New KeyValuePair(Of String, Double)("Cheques Issued", fetchPurchaseCheck()))
